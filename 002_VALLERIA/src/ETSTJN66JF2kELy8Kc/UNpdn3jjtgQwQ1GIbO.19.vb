@@ -1,0 +1,93 @@
+Imports VALLERIA
+Imports cV0f4diHATHKN6iuuF
+
+Namespace Global.ETSTJN66JF2kELy8Kc
+Partial Module UNpdn3jjtgQwQ1GIbO
+    Public Sub XZQxHtoQ082(d As Object, e As Object, Optional h As Boolean = False)
+        Dim arrDate As String()
+        Dim aryDate As Object()
+        Dim bEof As Boolean
+        Dim t As Integer
+        Dim sColor As Color, Color1 As Color
+        Dim sDate As String
+        Dim i As Integer, RowIndex As Integer
+        Dim tmpDate As String
+        Dim idx As Integer
+        Dim sText As String
+        Dim tmpDateDiff As Long
+        Dim sCell As String
+        Dim n As Integer
+        Dim v As String
+        Try
+            v = DirectCast(e, String)
+            IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(v)
+            bEof = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.EOF
+            t = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.RecordCount
+            n = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields.Count
+            ' When RecordCount is 0 the array is empty and the loop below reads nothing.
+            ReDim aryDate(t - 1)
+            For i = 1 To aryDate.Length
+                With IvMVFjmINM6r8NkuBh.s8uxIuTcCe2
+                    aryDate(i - 1) = .Fields(0).Value
+                    .MoveNext()
+                End With
+            Next
+            ' The first column of each record is now held in aryDate, so the recordset and
+            ' connection are released before the grid is touched.
+            IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
+            IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = Nothing
+            IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
+
+            sDate = IvMVFjmINM6r8NkuBh.Mq3x3g2Ph6P.GetInfo("SystemSetting", "DataGridSetting", "CusColon", CStr(1))
+            arrDate = Split(sDate, "")
+            sColor = ColorTranslator.FromWin32(CInt(arrDate(10)))
+            Color1 = ColorTranslator.FromWin32(CInt(arrDate(8)))
+
+            With DirectCast(d, DataGridView)
+                For RowIndex = 0 To .RowCount - 1
+                    sText = CStr(.Rows(RowIndex).Cells(0).Value)
+                    idx = -1
+                    If Not bEof Then
+                        idx = Array.IndexOf(aryDate, sText)
+                    End If
+                    ' Reset for every row so an override from the previous row does not carry
+                    ' over.
+                    sColor = ColorTranslator.FromWin32(CInt(arrDate(10)))
+                    tmpDate = CStr(.Rows(RowIndex).Cells(1).Value)
+                    If IsDate(tmpDate) Then
+                        If h Then
+                            sCell = CStr(.Rows(RowIndex).Cells(0).Value)
+                            If Len(sCell) = 5 Then
+                                sText = Left(sCell, 2)
+                                Select Case sText
+                                    Case ""
+                                        sColor = Color.Orange
+                                    Case ""
+                                        sColor = Color.GreenYellow
+                                End Select
+                            End If
+                        End If
+                        tmpDate = pwnxHggTBmL(tmpDate, "")
+                        tmpDateDiff = DateDiff(DateInterval.Day, CDate(tmpDate), Today)
+                        ' Checked after the prefix test, so a row dated today takes arrDate(9)
+                        ' even when its prefix matched.
+                        If tmpDateDiff = 0 Then
+                            sColor = ColorTranslator.FromWin32(CInt(arrDate(9)))
+                        End If
+                    End If
+                    ' A key found in the query results always gets Color1, overriding today's
+                    ' colour and the prefix colours.
+                    If idx > -1 Then
+                        .Rows(RowIndex).Cells(0).Style.BackColor = Color1
+                    Else
+                        .Rows(RowIndex).Cells(0).Style.BackColor = sColor
+                    End If
+                Next
+            End With
+        Catch ex As Exception
+            ' Any failure stops colouring; rows already processed keep their new colours.
+            MsgBox("更新颜色时发生错误" + ex.Message, MsgBoxStyle.Exclamation, "系统提示")
+        End Try
+    End Sub
+End Module
+End Namespace

@@ -1,0 +1,251 @@
+Partial Public Class Frm_Bank_Save_Edit
+    Inherits System.Windows.Forms.Form
+
+    Private Sub Save_Type_Changed()
+
+        Try
+            Dim Save_Type As String
+            Dim Period_List() As Object
+            Dim Item_List() As Object
+            Dim Kind As String
+
+            Save_Type = wCBMxDnAf1o.Text
+
+            ' These two types share the first period and option lists.
+            If Save_Type = "<type_1>" Or Save_Type = "<type_2>" Then
+                Period_List = Split("<period_list_1>", "<sep>")
+                Item_List = Split("<item_list_1>", "<sep>")
+            Else
+                Period_List = Split("<period_list_2>", "<sep>")
+                Item_List = Split("<item_list_2>", "<sep>")
+            End If
+
+            With sjvMxEdBMNe
+                ' BeginUpdate and EndUpdate suspend redrawing while the list contents are
+                ' replaced.
+                .BeginUpdate()
+                .DataSource = Period_List
+                .EndUpdate()
+            End With
+
+            With UNYMxB0m47J
+                .BeginUpdate()
+                .DataSource = Item_List
+                .EndUpdate()
+            End With
+
+            If Save_Type = "<type_3>" Then
+                PEJMxW2OV6t.Visible = False
+                ' For this type the check box is hidden but forced to Checked.
+                PEJMxW2OV6t.Checked = True
+                Kind = m2QMLn5EyBx.Text
+                If Kind = "<kind_1>" Then
+                    ' The period text is set after both lists are rebound, so binding the new data
+                    ' source does not replace it.
+                    sjvMxEdBMNe.Text = "<period_1>"
+                Else
+                    sjvMxEdBMNe.Text = "<period_2>"
+                End If
+            Else
+                PEJMxW2OV6t.Visible = True
+                PEJMxW2OV6t.Checked = False
+            End If
+
+        Catch ex As Exception
+            MsgBox("Save_Type_Changed :" & ex.Message, MsgBoxStyle.Exclamation, "Bank Save Edit")
+        End Try
+
+    End Sub
+
+    Private Sub Debosit_Amount_Changed()
+
+        Try
+            Dim Period As Object
+            Dim Save_Type As Object
+            Dim Emp_Interest As String
+            Dim Kind As String
+
+            Emp_Interest = ""
+            Kind = m2QMLn5EyBx.Text
+
+            If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(Kind) Then
+                If Kind = "<kind_2>" Then
+                    ' For this kind the interest box shows "0.0" and no rate lookup runs.
+                    cBbMfci0IGy.Text = Format(0.0, "0.0")
+                    Return
+                End If
+            End If
+
+            Save_Type = wCBMxDnAf1o.Text
+            Period = sjvMxEdBMNe.Text
+            ' A rate is looked up only when the converted period is numeric. Otherwise the
+            ' interest box is set to an empty string.
+            Period = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Aa7x391wJIF.Get_Bank_Save_Period(Period)
+
+            If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(Save_Type) And IsNumeric(Period) Then
+                '--------------------------------------------------
+                Emp_Interest = CStr(cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Aa7x391wJIF.getBankRateInPeriod(CStr(Save_Type), CInt(Period)))
+            End If
+
+            cBbMfci0IGy.Text = Emp_Interest
+
+        Catch ex As Exception
+            MsgBox("Debosit_Amount_Changed :" & ex.Message, MsgBoxStyle.Exclamation, "Bank Save Edit")
+        End Try
+
+    End Sub
+
+    Private Sub Disable_Enable_Controls()
+
+        Try
+            Dim Card_No As Object
+            Dim Card_No_Arr() As Object
+            Dim Card_Code As Object
+            Dim Card_Type As Object
+            Dim Sql_Part As Object
+            Dim Sql As Object
+
+            With Me
+                ' Every detail field is hidden first. They are shown again only when the card type
+                ' matches and the lookup branch below decides not to warn, so any early return
+                ' leaves them hidden.
+                .YTQMx937KrL.Visible = False
+                .PSHMxG13oMC.Visible = False
+                .XUoMI8d3JAQ.Visible = False
+                .jv8MIc97YrT.Visible = False
+                .Ft2MIeqlsD6.Visible = False
+                .VYlMxMjJBFl.Visible = False
+                .UpKMDOvV6Z3.Visible = False
+                .DhUMIlsbsX5.Visible = False
+                .wP3MIIFB64y.Visible = False
+                .HgcMIdoj3Zf.Visible = False
+                .mJPMIRUoJy3.Visible = False
+                .cAhMIgNYBCK.Visible = False
+                .uPiMxIZ480c.Visible = False
+                .AI3Mxdclofu.Visible = False
+                .QSvMxVj3FJw.Visible = False
+                .IxXMxh7MdUq.Text = "<caption_1>"
+
+                ' The type and period lists are re-enabled here and disabled again once a card is
+                ' accepted below.
+                If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(iVoXq5MA9w) = True Then
+                    .wCBMxDnAf1o.Enabled = True
+                    .sjvMxEdBMNe.Enabled = True
+                End If
+            End With
+
+            If MktX1wchf1 = False Then
+                Return
+            End If
+
+            Card_No = j5bML5MfI1P.Text
+
+            If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(Card_No) = True Then
+                Return
+            End If
+
+            ' The card number needs at least three dash-separated parts. For "A-B-C" the type is
+            ' "B" and the code is "C". Fewer parts make the index throw, which the Catch reports.
+            Card_No_Arr = Split(CStr(Card_No), "-")
+            Card_Code = Card_No_Arr(2)
+            Card_Type = Card_No_Arr(1)
+
+            If Card_Type <> "<card_type>" Then
+                If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(iVoXq5MA9w) = True Then
+                    mJPMIRUoJy3.Text = ""
+                End If
+            Else
+                ' Single quotes in the code are doubled because the code is placed inside a quoted
+                ' SQL literal.
+                Sql_Part = Replace(CStr(Card_Code), "'", "''") & "<sql_2>"
+                Sql = "<sql_1>" & Sql_Part & "<sql_3>"
+                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(CStr(Sql))
+
+                ' The duplicate warning needs both a returned row and KntxQzGMOsb holding for
+                ' iVoXq5MA9w. Otherwise the fields are shown.
+                If Not cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.EOF And ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(iVoXq5MA9w) Then
+                    MsgBox("<card_exists_message>", MsgBoxStyle.Exclamation, "Bank Save Edit")
+                    ' The flag stays False while the card box is cleared and focused, so any call
+                    ' into this method or btnSave_Click during that time returns at its flag
+                    ' check. It is set back to True afterwards.
+                    MktX1wchf1 = False
+                    j5bML5MfI1P.Text = ""
+                    j5bML5MfI1P.Focus()
+                    MktX1wchf1 = True
+                Else
+                    With Me
+                        .YTQMx937KrL.Visible = True
+                        .PSHMxG13oMC.Visible = True
+                        .XUoMI8d3JAQ.Visible = True
+                        .jv8MIc97YrT.Visible = True
+                        .Ft2MIeqlsD6.Visible = True
+                        .VYlMxMjJBFl.Visible = True
+                        .UpKMDOvV6Z3.Visible = True
+                        .DhUMIlsbsX5.Visible = True
+                        .wP3MIIFB64y.Visible = True
+                        .HgcMIdoj3Zf.Visible = True
+                        .mJPMIRUoJy3.Visible = True
+                        .cAhMIgNYBCK.Visible = True
+                        .QSvMxVj3FJw.Visible = True
+                        .uPiMxIZ480c.Visible = True
+                        .AI3Mxdclofu.Visible = True
+                        .IxXMxh7MdUq.Text = "<caption_2>"
+
+                        If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(iVoXq5MA9w) = True Then
+                            .wCBMxDnAf1o.Enabled = False
+                            .sjvMxEdBMNe.Enabled = False
+                        End If
+                    End With
+                End If
+            End If
+
+        Catch ex As Exception
+            MsgBox("Disable_Enable_Controls :" & ex.Message, MsgBoxStyle.Exclamation, "Bank Save Edit")
+        End Try
+    End Sub
+
+    Private Sub btnSave_Click()
+
+
+        Try
+
+            Dim Emp_Debit_Credit_Card_No As String
+            Dim Emp_Debit_Credit_Card_No_Arr() As String
+            Dim IsValidCard As Boolean
+
+            ' This exits unless the flag is set and KntxQzGMOsb holds for iVoXq5MA9w.
+            If MktX1wchf1 = False Or Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(iVoXq5MA9w) Then
+                Return
+            End If
+
+            Emp_Debit_Credit_Card_No = O9vMxXhm2RV.Text
+
+            If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(Emp_Debit_Credit_Card_No) = True Then
+                Return
+            End If
+
+            Emp_Debit_Credit_Card_No_Arr = Split(Emp_Debit_Credit_Card_No, "-")
+            ' Only the third dash-separated part is checked as a card number.
+            Emp_Debit_Credit_Card_No = Emp_Debit_Credit_Card_No_Arr(2)
+
+            IsValidCard = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Aa7x391wJIF.isValidCreditCard(Emp_Debit_Credit_Card_No)
+
+            If IsValidCard = True Then
+                Return
+            End If
+
+            MsgBox("<invalid_card_message>", MsgBoxStyle.Exclamation, "Bank Save Edit")
+            ' The same flag pattern as in Disable_Enable_Controls keeps the clear and focus from
+            ' re-running these checks.
+            MktX1wchf1 = False
+            O9vMxXhm2RV.Text = ""
+            O9vMxXhm2RV.Focus()
+            MktX1wchf1 = True
+
+        Catch ex As Exception
+            MsgBox("btnSave_Click :" & ex.Message, MsgBoxStyle.Exclamation, "Bank Save Edit")
+        End Try
+
+    End Sub
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class Frm_Bank_Withdraw_Mgr
+    Inherits System.Windows.Forms.Form
+
+End Class

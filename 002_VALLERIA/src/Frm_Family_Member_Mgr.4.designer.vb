@@ -1,0 +1,4 @@
+Partial Class Frm_Family_Member_Mgr
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class Frm_FixedAssets_Mgr
+    Inherits System.Windows.Forms.Form
+
+End Class

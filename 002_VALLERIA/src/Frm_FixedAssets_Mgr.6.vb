@@ -1,0 +1,238 @@
+Partial Public Class Frm_FixedAssets_Mgr
+    Inherits System.Windows.Forms.Form
+
+    '删除记录
+    Private Sub DeleteRecord_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        ' The permission check runs only after this check passes. On failure a message is shown,
+        ' NO1xHnRY19v is called and nothing is deleted.
+        If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.VJYxHKkUQio() Then
+            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(471824), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(471880))
+            ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.NO1xHnRY19v()
+            Exit Sub
+        End If
+        ' Permission is checked against the Name of mI2MhGAM2O2() and this form's Name. A refused
+        ' user gets a message and the record stays.
+        If Not cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.qjdx3MOZVbl.User_Cmd_Operation_Allowed(mI2MhGAM2O2().Name, Me.Name) Then
+            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(471896), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(471926))
+            Exit Sub
+        End If
+        ' Switch to table view first, so DeleteRecord always runs with the table shown, whichever
+        ' view was active.
+        DataViewTable()
+        DeleteRecord()
+    End Sub
+
+    '刷新记录
+    Private Sub Refresh_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        ' Return to table view before reloading, so refreshed data is always seen in the table.
+        DataViewTable() '显示表格
+        GetDataFromDb()
+    End Sub
+
+    '以表格方式展示
+    Private Sub ViewTable_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        DataViewTable()
+    End Sub
+
+    '以文本方式展示
+    Private Sub ViewText_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        DataViewText()
+    End Sub
+
+    Private Sub SelectAllRecords_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        SDKddT3j1PG()
+    End Sub
+
+    '上移
+    Private Sub MoveUp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        Dim vsgrid As System.Windows.Forms.DataGridView
+        Dim vCurRow As Integer
+        Dim boolFlag As Boolean
+        vsgrid = tR2Mjd7AQvd()
+
+        ' With no selected row, SelectedRows(0) would throw, so do nothing.
+        If vsgrid.SelectedRows.Count < 1 Then
+            Exit Sub
+        End If
+
+        vCurRow = vsgrid.SelectedRows(0).Index
+        ' Row 0 has no row above it. For example, a selection at index 3 moves to index 2.
+        boolFlag = (vCurRow >= 1)
+
+        If boolFlag Then
+            vsgrid.Rows(vCurRow - 1).Selected = True
+            BkSdd7thACY()
+        End If
+        vsgrid = Nothing
+    End Sub
+
+    '下移
+    Private Sub MoveDown_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        Dim vCurRow As Integer
+        Dim vsgrid As System.Windows.Forms.DataGridView
+        Dim boolFlag As Boolean
+
+        vsgrid = tR2Mjd7AQvd()
+
+        If vsgrid.SelectedRows.Count < 1 Then Exit Sub
+
+        vCurRow = vsgrid.SelectedRows(0).Index
+
+        ' The last index is RowCount - 1. With 5 rows, index 4 cannot move down.
+        boolFlag = (vCurRow < vsgrid.RowCount - 1)
+
+        If boolFlag Then
+            vsgrid.Rows(vCurRow + 1).Selected = True
+            BkSdd7thACY()
+        End If
+        vsgrid = Nothing
+    End Sub
+
+    '移到最后
+    Private Sub MoveLast_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        Dim DataGridView1 As System.Windows.Forms.DataGridView
+        Dim boolFlag As Boolean
+
+        DataGridView1 = tR2Mjd7AQvd()
+
+        ' On an empty grid, Rows(RowCount - 1) would be Rows(-1) and throw.
+        boolFlag = DataGridView1.RowCount < 1
+
+        If boolFlag Then Exit Sub
+
+        ' For example, with 10 rows, index 9 is selected.
+        DataGridView1.Rows(DataGridView1.RowCount - 1).Selected = True
+
+        BkSdd7thACY()
+        DataGridView1 = Nothing
+    End Sub
+
+    Private Sub Cut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.AwcxH8bQXcB(B2lMjXYt1U6())
+    End Sub
+
+    Private Sub Paste_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.LNWxHldUnsF(B2lMjXYt1U6())
+    End Sub
+
+    Private Sub Font_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.vHBxHU3bKdE(B2lMjXYt1U6())
+    End Sub
+
+    '导出
+    Private Sub Export_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        ' Same guard order as delete: this check, then the permission check, then the export.
+        If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.VJYxHKkUQio() Then
+            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(471942), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(471998))
+            ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.NO1xHnRY19v()
+            Exit Sub
+        End If
+        ' Export checks permission with wj2MhIBH9FW().Name, not the member that delete uses.
+        If Not cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.qjdx3MOZVbl.User_Cmd_Operation_Allowed(wj2MhIBH9FW().Name, Me.Name) Then
+            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(472014), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(472044))
+            Exit Sub
+        End If
+
+        Dim ProcessBarForm As Frm_ProcessBar
+        ' My.Forms returns the default instance. OutObj and vsgrid must be set on it before the
+        ' same instance is passed to a6pxIhqxyWe.
+        ProcessBarForm = My.Forms.Frm_ProcessBar
+
+        ProcessBarForm.OutObj = kReMhnT8T4H()
+        ProcessBarForm.vsgrid = tR2Mjd7AQvd()
+        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.a6pxIhqxyWe(My.Forms.Frm_ProcessBar)
+        ProcessBarForm = Nothing
+    End Sub
+
+    '关闭
+    Private Sub CloseForm_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        Me.Close()
+    End Sub
+
+    Private Sub Help_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        BkSdd7thACY()
+    End Sub
+
+    '窗体加载
+    Private Sub Frm_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        ' If any load step throws, the rest are skipped and a message with ex.Message is shown.
+        ' The form still opens.
+        Try
+
+            Me.Icon = Frm_Main.Icon
+
+            ' Use of this module is recorded under the name that Get_module_name derives from the
+            ' form name.
+            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.moix3PpjLHF.Insert(cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.moix3PpjLHF.Get_module_name(Me.Name), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(472060))
+
+            qa7ddP6ZPEf()
+
+            initForm()
+
+            ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.dG2xgBYpK97(Me)
+
+            ' Scrollbars let controls that do not fit the window or a splitter panel still be
+            ' reached.
+            Me.AutoScroll = True
+
+            Dim Panel_left As SplitContainer
+            Panel_left = lXuMb0y88Dd()
+            Panel_left.Panel1.AutoScroll = True
+            Panel_left.Panel2.AutoScroll = True
+            Panel_left = Nothing
+
+            Dim wb As SplitContainer
+            wb = dPsMh3hmPbl()
+            wb.Panel1.AutoScroll = True
+            wb.Panel2.AutoScroll = True
+            wb = Nothing
+
+            Dim Panel_right As SplitContainer
+            Panel_right = EkXMjimoCbK()
+            Panel_right.Panel1.AutoScroll = True
+            Panel_right.Panel2.AutoScroll = True
+            Panel_right = Nothing
+
+        Catch ex As Exception
+            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(472068) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(472104))
+        End Try
+    End Sub
+
+    Private Sub Copy2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        B2lMjXYt1U6().Copy()
+    End Sub
+
+    Private Sub SelectAll2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        B2lMjXYt1U6().SelectAll()
+    End Sub
+
+    Private Sub Cut2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.AwcxH8bQXcB(B2lMjXYt1U6())
+    End Sub
+
+    Private Sub Paste2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.LNWxHldUnsF(B2lMjXYt1U6())
+    End Sub
+
+    Private Sub Font2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.vHBxHU3bKdE(B2lMjXYt1U6())
+    End Sub
+
+    Private Sub AddToFavorite_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        mFXddb3xuuc()
+    End Sub
+
+    Private Sub AddBookmark_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        sM6ddcIEjHl()
+    End Sub
+
+    '窗体关闭执行
+    Private Sub Frm_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs)
+        vyYddG04sKM()
+    End Sub
+
+    Private Sub UserLink_LinkClicked(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.LinkClickedEventArgs)
+        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.Y5kxQoFr3dw(eventArgs.LinkText)
+    End Sub
+
+End Class

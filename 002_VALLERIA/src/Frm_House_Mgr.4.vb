@@ -1,0 +1,215 @@
+Partial Public Class Frm_House_Mgr
+    Inherits Form
+
+    Public Sub Open_Modify_Form()
+        Try
+            Dim DataGridView1 As DataGridView
+            DataGridView1 = Me.DataGridView1
+            If DataGridView1.SelectedRows.Count < 1 Then
+                MsgBox("请选择希望查询的行.", vbExclamation, "警告")
+                Exit Sub
+            End If
+            ' Only the first selected row is used, and its first cell is taken as the house id.
+            Frm_House_Edit.HouseId = DataGridView1.SelectedRows(0).Cells(0).Value
+            Frm_House_Edit.MyParentForm = Me
+            Open_Subform(Frm_House_Edit)
+            DataGridView1 = Nothing
+        Catch ex As Exception
+            MsgBox("发生未预料的错误: " + ex.Message, vbExclamation, "错误")
+        End Try
+    End Sub
+
+    Public Sub Open_Add_Form(ByVal tmpParentForm As Form, Optional ByVal isOpenedFromMe As Boolean = True)
+        'isOpenedFromMe 表明该窗体是从本窗体的菜单打开, 还是从别的窗体打开
+        Try
+            Dim tmpFrmAddHouse As Frm_House_Edit
+            If Not Is_System_Ready() Then
+                MsgBox("系统当前不可用.", vbExclamation, "警告")
+                Show_System_Not_Ready()
+                Exit Sub
+            End If
+            If Not TheUser.User_Cmd_Operation_Allowed(Me.csbAdd.Name, Me.Name) Then
+                MsgBox("您没有执行此操作的权限.", vbExclamation, "警告")
+                Exit Sub
+            End If
+            tmpFrmAddHouse = Frm_House_Edit
+            ' The add path passes an empty HouseId, while Open_Modify_Form passes the id from the
+            ' grid.
+            tmpFrmAddHouse.HouseId = ""
+            tmpFrmAddHouse.MyParentForm = tmpParentForm
+            ' The grid view is switched on only when the add form is opened from this form's own
+            ' menu.
+            If (isOpenedFromMe) Then
+                DataViewTable()
+                tmpFrmAddHouse.isOpenedFromMainMgr = True
+            Else
+                tmpFrmAddHouse.isOpenedFromMainMgr = False
+            End If
+            tmpFrmAddHouse = Nothing
+            Open_Subform(Frm_House_Edit)
+        Catch ex As Exception
+            MsgBox("发生未预料的错误: " + ex.Message, vbExclamation, "错误")
+        End Try
+    End Sub
+
+    Public Sub DeleteRecord()
+        Try
+            Dim DataGridView1 As DataGridView
+            DataGridView1 = Me.DataGridView1
+            Dim IP_Address As Object, arrSplit() As Object, houseType As String, tmpHouseId As String
+            Dim objHouse As clsHouseInfo
+            If DataGridView1.SelectedRows.Count < 1 Then
+                MsgBox("请选择希望删除的行.", vbExclamation, "警告")
+                Exit Sub
+            End If
+            tmpHouseId = DataGridView1.SelectedRows(0).Cells(0).Value
+            objHouse = TheHouse
+            ' A stored value that is not a plain IP address is treated as a comma-separated list,
+            ' and its sixth field is used. A list with fewer than six fields makes the index
+            ' throw, which ends in the catch message below.
+            IP_Address = objHouse.GetInfo("IP", "House_ID", "House", tmpHouseId)
+            If Not Is_IP_Address(IP_Address) Then
+                arrSplit = Split(IP_Address, ",")
+                IP_Address = arrSplit(5)
+            End If
+            ' Both guard checks leave without a message of their own here. The confirmation prompt
+            ' comes only after they pass.
+            If (Not objHouse.Operate_Allowed(IP_Address)) Then
+                Exit Sub
+            End If
+            If (objHouse.Have_Data_In_Relate_Table(tmpHouseId)) Then
+                Exit Sub
+            End If
+            houseType = objHouse.Get_House_Name(tmpHouseId)
+            If MsgBox("确定要删除编号为 " & tmpHouseId & " 的单元 [" & houseType & "] 吗?", vbYesNo + vbExclamation, "警告") = vbNo Then
+                Exit Sub
+            End If
+            ' The log entry is written before the delete runs. If Delete throws, the entry stays
+            ' and only the catch message is shown.
+            Write_Operate_Log("House", "删除", "House_ID", tmpHouseId, 23)
+            objHouse.Delete("House", "House_ID", tmpHouseId)
+            MsgBox("编号为 " & tmpHouseId & " 的单元 [" & houseType & "] 已删除.", vbExclamation, "提示")
+            ' The data is reloaded so the grid no longer lists the deleted unit.
+            GetDataFromDb()
+            objHouse = Nothing
+            DataGridView1 = Nothing
+        Catch ex As Exception
+            MsgBox("遇到未预料到的错误, 请检查输入信息是否正确. " + ex.Message, MsgBoxStyle.Exclamation, "错误")
+        End Try
+    End Sub
+
+    Private Sub DisconnectDb()
+        TheDatabase.DbDisconnect()
+    End Sub
+
+    Public Sub DataViewTable()
+        Me.DataGridView1.Visible = True
+        Me.TextBox1.Visible = False
+        Me.csbQuery.Enabled = False
+        Me.csbQueryView.Enabled = False
+        Me.csbClose.Enabled = False
+        Me.csbFirst.Enabled = True
+        Me.csbPrevious.Enabled = True
+        Me.csbLast.Enabled = True
+        Me.csbNext.Enabled = True
+    End Sub
+
+    Public Sub DataViewText()
+        Me.DataGridView1.Visible = False
+        Me.TextBox1.Visible = True
+        Me.csbQuery.Enabled = True
+        Me.csbQueryView.Enabled = True
+        Me.csbClose.Enabled = True
+        ' Row navigation applies only to the grid, so it is disabled while the text report is
+        ' shown.
+        Me.csbFirst.Enabled = False
+        Me.csbPrevious.Enabled = False
+        Me.csbLast.Enabled = False
+        Me.csbNext.Enabled = False
+        Try
+            TheTextReport.GetDailyDisplayTextContent(Me.TextBox1, Me.DataGridView1, -1, -1)
+        Catch ex As Exception
+            MsgBox("发生未预料的错误: " + ex.Message, MsgBoxStyle.Exclamation, "错误")
+        End Try
+    End Sub
+
+    Private Sub RefreshNavigateButtons()
+        Dim tmpDataGrid As DataGridView
+        Dim tmpRowId As Integer
+        tmpDataGrid = Me.DataGridView1
+        ' With no selection, the buttons keep whatever state they had before.
+        If (tmpDataGrid.SelectedRows.Count < 1) Then
+            Exit Sub
+        End If
+        tmpRowId = tmpDataGrid.SelectedRows(0).Index
+        ' The first-row test runs first, so a grid with one row (index 0) takes this branch and
+        ' leaves Next and Last enabled.
+        If (tmpRowId = 0) Then
+            Me.csbFirst.Enabled = False
+            Me.csbPrevious.Enabled = False
+            Me.csbNext.Enabled = True
+            Me.csbLast.Enabled = True
+        ElseIf (tmpRowId = tmpDataGrid.RowCount - 1) Then
+            Me.csbFirst.Enabled = True
+            Me.csbPrevious.Enabled = True
+            Me.csbNext.Enabled = False
+            Me.csbLast.Enabled = False
+        Else
+            Me.csbFirst.Enabled = True
+            Me.csbPrevious.Enabled = True
+            Me.csbNext.Enabled = True
+            Me.csbLast.Enabled = True
+        End If
+        tmpDataGrid = Nothing
+    End Sub
+
+    Private Sub GoToSelectedRow()
+        Dim selectedRowIndex As Integer
+        Dim tmpDataGridView As DataGridView
+        tmpDataGridView = Me.DataGridView1
+        If (tmpDataGridView.SelectedRows.Count < 1) Then Exit Sub
+        selectedRowIndex = tmpDataGridView.SelectedRows(0).Index
+        ' Setting CurrentCell to the selected row's first cell scrolls that row into view.
+        tmpDataGridView.CurrentCell = tmpDataGridView.Rows(selectedRowIndex).Cells(0)
+        RefreshNavigateButtons()
+        tmpDataGridView = Nothing
+    End Sub
+
+    Private Sub GoOrigin()
+        Dim tmpDataGridView As DataGridView
+        tmpDataGridView = Me.DataGridView1
+        If (tmpDataGridView.RowCount > 0) Then
+            tmpDataGridView.Rows(0).Selected = True
+            GoToSelectedRow()
+        End If
+        tmpDataGridView = Nothing
+    End Sub
+
+    Private Sub DataGridView1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ShowRowContent()
+    End Sub
+
+    Private Sub Frm_House_Mgr_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+        TheLog.Insert(TheLog.Get_module_name(Me.Name), "Frm_House_Mgr_FormClosing")
+        If (includeModDebug) Then
+            Write_Debug_Info()
+        End If
+    End Sub
+
+    Private Sub csbQuery_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        DataViewTable()
+    End Sub
+
+    Private Sub csbQueryView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        DataViewText()
+    End Sub
+
+    Private Sub csbAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Open_Add_Form(Me)
+    End Sub
+
+    Private Sub csbExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        CloseForm()
+    End Sub
+
+End Class

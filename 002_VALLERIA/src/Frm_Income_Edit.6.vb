@@ -1,0 +1,239 @@
+Imports ADODB
+
+Partial Public Class Frm_Income_Edit
+    Inherits Form
+
+    '----------------------------------------------------------------------
+    ' 函数 Check_Data_Vaild
+    ' 用途 检验录入数据的有效性及规范性
+    ' 返回值 True - 数据有效性和规范性通过
+    ' 调用函数 MainFrm.IncomePayConfig.isFamilyMemberEnabled
+    '          MainFrm.IncomePayConfig.Get_Member_Id
+    '----------------------------------------------------------------------
+    Private Function Check_Data_Vaild() As Boolean
+        Dim strLog As String
+        Dim strPrompt As String
+        Dim strAccountText As String
+        Dim varId As Object
+        Dim varDate As Object
+        Dim varIncomeType As Object
+        Dim varRemark As Object
+        Dim varVoucherFile As Object
+        Dim varUnit As Object
+        Dim varQuantity As Object
+        Dim varPrice As Object
+        Dim varAccount As Object
+        Dim varPayMode As Object
+        Dim varMember As Object
+        Dim varAccountId As Object
+        Dim arrBankInfo() As String
+        Dim strAccountName As String
+        Dim strAccountType As String
+        Dim arrAccountText() As String
+        Dim arrBankFields() As String
+        Dim varTotal As Object
+        Dim varUsed As Object
+        Dim varErrMsg As Object
+        Dim strAccountLine As String
+        Dim varSql As Object
+        Dim varBudgetLeftValue As Double
+        Dim arrAccountLine() As String
+        Dim strLineAccountName As String
+        Dim varLineAccountId As Object
+        Dim clsInfo As clsIncomeInfo
+
+        strLog = ""
+        ' The result stays False on every early exit. It becomes True only after Save_Data
+        ' returns.
+        Check_Data_Vaild = False
+        varDate = Dtp_Date.Value
+        varIncomeType = GetInputValue(Cmb_Income_Type)
+        varUnit = Txt_Unit.Text
+        varQuantity = GetInputValue(Txt_Quantity)
+        varPrice = GetInputValue(Txt_Price)
+        varAccount = GetInputValue(Cmb_Account)
+        varPayMode = GetInputValue(Cmb_Pay_Mode)
+        varMember = GetInputValue(Cmb_Member)
+        varRemark = GetInputValue(Txt_Remark)
+        varVoucherFile = Txt_Voucher_File.Text
+        ' The first tab is shown so that the control that receives focus on an error is visible.
+        Tab_Main.SelectTab(0)
+
+        If IsNullOrEmptyValue(varIncomeType) Then
+            MsgBox("", MsgBoxStyle.Exclamation, "")
+            Cmb_Income_Type.Text = ""
+            Cmb_Income_Type.Focus()
+            Cmb_Income_Type.DroppedDown = True
+            Exit Function
+        End If
+
+        If IsNullOrEmptyValue(varUnit) Then
+            MsgBox("", MsgBoxStyle.Exclamation, "")
+            Txt_Unit.Text = ""
+            Cmd_Select_Unit.Focus()
+            Exit Function
+        End If
+
+        If IsNullOrEmptyValue(varQuantity) Then
+            MsgBox("", MsgBoxStyle.Exclamation, "")
+            Txt_Quantity.Text = ""
+            Txt_Quantity.Focus()
+            Exit Function
+        End If
+
+        ' The quantity must lie from 0 to 1e13. CheckNumberRange handles its own message.
+        If Not CheckNumberRange(Txt_Quantity, 0, 10000000000000.0) Then
+            Exit Function
+        End If
+
+        ' A True result from CheckQuantityUnit stops validation with focus on the quantity.
+        If CheckQuantityUnit(varUnit, varQuantity) Then
+            Txt_Quantity.Focus()
+            Exit Function
+        End If
+
+        If IsNullOrEmptyValue(varPrice) Then
+            MsgBox("", MsgBoxStyle.Exclamation, "")
+            Txt_Price.Text = ""
+            Txt_Price.Focus()
+            Exit Function
+        End If
+
+        If Not CheckNumberRange(Txt_Price, 0, 10000000000000.0) Then
+            Exit Function
+        End If
+
+        ' The amount is recalculated only after quantity and price have passed their checks.
+        Calc_Amount()
+
+        If IsNullOrEmptyValue(varAccount) Then
+            MsgBox("", MsgBoxStyle.Exclamation, "")
+            Cmb_Account.Text = ""
+            Cmb_Account.Focus()
+            Cmb_Account.DroppedDown = True
+            Exit Function
+        End If
+
+        If IsNullOrEmptyValue(varPayMode) Then
+            MsgBox("", MsgBoxStyle.Exclamation, "")
+            Cmb_Pay_Mode.Text = ""
+            Cmb_Pay_Mode.Focus()
+            Cmb_Pay_Mode.DroppedDown = True
+            Exit Function
+        End If
+
+        If IsNullOrEmptyValue(varMember) Then
+            MsgBox("", MsgBoxStyle.Exclamation, "")
+            Cmb_Member.Text = ""
+            Cmb_Member.Focus()
+            Cmb_Member.DroppedDown = True
+            Exit Function
+        End If
+
+        ' The enabled check runs only when the member differs from OldMember, so an edited record
+        ' keeps its current member without it.
+        If varMember <> OldMember Then
+            If Not MainFrm.IncomePayConfig.isFamilyMemberEnabled(Cmb_Member, CStr(varMember), "") Then
+                Exit Function
+            End If
+        End If
+
+        strAccountText = Cmb_Pay_Account.Text
+        If Not IsNullOrEmptyValue(strAccountText) Then
+            arrAccountText = Split(strAccountText, "")
+            ' The third field of the pay account text is taken as the account name, and the same
+            ' field is read again below.
+            strAccountName = arrAccountText(2)
+            varAccountId = MainFrm.AccountInfo.Get_Account_Id(strAccountName)
+            arrBankInfo = Split(CStr(MainFrm.AccountInfo.Get_Bank_Account_No_Info(varAccountId)), "")
+            arrBankFields = Split(arrBankInfo(0), "")
+            strAccountType = arrBankFields(1)
+            ' The budget check applies only when the type field of the first bank record is blank;
+            ' other account types skip it.
+            If strAccountType = "" Then
+                strAccountLine = strAccountText
+                arrAccountLine = Split(strAccountLine, "")
+                strLineAccountName = arrAccountLine(2)
+                varLineAccountId = MainFrm.AccountInfo.Get_Account_Id(strLineAccountName)
+                varSql = "" & varLineAccountId & ""
+                MainFrm.Rs = MainFrm.DbConn.QueryExt(CStr(varSql))
+                varUsed = MainFrm.Rs.Fields("").Value
+                varTotal = MainFrm.Rs.Fields("").Value
+                varBudgetLeftValue = CDbl(varTotal - varUsed)
+                varErrMsg = "" & RoundValue(varBudgetLeftValue, 4) & ""
+                ' The entry total is quantity times price, checked against total minus used. For
+                ' example, total 500 and used 320 leave 180, so 3 at 70 (210) is refused and the
+                ' quantity is cleared.
+                If varQuantity * varPrice > varBudgetLeftValue Then
+                    MsgBox(varErrMsg, MsgBoxStyle.Exclamation, "")
+                    Txt_Quantity.Text = ""
+                    Txt_Quantity.Focus()
+                    Exit Function
+                End If
+            End If
+        End If
+
+        ' A voucher is optional, but a given path must point to an existing file.
+        If Not IsNullOrEmptyValue(varVoucherFile) Then
+            If Not System.IO.File.Exists(CStr(varVoucherFile)) Then
+                MsgBox("", MsgBoxStyle.Exclamation, "")
+                Exit Function
+            End If
+        End If
+
+        If Not IsNullOrEmptyValue(EditId) Then
+            strPrompt = ""
+        Else
+            strPrompt = ""
+        End If
+
+        ' Answering No stores nothing.
+        If MsgBox(strPrompt, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "") = MsgBoxResult.No Then
+            Exit Function
+        End If
+
+        Try
+            clsInfo = MainFrm.IncomeInfo
+            ' A non-empty EditId overwrites that record. Otherwise a new id is issued.
+            If Not IsNullOrEmptyValue(EditId) Then
+                varId = EditId
+            Else
+                varId = clsInfo.Get_New_Id()
+            End If
+
+            ' The voucher is stored first, so its relative path can go at the end of the summary.
+            If Not IsNullOrEmptyValue(varVoucherFile) Then
+                voucherRelativePath = SaveVoucherFile(CStr(varVoucherFile), CStr(varId), CDate(varDate))
+            End If
+            Save_Extra_Info()
+
+            strLog = varId & ""
+            strLog = strLog & FormatDateText(CStr(varDate), "") & ""
+            strLog &= varIncomeType & ""
+            strLog &= varUnit & ""
+            strLog &= varQuantity & ""
+            strLog &= varPrice & ""
+            strLog &= varAccount & ""
+            strLog &= varPayMode & ""
+            ' The member is stored by id, not by display text.
+            strLog &= MainFrm.IncomePayConfig.Get_Member_Id(varMember) & ""
+            strLog &= varRemark & ""
+            strLog &= IIf(IsConfirmed, True, False) & ""
+            ' The user name and current time are written twice, as two separate field pairs.
+            strLog = strLog & MainFrm.UserName & ""
+            strLog = strLog & GetDateTimeString(Now) & ""
+            strLog = strLog & MainFrm.UserName & ""
+            strLog = strLog & GetDateTimeString(Now) & ""
+            strLog &= voucherRelativePath
+
+            clsInfo.Save_Data("", "", "", strLog, CStr(varId), "", "", True)
+            clsInfo = Nothing
+            Check_Data_Vaild = True
+            ' The form is reset only after a successful save.
+            After_Save()
+        Catch ex As Exception
+            MsgBox("" & ex.Message, MsgBoxStyle.Exclamation, "")
+        End Try
+    End Function
+
+End Class

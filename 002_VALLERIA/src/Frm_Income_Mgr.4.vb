@@ -1,0 +1,285 @@
+Imports cV0f4diHATHKN6iuuF
+Imports ETSTJN66JF2kELy8Kc
+
+Partial Public Class Frm_Income_Mgr
+    Inherits System.Windows.Forms.Form
+
+#Region "本月"
+
+    Private Function Form_Init_Date() As DateTime
+        Dim Init_Text As String
+        Dim Init_Info() As Object
+        Dim Last_Month As Date
+
+        Init_Text = IvMVFjmINM6r8NkuBh.Mq3x3g2Ph6P.GetInfo("", "", "", CStr(1))
+        ' Init_Info(5) is read below, so the settings text must split into at least six parts
+        ' or the index fails.
+        Init_Info = Split(Init_Text, "", -1, CompareMethod.Binary)
+        ' The sixth setting is the number of months to look back; a value of 3 puts the start
+        ' date three months before today.
+        Last_Month = DateAdd(DateInterval.Month, CDbl(Init_Info(5) * -1), Today)
+        Return Last_Month
+    End Function
+#End Region
+#Region "初始化"
+
+    Private Sub Form_Load_State()
+        UNpdn3jjtgQwQ1GIbO.MYexgg416mu(QJwM7RJZKwv, "删除", False, False, "", True)
+        UNpdn3jjtgQwQ1GIbO.MYexgg416mu(tKlMl2NoUA6, "注销", False, False, "", True)
+    End Sub
+#End Region
+
+    Public Sub initForm()
+        With Me
+            .UpKMDOvV6Z3.Value = Form_Init_Date()
+            .pdJMDQN5Nuj.Value = Today
+
+            .q5BMhe1iOfa.Checked = True
+
+            .ve1Mlt5m4qr.Text = ""
+            .Ir1MHeStFJK.Text = ""
+            .aYcM7eWimBW.Text = ""
+            .QJwM7RJZKwv.Text = ""
+            .dAkM8aoUTOv.Text = ""
+            .c6iMRg8wbPq.Text = ""
+
+            .aXBMRRrtgg9.Checked = False
+            .tKlMl2NoUA6.Text = ""
+            .PUoMLVd2QUV.Text = ""
+
+            .B2lMjXYt1U6.Visible = False
+            .tR2Mjd7AQvd.Visible = True
+
+            .h9vMhLJ84TU.Enabled = False
+            .uaMMh5taw1g.Enabled = False
+            .ofUMhVmvOmZ.Enabled = False
+        End With
+
+        ' The grid loads right after the filters are reset, so the first query uses the
+        ' default date range.
+        GetDataFromDb()
+    End Sub
+#Region "获取Id"
+    ''' <summary>
+    ''' Runs the count, total and detail queries with the same filter, fills the grid from the
+    ''' detail rows, and returns the summary text rather than an id.
+    ''' </summary>
+    Private Function GetDataGridId(Optional ByVal where_clause As String = "") As Object
+        Dim data_avg As Object
+        Dim data_count As Object
+        Dim data_sum As Object
+        Dim strResult As Object
+        Dim strSpace As Object
+        Dim strText_Count As Object
+        Dim strText_Sum As Object
+        Dim strText_Avg As Object
+        Dim strText_End As Object
+        Dim MyRecordCount As String
+        Dim sql As Object
+        Dim sql_Name As Object
+        Dim sql_Detail As Object
+        Dim cell_value As Object
+
+        Dim i As Integer
+        Dim j As Integer
+        Dim k As Integer
+
+        Dim MyDataGridView As DataGridView
+        Dim MySheetDataBase As clsDataGridViewSetting
+
+        Dim blState As Boolean
+
+        MyRecordCount = ""
+        strSpace = ""
+        strText_End = ""
+        strText_Count = ""
+        strText_Sum = ""
+        strText_Avg = ""
+
+        '记录总数
+        sql_Name = ""
+        sql = UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(CStr(sql_Name)) & where_clause
+
+        IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(CStr(sql))
+        data_count = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.RecordCount
+        IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
+
+        '合计
+        sql_Name = ""
+        sql = UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(CStr(sql_Name)) & where_clause
+
+        IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(CStr(sql))
+        data_sum = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields("").Value
+
+        ' A null total becomes 0, so the summary and the average still format when no rows
+        ' match.
+        blState = UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(data_sum)
+        If blState Then
+            data_sum = 0
+        End If
+
+        IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
+
+        '明细
+        sql_Detail = UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("") & where_clause
+
+        IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(CStr(sql_Detail))
+        IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Sort = ""
+        MyRecordCount = CStr(IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.RecordCount)
+
+        ' With no rows, the average is shown as 0 instead of dividing by zero.
+        blState = (data_count = 0)
+        If blState Then
+            data_avg = 0
+        Else
+            ' For example, a total of 1200 over 4 records gives an average of 300.
+            data_avg = data_sum / data_count
+        End If
+
+        strResult = strText_Count & MyRecordCount & strSpace & strText_Sum & UNpdn3jjtgQwQ1GIbO.pXQxQUmJU44(data_sum, 4)
+        strResult = strResult & strSpace & strText_Avg & UNpdn3jjtgQwQ1GIbO.pXQxQUmJU44(data_avg, 4) & strText_End
+        GetDataGridId = strResult
+
+        '行数：记录总数，列数：字段个数
+        tR2Mjd7AQvd.RowCount = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.RecordCount
+        tR2Mjd7AQvd.ColumnCount = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields.Count
+
+        MyDataGridView = tR2Mjd7AQvd
+
+        For i = 0 To MyDataGridView.ColumnCount - 1
+            MyDataGridView.Columns(i).HeaderCell.Value = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields(i).Name
+        Next
+
+        For j = 0 To MyDataGridView.RowCount - 1
+            For k = 0 To MyDataGridView.ColumnCount - 1
+                cell_value = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields(k).Value
+
+                ' Null field values are shown as empty cells.
+                blState = UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(cell_value)
+                If blState Then
+                    cell_value = ""
+                End If
+
+                MyDataGridView.Rows(j).Cells(k).Value = cell_value
+            Next
+
+            IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.MoveNext()
+        Next
+
+        MyDataGridView = Nothing
+
+        IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
+        IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = Nothing
+        IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
+
+        '格式设置
+        MySheetDataBase = IvMVFjmINM6r8NkuBh.uTpx31m1Rt6
+
+        MySheetDataBase.DataGridViewFormatSetting(tR2Mjd7AQvd, "", False, -1, "")
+        ' These column indexes are positional, so reordering the detail query's fields moves
+        ' these formats onto other columns.
+        MySheetDataBase.DataGridViewColFormat(tR2Mjd7AQvd, "", 5, -1)
+        MySheetDataBase.DataGridViewColFormat(tR2Mjd7AQvd, "", 8, -1)
+        MySheetDataBase.Set_Number_Right_Display(tR2Mjd7AQvd, 5, 6)
+        MySheetDataBase.Set_Number_Right_Display(tR2Mjd7AQvd, 8, 8)
+        MySheetDataBase.Set_Data_YesOrNo_Display(tR2Mjd7AQvd, 11, 11)
+        MySheetDataBase.DataGridViewColFormat(tR2Mjd7AQvd, "", 1, -1)
+
+        MySheetDataBase = Nothing
+
+        blState = UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(where_clause)
+        If blState Then
+            sql_Detail = sql_Detail & ""
+        Else
+            sql_Detail = sql_Detail & ""
+        End If
+        sql_Detail = sql_Detail & ""
+
+        UNpdn3jjtgQwQ1GIbO.XZQxHtoQ082(tR2Mjd7AQvd, CStr(sql_Detail), False)
+
+        With tR2Mjd7AQvd
+            ' Freezing column 3 keeps columns 0 to 3 in view when the grid scrolls sideways.
+            .Columns(3).Frozen = True
+        End With
+
+        wUfdN8pbFiA()
+    End Function
+#End Region
+#Region "GetDataFromDb"
+    Sub GetDataFromDb()
+        Dim where_clause As String = ""
+        Dim strAnalysis As String
+        Dim strStatus As String
+
+        Dim condition1 As Boolean
+        Dim condition2 As Boolean
+
+        Try
+
+            Dim selected_date1 As DateTime
+            selected_date1 = UpKMDOvV6Z3.Value
+
+            Dim selected_date2 As DateTime
+            selected_date2 = pdJMDQN5Nuj.Value
+
+            Dim company_code As String
+            company_code = ve1Mlt5m4qr.Text
+
+            Dim company_year As String
+            company_year = Ir1MHeStFJK.Text
+
+            '3 选择日期查询
+            condition1 = DateDiff(DateInterval.Day, selected_date2, selected_date1) > 0
+            If condition1 Then
+                MsgBox("", MsgBoxStyle.Exclamation, "")
+
+                UpKMDOvV6Z3.Value = DateAdd(DateInterval.Month, -3, Today)
+                pdJMDQN5Nuj.Value = Today
+                Exit Sub
+            End If
+
+            '1 按照机构编码查询
+            condition1 = Not UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(company_code)
+            If condition1 Then
+                condition2 = Not IsNumeric(company_code)
+                If condition2 Then
+                    MsgBox("机构编码，仅可输入机构编码的数字部分！", MsgBoxStyle.Exclamation, "错误提示")
+
+                    ve1Mlt5m4qr.Text = ""
+                    ve1Mlt5m4qr.Focus()
+                    Exit Sub
+                End If
+            End If
+
+            '2 按照年度查询
+            condition2 = Not UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(company_year)
+            If condition2 Then
+                condition1 = Not IsNumeric(company_year)
+                If condition1 Then
+                    MsgBox("年限，请检查输入格式！", MsgBoxStyle.Exclamation, "错误提示")
+
+                    Ir1MHeStFJK.Text = ""
+                    Ir1MHeStFJK.Focus()
+                    Exit Sub
+                End If
+            End If
+
+            ' The where clause is built only after every filter has passed its check.
+            where_clause = jCudNpP7qWe()
+
+            strAnalysis = ""
+            strStatus = IvMVFjmINM6r8NkuBh.tEQx3F91VEn.Get_Analysis_On_Status() & strAnalysis
+            ' Besides returning the summary, this call refills the grid.
+            strStatus = strStatus & GetDataGridId(where_clause)
+
+            KYTMZogJa1N.Text = strStatus
+
+        Catch ex As Exception
+
+            ' Any failure is only reported, so the grid and status text may be partly updated.
+            MsgBox("信息，" & ex.Message, MsgBoxStyle.Exclamation, "错误信息")
+
+        End Try
+    End Sub
+#End Region
+End Class

@@ -1,0 +1,184 @@
+Imports VB = Microsoft.VisualBasic
+Imports System.IO
+Partial Public Class Frm_Meter_Record_Edit
+    Inherits Form
+
+    Dim vsKdscmu94I As String
+
+    Private Function SPRdP3PLsgR() As Boolean
+        Dim My_Remark As String = ""
+        Dim Confirm_Text As String
+        Dim Day_Gap As Object
+        Dim Record_Id As Object
+        Dim Fuel_Date As Object
+        Dim Reading As Object
+        Dim Station_Text As Object
+        Dim Card_No As Object
+        Dim Liter_Value As Object
+        Dim Last_Reading As Object
+        Dim Last_Date As Object
+        Dim Amount_Value As Object
+        Dim Voucher_File As Object
+        Dim ClsMeter_Record_Info As clsMeterInfo
+        Dim Parent_Form As Object
+
+        SPRdP3PLsgR = False
+
+        Fuel_Date = Mi1kkoTAA2r.Value
+        Reading = oXRxgZ47mmi(pV4kktSEUd0)
+        Station_Text = sPokk08XfpM.Text
+        Card_No = xYkkkg9JWab.Text
+        Liter_Value = oXRxgZ47mmi(PUoMLVd2QUV)
+        Last_Reading = RXhk995yxPX.Text
+        Last_Date = taekknBjbUQ.Text
+        Amount_Value = oXRxgZ47mmi(h99k9irHgoW)
+        Voucher_File = gU1ML3S919Q.Text
+        ' Switch to the first tab so the controls that get focus below are visible.
+        AyHMLXBC5md.SelectTab(0)
+
+        If KntxQzGMOsb(Station_Text) Then
+            MsgBox("加油地点不得为空，请选择", MsgBoxStyle.Exclamation, "温馨提示")
+            sPokk08XfpM.Text = ""
+            sPokk08XfpM.Focus()
+            sPokk08XfpM.DroppedDown = True
+            Exit Function
+        End If
+
+        If KntxQzGMOsb(Card_No) Then
+            MsgBox("未选择加油卡，请录入", MsgBoxStyle.Exclamation, "温馨提示")
+            xYkkkg9JWab.Text = ""
+            xYkkkg9JWab.Focus()
+            xYkkkg9JWab.DroppedDown = True
+            Exit Function
+        End If
+
+        ' Skipped when either date does not parse, as for a card's first record.
+        If IsDate(Last_Date) And IsDate(Fuel_Date) Then
+            Day_Gap = DateDiff(DateInterval.Day, CDate(Last_Date), CDate(Fuel_Date))
+            ' The same day gives a gap of 0 and is rejected, so at most one refuelling per card
+            ' per day passes.
+            If Day_Gap * 1 <= 0 Then
+                MsgBox("加油日期不得小于或等于前一次加油日期", MsgBoxStyle.Exclamation, "温馨提示")
+                Mi1kkoTAA2r.Value = VB.Today
+                Mi1kkoTAA2r.Focus()
+                Exit Function
+            End If
+        End If
+
+        If KntxQzGMOsb(Amount_Value) Then
+            MsgBox("加油金额不得为空,请录入", MsgBoxStyle.Exclamation, "提示")
+            h99k9irHgoW.Text = ""
+            h99k9irHgoW.Focus()
+            Exit Function
+        ElseIf Not fpXxghNQCRs(h99k9irHgoW, 0, 10000000000000.0) Then
+            Exit Function
+        End If
+
+        If KntxQzGMOsb(Reading) Then
+            MsgBox("本次读数不得为空,请录入", MsgBoxStyle.Exclamation, "提示")
+            pV4kktSEUd0.Text = ""
+            pV4kktSEUd0.Focus()
+            Exit Function
+        ElseIf Not fpXxghNQCRs(pV4kktSEUd0, 0, 10000000000000.0) Then
+            Exit Function
+        End If
+
+        If IsNumeric(Last_Reading) Then
+            ' Multiplying by 1 forces a numeric comparison; as strings, "900" would sort above
+            ' "1000". An equal reading is also rejected.
+            If Reading * 1 <= Last_Reading * 1 Then
+                MsgBox("本次读数不得小于或等于上时读数,请重新录入", MsgBoxStyle.Exclamation, "提示")
+                pV4kktSEUd0.Text = ""
+                pV4kktSEUd0.Focus()
+                Exit Function
+            End If
+        End If
+
+        If Not KntxQzGMOsb(Voucher_File) Then
+            If Not File.Exists(CStr(Voucher_File)) Then
+                MsgBox("凭证文件不存在,请重新选择", MsgBoxStyle.Exclamation, "提示")
+                Exit Function
+            End If
+        End If
+
+        ' A non-empty id means an existing record is being edited, and its id is reused at save
+        ' time.
+        If Not KntxQzGMOsb(vsKdscmu94I) Then
+            Confirm_Text = "确定要修改该加油流水吗？"
+        Else
+            Confirm_Text = "确定要录入该加油流水吗？"
+        End If
+        If MsgBox(Confirm_Text, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "温馨提示") = MsgBoxResult.No Then
+            Exit Function
+        End If
+
+        Try
+            ' Empty previous reading or date means there is no earlier record, so the current
+            ' values are stored in their place.
+            If KntxQzGMOsb(Last_Reading) Then
+                Last_Reading = Reading
+            End If
+            If KntxQzGMOsb(Last_Date) Then
+                Last_Date = Fuel_Date
+            End If
+
+            ClsMeter_Record_Info = G3yx3kiCyXu
+            If Not KntxQzGMOsb(vsKdscmu94I) Then
+                Record_Id = vsKdscmu94I
+            Else
+                Record_Id = ClsMeter_Record_Info.Get_New_Id()
+            End If
+
+            If Not KntxQzGMOsb(Voucher_File) Then
+                Me.voucherRelativePath = DjixHISbufP(CStr(Voucher_File), CStr(Record_Id), CDate(Fuel_Date))
+            End If
+
+            My_Remark = Record_Id & ",油卡号:"
+            My_Remark &= Card_No & ",上次加油日期:"
+            My_Remark &= pwnxHggTBmL(CStr(Last_Date), "yyyy-MM-dd") & ",加油日期:"
+            My_Remark &= pwnxHggTBmL(CStr(Fuel_Date), "yyyy-MM-dd") & ",加油金额:"
+            My_Remark &= Amount_Value & ",上时读数:"
+            My_Remark &= Last_Reading & ",本次读数:"
+            My_Remark &= Reading & ",加油地点:"
+            ' Station text must contain a hyphen; only the part before the first one goes into the
+            ' remark.
+            My_Remark &= VB.Left(CStr(Station_Text), InStr(CStr(Station_Text), "-") - 1) & ",升数:"
+            My_Remark &= Liter_Value & ",录入人:"
+            My_Remark &= gUIxIwNelRQ & ",录入时间:"
+            My_Remark &= MhHxHHBn392(Now) & ",修改人:"
+            My_Remark &= gUIxIwNelRQ & ",修改时间:"
+            My_Remark &= MhHxHHBn392(Now) & ",凭证路径为:"
+            My_Remark &= voucherRelativePath
+
+            ClsMeter_Record_Info.Save_Data("", "", "", My_Remark, CStr(Record_Id), "", "", True)
+            ClsMeter_Record_Info = Nothing
+
+            ' Set before the form is cleared and the parent refreshed, because the record is
+            ' already saved; an error after this point still shows the message below but returns
+            ' True.
+            SPRdP3PLsgR = True
+            MZ9dPMy66Cl()
+
+            ' Late-bound, so the parent must expose Load_Meter_Data and Refresh_Summary.
+            Parent_Form = My_Parent_Form
+            Parent_Form.Load_Meter_Data()
+            Parent_Form.Refresh_Summary()
+            Parent_Form = Nothing
+        Catch ex As Exception
+            MsgBox("录入加油卡流水时出现错误:" & ex.Message, MsgBoxStyle.Exclamation, "温馨提示")
+        End Try
+    End Function
+
+    Private Sub MZ9dPMy66Cl()
+        pV4kktSEUd0.Text = ""
+        pV4kktSEUd0.Focus()
+
+        ' When this box is checked, the voucher fields are kept for the next entry.
+        If Not MYWMbWYlV59.Checked Then
+            gU1ML3S919Q.Text = ""
+            B7LMbEFo6bs.ImageLocation = ""
+            voucherRelativePath = ""
+        End If
+    End Sub
+
+End Class

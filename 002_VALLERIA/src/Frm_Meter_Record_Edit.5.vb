@@ -1,0 +1,76 @@
+Partial Public Class Frm_Meter_Record_Edit
+    Inherits Form
+
+    Private Sub Btn_Save_New_Click(ByVal d As Object, ByVal e As EventArgs)
+        ' A False result ends the handler here, so the entered values stay on screen for
+        ' correction and nothing is cleared.
+        If Not SPRdP3PLsgR() Then
+            Return
+        End If
+        ' Clearing runs only after a successful result. Focus then moves to that input, ready for
+        ' the next reading.
+        e4DdP4lyDXl()
+        pV4kktSEUd0().Focus()
+    End Sub
+
+    Private Sub Btn_Save_Click(ByVal d As Object, ByVal e As EventArgs)
+        ' The window closes only on success. On False it stays open with its values.
+        If Not SPRdP3PLsgR() Then
+            Return
+        End If
+        Close()
+    End Sub
+
+    Private Sub Input_Changed1(ByVal d As Object, ByVal e As EventArgs)
+        LANdPaPu2oZ()
+    End Sub
+
+    Private Sub Input_Changed2(ByVal d As Object, ByVal e As EventArgs)
+        LANdPaPu2oZ()
+    End Sub
+
+    Private Sub Btn_New_Click(ByVal d As Object, ByVal e As EventArgs)
+        e4DdP4lyDXl()
+    End Sub
+
+    Private Sub Menu_New_Click(ByVal d As Object, ByVal e As EventArgs)
+        e4DdP4lyDXl()
+    End Sub
+
+    Private Sub Input_Changed3(ByVal d As Object, ByVal e As EventArgs)
+        LANdPaPu2oZ()
+    End Sub
+
+    Private Sub Popup_List_Enter(ByVal d As Object, ByVal e As EventArgs)
+        ' The popup position adds the selected tab page's offset to the tab control's own offset,
+        ' top before left, so the list sits over the page rather than at the control's corner.
+        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.O9PxgmtUYuG(Me, h99k9irHgoW(), AyHMLXBC5md().Top + AyHMLXBC5md().SelectedTab.Top, AyHMLXBC5md().Left + AyHMLXBC5md().SelectedTab.Left)
+    End Sub
+
+    Private Sub Popup_List_Click(ByVal d As Object, ByVal e As EventArgs)
+        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.O9PxgmtUYuG(Me, h99k9irHgoW(), AyHMLXBC5md().Top + AyHMLXBC5md().SelectedTab.Top, AyHMLXBC5md().Left + AyHMLXBC5md().SelectedTab.Left)
+    End Sub
+
+    Private Sub Number_Box_Setup(ByVal d As Object, ByVal e As EventArgs)
+        ' The allowed range is 0 through 10,000,000,000,000, so negative readings are out of
+        ' range.
+        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.fpXxghNQCRs(h99k9irHgoW(), 0.0, 10000000000000.0)
+        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.SWNxQlc8xPC(h99k9irHgoW())
+    End Sub
+
+    Private Sub Btn_Add_House_Click(ByVal d As Object, ByVal e As EventArgs)
+        My.Forms.Frm_House_Mgr.Open_Add_Form(Me, False)
+    End Sub
+
+    Private Sub Voucher_Show(ByVal d As Object, ByVal e As EventArgs)
+        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.v9oxH3cY0g7(PtCMbQWieDl(), gU1ML3S919Q(), B7LMbEFo6bs())
+    End Sub
+
+    Private Sub Voucher_Mouse_Handler(ByVal d As Object, ByVal e As MouseEventArgs)
+        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.f2HxH4Weyuo(Me, B7LMbEFo6bs())
+    End Sub
+
+    Private Sub Btn_Voucher_Upload_Click(ByVal d As Object, ByVal e As EventArgs)
+        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.jmixHarDxOM(voucherRelativePath, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(613116), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(613134), "", d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(613184), vsKdscmu94I, gU1ML3S919Q(), B7LMbEFo6bs(), Me)
+    End Sub
+End Class

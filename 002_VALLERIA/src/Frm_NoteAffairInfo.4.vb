@@ -1,0 +1,281 @@
+Imports VALLERIA.cV0f4diHATHKN6iuuF
+Partial Public Class Frm_NoteAffairInfo
+    Inherits Form
+
+    Private OSmdTuJhAXa As Object
+    Private s5HdTYjgxl5 As Object
+    Private I8vdTVcLSj4 As Boolean
+    Private hGUdT8cMehq As Boolean
+
+    Private Sub wFvdGBfNUbJ()
+        Try
+            ' The flag stays True while the controls are filled. It is cleared before JS1dGt3l1Ab
+            ' and uRedGaOxPiS run.
+            I8vdTVcLSj4 = True
+
+            Dim strSql As Object
+            Dim rcdCreateDate As Object
+            Dim tbCreateDate As TextBox
+
+            tbCreateDate = Tw6MplXisv4
+            tbCreateDate.Text = "示例单位名称"
+            tbCreateDate.ForeColor = Color.Gray
+            tbCreateDate = Nothing
+
+            rcdCreateDate = ""
+
+            strSql = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(626106) & Year(Today)
+            IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(strSql)
+
+            ' When the first query, built with the current year, returns nothing, a second query
+            ' is tried.
+            If IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.EOF Then
+                strSql = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(626260)
+                IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(strSql)
+            End If
+
+            If Not IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.EOF Then
+                rcdCreateDate = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(626362)).Value
+            End If
+
+            ' Each method closes its recordset and disconnects after its own query.
+            IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
+            IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = Nothing
+            IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
+
+            If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(rcdCreateDate) Then
+                rcdCreateDate = ""
+            End If
+
+            plSdG4kyOBb()
+
+            With Me
+                ' The date must be set to today before GetDataFromDb, which reads this control's
+                ' value.
+                .IThkrGZcDfu.Value = Today
+                .aygkG9w6nqs.Text = ""
+                .mx7krBPK4Xr.Text = rcdCreateDate
+                .tR2Mjd7AQvd.Visible = False
+                .IThkrGZcDfu.Enabled = True
+                .DCAM8DdD2Te.Visible = True
+                .QMikrEfeEx0.Visible = False
+            End With
+
+            tOndGXW8wWA()
+
+            I8vdTVcLSj4 = False
+
+            JS1dGt3l1Ab()
+            uRedGaOxPiS()
+
+            '----获取表单数据
+            GetDataFromDb()
+
+        Catch ex As Exception
+            MsgBox("窗体获取数据发生错误:" & ex.Message, MsgBoxStyle.Exclamation, "系统提示")
+            Exit Sub
+        End Try
+
+    End Sub
+
+    '---获取相关年月份的数据
+    Public Sub GetYMDataFromDb(ByVal strYearMonth)
+
+        Try
+
+            Dim rcdDate As Object = ""
+            Dim strDateInfo As Object = ""
+            Dim fldValue As Object
+            Dim loops As Integer
+            Dim rowsLohs As Integer
+            Dim colsLohs As Integer
+            Dim rowLoop As Integer
+            Dim colLoop As Integer
+
+            '----获取记录数
+            Dim strSql As String
+            strSql = "SELECT * " & _
+                     "FROM TPS_IPR_NoteAffairInfo " & _
+                     "WHERE convert(nvarchar(10),dInfluenceDate,23) like '" & Replace(strYearMonth & "", "'", "''") & _
+                     "%' AND rid =htgjdwjz(626362) "
+
+            IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(strSql)
+
+            '-----设置datagridview行数
+            Dim dtgView As DataGridView
+
+            dtgView = tR2Mjd7AQvd
+
+            ' Rows are sized from RecordCount, and the loop below calls MoveNext once per row, so
+            ' rows follow the recordset order.
+            dtgView.RowCount = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.RecordCount
+            dtgView.ColumnCount = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields.Count + 1
+
+            '------设置filed名称
+            For loops = 0 To dtgView.ColumnCount - 2
+                dtgView.Columns(loops).HeaderCell.Value = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields(loops).Name
+            Next
+
+            dtgView.Columns(dtgView.ColumnCount - 1).HeaderCell.Value = "操作"
+
+            '----starts the fields assignment
+            For rowsLohs = 0 To dtgView.RowCount - 1
+
+                For colsLohs = 0 To dtgView.ColumnCount - 2
+
+                    fldValue = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields(colsLohs).Value
+
+                    If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(fldValue) Then
+                        fldValue = ""
+                    End If
+
+                    ' Long values are cut for display: a 250-character value shows its first 200
+                    ' characters plus "...".
+                    If Len(fldValue) > 200 Then
+                        fldValue = Mid(fldValue, 1, 200) & "..."
+                    End If
+
+                    dtgView.Rows(rowsLohs).Cells(colsLohs).Value = fldValue
+
+                Next
+
+                '----添加操作列
+                dtgView.Rows(rowsLohs).Cells(dtgView.ColumnCount - 1).Value = "" '查看，编辑，删除提示信息。
+
+                IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.MoveNext()
+
+            Next
+
+            dtgView = Nothing
+
+            IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
+            IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = Nothing
+            IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
+
+            '----格式设置
+            Dim dtGridFormat As clsDataGridViewSetting
+
+            dtGridFormat = IvMVFjmINM6r8NkuBh.uTpx31m1Rt6
+
+            dtGridFormat.DataGridViewFormatSetting(tR2Mjd7AQvd, "TPS_IPR_NoteAffairInfo", False, -1, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(626736))
+            dtGridFormat.DataGridViewColFormat(tR2Mjd7AQvd, "TPS_IPR_NoteAffairInfo", 0, -1)
+
+            dtGridFormat = Nothing
+
+            '-----设置固定格式
+            Dim dtgFormatView As DataGridView
+
+            dtgFormatView = tR2Mjd7AQvd
+
+            ' These fixed settings come after the two format calls, so they take precedence over
+            ' any of the same settings those calls make.
+            For rowLoop = 0 To dtgFormatView.RowCount - 1
+
+                '----设置行高
+                dtgFormatView.Rows(rowLoop).Height = 30
+
+            Next
+
+            dtgFormatView.Columns(0).Width = 160
+            dtgFormatView.Columns(dtgFormatView.ColumnCount - 1).Width = 60
+
+            For colLoop = 0 To dtgFormatView.ColumnCount - 2
+
+                '----格式设置左对齐
+                dtgFormatView.Columns(colLoop).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
+                dtgFormatView.Columns(colLoop).DefaultCellStyle.ForeColor = Color.Black
+                dtgFormatView.Columns(colLoop).DefaultCellStyle.Font = New Font(Me.Font.FontFamily, 9, FontStyle.Regular)
+
+            Next
+
+            dtgFormatView.Columns(dtgFormatView.ColumnCount - 1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+            dtgFormatView.Columns(dtgFormatView.ColumnCount - 1).DefaultCellStyle.ForeColor = Color.Red
+            dtgFormatView.Columns(dtgFormatView.ColumnCount - 1).DefaultCellStyle.Font = New Font(Me.Font.FontFamily, 11, FontStyle.Bold Or FontStyle.Underline)
+
+            '----列冻结
+            dtgFormatView.Columns(2).Frozen = True
+
+            dtgFormatView.Visible = True
+
+            '----初始化控件参数
+            dtgFormatView = Nothing
+
+            '----查询窗体
+            Dim stdMDIChildForm As Frm_NoteAffairInfo
+
+            stdMDIChildForm = Me
+
+            ' After a month is listed, date picking is disabled and QMikrEfeEx0 replaces
+            ' DCAM8DdD2Te. This reverses the state set at load.
+            stdMDIChildForm.IThkrGZcDfu.Enabled = False
+            stdMDIChildForm.DCAM8DdD2Te.Visible = False
+            stdMDIChildForm.QMikrEfeEx0.Visible = True
+            stdMDIChildForm = Nothing
+
+            ' Reached only when the whole listing succeeds. An exception leaves the flag as it
+            ' was.
+            hGUdT8cMehq = False
+
+        Catch ex As Exception
+            MsgBox("读取服药信息数据发生错误:" & ex.Message, MsgBoxStyle.Exclamation, "系统提示")
+            Exit Sub
+        End Try
+
+    End Sub
+
+    '---获取当前日期的表单数据
+    Public Sub GetDataFromDb()
+
+        Try
+
+            Dim strSql As String
+            Dim strNoteInfo As Object = ""
+            Dim strOtherInfo As Object = ""
+            Dim colorValue As Object
+            Dim dateValue As Object
+            Dim clrBack As Color = Color.White
+
+            colorValue = ""
+            dateValue = IThkrGZcDfu.Value
+
+            strSql = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(626828) & _
+                     ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.pwnxHggTBmL(dateValue, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(626914)) & _
+                     d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(626938)
+
+            IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(strSql)
+
+            With IvMVFjmINM6r8NkuBh.s8uxIuTcCe2
+                If Not .EOF Then
+                    strNoteInfo = .Fields(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(626944)).Value
+                    strOtherInfo = .Fields(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(626966)).Value
+                    colorValue = .Fields(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(626994)).Value
+                End If
+            End With
+
+            ' These keep the loaded note and the date it was loaded for.
+            OSmdTuJhAXa = strNoteInfo
+            s5HdTYjgxl5 = dateValue
+
+            ' The note is assigned as RTF markup, not plain text.
+            aygkG9w6nqs.Rtf = strNoteInfo
+
+            '----设置背景色
+            If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(colorValue) Then
+                ' FromWin32 reads the integer as 0x00BBGGRR, so 255 gives red and 16711680 gives
+                ' blue. With no stored colour the box stays white.
+                clrBack = ColorTranslator.FromWin32(CInt(colorValue))
+            End If
+
+            aygkG9w6nqs.BackColor = clrBack
+
+            IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
+            IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = Nothing
+            IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
+
+        Catch ex As Exception
+            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(627020) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(627056))
+        End Try
+
+    End Sub
+
+End Class

@@ -1,0 +1,290 @@
+Imports System.Windows.Forms.DataVisualization.Charting
+
+Partial Public Class Frm_Payout_Analysis
+    Inherits Form
+
+    ''' <summary>
+    ''' Runs the query built from d, fills the grid and the row count label, then charts grid
+    ''' column 0 against column 1. When the grid ends up with no rows, the chart areas and
+    ''' titles are removed and the method returns early. Errors raised inside the Try are shown
+    ''' in a message box and not rethrown. Errors from DataViewTable happen before the Try and
+    ''' reach the caller.
+    ''' </summary>
+    Private Sub SDIdoQKBQLn(Optional d As String = "")
+        Dim yValues As Object() = Nothing
+        Dim lastRow As Object = Nothing
+        Dim xValues As Object() = Nothing
+        Dim seriesNames As Object = Nothing
+        Dim cells As Object(,) = Nothing
+        Dim rst As ADODB.Recordset = Nothing
+        Dim rowCount As Object = Nothing
+        Dim colMax As Object = Nothing
+        Dim sqlText As Object = Nothing
+        Dim statusTalk As Object = Nothing
+        Dim cellValue As Object = Nothing
+        Dim colIndex As Object = Nothing
+        Dim rowIndex As Object = Nothing
+        Dim itemIndex As Object = Nothing
+        Dim headerIndex As Object = Nothing
+        Dim dataRow As Object = Nothing
+        Dim dataCol As Object = Nothing
+        Dim itemCount As Integer
+        Dim removeIndex As Integer
+        Dim titleIndex As Integer
+        Dim chartType As Object = Nothing
+        Dim legend As Legend = Nothing
+        Dim enable3D As Boolean
+        Dim area As ChartArea = Nothing
+        Dim labelFont As Font = Nothing
+        Dim titleFont As Font = Nothing
+        Dim series As Series = Nothing
+        Dim title As Title = Nothing
+        Dim toolTipText As String = Nothing
+        Dim labelToolTip As String = Nothing
+        Dim areaBackColor As Color
+        Dim areaGradient As GradientStyle
+        Dim pointIndex As Object = Nothing
+        Dim addIndex As Object = Nothing
+        Dim payoutInfo As clsPayoutInfo = Nothing
+        Dim table As Object = Nothing
+        Dim gridSetting As clsDataGridViewSetting = Nothing
+        Dim source As Object = Nothing
+        Dim chart As Chart = Nothing
+        Dim tipSeries As Series = Nothing
+        Dim chartMode As Object
+        Dim gridSource As Object
+
+        rst = New ADODB.Recordset
+        DataViewTable()
+        If sFIMZi2tDSu().Checked Then
+            chartMode = 2
+        ElseIf SVfMZGid8Qh().Checked Then
+            chartMode = 3
+        Else
+            chartMode = 1
+        End If
+
+        Try
+            gridSource = tR2Mjd7AQvd()
+            payoutInfo = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.my6x3tdTfqv
+            statusTalk = payoutInfo.Get_Analysis_On_Status_In_Payout_Analysis()
+            ' The same check is applied to each cell value below. When it holds, the status
+            ' label is cleared and hidden.
+            If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(statusTalk) Then
+                V0MM72oLZ0D().Text = CStr(statusTalk)
+                V0MM72oLZ0D().Visible = True
+            Else
+                V0MM72oLZ0D().Text = ""
+                V0MM72oLZ0D().Visible = False
+            End If
+            payoutInfo = Nothing
+
+            sqlText = gXFdoN2aQ63(d)
+            rst = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(CStr(sqlText))
+            ' Sorts on the second field, so grid rows are filled in that order.
+            rst.Sort = rst.Fields(1).Name & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642274)
+            ' The grid's row and column counts are set from the recordset before filling. The
+            ' loops below read these counts back, and the row loop advances the recordset once
+            ' per grid row.
+            CallByName(gridSource, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642288), CallType.Let, rst.RecordCount)
+            CallByName(gridSource, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642308), CallType.Let, rst.Fields.Count)
+
+            table = gridSource
+            For colIndex = 0 To CallByName(table, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642334), CallType.Get) - 1
+                CallByName(CallByName(CallByName(table, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642360), CallType.Get, colIndex), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642378), CallType.Get), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642402), CallType.Let, rst.Fields(colIndex).Name)
+            Next
+            For rowIndex = 0 To CallByName(table, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642416), CallType.Get) - 1
+                For itemIndex = 0 To CallByName(table, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642436), CallType.Get) - 1
+                    cellValue = rst.Fields(itemIndex).Value
+                    If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(cellValue) Then
+                        cellValue = ""
+                    End If
+                    ' Column 0 keeps its value as read, because it becomes the chart's X
+                    ' values. Numeric values from column 1 on are stored as Double. A cell
+                    ' that failed the check above is already an empty string, which is not
+                    ' numeric, so it stays text.
+                    If IsNumeric(cellValue) And itemIndex >= 1 Then
+                        cellValue = CDbl(cellValue)
+                    End If
+                    CallByName(CallByName(CallByName(table, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642462), CallType.Get, rowIndex), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642474), CallType.Get, itemIndex), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642488), CallType.Let, cellValue)
+                Next
+                rst.MoveNext()
+            Next
+            table = Nothing
+
+            rst.Sort = rst.Fields(1).Name & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642502)
+            ' MoveFirst is only called when the recordset has a current record, so an empty
+            ' result never reaches it.
+            If Not rst.EOF Then
+                rst.MoveFirst()
+            End If
+            KYTMZogJa1N().Text = CStr(gGedogWieoe())
+            ' The recordset and connection are released here. Everything after this point
+            ' works only from the grid.
+            rst.Close()
+            rst = Nothing
+            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
+
+            gridSetting = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.uTpx31m1Rt6
+            gridSetting.DataGridViewFormatSetting(gridSource, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642516), False, -1, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642550))
+            gridSetting.DataGridViewColFormat(gridSource, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642558), 1, -1)
+            gridSetting = Nothing
+
+            source = gridSource
+            rowCount = CallByName(source, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642578), CallType.Get)
+            colMax = CallByName(source, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642598), CallType.Get) - 1
+            ' ReDim takes upper bounds, so cells has rowCount + 1 rows. Row 0 is filled from
+            ' the columns themselves, and grid row n lands in cells row n + 1. For 5 grid rows
+            ' and 3 columns, cells is 6 by 3.
+            ReDim cells(rowCount, colMax)
+            For headerIndex = 0 To CallByName(source, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642624), CallType.Get) - 1
+                cells(0, headerIndex) = CallByName(CallByName(CallByName(source, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642650), CallType.Get, headerIndex), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642668), CallType.Get), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642692), CallType.Get)
+            Next
+            For dataRow = 0 To CallByName(source, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642706), CallType.Get) - 1
+                For dataCol = 0 To CallByName(source, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642726), CallType.Get) - 1
+                    cells(dataRow + 1, dataCol) = CallByName(CallByName(CallByName(source, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642752), CallType.Get, dataRow), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642764), CallType.Get, dataCol), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642778), CallType.Get)
+                Next
+            Next
+            source = Nothing
+
+            If CallByName(gridSource, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642792), CallType.Get) = 0 Then
+                itemCount = vsyMZ2sWn4d().ChartAreas.Count
+                ' The count is taken before the loop and index 0 is removed every time.
+                ' Removing by the loop index would skip items as the collection shrinks.
+                For removeIndex = 0 To itemCount - 1
+                    vsyMZ2sWn4d().ChartAreas.RemoveAt(0)
+                Next
+                itemCount = vsyMZ2sWn4d().Titles.Count
+                For titleIndex = 0 To itemCount - 1
+                    vsyMZ2sWn4d().Titles.RemoveAt(0)
+                Next
+                ' This return leaves the existing series and legends in place.
+                Exit Sub
+            End If
+
+            chart = vsyMZ2sWn4d()
+            ' lastRow is rowCount - 1, so the X and Y arrays hold exactly one entry per grid
+            ' row. With 5 rows, UBound is 5, lastRow is 4, and the arrays run 0 to 4.
+            lastRow = UBound(cells, 1) - 1
+            ReDim xValues(lastRow)
+            ReDim yValues(lastRow)
+            For pointIndex = 1 To lastRow + 1
+                xValues(pointIndex - 1) = cells(pointIndex, 0)
+                yValues(pointIndex - 1) = cells(pointIndex, 1)
+            Next
+            seriesNames = New Object(0) {}
+            ' The series name comes from row 0 of column 1.
+            seriesNames(0) = cells(0, 1)
+
+            ' After Clear, the area created below is the only one. Every lookup by name
+            ' further down has to resolve to it.
+            chart.ChartAreas.Clear()
+            labelFont = New Font(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642812), 10.0F, FontStyle.Bold)
+            area = New ChartArea(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642820))
+            If BoAMZRsIC8Y().Checked Then
+                enable3D = True
+            Else
+                enable3D = False
+            End If
+            chart.ChartAreas.Add(area)
+            chart.BackColor = Color.FromName(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642836))
+            chart.BackSecondaryColor = Color.White
+            chart.BackImageTransparentColor = Color.White
+            chart.BorderlineColor = Color.ForestGreen
+            chart.BorderlineDashStyle = ChartDashStyle.Solid
+            chart.BorderlineWidth = 2
+            areaBackColor = Color.FromName(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642854))
+            areaGradient = GradientStyle.HorizontalCenter
+            ' The transparent, gradient-free background, the missing zoom cursor and the
+            ' legend tooltip all follow sFIMZi2tDSu alone. The series type checks SVfMZGid8Qh
+            ' first, so if both are checked a spline is drawn with these pie-mode settings.
+            If sFIMZi2tDSu().Checked Then
+                areaBackColor = Color.Transparent
+                areaGradient = GradientStyle.None
+            End If
+            chart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642904)).BackColor = areaBackColor
+            chart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642920)).BackGradientStyle = areaGradient
+            chart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642936)).AxisX.IsMarginVisible = True
+            chart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642952)).Area3DStyle.Enable3D = enable3D
+            chart.Palette = ChartColorPalette.BrightPastel
+            chart.Titles.Clear()
+            titleFont = New Font(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642968), 16.0F, FontStyle.Bold)
+            title = New Title(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642976), Docking.Top, titleFont, Color.Red)
+            chart.Titles.Add(title)
+            chart.Series.Clear()
+
+            series = New Series(CStr(seriesNames(0)))
+            ' Only the pie branch shows the series in the legend. The other two hide it.
+            If SVfMZGid8Qh().Checked Then
+                chartType = SeriesChartType.Spline
+                series.BorderWidth = 4
+                series.Color = Color.Red
+                series.IsVisibleInLegend = False
+            ElseIf sFIMZi2tDSu().Checked Then
+                chartType = SeriesChartType.Pie
+                series.BorderWidth = 1
+                series.Color = Color.SkyBlue
+                series.IsVisibleInLegend = True
+                series(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642994)) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643024)
+                series(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643040)) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643074)
+            Else
+                chartType = SeriesChartType.Column
+                series(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643092)) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643120)
+                series.BorderWidth = 1
+                series.Color = Color.YellowGreen
+                series.IsVisibleInLegend = False
+            End If
+            series.ChartType = chartType
+            series.XValueType = ChartValueType.Auto
+            series.Font = labelFont
+            series.IsValueShownAsLabel = True
+            series.LabelForeColor = Color.Red
+
+            ' series.Legend has to name this legend, and DockedToChartArea has to name the
+            ' area added above. Otherwise the chart cannot resolve them.
+            legend = New Legend(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643140))
+            chart.Legends.Clear()
+            chart.Legends.Add(legend)
+            series.Legend = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643154)
+            legend.IsDockedInsideChartArea = False
+            legend.DockedToChartArea = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643168)
+            legend.Alignment = StringAlignment.Near
+            legend.BackColor = Color.Transparent
+
+            ' Cursor selection, zoom and scrollbar only apply to the X axis, so they are set
+            ' up for spline and column charts only, never for pie.
+            If Not sFIMZi2tDSu().Checked Then
+                chart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643184)).CursorX.IsUserEnabled = True
+                chart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643200)).CursorX.IsUserSelectionEnabled = True
+                chart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643216)).AxisX.ScaleView.Zoomable = True
+                chart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643232)).AxisX.ScrollBar.IsPositionedInside = True
+                chart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643248)).AxisX.ScrollBar.BackColor = Color.White
+                chart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643264)).AxisX.ScrollBar.ButtonColor = Color.LightGreen
+                chart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643280)).AxisX.ScrollBar.LineColor = Color.DarkGreen
+            End If
+
+            ' Grid row 1 through row lastRow + 1 become points in the same order as the grid.
+            For addIndex = 1 To lastRow + 1
+                series.Points.AddXY(xValues(addIndex - 1), yValues(addIndex - 1))
+            Next
+            chart.Series.Add(series)
+            series.LabelFormat = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643296)
+            toolTipText = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643308)
+            labelToolTip = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643380)
+            tipSeries = series
+            tipSeries.ToolTip = toolTipText
+            ' A legend tooltip is only set in pie mode, the only mode where the series appears
+            ' in the legend.
+            If sFIMZi2tDSu().Checked Then
+                tipSeries.LegendToolTip = toolTipText
+            End If
+            tipSeries.LabelToolTip = labelToolTip
+            tipSeries = Nothing
+            chart = Nothing
+        Catch ex As Exception
+            ' The exception is not rethrown. The chart keeps whatever state it reached before
+            ' the failure.
+            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643430) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643466))
+        End Try
+    End Sub
+End Class

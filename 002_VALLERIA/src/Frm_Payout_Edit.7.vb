@@ -1,0 +1,239 @@
+Partial Public Class Frm_Payout_Edit
+  Inherits Form
+
+  Private KSpdJ1RrcED As String
+  '父窗口
+  Public My_Parent_Form As Object
+  Private PB6dJQAR3cm As Boolean
+  Private zEDdJg0o23U As Integer
+
+  Private Sub btn_confirm_Click(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    GetCardDiscount()
+  End Sub
+
+  Private Sub GetCardDiscount()
+    Dim cardNumber = txtCustomerCardNumber.Text
+    Try
+
+      If CLM.CLM_String.IsNullOrEmpty(cardNumber) = True Then
+        Exit Sub
+      End If
+
+      ' 1 means the stored value is on screen, so a second click hides it again and resets the
+      ' flag instead of querying.
+      If zEDdJg0o23U = 1 Then
+        lbl_customer_discount.Text = VALLERIA.KSMessage.messageShow.ShowBalance
+        ' Back to 0 so the next click looks the card up again.
+        zEDdJg0o23U = 0
+        Exit Sub
+      End If
+
+      ' The card text is "|"-separated and the third field is the account code. Input with fewer
+      ' than three fields throws here, and the catch shows it as a system error.
+      Dim tempArray() = Split(cardNumber, "|")
+
+      Dim accountCode = tempArray(2)
+
+      Dim customerDetailId = VALLERIA.KSFrameWork.Common.CommonData.DataBiz.Get_Account_Id(accountCode)
+      ' No matching record in SaleOrder means the placeholder stays on screen with no message.
+      If VALLERIA.KSFrameWork.Common.CommonData.DataBiz.In_Db(VALLERIA.KSFrameWork.Common.CommonData.Constant.SaleOrder, VALLERIA.KSFrameWork.Common.CommonData.Constant.CustomerDetailId, CStr(customerDetailId)) = False Then
+        Exit Sub
+      End If
+
+      Dim customerInfo As String = VALLERIA.KSFrameWork.Common.CommonData.DataBiz.GetInfo(VALLERIA.KSFrameWork.Common.CommonData.Constant.CustomerInfo, _
+                                                                                 VALLERIA.KSFrameWork.Common.CommonData.Constant.CustomerCode, _
+                                                                                 VALLERIA.KSFrameWork.Common.CommonData.Constant.CustomerId, _
+                                                                                 CStr(customerDetailId))
+      Dim infoArray() = Split(customerInfo, "|")
+
+      ' The seventh field of the customer info is shown to 4 decimals, and the flag marks it as
+      ' displayed.
+      lbl_customer_discount.Text = CStr(CLM.CLM_String.FormatDecimal(infoArray(6), 4))
+      zEDdJg0o23U = 1
+    Catch ex As Exception
+      MsgBox(VALLERIA.KSMessage.messageShow.SystemError + ex.Message, MsgBoxStyle.Exclamation, VALLERIA.KSMessage.messageShow.MessageTitle)
+    End Try
+  End Sub
+  Private Sub CheckCardNumber()
+    Dim isValid As Boolean
+    Dim card_number As String
+    Dim cardParts As String()
+    Try
+      ' Validates only while the guard flag is True and KSpdJ1RrcED is empty.
+      If PB6dJQAR3cm = False Or CLM.CLM_String.IsNullOrEmpty(KSpdJ1RrcED) = False Then
+        Exit Sub
+      End If
+      card_number = txtCustomerCardNumber.Text
+      If CLM.CLM_String.IsNullOrEmpty(card_number) = True Then
+        Exit Sub
+      End If
+
+      cardParts = Split(card_number, "|")
+      card_number = cardParts(2)
+      isValid = VALLERIA.KSFrameWork.Common.CommonData.DataBiz.isValidCreditCard(card_number)
+      If isValid = True Then
+        Exit Sub
+      End If
+
+      MsgBox(VALLERIA.KSMessage.messageShow.CardNumberError, MsgBoxStyle.Exclamation, VALLERIA.KSMessage.messageShow.MessageTitle)
+      ' Clearing the text raises TextChanged, which calls back into this method. The flag is
+      ' dropped first so that nested call returns at once, then restored.
+      PB6dJQAR3cm = False
+      txtCustomerCardNumber.Text = ""
+      txtCustomerCardNumber.Focus()
+      PB6dJQAR3cm = True
+    Catch ex As Exception
+      MsgBox(VALLERIA.KSMessage.messageShow.SystemError + ex.Message, MsgBoxStyle.Exclamation, VALLERIA.KSMessage.messageShow.MessageTitle)
+      Exit Sub
+    End Try
+  End Sub
+#Region "Form 窗体事件"
+  Private Sub Frm_Supply_Center_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Dim SFrm_Main_SuspensionWindows As Frm_Main_SuspensionWindow
+    ' Logs the close and saves the form history before the floating window is refreshed and this
+    ' form is removed from the open-form list.
+    VALLERIA.KSFrameWork.Common.CommonData.LogBiz.Insert(VALLERIA.KSFrameWork.Common.CommonData.LogBiz.Get_module_name(Me.Name), VALLERIA.KSFrameWork.Common.CommonData.Constant.Log_Close)
+    VALLERIA.KSFrameWork.UIFramework.CommonForm.SaveFormHistory()
+
+    SFrm_Main_SuspensionWindows = VALLERIA.KSFrameWork.Common.FormData.AllForms.Frm_Main_SuspensionWindow
+
+    ' The floating window only refreshes its display while it is visible.
+    If SFrm_Main_SuspensionWindows.Visible Then
+      SFrm_Main_SuspensionWindows.LunLiudisplayInfo()
+    End If
+
+    SFrm_Main_SuspensionWindows = Nothing
+    VALLERIA.KSFrameWork.UIFramework.CommonForm.RemoveOpenForm(Me)
+  End Sub
+  Private Sub Btn_Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Me.Close()
+  End Sub
+
+  Private Sub Btn_Paint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    ComonControl()
+  End Sub
+  Private Sub Btn_Flush_Info_Click(sender As Object, e As EventArgs)
+    '更新当前的窗体的信息,首先要看从哪里过来的
+    If Me_Form_Init() = False Then
+      Exit Sub
+    End If
+
+    If My_Parent_Form IsNot Nothing Then
+      ' My_Parent_Form is typed Object, so these calls are resolved at run time, and the parent
+      ' must expose Flush_Info and Refresh_View.
+      My_Parent_Form.Flush_Info()
+      My_Parent_Form.Refresh_View()
+    End If
+    Input_Account_Code.Focus()
+
+  End Sub
+
+
+  Private Sub Btn_Focus_Click(sender As Object, e As EventArgs)
+    Input_Account_Code.Focus()
+  End Sub
+#End Region
+
+#Region "Form 数据从父窗体传入事件"
+  Private Sub Payout_Edit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    VALLERIA.KSFrameWork.Common.CommonData.LogBiz.Insert(VALLERIA.KSFrameWork.Common.CommonData.LogBiz.Get_module_name(Me.Name), VALLERIA.KSFrameWork.Common.CommonData.Constant.Log_Open)
+    Init_Form_Data()
+  End Sub
+
+  Private Sub Btn_Close_Click(sender As Object, e As EventArgs)
+    Try
+      ' A False result from Me_Form_Init keeps the window open. Any error in the parent refresh is
+      ' reported, and the window also stays open.
+      If Me_Form_Init() = False Then
+        Exit Sub
+      End If
+      If My_Parent_Form IsNot Nothing Then
+        My_Parent_Form.Flush_Info()
+        My_Parent_Form.Refresh_View()
+      End If
+      Me.Close()
+    Catch ex As Exception
+      MsgBox(VALLERIA.KSMessage.messageShow.SystemError + ex.Message, MsgBoxStyle.Exclamation, VALLERIA.KSMessage.messageShow.MessageTitle)
+      Exit Sub
+    End Try
+  End Sub
+
+#End Region
+
+#Region "控件事件"
+  Private Sub Btn_Select_Payout_Type_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    CLM.CLM_String.OpenSelectForm(Me, Input_Payout_Type, Label_Payout_Type_Id, VALLERIA.KSFrameWork.Common.CommonData.Constant.Payout_Type)
+  End Sub
+
+  Private Sub Input_Amount_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    ' Keeps the amount within 0 to 10000000000. The total is calculated before the money
+    ' formatting is applied.
+    CLM.CLM_String.CheckNumberRange(Input_Amount, 0.0, 10000000000.0)
+    Calc_Total()
+    CLM.CLM_String.FormatMoney(Input_Amount)
+  End Sub
+
+  Private Sub Input_Fee_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    CLM.CLM_String.CheckNumberRange(Input_Fee, 0.0, 10000000000.0)
+    Calc_Total()
+  End Sub
+
+  Private Sub Btn_Refresh_List_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Bind_Subject()
+    Bind_Family_Member()
+  End Sub
+
+  Private Sub Btn_Calculator_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    ' The calculator is placed at the selected tab page's offset plus the tab control's own
+    ' position on the form.
+    CLM.CLM_String.ShowCalculator(Me, Input_Amount, TabControl_Main.Top + TabControl_Main.SelectedTab.Top, TabControl_Main.Left + TabControl_Main.SelectedTab.Left)
+  End Sub
+
+  Private Sub Input_Account_Code_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    CLM.CLM_String.SelectAllText(Input_Account_Code)
+  End Sub
+
+  Private Sub Input_Subject_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    CLM.CLM_String.SelectAllText(Input_Subject)
+  End Sub
+
+  Private Sub Input_Remark_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    CLM.CLM_String.SelectAllText(Input_Remark)
+  End Sub
+
+  Private Sub txtCustomerCardNumber_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    CheckCardNumber()
+    ' Any edit to the card number hides a previously shown value and resets the toggle.
+    lbl_customer_discount.Text = VALLERIA.KSMessage.messageShow.ShowBalance
+    zEDdJg0o23U = 0
+  End Sub
+
+  Private Sub Input_Amount_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    CLM.CLM_String.ShowCalculator(Me, Input_Amount, TabControl_Main.Top + TabControl_Main.SelectedTab.Top, TabControl_Main.Left + TabControl_Main.SelectedTab.Left)
+  End Sub
+
+  Private Sub Combo_Family_Member_DropDown(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    VALLERIA.KSFrameWork.UIFramework.CommonForm.BindComboTip(Combo_Family_Member, Label_Family_Member)
+  End Sub
+
+  Private Sub Btn_Add_Subject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    VALLERIA.KSFrameWork.Common.FormData.AllForms.Frm_Subject.Open_Add_Form(Me, False)
+  End Sub
+
+  Private Sub Btn_Add_Member_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    VALLERIA.KSFrameWork.Common.FormData.AllForms.Frm_Family_Member_Mgr.Open_Add_Form(Me, False)
+  End Sub
+
+  Private Sub Btn_Voucher_Clear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    CLM.CLM_String.ClearVoucher(Label_Voucher_Tip, Label_Voucher_Path, PictureBox_Voucher)
+  End Sub
+
+  Private Sub PictureBox_Voucher_MouseDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    CLM.CLM_String.ShowVoucher(Me, PictureBox_Voucher)
+  End Sub
+
+  Private Sub Btn_Voucher_Upload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    CLM.CLM_String.UploadVoucher(voucherRelativePath, VALLERIA.KSFrameWork.Common.CommonData.Constant.Voucher_Folder, VALLERIA.KSFrameWork.Common.CommonData.Constant.Voucher_Table, "", VALLERIA.KSFrameWork.Common.CommonData.Constant.Voucher_Field, KSpdJ1RrcED, Label_Voucher_Path, PictureBox_Voucher, Me)
+  End Sub
+#End Region
+End Class

@@ -1,0 +1,247 @@
+Partial Public Class Frm_Payout_Mgr
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' 删除
+    ''' </summary>
+    Public Sub DeleteRecord()
+        Try
+            Dim rowData As System.Windows.Forms.DataGridView = dgvPayout
+            If (rowData.SelectedRows.Count < 1) Then
+                MsgBox(JHCPSYP.Str.ClientDataViewDeleteWarning, MsgBoxStyle.Exclamation, JHCPSYP.Str.ErrorInfo)
+                Return
+            End If
+            ' The columns are read by position (0 id, 3 pno, 4 item, 8 amount, 10 per_id), so
+            ' reordering the grid columns changes what is deleted and shown. They are copied
+            ' before the delete because GetDataFromDb reloads the grid and the success message
+            ' still needs them.
+            Dim rec_id As String = rowData.SelectedRows(0).Cells(0).Value
+            Dim pno As String = rowData.SelectedRows(0).Cells(3).Value
+            Dim itemName As String = rowData.SelectedRows(0).Cells(4).Value
+            Dim amount As Object = rowData.SelectedRows(0).Cells(8).Value
+            ' Formatted once so the confirmation and the success message show the same amount
+            ' text.
+            amount = ModFunctions.FormatAmount(amount, 4)
+            Dim per_id As String = rowData.SelectedRows(0).Cells(10).Value
+            Dim payoutObj As clsPayoutInfo = ModGlobal.objPayoutInfo
+            ' Permission is checked against the member id looked up from per_id. A refusal returns
+            ' here with no message of its own.
+            If Not payoutObj.Operate_Allowed(ModGlobal.objMembersInfo.Get_Member_Id(per_id)) Then
+                Return
+            End If
+
+            ' New String(4) has upper bound 4, so it holds five parts, 0 to 4.
+            Dim msgParts As String() = New String(4) {}
+            msgParts(0) = JHCPSYP.Str.ConfirmDelete
+            msgParts(1) = rec_id
+            msgParts(2) = JHCPSYP.Str.ConfirmDeletePart2
+            msgParts(3) = pno
+            msgParts(4) = JHCPSYP.Str.ConfirmDeletePart3
+            Dim result1 As String = String.Concat(msgParts)
+            result1 &= JHCPSYP.Str.ConfirmDeletePart4 & itemName & JHCPSYP.Str.ConfirmDeletePart5 & amount & JHCPSYP.Str.ConfirmDeletePart6
+            result1 = result1 & JHCPSYP.Str.ConfirmDeletePart7 & per_id & JHCPSYP.Str.ConfirmDeletePart8
+            result1 &= JHCPSYP.Str.ConfirmDeletePart9
+
+            ' With Yes/No buttons, anything other than No goes on to delete.
+            If (MsgBox(result1, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, JHCPSYP.Str.Notice) = MsgBoxResult.No) Then
+                Return
+            End If
+
+            ' Related rows go first, keyed by the same rec_id, and only then the payout record
+            ' itself. Keep this order when adding steps.
+            ModFunctions.DeleteRelatedData(PYDQ.RELATED_TABLE, PYDQ.RELATED_FIELD, PYDQ.RELATED_KEY, rec_id, 15)
+            payoutObj.Delete(PYDQ.ID, DXYGQ.TABLENAME, rec_id)
+
+            msgParts = New String(4) {}
+            msgParts(0) = JHCPSYP.Str.LogDeleteRecordSuccess
+            msgParts(1) = rec_id
+            msgParts(2) = JHCPSYP.Str.DeleteSuccessPart2
+            msgParts(3) = pno
+            msgParts(4) = JHCPSYP.Str.DeleteSuccessPart3
+            Dim resultInfoStr As String = String.Concat(msgParts)
+            resultInfoStr &= JHCPSYP.Str.DeleteSuccessPart4 & itemName & JHCPSYP.Str.DeleteSuccessPart5 & amount & JHCPSYP.Str.DeleteSuccessPart6
+            resultInfoStr = resultInfoStr & JHCPSYP.Str.DeleteSuccessPart7 & per_id & JHCPSYP.Str.DeleteSuccessPart8
+            MsgBox(resultInfoStr, MsgBoxStyle.Exclamation, JHCPSYP.Str.Information)
+            ' The reload runs before the statistics and the floating window are refreshed, so they
+            ' reflect the data without the deleted row.
+            GetDataFromDb()
+            payoutObj = Nothing
+            ModPublic.UpdateStatistics()
+
+            Dim suspensionWindow As Frm_Main_SuspensionWindow = My.Forms.Frm_Main_SuspensionWindow
+            ' The floating window is refreshed only while it is shown.
+            If suspensionWindow.Visible Then
+                suspensionWindow.LunLiudisplayInfo()
+            End If
+            suspensionWindow = Nothing
+            rowData = Nothing
+
+        Catch ex As Exception
+            MsgBox(JHCPSYP.Str.DeleteDataException & ex.Message, MsgBoxStyle.Exclamation, JHCPSYP.Str.ErrorInfo)
+        End Try
+
+    End Sub
+
+    Private Sub DisconnectDb()
+        ModGlobal.objDb.DbDisconnect()
+    End Sub
+
+    ''' <summary>
+    ''' 数据显示 表格形式
+    ''' </summary>
+    Public Sub DataViewTable()
+        Me.dgvPayout.Visible = True
+        Me.rtbPayout.Visible = False
+        Me.btnMonthText.Enabled = False
+        Me.btnYearText.Enabled = False
+        Me.btnBeforeYearText.Enabled = False
+        Me.btnFirst.Enabled = True
+        Me.btnPrevious.Enabled = True
+        Me.btnLast.Enabled = True
+        Me.btnNext.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' 数据显示 文本形式
+    ''' </summary>
+    Public Sub DataViewText()
+        Me.dgvPayout.Visible = False
+        Me.rtbPayout.Visible = True
+        Me.btnMonthText.Enabled = True
+        Me.btnYearText.Enabled = True
+        Me.btnBeforeYearText.Enabled = True
+        ' Record navigation is turned off in text view. Only the month, year and earlier-year
+        ' summaries apply there.
+        Me.btnFirst.Enabled = False
+        Me.btnPrevious.Enabled = False
+        Me.btnLast.Enabled = False
+        Me.btnNext.Enabled = False
+        Try
+            ModGlobal.objDisplayText.GetDailyDisplayTextContent(Me.rtbPayout, Me.dgvPayout, 1, -1)
+        Catch ex As Exception
+            MsgBox(JHCPSYP.Str.DisplayDataException & ex.Message, MsgBoxStyle.Exclamation, JHCPSYP.Str.ErrorInfo)
+        End Try
+    End Sub
+
+    Private Sub UpdateNavigationButtons()
+        Dim dataView As DataGridView = dgvPayout
+
+        ' With no selection, the buttons keep their previous state.
+        If dataView.SelectedRows.Count < 1 Then
+            Return
+        End If
+
+        Dim index As Integer = dataView.SelectedRows(0).Index
+
+        ' Index 0 is tested before the last-row case.
+        If index = 0 Then
+            Me.btnFirst.Enabled = False
+            Me.btnPrevious.Enabled = False
+            Me.btnNext.Enabled = True
+            Me.btnLast.Enabled = True
+        ElseIf index = dataView.RowCount - 1 Then
+            Me.btnFirst.Enabled = True
+            Me.btnPrevious.Enabled = True
+            Me.btnNext.Enabled = False
+            Me.btnLast.Enabled = False
+        Else
+            Me.btnFirst.Enabled = True
+            Me.btnPrevious.Enabled = True
+            Me.btnNext.Enabled = True
+            Me.btnLast.Enabled = True
+        End If
+
+        dataView = Nothing
+    End Sub
+
+    Private Sub SelectCurrentRow()
+        Dim dataView As DataGridView = dgvPayout
+        If dataView.SelectedRows.Count < 1 Then
+            Return
+        End If
+
+        Dim index As Integer = dataView.SelectedRows(0).Index
+
+        ' Moving CurrentCell to the selected row keeps the grid's current row and scroll position
+        ' in step with the selection.
+        dataView.CurrentCell = dataView.Rows(index).Cells(0)
+
+        UpdateNavigationButtons()
+
+        dataView = Nothing
+    End Sub
+
+    Private Sub MoveFirst()
+        Dim dataView As DataGridView = dgvPayout
+        If dataView.RowCount > 0 Then
+            dataView.Rows(0).Selected = True
+            SelectCurrentRow()
+        End If
+        dataView = Nothing
+    End Sub
+
+    Private Sub Frm_Payout_Mgr_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+        ModGlobal.objLog.Insert(ModGlobal.objLog.Get_module_name(Me.Name), JHCPSYP.Str.LogCloseWindowSuccess)
+        ' Resources are released only when logging is enabled. The close entry is written before
+        ' that check.
+        If ModGlobal.LogEnabled Then
+            ModFunctions.ReleaseResources()
+        End If
+    End Sub
+
+    Private Sub btnFirst_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        MoveFirst()
+    End Sub
+
+    Private Sub btnPrevious_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim dataView As DataGridView = dgvPayout
+        If dataView.SelectedRows.Count < 1 Then
+            Return
+        End If
+        Dim index As Integer = dataView.SelectedRows(0).Index
+        ' Nothing happens on the first row.
+        If index >= 1 Then
+            dataView.Rows(index - 1).Selected = True
+            SelectCurrentRow()
+        End If
+        dataView = Nothing
+    End Sub
+
+    Private Sub btnNext_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim dataView As DataGridView = dgvPayout
+        If dataView.SelectedRows.Count < 1 Then
+            Return
+        End If
+        Dim index As Integer = dataView.SelectedRows(0).Index
+        ' Nothing happens on the last row.
+        If index < dataView.RowCount - 1 Then
+            dataView.Rows(index + 1).Selected = True
+            SelectCurrentRow()
+        End If
+        dataView = Nothing
+    End Sub
+
+    Private Sub btnLast_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim dataView As DataGridView = dgvPayout
+        ' An empty grid leaves the selection unchanged.
+        If dataView.RowCount < 1 Then
+            Return
+        End If
+        dataView.Rows(dataView.RowCount - 1).Selected = True
+        SelectCurrentRow()
+        dataView = Nothing
+    End Sub
+
+    Private Sub btnMonthText_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        ModPublic.DisplayMonthText(Me.rtbPayout)
+    End Sub
+
+    Private Sub btnYearText_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        ModPublic.DisplayYearText(Me.rtbPayout)
+    End Sub
+
+    Private Sub btnBeforeYearText_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        ModPublic.DisplayBeforeYearText(Me.rtbPayout)
+    End Sub
+
+End Class

@@ -1,0 +1,359 @@
+Partial Class Frm_Payout_Mgr
+    Inherits System.Windows.Forms.Form
+
+    Private Sub cmdProcess_Click(ByVal d As Object, ByVal e As EventArgs)
+
+        Dim Result_bool As Boolean
+
+        ' A failed system check shuts the whole system down, while a failed rights check only
+        ' leaves this handler, so the system check must stay first.
+        Result_bool = Check_System_Valid()
+
+        If Result_bool = False Then
+            MsgBox("System check failed.", MsgBoxStyle.Exclamation, My_Msg_Title)
+
+            Close_System()
+
+            Exit Sub
+        End If
+
+        Result_bool = My_User_Access.User_Cmd_Operation_Allowed(btnProcess.Name, Me.Name)
+
+        If Result_bool = False Then
+            MsgBox(Error_User_Access_Not_Allowed, MsgBoxStyle.Exclamation, My_Msg_Title)
+
+            Exit Sub
+        End If
+
+        ' The grids are handed to the progress form before it opens, so it has them when it
+        ' starts.
+        With Frm_ProcessBar
+            .OutObj = grdData
+            .vsgrid = vsgData
+
+            Open_Form(Frm_ProcessBar)
+        End With
+
+    End Sub
+
+    Private Sub cmdClose_Click(ByVal d As Object, ByVal e As EventArgs)
+
+        Me.Close()
+
+    End Sub
+
+    Private Sub Form_Query_Unload(ByVal d As Object, ByVal e As FormClosingEventArgs)
+
+        ' This runs on every close, including the one from cmdClose.
+        Release_Form_Resources()
+
+    End Sub
+
+    Private Sub Form_Query_Resize(ByVal d As Object, ByVal e As EventArgs)
+
+        Resize_Form_Controls()
+
+    End Sub
+
+
+    Private Sub Frm_Query_Load(ByVal d As Object, ByVal e As EventArgs)
+
+        ' An exception in any step skips the steps after it; the error is shown and the form still
+        ' opens.
+        Try
+
+            Me.Icon = Frm_Main.Icon
+
+            ' The audit entry is written before initForm, so the load is logged even if later
+            ' setup fails.
+            My_Request_Audit_Trail.Insert(My_Request_Audit_Trail.Get_module_name(Me.Name), "Form Loaded.")
+
+            Me.initForm()
+
+            Load_Form_Settings()
+
+            Apply_Form_Style(Me)
+
+            Me.AutoScroll = True
+
+            ' All three split containers scroll in both panels, so the content stays reachable
+            ' when the form is small.
+            With m_mscSplitContainer
+                .Panel1.AutoScroll = True
+                .Panel2.AutoScroll = True
+            End With
+
+            With m_mscAllSplitContainer
+                .Panel1.AutoScroll = True
+                .Panel2.AutoScroll = True
+            End With
+
+            With m_mscDetailSplitContainer
+                .Panel1.AutoScroll = True
+                .Panel2.AutoScroll = True
+            End With
+
+        Catch ex As Exception
+
+            MsgBox(Error_System_Loading_Form + ex.Message, MsgBoxStyle.Exclamation, My_Msg_Title)
+
+        End Try
+
+
+    End Sub
+
+    Private Sub mnuCopy_Click(ByVal d As Object, ByVal e As EventArgs)
+
+        ' The edit menu acts on whichever RichTextBox Get_Active_RichTextBox returns.
+        Get_Active_RichTextBox().Copy()
+
+    End Sub
+
+    Private Sub mnuSelectAll_Click(ByVal d As Object, ByVal e As EventArgs)
+
+        Get_Active_RichTextBox().SelectAll()
+
+    End Sub
+
+    Private Sub mnuPaste_Click(ByVal d As Object, ByVal e As EventArgs)
+
+        Paste_Action(Get_Active_RichTextBox())
+
+    End Sub
+
+    Private Sub mnuCut_Click(ByVal d As Object, ByVal e As EventArgs)
+
+        Cut_Action(Get_Active_RichTextBox())
+
+    End Sub
+
+    Private Sub mnuClear_Click(ByVal d As Object, ByVal e As EventArgs)
+
+        Clear_Action(Get_Active_RichTextBox())
+
+
+    End Sub
+
+    Private Sub mnuCopyContent_Click(ByVal d As Object, ByVal e As EventArgs)
+
+        Dim Result_bool As Boolean
+
+        Try
+
+            Result_bool = Check_System_Valid()
+
+            If Result_bool = False Then
+                MsgBox("System check failed.", MsgBoxStyle.Exclamation, My_Msg_Title)
+
+                Close_System()
+
+                Exit Sub
+            End If
+
+            Result_bool = My_User_Access.User_Cmd_Operation_Allowed(mnuCopyContent.Name, Me.Name)
+
+            If Result_bool = False Then
+                MsgBox(Error_User_Access_Not_Allowed, MsgBoxStyle.Exclamation, My_Msg_Title)
+
+                Exit Sub
+            End If
+
+            ' The parent and the payout table are set before opening, so the copy form has both
+            ' when it loads.
+            Frm_Data_Copy.MyParentForm = Me
+
+            Frm_Data_Copy.TableObject = My_Payout_Table
+
+            Open_Form(Frm_Data_Copy)
+
+        Catch ex As Exception
+
+            MsgBox(Error_Opening_Form + ex.Message, MsgBoxStyle.Exclamation, My_Msg_Title)
+
+        End Try
+
+    End Sub
+
+
+    Private Sub mnuDisplayDataTip_Click(ByVal d As Object, ByVal e As EventArgs)
+
+        Try
+
+            Frm_Data_Tip.Open_Tip_Parent_From_Name = My_Field_Import
+
+            Open_Form(Frm_Data_Tip)
+
+        Catch ex As Exception
+
+            MsgBox(Error_Opening_Form + ex.Message, MsgBoxStyle.Exclamation, My_Msg_Title)
+
+        End Try
+
+    End Sub
+
+    Private Sub mnuTraDet_Click(ByVal d As Object, ByVal e As EventArgs)
+
+        RecallDetail()
+
+    End Sub
+
+    Private Sub mnuDspClaInf_Click(ByVal d As Object, ByVal e As EventArgs)
+
+        Show_Claim_Info()
+
+    End Sub
+
+
+    Private Sub mnuDspDetTrxn_Click(ByVal d As Object, ByVal e As EventArgs)
+
+        RecallDetail()
+
+    End Sub
+
+
+    Private Sub mnuDelTra_Click(ByVal d As Object, ByVal e As EventArgs)
+
+        Dim Result_bool As Boolean
+
+        Result_bool = Check_System_Valid()
+
+        If Result_bool = False Then
+            MsgBox("System check failed.", MsgBoxStyle.Exclamation, My_Msg_Title)
+
+            Close_System()
+
+            Exit Sub
+        End If
+
+        Result_bool = My_User_Access.User_Cmd_Operation_Allowed(mnuDelTra.Name, Me.Name)
+        If Result_bool = False Then
+
+            MsgBox(Error_User_Access_Not_Allowed, MsgBoxStyle.Exclamation, My_Msg_Title)
+
+            Exit Sub
+
+        End If
+
+        ' Same order as the delete button: table view first, then delete.
+        DataViewTable()
+
+        DeleteRecord()
+
+    End Sub
+
+    Private Sub rtbData_LinkClicked(ByVal d As Object, ByVal e As LinkClickedEventArgs)
+
+        Open_Link(e.LinkText)
+
+    End Sub
+
+    Private Sub mnuRefresh_Click(ByVal d As Object, ByVal e As EventArgs)
+
+        ' The table view is shown before the data is reloaded from the database.
+        DataViewTable()
+        GetDataFromDb()
+
+    End Sub
+
+    Private Sub mnuNew_Click(ByVal d As Object, ByVal e As EventArgs)
+
+        initForm()
+
+    End Sub
+
+    Private Sub mnuExport_Click(ByVal d As Object, ByVal e As EventArgs)
+
+        Export_Data()
+
+    End Sub
+
+
+    Private Sub lbl_Menu_Size_Click(ByVal d As Object, ByVal e As EventArgs)
+
+        DataViewTable()
+
+    End Sub
+
+    Private Sub lbl_Menu_To_Copy_Cell_Click(ByVal d As Object, ByVal e As EventArgs)
+
+        DataViewText()
+
+    End Sub
+
+    Private Sub lbl_Menu_Refresh_Click(ByVal d As Object, ByVal e As EventArgs)
+
+        Call Input_Control_Set_DataGridView_2(
+                            Me,
+                            dgvPreview,
+                            lblPrev_Menu_View_Total_Records,
+                            "Query : " +
+                            My_Menu_Extract_Query_TBL_NM)
+
+    End Sub
+
+    Private Sub btnAdd_Click(ByVal d As Object, ByVal e As EventArgs)
+
+        Open_Add_Form(Me)
+
+    End Sub
+
+    Private Sub btnDetail_Click(ByVal d As Object, ByVal e As EventArgs)
+
+        RecallDetail()
+
+    End Sub
+
+    Private Sub btnDelete_Click(ByVal d As Object, ByVal e As EventArgs)
+
+        Dim Result_bool As Boolean
+
+        Result_bool = Check_System_Valid()
+
+        If Result_bool = False Then
+            MsgBox("System check failed.", MsgBoxStyle.Exclamation, My_Msg_Title)
+
+            Close_System()
+
+            Exit Sub
+        End If
+
+        ' The rights check uses mnuDelTra.Name, not btnDelete.Name, so the button and the menu
+        ' item share one permission entry; granting or revoking it affects both.
+        Result_bool = My_User_Access.User_Cmd_Operation_Allowed(mnuDelTra.Name, Me.Name)
+        If Result_bool = False Then
+
+            MsgBox(Error_User_Access_Not_Allowed, MsgBoxStyle.Exclamation, My_Msg_Title)
+
+            Exit Sub
+
+        End If
+
+        ' The view is switched to the table before the delete, so the delete always starts from
+        ' the table view.
+        DataViewTable()
+
+        DeleteRecord()
+
+    End Sub
+
+    Private Sub btnRefresh_Click(ByVal d As Object, ByVal e As EventArgs)
+
+        DataViewTable()
+        GetDataFromDb()
+
+    End Sub
+
+    Private Sub btnTable_Click(ByVal d As Object, ByVal e As EventArgs)
+
+        DataViewTable()
+
+    End Sub
+
+    Private Sub btnText_Click(ByVal d As Object, ByVal e As EventArgs)
+
+        DataViewText()
+
+    End Sub
+
+
+End Class

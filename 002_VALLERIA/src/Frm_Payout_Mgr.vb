@@ -1,0 +1,144 @@
+Imports ADODB
+Imports VALLERIA.CommFunc
+Imports System.Windows.Forms
+Imports VALLERIA.Db
+
+Partial Public Class Frm_Payout_Mgr
+    Inherits System.Windows.Forms.Form
+
+#Region "Common"
+
+    Private Sub Modify_Selected_Payout()
+        Dim sql As String, payDate As String, id As String, info As String
+        Dim arr() As String
+        Dim lastDate As Date
+        Dim days As Integer
+        Dim lastValue As Object
+        Dim dgv As DataGridView
+        Dim payout As clsPayoutInfo
+        Dim cancel As Boolean
+
+        Try
+            If Not Is_Session_Valid() Then
+                MsgBox("", MsgBoxStyle.Exclamation, "")
+                End_Session()
+                Exit Sub
+            End If
+
+            If Not UserInfo.User_Cmd_Operation_Allowed(btn_Modify.Name, Me.Name) Then
+                MsgBox("", MsgBoxStyle.Exclamation, "")
+                Exit Sub
+            End If
+
+            dgv = dgv_Payout
+            If dgv.SelectedRows.Count < 1 Then
+                MsgBox("", MsgBoxStyle.Exclamation, "")
+                Exit Sub
+            End If
+            ' Only the first selected row is used. Column 0 holds the id and column 1 the pay
+            ' date.
+            id = CStr(dgv.SelectedRows(0).Cells(0).Value)
+            payDate = CStr(dgv.SelectedRows(0).Cells(1).Value)
+            dgv = Nothing
+
+            If Is_Empty_Str(id) Then
+                MsgBox("", MsgBoxStyle.Exclamation, "")
+                Exit Sub
+            End If
+
+            If Not IsDate(payDate) Then
+                MsgBox("", MsgBoxStyle.Exclamation, "")
+                Exit Sub
+            End If
+
+            payout = PayoutInfo
+            If Not payout.In_Db("", "", id) Then
+                MsgBox("", MsgBoxStyle.Exclamation, "")
+                Exit Sub
+            End If
+
+            info = payout.GetInfo("", "", "", id)
+            arr = Split(info, "")
+            ' Field 8 of the split record decides whether the edit is allowed; a refusal exits
+            ' here without a message.
+            If Not payout.Operate_Allowed(arr(8)) Then
+                Exit Sub
+            End If
+            payout = Nothing
+
+            sql = ""
+            rs = DbConn.QueryExt(sql)
+            ' With no row returned, the closed-period check is skipped and editing goes ahead.
+            If Not rs.EOF Then
+                lastValue = rs.Fields(0).Value
+                ' The cut-off is one month before the stored value. DateDiff counts from the
+                ' payout date to the cut-off, so a payout 10 days before the cut-off gives days =
+                ' 10 and asks for confirmation.
+                lastDate = DateAdd(DateInterval.Month, -1, CDate(lastValue))
+                days = CInt(DateDiff(DateInterval.Day, CDate(payDate), lastDate))
+                If days > 0 Then
+                    ' Only No cancels; Yes goes on to open the edit form.
+                    cancel = MsgBox("", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "") = MsgBoxResult.No
+                    If cancel Then
+                        Exit Sub
+                    End If
+                End If
+            End If
+
+            DataViewTable()
+            Open_Modify_Form()
+        Catch ex As Exception
+            ' Any failure ends in a message box and is not rethrown.
+            MsgBox("" & ex.Message, MsgBoxStyle.Exclamation, "")
+        End Try
+    End Sub
+
+    Private Function GetTransferDate() As Date
+        Dim arr() As Object
+        Dim transferDate As Date
+        Dim info As String
+
+        info = SetInfo.GetInfo("", "", "", CStr(1))
+        arr = Split(info, "")
+        ' Field 4 is a month count, negated to step back from today, e.g. 3 gives the date three
+        ' months before today.
+        transferDate = DateAdd(DateInterval.Month, arr(4) * -1, Today)
+        Return transferDate
+    End Function
+
+    Private Sub Init_Input()
+        Set_TextBox_Input(txt_PayoutFrom, "", False, False, "", True)
+        Set_TextBox_Input(txt_ChequeNo, "", False, False, "", True)
+    End Sub
+
+#Region "init"
+
+    Public Sub initForm()
+
+        With Me
+            .lbl_TransferDate.Value = GetTransferDate()
+            .dtp_Pay_Date.Value = Today()
+            .chk_Use_Payout.Checked = True
+            .lbl_Name.Text = ""
+            .lbl_Guid.Text = ""
+            .lbl_CreateTime.Text = ""
+            .txt_PayoutFrom.Text = ""
+            .lbl_Creator.Text = ""
+            .lbl_Qty.Text = ""
+            .chk_AllPayout.Checked = False
+            .txt_ChequeNo.Text = ""
+            .lbl_Payout_Amount.Text = ""
+            .Grp_NewEnter_HisData.Visible = False
+            .dgv_Payout.Visible = True
+            .btn_Show_HisData.Enabled = False
+            .btn_Kill_Payout.Enabled = False
+            .btn_Confirm.Enabled = False
+        End With
+        GetDataFromDb()
+    End Sub
+
+#End Region
+
+#End Region
+
+End Class

@@ -1,0 +1,255 @@
+Imports VALLERIA
+Imports Brf5n7tIvJ7pLFRHXQ
+Imports rNdcali4ni1hQeiPvS
+
+Namespace Global.afPP5F3PPY0qOlwCnf
+    Partial Module kpIQrfgo5pplo2IeCt
+        '不能删除该方法中的代码
+        Public Sub ijarVEd9Xce()
+            Dim File_Dir As String = "", File_Dir_Str As String = "", Sec_Dir As String = "", Parent_Dir As String = ""
+            Dim File_From_Str As String = "", File_To_Str As String = "", CountName As String = ""
+            Dim TrialName As String = "", Trial_File As String = "", DataBaseName As String = "", User_File As String = ""
+            Dim UnitCode As Object
+            Dim Sec_DirInfo As IO.DirectoryInfo, Parent_DirInfo As IO.DirectoryInfo
+            Try
+                ' Each call prepends the special path again, so this method must run only once per
+                ' process.
+                Q1u4259LAcLdGDuoAF.c4ErvvtrKi1 = Q1u4259LAcLdGDuoAF.qEMrSh1fhhZ.GetSpecialPath() & Q1u4259LAcLdGDuoAF.c4ErvvtrKi1
+
+                File_Dir = Q1u4259LAcLdGDuoAF.LAirvVw0CGv
+                File_Dir_Str = File_Dir & "\Sys"
+                Sec_Dir = Q1u4259LAcLdGDuoAF.aVErvR8uU8w
+                Parent_Dir = Q1u4259LAcLdGDuoAF.c4ErvvtrKi1
+                File_From_Str = File_Dir & "\jaltazoSafe.dll"
+                CountName = File_Dir_Str & "\valleriaVInd.txt"
+                File_To_Str = Sec_Dir & "\ValleriaSec.hsc"
+                TrialName = "\valleriaVTrialInd.txt"
+                Trial_File = Sec_Dir & TrialName
+                DataBaseName = "\valleriaVerTrialIndCurrUser.txt"
+                User_File = Parent_Dir & DataBaseName
+
+                ' Without the Sys folder nothing is prepared and no message is shown.
+                If Not IO.Directory.Exists(File_Dir_Str) Then
+                    Exit Sub
+                End If
+
+                '确认试用码目录存在，不存在就创建并隐藏
+                If Not IO.Directory.Exists(Sec_Dir) Then
+                    IO.Directory.CreateDirectory(Sec_Dir)
+                End If
+                eXV29mYx2qISw60aP9.QU1rvaFIgTL(Sec_Dir)
+
+                If IO.Directory.Exists(Parent_Dir) Then
+                    ' Sec_Dir was already created above, so Create() finds it present and leaves
+                    ' the new attributes in place.
+                    Sec_DirInfo = New IO.DirectoryInfo(Sec_Dir)
+                    Sec_DirInfo.Attributes = IO.FileAttributes.Hidden Or IO.FileAttributes.System
+                    Sec_DirInfo.Create()
+                    Sec_DirInfo = Nothing
+                End If
+
+                If Not IO.Directory.Exists(Parent_Dir) Then
+                    IO.Directory.CreateDirectory(Parent_Dir)
+                End If
+                eXV29mYx2qISw60aP9.QU1rvaFIgTL(Parent_Dir)
+
+                If IO.Directory.Exists(Parent_Dir) Then
+                    Parent_DirInfo = New IO.DirectoryInfo(Parent_Dir)
+                    Parent_DirInfo.Attributes = IO.FileAttributes.Hidden Or IO.FileAttributes.System
+                    Parent_DirInfo.Create()
+                    Parent_DirInfo = Nothing
+                End If
+
+                '确认注册码文件存在
+                If Not IO.File.Exists(File_To_Str) Then
+                    ' An existing registration file is never overwritten. It is copied only when
+                    ' missing and a source exists.
+                    If IO.File.Exists(File_From_Str) Then
+                        IO.File.Copy(File_From_Str, File_To_Str, True)
+                        IO.File.SetAttributes(File_To_Str, IO.FileAttributes.Hidden Or IO.FileAttributes.System)
+                    End If
+                End If
+
+                ' Once both markers exist, later launches stop here, so the stored trial date is
+                ' not rewritten.
+                If IO.File.Exists(Trial_File) And IO.File.Exists(User_File) Then
+                    Exit Sub
+                End If
+
+                If Not IO.File.Exists(CountName) Then
+                    Exit Sub
+                End If
+
+                ' CountName is replaced with today's date as yyyy-MM-dd, encoded, and the markers
+                ' below are copied from it.
+                IO.File.Delete(CountName)
+                UnitCode = Q1u4259LAcLdGDuoAF.NnErSxusfTa.Product_Reg_Encode(prdrRTkI5qI(Today, "yyyy-MM-dd"))
+                IO.File.WriteAllText(CountName, CStr(UnitCode))
+
+                ' Each marker is copied only if missing, so a surviving marker keeps its older
+                ' content.
+                If Not IO.File.Exists(Trial_File) Then
+                    IO.File.Copy(CountName, Trial_File, True)
+                    IO.File.SetAttributes(Trial_File, IO.FileAttributes.Hidden Or IO.FileAttributes.System)
+                End If
+
+                If Not IO.File.Exists(User_File) Then
+                    IO.File.Copy(CountName, User_File, True)
+                    IO.File.SetAttributes(User_File, IO.FileAttributes.Hidden Or IO.FileAttributes.System)
+                End If
+            Catch ex As Exception
+                ' Any failure ends setup here with a message and is not rethrown.
+                MsgBox("系统无法完成该操作，原因是：" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "持家系统提示")
+            End Try
+        End Sub
+
+        Public Sub kf9rVKXEs5f()
+            Dim ROWValue, DBExt, DBName, Temp_DB_File, New_DB_File, Temp_DB_Name, New_DB_Name, DB_Dir, QueryKey, PlayValue As Object
+            Dim StartTime As Integer, HKSDTH_DateDiff As Integer
+            Dim File_From_Ver As String
+            Dim EndTime As Integer
+            Dim strValue As String
+            Dim CalcTypeValue As Object
+            Dim File_From_Time As DateTime
+            Dim File_To_Ver As String
+            Dim File_From_VerNo As Integer
+            Dim File_To_Time As DateTime
+            Dim File_To_Ver_Str As String
+            Dim File_To_VerNo As Integer
+            Dim strValueArr() As String
+            Dim RegInfo As VALLERIA.clsProductRegInfo
+            Dim SysInfo As VALLERIA.clsSystemInfo
+            Dim autoUpdate_File_To As String
+            Try
+                autoUpdate_File_To = Application.StartupPath & "\AutoUpdateJALTAZO.exe"
+                Dim autoUpdate_File_From As String = Application.StartupPath & "\AutoUpdateJALTAZO_DTH.exe"
+
+                If IO.File.Exists(autoUpdate_File_From) Then
+                    IO.File.SetAttributes(autoUpdate_File_From, IO.FileAttributes.Hidden)
+                    If IO.File.Exists(autoUpdate_File_To) Then
+                        File_To_Ver_Str = WU7r5kbAKyE(autoUpdate_File_To)
+                        File_From_Ver = WU7r5kbAKyE(autoUpdate_File_From)
+                        File_To_VerNo = 0
+                        File_From_VerNo = 0
+                        File_To_Time = IO.File.GetLastWriteTime(autoUpdate_File_To)
+                        File_From_Time = IO.File.GetLastWriteTime(autoUpdate_File_From)
+                        If Not JjKr5KumVQ8(File_To_Ver_Str) Then
+                            ' Dots are removed before parsing, so "1.2.3" becomes 123. An empty
+                            ' version counts as 0.
+                            File_To_VerNo = CInt(Replace(File_To_Ver_Str, ".", ""))
+                        End If
+                        If Not JjKr5KumVQ8(File_From_Ver) Then
+                            File_From_VerNo = CInt(Replace(File_From_Ver, ".", ""))
+                        End If
+                        ' A higher version or a newer write time alone is enough to replace the
+                        ' updater.
+                        If File_From_VerNo > File_To_VerNo Or DateTime.Compare(File_From_Time, File_To_Time) > 0 Then
+                            IO.File.Delete(autoUpdate_File_To)
+                            ' Copy does not overwrite, so the delete above must come first.
+                            IO.File.Copy(autoUpdate_File_From, autoUpdate_File_To)
+                            IO.File.SetAttributes(autoUpdate_File_To, IO.FileAttributes.Normal)
+                        End If
+                    End If
+                End If
+
+                DBName = "HKSDB"
+                DBExt = ".jaltazo"
+                Temp_DB_Name = DBName & "_DaiTiHuan" & DBExt
+                New_DB_Name = DBName & DBExt
+                DB_Dir = Q1u4259LAcLdGDuoAF.LAirvVw0CGv & "\DB\"
+                Temp_DB_File = DB_Dir & Temp_DB_Name
+                New_DB_File = DB_Dir & New_DB_Name
+
+                If IO.File.Exists(CStr(Temp_DB_File)) Then
+                    If IO.File.Exists(CStr(New_DB_File)) Then
+                        ' Rename fails when the target exists, so the old database is removed
+                        ' first.
+                        IO.File.Delete(CStr(New_DB_File))
+                    End If
+                    Rename(CStr(Temp_DB_File), CStr(New_DB_File))
+                    IO.File.SetAttributes(CStr(New_DB_File), IO.FileAttributes.Normal)
+                End If
+
+                StartTime = Environment.TickCount
+                Q1u4259LAcLdGDuoAF.JjBrvInstNR = Q1u4259LAcLdGDuoAF.Sd9rvSwZsvj
+                fIPrVXfTM4b()
+                EndTime = Environment.TickCount
+                ' The time is measured even if the table build failed, because fIPrVXfTM4b shows
+                ' its own errors without rethrowing.
+                HKSDTH_DateDiff = EndTime - StartTime
+
+                ' A build taking over 10000 ms (10 s) calls SeyrVHKnOdo and skips all later
+                ' startup steps.
+                If HKSDTH_DateDiff > 10000 Then
+                    SeyrVHKnOdo()
+                    Exit Sub
+                End If
+
+                Q1u4259LAcLdGDuoAF.e83rv2WAO70 = 10
+                RegInfo = Q1u4259LAcLdGDuoAF.aQarSeMxhTS
+                RegInfo.Product_No_Generated()
+                ' Default data and the startup setting are written only when this returns True.
+                If RegInfo.Set_Trial_Period_On_First_Login() Then
+                    Q1u4259LAcLdGDuoAF.BCNrSTxLxUI.RecoveryDefaultData()
+                    SysInfo = Q1u4259LAcLdGDuoAF.HhQrSq726Yv
+                    QueryKey = "Play_BS_Startup"
+                    PlayValue = True
+                    ROWValue = QueryKey & "|"
+                    ' For True the row becomes "Play_BS_Startup|True||": name, value and an empty
+                    ' remark.
+                    ROWValue &= PlayValue & "||"
+                    SysInfo.Save_Data("M_Sys_Info", "Field_Name", "Field_Name|Filed_Value|Remark", CStr(ROWValue), CStr(QueryKey), "数据保存成功", "持家系统提示")
+                    SysInfo = Nothing
+                End If
+                RegInfo = Nothing
+
+                Q1u4259LAcLdGDuoAF.e83rv2WAO70 = 30
+                FDUrVZ6wwI4()
+                Q1u4259LAcLdGDuoAF.e83rv2WAO70 = 50
+
+                QueryKey = "txtGanZiCalcType_Selection"
+                strValue = Q1u4259LAcLdGDuoAF.HhQrSq726Yv.GetInfo("M_Sys_Info", "Field_Name", "Field_Name|Filed_Value|Remark", CStr(QueryKey))
+                If Not JjKr5KumVQ8(strValue) Then
+                    ' Field 1 of the stored row is the value. A non-empty row without "|" raises
+                    ' here and ends startup through the Catch below.
+                    strValueArr = Split(strValue, "|")
+                    CalcTypeValue = strValueArr(1)
+                Else
+                    CalcTypeValue = "节气交接日(八字)"
+                End If
+                Q1u4259LAcLdGDuoAF.xJcrvKNsa0Q = CStr(CalcTypeValue)
+
+                YburVzEScUU()
+                Q1u4259LAcLdGDuoAF.e83rv2WAO70 = 65
+                ' This flag is True only while this year's holidays load.
+                Q1u4259LAcLdGDuoAF.anbrvD31vsL = True
+                Q1u4259LAcLdGDuoAF.mRFrSO0BjxZ.getThisYearHoliday()
+                Q1u4259LAcLdGDuoAF.anbrvD31vsL = False
+                Q1u4259LAcLdGDuoAF.e83rv2WAO70 = 95
+                eXV29mYx2qISw60aP9.n6urRD6if0w()
+                N5trVfatdvV()
+                Q1u4259LAcLdGDuoAF.e83rv2WAO70 = 100
+            Catch ex As Exception
+                MsgBox("系统无法完成该操作，原因是：" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "持家系统提示")
+                ' After any error, the remaining steps are skipped and startup returns normally.
+                Return
+            End Try
+        End Sub
+
+        Public Sub fIPrVXfTM4b()
+            Try
+                ' Errors in any step stop the remaining steps here but are not passed to the
+                ' caller.
+                Q1u4259LAcLdGDuoAF.BCNrSTxLxUI.saveBankRateOnSysNo()
+                Q1u4259LAcLdGDuoAF.mo1rS1qLavn.BuiltNoteAffairTable()
+                Q1u4259LAcLdGDuoAF.NPgrSWVkgoP.BuiltFilePathMgrTable()
+                Q1u4259LAcLdGDuoAF.Y8OrSJ3P4tW.BuiltShouZhiPlanTable()
+                ' The column update runs after the tables above are built.
+                Q1u4259LAcLdGDuoAF.JPerS73ZA0G.Add_Column_In_Table()
+            Catch ex As Exception
+                MsgBox("系统无法完成该操作，原因是：" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "持家系统提示")
+                Return
+            End Try
+        End Sub
+    End Module
+End Namespace
