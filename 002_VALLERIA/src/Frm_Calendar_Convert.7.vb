@@ -146,7 +146,7 @@ Partial Public Class Frm_Calendar_Convert
     Call ShowFace()
   End Sub
 
-  Private Sub Frm_Calendar_Convert_Load(ByVal sender As Object, ByVal e As EventArgs)
+  Private Sub Frm_Calendar_Convert_Load_7(ByVal sender As Object, ByVal e As EventArgs)
     Call SetDayRange()
     Call ShowFace()
   End Sub

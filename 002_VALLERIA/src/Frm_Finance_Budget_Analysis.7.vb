@@ -6,7 +6,7 @@ Partial Public Class Frm_Finance_Budget_Analysis
 
     Private T5Suo9yYTq As Double
 
-    Private Sub Chart1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Chart1_MouseMove_7(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         Dim pos As HitTestResult = Chart1.HitTest(e.X, e.Y)
         Dim pnt As DataPoint
         Dim oDA As Object

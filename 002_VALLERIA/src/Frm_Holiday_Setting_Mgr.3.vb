@@ -156,7 +156,7 @@ Partial Public Class Frm_Holiday_Setting_Mgr
         End With
     End Sub
 
-    Private Sub Frm_Holiday_Setting_Mgr_Load(sender As Object, e As EventArgs)
+    Private Sub Frm_Holiday_Setting_Mgr_Load_3(sender As Object, e As EventArgs)
         Call InitializeForm()
     End Sub
 

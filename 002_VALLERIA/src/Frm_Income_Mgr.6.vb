@@ -256,7 +256,7 @@ Partial Public Class Frm_Income_Mgr
 
     End Sub
 
-    Private Sub Frm_Income_Mgr_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Income_Mgr_Load_6(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         initForm()
 

@@ -116,7 +116,7 @@ Partial Public Class Frm_Main
         Mod_Public.ShowChildForm(Frm_Welcome)
     End Sub
 
-    Private Sub About_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub About_Click_16(ByVal d As Object, ByVal e As EventArgs)
         ShowAbout()
     End Sub
 

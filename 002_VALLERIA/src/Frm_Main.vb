@@ -224,11 +224,6 @@ Partial Public Class Frm_Main
     Private screenBitmapFileName As String
 
     ''' <summary>
-    ''' Message number Windows sends to the registering window when a registered hotkey is pressed.
-    ''' It is the Win32 value 0x0312 and must stay exactly that.
-    ''' </summary>
-    Private Const WM_HOTKEY As Integer = 786
-    ''' <summary>
     ''' Modifier flags are single bits and are combined with Or into fsModifiers. For example,
     ''' MOD_CONTROL Or MOD_SHIFT is 6, meaning Ctrl+Shift. The values must equal the Win32 ones.
     ''' </summary>
@@ -283,6 +278,10 @@ Partial Public Class Frm_Main
 ByVal nYDest As Integer, ByVal nWidth As Integer, ByVal nHeight As Integer, ByVal hdcSrc As IntPtr, _
 ByVal nXSrc As Integer, ByVal nYSrc As Integer, ByVal dwRop As Frm_Main.TernaryRasterOperations) As Boolean
     End Function
+
+    Public Enum TernaryRasterOperations As Integer
+        SRCCOPY = &HCC0020
+    End Enum
 
     ''' <summary>
     ''' GetLastInputInfo reads the time of the last keyboard or mouse input anywhere in the session,

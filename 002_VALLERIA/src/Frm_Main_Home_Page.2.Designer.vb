@@ -31,7 +31,6 @@ Partial Class Frm_Main_Home_Page
     Friend WithEvents Label14 As System.Windows.Forms.Label
     Friend WithEvents _LabPageLb As System.Windows.Forms.Label
     Friend WithEvents Label15 As System.Windows.Forms.Label
-    Friend WithEvents _TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents LabRegNo As System.Windows.Forms.Label
     Friend WithEvents _TextValue As System.Windows.Forms.Label
     Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel

@@ -206,7 +206,7 @@ Partial Public Class Frm_NoteAffairInfo
         PreviewNote()
     End Sub
 
-    Private Sub btnFind_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnFind_Click_13(ByVal sender As Object, ByVal e As System.EventArgs)
         ShowFindForm()
     End Sub
 
@@ -224,10 +224,6 @@ Partial Public Class Frm_NoteAffairInfo
 
     Private Sub btnCopy_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         CopyNote()
-    End Sub
-
-    Private Sub btnClose_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        CloseForm()
     End Sub
 
     Private Sub Frm_NoteAffairInfo_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)

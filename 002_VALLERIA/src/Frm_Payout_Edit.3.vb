@@ -3,7 +3,6 @@ Imports System.Drawing.Imaging
 Partial Public Class Frm_Payout_Edit
     Inherits System.Windows.Forms.Form
 
-    Private payoutId As String
     Private isConfirmed As Boolean
     Private isInitialized As Boolean
     Private editState As Integer

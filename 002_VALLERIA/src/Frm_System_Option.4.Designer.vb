@@ -9,6 +9,16 @@ Partial Class Frm_System_Option
   Friend WithEvents ButtonAddress4 As System.Windows.Forms.Button
   Friend WithEvents CheckBoxPicSetting As System.Windows.Forms.CheckBox
   Friend WithEvents WMP5 As AxWMPLib.AxWindowsMediaPlayer
+  Friend WithEvents CmdRecoveryDefaultData As System.Windows.Forms.Button
+  Friend WithEvents CmdOwnerGetAccess As System.Windows.Forms.Button
+  Friend WithEvents CmdAccessToExcel As System.Windows.Forms.Button
+  Friend WithEvents CmdEditAnswer As System.Windows.Forms.Button
+  Friend WithEvents CmdAccessToExcel_T As System.Windows.Forms.Button
+  Friend WithEvents cmd_FuZhuInput As System.Windows.Forms.Button
+  Friend WithEvents cmd_FuZhuInput_1 As System.Windows.Forms.Button
+  Friend WithEvents txt_ListeningPath As System.Windows.Forms.TextBox
+  Friend WithEvents txt_FileName_1 As System.Windows.Forms.TextBox
+  Friend WithEvents AxWindowsMediaPlayer1 As AxWMPLib.AxWindowsMediaPlayer
   Friend WithEvents TabPage7 As System.Windows.Forms.TabPage
   Friend WithEvents GroupBox13 As System.Windows.Forms.GroupBox
   Friend WithEvents LabelMemo As System.Windows.Forms.Label

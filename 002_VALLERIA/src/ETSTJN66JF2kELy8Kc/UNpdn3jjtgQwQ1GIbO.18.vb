@@ -3,8 +3,8 @@ Imports cV0f4diHATHKN6iuuF
 
 Namespace Global.ETSTJN66JF2kELy8Kc
 Partial Module UNpdn3jjtgQwQ1GIbO
-    Public Function SavePidFile(ByVal sourceFile, _
-                  ByVal pid, _
+    Public Function SavePidFile(ByVal sourceFile As Object, _
+                  ByVal pid As Object, _
                   ByVal UtcOutDateTime As DateTime) _
                   As String
         Dim str2 As String
@@ -252,10 +252,10 @@ Partial Module UNpdn3jjtgQwQ1GIbO
         End Try
     End Sub
 
-    Public Sub DeletePhotoFile(ByVal tableName, _
-                          ByVal fieldName1, _
-                          ByVal fieldValue2, _
-                          ByVal fieldName, _
+    Public Sub DeletePhotoFile(ByVal tableName As Object, _
+                          ByVal fieldName1 As Object, _
+                          ByVal fieldValue2 As Object, _
+                          ByVal fieldName As Object, _
                           ByVal RowsColumn As Integer)
 
         Dim mySplitList() As String

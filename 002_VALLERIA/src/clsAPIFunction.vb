@@ -1,0 +1,2 @@
+Public Class clsAPIFunction
+End Class

@@ -1,0 +1,2 @@
+Public Class clsProductRegInfo
+End Class

@@ -1,0 +1,2 @@
+Public Class clsUserInfo
+End Class

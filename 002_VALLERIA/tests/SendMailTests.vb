@@ -1,0 +1,9 @@
+Public Class SendMailTests
+    <Fact>
+    Public Sub ValidateEmailAcceptsAPlainAddressAndRefusesOthers()
+        Dim mail As New VALLERIA.clsSendMail
+        Assert.True(mail.ValidateEmail("family@example.com"))
+        Assert.False(mail.ValidateEmail(""))
+        Assert.False(mail.ValidateEmail("family.example.com"))
+    End Sub
+End Class
