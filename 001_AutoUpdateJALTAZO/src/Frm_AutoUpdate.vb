@@ -601,6 +601,8 @@ ExitDownload:
             Else
                 IsComputerInternetConnected = False
             End If
+        Catch ex As DllNotFoundException ''''没有WININET（非Windows系统）时以 My.Computer.Network.IsAvailable 的检查为准
+            IsComputerInternetConnected = True
         Catch ex As Exception
         End Try
 

@@ -7,6 +7,18 @@ Imports VALLERIA.public_Renamed
 
 Public Class Frm_Budget_Warning
 
+    Public gConn As Object
+    Private gclsBudgetInfo As clsBudgetInfo = BudgetInfo
+    Private gclsLog As clsSystemLogRecord = SystemLogRecord
+
+    Private Function GS_Icase_b(ByVal vSubject_Id As Object) As Boolean
+        Return IsEmptyValue(vSubject_Id)
+    End Function
+
+    Private Sub 由Catch错误运行到此(ByVal frm As Form)
+        Dispose_Form_Controls(frm)
+    End Sub
+
     Private Sub CmdConfirm_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdConfirm.Click
         Dim vSubject_Id As Object
         Dim FoundFlag As Object

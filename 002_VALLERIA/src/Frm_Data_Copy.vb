@@ -11,11 +11,12 @@ Public Class Frm_Data_Copy
         End Set
     End Property
     Public TableObject
+    Private dbhelp As clsSystemLogRecord = SystemLogRecord
 
 #End Region
 
 #Region "窗体事件区"
-    Private Sub Form_Closed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Form_Closed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         dbhelp.Insert(dbhelp.Get_module_name(Me.Name), "update _set set is_open=0")
         Unload_Private_Settings(Me)
     End Sub
@@ -44,7 +45,7 @@ Public Class Frm_Data_Copy
             datecustom = dtpDateCopy.Value
             ' DateSerial drops the picker's time of day, so only whole days are counted. Today
             ' gives 0 and a future date gives a negative number; both are rejected.
-            datecustom = DateSerial(Year(datecustom), Month(datecustom), Day(datecustom))
+            datecustom = DateSerial(Year(datecustom), Month(datecustom), DateAndTime.Day(datecustom))
             day_diff = DateDiff(DateInterval.Day, datecustom, Today)
             If day_diff * 1 <= 0 Then
                 MsgBox("复制日期不是今天之前的没有效的日期。", MsgBoxStyle.Exclamation, "有效出错了")
@@ -71,9 +72,9 @@ Public Class Frm_Data_Copy
 
         ' Records are loaded before the parent refreshes so that the refresh shows the copied
         ' rows. Both TableObject and MyParentForm must be set before Copy is clicked.
-        TableObject.GetRecord(datecopy)
+        TableObject.Copy_Data_From_Date(datecopy)
         objParent = pdb2
-        objParent.RefreshData()
+        objParent.GetDataFromDb()
         objParent = Nothing
         Me.Close()
 
@@ -114,14 +115,18 @@ Public Class Frm_Data_Copy
         MenuCheckC()
     End Sub
 
-    Private Sub Reset_TableObject(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Reset_TableObject(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         TableObject = Nothing
     End Sub
 #End Region
 
-    Private Sub Frm_Data_Copy_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Data_Copy_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         dbhelp.Insert(dbhelp.Get_module_name(Me.Name), "update _window_set set is_open=0")
         rbYesterday.Checked = True
         MenuCheckC()
+    End Sub
+
+    Private Sub Unload_Private_Settings(ByVal frm As Form)
+        Dispose_Form_Controls(frm)
     End Sub
 End Class

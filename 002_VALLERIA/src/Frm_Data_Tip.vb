@@ -2,6 +2,7 @@ Imports ADODB
 
 Public Class Frm_Data_Tip
     Public Open_Tip_Parent_From_Name As String
+    Private du_pmx As clsSystemLogRecord = SystemLogRecord
 
     ''' <summary>
     ''' Turns the chosen period into a start date and loads the records of the parent form's kind.
@@ -161,7 +162,7 @@ Public Class Frm_Data_Tip
 
     End Sub
 
-    Private Sub ClosedZhiShu_Genshui(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub ClosedZhiShu_Genshui(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Open_Tip_Parent_From_Name = ""
     End Sub
 

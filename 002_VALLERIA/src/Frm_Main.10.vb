@@ -121,7 +121,7 @@ Partial Public Class Frm_Main
             ' hours later.
             If Sec_Cha = 14400 Then
                 ' This matches days 7, 14, 21 and 28 of the month.
-                Every_14_Day = (Day(Today) = 7 Or Day(Today) = 14 Or Day(Today) = 21 Or Day(Today) = 28)
+                Every_14_Day = (DateAndTime.Day(Today) = 7 Or DateAndTime.Day(Today) = 14 Or DateAndTime.Day(Today) = 21 Or DateAndTime.Day(Today) = 28)
                 If Every_14_Day AndAlso MainTasks.CheckPending() Then
                     Notify_Icon_0 = NotifyIcon1
                     Tip_Text = ""

@@ -158,8 +158,8 @@ Partial Public Class Frm_Main     'MDI 主框体
 
         Try
 
-            Dim menuitemOnScreen As ToolStripMenuItem = Me.mnuSuspendOnScreen 'スクリーン上の浮動工具メニューボタン
-            menuitemOnMini = Me.mnuSuspendMini
+            Dim menuitemOnScreen As ToolStripMenuItem = Me.MenuDisplaySuspend 'スクリーン上の浮動工具メニューボタン
+            menuitemOnMini = Me.cmSuspendDisplay
 
             flgShow = isCloseForm
             If flgShow Then
@@ -209,7 +209,7 @@ Partial Public Class Frm_Main     'MDI 主框体
         Dim flgChuanTou As Boolean
 
         Try
-            Dim menuitemOnScreen As ToolStripMenuItem = Me.mnuChuanTou 'スクリーン上の浮動工具メニューボタン
+            Dim menuitemOnScreen As ToolStripMenuItem = Me.cmMouseChuanTou 'スクリーン上の浮動工具メニューボタン
             menuitemAreaSet = My.Forms.Frm_Main_SuspensionWindow.mnuChuanTou
 
             flgChuanTou = Not My.Forms.Frm_Main_SuspensionWindow.Visible Or isCloseForm
@@ -255,7 +255,7 @@ Partial Public Class Frm_Main     'MDI 主框体
                 Return
             End If
 
-            BrorTero = Not Me.PrintDocumentMain.PrinterSettings.IsValid
+            BrorTero = Not Me.myPrintDoc.PrinterSettings.IsValid
             If BrorTero Then
                 MsgBox("適当なプリンタを選択してください", MsgBoxStyle.Exclamation, "選択してないプリンタ")
                 Return
@@ -264,7 +264,7 @@ Partial Public Class Frm_Main     'MDI 主框体
             'プリント出力対象のフォームを設定
             Call SetPrintDocument(Me.ActiveMdiChild)
 
-            printerView = Me.PrintPreviewDialogMain
+            printerView = Me.myPrintPreDlg
             printerView.Icon = Me.Icon
             printerView.ShowDialog()
             printerView = Nothing

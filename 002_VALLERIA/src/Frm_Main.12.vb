@@ -26,7 +26,7 @@ Partial Public Class Frm_Main
                 ' Nothing is passed when no MDI child is open.
                 setCurrFrm_Print(Me.ActiveMdiChild)
 
-                ps = Me.PageSetupDialog1
+                ps = Me.myPageSetupDlg
 
                 ps.ShowDialog()
 
@@ -55,7 +55,7 @@ Partial Public Class Frm_Main
 
                 setCurrFrm_Print(Me.ActiveMdiChild)
 
-                pdg = Me.PrintDialog1
+                pdg = Me.myPrintDlg
 
                 If pdg.ShowDialog = Windows.Forms.DialogResult.OK Then
                     ' Printing runs only on OK; a cancelled dialog prints nothing.
@@ -131,7 +131,7 @@ Partial Public Class Frm_Main
     End Sub
 
     '反馈意见---------------------------------------------------------
-    Private Sub 反馈意见_ToolStripMenuItem_Click()
+    Private Sub 反馈意见_ToolStripMenuItem_Click() Handles MenuContactUs.Click, cmContactUs.Click
         Try
             Dim shuoming As String
             shuoming = "矩远卡速维护版专用版说明："
@@ -147,7 +147,7 @@ Partial Public Class Frm_Main
     End Sub
 
     '置顶---------------------------------------------------------   
-    Private Sub 窗体置顶_ToolStripMenuItem_Click()
+    Private Sub 窗体置顶_ToolStripMenuItem_Click() Handles MenuKeepOnTop.Click
         ' The menu check state is kept in step with TopMost on each toggle.
         If Me.TopMost Then
             Me.TopMost = False

@@ -130,7 +130,7 @@ Partial Public Class Frm_Main
     End Sub
 
 
-    Private Sub Frm_Main_Load(sender As Object, e As EventArgs)
+    Private Sub Frm_Main_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
 
             DirectQuitApplication = False
@@ -197,12 +197,12 @@ Partial Public Class Frm_Main
             isFormHidden = False
             Call initapp()
             '启动时间定时器
-            functiontimerOnStart.Start()
+            JALTAZO_Timer.Start()
             ' Stays false if any earlier startup step throws, because the catch handler does not
             ' set it.
             isAppInitialized = True
             ' The Window menu then lists the open MDI child windows.
-            MenuStrip1.MdiWindowListItem = miWindow
+            JALTAZO_Menu.MdiWindowListItem = MenuWindows
 
             IsQuitApplicationNoQuestion = False
         Catch ex As Exception
@@ -215,7 +215,7 @@ Partial Public Class Frm_Main
         Me.Visible = False
     End Sub
 
-    Private Sub miHideToTray_Click(sender As Object, e As EventArgs)
+    Private Sub miHideToTray_Click(sender As Object, e As EventArgs) Handles MenuHideNotifyIcon.Click
         Dim sSoundFile As String
         sSoundFile = PublicModule.AppPath & "\Sound\Exit.wav"
         StopBackgroundSound()

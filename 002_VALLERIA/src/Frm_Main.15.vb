@@ -18,7 +18,7 @@ Partial Public Class Frm_Main
     Private Frm_Main_Close_TickCount As Integer
 
     '主窗体定时器
-    Private Sub Timer1_Tick(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal d As Object, ByVal e As System.EventArgs) Handles JALTAZO_Timer.Tick
         Try
             '计数器过大时归零
             If Frm_Main_Close_TickCount > 99999999 Then Frm_Main_Close_TickCount = 0
@@ -137,14 +137,14 @@ Partial Public Class Frm_Main
         End Try
     End Sub
 
-    Private Sub Menu_Exit_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub Menu_Exit_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles MenuExit.Click
         Try
             Close()
         Catch ex As Exception
         End Try
     End Sub
 
-    Private Sub Btn_Exit_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub Btn_Exit_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles ToolExitSystem.Click
         Try
             Close()
         Catch ex As Exception
@@ -152,7 +152,7 @@ Partial Public Class Frm_Main
     End Sub
 
     '更换用户
-    Private Sub Menu_Switch_User_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub Menu_Switch_User_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles MenuLogin.Click, cmLogOut.Click
         Set_User_Switch_Flag(True)
         Me.Visible = False
         If TopMost Then
@@ -177,7 +177,7 @@ Partial Public Class Frm_Main
         Open_System_Tool()
     End Sub
 
-    Private Sub Menu_Subject_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub Menu_Subject_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles MenuSubjectSetting.Click
         If Not Is_Operator_Logged() Then
             MsgBox("", MsgBoxStyle.Exclamation, "")
             Prompt_Operator_Login()
@@ -192,7 +192,7 @@ Partial Public Class Frm_Main
         Open_Single_Form_Max(Frm_Subject)
     End Sub
 
-    Private Sub Btn_Subject_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub Btn_Subject_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles ToolFinanceSubjectSetting.Click
         If Not Is_Operator_Logged() Then
             MsgBox("", MsgBoxStyle.Exclamation, "")
             Prompt_Operator_Login()
@@ -223,7 +223,7 @@ Partial Public Class Frm_Main
         Open_Single_Form(Frm_ProductRegister)
     End Sub
 
-    Private Sub Menu_Bank_Debt_Analysis_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub Menu_Bank_Debt_Analysis_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles MenuDebtCalc.Click
         If Not Is_Operator_Logged() Then
             MsgBox("", MsgBoxStyle.Exclamation, "")
             Prompt_Operator_Login()

@@ -6,7 +6,7 @@ Partial Public Class Frm_Main
     ''' </summary>
     Private MusicIsPaused As Boolean
 
-    Private Sub BackupMenu_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub BackupMenu_Click(ByVal d As Object, ByVal e As EventArgs) Handles MenuDataBackup.Click
         ' Login is checked before rights because the rights check reads the current user. After
         ' Relogin the sub still exits, so the screen opens only on a later click.
         If Mod_Login.Login_Is_Valid() = False Then
@@ -27,7 +27,7 @@ Partial Public Class Frm_Main
     ''' This mirrors the Backup menu command with its own message texts. Keep both handlers' checks
     ''' in step.
     ''' </summary>
-    Private Sub BackupButton_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub BackupButton_Click(ByVal d As Object, ByVal e As EventArgs) Handles ToolDataBackup.Click
         If Mod_Login.Login_Is_Valid() = False Then
             MsgBox(Text_Resource.GetFunctionText(568620), MsgBoxStyle.Exclamation, Text_Resource.GetFunctionText(568676))
             Mod_Login.Relogin()
@@ -100,19 +100,19 @@ Partial Public Class Frm_Main
         End Try
     End Sub
 
-    Private Sub PlayMusic_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub PlayMusic_Click(ByVal d As Object, ByVal e As EventArgs) Handles MenuPlayBS.Click
         PlayBackgroundSound("", False, False)
     End Sub
 
-    Private Sub StopMusic_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub StopMusic_Click(ByVal d As Object, ByVal e As EventArgs) Handles MenuStopBS.Click
         StopBackgroundSound()
     End Sub
 
-    Private Sub PauseMusic_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub PauseMusic_Click(ByVal d As Object, ByVal e As EventArgs) Handles MenuPauseBS.Click
         PauseBackgroundSound()
     End Sub
 
-    Private Sub Welcome_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub Welcome_Click(ByVal d As Object, ByVal e As EventArgs) Handles MenuWelcome.Click
         Mod_Public.ShowChildForm(Frm_Welcome)
     End Sub
 
@@ -120,7 +120,7 @@ Partial Public Class Frm_Main
         ShowAbout()
     End Sub
 
-    Private Sub System_Option_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub System_Option_Click(ByVal d As Object, ByVal e As EventArgs) Handles MenuSystemOption.Click
         If Mod_Login.Login_Is_Valid() = False Then
             MsgBox(Text_Resource.GetFunctionText(568738), MsgBoxStyle.Exclamation, Text_Resource.GetFunctionText(568794))
             Mod_Login.Relogin()
@@ -133,7 +133,7 @@ Partial Public Class Frm_Main
         Mod_Public.ShowChildForm(Frm_System_Option)
     End Sub
 
-    Private Sub Buy_Or_Rent_House_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub Buy_Or_Rent_House_Click(ByVal d As Object, ByVal e As EventArgs) Handles MenuHouseBuyCalc.Click
         If Mod_Login.Login_Is_Valid() = False Then
             MsgBox(Text_Resource.GetFunctionText(568856), MsgBoxStyle.Exclamation, Text_Resource.GetFunctionText(568912))
             Mod_Login.Relogin()
@@ -146,7 +146,7 @@ Partial Public Class Frm_Main
         Mod_Public.ShowChildForm(Frm_Buy_Or_Rent_House)
     End Sub
 
-    Private Sub RMB_Convert_To_Upper_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub RMB_Convert_To_Upper_Click(ByVal d As Object, ByVal e As EventArgs) Handles MenuRMBUpperLower.Click
         If Mod_Login.Login_Is_Valid() = False Then
             MsgBox(Text_Resource.GetFunctionText(568974), MsgBoxStyle.Exclamation, Text_Resource.GetFunctionText(569030))
             Mod_Login.Relogin()
@@ -159,7 +159,7 @@ Partial Public Class Frm_Main
         Mod_Public.ShowChildForm(Frm_RMB_Convert_To_Upper)
     End Sub
 
-    Private Sub Personnel_Tax_Caculate(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub Personnel_Tax_Caculate(ByVal d As Object, ByVal e As EventArgs) Handles MenuPersonTaxCalc.Click
         If Mod_Login.Login_Is_Valid() = False Then
             MsgBox(Text_Resource.GetFunctionText(569092), MsgBoxStyle.Exclamation, Text_Resource.GetFunctionText(569148))
             Mod_Login.Relogin()
@@ -179,7 +179,7 @@ Partial Public Class Frm_Main
         Mod_Public.ShowChildForm(Frm_Personnel_Tax_Caculate)
     End Sub
 
-    Private Sub 修改密码ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 修改密码ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuModifyPassword.Click
         If Mod_Login.Login_Is_Valid() = False Then
             MsgBox(Text_Resource.GetFunctionText(569292), MsgBoxStyle.Exclamation, Text_Resource.GetFunctionText(569348))
             Mod_Login.Relogin()

@@ -1,7 +1,7 @@
 Partial Public Class Frm_Main
     Inherits System.Windows.Forms.Form
 
-    Private Sub tsmi_FinanceItem_T_R_C_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub tsmi_FinanceItem_T_R_C_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles ToolRMBUpperLower.Click
         ' Login is checked before the permission test because the permission test reads
         ' Current_User. After the login form is shown the handler exits, so the user must choose
         ' the command again to open the tool.
@@ -32,7 +32,7 @@ Partial Public Class Frm_Main
         Finance_Tool_Show()
     End Sub
 
-    Private Sub tsmi_FinanceItem_CashR_CashC_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub tsmi_FinanceItem_CashR_CashC_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles MenuFinanceStateAnalysis.Click
         '如果仅浏览（未登录），提示后退出。
         If mdl_Main.User_Is_Logged_In() = False Then
             MsgBox("", MsgBoxStyle.Exclamation, "")
@@ -57,7 +57,7 @@ Partial Public Class Frm_Main
     ''' This toolbar button runs the same three checks in the same order as the financial analysis
     ''' menu item. Keep the two handlers alike so both entry points allow and refuse the same cases.
     ''' </summary>
-    Private Sub tsb_Finance_State_Analysis_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub tsb_Finance_State_Analysis_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles ToolFinanceStateAnalysis.Click
         If mdl_Main.User_Is_Logged_In() = False Then
             MsgBox("", MsgBoxStyle.Exclamation, "")
             mdl_Main.Login_Form_Show()
@@ -74,7 +74,7 @@ Partial Public Class Frm_Main
         Frm_Dialog_Show(Frm_Finance_State_Analysis)
     End Sub
 
-    Private Sub tsmi_Finance_Holiday_View_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub tsmi_Finance_Holiday_View_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles MenuHolidayView.Click
         If mdl_Main.User_Is_Logged_In() = False Then
             MsgBox("", MsgBoxStyle.Exclamation, "")
             mdl_Main.Login_Form_Show()
@@ -88,7 +88,7 @@ Partial Public Class Frm_Main
     End Sub
 
 
-    Private Sub tsmi_Fiance_Budget_Mgr_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub tsmi_Fiance_Budget_Mgr_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles MenuBudget.Click
         '如果仅浏览（未登录），提示后退出。
         If mdl_Main.User_Is_Logged_In() = False Then
             MsgBox("", MsgBoxStyle.Exclamation, "")
@@ -106,7 +106,7 @@ Partial Public Class Frm_Main
     End Sub
 
 
-    Private Sub tmi_FinaceDept_ReportDept_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub tmi_FinaceDept_ReportDept_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles ToolPayoutInput.Click
         '如果仅浏览（未登录），提示后退出。
         If mdl_Main.User_Is_Logged_In() = False Then
             MsgBox("", MsgBoxStyle.Exclamation, "")
@@ -121,7 +121,7 @@ Partial Public Class Frm_Main
         Frm_MDI_Child_Show(Frm_Payout_Mgr)
     End Sub
 
-    Private Sub tmi_FinaceDept_IncomeDept_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub tmi_FinaceDept_IncomeDept_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles ToolIncomeInput.Click
         '如果仅浏览（未登录），提示后退出。
         If mdl_Main.User_Is_Logged_In() = False Then
             MsgBox("", MsgBoxStyle.Exclamation, "")
@@ -136,7 +136,7 @@ Partial Public Class Frm_Main
         Frm_MDI_Child_Show(Frm_Income_Mgr)
     End Sub
 
-    Private Sub tsmi_saveoperation_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub tsmi_saveoperation_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles ToolSaveInput.Click
         '如果仅浏览（未登录），提示后退出。
         If mdl_Main.User_Is_Logged_In() = False Then
             MsgBox("", MsgBoxStyle.Exclamation, "")
@@ -151,7 +151,7 @@ Partial Public Class Frm_Main
         Frm_MDI_Child_Show(Frm_Bank_Save_Mgr)
     End Sub
 
-    Private Sub tsmi_withdrawoperation_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub tsmi_withdrawoperation_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles ToolWithdrawInput.Click
         '如果仅浏览（未登录），提示后退出。
         If mdl_Main.User_Is_Logged_In() = False Then
             MsgBox("", MsgBoxStyle.Exclamation, "")

@@ -19,7 +19,7 @@ Partial Public Class Frm_Main
     ''' the user's permission, then run CheckMeterProcessStatusBeforeOper, then open the screen. New
     ''' handlers should follow this order.
     ''' </summary>
-    Private Sub mni_InputMeter_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub mni_InputMeter_Click(sender As System.Object, e As System.EventArgs) Handles MenuWaterOil.Click
 
         ' If no database is chosen, the chooser opens and the handler exits. The requested screen
         ' is not opened afterwards, so the user has to pick the menu item again.
@@ -43,7 +43,7 @@ Partial Public Class Frm_Main
 
     End Sub
 
-    Private Sub mni_FixedAssets_Click(sender As Object, e As EventArgs)
+    Private Sub mni_FixedAssets_Click(sender As Object, e As EventArgs) Handles MenuFixedAsset.Click
         If Not ChoseSQLBeforeFormOpen() Then
             MsgBox("请先选择数据库.", MsgBoxStyle.Exclamation, "错误")
             OpenSQLChoseForm()
@@ -60,7 +60,7 @@ Partial Public Class Frm_Main
         OpenFormMutual(Frm_FixedAssets_Mgr)
     End Sub
 
-    Private Sub mni_Family_Member_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub mni_Family_Member_Click(sender As System.Object, e As System.EventArgs) Handles MenuFamilyMemberSetting.Click, ToolMemberSetting.Click
 
         If Not ChoseSQLBeforeFormOpen() Then
             MsgBox("请先选择数据库.", MsgBoxStyle.Exclamation, "错误")
@@ -79,7 +79,7 @@ Partial Public Class Frm_Main
 
     End Sub
 
-    Private Sub mni_BankCardMgr_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub mni_BankCardMgr_Click(sender As System.Object, e As System.EventArgs) Handles MenuBankCardSetting.Click
 
 
         If Not ChoseSQLBeforeFormOpen() Then
@@ -103,7 +103,7 @@ Partial Public Class Frm_Main
 
 #Region " Menu Synthesize "
 
-    Private Sub mni_FixedAssetCategory_Click(sender As Object, e As EventArgs)
+    Private Sub mni_FixedAssetCategory_Click(sender As Object, e As EventArgs) Handles MenuFixedCategorySetting.Click
         If Not ChoseSQLBeforeFormOpen() Then
             MsgBox("请先选择数据库.", MsgBoxStyle.Exclamation, "错误")
             OpenSQLChoseForm()
@@ -120,7 +120,7 @@ Partial Public Class Frm_Main
         OpenFormMutual(Frm_FixedAsset_Category_Mgr)
     End Sub
 
-    Private Sub mni_HolidaySetting_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub mni_HolidaySetting_Click(sender As System.Object, e As System.EventArgs) Handles MenuHolidaySetting.Click
 
         If Not ChoseSQLBeforeFormOpen() Then
             MsgBox("请先选择数据库.", MsgBoxStyle.Exclamation, "错误")
@@ -138,7 +138,7 @@ Partial Public Class Frm_Main
 
     End Sub
 
-    Private Sub mni_SystemLogMgr_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub mni_SystemLogMgr_Click(sender As System.Object, e As System.EventArgs) Handles MenuSystemOperateLog.Click
         If Not ChoseSQLBeforeFormOpen() Then
             MsgBox("请先选择数据库.", MsgBoxStyle.Exclamation, "错误")
             OpenSQLChoseForm()
@@ -161,7 +161,7 @@ Partial Public Class Frm_Main
 
 #Region " Menu System "
 
-    Private Sub mni_UserMgr_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub mni_UserMgr_Click(sender As System.Object, e As System.EventArgs) Handles MenuUserMgr.Click
         If Not ChoseSQLBeforeFormOpen() Then
             MsgBox("请先选择数据库.", MsgBoxStyle.Exclamation, "错误")
             OpenSQLChoseForm()
@@ -210,7 +210,7 @@ Partial Public Class Frm_Main
     ''' This screen skips CheckMeterProcessStatusBeforeOper, which every other management screen
     ''' runs. It also opens through OpenFormDialog rather than OpenFormMutual.
     ''' </summary>
-    Private Sub mni_UserOperationRight_Click(sender As Object, e As EventArgs)
+    Private Sub mni_UserOperationRight_Click(sender As Object, e As EventArgs) Handles MenuUserRightMgr.Click
         If Not ChoseSQLBeforeFormOpen() Then
             MsgBox("请先选择数据库.", MsgBoxStyle.Exclamation, "错误")
             OpenSQLChoseForm()

@@ -38,7 +38,7 @@ Partial Public Class Frm_Main
         ' This command also skips both checks and always passes False.
         psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.GKwxHub4WOp(False)
     End Sub
-    Private Sub HouseMgr_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub HouseMgr_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles MenuHouseSetting.Click
         If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.VJYxHKkUQio() = False Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(571958), vbOKOnly + vbExclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(572014))
             ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.NO1xHnRY19v()
@@ -89,7 +89,7 @@ Partial Public Class Frm_Main
         ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.yMqxgFBfJ0p()
         psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.kFRxIdMikOt(GblbDxXSK98LIB7PfZ.LqSSeFb9t.Frm_Finance_Forecast)
     End Sub
-    Private Sub LockSystem_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub LockSystem_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles MenuLockSystem.Click, ToolLockSystem.Click
         ' Locking is available without the readiness or permission checks that guard the feature
         ' screens.
         OpenLockSystemForm()
@@ -119,7 +119,7 @@ Partial Public Class Frm_Main
         ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.yMqxgFBfJ0p()
         psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.kFRxIdMikOt(GblbDxXSK98LIB7PfZ.LqSSeFb9t.Frm_Payout_Analysis)
     End Sub
-    Private Sub IncomeAnalysis_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub IncomeAnalysis_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles MenuIncomeAnalysis.Click
         If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.VJYxHKkUQio() = False Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(572430), vbOKOnly + vbExclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(572486))
             ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.NO1xHnRY19v()
@@ -147,7 +147,7 @@ Partial Public Class Frm_Main
         psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.kFRxIdMikOt(GblbDxXSK98LIB7PfZ.LqSSeFb9t.Frm_I_P_Balance_Analysis)
     End Sub
 
-    Private Sub PayoutMgr_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub PayoutMgr_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles MenuPayout.Click
         If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.VJYxHKkUQio() = False Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(572666), vbOKOnly + vbExclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(572722))
             ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.NO1xHnRY19v()
@@ -162,7 +162,7 @@ Partial Public Class Frm_Main
         psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.zNnxIxxrC3f(GblbDxXSK98LIB7PfZ.LqSSeFb9t.Frm_Payout_Mgr)
     End Sub
 
-    Private Sub IncomeMgr_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub IncomeMgr_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles MenuIncome.Click
         If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.VJYxHKkUQio() = False Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(572784), vbOKOnly + vbExclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(572840))
             ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.NO1xHnRY19v()

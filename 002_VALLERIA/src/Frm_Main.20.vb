@@ -5,7 +5,7 @@ Partial Public Class Frm_Main
     ''' Opens the deposit management window. Every handler below follows the same order: state
     ''' check, rights check, then open.
     ''' </summary>
-    Private Sub Open_Bank_Save_Mgr(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Open_Bank_Save_Mgr(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuBankSaving.Click
         ' System state is checked before user rights. When it fails, the handler warns, runs
         ' On_System_State_Failed and returns without checking rights or opening anything.
         If Not Check_System_State() Then
@@ -24,7 +24,7 @@ Partial Public Class Frm_Main
         Call Open_Mgr_Form(Frm_Bank_Save_Mgr)
     End Sub
 
-    Private Sub Open_Bank_Withdraw_Mgr(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Open_Bank_Withdraw_Mgr(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuWithdraw.Click
         If Not Check_System_State() Then
             MsgBox("", MsgBoxStyle.Exclamation, "")
             Call On_System_State_Failed()
@@ -39,7 +39,7 @@ Partial Public Class Frm_Main
     End Sub
 
 
-    Private Sub Open_FixedAssets_Mgr(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Open_FixedAssets_Mgr(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolFixedAssetInput.Click
         If Not Check_System_State() Then
             MsgBox("", MsgBoxStyle.Exclamation, "")
             Call On_System_State_Failed()
@@ -55,7 +55,7 @@ Partial Public Class Frm_Main
 
     End Sub
 
-    Private Sub Open_FixedAssets_Analysis(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Open_FixedAssets_Analysis(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuFixedAssetAnalysis.Click
         If Not Check_System_State() Then
             MsgBox("", MsgBoxStyle.Exclamation, "")
             Call On_System_State_Failed()
@@ -73,7 +73,7 @@ Partial Public Class Frm_Main
         Call Open_Analysis_Form(Frm_FixedAssets_Analysis)
     End Sub
 
-    Private Sub Open_Payout_Analysis(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Open_Payout_Analysis(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuPayoutAnalysis.Click, ToolPayoutAnalysis.Click
         If Not Check_System_State() Then
             MsgBox("", MsgBoxStyle.Exclamation, "")
             Call On_System_State_Failed()
@@ -90,7 +90,7 @@ Partial Public Class Frm_Main
         Call Open_Analysis_Form(Frm_Payout_Analysis)
     End Sub
 
-    Private Sub Open_Finance_Budget_Analysis(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Open_Finance_Budget_Analysis(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuBudgetAnalysis.Click, ToolBudgetAnalysis.Click
         If Not Check_System_State() Then
             MsgBox("", MsgBoxStyle.Exclamation, "")
             Call On_System_State_Failed()
@@ -107,7 +107,7 @@ Partial Public Class Frm_Main
         Call Open_Analysis_Form(Frm_Finance_Budget_Analysis)
     End Sub
 
-    Private Sub Open_I_P_Balance_Analysis(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Open_I_P_Balance_Analysis(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuBalanceAnalysis.Click, ToolBalanceAnalysis.Click
         If Not Check_System_State() Then
             MsgBox("", MsgBoxStyle.Exclamation, "")
             Call On_System_State_Failed()
@@ -123,7 +123,7 @@ Partial Public Class Frm_Main
         Call Open_Analysis_Form(Frm_I_P_Balance_Analysis)
     End Sub
 
-    Private Sub Open_Bank_Save_Analysis(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Open_Bank_Save_Analysis(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuBankSavingAnalysis.Click, ToolSaveAnalysis.Click
         If Not Check_System_State() Then
             MsgBox("", MsgBoxStyle.Exclamation, "")
             Call On_System_State_Failed()
@@ -142,7 +142,7 @@ Partial Public Class Frm_Main
     ''' Second menu entry for the fixed asset analysis window. It differs from
     ''' Open_FixedAssets_Analysis only in the denial message text.
     ''' </summary>
-    Private Sub Open_FixedAssets_Analysis2(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Open_FixedAssets_Analysis2(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolFixedAssetAnalysis.Click
         If Not Check_System_State() Then
             MsgBox("", MsgBoxStyle.Exclamation, "")
             Call On_System_State_Failed()
@@ -159,7 +159,7 @@ Partial Public Class Frm_Main
     End Sub
 
     '码表管理
-    Private Sub Open_Meter_Record_Mgr(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Open_Meter_Record_Mgr(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolWaterOilInput.Click
         If Not Check_System_State() Then
             MsgBox("", MsgBoxStyle.Exclamation, "")
             Call On_System_State_Failed()

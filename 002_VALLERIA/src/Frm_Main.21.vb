@@ -50,7 +50,7 @@ Partial Public Class Frm_Main
 
 
     '菜单 工具-财务-年终分析统计-委托払金支出分析 事件处理程序
-    Private Sub Mnu_Bank_Withdraw_Analysis_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Mnu_Bank_Withdraw_Analysis_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuWithdrawAnalysis.Click
         If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.VJYxHKkUQio() = False Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(574318), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(574374))
             ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.NO1xHnRY19v()
@@ -69,7 +69,7 @@ Partial Public Class Frm_Main
 
 
     '菜单 工具-财务-年终分析统计-水道料汇总 事件处理程序
-    Private Sub Mnu_Meter_Record_Analysis_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Mnu_Meter_Record_Analysis_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuWaterOilAnalysis.Click
         If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.VJYxHKkUQio() = False Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(574436), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(574492))
             ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.NO1xHnRY19v()
@@ -88,7 +88,7 @@ Partial Public Class Frm_Main
 
 
     '菜单 工具-人事-证书编号 事件处理程序
-    Private Sub Mnu_CertificateNo_Query_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Mnu_CertificateNo_Query_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuCertificateNoQuery.Click
         If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.VJYxHKkUQio() = False Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(574554), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(574610))
             ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.NO1xHnRY19v()
@@ -116,7 +116,7 @@ Partial Public Class Frm_Main
     End Sub
 
     ' 菜单 工具-效益-年-统计分析 事件处理程序
-    Private Sub Mnu_PI_Year_Stat_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Mnu_PI_Year_Stat_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuYearPI.Click
 
         If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.VJYxHKkUQio() = False Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(574672), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(574728))
@@ -136,7 +136,7 @@ Partial Public Class Frm_Main
     End Sub
 
     ' 菜单 工具-效益-日-统计分析 事件处理程序
-    Private Sub Mnu_PI_Day_Stat_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Mnu_PI_Day_Stat_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuDayPI.Click
 
         If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.VJYxHKkUQio() = False Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(574790), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(574846))
@@ -156,7 +156,7 @@ Partial Public Class Frm_Main
     End Sub
 
     ' 菜单 工具-效益-比较分析 事件处理程序
-    Private Sub Mnu_PI_Compare_Stat_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Mnu_PI_Compare_Stat_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuPICompare.Click
 
         If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.VJYxHKkUQio() = False Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(574908), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(574964))
@@ -190,7 +190,7 @@ Partial Public Class Frm_Main
     End Sub
 
     'UseType费用统计表
-    Private Sub Mnu_Payout_UseType_Stat_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Mnu_Payout_UseType_Stat_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuPayoutUseTypeStat.Click
 
         If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.VJYxHKkUQio() = False Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(575108), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(575164))

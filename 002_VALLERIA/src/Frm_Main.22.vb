@@ -7,7 +7,7 @@ Partial Public Class Frm_Main
 #Region "菜单项"
 
     Private Sub btn_Mnu_PayoutStatPeriodCompare_Click(d As Object,
-                e As EventArgs)
+                e As EventArgs) Handles MenuPayoutCompareInPeriod.Click
 
         ' The license is checked first. An invalid license exits before the permission check, so
         ' no permission message is shown for it.
@@ -32,7 +32,7 @@ Partial Public Class Frm_Main
     End Sub
 
     Private Sub btn_Mnu_PayoutStatSubject_Click(d As Object,
-              e As EventArgs)
+              e As EventArgs) Handles MenuPayoutSubjectStat.Click
 
         If Check_Lic_Is_Valid() = False Then
             MsgBox("", MsgBoxStyle.Exclamation, "")
@@ -55,7 +55,7 @@ Partial Public Class Frm_Main
 
 
     Private Sub btn_Mnu_IncomeStatPeriodCompare_Click(d As Object,
-                    e As EventArgs)
+                    e As EventArgs) Handles MenuIncomeCompareInPeriod.Click
 
         If Check_Lic_Is_Valid() = False Then
             MsgBox("", MsgBoxStyle.Exclamation, "")
@@ -75,7 +75,7 @@ Partial Public Class Frm_Main
     End Sub
 
     Private Sub btn_Mnu_IncomeStatSubject_Click(d As Object,
-                 e As EventArgs)
+                 e As EventArgs) Handles MenuIncomeSubjectStat.Click
 
         If Check_Lic_Is_Valid() = False Then
             MsgBox("", MsgBoxStyle.Exclamation, "")
@@ -97,7 +97,7 @@ Partial Public Class Frm_Main
 
 
     Private Sub btn_Mnu_TodayReMind_Click(d As Object,
-       e As EventArgs)
+       e As EventArgs) Handles MenuCalendarDiary.Click
 
         If Check_Lic_Is_Valid() = False Then
             MsgBox("", MsgBoxStyle.Exclamation, "")
@@ -124,7 +124,7 @@ Partial Public Class Frm_Main
     End Sub
 
     Private Sub btn_Mnu_ReMindMgr_Click(d As Object,
-       e As EventArgs)
+       e As EventArgs) Handles MenuAffairsRemind.Click
 
 
         If Check_Lic_Is_Valid() = False Then
@@ -178,7 +178,7 @@ Partial Public Class Frm_Main
 #End Region
 
     Private Sub Btn_Speech_Click(d As Object,
-        e As EventArgs)
+        e As EventArgs) Handles MenuSpeechClockOnTime.Click
 
         CurrTimeSpeech()
 
@@ -186,7 +186,7 @@ Partial Public Class Frm_Main
     End Sub
 
     Private Sub Btn_SpeechNow_Click(d As Object,
-        e As EventArgs)
+        e As EventArgs) Handles cmTimeSpeech.Click
 
         CurrTimeSpeech()
 
@@ -214,23 +214,23 @@ Partial Public Class Frm_Main
     End Sub
 
     Private Sub Btn_PlayBackGroundSound_Click(d As Object,
-     e As EventArgs)
+     e As EventArgs) Handles cmMusicPlay.Click
         PlayBackgroundSound("", False, False)
     End Sub
 
     Private Sub Btn_PauseBackGroundSound_Click(d As Object,
-     e As EventArgs)
+     e As EventArgs) Handles cmMusicPause.Click
         PauseBackgroundSound()
     End Sub
 
     Private Sub Btn_StopBackGroundSound_Click(d As Object,
-           e As EventArgs)
+           e As EventArgs) Handles cmMusicStop.Click
         StopBackgroundSound()
     End Sub
 
 
     Private Sub Btn_NotifyForm_mousedown(d As Object,
-       e As MouseEventArgs)
+       e As MouseEventArgs) Handles JALTAZO_Notify.MouseDown
         Try
 
 
@@ -270,7 +270,7 @@ Partial Public Class Frm_Main
     End Sub
 
     Private Sub Btn_NotifyForm_mouseup(d As Object,
-      e As MouseEventArgs)
+      e As MouseEventArgs) Handles JALTAZO_Notify.MouseUp
 
         Try
             ' A left single click only arms the popup and returns. A right click or a double click

@@ -19,7 +19,7 @@ Partial Public Class Frm_Main
 
     Private Ytld95FLAIo As Object
 
-    Private Sub NotifyIconMain_MouseClick(ByVal d As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub NotifyIconMain_MouseClick(ByVal d As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles JALTAZO_Notify.MouseClick
         Dim FrmNotifyDateTip As Frm_Notify_Date_Tip
         Try
             Dim IsMainHomePageShowingFlag As Boolean
@@ -49,7 +49,7 @@ Partial Public Class Frm_Main
     End Sub
 
 
-    Private Sub Frm_Main_FormClosed(ByVal d As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_Main_FormClosed(ByVal d As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         ' Any exception ends this cleanup silently, and the steps after it are then skipped.
         Try
             If DirectQuitApplication = False Then
@@ -77,7 +77,7 @@ Partial Public Class Frm_Main
 
 
     ''' <remarks>responded when quit application, do some clean work.</remarks>
-    Private Sub Frm_Main_FormClosing(ByVal d As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Frm_Main_FormClosing(ByVal d As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Dim Frm_Calendar_MoreDetail As Frm_Calendar_More_Detail
         Dim Frm_ScreenFillPhotosInfo As Frm_ScreenFillPhotos
         Dim Frm_ScreenAlbumManagementInfo As Frm_ScreenAlbumManagement
@@ -203,7 +203,7 @@ Partial Public Class Frm_Main
     ''' <remarks>respond when select the menu 'Registration'.
     ''' form 'Frm_ProductRegister' don't allow multiple copies.
     ''' </remarks>
-    Private Sub ProductRegister_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub ProductRegister_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles MenuResgister.Click, cmResgister.Click
         Dim FrmRegInfo As Frm_ProductRegister
         Dim IsRegisteredProduct As Boolean
         Dim IsFrm_ProductRegisterOped As Boolean
@@ -249,15 +249,15 @@ Partial Public Class Frm_Main
         FrmRegInfo = Nothing
     End Sub
 
-    Private Sub Calendar_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub Calendar_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles MenuCalendarConvert.Click
         openCalendarForm()
     End Sub
 
-    Private Sub Frm_Main_PragramOperation(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Main_PragramOperation(ByVal d As Object, ByVal e As System.EventArgs) Handles cmCalendarConvert.Click
         openCalendarForm()
     End Sub
 
-    Private Sub HomePage_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub HomePage_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles MenuHomePage.Click, ToolHomePage.Click
         ' Activation is checked before user rights, and an unactivated product also gets the
         ' register prompt.
         If FunctionModule.Funcs.IsProductActivated() = False Then
@@ -276,7 +276,7 @@ Partial Public Class Frm_Main
         FormModule.FormOperator.ShowChildForm(Frm_Main_Home_Page)
     End Sub
 
-    Private Sub About_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub About_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles MenuAboutUs.Click, cmAboutUs.Click
         Dim Frm_About_Info As Frm_About
         Dim IsAboutWindowOped As Boolean
         Dim IsFormLockSystemOpened As Boolean
@@ -309,7 +309,7 @@ Partial Public Class Frm_Main
         Frm_About_Info = Nothing
     End Sub
 
-    Private Sub NoteAffairInfo_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub NoteAffairInfo_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles MenuMyNoteBook.Click
         If FunctionModule.Funcs.IsProductActivated() = False Then
             MsgBox("", MsgBoxStyle.Exclamation, "")
             FunctionModule.Funcs.ShowRegisterPrompt()

@@ -34,7 +34,7 @@ Partial Public Class Frm_Main
             ' object cannot be used for other drawing.
             hdcSrc = gSrc.GetHdc()
             hdcDest = gDest.GetHdc()
-            BitBlt(hdcDest, 0, 0, frm.ClientRectangle.Width, frm.ClientRectangle.Height, hdcSrc, 0, 0, RasterOperator.SRCCOPY)
+            BitBlt(hdcDest, 0, 0, frm.ClientRectangle.Width, frm.ClientRectangle.Height, hdcSrc, 0, 0, TernaryRasterOperations.SRCCOPY)
             gSrc.ReleaseHdc(hdcSrc)
             gDest.ReleaseHdc(hdcDest)
         Catch ex As Exception

@@ -7,7 +7,7 @@ Public Class Frm_Payout_Input_Tip
             Dim Remember_Info_Tip_Verify As String = cbIKnow.Name
             Dim s_Data As String = ""
 
-            Dim myHlp As clsSystemInfo = gf.myHlp
+            Dim myHlp As clsSystemInfo = SystemInfo
             s_Data &= Remember_Info_Tip_Verify & "="
             If Get_Remember_Info_Tip_Verify Then
                 s_Data &= CStr(Today) & ";"
@@ -15,7 +15,7 @@ Public Class Frm_Payout_Input_Tip
                 s_Data &= CStr(Get_Remember_Info_Tip_Verify) & ";"
             End If
 
-            myHlp.Save_Data("消耗品切片领用", "副科", "直接输入", s_Data, Remember_Info_Tip_Verify, "消耗品切片领用", "消耗品切片领用_直接输入")
+            myHlp.Save_Data("M_Sys_Info", "Field_Name", "Field_Name|Filed_Value", Remember_Info_Tip_Verify & "," & s_Data, Remember_Info_Tip_Verify, "消耗品切片领用", "消耗品切片领用_直接输入")
             myHlp = Nothing
 
         Catch ex As Exception
@@ -54,7 +54,7 @@ Public Class Frm_Payout_Input_Tip
         Try
             ' Close below raises FormClosing, which saves the same value a second time.
             Update_Remember_Info_Tip_Val_InHlp()
-            gf_refer_form.ks_show_form(Frm_Payout_Mgr)
+            psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.kFRxIdMikOt(Frm_Payout_Mgr)
             ' Skipped if opening the entry form throws, leaving this dialog open.
             Me.Close()
         Catch ex As Exception
@@ -76,6 +76,6 @@ Public Class Frm_Payout_Input_Tip
     End Sub
 
     Private Sub Frm_Payout_Input_Tip_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        gf_refer_form.ks_active_form(Me)
+        Dispose_Form_Controls(Me)
     End Sub
 End Class

@@ -860,4 +860,91 @@ Partial Class Frm_Payout_Mgr
         Me.ResumeLayout(False)
 
     End Sub
+    Friend WithEvents cmsGrid As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cmnuNew As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmnuSort As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmnuDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmnuAddAgain As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Column1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column12 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column13 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents splitMain As System.Windows.Forms.SplitContainer
+    Friend WithEvents splitTop As System.Windows.Forms.SplitContainer
+    Friend WithEvents tsMain As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsddFile As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents mnuFileUpdate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbFile As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbList As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsSep1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbContinuePrint As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsddTools As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents mnuFrontDisplaySettings As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuBackRegisterSettings As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsSep2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbNew As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbCopy As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbSave As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbCancel As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsSep3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbPost As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbAdjust As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbDelete As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsSep4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbExit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsSep5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbHelp As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cboCurrency As System.Windows.Forms.ComboBox
+    Friend WithEvents lblShift As System.Windows.Forms.Label
+    Friend WithEvents chkToDate As System.Windows.Forms.CheckBox
+    Friend WithEvents lblAmount As System.Windows.Forms.Label
+    Friend WithEvents txtShift As System.Windows.Forms.TextBox
+    Friend WithEvents lblDateTilde As System.Windows.Forms.Label
+    Friend WithEvents txtTypeTo As System.Windows.Forms.TextBox
+    Friend WithEvents lblType As System.Windows.Forms.Label
+    Friend WithEvents txtTypeFrom As System.Windows.Forms.TextBox
+    Friend WithEvents chkNoOrderNo As System.Windows.Forms.CheckBox
+    Friend WithEvents dtpFrom As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblCurrency As System.Windows.Forms.Label
+    Friend WithEvents lblTypeDash As System.Windows.Forms.Label
+    Friend WithEvents dtpTo As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txtHidden As System.Windows.Forms.TextBox
+    Friend WithEvents btnQuery As System.Windows.Forms.Button
+    Friend WithEvents btnClear As System.Windows.Forms.Button
+    Friend WithEvents btnHide As System.Windows.Forms.Button
+    Friend WithEvents cboCustomType As System.Windows.Forms.ComboBox
+    Friend WithEvents lblCustomType As System.Windows.Forms.Label
+    Friend WithEvents lblDate As System.Windows.Forms.Label
+    Friend WithEvents txtAmount As System.Windows.Forms.TextBox
+    Friend WithEvents lblItem As System.Windows.Forms.Label
+    Friend WithEvents txtItem As System.Windows.Forms.TextBox
+    Friend WithEvents splitBottom As System.Windows.Forms.SplitContainer
+    Friend WithEvents rtbDetail As System.Windows.Forms.RichTextBox
+    Friend WithEvents cmsDetail As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cmnuSelectAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmnuCopy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmnuViewDetail As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmnuJumpOut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmnuBack As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblStatus As System.Windows.Forms.Label
+    Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend Property dgvList() As System.Windows.Forms.DataGridView
+        Get
+            Return dgvPayout
+        End Get
+        Set(ByVal value As System.Windows.Forms.DataGridView)
+            dgvPayout = value
+        End Set
+    End Property
 End Class

@@ -62,8 +62,8 @@ Partial Public Class Frm_Payout_Mgr
             avgTotalcash = sumTotalcash / recordTotal
         End If
 
-        result_str = strCount & RecordCount & strSep & strSum & FormatAmount(sumTotalcash, 4)
-        result_str = result_str & strSep & strAvg & FormatAmount(avgTotalcash, 4) & strUnit
+        result_str = strCount & RecordCount & strSep & strSum & ModFunctions.FormatAmount(sumTotalcash, 4)
+        result_str = result_str & strSep & strAvg & ModFunctions.FormatAmount(avgTotalcash, 4) & strUnit
         resultText = result_str
 
         TEMP_DG.RowCount = RecordCount
@@ -129,16 +129,16 @@ Partial Public Class Frm_Payout_Mgr
         Dim status_text As Object
         Try
 
-            minTradedate = cd_Page.Value
-            maxTradedate = cd_Page_start.Value
-            mincashValue = txt_MinCash.Text
-            maxcashValue = txt_MaxCash.Text
+            minTradedate = dtpFrom.Value
+            maxTradedate = dtpTo.Value
+            mincashValue = txtTypeFrom.Text
+            maxcashValue = txtTypeTo.Text
 
             need_cal = DateDiff(DateInterval.Day, CDate(maxTradedate), CDate(minTradedate)) > 0
             If need_cal = True Then
                 MsgBox("请选择一个有效的开始成交日期!", MsgBoxStyle.Exclamation, "开始成交日期！")
-                cd_Page.Value = DateAdd(DateInterval.Month, -3, Today)
-                cd_Page_start.Value = Today
+                dtpFrom.Value = DateAdd(DateInterval.Month, -3, Today)
+                dtpTo.Value = Today
                 Exit Sub
             End If
 
@@ -147,8 +147,8 @@ Partial Public Class Frm_Payout_Mgr
                 need_check = Not IsNumeric(mincashValue)
                 If need_check = True Then
                     MsgBox("最小金额必须是数字！", MsgBoxStyle.Exclamation, "金额输入错误！")
-                    txt_MinCash.Text = ""
-                    txt_MinCash.Focus()
+                    txtTypeFrom.Text = ""
+                    txtTypeFrom.Focus()
                     Exit Sub
                 End If
             End If
@@ -158,24 +158,41 @@ Partial Public Class Frm_Payout_Mgr
                 need_cal = Not IsNumeric(maxcashValue)
                 If need_cal = True Then
                     MsgBox("最大金额必须是数字！", MsgBoxStyle.Exclamation, "金额输入错误！")
-                    txt_MaxCash.Text = ""
-                    txt_MaxCash.Focus()
+                    txtTypeTo.Text = ""
+                    txtTypeTo.Focus()
                     Exit Sub
                 End If
             End If
 
-            report_sql_string = condition_str()
+            report_sql_string = Build_Filter_String()
 
             haveStatus = "     The payout status is on "
 
-            status_text = StatusInfo.Get_Analysis_On_Status() & haveStatus
+            status_text = PayoutInfo.Get_Analysis_On_Status() & haveStatus
             status_text = status_text & GetQueryResult(report_sql_string)
 
-            dg_Total.Text = status_text
+            lblStatus.Text = status_text
 
         Catch ex As Exception
             MsgBox("在查询数据库时发生错误！" + ex.Message, MsgBoxStyle.Exclamation, "数据库查询出错！")
         End Try
+    End Sub
+
+    Private DbConnect As clsDatabaseLink = DatabaseLink
+    Private DgvSetting As clsDataGridViewSetting = DataGridViewSetting
+
+    Private ReadOnly Property TEMP_DG() As DataGridView
+        Get
+            Return dgvPayout
+        End Get
+    End Property
+
+    Private Sub SetGridSource(ByVal dgv As DataGridView, ByVal sql As String, ByVal colorByPrefix As Boolean)
+        UNpdn3jjtgQwQ1GIbO.XZQxHtoQ082(dgv, sql, colorByPrefix)
+    End Sub
+
+    Private Sub Adjust_Grid()
+        dgvPayout.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.DisplayedCells)
     End Sub
 
 End Class

@@ -18,21 +18,21 @@ Partial Public Class Frm_Payout_Mgr
         Dim tmpCheckNum As String
 
         'get the date range
-        tmpStartDate = CStr(Me.dtp_begin_date.Value)
-        tmpEndDate = CStr(Me.dtp_end_date.Value)
+        tmpStartDate = CStr(Me.dtpFrom.Value)
+        tmpEndDate = CStr(Me.dtpTo.Value)
 
-        tmpPayoutId = Clean_Text(Me.txtb_PayoutId)
-        tmpPayoutAmt = Clean_Text(Me.txtb_amount)
-        tmpSupplierName = Clean_Text(Me.txtb_supplier_name)
-        tmpAcctRef = Clean_Text(Me.txtb_acct_ref)
-        tmpDescription = Me.txtb_trans_description.Text
-        tmpOpCode = Me.txtb_OpCode.Text
+        tmpPayoutId = Clean_Text(Me.txtHidden)
+        tmpPayoutAmt = Clean_Text(Me.txtTypeFrom)
+        tmpSupplierName = Clean_Text(Me.txtShift)
+        tmpAcctRef = Clean_Text(Me.txtItem)
+        tmpDescription = Me.txtAmount.Text
+        tmpOpCode = Me.txtAmount.Text
         tmpOpCode = Replace(tmpOpCode, "'", "''")
-        tmpMachineId = Me.txtb_machine_number.Text
-        tmpCheckNum = Clean_Text(Me.txtb_check_number)
+        tmpMachineId = Me.cboCustomType.Text
+        tmpCheckNum = Clean_Text(Me.cboCurrency)
 
-        tmpDateRangeFlag = Me.chkb_date_range.Checked
-        tmpExactMatchFlag = Me.chkb_exact_match.Checked
+        tmpDateRangeFlag = Me.chkToDate.Checked
+        tmpExactMatchFlag = Me.chkNoOrderNo.Checked
 
         tmpFilterStr = ""
         Build_Filter_String = ""
@@ -99,18 +99,18 @@ Partial Public Class Frm_Payout_Mgr
     Private Sub Clear_Filter_Form()
 
         With Me
-            .dtp_begin_date.Value = DateAdd(DateInterval.Month, -3, Today)
-            .dtp_end_date.Value = Today
-            .chkb_date_range.Checked = False
-            .txtb_PayoutId.Text = ""
-            .txtb_amount.Text = ""
-            .txtb_supplier_name.Text = ""
-            .txtb_acct_ref.Text = ""
-            .txtb_OpCode.Text = ""
-            .txtb_trans_description.Text = ""
-            .chkb_exact_match.Checked = False
-            .txtb_machine_number.Text = ""
-            .txtb_check_number.Text = ""
+            .dtpFrom.Value = DateAdd(DateInterval.Month, -3, Today)
+            .dtpTo.Value = Today
+            .chkToDate.Checked = False
+            .txtHidden.Text = ""
+            .txtTypeFrom.Text = ""
+            .txtShift.Text = ""
+            .txtItem.Text = ""
+            .txtAmount.Text = ""
+            .txtAmount.Text = ""
+            .chkNoOrderNo.Checked = False
+            .cboCustomType.Text = ""
+            .cboCurrency.Text = ""
         End With
 
     End Sub
@@ -121,7 +121,7 @@ Partial Public Class Frm_Payout_Mgr
         Try
 
             Dim tmpPayoutGridView As DataGridView
-            tmpPayoutGridView = Me.Get_Table_Display
+            tmpPayoutGridView = Me.dgvPayout
 
             'if there's no record selected, exit out
             If tmpPayoutGridView.SelectedRows.Count < 1 Then
@@ -152,7 +152,7 @@ Partial Public Class Frm_Payout_Mgr
                 Exit Sub
             End If
 
-            If Not UserObj.User_Cmd_Operation_Allowed(Me.btn_Add.Name, Me.Name) Then
+            If Not UserObj.User_Cmd_Operation_Allowed(Me.mnuFileUpdate.Name, Me.Name) Then
                 MsgBox("You are not allowed to add a new payout.", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Add New Payout Form")
                 Exit Sub
             End If
@@ -168,5 +168,32 @@ Partial Public Class Frm_Payout_Mgr
         End Try
 
 
+    End Sub
+
+    Private UserObj As clsUserInfo = UserInfo
+    Private MemberObj As clsFamilyMember = FamilyMember
+
+    Private Function Clean_Text(ByVal ctrl As Control) As String
+        Return Replace(Trim(ctrl.Text), "'", "''")
+    End Function
+
+    Private Function StrNullOrEmpty(ByVal value As Object) As Boolean
+        Return IsEmptyValue(value)
+    End Function
+
+    Private Function SQL_Like_Str(ByVal fieldName As String, ByVal value As String) As String
+        Return "(" & fieldName & " like '%" & value & "%')"
+    End Function
+
+    Private Function Check_Form_Permissions() As Boolean
+        Return User_Operation_Allowed(Me.Name)
+    End Function
+
+    Private Sub Log_Permission_Denied()
+        SystemLogRecord.Insert(SystemLogRecord.Get_module_name(Me.Name), "")
+    End Sub
+
+    Private Sub Show_Singleton(ByVal frm As Form)
+        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.J5lxIZSRNlv(frm)
     End Sub
 End Class

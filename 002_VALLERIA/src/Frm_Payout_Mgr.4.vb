@@ -50,7 +50,7 @@ Partial Public Class Frm_Payout_Mgr
             ' Related rows go first, keyed by the same rec_id, and only then the payout record
             ' itself. Keep this order when adding steps.
             ModFunctions.DeleteRelatedData(PYDQ.RELATED_TABLE, PYDQ.RELATED_FIELD, PYDQ.RELATED_KEY, rec_id, 15)
-            payoutObj.Delete(PYDQ.ID, DXYGQ.TABLENAME, rec_id)
+            payoutObj.Delete(DXYGQ.TABLENAME, PYDQ.ID, rec_id)
 
             msgParts = New String(4) {}
             msgParts(0) = JHCPSYP.Str.LogDeleteRecordSuccess
@@ -180,7 +180,7 @@ Partial Public Class Frm_Payout_Mgr
         dataView = Nothing
     End Sub
 
-    Private Sub Frm_Payout_Mgr_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_Payout_Mgr_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ModGlobal.objLog.Insert(ModGlobal.objLog.Get_module_name(Me.Name), JHCPSYP.Str.LogCloseWindowSuccess)
         ' Resources are released only when logging is enabled. The close entry is written before
         ' that check.
@@ -189,11 +189,11 @@ Partial Public Class Frm_Payout_Mgr
         End If
     End Sub
 
-    Private Sub btnFirst_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnFirst_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbNew.Click
         MoveFirst()
     End Sub
 
-    Private Sub btnPrevious_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnPrevious_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbCopy.Click
         Dim dataView As DataGridView = dgvPayout
         If dataView.SelectedRows.Count < 1 Then
             Return
@@ -207,7 +207,7 @@ Partial Public Class Frm_Payout_Mgr
         dataView = Nothing
     End Sub
 
-    Private Sub btnNext_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnNext_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbSave.Click
         Dim dataView As DataGridView = dgvPayout
         If dataView.SelectedRows.Count < 1 Then
             Return
@@ -221,7 +221,7 @@ Partial Public Class Frm_Payout_Mgr
         dataView = Nothing
     End Sub
 
-    Private Sub btnLast_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnLast_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbCancel.Click
         Dim dataView As DataGridView = dgvPayout
         ' An empty grid leaves the selection unchanged.
         If dataView.RowCount < 1 Then
@@ -232,16 +232,113 @@ Partial Public Class Frm_Payout_Mgr
         dataView = Nothing
     End Sub
 
-    Private Sub btnMonthText_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnMonthText_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbPost.Click
         ModPublic.DisplayMonthText(Me.rtbPayout)
     End Sub
 
-    Private Sub btnYearText_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnYearText_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbAdjust.Click
         ModPublic.DisplayYearText(Me.rtbPayout)
     End Sub
 
-    Private Sub btnBeforeYearText_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnBeforeYearText_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbDelete.Click
         ModPublic.DisplayBeforeYearText(Me.rtbPayout)
     End Sub
+
+    Private ReadOnly Property rtbPayout() As RichTextBox
+        Get
+            Return rtbDetail
+        End Get
+    End Property
+    Private ReadOnly Property btnFirst() As ToolStripButton
+        Get
+            Return tsbNew
+        End Get
+    End Property
+    Private ReadOnly Property btnPrevious() As ToolStripButton
+        Get
+            Return tsbCopy
+        End Get
+    End Property
+    Private ReadOnly Property btnNext() As ToolStripButton
+        Get
+            Return tsbSave
+        End Get
+    End Property
+    Private ReadOnly Property btnLast() As ToolStripButton
+        Get
+            Return tsbCancel
+        End Get
+    End Property
+    Private ReadOnly Property btnMonthText() As ToolStripButton
+        Get
+            Return tsbPost
+        End Get
+    End Property
+    Private ReadOnly Property btnYearText() As ToolStripButton
+        Get
+            Return tsbAdjust
+        End Get
+    End Property
+    Private ReadOnly Property btnBeforeYearText() As ToolStripButton
+        Get
+            Return tsbDelete
+        End Get
+    End Property
+
+    ''' <summary>Message texts of this window; the texts themselves are not in the code.</summary>
+    Private NotInheritable Class JHCPSYP
+        Public NotInheritable Class Str
+            Public Shared ReadOnly ClientDataViewDeleteWarning As String = ""
+            Public Shared ReadOnly ConfirmDelete As String = ""
+            Public Shared ReadOnly ConfirmDeletePart2 As String = ""
+            Public Shared ReadOnly ConfirmDeletePart3 As String = ""
+            Public Shared ReadOnly ConfirmDeletePart4 As String = ""
+            Public Shared ReadOnly ConfirmDeletePart5 As String = ""
+            Public Shared ReadOnly ConfirmDeletePart6 As String = ""
+            Public Shared ReadOnly ConfirmDeletePart7 As String = ""
+            Public Shared ReadOnly ConfirmDeletePart8 As String = ""
+            Public Shared ReadOnly ConfirmDeletePart9 As String = ""
+            Public Shared ReadOnly DeleteDataException As String = ""
+            Public Shared ReadOnly DeleteSuccessPart2 As String = ""
+            Public Shared ReadOnly DeleteSuccessPart3 As String = ""
+            Public Shared ReadOnly DeleteSuccessPart4 As String = ""
+            Public Shared ReadOnly DeleteSuccessPart5 As String = ""
+            Public Shared ReadOnly DeleteSuccessPart6 As String = ""
+            Public Shared ReadOnly DeleteSuccessPart7 As String = ""
+            Public Shared ReadOnly DeleteSuccessPart8 As String = ""
+            Public Shared ReadOnly DisplayDataException As String = ""
+            Public Shared ReadOnly ErrorInfo As String = ""
+            Public Shared ReadOnly Information As String = ""
+            Public Shared ReadOnly LogCloseWindowSuccess As String = ""
+            Public Shared ReadOnly LogDeleteRecordSuccess As String = ""
+            Public Shared ReadOnly Notice As String = ""
+        End Class
+    End Class
+
+    Private NotInheritable Class PYDQ
+        Public Const RELATED_TABLE As String = "M_Payout"
+        Public Const RELATED_FIELD As String = "M_Payout_Del"
+        Public Const RELATED_KEY As String = "Payout_Id"
+        Public Const ID As String = "Payout_Id"
+    End Class
+
+    Private NotInheritable Class DXYGQ
+        Public Const TABLENAME As String = "M_Payout"
+    End Class
+
+    Private NotInheritable Class ModFunctions
+        Public Shared Function FormatAmount(ByVal value As Object, ByVal digits As Integer) As Object
+            Return UNpdn3jjtgQwQ1GIbO.pXQxQUmJU44(value, digits)
+        End Function
+
+        ''' <summary>Copies the record into the table of deleted records before it is deleted.</summary>
+        Public Shared Sub DeleteRelatedData(ByVal tableName As String, ByVal deletedTableName As String, ByVal keyName As String, ByVal id As String, ByVal fieldCount As Integer)
+            modCommon.SaveDeletedRecord(tableName, deletedTableName, keyName, id, fieldCount)
+        End Sub
+
+        Public Shared Sub ReleaseResources()
+            GC.Collect()
+        End Sub
+    End Class
 
 End Class

@@ -1,7 +1,7 @@
 Partial Class Frm_Payout_Mgr
     Inherits System.Windows.Forms.Form
 
-    Private Sub cmdProcess_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub cmdProcess_Click(ByVal d As Object, ByVal e As EventArgs) Handles tsbExit.Click
 
         Dim Result_bool As Boolean
 
@@ -17,7 +17,7 @@ Partial Class Frm_Payout_Mgr
             Exit Sub
         End If
 
-        Result_bool = My_User_Access.User_Cmd_Operation_Allowed(btnProcess.Name, Me.Name)
+        Result_bool = My_User_Access.User_Cmd_Operation_Allowed(tsbExit.Name, Me.Name)
 
         If Result_bool = False Then
             MsgBox(Error_User_Access_Not_Allowed, MsgBoxStyle.Exclamation, My_Msg_Title)
@@ -28,35 +28,35 @@ Partial Class Frm_Payout_Mgr
         ' The grids are handed to the progress form before it opens, so it has them when it
         ' starts.
         With Frm_ProcessBar
-            .OutObj = grdData
-            .vsgrid = vsgData
+            .OutObj = rtbDetail
+            .vsgrid = dgvPayout
 
             Open_Form(Frm_ProcessBar)
         End With
 
     End Sub
 
-    Private Sub cmdClose_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub cmdClose_Click(ByVal d As Object, ByVal e As EventArgs) Handles tsbHelp.Click
 
         Me.Close()
 
     End Sub
 
-    Private Sub Form_Query_Unload(ByVal d As Object, ByVal e As FormClosingEventArgs)
+    Private Sub Form_Query_Unload(ByVal d As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
 
         ' This runs on every close, including the one from cmdClose.
         Release_Form_Resources()
 
     End Sub
 
-    Private Sub Form_Query_Resize(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub Form_Query_Resize(ByVal d As Object, ByVal e As EventArgs) Handles Me.Resize
 
         Resize_Form_Controls()
 
     End Sub
 
 
-    Private Sub Frm_Query_Load(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub Frm_Query_Load(ByVal d As Object, ByVal e As EventArgs) Handles Me.Load
 
         ' An exception in any step skips the steps after it; the error is shown and the form still
         ' opens.
@@ -66,7 +66,7 @@ Partial Class Frm_Payout_Mgr
 
             ' The audit entry is written before initForm, so the load is logged even if later
             ' setup fails.
-            My_Request_Audit_Trail.Insert(My_Request_Audit_Trail.Get_module_name(Me.Name), "Form Loaded.")
+            SystemLogRecord.Insert(SystemLogRecord.Get_module_name(Me.Name), "Form Loaded.")
 
             Me.initForm()
 
@@ -78,17 +78,17 @@ Partial Class Frm_Payout_Mgr
 
             ' All three split containers scroll in both panels, so the content stays reachable
             ' when the form is small.
-            With m_mscSplitContainer
+            With splitTop
                 .Panel1.AutoScroll = True
                 .Panel2.AutoScroll = True
             End With
 
-            With m_mscAllSplitContainer
+            With splitMain
                 .Panel1.AutoScroll = True
                 .Panel2.AutoScroll = True
             End With
 
-            With m_mscDetailSplitContainer
+            With splitBottom
                 .Panel1.AutoScroll = True
                 .Panel2.AutoScroll = True
             End With
@@ -102,14 +102,14 @@ Partial Class Frm_Payout_Mgr
 
     End Sub
 
-    Private Sub mnuCopy_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub mnuCopy_Click(ByVal d As Object, ByVal e As EventArgs) Handles cmnuCopy.Click
 
         ' The edit menu acts on whichever RichTextBox Get_Active_RichTextBox returns.
         Get_Active_RichTextBox().Copy()
 
     End Sub
 
-    Private Sub mnuSelectAll_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub mnuSelectAll_Click(ByVal d As Object, ByVal e As EventArgs) Handles cmnuSelectAll.Click
 
         Get_Active_RichTextBox().SelectAll()
 
@@ -134,7 +134,7 @@ Partial Class Frm_Payout_Mgr
 
     End Sub
 
-    Private Sub mnuCopyContent_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub mnuCopyContent_Click(ByVal d As Object, ByVal e As EventArgs) Handles mnuExit.Click
 
         Dim Result_bool As Boolean
 
@@ -150,7 +150,7 @@ Partial Class Frm_Payout_Mgr
                 Exit Sub
             End If
 
-            Result_bool = My_User_Access.User_Cmd_Operation_Allowed(mnuCopyContent.Name, Me.Name)
+            Result_bool = My_User_Access.User_Cmd_Operation_Allowed(mnuExit.Name, Me.Name)
 
             If Result_bool = False Then
                 MsgBox(Error_User_Access_Not_Allowed, MsgBoxStyle.Exclamation, My_Msg_Title)
@@ -162,7 +162,7 @@ Partial Class Frm_Payout_Mgr
             ' when it loads.
             Frm_Data_Copy.MyParentForm = Me
 
-            Frm_Data_Copy.TableObject = My_Payout_Table
+            Frm_Data_Copy.TableObject = PayoutInfo
 
             Open_Form(Frm_Data_Copy)
 
@@ -175,11 +175,11 @@ Partial Class Frm_Payout_Mgr
     End Sub
 
 
-    Private Sub mnuDisplayDataTip_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub mnuDisplayDataTip_Click(ByVal d As Object, ByVal e As EventArgs) Handles tsbPrint.Click
 
         Try
 
-            Frm_Data_Tip.Open_Tip_Parent_From_Name = My_Field_Import
+            Frm_Data_Tip.Open_Tip_Parent_From_Name = Me.Name
 
             Open_Form(Frm_Data_Tip)
 
@@ -211,7 +211,7 @@ Partial Class Frm_Payout_Mgr
     End Sub
 
 
-    Private Sub mnuDelTra_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub mnuDelTra_Click(ByVal d As Object, ByVal e As EventArgs) Handles cmnuDelete.Click
 
         Dim Result_bool As Boolean
 
@@ -225,7 +225,7 @@ Partial Class Frm_Payout_Mgr
             Exit Sub
         End If
 
-        Result_bool = My_User_Access.User_Cmd_Operation_Allowed(mnuDelTra.Name, Me.Name)
+        Result_bool = My_User_Access.User_Cmd_Operation_Allowed(cmnuDelete.Name, Me.Name)
         If Result_bool = False Then
 
             MsgBox(Error_User_Access_Not_Allowed, MsgBoxStyle.Exclamation, My_Msg_Title)
@@ -241,13 +241,13 @@ Partial Class Frm_Payout_Mgr
 
     End Sub
 
-    Private Sub rtbData_LinkClicked(ByVal d As Object, ByVal e As LinkClickedEventArgs)
+    Private Sub rtbData_LinkClicked(ByVal d As Object, ByVal e As LinkClickedEventArgs) Handles rtbDetail.LinkClicked
 
         Open_Link(e.LinkText)
 
     End Sub
 
-    Private Sub mnuRefresh_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub mnuRefresh_Click(ByVal d As Object, ByVal e As EventArgs) Handles cmnuSort.Click
 
         ' The table view is shown before the data is reloaded from the database.
         DataViewTable()
@@ -255,7 +255,7 @@ Partial Class Frm_Payout_Mgr
 
     End Sub
 
-    Private Sub mnuNew_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub mnuNew_Click(ByVal d As Object, ByVal e As EventArgs) Handles btnClear.Click
 
         initForm()
 
@@ -284,26 +284,26 @@ Partial Class Frm_Payout_Mgr
 
         Call Input_Control_Set_DataGridView_2(
                             Me,
-                            dgvPreview,
-                            lblPrev_Menu_View_Total_Records,
+                            dgvPayout,
+                            lblStatus,
                             "Query : " +
                             My_Menu_Extract_Query_TBL_NM)
 
     End Sub
 
-    Private Sub btnAdd_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub btnAdd_Click(ByVal d As Object, ByVal e As EventArgs) Handles mnuFileUpdate.Click, cmnuNew.Click
 
         Open_Add_Form(Me)
 
     End Sub
 
-    Private Sub btnDetail_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub btnDetail_Click(ByVal d As Object, ByVal e As EventArgs) Handles tsbFile.Click, cmnuAddAgain.Click
 
         RecallDetail()
 
     End Sub
 
-    Private Sub btnDelete_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub btnDelete_Click(ByVal d As Object, ByVal e As EventArgs) Handles tsbList.Click
 
         Dim Result_bool As Boolean
 
@@ -319,7 +319,7 @@ Partial Class Frm_Payout_Mgr
 
         ' The rights check uses mnuDelTra.Name, not btnDelete.Name, so the button and the menu
         ' item share one permission entry; granting or revoking it affects both.
-        Result_bool = My_User_Access.User_Cmd_Operation_Allowed(mnuDelTra.Name, Me.Name)
+        Result_bool = My_User_Access.User_Cmd_Operation_Allowed(cmnuDelete.Name, Me.Name)
         If Result_bool = False Then
 
             MsgBox(Error_User_Access_Not_Allowed, MsgBoxStyle.Exclamation, My_Msg_Title)
@@ -336,24 +336,89 @@ Partial Class Frm_Payout_Mgr
 
     End Sub
 
-    Private Sub btnRefresh_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub btnRefresh_Click(ByVal d As Object, ByVal e As EventArgs) Handles tsbContinuePrint.Click, btnQuery.Click
 
         DataViewTable()
         GetDataFromDb()
 
     End Sub
 
-    Private Sub btnTable_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub btnTable_Click(ByVal d As Object, ByVal e As EventArgs) Handles mnuFrontDisplaySettings.Click
 
         DataViewTable()
 
     End Sub
 
-    Private Sub btnText_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub btnText_Click(ByVal d As Object, ByVal e As EventArgs) Handles mnuBackRegisterSettings.Click
 
         DataViewText()
 
     End Sub
 
+    Private My_Msg_Title As String = ""
+    Private Error_User_Access_Not_Allowed As String = ""
+    Private Error_Opening_Form As String = ""
+    Private Error_System_Loading_Form As String = ""
+    Private My_Menu_Extract_Query_TBL_NM As String = ""
+    Private My_User_Access As clsUserInfo = UserInfo
+
+    Private Function Check_System_Valid() As Boolean
+        Return DB_Is_Ready()
+    End Function
+
+    Private Sub Close_System()
+        Frm_Main.Close()
+    End Sub
+
+    Private Sub Open_Form(ByVal frm As Form)
+        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.J5lxIZSRNlv(frm)
+    End Sub
+
+    Private Sub Release_Form_Resources()
+        ModFunctions.ReleaseResources()
+    End Sub
+
+    Private Sub Resize_Form_Controls()
+        Adjust_Grid()
+    End Sub
+
+    Private Sub Load_Form_Settings()
+    End Sub
+
+    Private Sub Apply_Form_Style(ByVal frm As Form)
+        Set_Form_Style(frm)
+    End Sub
+
+    Private Function Get_Active_RichTextBox() As RichTextBox
+        Return rtbDetail
+    End Function
+
+    Private Sub Paste_Action(ByVal rtb As RichTextBox)
+        rtb.Paste()
+    End Sub
+
+    Private Sub Cut_Action(ByVal rtb As RichTextBox)
+        rtb.Cut()
+    End Sub
+
+    Private Sub Clear_Action(ByVal rtb As RichTextBox)
+        rtb.Clear()
+    End Sub
+
+    Private Sub RecallDetail()
+        Modify_Selected_Payout()
+    End Sub
+
+    Private Sub Show_Claim_Info()
+        DataViewText()
+    End Sub
+
+    Private Sub Export_Data()
+        cmdProcess_Click(Me, EventArgs.Empty)
+    End Sub
+
+    Private Sub Input_Control_Set_DataGridView_2(ByVal frm As Form, ByVal dgv As DataGridView, ByVal lbl As Label, ByVal caption As String)
+        GetDataFromDb()
+    End Sub
 
 End Class

@@ -25,12 +25,12 @@ Partial Public Class Frm_Payout_Mgr
                 Exit Sub
             End If
 
-            If Not UserInfo.User_Cmd_Operation_Allowed(btn_Modify.Name, Me.Name) Then
+            If Not UserInfo.User_Cmd_Operation_Allowed(tsbFile.Name, Me.Name) Then
                 MsgBox("", MsgBoxStyle.Exclamation, "")
                 Exit Sub
             End If
 
-            dgv = dgv_Payout
+            dgv = dgvPayout
             If dgv.SelectedRows.Count < 1 Then
                 MsgBox("", MsgBoxStyle.Exclamation, "")
                 Exit Sub
@@ -52,13 +52,13 @@ Partial Public Class Frm_Payout_Mgr
             End If
 
             payout = PayoutInfo
-            If Not payout.In_Db("", "", id) Then
+            If Not payout.In_Db(TablePayout, KeyPayout, id) Then
                 MsgBox("", MsgBoxStyle.Exclamation, "")
                 Exit Sub
             End If
 
-            info = payout.GetInfo("", "", "", id)
-            arr = Split(info, "")
+            info = payout.GetInfo(TablePayout, KeyPayout, FieldsPayout, id)
+            arr = Split(info, ",")
             ' Field 8 of the split record decides whether the edit is allowed; a refusal exits
             ' here without a message.
             If Not payout.Operate_Allowed(arr(8)) Then
@@ -66,7 +66,7 @@ Partial Public Class Frm_Payout_Mgr
             End If
             payout = Nothing
 
-            sql = ""
+            sql = "select Save_Set_Date from M_Sys_Option where Id=1 and Save_Set_Date is not null"
             rs = DbConn.QueryExt(sql)
             ' With no row returned, the closed-period check is skipped and editing goes ahead.
             If Not rs.EOF Then
@@ -98,8 +98,8 @@ Partial Public Class Frm_Payout_Mgr
         Dim transferDate As Date
         Dim info As String
 
-        info = SetInfo.GetInfo("", "", "", CStr(1))
-        arr = Split(info, "")
+        info = DatabaseLink.GetInfo(TableOption, KeyOption, FieldsOption, CStr(1))
+        arr = Split(info, ",")
         ' Field 4 is a month count, negated to step back from today, e.g. 3 gives the date three
         ' months before today.
         transferDate = DateAdd(DateInterval.Month, arr(4) * -1, Today)
@@ -107,8 +107,8 @@ Partial Public Class Frm_Payout_Mgr
     End Function
 
     Private Sub Init_Input()
-        Set_TextBox_Input(txt_PayoutFrom, "", False, False, "", True)
-        Set_TextBox_Input(txt_ChequeNo, "", False, False, "", True)
+        Set_TextBox_Input(cboCurrency, "", False, False, "", True)
+        Set_TextBox_Input(cboCustomType, "", False, False, "", True)
     End Sub
 
 #Region "init"
@@ -116,23 +116,23 @@ Partial Public Class Frm_Payout_Mgr
     Public Sub initForm()
 
         With Me
-            .lbl_TransferDate.Value = GetTransferDate()
-            .dtp_Pay_Date.Value = Today()
-            .chk_Use_Payout.Checked = True
-            .lbl_Name.Text = ""
-            .lbl_Guid.Text = ""
-            .lbl_CreateTime.Text = ""
-            .txt_PayoutFrom.Text = ""
-            .lbl_Creator.Text = ""
-            .lbl_Qty.Text = ""
-            .chk_AllPayout.Checked = False
-            .txt_ChequeNo.Text = ""
-            .lbl_Payout_Amount.Text = ""
-            .Grp_NewEnter_HisData.Visible = False
-            .dgv_Payout.Visible = True
-            .btn_Show_HisData.Enabled = False
-            .btn_Kill_Payout.Enabled = False
-            .btn_Confirm.Enabled = False
+            .dtpFrom.Value = GetTransferDate()
+            .dtpTo.Value = Today()
+            .chkToDate.Checked = True
+            .txtItem.Text = ""
+            .txtHidden.Text = ""
+            .txtShift.Text = ""
+            .cboCurrency.Text = ""
+            .txtAmount.Text = ""
+            .txtTypeFrom.Text = ""
+            .chkNoOrderNo.Checked = False
+            .cboCustomType.Text = ""
+            .txtTypeTo.Text = ""
+            .rtbDetail.Visible = False
+            .dgvPayout.Visible = True
+            .tsbPost.Enabled = False
+            .tsbAdjust.Enabled = False
+            .tsbDelete.Enabled = False
         End With
         GetDataFromDb()
     End Sub
@@ -140,5 +140,17 @@ Partial Public Class Frm_Payout_Mgr
 #End Region
 
 #End Region
+
+    Private Function Is_Session_Valid() As Boolean
+        Return DB_Is_Ready()
+    End Function
+
+    Private Sub End_Session()
+        Close_System()
+    End Sub
+
+    Private Sub Set_TextBox_Input(ByVal ctrl As Object, ByVal itemsText As String, ByVal addBlank As Boolean, ByVal selectFirst As Boolean, ByVal defaultText As String, ByVal readOnlyList As Boolean)
+        UNpdn3jjtgQwQ1GIbO.MYexgg416mu(ctrl, itemsText, addBlank, selectFirst, defaultText, readOnlyList)
+    End Sub
 
 End Class

@@ -29,6 +29,34 @@ Public Class Frm_Subject_Edit
 
     Private m_preSubject As String
 
+    Private SubjectTable As clsmyClsItemTable = ItemTable
+    Private SubjectView As clsTree = TreeHelper
+
+    Private ReadOnly Property CurrentUserName() As String
+        Get
+            Return LoginName
+        End Get
+    End Property
+
+    Private Function FormatDecimal(ByVal value As Object, ByVal digits As Integer) As Object
+        If Not IsNumeric(value) Then
+            Return value
+        End If
+        Return FormatNumber(value, digits, TriState.True, TriState.False, TriState.False)
+    End Function
+
+    Private Sub ShowNumberPad(ByVal objForm As Object, ByVal objControl As Object, ByVal offsetY As Integer, ByVal offsetX As Integer)
+        Modules.CommonFunctions.SetNumberKeyboardPosition(objForm, objControl, offsetY, offsetX)
+    End Sub
+
+    Private Sub ShowSubjectSelector(ByVal objForm As Object, ByVal objIdControl As Object, ByVal objValueControl As Object, ByVal strFilterType As String)
+        Modules.CommonFunctions.SetSubjectTreePosition(objForm, objIdControl, objValueControl, strFilterType)
+    End Sub
+
+    Private Sub Frm_Mdichild_Tool_Close(ByVal frm As Form)
+        Dispose_Form_Controls(frm)
+    End Sub
+
 #End Region
 
 
@@ -367,10 +395,7 @@ Public Class Frm_Subject_Edit
         ShowSubjectSelector(Me, Me.txtParentSubjectId, Me.txtParentSubject, "")
     End Sub
 
-    ''' <summary>
-    ''' There is no Handles clause, so this runs only when attached with AddHandler.
-    ''' </summary>
-    Private Sub Frm_Subject_Edit_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
+    Private Sub Frm_Subject_Edit_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
         Dim objMain As Object = Nothing
 
         ' Without the main manager the parent must expose ShowSubjectMgr. The flag is then set so
@@ -406,14 +431,11 @@ Public Class Frm_Subject_Edit
         FormatNumberText(Me.txtMaxValue)
     End Sub
 
-    Private Sub Frm_Subject_Edit_Shown(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Frm_Subject_Edit_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
         Me.txtSubject.Focus()
     End Sub
 
-    ''' <summary>
-    ''' There is no Handles clause; Show_Data runs only when this is attached with AddHandler.
-    ''' </summary>
-    Private Sub Frm_Subject_Edit_Load(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Frm_Subject_Edit_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         OperationLog.Insert(OperationLog.Get_module_name(Me.Name), "")
         Show_Data()
     End Sub

@@ -7,7 +7,7 @@ Public Class Frm_Subject_Warning
             Dim isChecked As Object = cbIKnow.Checked
             ' Without a subject id or a ticked acknowledgement, the dialog just closes and nothing
             ' is saved.
-            If Global_Fun.IsNullOrEmptyValue(traceId) Or isChecked = False Then
+            If IsNullOrEmptyValue(traceId) Or isChecked = False Then
                 Me.Close()
                 Exit Sub
             End If
@@ -17,8 +17,8 @@ Public Class Frm_Subject_Warning
                 isChecked = True
             End If
 
-            With ConnRecordTable.ItemTable
-                .Update("AccessRequirestSubject", "isClicked", isChecked, "subjectid", traceId)
+            With ItemTable
+                .Update("M_Sys_Item", "Warned_Flag", isChecked, "Item_Id", traceId)
             End With
             Me.Close()
         Catch ex As Exception
@@ -56,16 +56,16 @@ Public Class Frm_Subject_Warning
         Me.cbIKnow.Checked = False
     End Sub
 
-    Private Sub user_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub user_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
-        ConnRecordTable.userRecord.Insert(ConnRecordTable.userRecord.Get_module_name(Me.Name), "7")
+        SystemLogRecord.Insert(SystemLogRecord.Get_module_name(Me.Name), "7")
         Call Set_Controls()
     End Sub
 
     Private Sub Frm_ReportAndAdviceEdit_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Logs the close under this form's module name, then drops the form's registration.
-        ConnRecordTable.userRecord.Insert(ConnRecordTable.userRecord.Get_module_name(Me.Name), "8")
-        Global_Frm.DeleteFormInfo(Me)
+        SystemLogRecord.Insert(SystemLogRecord.Get_module_name(Me.Name), "8")
+        Dispose_Form_Controls(Me)
 
     End Sub
 End Class

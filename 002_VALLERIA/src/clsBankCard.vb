@@ -184,7 +184,7 @@ Public Class clsBankCard
 		reslt = AppCommon.PublicFunctions.IsEmptyValue(id)
 		If reslt Then Exit Function
 		' The linked-table check runs first and returns before any query is made here.
-		related = Query_Record_In_Table("concrete_business", "bank_card_id", "member_bank_card_id", id)
+		related = Query_Record_In_Table("bank_card_id", "concrete_business", "member_bank_card_id", id)
 		reslt = related
 		If reslt Then
 			MsgBox("", MsgBoxStyle.Exclamation, "")

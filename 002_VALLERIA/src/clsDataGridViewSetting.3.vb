@@ -17,11 +17,11 @@ Partial Public Class clsDataGridViewSetting
         Dim Bg_Color As System.Drawing.Color = Nothing, Cell_Com As Object = Nothing
         Dim Get_Judge_Str As String = Nothing, Cell_Obj As Object = Nothing
 
-        Get_Judge_Str = IniFile.GetInfo("", "", "", CStr(1))
+        Get_Judge_Str = IniFile.GetInfo("M_Sys_Option", "Id", "Id|Auto_Run|PlayBackgroundSoundOnStartup|Default_Win|Payout_Display_Period|Income_Display_Period|Bank_Display_Period|Data_Default_Display|Sel_Color|Curr_Input_Color|Table_Back_Color|Default_Save_Path|Backup_Period|LastUserMemerized|Save_Set_Date|Creator|Create_Date|Modifier|Modify_Date", CStr(1))
 
         ' Indices 8, 9 and 10 are read below, so the split must give at least 11 parts or indexing
         ' fails.
-        Judge_Str = Split(Get_Judge_Str, "")
+        Judge_Str = Split(Get_Judge_Str, "|")
 
         With Data_Table_Obj
             .DefaultCellStyle.BackColor = System.Drawing.ColorTranslator.FromWin32(Judge_Str(8))
@@ -62,9 +62,9 @@ Partial Public Class clsDataGridViewSetting
                         If Len(Cell_Obj) = 5 Then
                             Cell_Com = Left(Cell_Obj, 2)
                             Select Case Cell_Com
-                                Case ""
+                                Case "SR"
                                     Bg_Color = System.Drawing.Color.Orange
-                                Case ""
+                                Case "ZC"
                                     Bg_Color = System.Drawing.Color.GreenYellow
                             End Select
                         End If
@@ -93,7 +93,7 @@ Partial Public Class clsDataGridViewSetting
 
             DbDisconnect()
 
-            Sql_Str = ""
+            Sql_Str = "select * from M_Field_Info"
             ' Queries the config database, then restores the data path so later data access is not
             ' left pointing at config.
             Cur_Db_Path = Cfg_Db_Path
@@ -102,11 +102,11 @@ Partial Public Class clsDataGridViewSetting
 
             For Temp_Int = 0 To .ColumnCount - 1
                 Col_Name = .Columns(Temp_Int).HeaderCell.Value
-                EmptyTable.Filter = "" & Col_Name & "" & Data_Module_Name & ""
+                EmptyTable.Filter = "Field_Name='" & Col_Name & "' and Module_Name='" & Data_Module_Name & "'"
                 ' EOF means no row matched, so the column keeps its caption and width.
                 If Not EmptyTable.EOF Then
-                    .Columns(Temp_Int).HeaderCell.Value = EmptyTable.Fields("").Value
-                    Col_Width = EmptyTable.Fields("").Value
+                    .Columns(Temp_Int).HeaderCell.Value = EmptyTable.Fields("Sino_Name").Value
+                    Col_Width = EmptyTable.Fields("Col_Width").Value
                     ' A stored width of zero leaves the current width unchanged.
                     If Col_Width <> 0 Then
                         .Columns(Temp_Int).Width = Col_Width

@@ -67,6 +67,7 @@ Partial Public Class clsDataGridViewSetting
         Dim lngMaxRow As Integer
         Dim strFieldName As String
         Dim varFieldValue As Object
+        Dim Rst_Subjects As ADODB.Recordset = rst
 
         lngMaxRow = Rst_Subjects.RecordCount
         lngMaxCol = Rst_Subjects.Fields.Count

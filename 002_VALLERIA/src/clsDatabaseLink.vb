@@ -269,8 +269,8 @@ Public Class clsDatabaseLink
 
     '根据 Tmp_FieldId_Name, Tmp_Field_Name 来获取指定的 Tmp_Field_Name 信息
     Public Function GetInfo(ByVal Tmp_Table_Name As String, ByVal Tmp_FieldId_Name As String, ByVal Tmp_Field_Name As String, ByVal Tmp_Id As String) As String
-        ' Returns the listed fields of the first matching row, each followed by a comma. Example:
-        ' Tmp_Field_Name "A" and "B" joined by Tmp_FieldD_mark, with values 1 and 2, gives "1,2,".
+        ' Returns the listed fields of the first matching row, each followed by Tmp_FieldD_mark.
+        ' Example: Tmp_Field_Name "A|B", with values 1 and 2, gives "1|2|".
         ' No row, or an error, gives "".
         Dim TmpStr As String = ""
 
@@ -302,7 +302,7 @@ Public Class clsDatabaseLink
             If (RS.EOF = True) Then
                 GetInfo = ""
             Else
-                TmpSplitArr = Split(Tmp_Field_Name, Tmp_FieldD_mark)
+                TmpSplitArr = Split(Replace(Tmp_Field_Name, ",", Tmp_FieldD_mark), Tmp_FieldD_mark)
 
                 TmpLValue = 1
                 TmpHValue = TmpSplitArr.Length
@@ -313,7 +313,7 @@ Public Class clsDatabaseLink
                     TmpFieldName = TmpSplitArr((TmpLValue - 1))
 
                     TmpFieldValue = RS.Fields(TmpFieldName).Value
-                    TmpStr &= TmpFieldValue & ","
+                    TmpStr &= TmpFieldValue & Tmp_FieldD_mark
 
                     TmpLValue = TmpLValue + 1
                 Loop
@@ -380,9 +380,9 @@ Public Class clsDatabaseLink
         Dim TmpHValue As Integer
         Try
             If (Tmp_Filter = "Create_Date") Then
-                TmpFilter = TmpFilter & "" & Format_Date(Today, "yyyy-MM-dd") & ""
+                TmpFilter = TmpFilter & "=#" & Format_Date(Today, "yyyy-MM-dd") & "#"
             Else
-                TmpFilter = TmpFilter & "" & Format_Date(Today, "yyyy-MM-dd") & ""
+                TmpFilter = TmpFilter & "='" & Format_Date(Today, "yyyy-MM-dd") & "'"
             End If
 
             '通过   TmpSqlStr 获取指定表中的信息
@@ -392,7 +392,7 @@ Public Class clsDatabaseLink
             RS.AddNew()
 
             '将字符串 Tmp_Field_Name 分割成一个数组
-            TmpSplitArr = Split(Tmp_Field_Name, Tmp_FieldD_mark)
+            TmpSplitArr = Split(Replace(Tmp_Field_Name, ",", Tmp_FieldD_mark), Tmp_FieldD_mark)
             '将字符串 Tmp_Field_Value 分割成一个数组
             TmpSplitValueArr = Split(Tmp_Field_Value, Tmp_FieldV_mark)
 
@@ -456,7 +456,7 @@ Public Class clsDatabaseLink
             If (RS.EOF = True) Then Exit Sub
 
             '将字符串 Tmp_Field_Name 分割成一个数组
-            TmpSplitArr = Split(Tmp_Field_Name, Tmp_FieldD_mark)
+            TmpSplitArr = Split(Replace(Tmp_Field_Name, ",", Tmp_FieldD_mark), Tmp_FieldD_mark)
             '将字符串 Tmp_Field_Value 分割成一个数组
             TmpSplitValueArr = Split(Tmp_Field_Value, Tmp_FieldV_mark)
 
@@ -808,7 +808,6 @@ Public Class clsDatabaseLink
             Tmp_LValue = Tmp_LValue + 1
         Loop
 
-StopCook:
         '插入开始
         Add_Column_In_Table_Other = True
         Alter_Table_AddColumn(Tmp_Table_Name, Tmp_Col_Name, Tmp_Col_Type)
@@ -818,6 +817,7 @@ StopCook:
         Alter_Table_AddColumn(Tmp_Table_Name, Tmp_Col_Name_5, Tmp_Col_Type_5)
         Alter_Table_AddColumn(Tmp_Table_Name, Tmp_Col_Name_6, Tmp_Col_Type_6)
 
+StopCook:
         DBC.DbApiDisconnect()
         ' Closing again and clearing the flag sends later opens back to DbConnectDefault.
         Is_Alter_Table = False

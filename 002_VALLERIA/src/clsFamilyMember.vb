@@ -127,14 +127,14 @@ Public Class clsFamilyMember
             Exit Function
         End If
 
-        r1 = Query_Record_In_Table("Relative_Info", "Main_Id", "employer_id", id)
-        r2 = Query_Record_In_Table("Family_Info", "main_id", "father_no", id)
-        r3 = Query_Record_In_Table("Family_Info", "main_id", "mother_no", id)
-        r4 = Query_Record_In_Table("Family_Info", "main_id", "spouse_no", id)
-        r5 = Query_Record_In_Table("Customer_Order", "Main_Id", "relative_no", id)
-        r6 = Query_Record_In_Table("Family_Main_Id", "Member_Id", "Member_Id", id)
-        r7 = Query_Record_In_Table("Relative_Info", "Main_Id", "family_member_id", id)
-        r7 = Query_Record_In_Table("Order_Main_Id", "Member_Id", "Member_Id", id)
+        r1 = Query_Record_In_Table("Main_Id", "Relative_Info", "employer_id", id)
+        r2 = Query_Record_In_Table("main_id", "Family_Info", "father_no", id)
+        r3 = Query_Record_In_Table("main_id", "Family_Info", "mother_no", id)
+        r4 = Query_Record_In_Table("main_id", "Family_Info", "spouse_no", id)
+        r5 = Query_Record_In_Table("Main_Id", "Customer_Order", "relative_no", id)
+        r6 = Query_Record_In_Table("Member_Id", "Family_Main_Id", "Member_Id", id)
+        r7 = Query_Record_In_Table("Main_Id", "Relative_Info", "family_member_id", id)
+        r7 = Query_Record_In_Table("Member_Id", "Order_Main_Id", "Member_Id", id)
 
         ' Any related row shows the warning and returns True.
         RecordIn = r1 Or r2 Or r3 Or r4 Or r5 Or r6 Or r7 Or r8 '滙總

@@ -37,7 +37,7 @@ Partial Module UNpdn3jjtgQwQ1GIbO
 #End Region
 
 #Region "设置窗体样式"
-    Public Sub SetFormStyle(ByVal vntForm As Object, ByVal strLoadKey As Object)
+    Public Sub SetFormStyle(ByVal vntForm As Object, Optional ByVal strLoadKey As Object = "")
         Dim i As Integer
         Dim tmpOpacity As Integer
         Try

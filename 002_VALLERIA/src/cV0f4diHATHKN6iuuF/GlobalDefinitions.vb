@@ -32,6 +32,7 @@ Module GlobalDefinitions
     Public RecentUserPassword As String = ""                  ' 保存最近用户的密码
     Public OperateType As String = ""                         ' 操作类型
     Public EnteredIdRecordset As ADODB.Recordset              ' 曾录入过ID号
+    Public Rs As Object                                       ' 共用的记录集 (DatabaseLink.QueryExt 的结果)
     Public FundRate As Double = 0.0035                        ' 公积金利率
     Public MonthlyPayBase As Double = 0                       ' 月缴费基数
     Public UnenteredItems As String = ""                      ' 未录入科目
