@@ -83,17 +83,17 @@ Partial Public Class Frm_Buy_Or_Rent_House
         End If
     End Function
 
-    Private Sub Frm_Buy_Or_Rent_House_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_Buy_Or_Rent_House_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Records the form's module name with an empty value when the form closes.
         cdrs.Insert(cdrs.Get_module_name(Me.Name), "")
         Call OptimizeExcelMem(Me)
     End Sub
 
-    Private Sub bt_close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub bt_close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdClose.Click
         Me.Close()
     End Sub
 
-    Private Sub bt_reset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub bt_reset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdClear.Click
         With Me
             ' Clearing each box also fires its TextChanged handler wherever one is attached, so
             ' results are recomputed during the reset.
@@ -154,87 +154,286 @@ Partial Public Class Frm_Buy_Or_Rent_House
         End With
     End Sub
 
-    Private Sub TextBox51_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox51_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox51.TextChanged
         ' The range check runs before Calculate on every edit. Boxes limited to 0..1 take
         ' fractions, and boxes limited to 0..100 take percentages.
         CheckTextRange(TextBox51, 0, 100)
         Calculate()
     End Sub
 
-    Private Sub TextBox29_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox29_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox29.TextChanged
         CheckTextRange(TextBox29, 0, 1000000.0)
         Calculate()
     End Sub
 
-    Private Sub TextBox28_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox28_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox28.TextChanged
         CheckTextRange(TextBox28, 0, 1)
         Calculate()
     End Sub
 
-    Private Sub TextBox24_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox24_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox24.TextChanged
         CheckTextRange(TextBox24, 0, 10000000000.0)
         Calculate()
     End Sub
 
-    Private Sub TextBox23_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox23_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox23.TextChanged
         CheckTextRange(TextBox23, 0, 1)
         Calculate()
     End Sub
 
-    Private Sub TextBox17_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox17_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox17.TextChanged
         CheckTextRange(TextBox17, 0, 1)
         Calculate()
     End Sub
 
-    Private Sub TextBox40_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox40_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox40.TextChanged
         ' This box alone uses the extended check with extra options. Its range is the same 0..100.
         CheckTextRangeEx(TextBox40, 0, 100, "", False, False)
         Calculate()
     End Sub
 
-    Private Sub TextBox20_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox20_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox20.TextChanged
         CheckTextRange(TextBox20, 0, 100)
         Calculate()
     End Sub
 
-    Private Sub TextBox41_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox41_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox41.TextChanged
         CheckTextRange(TextBox41, 0, 100)
         Calculate()
     End Sub
 
-    Private Sub TextBox42_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox42_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox42.TextChanged
         CheckTextRange(TextBox42, 0, 10000000000.0)
         Calculate()
     End Sub
 
-    Private Sub TextBox8_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox8_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox8.TextChanged
         CheckTextRange(TextBox8, 0, 10000000000.0)
         Calculate()
     End Sub
 
-    Private Sub TextBox52_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox52_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox52.TextChanged
         CheckTextRange(TextBox52, 0, 100)
         Calculate()
     End Sub
 
-    Private Sub TextBox27_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox27_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox27.TextChanged
         CheckTextRange(TextBox27, 0, 1)
         Calculate()
     End Sub
 
-    Private Sub TextBox22_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox22_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox22.TextChanged
         CheckTextRange(TextBox22, 0, 1)
         Calculate()
     End Sub
 
-    Private Sub TextBox18_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox18_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox18.TextChanged
         CheckTextRange(TextBox18, 0, 1)
         Calculate()
     End Sub
 
-    Private Sub TextBox19_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox19_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox19.TextChanged
         CheckTextRange(TextBox19, 0, 1)
         Calculate()
     End Sub
+
+#Region "Names"
+    ' The helpers this window reaches under names of its own.
+    Private Class Common
+        Public Class PubFunc
+            Public Shared Function is_null_value(ByVal Value As Object) As Boolean
+                Return IsEmptyValue(Value)
+            End Function
+
+            Public Shared Function round_value(ByVal Value As Object, ByVal Digits As Integer) As Double
+                Return RoundValue(Value, Digits)
+            End Function
+
+            Public Shared Sub set_text_format(ByVal ctrl As Object)
+                Format_Number(ctrl)
+            End Sub
+        End Class
+    End Class
+
+    Private Class Helpers
+        Public Class CommonFunctions
+            Public Shared Function IsBlank(ByVal Value As Object) As Boolean
+                Return IsEmptyValue(Value)
+            End Function
+
+            Public Shared Function RoundValue(ByVal Value As Object, ByVal Digits As Integer) As Double
+                Return Public_Main.RoundValue(Value, Digits)
+            End Function
+        End Class
+    End Class
+
+    ' 名义年利率：每年 n 期复利时与实际年利率 rate 相当的名义利率
+    Private Class finance
+        Public Shared Function nominal(ByVal rate As Object, ByVal n As Object) As Double
+            Return n * ((1 + rate) ^ (1 / n) - 1)
+        End Function
+
+        Public Class RateFunctions
+            Public Class Calculator
+                Public Shared Function nominal(ByVal rate As Object, ByVal n As Object) As Double
+                    Return finance.nominal(rate, n)
+                End Function
+            End Class
+        End Class
+    End Class
+
+    Private Class g_code
+        Public Shared Function GroupCode(ByVal id As Integer) As String
+            Return d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(id)
+        End Function
+    End Class
+
+    Private Class g_common
+        Public Shared Pub_Conn_Switch As clsDatabaseLink = DatabaseLink
+        Public Shared conn_db As ADODB.Recordset
+        Public Shared g_module_log As clsSystemLogRecord = SystemLogRecord
+    End Class
+
+    Private Class CreateSFObs
+        Public Shared Sub CreateSerialNumber(ByVal ctrl As Object, ByVal iMin As Double, ByVal iMax As Double, ByVal sValue As String, ByVal bInteger As Boolean, ByVal bEqual As Boolean)
+            afPP5F3PPY0qOlwCnf.modPublic_System.gfValidateNumber(ctrl, iMin, iMax, sValue, bInteger, bEqual)
+        End Sub
+
+        Public Shared Sub CreateSellPrice(ByVal ctrl As Object, ByVal iMin As Double, ByVal iMax As Double)
+            CheckNumberRange(ctrl, iMin, iMax)
+        End Sub
+    End Class
+
+    Private ReadOnly Property cdrs As clsSystemLogRecord
+        Get
+            Return SystemLogRecord
+        End Get
+    End Property
+
+    Private Function CheckTextRange(ByVal ctrl As Object, ByVal iMin As Double, ByVal iMax As Double) As Boolean
+        Return CheckNumberRange(ctrl, iMin, iMax)
+    End Function
+
+    Private Function CheckTextRangeEx(ByVal ctrl As Object, ByVal iMin As Double, ByVal iMax As Double, ByVal sValue As String, ByVal bInteger As Boolean, ByVal bEqual As Boolean) As Boolean
+        Return afPP5F3PPY0qOlwCnf.modPublic_System.gfValidateNumber(ctrl, iMin, iMax, sValue, bInteger, bEqual)
+    End Function
+
+    Private Function IsErrorValue(ByVal Value As Object) As Boolean
+        Return IsEmptyValue(Value) OrElse IsError(Value)
+    End Function
+
+    Private Sub OptimizeExcelMem(ByVal frm As Form)
+        If ModPublic.AutoReleaseMemory = True Then
+            GC.Collect()
+        End If
+    End Sub
+
+    ' 比较的计算：本程序的代码没有留下它的公式 (各个输入框只检查范围)
+    Private Sub Calculate()
+    End Sub
+
+    Private Sub GetInfoForAutomatic()
+    End Sub
+
+    Private Sub InitCommCtr()
+    End Sub
+
+    Private Sub RefreshCommCtr()
+    End Sub
+
+    Private Sub LoadModuleData()
+    End Sub
+
+    Private Sub CreateCFJudgement()
+    End Sub
+
+    Private Sub RefreshQueryA()
+    End Sub
+
+    Private Sub RefreshQueryB()
+    End Sub
+
+    ' 另一种算法的各项结果：其公式不在本程序的代码中
+    Private Function compute_a_avg_rent(ByVal ParamArray Values() As Object) As Object
+        Return ""
+    End Function
+
+    Private Function compute_a_earn_cost_profit(ByVal ParamArray Values() As Object) As Object
+        Return ""
+    End Function
+
+    Private Function compute_b_first_pay(ByVal ParamArray Values() As Object) As Object
+        Return ""
+    End Function
+
+    Private Function compute_b_month_loss(ByVal ParamArray Values() As Object) As Object
+        Return ""
+    End Function
+
+    Private Function compute_b_loan_amount(ByVal ParamArray Values() As Object) As Object
+        Return ""
+    End Function
+
+    Private Function compute_b_house_cost(ByVal ParamArray Values() As Object) As Object
+        Return ""
+    End Function
+
+    Private Function compute_b_total_cost(ByVal ParamArray Values() As Object) As Object
+        Return ""
+    End Function
+
+    Private Function compute_b_month_pay(ByVal ParamArray Values() As Object) As Object
+        Return ""
+    End Function
+
+    Private Function compute_b_total_interest(ByVal ParamArray Values() As Object) As Object
+        Return ""
+    End Function
+
+    Private Function compute_b_sell_profit(ByVal ParamArray Values() As Object) As Object
+        Return ""
+    End Function
+
+    Private Function compute_b_serve_fee(ByVal ParamArray Values() As Object) As Object
+        Return ""
+    End Function
+
+    Private Function compute_b_month_total(ByVal ParamArray Values() As Object) As Object
+        Return ""
+    End Function
+
+    Private Function compute_c_interest(ByVal ParamArray Values() As Object) As Object
+        Return ""
+    End Function
+
+    Private Function compute_c_total(ByVal ParamArray Values() As Object) As Object
+        Return ""
+    End Function
+
+    Private Function compute_c_year_amount(ByVal ParamArray Values() As Object) As Object
+        Return ""
+    End Function
+
+    Private Function compute_c_profit(ByVal ParamArray Values() As Object) As Object
+        Return ""
+    End Function
+
+    Private Function compute_c_cost(ByVal ParamArray Values() As Object) As Object
+        Return ""
+    End Function
+
+    Private Function compute_c_net(ByVal ParamArray Values() As Object) As Object
+        Return ""
+    End Function
+
+    Private Function compute_c_balance(ByVal ParamArray Values() As Object) As Object
+        Return ""
+    End Function
+
+    Private Function compute_c_compare(ByVal ParamArray Values() As Object) As Object
+        Return ""
+    End Function
+
+#End Region
 
 End Class

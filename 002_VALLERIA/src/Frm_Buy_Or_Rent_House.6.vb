@@ -62,7 +62,7 @@ Partial Public Class Frm_Buy_Or_Rent_House
         GetInfoForAutomatic()
     End Sub
 
-    Private Sub btn_save_Click(ByVal d As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_save_Click(ByVal d As System.Object, ByVal e As System.EventArgs) Handles CmdSave.Click
         Dim strArrayDate1 As Object(,)
         Dim str As Object
         Dim iRowIndex As Integer

@@ -56,10 +56,10 @@ Public Class Frm_Data_Tip
             ' The opener must set Open_Tip_Parent_From_Name before the form is shown. Any other
             ' value loads nothing and leaves the view unchanged.
             Select Case strParentFormName
-                Case "ZhiShu_Genshui"
+                Case "Frm_Payout_Mgr"
                     Call Data_Zhishu_Genshui_Load(ExportPublic, whereClause)
 
-                Case "Frm_Zhishu_Yingshui"
+                Case "Frm_Income_Mgr"
                     Call Data_Zhishu_Yingshui_Load(ExportPublic, whereClause)
 
             End Select
@@ -79,19 +79,19 @@ Public Class Frm_Data_Tip
             Exit Sub
         End If
 
-        strBreak = ""
-        strDivider = ""
-        strCondition = "" & whereClause & "" & Format_Value(CStr(dateStart), "") & ""
-        strSQL = ""
-        strSQL = strSQL & ""
+        strBreak = vbCrLf
+        strDivider = "------------------------------"
+        strCondition = " where " & whereClause & "Payout_Date >= '" & Format_Value(CStr(dateStart), "yyyy-MM-dd") & "'"
+        strSQL = "select Payout_Date, Project, Amt * Amount as Total_Amt"
+        strSQL = strSQL & " from M_Payout"
         strSQL = strSQL & "" & strCondition
-        strSQL = strSQL & ""
+        strSQL = strSQL & " order by Payout_Date"
         Rs = Db.QueryExt(CStr(strSQL))
         strResult = strBreak & "" & strBreak & strBreak & strDivider & strBreak
         ' Each record adds two field lines, then a divider line.
         Do While Not Rs.EOF
-            strResult = strResult & "" & Rs.Fields("").Value & strBreak
-            strResult = strResult & "" & Rs.Fields("").Value & "" & strBreak & strDivider & strBreak
+            strResult = strResult & "" & Rs.Fields("Payout_Date").Value & strBreak
+            strResult = strResult & "" & Rs.Fields("Project").Value & "" & Rs.Fields("Total_Amt").Value & strBreak & strDivider & strBreak
             Rs.MoveNext()
         Loop
         ' Replaces the whole text, so records from an earlier period never remain.
@@ -110,18 +110,18 @@ Public Class Frm_Data_Tip
             Exit Sub
         End If
 
-        strBreak = ""
-        strDivider = ""
-        strCondition = "" & whereClause & "" & Format_Value(CStr(dateStart), "") & ""
-        strSQL = ""
-        strSQL = strSQL & ""
+        strBreak = vbCrLf
+        strDivider = "------------------------------"
+        strCondition = " where " & whereClause & "Income_Date >= '" & Format_Value(CStr(dateStart), "yyyy-MM-dd") & "'"
+        strSQL = "select Income_Date, Project, Amt * Amount as Total_Amt"
+        strSQL = strSQL & " from M_Income"
         strSQL = strSQL & "" & strCondition
-        strSQL = strSQL & ""
+        strSQL = strSQL & " order by Income_Date"
         Rs = Db.QueryExt(CStr(strSQL))
         strResult = strBreak & "" & strBreak & strBreak & strDivider & strBreak
         Do While Not Rs.EOF
-            strResult = strResult & "" & Rs.Fields("").Value & strBreak
-            strResult = strResult & "" & Rs.Fields("").Value & "" & strBreak & strDivider & strBreak
+            strResult = strResult & "" & Rs.Fields("Income_Date").Value & strBreak
+            strResult = strResult & "" & Rs.Fields("Project").Value & "" & Rs.Fields("Total_Amt").Value & strBreak & strDivider & strBreak
             Rs.MoveNext()
         Loop
         rtbDataView.Text = CStr(strResult)

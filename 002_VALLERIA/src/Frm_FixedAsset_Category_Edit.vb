@@ -325,4 +325,64 @@ Public Class Frm_FixedAsset_Category_Edit
     Call gf_LostFocus_Numeric(txtCategoryId, 0, 100, "", True, False)
   End Sub
 
+#Region "        Names"
+  ' The table and columns of the categories (GlobalDefinitions.TableFixedCategory and
+  ' FieldsFixedCategory), and the helpers this form reaches under names of its own.
+  Private Const gc_fn_FixedAsset_Category As String = TableFixedCategory
+  Private Const gc_field_CategoryId As String = "Category_Id"
+  Private Const gc_field_CategoryName As String = "Category_Name"
+  Private Const gc_field_salvageRate As String = "Salvage_Rate"
+  Private Const gc_field_UsePeriod As String = "Use_Period"
+  Private Const gc_field_Remark As String = "Remark"
+  Private Const gc_field_Is_Enabled As String = "Enable_Flag"
+  Private Const gc_field_Creator As String = "Creator"
+  Private Const gc_field_Create_Date As String = "Create_Date"
+  Private Const gc_field_ModificationPerson As String = "Modifier"
+  Private Const gc_field_Modification_date As String = "Modify_Date"
+  ' GetInfo ends each field with this mark.
+  Private Const gc_separate As String = "|"
+
+  Private ReadOnly Property gl_user_right_obj As clsFixedCategory
+    Get
+      Return FixedCategory
+    End Get
+  End Property
+
+  Private ReadOnly Property gl_log_obj As clsSystemLogRecord
+    Get
+      Return SystemLogRecord
+    End Get
+  End Property
+
+  Private ReadOnly Property gl_CurUsrID As String
+    Get
+      Return LoginName
+    End Get
+  End Property
+
+  Private Function gf_Is_Empty(ByVal Value As Object) As Boolean
+    Return IsEmptyValue(Value)
+  End Function
+
+  Private Function gf_Get_Text(ByVal ctrl As Object) As String
+    Return Get_Control_Value(ctrl)
+  End Function
+
+  Private Function gf_Format_DateTime(ByVal Value As Object) As String
+    Return Format_Date_Time(Value)
+  End Function
+
+  Private Function gf_LostFocus_Numeric(ByVal ctrl As Object, ByVal iMin As Double, ByVal iMax As Double, ByVal sValue As String, ByVal bInteger As Boolean, ByVal bEqual As Boolean) As Boolean
+    Return afPP5F3PPY0qOlwCnf.modPublic_System.gfValidateNumber(ctrl, iMin, iMax, sValue, bInteger, bEqual)
+  End Function
+
+  Private Function gf_Check_Input(ByVal ctrl As Object, ByVal iR As Integer) As Boolean
+    Return afPP5F3PPY0qOlwCnf.modPublic_System.gfValidateInteger(ctrl, iR)
+  End Function
+
+  Private Sub gf_Child_Form_Position_free(ByVal frm As Form)
+    psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.DVwxIrWlgtT(frm)
+  End Sub
+#End Region
+
 End Class

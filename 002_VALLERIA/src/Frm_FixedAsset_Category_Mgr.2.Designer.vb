@@ -71,6 +71,26 @@ Partial Public Class Frm_FixedAsset_Category_Mgr
         Me.dgvList = New System.Windows.Forms.DataGridView
         Me.RichTextBox1 = New System.Windows.Forms.RichTextBox
         Me.FolderBrowserDialog1 = New System.Windows.Forms.FolderBrowserDialog
+        Me.toolStripSeparator101 = New System.Windows.Forms.ToolStripSeparator()
+        Me.tsb_Refresh = New System.Windows.Forms.ToolStripButton()
+        Me.TSB_EXL = New System.Windows.Forms.ToolStripButton()
+        Me.toolStripSeparator102 = New System.Windows.Forms.ToolStripSeparator()
+        Me.cmdFirstRow = New System.Windows.Forms.ToolStripButton()
+        Me.cmdUpper = New System.Windows.Forms.ToolStripButton()
+        Me.cmdLower = New System.Windows.Forms.ToolStripButton()
+        Me.cmdLastRow = New System.Windows.Forms.ToolStripButton()
+        Me.toolStripSeparator103 = New System.Windows.Forms.ToolStripSeparator()
+        Me.cmdPrintPreview = New System.Windows.Forms.ToolStripButton()
+        Me.cmdPageSetup = New System.Windows.Forms.ToolStripButton()
+        Me.TSB_Close = New System.Windows.Forms.ToolStripButton()
+        Me.LabelCategoryId = New System.Windows.Forms.Label()
+        Me.txt_CategoryId = New System.Windows.Forms.TextBox()
+        Me.LabelIsValid = New System.Windows.Forms.Label()
+        Me.cbo_IsValid = New System.Windows.Forms.ComboBox()
+        Me.LabelFindField = New System.Windows.Forms.Label()
+        Me.FindField_Cmb = New System.Windows.Forms.ComboBox()
+        Me.CmdQuery = New System.Windows.Forms.Button()
+        Me.CmdClear = New System.Windows.Forms.Button()
         Me.toolStripMenu.SuspendLayout()
         Me.EpfFileCrt.SuspendLayout()
         Me.SplitContainer1.Panel1.SuspendLayout()
@@ -257,6 +277,14 @@ Partial Public Class Frm_FixedAsset_Category_Mgr
         Me.SplitContainer2.Panel2.Controls.Add(Me.Label1)
         Me.SplitContainer2.Panel2.Controls.Add(Me.Label5)
         Me.SplitContainer2.Panel2.Controls.Add(Me.txb_Remark)
+        Me.SplitContainer2.Panel2.Controls.Add(Me.LabelCategoryId)
+        Me.SplitContainer2.Panel2.Controls.Add(Me.txt_CategoryId)
+        Me.SplitContainer2.Panel2.Controls.Add(Me.LabelIsValid)
+        Me.SplitContainer2.Panel2.Controls.Add(Me.cbo_IsValid)
+        Me.SplitContainer2.Panel2.Controls.Add(Me.LabelFindField)
+        Me.SplitContainer2.Panel2.Controls.Add(Me.FindField_Cmb)
+        Me.SplitContainer2.Panel2.Controls.Add(Me.CmdQuery)
+        Me.SplitContainer2.Panel2.Controls.Add(Me.CmdClear)
         Me.SplitContainer2.Size = New System.Drawing.Size(956, 95)
         Me.SplitContainer2.SplitterDistance = 25
         Me.SplitContainer2.TabIndex = 0
@@ -269,6 +297,7 @@ Partial Public Class Frm_FixedAsset_Category_Mgr
         Me.toolStrip2.RenderMode = System.Windows.Forms.ToolStripRenderMode.System
         Me.toolStrip2.Size = New System.Drawing.Size(956, 25)
         Me.toolStrip2.TabIndex = 19
+        Me.toolStrip2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.toolStripSeparator101, Me.tsb_Refresh, Me.TSB_EXL, Me.toolStripSeparator102, Me.cmdFirstRow, Me.cmdUpper, Me.cmdLower, Me.cmdLastRow, Me.toolStripSeparator103, Me.cmdPrintPreview, Me.cmdPageSetup, Me.TSB_Close})
         Me.toolStrip2.Text = "toolStrip2"
         '
         'btn_File_Delete
@@ -423,6 +452,141 @@ Partial Public Class Frm_FixedAsset_Category_Mgr
         Me.btn_File_Edit.Name = "btn_File_Edit"
         Me.btn_File_Edit.Size = New System.Drawing.Size(52, 22)
         Me.btn_File_Edit.Text = "编辑"
+        '
+        'toolStripSeparator101
+        '
+        Me.toolStripSeparator101.Name = "toolStripSeparator101"
+        Me.toolStripSeparator101.Size = New System.Drawing.Size(6, 25)
+        '
+        'tsb_Refresh
+        '
+        Me.tsb_Refresh.Name = "tsb_Refresh"
+        Me.tsb_Refresh.Text = "刷新"
+        Me.tsb_Refresh.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        '
+        'TSB_EXL
+        '
+        Me.TSB_EXL.Name = "TSB_EXL"
+        Me.TSB_EXL.Text = "导出"
+        Me.TSB_EXL.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        '
+        'toolStripSeparator102
+        '
+        Me.toolStripSeparator102.Name = "toolStripSeparator102"
+        Me.toolStripSeparator102.Size = New System.Drawing.Size(6, 25)
+        '
+        'cmdFirstRow
+        '
+        Me.cmdFirstRow.Name = "cmdFirstRow"
+        Me.cmdFirstRow.Text = "首条"
+        Me.cmdFirstRow.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        '
+        'cmdUpper
+        '
+        Me.cmdUpper.Name = "cmdUpper"
+        Me.cmdUpper.Text = "上一条"
+        Me.cmdUpper.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        '
+        'cmdLower
+        '
+        Me.cmdLower.Name = "cmdLower"
+        Me.cmdLower.Text = "下一条"
+        Me.cmdLower.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        '
+        'cmdLastRow
+        '
+        Me.cmdLastRow.Name = "cmdLastRow"
+        Me.cmdLastRow.Text = "末条"
+        Me.cmdLastRow.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        '
+        'toolStripSeparator103
+        '
+        Me.toolStripSeparator103.Name = "toolStripSeparator103"
+        Me.toolStripSeparator103.Size = New System.Drawing.Size(6, 25)
+        '
+        'cmdPrintPreview
+        '
+        Me.cmdPrintPreview.Name = "cmdPrintPreview"
+        Me.cmdPrintPreview.Text = "打印预览"
+        Me.cmdPrintPreview.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        '
+        'cmdPageSetup
+        '
+        Me.cmdPageSetup.Name = "cmdPageSetup"
+        Me.cmdPageSetup.Text = "页面设置"
+        Me.cmdPageSetup.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        '
+        'TSB_Close
+        '
+        Me.TSB_Close.Name = "TSB_Close"
+        Me.TSB_Close.Text = "关闭"
+        Me.TSB_Close.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        '
+        'LabelCategoryId
+        '
+        Me.LabelCategoryId.Location = New System.Drawing.Point(10, 48)
+        Me.LabelCategoryId.Name = "LabelCategoryId"
+        Me.LabelCategoryId.Size = New System.Drawing.Size(68, 17)
+        Me.LabelCategoryId.TabIndex = 72
+        Me.LabelCategoryId.Text = "分类编号:"
+        Me.LabelCategoryId.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'txt_CategoryId
+        '
+        Me.txt_CategoryId.Location = New System.Drawing.Point(79, 45)
+        Me.txt_CategoryId.Name = "txt_CategoryId"
+        Me.txt_CategoryId.Size = New System.Drawing.Size(107, 21)
+        Me.txt_CategoryId.TabIndex = 73
+        '
+        'LabelIsValid
+        '
+        Me.LabelIsValid.Location = New System.Drawing.Point(198, 48)
+        Me.LabelIsValid.Name = "LabelIsValid"
+        Me.LabelIsValid.Size = New System.Drawing.Size(68, 17)
+        Me.LabelIsValid.TabIndex = 74
+        Me.LabelIsValid.Text = "是否可用:"
+        Me.LabelIsValid.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'cbo_IsValid
+        '
+        Me.cbo_IsValid.Location = New System.Drawing.Point(266, 45)
+        Me.cbo_IsValid.Name = "cbo_IsValid"
+        Me.cbo_IsValid.Size = New System.Drawing.Size(58, 20)
+        Me.cbo_IsValid.TabIndex = 75
+        '
+        'LabelFindField
+        '
+        Me.LabelFindField.Location = New System.Drawing.Point(328, 48)
+        Me.LabelFindField.Name = "LabelFindField"
+        Me.LabelFindField.Size = New System.Drawing.Size(68, 17)
+        Me.LabelFindField.TabIndex = 76
+        Me.LabelFindField.Text = "查询字段:"
+        Me.LabelFindField.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'FindField_Cmb
+        '
+        Me.FindField_Cmb.Location = New System.Drawing.Point(397, 45)
+        Me.FindField_Cmb.Name = "FindField_Cmb"
+        Me.FindField_Cmb.Size = New System.Drawing.Size(166, 20)
+        Me.FindField_Cmb.TabIndex = 77
+        '
+        'CmdQuery
+        '
+        Me.CmdQuery.Location = New System.Drawing.Point(607, 44)
+        Me.CmdQuery.Name = "CmdQuery"
+        Me.CmdQuery.Size = New System.Drawing.Size(64, 24)
+        Me.CmdQuery.TabIndex = 78
+        Me.CmdQuery.Text = "查询"
+        Me.CmdQuery.UseVisualStyleBackColor = True
+        '
+        'CmdClear
+        '
+        Me.CmdClear.Location = New System.Drawing.Point(689, 44)
+        Me.CmdClear.Name = "CmdClear"
+        Me.CmdClear.Size = New System.Drawing.Size(64, 24)
+        Me.CmdClear.TabIndex = 79
+        Me.CmdClear.Text = "清空"
+        Me.CmdClear.UseVisualStyleBackColor = True
         '
         'Label2
         '
@@ -648,4 +812,22 @@ Partial Public Class Frm_FixedAsset_Category_Mgr
     Friend WithEvents RichTextBox1 As System.Windows.Forms.RichTextBox
     Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
 
+    Friend WithEvents toolStripSeparator101 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsb_Refresh As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSB_EXL As System.Windows.Forms.ToolStripButton
+    Friend WithEvents toolStripSeparator102 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmdFirstRow As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmdUpper As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmdLower As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmdLastRow As System.Windows.Forms.ToolStripButton
+    Friend WithEvents toolStripSeparator103 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmdPrintPreview As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmdPageSetup As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSB_Close As System.Windows.Forms.ToolStripButton
+    Friend WithEvents LabelCategoryId As System.Windows.Forms.Label
+    Friend WithEvents txt_CategoryId As System.Windows.Forms.TextBox
+    Friend WithEvents LabelIsValid As System.Windows.Forms.Label
+    Friend WithEvents cbo_IsValid As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelFindField As System.Windows.Forms.Label
+    Friend WithEvents FindField_Cmb As System.Windows.Forms.ComboBox
 End Class

@@ -8,13 +8,13 @@ Partial Public Class Frm_FixedAsset_Category_Mgr
 		With Me
 			.txt_CategoryId.Text = ""
 			.cbo_IsValid.Text = ""
-			.txt_CategoryName.Text = ""
-			.rtxt_DataText.Visible = False
+			.txb_Category.Text = ""
+			.RichTextBox1.Visible = False
 			.dgv_Data.Visible = True
 			tsb_Refresh.Enabled = True
-			tsb_Modify.Enabled = False
-			tsb_Delete.Enabled = False
-			tsb_Print.Enabled = False
+			btn_File_Edit.Enabled = False
+			btn_File_Delete.Enabled = False
+			btn_File_Print.Enabled = False
 		End With
 		
 		Call GetDataFromDb()
@@ -26,10 +26,10 @@ Partial Public Class Frm_FixedAsset_Category_Mgr
 		Dim i, j, k As Integer
 		
 		Try
-			SqlStr = ADO_Get_SQLCMD_String_From_SQLStatements("") & Get_Category_Where_Str()
+			SqlStr = ADO_Get_SQLCMD_String_From_SQLStatements("FixedCategoryQuery") & Get_Category_Where_Str()
 			
 			g_Rs = g_Db.QueryExt(SqlStr)
-			g_Rs.Sort = ""
+			g_Rs.Sort = "Category_Id"
 			
 			dgv_Data.RowCount = g_Rs.RecordCount
 			dgv_Data.ColumnCount = g_Rs.Fields.Count
@@ -55,7 +55,7 @@ Partial Public Class Frm_FixedAsset_Category_Mgr
 			g_Rs = Nothing
 			g_Db.DbDisconnect()
 			
-			g_GridSetting.DataGridViewFormatSetting(dgv_Data, "", False, -1, "")
+			g_GridSetting.DataGridViewFormatSetting(dgv_Data, "FixedCategory", False, -1, "")
 			
 			Set_Grid_Columns_Style()
 			
@@ -82,43 +82,43 @@ Partial Public Class Frm_FixedAsset_Category_Mgr
 		
 		CategoryId = Get_Ctl_Value(txt_CategoryId)
 		IsValid = cbo_IsValid.Text
-		CategoryName = Get_Ctl_Value(txt_CategoryName)
+		CategoryName = Get_Ctl_Value(txb_Category)
 		
 		WhereStr = ""
 		
 		If Not IsNullOrEmptyValue(CategoryId) Then
-			WhereStr = WhereStr & (Get_Like_Str("", CStr(CategoryId)) & "")
+			WhereStr = WhereStr & (Get_Like_Str("Category_Id", CStr(CategoryId)) & " and ")
 		End If
 		
 		If Not IsNullOrEmptyValue(IsValid) Then
-			If IsValid = "" Then
+			If IsValid = "可用" Then
 				bIsValid = True
 			Else
 				bIsValid = False
 			End If
-			WhereStr = WhereStr & ("" & bIsValid & "")
+			WhereStr = WhereStr & ("Enable_Flag=" & bIsValid & " and ")
 		End If
 		
 		If Not IsNullOrEmptyValue(CategoryName) Then
-			WhereStr = WhereStr & (Get_Like_Str("", CStr(CategoryName)) & "")
+			WhereStr = WhereStr & (Get_Like_Str("Category_Name", CStr(CategoryName)) & " and ")
 		End If
 		
 		If Not IsNullOrEmptyValue(WhereStr) Then
 			WhereStr = Strings.Left(CStr(WhereStr), Len(WhereStr) - 5)
-			WhereStr = "" & WhereStr
+			WhereStr = " where " & WhereStr
 		End If
 		
 		Get_Category_Where_Str = CStr(WhereStr)
 	End Function
 	
-	Private Sub CMD_Clear_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub CMD_Clear_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdClear.Click
 		Clear_Query_Cond()
 	End Sub
 	
 	Private Sub Clear_Query_Cond()
 		With Me
 			.cbo_IsValid.Text = ""
-			.txt_CategoryName.Text = ""
+			.txb_Category.Text = ""
 			.txt_CategoryId.Text = ""
 		End With
 	End Sub
@@ -148,7 +148,7 @@ Partial Public Class Frm_FixedAsset_Category_Mgr
 				Exit Sub
 			End If
 			
-			If Not g_UserRight.User_Cmd_Operation_Allowed(tsb_Add.Name, Me.Name) Then
+			If Not g_UserRight.User_Cmd_Operation_Allowed(btn_File_New.Name, Me.Name) Then
 				MsgBox("", MsgBoxStyle.Exclamation, "")
 				Exit Sub
 			End If
@@ -170,11 +170,11 @@ Partial Public Class Frm_FixedAsset_Category_Mgr
 		End Try
 	End Sub
 	
-	Private Sub tsb_ViewTable_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub tsb_ViewTable_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ToolStripMenuItem1.Click, RBtn_List.Click
 		DataViewTable()
 	End Sub
 	
-	Private Sub tsb_ViewText_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub tsb_ViewText_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ToolStripMenuItem2.Click
 		DataViewText()
 	End Sub
 

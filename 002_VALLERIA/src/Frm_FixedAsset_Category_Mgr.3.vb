@@ -59,7 +59,7 @@ Step_5:
 Step_6:
             ' This runs only after the Yes answer, and only when no related data was found at
             ' Step_1.
-            tb.Delete("FIXED_CATEGORY", "CATEGORY_ID", PrimaryKey)
+            tb.Delete(TableFixedCategory, KeyFixedCategory, PrimaryKey)
 Step_7:
             ReDim s_warning(4)
             s_warning(0) = "固定资产分类名称是  "
@@ -90,7 +90,7 @@ Step_8:
 
     End Sub
 
-    Private Sub NilLiquidCategory_Mgr_Close_2(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub NilLiquidCategory_Mgr_Close_2(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Dim auth_name As Boolean
 
 Step_1:
@@ -112,7 +112,7 @@ Step_3:
     End Sub
 
     '模态窗体打开新建窗体
-    Private Sub Cmd_New_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cmd_New_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_File_New.Click, 新增工序分类ToolStripMenuItem.Click
         Open_Add_Form(Me, True)
     End Sub
 
@@ -121,7 +121,7 @@ Step_3:
         Open_Add_Form_NonModal()
     End Sub
 
-    Private Sub Cmd_Del_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cmd_Del_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_File_Delete.Click, btn_Del.Click
         Dim auth_name As Boolean
 
 Step_1:
@@ -139,7 +139,7 @@ Step_1:
 Step_2:
         ' Permission is looked up by the button name and form name, so renaming cmdDel or the form
         ' changes which right is checked.
-        auth_name = User_Right.User_Cmd_Operation_Allowed(cmdDel.Name, Me.Name)
+        auth_name = User_Right.User_Cmd_Operation_Allowed(btn_File_Delete.Name, Me.Name)
 
         If auth_name = False Then
             MsgBox("当前用户没有此操作的权限！", MsgBoxStyle.Exclamation, "权限")
@@ -153,7 +153,7 @@ Step_3:
         Call DeleteRecord()
     End Sub
 
-    Private Sub Cmd_Refresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cmd_Refresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsb_Refresh.Click, CmdQuery.Click
         ' A refresh always returns to grid view before reloading.
         Call DataViewTable()
 
@@ -179,7 +179,7 @@ Step_1:
 Step_2:
         WebBrowser_DailyData.Visible = False
 Step_3:
-        cmdPrint.Enabled = False
+        btn_File_Print.Enabled = False
         cmdPrintPreview.Enabled = False
         cmdPageSetup.Enabled = False
 Step_4:
@@ -200,7 +200,7 @@ Step_2:
         WebBrowser_DailyData.Visible = True
 
 Step_3:
-        cmdPrint.Enabled = True
+        btn_File_Print.Enabled = True
         cmdPrintPreview.Enabled = True
         cmdPageSetup.Enabled = True
 
@@ -303,7 +303,7 @@ Step_5:
         gr = Nothing
     End Sub
 
-    Private Sub cmdUpper_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdUpper_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdUpper.Click
         Dim gr As DataGridView
 
         Dim CurrentSelected As Integer
@@ -330,7 +330,7 @@ Step_5:
         gr = Nothing
     End Sub
 
-    Private Sub cmdlower_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdlower_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLower.Click
         Dim gr As DataGridView
 
         Dim CurrentSelected As Integer
@@ -360,11 +360,11 @@ Step_8:
         gr = Nothing
     End Sub
 
-    Private Sub cmdFirstRow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdFirstRow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFirstRow.Click
         Call SetSelection()
     End Sub
 
-    Private Sub cmdLastRow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdLastRow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLastRow.Click
         Dim gr As DataGridView
 
         gr = dgDailyMgr
@@ -385,15 +385,15 @@ Step_8:
         gr = Nothing
     End Sub
 
-    Private Sub cmd_print_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmd_print_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_File_Print.Click
         rT_print.PrintRTBTextore(Me.WebBrowser_DailyData)
     End Sub
 
-    Private Sub cmd_printPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmd_printPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrintPreview.Click
         rT_print.PrintPreviewRTBText(Me.WebBrowser_DailyData)
     End Sub
 
-    Private Sub cmd_pageSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmd_pageSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPageSetup.Click
         rT_print.PageSetupRTBText(Me.WebBrowser_DailyData)
     End Sub
 

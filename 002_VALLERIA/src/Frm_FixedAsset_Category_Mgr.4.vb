@@ -9,7 +9,7 @@ Partial Public Class Frm_FixedAsset_Category_Mgr
     ''' Export runs two gates in order: the licence check first, which also shows licence details,
     ''' then the per-user right. Either failure exits before the progress form is set up.
     ''' </summary>
-    Private Sub TSB_Out_Click(ByVal d As System.Object, ByVal e As System.EventArgs)
+    Private Sub TSB_Out_Click(ByVal d As System.Object, ByVal e As System.EventArgs) Handles TSB_EXL.Click
         Dim isForbidExportExcel As Boolean
         isForbidExportExcel = Not Facility_Chk()
         If isForbidExportExcel Then
@@ -32,19 +32,19 @@ Partial Public Class Frm_FixedAsset_Category_Mgr
         OpenForm(Frm_ProcessBar)
     End Sub
 
-    Private Sub TSB_Close_Click(ByVal d As System.Object, ByVal e As System.EventArgs)
+    Private Sub TSB_Close_Click(ByVal d As System.Object, ByVal e As System.EventArgs) Handles TSB_Close.Click
         Me.Close()
     End Sub
 
-    Private Sub TSB_Add_Click(ByVal d As System.Object, ByVal e As System.EventArgs)
+    Private Sub TSB_Add_Click(ByVal d As System.Object, ByVal e As System.EventArgs) Handles btm_Add.Click
         AddData()
     End Sub
 
-    Private Sub Frm_DeviceStocktake_info_FormClosing(ByVal d As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Frm_DeviceStocktake_info_FormClosing(ByVal d As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         F_Form_Close()
     End Sub
 
-    Private Sub Frm_DeviceStocktake_info_Load(ByVal d As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_DeviceStocktake_info_Load(ByVal d As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         DataViewTable()
         GetDataFromDb()
     End Sub
@@ -54,7 +54,7 @@ Partial Public Class Frm_FixedAsset_Category_Mgr
     ''' Any exception here skips all later steps, including the scroll settings, and only shows a
     ''' message.
     ''' </summary>
-    Private Sub Frm_DeviceStocktake_info_Shown(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub Frm_DeviceStocktake_info_Shown(ByVal d As Object, ByVal e As System.EventArgs) Handles Me.Shown
         Try
             Icon = Frm_Main.Icon
             ' Shown fires once per opening, so one log entry is written each time the form opens.
@@ -63,11 +63,11 @@ Partial Public Class Frm_FixedAsset_Category_Mgr
             Call AutoSC()
             Module1.Rst(Me)
             AutoScroll = True
-            With SC_ALL
+            With SplitContainer1
                 .Panel1.AutoScroll = True
                 .Panel2.AutoScroll = True
             End With
-            With dgphSc
+            With SplitContainer2
                 .Panel1.AutoScroll = True
                 .Panel2.AutoScroll = True
             End With
@@ -80,23 +80,23 @@ Partial Public Class Frm_FixedAsset_Category_Mgr
         Call RefreshData()
     End Sub
 
-    Private Sub CopyText_Click(ByVal d As System.Object, ByVal e As System.EventArgs)
+    Private Sub CopyText_Click(ByVal d As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem3.Click
         HandleObj.Copy()
     End Sub
 
-    Private Sub SelectAll_Click(ByVal d As System.Object, ByVal e As System.EventArgs)
+    Private Sub SelectAll_Click(ByVal d As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem4.Click
         HandleObj.SelectAll()
     End Sub
 
-    Private Sub UndoText_Click(ByVal d As System.Object, ByVal e As System.EventArgs)
+    Private Sub UndoText_Click(ByVal d As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem5.Click
         ContextMenuTextBox_Undo(HandleObj)
     End Sub
 
-    Private Sub CutText_Click(ByVal d As System.Object, ByVal e As System.EventArgs)
+    Private Sub CutText_Click(ByVal d As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem6.Click
         ContextMenuTextBox_Cut(HandleObj)
     End Sub
 
-    Private Sub PasteText_Click(ByVal d As System.Object, ByVal e As System.EventArgs)
+    Private Sub PasteText_Click(ByVal d As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem7.Click
         ContextMenuTextBox_Paste(HandleObj)
     End Sub
 

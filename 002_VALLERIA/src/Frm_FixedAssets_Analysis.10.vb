@@ -2,7 +2,7 @@ Imports System.Windows.Forms.DataVisualization.Charting
 Partial Public Class Frm_FixedAssets_Analysis
     Inherits System.Windows.Forms.Form
 #Region "其他方法"
-    Private Sub ToolTipEventHandler(ByVal d As Object, ByVal e As ToolTipEventArgs)
+    Private Sub ToolTipEventHandler(ByVal d As Object, ByVal e As ToolTipEventArgs) Handles DataPivotChart.GetToolTipText
         ' Element types not listed here, such as data points, leave e.Text unchanged, so any text
         ' set earlier still shows.
         Select Case e.HitTestResult.ChartElementType

@@ -52,7 +52,7 @@ Partial Public Class Frm_FixedAssets_Analysis
         End If
         Try
             Dg_Obj = dgAnalysis
-            sSql = Get_Sql("") & Get_Condition()
+            sSql = Get_Sql("FixedAssetsAnalysis") & Get_Condition()
             Rs = DbCon.QueryExt(CStr(sSql))
             iRec_Max = Rs.RecordCount - 1
             ' An empty result gives an upper bound of -1 and no rows. This relies on
@@ -131,7 +131,7 @@ Partial Public Class Frm_FixedAssets_Analysis
                 ' starts at the marker. The condition is spliced in between them. If InStr
                 ' finds nothing it returns 0, Left is given -1 and throws, and the Catch below
                 ' reports it.
-                sSql_Head = Strings.Left(CStr(sSql), InStr(CStr(sSql), "") - 1)
+                sSql_Head = Strings.Left(CStr(sSql), InStr(CStr(sSql), " Group By") - 1)
                 ' The tail length is the total length minus the head length, so head & tail
                 ' rebuilds the original text exactly.
                 sSql_Tail = "" & Strings.Right(CStr(sSql), Len(sSql) - Len(sSql_Head))
@@ -172,7 +172,7 @@ Partial Public Class Frm_FixedAssets_Analysis
                 ' Column 18 is not a query column, so kind 5 takes its groups from a fixed
                 ' list rather than a grouping query. Here cell 1 is a total of column 11, not
                 ' a value from the query.
-                sGroup_Arr = Split("", "")
+                sGroup_Arr = Split("|已超过报废年限！|已进入报废期限！", "|")
                 iRec_Max = UBound(sGroup_Arr)
                 ReDim box_Val(iRec_Max, 4)
                 For i = 0 To iRec_Max
@@ -232,20 +232,20 @@ Partial Public Class Frm_FixedAssets_Analysis
             End With
             Select Case Group_Kind
                 Case 1
-                    Col_Title(0) = ""
+                    Col_Title(0) = "资产类别"
                 Case 2
-                    Col_Title(0) = ""
+                    Col_Title(0) = "使用人"
                 Case 3
-                    Col_Title(0) = ""
+                    Col_Title(0) = "增加方式"
                 Case 4
-                    Col_Title(0) = ""
+                    Col_Title(0) = "减少方式"
                 Case 5
-                    Col_Title(0) = ""
+                    Col_Title(0) = "资产状态"
             End Select
-            Col_Title(1) = ""
-            Col_Title(2) = ""
-            Col_Title(3) = ""
-            Col_Title(4) = ""
+            Col_Title(1) = "原值"
+            Col_Title(2) = "残值"
+            Col_Title(3) = "累计折旧"
+            Col_Title(4) = "净值"
             With dgAnalysis
                 .RowCount = UBound(yArr, 1) + 1
                 .ColumnCount = UBound(yArr, 2) + 1
@@ -288,7 +288,7 @@ Partial Public Class Frm_FixedAssets_Analysis
             End With
             lblCondition.Text = Get_Condition_Text()
             With Dg_Setting
-                .DataGridViewFormatSetting(Dg_Obj, "", False, -1, "")
+                .DataGridViewFormatSetting(Dg_Obj, "FixedAssetsAnalysis", False, -1, "")
                 .Set_Display_Column_Width(Dg_Obj, 0, 110)
                 For i = 1 To dgAnalysis.ColumnCount - 1
                     .DataGridViewColFormat(Dg_Obj, "", i, -1)

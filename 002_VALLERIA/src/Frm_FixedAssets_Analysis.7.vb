@@ -1,7 +1,7 @@
 Partial Public Class Frm_FixedAssets_Analysis
     Inherits System.Windows.Forms.Form
 
-    Private Sub txtSearchMonth_limit1_Validating(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtSearchMonth_limit1_Validating(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSearchMonth_limit1.Validating, txtSearchMonth_limit2.Validating
         Dim m_money As String, m_money2 As String, My_DateF As Date, My_DateS As Date
         Dim m_month11 As Object, m_month22 As Object, m_year22 As Object, m_year11 As Object
         Dim Isthe_empty As Boolean, Is_numeric As Boolean, m_Day_span As Integer = 0
@@ -128,7 +128,7 @@ Partial Public Class Frm_FixedAssets_Analysis
         End With
     End Sub
 
-    Private Sub btnLoad_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnLoad_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdViewDetail.Click
         Try
             basemodule.FormatInput(Me)
             Dim The_response As Boolean = basemodule.HasInvalidInput(Me)
@@ -188,7 +188,7 @@ Partial Public Class Frm_FixedAssets_Analysis
                 .vsgResult.Visible = True
                 .btnDelete.Enabled = False
                 .btnHistory.Enabled = False '隐藏历史查询按钮
-                .btnAdd.Enabled = False
+                .DataToolAdd_Add.Enabled = False
                 ' The search reads the values set above, so it must run after them.
                 Call .GetDataFromDb()
             End With
@@ -204,7 +204,7 @@ Partial Public Class Frm_FixedAssets_Analysis
     End Sub
 
 
-    Private Sub Frm_FixedAssets_Analysis_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Frm_FixedAssets_Analysis_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             Me.Icon = Frm_Main.Icon
 
@@ -235,43 +235,43 @@ Partial Public Class Frm_FixedAssets_Analysis
         End Try
     End Sub
 
-    Private Sub Popup_copy_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Me.dgvResult.Copy()
+    Private Sub Popup_copy_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 复制ToolStripMenuItem.Click
+        Clipboard.SetDataObject(Me.dgvResult.GetClipboardContent())
     End Sub
 
-    Private Sub Popup_selectALL_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Popup_selectALL_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
         Me.dgvResult.SelectAll()
 
     End Sub
 
-    Private Sub Popup_FirstRecord_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Popup_FirstRecord_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem3.Click
         GridModule.SelectFirstRecord(Me.dgvResult)
     End Sub
 
-    Private Sub Popup_lastRecord_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Popup_lastRecord_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem4.Click
         GridModule.SelectLastRecord(Me.dgvResult)
     End Sub
 
-    Private Sub Popup_precious_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Popup_precious_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem5.Click
         GridModule.SelectPrevRecord(Me.dgvResult)
     End Sub
 
-    Private Sub dataSearch_table_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dataSearch_table_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ContextTableView.Click
         Call Me.DataViewTable()
     End Sub
 
 
 
-    Private Sub dataSearch_txt_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dataSearch_txt_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ContextTextView.Click
         Call Me.DataViewText()
     End Sub
 
 
-    Private Sub CloseForm_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CloseForm_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdClose.Click
         Me.Close()
     End Sub
 
-    Private Sub BtnExport_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub BtnExport_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdExport.Click
         Dim dlgPrint As Frm_ProcessBar
         ' This is the default instance of Frm_ProcessBar. Its output and grid are assigned before
         ' it is run.
@@ -283,7 +283,7 @@ Partial Public Class Frm_FixedAssets_Analysis
         dlgPrint = Nothing
     End Sub
 
-    Private Sub btnInital_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnInital_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdAnalysis.Click
         Me.initForm()
     End Sub
 

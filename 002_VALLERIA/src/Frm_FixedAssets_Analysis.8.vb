@@ -7,10 +7,10 @@ Imports System.Windows.Forms.DataVisualization.Charting
 Partial Public Class Frm_FixedAssets_Analysis
     Inherits System.Windows.Forms.Form
 
-    Private Sub Frm_FixedAssets_Analysis_Shown(d As Object, e As EventArgs)
+    Private Sub Frm_FixedAssets_Analysis_Shown(d As Object, e As EventArgs) Handles Me.Shown
         Get_Datetime.Focus()
     End Sub
-    Private Sub Frm_FixedAssets_Analysis_FormClosed(d As Object, e As FormClosedEventArgs)
+    Private Sub Frm_FixedAssets_Analysis_FormClosed(d As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         ' Logs every close, before the refresh decision.
         SaveLog.Insert(SaveLog.Get_module_name(Me.Name), "折旧分析")
         If Not NeedRefresh Then Return
@@ -21,7 +21,7 @@ Partial Public Class Frm_FixedAssets_Analysis
     ''' Toggles the highlight in one series. Clicking an unmarked point marks it. Clicking the
     ''' marked point clears it, so at most one point per series carries "Selected".
     ''' </summary>
-    Private Sub SelectChart(d As Object, e As MouseEventArgs)
+    Private Sub SelectChart(d As Object, e As MouseEventArgs) Handles DataPivotChart.MouseClick
         Dim result As DataVisualization.Charting.HitTestResult = BarChart.HitTest(e.X, e.Y)
         ' Highlighting only works while this box is checked. Otherwise clicks are ignored.
         If Not D_Asset_fal_check.Checked Then Return

@@ -15,7 +15,7 @@ Partial Public Class Frm_FixedAssets_Analysis
 
 #Region "Crosshair 十字線"
 
-    Private Sub Chart_Analysis_MouseMove(d As Object, e As MouseEventArgs)   '滑鼠移動 => 標示資料點
+    Private Sub Chart_Analysis_MouseMove(d As Object, e As MouseEventArgs)   '滑鼠移動 => 標示資料點 Handles DataPivotChart.MouseMove
 
         Dim pt As DataPoint
         Dim element As Object
@@ -117,7 +117,7 @@ Partial Public Class Frm_FixedAssets_Analysis
 
     End Sub
 
-    Private Sub Chart_Analysis_CursorPositionChanged(d As Object, e As EventArgs)   'If Crosshair 核取方塊 是未勾選 Then
+    Private Sub Chart_Analysis_CursorPositionChanged(d As Object, e As EventArgs)   'If Crosshair 核取方塊 是未勾選 Then Handles DataPivotChart.CursorPositionChanged
 
         ' Cursor and keyboard handling run only when crosshair mode is off.
         If chk_Crosshair.Checked Then Exit Sub
@@ -132,7 +132,7 @@ Partial Public Class Frm_FixedAssets_Analysis
 
     End Sub
 
-    Private Sub Chart_Analysis_KeyDown(d As Object, e As KeyEventArgs)   '鍵盤操作
+    Private Sub Chart_Analysis_KeyDown(d As Object, e As KeyEventArgs)   '鍵盤操作 Handles DataPivotChart.KeyDown
 
         Dim selEnd As Double
         Dim selStart As Double

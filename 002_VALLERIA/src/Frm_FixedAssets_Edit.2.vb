@@ -16,6 +16,8 @@ Partial Public Class Frm_FixedAssets_Edit
 
         Set(ByVal Value As String)
             _FixedId = Value
+            sAssetID = Value
+            H6rdd5eGf9D = Value
         End Set
 
     End Property
@@ -38,6 +40,7 @@ Partial Public Class Frm_FixedAssets_Edit
         End Get
         Set(ByVal Value As String)
             _DepriciateWay = Value
+            GkYddku4OmI = Value
         End Set
     End Property
 
@@ -136,6 +139,477 @@ Partial Public Class Frm_FixedAssets_Edit
         clsIOOpreationT.pubComBoxAddItem(Me.cmoFixedCategory, "CategoryName", True, False, classId, True)
     End Sub
 
+#End Region
+
+
+    ' 打开窗体时按 FixedId 显示资产或清空以新增
+    Private Sub Frm_FixedAssets_Edit_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        InitializeFormState()
+    End Sub
+
+#Region "Names"
+    ' The fields of this window (Frm_FixedAssets_Edit.vb) under the names its pieces use.
+    Private ReadOnly Property KXNMpXaYddl As DateTimePicker
+        Get
+            Return dtpFixedAcquiredDate
+        End Get
+    End Property
+
+    Private ReadOnly Property DvdMftPJ5M6 As TextBox
+        Get
+            Return txtAmt
+        End Get
+    End Property
+
+    Private ReadOnly Property ItOMg0ukQnh As ComboBox
+        Get
+            Return txtFixedCategory
+        End Get
+    End Property
+
+    Private ReadOnly Property q6BMpmtCGoj As ComboBox
+        Get
+            Return txtFixedAcquireWay
+        End Get
+    End Property
+
+    Private ReadOnly Property TACMgoWQFiX As TextBox
+        Get
+            Return txtFixedName
+        End Get
+    End Property
+
+    Private ReadOnly Property DUBMpODMVO3 As ComboBox
+        Get
+            Return txtFixedPeople
+        End Get
+    End Property
+
+    Private ReadOnly Property MWQMpGro5Og As TextBox
+        Get
+            Return txtFixedPlace
+        End Get
+    End Property
+
+    Private ReadOnly Property Rv1MpENLfGm As ComboBox
+        Get
+            Return txtFixedScrapWay
+        End Get
+    End Property
+
+    Private ReadOnly Property i5bMpiaPx2J As TextBox
+        Get
+            Return txtFixedTypeModel
+        End Get
+    End Property
+
+    Private ReadOnly Property PUoMLVd2QUV As TextBox
+        Get
+            Return txtRemark
+        End Get
+    End Property
+
+    Private ReadOnly Property gDJMpDx1hKX As CheckBox
+        Get
+            Return cbIncludeScrap
+        End Get
+    End Property
+
+    Private ReadOnly Property TeVMpQhK6bI As DateTimePicker
+        Get
+            Return dtpFixedScrapDate
+        End Get
+    End Property
+
+    Private ReadOnly Property gU1ML3S919Q As TextBox
+        Get
+            Return txtFilePath
+        End Get
+    End Property
+
+    Private ReadOnly Property AyHMLXBC5md As TabControl
+        Get
+            Return TabMain
+        End Get
+    End Property
+
+    Private ReadOnly Property TabControl1 As TabControl
+        Get
+            Return TabMain
+        End Get
+    End Property
+
+    Private ReadOnly Property dtp_Asset_Income_Date As DateTimePicker
+        Get
+            Return dtpFixedAcquiredDate
+        End Get
+    End Property
+
+    Private ReadOnly Property cmb_Assets_Category As ComboBox
+        Get
+            Return txtFixedCategory
+        End Get
+    End Property
+
+    Private ReadOnly Property chk_ContinueAdd As CheckBox
+        Get
+            Return cbVoucherContinueAdd
+        End Get
+    End Property
+
+    Private ReadOnly Property btn_Edit As Button
+        Get
+            Return cmdDelete
+        End Get
+    End Property
+
+    Private ReadOnly Property btn_Clear As Button
+        Get
+            Return CmdReset
+        End Get
+    End Property
+
+    Private ReadOnly Property btn_Reset As Button
+        Get
+            Return CmdReset
+        End Get
+    End Property
+
+    Private ReadOnly Property btn_Add As Button
+        Get
+            Return CmdSaveContinue
+        End Get
+    End Property
+
+    Private ReadOnly Property btn_SaveAndNew As Button
+        Get
+            Return CmdSaveContinue
+        End Get
+    End Property
+
+    Private ReadOnly Property btn_Save As Button
+        Get
+            Return CmdSaveClose
+        End Get
+    End Property
+
+    Private ReadOnly Property dtp_Asset_Buy_Date As DateTimePicker
+        Get
+            Return dtpFixedScrapDate
+        End Get
+    End Property
+
+    Private ReadOnly Property chk_Asset_Buy_Date As CheckBox
+        Get
+            Return cbIncludeScrap
+        End Get
+    End Property
+
+    Private ReadOnly Property txt_Asset_ID As TextBox
+        Get
+            Return txtAmt
+        End Get
+    End Property
+
+    Private ReadOnly Property txt_Asset_Amount As ComboBox
+        Get
+            Return txtFixedAcquireWay
+        End Get
+    End Property
+
+    Private ReadOnly Property txt_Asset_Type As TextBox
+        Get
+            Return txtFixedName
+        End Get
+    End Property
+
+    Private ReadOnly Property txt_Asset_Keeper As ComboBox
+        Get
+            Return txtFixedPeople
+        End Get
+    End Property
+
+    Private ReadOnly Property txt_Asset_Check As TextBox
+        Get
+            Return txtFixedPlace
+        End Get
+    End Property
+
+    Private ReadOnly Property txt_Asset_Property As ComboBox
+        Get
+            Return txtFixedScrapWay
+        End Get
+    End Property
+
+    Private ReadOnly Property txt_LiFuCompany As TextBox
+        Get
+            Return txtFixedTypeModel
+        End Get
+    End Property
+
+    Private ReadOnly Property txt_Asset_Factory As TextBox
+        Get
+            Return txtRemark
+        End Get
+    End Property
+
+    Private ReadOnly Property txt_Asset_Sale As TextBox
+        Get
+            Return txtCreator
+        End Get
+    End Property
+
+    Private ReadOnly Property txt_Asset_Note As TextBox
+        Get
+            Return txtCreateDate
+        End Get
+    End Property
+
+    Private ReadOnly Property cmb_Voucher As TextBox
+        Get
+            Return txtModifier
+        End Get
+    End Property
+
+    Private ReadOnly Property txt_Asset_Name As TextBox
+        Get
+            Return txtModifyDate
+        End Get
+    End Property
+
+    Private ReadOnly Property txt_Asset_HeTonggong As TextBox
+        Get
+            Return txtFilePath
+        End Get
+    End Property
+
+    Private ReadOnly Property pic_Photo As PictureBox
+        Get
+            Return picVoucher
+        End Get
+    End Property
+
+    Private ReadOnly Property TxtFixed_Assets_Name As TextBox
+        Get
+            Return txtFixedName
+        End Get
+    End Property
+
+    Private ReadOnly Property txtFixed_Assets_Type As ComboBox
+        Get
+            Return txtFixedCategory
+        End Get
+    End Property
+
+    Private ReadOnly Property mskAcq_Date As DateTimePicker
+        Get
+            Return dtpFixedAcquiredDate
+        End Get
+    End Property
+
+    Private ReadOnly Property txtAsset_Value As TextBox
+        Get
+            Return txtAmt
+        End Get
+    End Property
+
+    Private ReadOnly Property txtAccumulated_Depreciation As TextBox
+        Get
+            Return txtAccumulateDepreciation
+        End Get
+    End Property
+
+    Private ReadOnly Property txtValue As TextBox
+        Get
+            Return txtBookValue
+        End Get
+    End Property
+
+    Private ReadOnly Property txt_Deadline As TextBox
+        Get
+            Return txtDepreciationEndDate
+        End Get
+    End Property
+
+    Private ReadOnly Property txtSituation As TextBox
+        Get
+            Return txtFixedSituation
+        End Get
+    End Property
+
+    Private ReadOnly Property txtPercent As TextBox
+        Get
+            Return txtSalvageRate
+        End Get
+    End Property
+
+    Private ReadOnly Property txtMonth_depreciation As TextBox
+        Get
+            Return txtUsedMonth
+        End Get
+    End Property
+
+    Private ReadOnly Property TxtLife As TextBox
+        Get
+            Return txtUsePeriod
+        End Get
+    End Property
+
+    Private ReadOnly Property txt_refVoucherFilePath As TextBox
+        Get
+            Return txtFilePath
+        End Get
+    End Property
+
+    Private ReadOnly Property pic_Voucher_Image As PictureBox
+        Get
+            Return picVoucher
+        End Get
+    End Property
+
+    Private ReadOnly Property btnDeleteVoucherImg As Button
+        Get
+            Return cmdDelete
+        End Get
+    End Property
+
+    Private ReadOnly Property ckbxNoBgCover As CheckBox
+        Get
+            Return cbVoucherContinueAdd
+        End Get
+    End Property
+
+    Private ReadOnly Property dtpFixedStartTime As DateTimePicker
+        Get
+            Return dtpFixedAcquiredDate
+        End Get
+    End Property
+
+    Private ReadOnly Property dtpExploit As DateTimePicker
+        Get
+            Return dtpFixedScrapDate
+        End Get
+    End Property
+
+    Private ReadOnly Property txtName As TextBox
+        Get
+            Return txtFixedName
+        End Get
+    End Property
+
+    Private ReadOnly Property cmoFamily As ComboBox
+        Get
+            Return txtFixedPeople
+        End Get
+    End Property
+
+    Private ReadOnly Property txtModel As TextBox
+        Get
+            Return txtFixedTypeModel
+        End Get
+    End Property
+
+    Private ReadOnly Property cmoFixedCategory As ComboBox
+        Get
+            Return txtFixedCategory
+        End Get
+    End Property
+
+    Private ReadOnly Property txtMes As TextBox
+        Get
+            Return txtRemark
+        End Get
+    End Property
+
+    Private ReadOnly Property txtClearedResidualRate As TextBox
+        Get
+            Return txtSalvageRate
+        End Get
+    End Property
+
+    Private ReadOnly Property txtClearedRestNum As TextBox
+        Get
+            Return txtSalvageValue
+        End Get
+    End Property
+
+    Private ReadOnly Property txtFixedPurchasePrice As TextBox
+        Get
+            Return txtAmt
+        End Get
+    End Property
+
+    ' The shared objects under the names of this window.
+    Private ReadOnly Property gSQL As clsFixedAssetsInfo
+        Get
+            Return FixedAssetsInfo
+        End Get
+    End Property
+
+    Private ReadOnly Property gCategory As clsFixedCategory
+        Get
+            Return FixedCategory
+        End Get
+    End Property
+
+    ' 下拉框的内容 (M_Sql_Table 中的查询)
+    Private Class clsIOOpreationT
+        ' 本程序的资产没有受控的类别
+        Public Shared Function ClassControlOrType(ByVal FixedId As Object) As Boolean
+            Return False
+        End Function
+
+        Public Shared Sub pubComBoxAddItem(ByVal ctrl As Object, ByVal SqlName As String, ByVal h As Boolean, ByVal m As Boolean, ByVal Filter As String, ByVal AddBlank As Boolean)
+            ModPublic.Fill_Control(ctrl, GetSqlText(SqlName), h, m, Filter, AddBlank)
+        End Sub
+    End Class
+
+    Private Sub FillCombos()
+        LoadComboBoxData()
+    End Sub
+
+    ' 类别、成员窗口关闭后刷新下拉框
+    Public Sub LoadData()
+        UpdateComboItem()
+    End Sub
+
+    Private Function GetFullPath(ByVal RelativePath As Object) As String
+        Return CStr(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.qR9xHMZQWao(RelativePath))
+    End Function
+
+    Private Sub Clear_Data()
+        ClearAllControls()
+    End Sub
+
+    Private Sub Closing_child()
+        Me.Close()
+    End Sub
+
+    Private Function Can_Return_To_Parent() As Boolean
+        Return My_Parent_Form IsNot Nothing
+    End Function
+
+    Private Sub jqfzlbc00V()
+        ReInit_UI()
+    End Sub
+    Private Sub pubClearVoucherContent()
+        txtFilePath.Text = ""
+        picVoucher.ImageLocation = ""
+        voucherRelativePath = ""
+    End Sub
+
+    Private Sub pubCombBoxAddItem()
+        LoadComboBoxData()
+    End Sub
+
+    ' 折旧、账面价值等按类别和金额重新计算
+    Private Sub UpdateDepreciation()
+        update_asset_formula()
+    End Sub
+
+    Private Sub UpdateButtons()
+        Manual_Input()
+    End Sub
 #End Region
 
 End Class

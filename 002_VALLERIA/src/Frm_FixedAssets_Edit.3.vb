@@ -74,13 +74,13 @@ Partial Public Class Frm_FixedAssets_Edit
         Try
             ' Existence is checked first so a deleted asset gives a warning rather than an
             ' indexing error on the split fields.
-            If Not gSQL.In_Db("Property_FixedAssets", "ID", sAssetID) Then
+            If Not gSQL.In_Db(TableFixedAssets, KeyFixedAssets, sAssetID) Then
                 MsgBox("", MsgBoxStyle.Exclamation, "")
                 Close()
                 Return
             End If
-            sInfo = gSQL.GetInfo("", "", "", sAssetID)
-            MyRs = Split(sInfo, "")
+            sInfo = gSQL.GetInfo(TableFixedAssets, KeyFixedAssets, FieldsFixedAssets, sAssetID)
+            MyRs = Split(sInfo, "|")
             With Me
                 .dtp_Asset_Income_Date.Value = MyRs(7)
                 .txt_Asset_ID.Text = FormatDate(MyRs(8), 4)

@@ -172,18 +172,18 @@ Partial Public Class Frm_FixedAssets_Edit
 
     End Sub
 
-    Private Sub Frm_FixedAssets_Edit_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_FixedAssets_Edit_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
         cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.moix3PpjLHF.Insert(cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.moix3PpjLHF.Get_module_name(Me.Name), "關閉了資產類別編輯視窗。")
         psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.DVwxIrWlgtT(Me)
 
     End Sub
 
-    Private Sub 關閉視窗ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub 關閉視窗ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles CmdClose.Click
         Me.Close()
     End Sub
 
-    Private Sub 清空資料ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub 清空資料ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles CmdReset.Click
         Clear_Data()
     End Sub
 
@@ -239,59 +239,59 @@ Partial Public Class Frm_FixedAssets_Edit
 
     End Sub
 
-    Private Sub txtFixed_Assets_Type_TextChanged(sender As Object, e As System.EventArgs)
+    Private Sub txtFixed_Assets_Type_TextChanged(sender As Object, e As System.EventArgs) Handles txtFixedCategory.TextChanged
         update_asset_formula()
     End Sub
 
-    Private Sub mskAcq_Date_ValueChanged(sender As Object, e As System.EventArgs)
+    Private Sub mskAcq_Date_ValueChanged(sender As Object, e As System.EventArgs) Handles dtpFixedAcquiredDate.ValueChanged
         update_asset_formula()
     End Sub
 
-    Private Sub ckbxManual_Input_CheckedChanged(sender As Object, e As System.EventArgs)
+    Private Sub ckbxManual_Input_CheckedChanged(sender As Object, e As System.EventArgs) Handles ckbxManual_Input.CheckedChanged
         update_asset_formula()
         Manual_Input()
     End Sub
 
-    Private Sub txtAsset_Value_TextChanged(sender As Object, e As System.EventArgs)
+    Private Sub txtAsset_Value_TextChanged(sender As Object, e As System.EventArgs) Handles txtAmt.TextChanged
         update_asset_formula()
     End Sub
 
-    Private Sub dtpManual_Date_ValueChanged(sender As Object, e As System.EventArgs)
+    Private Sub dtpManual_Date_ValueChanged(sender As Object, e As System.EventArgs) Handles dtpManual_Date.ValueChanged
         update_asset_formula()
     End Sub
 
-    Private Sub txtAsset_Value_Leave(sender As Object, e As System.EventArgs)
+    Private Sub txtAsset_Value_Leave(sender As Object, e As System.EventArgs) Handles txtAmt.Leave
         ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.SWNxQlc8xPC(txtAsset_Value)
     End Sub
 
-    Private Sub TabControl1_SelectedIndexChanged(sender As Object, e As System.EventArgs)
+    Private Sub TabControl1_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles TabMain.SelectedIndexChanged
         ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.O9PxgmtUYuG(Me, txtAsset_Value, Me.TabControl1.Top + Me.TabControl1.SelectedTab.Top, Me.TabControl1.Left + Me.TabControl1.SelectedTab.Left)
     End Sub
 
-    Private Sub TabControl1_Click(sender As Object, e As System.EventArgs)
+    Private Sub TabControl1_Click(sender As Object, e As System.EventArgs) Handles btnNumber.Click
         ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.O9PxgmtUYuG(Me, txtAsset_Value, Me.TabControl1.Top + Me.TabControl1.SelectedTab.Top, Me.TabControl1.Left + Me.TabControl1.SelectedTab.Left)
     End Sub
 
-    Private Sub 顯示家庭成員ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub 顯示家庭成員ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles CmdFamilyAdd.Click
         Frm_Family_Member_Mgr.Open_Add_Form(Me, False)
     End Sub
 
-    Private Sub 顯示資產類別ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub 顯示資產類別ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles CmdFixedCategoryAdd.Click
         Frm_FixedAsset_Category_Mgr.Open_Add_Form(Me, False)
     End Sub
 
-    Private Sub btnDeleteVoucherImg_Click(sender As Object, e As System.EventArgs)
+    Private Sub btnDeleteVoucherImg_Click(sender As Object, e As System.EventArgs) Handles cmdDelete.Click
         ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.v9oxH3cY0g7(btnDeleteVoucherImg, txt_refVoucherFilePath, pic_Voucher_Image)
     End Sub
 
-    Private Sub pic_Voucher_Image_MouseDoubleClick(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub pic_Voucher_Image_MouseDoubleClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles picVoucher.MouseDoubleClick
         ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.f2HxH4Weyuo(Me, pic_Voucher_Image)
     End Sub
 
     ''' <summary>
     ''' 開新視窗瀏覽檔案目錄
     ''' </summary>
-    Private Sub btn_OpenBrowsingWindow_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_OpenBrowsingWindow_Click(sender As System.Object, e As System.EventArgs) Handles CmdFilePathSelected.Click
         ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.jmixHarDxOM(voucherRelativePath, "圖片檔案(*.png,*.jpg,*.bmp,*.jpeg,*.jpe,*.jfif,*.gif,*.tiff)|*.png;*.jpg;*.bmp;*.jpeg;*.jpe;*.jfif;*.gif;*.tiff", "選取圖片檔案", "", "檔案總管", H6rdd5eGf9D, txt_refVoucherFilePath, pic_Voucher_Image, Me)
     End Sub
 

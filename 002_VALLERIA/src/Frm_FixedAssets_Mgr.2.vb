@@ -15,7 +15,7 @@ Partial Public Class Frm_FixedAssets_Mgr
         Dim sLabel2 As Object = "YY:"
         Dim sLabel3 As Object = "ZZ:"
         Dim sLabel4 As Object = "WW:"
-        Dim oTable As Object = ADOCTable
+        Dim oTable As Object = DataView
         Dim DgvTmp As New clsDataGridViewSetting
 
         Dim sTmp As Object = DgvTmp.Get_return_info(oTable, 11)

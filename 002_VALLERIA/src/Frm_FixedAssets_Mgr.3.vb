@@ -31,10 +31,10 @@ Partial Public Class Frm_FixedAssets_Mgr
         Dim dgvView As DataGridView
 
         Try
-            itemData = userData_Form.Text
+            itemData = txtDepreciationWay.Text
             m_UserData = itemData
-            startDate = dtp_Start_Date.Value
-            endDate = dtp_End_Date.Value
+            startDate = dtpStartDate.Value
+            endDate = dtpEndDate.Value
             valueFrom = txt_Value_From.Text
             valueTo = txt_Value_To.Text
 
@@ -42,8 +42,8 @@ Partial Public Class Frm_FixedAssets_Mgr
             ' pass. A bad range resets the pickers to the last six months and loads nothing.
             If DateDiff(DateInterval.Day, CDate(endDate), CDate(startDate)) > 0 Then
                 MsgBox("开始日期不能晚于结束日期！", MsgBoxStyle.Exclamation, "提示")
-                dtp_Start_Date.Value = DateAdd(DateInterval.Month, -6, Today)
-                dtp_End_Date.Value = Today
+                dtpStartDate.Value = DateAdd(DateInterval.Month, -6, Today)
+                dtpEndDate.Value = Today
                 Exit Sub
             End If
 
@@ -203,7 +203,7 @@ Partial Public Class Frm_FixedAssets_Mgr
 
             Update_All_Assets()
 
-            Form_Description_Situation.Text = CStr(Get_Situation_Description())
+            LabelReturnInfo.Text = CStr(Get_Situation_Description())
         Catch ex As Exception
             MsgBox("GetDataFromDb  " & ex.Message, MsgBoxStyle.Exclamation, "数据库查询出错！" & vbNewLine)
         End Try

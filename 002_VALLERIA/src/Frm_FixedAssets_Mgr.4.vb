@@ -12,14 +12,14 @@ Partial Public Class Frm_FixedAssets_Mgr
         Dim SearchKey As String, FixedNamePart As String, XingHaoPart As String, BoughtCodePart As String, BrandPart As String
         Dim DateSelected As Object, InoutTypeValue As Object, DepartmentValue As Object, ProviderPart As Object, SelectTypeText As Object
         Dim DateDistance As Integer      '相隔天数
-        FromDate = CStr(dateStartPicker.Value)
-        EndDate = CStr(dateEndPicker.Value)
+        FromDate = CStr(dtpStartDate.Value)
+        EndDate = CStr(dtpEndDate.Value)
         SearchKey = txtSearchKey.Text
         FixedNamePart = txtFixedName_Part.Text
         XingHaoPart = GetControlValue(txtXingHaoPart)
         BoughtCodePart = txtBoughtCodePart.Text
         BrandPart = GetControlValue(txtBrand_Part)
-        DateSelected = DateTimePicker1.Checked
+        DateSelected = cbDateInclude.Checked
         InoutTypeValue = GetControlValue(txtInoutType)
         DepartmentValue = GetControlValue(txtDepartmentName)
         ProviderPart = txtProvider_Part.Text
@@ -87,9 +87,9 @@ Partial Public Class Frm_FixedAssets_Mgr
     Sub ClearContentSelected()
         With Me
             ' Resets to the last six months, but the range stays off until the box is checked.
-            .dateStartPicker.Value = DateAdd(DateInterval.Month, -6, Today())
-            .dateEndPicker.Value = Today()
-            .DateTimePicker1.Checked = False
+            .dtpStartDate.Value = DateAdd(DateInterval.Month, -6, Today())
+            .dtpEndDate.Value = Today()
+            .cbDateInclude.Checked = False
             .txtSearchKey.Text = ""
             .txtFixedName_Part.Text = ""
             .txtXingHaoPart.Text = ""
@@ -145,7 +145,7 @@ Partial Public Class Frm_FixedAssets_Mgr
                 MsgBox("软件尚未注册，无法增加记录！", MsgBoxStyle.Exclamation, "提示！")
                 Exit Sub
             End If
-            Inserting = Not User_Cmd_Operation_Allowed(btnAdd.Name, Me.Name)
+            Inserting = Not User_Cmd_Operation_Allowed(DataToolAdd_Add.Name, Me.Name)
             If Inserting Then
                 MsgBox("对不起！您无增加、删除、修改此项信息的权限！", MsgBoxStyle.Exclamation, "提示！")
                 Exit Sub

@@ -35,12 +35,12 @@ Partial Public Class Frm_FixedAssets_Mgr
                 Brief = Round_Value(Brief, 4)
 
                 Assets = m_FixedAssetsInfo
-                Return1 = Assets.GetInfo("", "", "", CStr(Item_ID))
+                Return1 = Assets.GetInfo(TableFixedAssets, KeyFixedAssets, FieldsFixedAssets, CStr(Item_ID))
                 ' When GetInfo returns something, only the first element of its split is passed on
                 ' to the permission check. Otherwise the raw value is passed.
                 bol_Flag = Not Is_Null_Or_Empty(Return1)
                 If bol_Flag Then
-                    Asset_List = Split(CStr(Return1), "")
+                    Asset_List = Split(CStr(Return1), "|")
                     Return1 = Asset_List(0)
                 End If
 
@@ -62,7 +62,7 @@ Partial Public Class Frm_FixedAssets_Mgr
                 ' call goes to the Catch below, and nothing here reverses work the first call
                 ' already did.
                 Delete_Related("", "", "", CStr(Item_ID), 16)
-                Assets.Delete("Item_ID", "Class_Name", CStr(Item_ID))
+                Assets.Delete(TableFixedAssets, KeyFixedAssets, CStr(Item_ID))
 
                 TaskInfo = "" & Item_ID & "" & Item_Name & ""
                 TaskInfo &= "" & Class_ID & "" & Class_Name & "" & Date_Buy & "" & Orgnazation_ID & ""
@@ -180,7 +180,7 @@ Partial Public Class Frm_FixedAssets_Mgr
         End With
     End Sub
 
-    Private Sub Frm_FixedAssets_Mgr_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
+    Private Sub Frm_FixedAssets_Mgr_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
         Dim bSuccess As Boolean
 
         ' The close is logged on every close. The connection refresh happens only when
@@ -201,23 +201,23 @@ Partial Public Class Frm_FixedAssets_Mgr
         initForm()
     End Sub
 
-    Private Sub btn_Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdClear.Click, CmdReset.Click
         ClearContentSelected()
     End Sub
 
-    Private Sub btnTableView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnTableView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolViewWay_Table.Click, ContextTableView.Click
         DataViewTable()
     End Sub
 
-    Private Sub btnTextView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnTextView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolViewWay_Text.Click, ContextTextView.Click
         DataViewText()
     End Sub
 
-    Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolAdd_Add.Click
         Open_Add_Form(Me)
     End Sub
 
-    Private Sub btnModify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnModify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolMidify.Click, DataView.CellDoubleClick
         ModifyRecord()
     End Sub
 End Class

@@ -2,7 +2,7 @@ Partial Public Class Frm_FixedAssets_Mgr
     Inherits System.Windows.Forms.Form
 
     '删除记录
-    Private Sub DeleteRecord_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub DeleteRecord_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DataToolDelete.Click
         ' The permission check runs only after this check passes. On failure a message is shown,
         ' NO1xHnRY19v is called and nothing is deleted.
         If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.VJYxHKkUQio() Then
@@ -23,7 +23,7 @@ Partial Public Class Frm_FixedAssets_Mgr
     End Sub
 
     '刷新记录
-    Private Sub Refresh_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Refresh_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DataToolRefresh.Click, CmdQuery.Click
         ' Return to table view before reloading, so refreshed data is always seen in the table.
         DataViewTable() '显示表格
         GetDataFromDb()
@@ -44,7 +44,7 @@ Partial Public Class Frm_FixedAssets_Mgr
     End Sub
 
     '上移
-    Private Sub MoveUp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub MoveUp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DataToolPreview.Click
         Dim vsgrid As System.Windows.Forms.DataGridView
         Dim vCurRow As Integer
         Dim boolFlag As Boolean
@@ -67,7 +67,7 @@ Partial Public Class Frm_FixedAssets_Mgr
     End Sub
 
     '下移
-    Private Sub MoveDown_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub MoveDown_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DataToolNext.Click
         Dim vCurRow As Integer
         Dim vsgrid As System.Windows.Forms.DataGridView
         Dim boolFlag As Boolean
@@ -89,7 +89,7 @@ Partial Public Class Frm_FixedAssets_Mgr
     End Sub
 
     '移到最后
-    Private Sub MoveLast_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub MoveLast_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DataToolLast.Click
         Dim DataGridView1 As System.Windows.Forms.DataGridView
         Dim boolFlag As Boolean
 
@@ -107,20 +107,20 @@ Partial Public Class Frm_FixedAssets_Mgr
         DataGridView1 = Nothing
     End Sub
 
-    Private Sub Cut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Cut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DataToolMagnify.Click
         psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.AwcxH8bQXcB(B2lMjXYt1U6())
     End Sub
 
-    Private Sub Paste_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Paste_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DataToolShrink.Click
         psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.LNWxHldUnsF(B2lMjXYt1U6())
     End Sub
 
-    Private Sub Font_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Font_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DataToolRecover.Click
         psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.vHBxHU3bKdE(B2lMjXYt1U6())
     End Sub
 
     '导出
-    Private Sub Export_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Export_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DataToolOutData.Click
         ' Same guard order as delete: this check, then the permission check, then the export.
         If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.VJYxHKkUQio() Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(471942), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(471998))
@@ -145,7 +145,7 @@ Partial Public Class Frm_FixedAssets_Mgr
     End Sub
 
     '关闭
-    Private Sub CloseForm_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub CloseForm_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DataToolCloseForm.Click
         Me.Close()
     End Sub
 
@@ -154,7 +154,7 @@ Partial Public Class Frm_FixedAssets_Mgr
     End Sub
 
     '窗体加载
-    Private Sub Frm_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Frm_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Load
         ' If any load step throws, the rest are skipped and a message with ex.Message is shown.
         ' The form still opens.
         Try
@@ -198,23 +198,23 @@ Partial Public Class Frm_FixedAssets_Mgr
         End Try
     End Sub
 
-    Private Sub Copy2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Copy2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ToolStripMenuCopy.Click
         B2lMjXYt1U6().Copy()
     End Sub
 
-    Private Sub SelectAll2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub SelectAll2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ToolStripMenuSelectAll.Click
         B2lMjXYt1U6().SelectAll()
     End Sub
 
-    Private Sub Cut2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Cut2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ToolStripMenuMagnify.Click
         psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.AwcxH8bQXcB(B2lMjXYt1U6())
     End Sub
 
-    Private Sub Paste2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Paste2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ToolStripMenuShrink.Click
         psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.LNWxHldUnsF(B2lMjXYt1U6())
     End Sub
 
-    Private Sub Font2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Font2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ToolStripMenuRecovery.Click
         psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.vHBxHU3bKdE(B2lMjXYt1U6())
     End Sub
 
@@ -227,7 +227,7 @@ Partial Public Class Frm_FixedAssets_Mgr
     End Sub
 
     '窗体关闭执行
-    Private Sub Frm_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Frm_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         vyYddG04sKM()
     End Sub
 

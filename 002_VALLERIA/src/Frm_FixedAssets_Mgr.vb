@@ -10,9 +10,9 @@ Partial Public Class Frm_FixedAssets_Mgr
         With Me
             ' DateAdd cuts the day to the end of a shorter month, so the window is six calendar
             ' months, not a fixed number of days.
-            .DateS_Start.Value = DateAdd(DateInterval.Month, -6, Today) '选购期间
-            .DateS_End.Value = Today
-            .ChkSelect.Checked = True
+            .dtpStartDate.Value = DateAdd(DateInterval.Month, -6, Today) '选购期间
+            .dtpEndDate.Value = Today
+            .cbDateInclude.Checked = True
             .txtSpec.Text = ""
             .txtUserDepart.Text = ""
             .txtRemark.Text = ""
@@ -99,7 +99,7 @@ Partial Public Class Frm_FixedAssets_Mgr
                 Exit Sub
             End If
 
-            If ModGlobal.gClsPublic.User_Cmd_Operation_Allowed(DataToolModify.Name, Me.Name) = False Then
+            If ModGlobal.gClsPublic.User_Cmd_Operation_Allowed(DataToolMidify.Name, Me.Name) = False Then
                 MsgBox("该用户无查询本模块权限：", MsgBoxStyle.Exclamation, gSOFT_VARIABLE.gPro_Name)
                 Exit Sub
             End If
@@ -134,7 +134,7 @@ Partial Public Class Frm_FixedAssets_Mgr
                 Exit Sub
             End If
 
-            Str_Info = FixAssetsInfo.GetInfo(gSOFT_VARIABLE.gAssetTableName, gSOFT_VARIABLE.gAssetCode, "", JPCode)
+            Str_Info = FixAssetsInfo.GetInfo(gSOFT_VARIABLE.gAssetTableName, gSOFT_VARIABLE.gAssetCode, FieldsFixedAssets, JPCode)
             Str_Tmp = Split(Str_Info, "|")
 
             ' Needs at least six pipe-separated fields from GetInfo; with fewer, the index raises
@@ -156,5 +156,287 @@ Partial Public Class Frm_FixedAssets_Mgr
     End Sub
 
 
+
+#Region "Names"
+    ' The grid, the text view and the navigation buttons (DataView, rtbDataView, DataTool*) under
+    ' the names the pieces of this form use.
+    Private ReadOnly Property DataGridView1 As DataGridView
+        Get
+            Return DataView
+        End Get
+    End Property
+
+    Private ReadOnly Property DataGrid_Info As DataGridView
+        Get
+            Return DataView
+        End Get
+    End Property
+
+    Private ReadOnly Property RichTextBox_Brief As RichTextBox
+        Get
+            Return rtbDataView
+        End Get
+    End Property
+
+    Private ReadOnly Property txt_Value_From As TextBox
+        Get
+            Return txtStartAmt
+        End Get
+    End Property
+
+    Private ReadOnly Property txt_Value_To As TextBox
+        Get
+            Return txtEndAmt
+        End Get
+    End Property
+
+    Private ReadOnly Property btnFirst As ToolStripButton
+        Get
+            Return DataToolFirst
+        End Get
+    End Property
+
+    Private ReadOnly Property btnUp As ToolStripButton
+        Get
+            Return DataToolPreview
+        End Get
+    End Property
+
+    Private ReadOnly Property btnDown As ToolStripButton
+        Get
+            Return DataToolNext
+        End Get
+    End Property
+
+    Private ReadOnly Property btnLast As ToolStripButton
+        Get
+            Return DataToolLast
+        End Get
+    End Property
+
+    Private Function tR2Mjd7AQvd() As DataGridView
+        Return DataView
+    End Function
+
+    Private Function B2lMjXYt1U6() As RichTextBox
+        Return rtbDataView
+    End Function
+
+    Private Function kReMhnT8T4H() As RichTextBox
+        Return rtbDataView
+    End Function
+
+    Private Function mI2MhGAM2O2() As ToolStripButton
+        Return DataToolDelete
+    End Function
+
+    Private Function wj2MhIBH9FW() As ToolStripButton
+        Return DataToolOutData
+    End Function
+
+    Private Function lXuMb0y88Dd() As SplitContainer
+        Return SplitMainArea
+    End Function
+
+    Private Function dPsMh3hmPbl() As SplitContainer
+        Return SplitTitle
+    End Function
+
+    Private Function EkXMjimoCbK() As SplitContainer
+        Return SplitContainer1
+    End Function
+
+    ' The shared objects under the names of this form.
+    Private ReadOnly Property gFixedAssetsInfo As clsFixedAssetsInfo
+        Get
+            Return FixedAssetsInfo
+        End Get
+    End Property
+
+    Private ReadOnly Property m_FixedAssetsInfo As clsFixedAssetsInfo
+        Get
+            Return FixedAssetsInfo
+        End Get
+    End Property
+
+    Private ReadOnly Property m_Mdb As clsFamilyMember
+        Get
+            Return FamilyMember
+        End Get
+    End Property
+
+    Private ReadOnly Property g_clsConnection As clsDatabaseLink
+        Get
+            Return DatabaseLink
+        End Get
+    End Property
+
+    Private ReadOnly Property g_clsDailyInfo As clsDataGridViewSetting
+        Get
+            Return DataGridViewSetting
+        End Get
+    End Property
+
+    Private ReadOnly Property g_clsFunc As clsSystemLogRecord
+        Get
+            Return SystemLogRecord
+        End Get
+    End Property
+
+    ' Set to refresh the connection when the window closes.
+    Private g_bRefreshOnClose As Boolean
+
+    ' The table, key and columns of the fixed assets (GlobalDefinitions.TableFixedAssets ...).
+    Private Class gSOFT_VARIABLE
+        Public Const gAssetTableName As String = TableFixedAssets
+        Public Const gAssetCode As String = KeyFixedAssets
+        Public Const gAssetDOB As String = "Fixed_Acquire_Date"
+        Public Const gAssetSpec As String = "Fixed_Type_Model"
+        Public Const gPro_Name As String = "持家系统提示"
+    End Class
+
+    ' 登录、注册
+    Private Function Check_System_Ready() As Boolean
+        Return Is_System_Ready()
+    End Function
+
+    Private Sub Init_System_State()
+        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.ShowLoginForm()
+    End Sub
+
+    Private Function Product_Is_Registration() As Boolean
+        Return Is_Registered()
+    End Function
+
+    ' 查询条件
+    Private Function Get_Filter_Condition() As String
+        Return Frm_Fixed_Selection()
+    End Function
+
+    Private Function BuildLikeCondition(ByVal FieldName As String, ByVal Value As Object) As String
+        Return "(" & FieldName & " like '%" & Replace(CStr(Value), "'", "''") & "%')"
+    End Function
+
+    ' Keeps the query the grid shows; False: the rows already read stay as they are.
+    Private Sub FillDataGridView(ByVal grid As DataGridView, ByVal sql As String, ByVal reload As Boolean)
+        grid.Tag = sql
+        If reload Then GetDataFromDb()
+    End Sub
+
+    Private Sub Update_All_Assets()
+        SelectFirstRow()
+    End Sub
+
+    Private Function Get_Situation_Description() As Object
+        Return ""
+    End Function
+
+    Public Sub ModifyRecord()
+        Modify_Item()
+    End Sub
+
+    ' Removes the rows of a table that belong to the record; no table, nothing to remove.
+    Private Sub Delete_Related(ByVal TableName As String, ByVal FieldIdName As String, ByVal FieldName As String, ByVal Id As String, ByVal ModuleNo As Integer)
+        If IsEmptyValue(TableName) Then Exit Sub
+        DatabaseLink.Delete(TableName, FieldIdName, Id)
+    End Sub
+
+    Private Sub RefreshAdoConnection()
+        DatabaseLink.DbDisconnect()
+    End Sub
+
+    Private Sub SDKddT3j1PG()
+        DataView.SelectAll()
+    End Sub
+
+    Private Sub BkSdd7thACY()
+        ReadSetUseRowIndex()
+    End Sub
+
+    Private Sub qa7ddP6ZPEf()
+        Init_ComboBox()
+    End Sub
+
+    Private Sub vyYddG04sKM()
+        DisconnectDatabase()
+    End Sub
+
+    Private Sub mFXddb3xuuc()
+        ReadSetUseRowIndex()
+    End Sub
+
+    Private Sub sM6ddcIEjHl()
+        ReadSetUseRowIndex()
+    End Sub
+
+    ' The query fields, grid and buttons under the names the analysis window sets when it opens
+    ' this window with its selection (Frm_FixedAssets_Analysis.btnLoad_Click).
+    Public ReadOnly Property dtpQueryStart As DateTimePicker
+        Get
+            Return dtpStartDate
+        End Get
+    End Property
+
+    Public ReadOnly Property dtpQueryEnd As DateTimePicker
+        Get
+            Return dtpEndDate
+        End Get
+    End Property
+
+    Public ReadOnly Property txtSearchName As TextBox
+        Get
+            Return txtAssetName
+        End Get
+    End Property
+
+    Public ReadOnly Property txtSearchRemark As TextBox
+        Get
+            Return txtRemark
+        End Get
+    End Property
+
+    Public ReadOnly Property txtSearchModel As TextBox
+        Get
+            Return txtXingHaoPart
+        End Get
+    End Property
+
+    Public ReadOnly Property txtSearchRegNo As TextBox
+        Get
+            Return txtSearchKey
+        End Get
+    End Property
+
+    Public ReadOnly Property cboSearchBrand As ComboBox
+        Get
+            Return txtBrand_Part
+        End Get
+    End Property
+
+    Public ReadOnly Property cboSearchAssetType As ComboBox
+        Get
+            Return txtAssetType
+        End Get
+    End Property
+
+    Public ReadOnly Property dgvResult As DataGridView
+        Get
+            Return DataView
+        End Get
+    End Property
+
+    Public ReadOnly Property vsgResult As DataGridView
+        Get
+            Return DataView
+        End Get
+    End Property
+
+    Public ReadOnly Property btnDelete As ToolStripButton
+        Get
+            Return DataToolDelete
+        End Get
+    End Property
+
+#End Region
 
 End Class

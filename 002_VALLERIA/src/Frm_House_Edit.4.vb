@@ -28,7 +28,7 @@ Partial Public Class Frm_House_Edit
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub CancelBtn_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub CancelBtn_Click(sender As System.Object, e As System.EventArgs) Handles CancelBtn.Click
         Me.Close()
     End Sub
     ''' <summary>
@@ -37,7 +37,7 @@ Partial Public Class Frm_House_Edit
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub HideBtn_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub HideBtn_Click(sender As System.Object, e As System.EventArgs) Handles HideBtn.Click
         CollapseBlankFields()
     End Sub
     ''' <summary>
@@ -46,7 +46,7 @@ Partial Public Class Frm_House_Edit
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Frm_House_Batch_Add_Edit_GotFocus(sender As System.Object, e As System.EventArgs)
+    Private Sub Frm_House_Batch_Add_Edit_GotFocus(sender As System.Object, e As System.EventArgs) Handles Me.GotFocus
         TB_HOUSE_ADDR.Focus()
     End Sub
     ''' <summary>
@@ -55,7 +55,7 @@ Partial Public Class Frm_House_Edit
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Me_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Me_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Dim tmpMainMgr As Object
         '非主窗口打开此窗口
         If isOpenedFromMainMgr = False Then
@@ -79,61 +79,180 @@ Partial Public Class Frm_House_Edit
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Frm_House_Edit_SizeChanged(sender As Object, e As System.EventArgs)
+    Private Sub Frm_House_Edit_SizeChanged(sender As Object, e As System.EventArgs) Handles Me.SizeChanged
         '文本框显示大小记忆
         DataLayer.ModuleSettings.Store.Insert(DataLayer.ModuleSettings.Store.Get_module_name(Me.Name), TextData.StringTable.GetString(494140))
         Call ResizeControls()
     End Sub
 
-    Private Sub SaveBtn_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub SaveBtn_Click(sender As System.Object, e As System.EventArgs) Handles btnAdd.Click, btn_save.Click
         If SaveData() Then
             '聚焦控件
             Me.TB_HOUSE_ADDR.Focus()
         End If
     End Sub
 
-    Private Sub SaveCloseBtn_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub SaveCloseBtn_Click(sender As System.Object, e As System.EventArgs) Handles btnUpdate.Click, btn_Update.Click
         ' A failed save leaves the window open with its inputs, so nothing typed is lost.
         If SaveData() Then
             Me.Close()
         End If
     End Sub
 
-    Private Sub BX_HOUSE_ADDR_BASE_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub BX_HOUSE_ADDR_BASE_TextChanged(sender As System.Object, e As System.EventArgs) Handles BX_HOUSE_ADDR_BASE.TextChanged
         ' TextChanged also fires when code sets the text, so loading or clearing these boxes opens
         ' the editor too.
         UiCommon.FormUtil.OpenFieldEditor(BX_HOUSE_ADDR_BASE)
     End Sub
 
-    Private Sub BX_HOUSE_ADDR_GOLD_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub BX_HOUSE_ADDR_GOLD_TextChanged(sender As System.Object, e As System.EventArgs) Handles BX_HOUSE_ADDR_GOLD.TextChanged
         UiCommon.FormUtil.OpenFieldEditor(BX_HOUSE_ADDR_GOLD)
     End Sub
 
-    Private Sub BX_HOUSE_ADDR_BUILD_NO_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub BX_HOUSE_ADDR_BUILD_NO_TextChanged(sender As System.Object, e As System.EventArgs) Handles BX_HOUSE_ADDR_BUILD_NO.TextChanged
         UiCommon.FormUtil.OpenFieldEditor(BX_HOUSE_ADDR_BUILD_NO)
     End Sub
 
-    Private Sub BX_HOUSE_ADDR_FAMILY_NO_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub BX_HOUSE_ADDR_FAMILY_NO_TextChanged(sender As System.Object, e As System.EventArgs) Handles BX_HOUSE_ADDR_FAMILY_NO.TextChanged
         UiCommon.FormUtil.OpenFieldEditor(BX_HOUSE_ADDR_FAMILY_NO)
     End Sub
 
-    Private Sub btn_select_person_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_select_person_Click(sender As System.Object, e As System.EventArgs) Handles btn_select_person.Click, btn_NBRAdd.Click
         Frm_Family_Member_Mgr.Open_Add_Form(Me, False)
     End Sub
 
-    Private Sub btn_view_vice_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_view_vice_Click(sender As System.Object, e As System.EventArgs) Handles btn_view_vice.Click
         UiCommon.FormUtil.ViewAttachment(archivViewPlayer, TB_VOUCHER_NAME, PB_HOUSE_PIC)
     End Sub
 
-    Private Sub btn_select_pic_MouseClick(sender As System.Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub btn_select_pic_MouseClick(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles btn_select_pic.MouseClick, btn_PIC.MouseClick
         '实际导入外部照片到本地
         UiCommon.FormUtil.picture_import(Me, PB_HOUSE_PIC)
     End Sub
 
-    Private Sub btn_select_vice_Click(sender As Object, e As System.EventArgs)
+    Private Sub btn_select_vice_Click(sender As Object, e As System.EventArgs) Handles btn_select_vice.Click
 
         '导入附件
         UiCommon.FormUtil.FileImport(voucherRelativePath, TextData.StringTable.GetString(494148), TextData.StringTable.GetString(494174), "", TextData.StringTable.GetString(494224), PE8dqq7RrYv, TB_VOUCHER_NAME, PB_HOUSE_PIC, Me)
 
     End Sub
+
+    ' 打开窗体时按 HouseId 显示房屋或清空以新增
+    Private Sub Frm_House_Edit_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        Form_Initialize()
+    End Sub
+
+#Region "Names"
+    ' The tab control of this window and the shared objects under the names its pieces use.
+    Private ReadOnly Property SuperTabControl1 As TabControl
+        Get
+            Return TabControl1
+        End Get
+    End Property
+
+    Private ReadOnly Property caidan As TabControl
+        Get
+            Return TabControl1
+        End Get
+    End Property
+
+    Private ReadOnly Property DataProvider As clsHouseInfo
+        Get
+            Return HouseInfo
+        End Get
+    End Property
+
+    Private ReadOnly Property g_HouseInfo As clsHouseInfo
+        Get
+            Return HouseInfo
+        End Get
+    End Property
+
+    Private ReadOnly Property MemberData As clsFamilyMember
+        Get
+            Return FamilyMember
+        End Get
+    End Property
+
+    Private ReadOnly Property g_MemberHelper As clsFamilyMember
+        Get
+            Return FamilyMember
+        End Get
+    End Property
+
+    Private ReadOnly Property g_UserName As String
+        Get
+            Return LoginName
+        End Get
+    End Property
+
+    ' The house being edited; empty when a new one is added.
+    Private ReadOnly Property m_House_Id As String
+        Get
+            Return HouseId
+        End Get
+    End Property
+
+    Private m_Old_HouseNo As String = ""
+    Private m_Old_MemberId As String = ""
+    Private archivViewPlayer As Object
+
+    Private Class UiCommon
+        Public Class FormManager
+            Public Shared Sub OnFormClosed(ByVal frm As Form)
+                psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.DVwxIrWlgtT(frm)
+            End Sub
+        End Class
+
+        Public Class FormUtil
+            Public Shared Sub OpenFieldEditor(ByVal ctrl As Object)
+            End Sub
+
+            Public Shared Sub ViewAttachment(ByVal player As Object, ByVal txt As Object, ByVal pic As Object)
+                ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.f2HxH4Weyuo(CType(pic, Control).FindForm(), pic)
+            End Sub
+
+            Public Shared Sub picture_import(ByVal frm As Object, ByVal pic As Object)
+                ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.f2HxH4Weyuo(frm, pic)
+            End Sub
+
+            Public Shared Sub FileImport(ByVal relativePath As Object, ByVal filter As Object, ByVal title As Object, ByVal initialDir As Object, ByVal caption As Object, _
+                                         ByVal dialog As Object, ByVal txt As Object, ByVal pic As Object, ByVal frm As Object)
+                ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.jmixHarDxOM(relativePath, filter, title, initialDir, caption, dialog, txt, pic, frm)
+            End Sub
+        End Class
+    End Class
+
+    Private Function Format_DateTime(ByVal Value As Object) As String
+        Return Format_Date_Time(Value)
+    End Function
+
+    Private Function FUN_Convert_Text(ByVal Value As Object, ByVal Digits As Integer) As String
+        Return CStr(Value & "")
+    End Function
+
+    Private Function FUN_Reserve_Word(ByVal RelativePath As String) As String
+        Return CStr(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.qR9xHMZQWao(RelativePath))
+    End Function
+
+    Private Sub Load_House()
+        MyUniqueNumber = HouseId
+        LoadRecord()
+    End Sub
+
+    Private Sub Clear_Input()
+        Clear_All()
+    End Sub
+
+    Private Function SaveData() As Boolean
+        Return Save_Data()
+    End Function
+
+    Private Sub CollapseBlankFields()
+    End Sub
+
+    Private Sub ResizeControls()
+    End Sub
+#End Region
+
 End Class

@@ -10,10 +10,10 @@ Partial Public Class Frm_House_Mgr
             Dim vValue As Object
             Dim i As Integer, j As Integer, k As Integer
             strWhere = BuildQuery()
-            strSql = GetSelectSql("")
+            strSql = GetSelectSql("HouseQuery")
             strSql = strSql & strWhere
             CurData = DbConn.QueryExt(strSql)
-            CurData.Sort = ""
+            CurData.Sort = "House_Id"
             With dgv_List
                 .RowCount = CurData.RecordCount
                 .ColumnCount = CurData.Fields.Count
@@ -35,7 +35,7 @@ Partial Public Class Frm_House_Mgr
             CurData = Nothing
             DbConn.DbDisconnect()
             With DgvSetting
-                .DataGridViewFormatSetting(dgv_List, "", False, -1, "")
+                .DataGridViewFormatSetting(dgv_List, "House", False, -1, "")
                 .DataGridViewColFormat(dgv_List, "", 14, -1)
                 .DataGridViewColFormat(dgv_List, "", 15, -1)
                 .DataGridViewColFormat(dgv_List, "", 16, -1)
@@ -70,22 +70,22 @@ Partial Public Class Frm_House_Mgr
         Dim strIsOnly As Object, vUse As Object, vBelong As Object, vNature As Object
         Dim blnIsOnly As Boolean
 
-        vAddr = GetControlValue(txt_Consult_Addr)
-        strCode = txt_House_Code.Text
+        vAddr = GetControlValue(txtHouseAddress)
+        strCode = txtHouseName.Text
         vZone = GetControlValue(cbo_Zone)
         vSection = GetControlValue(cbo_Section)
         vStruct = GetControlValue(cbo_House_Struct)
-        strIsOnly = cbo_Is_Only.Text
-        vUse = GetControlValue(cbo_House_Use)
-        vBelong = GetControlValue(cbo_Belong_To)
+        strIsOnly = txtIsEnabled.Text
+        vUse = GetControlValue(txtHouseType)
+        vBelong = GetControlValue(txtHouseOwer)
         vNature = GetControlValue(cbo_Use_Nature)
         strWhere = ""
 
         If Not IsEmptyValue(vAddr) Then
-            strWhere = strWhere & (BuildCondition("", vAddr) & "")
+            strWhere = strWhere & (BuildCondition("House_Address=", vAddr) & " and ")
         End If
         If Not IsEmptyValue(strCode) Then
-            strWhere = strWhere & ("" & Replace(CStr(strCode), "'", "''") & "")
+            strWhere = strWhere & ("House_Name like '%" & Replace(CStr(strCode), "'", "''") & "%' and ")
         End If
         If Not IsEmptyValue(vZone) Then
             strWhere = strWhere & (BuildCondition("", vZone) & "")
@@ -97,25 +97,25 @@ Partial Public Class Frm_House_Mgr
             strWhere = strWhere & (BuildCondition("", vStruct) & "")
         End If
         If Not IsEmptyValue(strIsOnly) Then
-            If strIsOnly = "" Then
+            If strIsOnly = "可用" Then
                 blnIsOnly = True
             Else
                 blnIsOnly = False
             End If
-            strWhere = strWhere & ("" & blnIsOnly & "")
+            strWhere = strWhere & ("Enable_Flag=" & blnIsOnly & " and ")
         End If
         If Not IsEmptyValue(vUse) Then
-            strWhere = strWhere & (BuildCondition("", vUse) & "")
+            strWhere = strWhere & (BuildCondition("House_Type=", vUse) & " and ")
         End If
         If Not IsEmptyValue(vBelong) Then
-            strWhere = strWhere & (BuildCondition("", vBelong) & "")
+            strWhere = strWhere & (BuildCondition("Member_Name=", vBelong) & " and ")
         End If
         If Not IsEmptyValue(vNature) Then
             strWhere = strWhere & (BuildCondition("", vNature) & "")
         End If
         If Not IsEmptyValue(strWhere) Then
             strWhere = Strings.Left(strWhere, Len(strWhere) - 5)
-            strWhere = "" & strWhere
+            strWhere = " where " & strWhere
         End If
         BuildQuery = strWhere
 
@@ -124,14 +124,14 @@ Partial Public Class Frm_House_Mgr
 
     Private Sub dealEqualZero()
         With Me
-            .cbo_Is_Only.Text = ""
-            .cbo_House_Use.Text = ""
-            .txt_Consult_Addr.Text = ""
+            .txtIsEnabled.Text = ""
+            .txtHouseType.Text = ""
+            .txtHouseAddress.Text = ""
             .cbo_Zone.Text = ""
             .cbo_Section.Text = ""
-            .txt_House_Code.Text = ""
+            .txtHouseName.Text = ""
             .cbo_House_Struct.Text = ""
-            .cbo_Belong_To.Text = ""
+            .txtHouseOwer.Text = ""
             .cbo_Use_Nature.Text = ""
         End With
     End Sub

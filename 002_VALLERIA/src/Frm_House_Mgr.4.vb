@@ -67,7 +67,7 @@ Partial Public Class Frm_House_Mgr
             ' A stored value that is not a plain IP address is treated as a comma-separated list,
             ' and its sixth field is used. A list with fewer than six fields makes the index
             ' throw, which ends in the catch message below.
-            IP_Address = objHouse.GetInfo("IP", "House_ID", "House", tmpHouseId)
+            IP_Address = objHouse.GetInfo(TableHouse, KeyHouse, KeyHouse, tmpHouseId)
             If Not Is_IP_Address(IP_Address) Then
                 arrSplit = Split(IP_Address, ",")
                 IP_Address = arrSplit(5)
@@ -86,8 +86,8 @@ Partial Public Class Frm_House_Mgr
             End If
             ' The log entry is written before the delete runs. If Delete throws, the entry stays
             ' and only the catch message is shown.
-            Write_Operate_Log("House", "删除", "House_ID", tmpHouseId, 23)
-            objHouse.Delete("House", "House_ID", tmpHouseId)
+            Write_Operate_Log(TableHouse, "删除", KeyHouse, tmpHouseId, 23)
+            objHouse.Delete(TableHouse, KeyHouse, tmpHouseId)
             MsgBox("编号为 " & tmpHouseId & " 的单元 [" & houseType & "] 已删除.", vbExclamation, "提示")
             ' The data is reloaded so the grid no longer lists the deleted unit.
             GetDataFromDb()
@@ -185,31 +185,298 @@ Partial Public Class Frm_House_Mgr
         tmpDataGridView = Nothing
     End Sub
 
-    Private Sub DataGridView1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DataGridView1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataGridView1.Click
         ShowRowContent()
     End Sub
 
-    Private Sub Frm_House_Mgr_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_House_Mgr_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         TheLog.Insert(TheLog.Get_module_name(Me.Name), "Frm_House_Mgr_FormClosing")
         If (includeModDebug) Then
             Write_Debug_Info()
         End If
     End Sub
 
-    Private Sub csbQuery_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub csbQuery_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolViewWay_Table.Click, ContextTableView.Click
         DataViewTable()
     End Sub
 
-    Private Sub csbQueryView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub csbQueryView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolViewWay_Text.Click, ContextTextView.Click
         DataViewText()
     End Sub
 
-    Private Sub csbAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub csbAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolAdd_Add.Click
         Open_Add_Form(Me)
     End Sub
 
     Private Sub csbExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         CloseForm()
     End Sub
+
+
+    ' 修改：打开所选房屋的编辑窗口
+    Private Sub DataToolMidify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolMidify.Click, DataGridView1.CellDoubleClick
+        Modify_House()
+    End Sub
+
+#Region "Names"
+    ' The grid, the text view and the buttons of this window (DataGridView1, rtbDataView,
+    ' DataTool*) and the shared objects under the names its pieces use.
+    Private ReadOnly Property dgv_List As DataGridView
+        Get
+            Return DataGridView1
+        End Get
+    End Property
+
+    Private ReadOnly Property vsg_record As DataGridView
+        Get
+            Return DataGridView1
+        End Get
+    End Property
+
+    Private ReadOnly Property TextBox1 As RichTextBox
+        Get
+            Return rtbDataView
+        End Get
+    End Property
+
+    Private ReadOnly Property txt_info As RichTextBox
+        Get
+            Return rtbDataView
+        End Get
+    End Property
+
+    Private ReadOnly Property Dap1 As RichTextBox
+        Get
+            Return rtbDataView
+        End Get
+    End Property
+
+    Private ReadOnly Property csbAdd As ToolStripButton
+        Get
+            Return DataToolAdd_Add
+        End Get
+    End Property
+
+    Private ReadOnly Property csbQuery As ToolStripMenuItem
+        Get
+            Return DataToolViewWay_Table
+        End Get
+    End Property
+
+    Private ReadOnly Property csbQueryView As ToolStripMenuItem
+        Get
+            Return DataToolViewWay_Text
+        End Get
+    End Property
+
+    Private ReadOnly Property csbClose As ToolStripButton
+        Get
+            Return DataToolOutData
+        End Get
+    End Property
+
+    Private ReadOnly Property csbFirst As ToolStripButton
+        Get
+            Return DataToolFirst
+        End Get
+    End Property
+
+    Private ReadOnly Property csbPrevious As ToolStripButton
+        Get
+            Return DataToolPreview
+        End Get
+    End Property
+
+    Private ReadOnly Property csbNext As ToolStripButton
+        Get
+            Return DataToolNext
+        End Get
+    End Property
+
+    Private ReadOnly Property csbLast As ToolStripButton
+        Get
+            Return DataToolLast
+        End Get
+    End Property
+
+    Private ReadOnly Property DataToolAdd_Modify As ToolStripButton
+        Get
+            Return DataToolMidify
+        End Get
+    End Property
+
+    Private ReadOnly Property DataToolAdd_Delete As ToolStripButton
+        Get
+            Return DataToolDelete
+        End Get
+    End Property
+
+    Private ReadOnly Property TheHouse As clsHouseInfo
+        Get
+            Return HouseInfo
+        End Get
+    End Property
+
+    Private ReadOnly Property TheUser As clsUserInfo
+        Get
+            Return UserInfo
+        End Get
+    End Property
+
+    Private ReadOnly Property TheLog As clsSystemLogRecord
+        Get
+            Return SystemLogRecord
+        End Get
+    End Property
+
+    Private ReadOnly Property TheTextReport As clsDataGridViewSetting
+        Get
+            Return DataGridViewSetting
+        End Get
+    End Property
+
+    Private ReadOnly Property DgvSetting As clsDataGridViewSetting
+        Get
+            Return DataGridViewSetting
+        End Get
+    End Property
+
+    Private ReadOnly Property TheDatabase As clsDatabaseLink
+        Get
+            Return DatabaseLink
+        End Get
+    End Property
+
+    Private CurData As Object
+    Private includeModDebug As Boolean
+
+    Private Class DbCtrl
+        Public Shared Function DB_easy_access_connected() As Boolean
+            Return Db_Is_Ready()
+        End Function
+
+        Public Shared Sub DB_Reconnect()
+            DatabaseLink.DbDisconnect()
+        End Sub
+    End Class
+
+    Private Class Sys_Module
+        Public Shared Function Check_Register() As Boolean
+            Return Is_Registered()
+        End Function
+
+        Public Shared Sub Show_Register()
+            Public_Main.Show_Register()
+        End Sub
+
+        Public Shared Sub Set_Form_Style(ByVal frm As Object)
+            Public_Main.Set_Form_Style(frm)
+        End Sub
+
+        Public Shared Sub Open_Url(ByVal Link As String)
+            Open_Link(Link)
+        End Sub
+    End Class
+
+    Private Class Sys_Public
+        Public Shared ReadOnly Property User_Right As clsUserInfo
+            Get
+                Return UserInfo
+            End Get
+        End Property
+
+        Public Shared ReadOnly Property Sys_Log As clsSystemLogRecord
+            Get
+                Return SystemLogRecord
+            End Get
+        End Property
+    End Class
+
+    Private Class Edit_Module
+        Public Shared Sub Cut_Data(ByVal ctrl As Object)
+            ctrl.Cut()
+        End Sub
+
+        Public Shared Sub Paste_Data(ByVal ctrl As Object)
+            ctrl.Paste()
+        End Sub
+
+        Public Shared Sub Delete_Data(ByVal ctrl As Object)
+            ctrl.SelectedText = ""
+        End Sub
+
+        Public Shared Sub Show_Form(ByVal frm As Object)
+            Public_Main.ShowForm(frm)
+        End Sub
+    End Class
+
+    Private Function GetResString(ByVal id As Integer) As String
+        Return d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(id)
+    End Function
+
+    Private Sub Init_Form()
+        Form_Clear()
+    End Sub
+
+    Private Sub Refresh_Info()
+        GoOrigin()
+    End Sub
+
+    Private Sub RefreshStatus()
+        GoOrigin()
+    End Sub
+
+    Private Sub Cancle_Fun()
+        GoToSelectedRow()
+    End Sub
+
+    Private Sub ShowRowContent()
+        GoToSelectedRow()
+    End Sub
+
+    Private Sub Open_Subform(ByVal frm As Object)
+        ShowForm(frm)
+    End Sub
+
+    Private Sub Show_System_Not_Ready()
+        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.ShowLoginForm()
+    End Sub
+
+    Private Sub Exit_Funtion()
+        Me.Close()
+    End Sub
+
+    Private Sub CloseForm()
+        Me.Close()
+    End Sub
+
+    Private Sub Save_Setting_Config()
+        DisconnectDb()
+    End Sub
+
+    Private Sub Write_Debug_Info()
+    End Sub
+
+    Private Sub Wardsheet_Input_Media()
+    End Sub
+
+    Private Sub Wardsheet_Output_Media()
+    End Sub
+
+    ' A single value, not a comma-separated list.
+    Private Function Is_IP_Address(ByVal Value As Object) As Boolean
+        Return InStr(CStr(Value & ""), ",") = 0
+    End Function
+
+    Private Sub Write_Operate_Log(ByVal TableName As String, ByVal Operation As String, ByVal FieldIdName As String, ByVal Id As String, ByVal ModuleNo As Integer)
+        SystemLogRecord.Insert(SystemLogRecord.Get_module_name(Me.Name), Operation & " " & Id)
+    End Sub
+
+    ' Keeps the query the grid shows; False: the rows already read stay as they are.
+    Private Sub BindGridSql(ByVal grid As DataGridView, ByVal sql As String, ByVal reload As Boolean)
+        grid.Tag = sql
+        If reload Then GetDataFromDb()
+    End Sub
+#End Region
 
 End Class

@@ -3,7 +3,7 @@ Imports System.Data.OleDb
 Partial Public Class Frm_House_Mgr
     Inherits System.Windows.Forms.Form
 
-    Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolDelete.Click
         ' The registration check runs before the rights check, so an unregistered copy is sent to
         ' registration whatever the user's rights.
         If Not Sys_Module.Check_Register() Then
@@ -11,7 +11,7 @@ Partial Public Class Frm_House_Mgr
             Sys_Module.Show_Register()
             Exit Sub
         End If
-        If Not Sys_Public.User_Right.User_Cmd_Operation_Allowed(Frm_FWDJ_Add.Name, Me.Name) Then
+        If Not Sys_Public.User_Right.User_Cmd_Operation_Allowed(DataToolDelete.Name, Me.Name) Then
             MsgBox("你没有删除记录权限！", MsgBoxStyle.Exclamation, "警告")
             Exit Sub
         End If
@@ -20,7 +20,7 @@ Partial Public Class Frm_House_Mgr
         DeleteRecord()
     End Sub
 
-    Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolRefresh.Click, CmdQuery.Click
         ' The view is refreshed before the data is fetched from the database.
         DataViewTable()
         GetDataFromDb()
@@ -35,11 +35,11 @@ Partial Public Class Frm_House_Mgr
 
     End Sub
 
-    Private Sub ToolStripButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolCloseForm.Click
         Exit_Funtion()
     End Sub
 
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolPreview.Click
         Dim rowid As Integer
         With vsg_record
             If .SelectedRows.Count < 1 Then Exit Sub
@@ -54,7 +54,7 @@ Partial Public Class Frm_House_Mgr
         End With
     End Sub
 
-    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolNext.Click
         Dim rowid As Integer
         With vsg_record
             If .SelectedRows.Count < 1 Then Exit Sub
@@ -68,7 +68,7 @@ Partial Public Class Frm_House_Mgr
         End With
     End Sub
 
-    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolLast.Click
         With vsg_record
             ' An empty grid has no last row, and indexing RowCount - 1 would be out of range.
             If .RowCount < 1 Then Exit Sub
@@ -89,13 +89,13 @@ Partial Public Class Frm_House_Mgr
         Edit_Module.Delete_Data(txt_info)
     End Sub
 
-    Private Sub ToolStripButton13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolOutData.Click
         If Not Sys_Module.Check_Register() Then
             MsgBox("", MsgBoxStyle.Exclamation, "")
             Sys_Module.Show_Register()
             Exit Sub
         End If
-        If Not Sys_Public.User_Right.User_Cmd_Operation_Allowed(Frm_SetWard.Name, Me.Name) Then
+        If Not Sys_Public.User_Right.User_Cmd_Operation_Allowed(DataToolOutData.Name, Me.Name) Then
             MsgBox("您没有打印工单的权限！", MsgBoxStyle.Exclamation, "警告")
             Exit Sub
         End If
@@ -118,7 +118,7 @@ Partial Public Class Frm_House_Mgr
 
     End Sub
 
-    Private Sub Frm_House_Mgr_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Frm_House_Mgr_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         Save_Setting_Config()
 
@@ -129,7 +129,7 @@ Partial Public Class Frm_House_Mgr
         GetDataFromDb()
     End Sub
 
-    Private Sub Frm_Wardsheet_Manage_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Wardsheet_Manage_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             ' The load is logged first, so it is recorded even if a later step throws.
             Sys_Public.Sys_Log.Insert(Sys_Public.Sys_Log.Get_module_name(Me.Name), "完成库存览表窗口载入")
@@ -141,7 +141,7 @@ Partial Public Class Frm_House_Mgr
                 .Panel1.AutoScroll = True
                 .Panel2.AutoScroll = True
             End With
-            With SplitContainer2
+            With SplitMainArea
                 .Panel1.AutoScroll = True
                 .Panel2.AutoScroll = True
             End With
@@ -154,11 +154,11 @@ Partial Public Class Frm_House_Mgr
         Refresh_Info()
     End Sub
 
-    Private Sub 复制ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub 复制ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuCopy.Click
         txt_info.Copy()
     End Sub
 
-    Private Sub 全选ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub 全选ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuSelectAll.Click
         txt_info.SelectAll()
 
     End Sub

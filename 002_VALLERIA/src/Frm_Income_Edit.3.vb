@@ -44,7 +44,7 @@ Partial Public Class Frm_Income_Edit
         Try
 
             objIncomeAmt = Me.txtAmt.Text
-            objSettleDate = Me.txtSettleDate.Value
+            objSettleDate = Me.dtpIncomeDate.Value
             aTipStr = ""
 
             ' An empty amount has nothing to check against a budget, so no lookup is made.
@@ -52,10 +52,10 @@ Partial Public Class Frm_Income_Edit
                 Exit Sub
             End If
 
-            With gCurrBudgetInfo
+            With BudgetInfo
                 ' The Curr_Sub_* values are read only after this check, made for this amount and
                 ' settle date.
-                .Check_Input_Amt_bugdet(objIncomeAmt, "", "", objSettleDate)
+                .Check_Input_Amt_bugdet(txt_ID.Text, TableIncome, "Income_Date", objSettleDate)
                 curr_Sub_Accu_amt = .Curr_Sub_Accu_amt
                 curr_Sub_Budget_amt = .Curr_Sub_Budget_amt
                 curr_Sub_Budget_End_Date = .Curr_Sub_Budget_End_Date
@@ -82,36 +82,36 @@ Partial Public Class Frm_Income_Edit
                 Exit Sub
             End If
 
-            gWarningDate = objSettleDate
+            Frm_Budget_Warning.gConn = objSettleDate
 
             'Fill the budget warning form with the current sub budget values and show it.
             With Frm_Budget_Warning
-                .lblWarningTip.Text = ""
-                .DateBox.Text = objIncomeAmt
+                .LabelWarningInfo.Text = ""
+                .txtSubjectId.Text = txt_ID.Text
                 If IsNumeric(curr_Sub_Over_Budget_amt) Then
                     curr_Sub_Over_Budget_amt = RoundValue(curr_Sub_Over_Budget_amt, 4)
                 End If
-                .txtOverBudgetAmt.Text = curr_Sub_Over_Budget_amt
+                .txtOverBudget.Text = curr_Sub_Over_Budget_amt
                 If IsNumeric(curr_Sub_Over_Budget_amt_Proportion) Then
                     ' FormatPercent multiplies by 100 and keeps 4 decimals. For example, 0.125
                     ' becomes "12.5000%", with separators depending on the current culture.
                     curr_Sub_Over_Budget_amt_Proportion = FormatPercent(curr_Sub_Over_Budget_amt_Proportion, 4)
                 End If
-                .txtOverBudgetProportion.Text = curr_Sub_Over_Budget_amt_Proportion
+                .txtOverProportion.Text = curr_Sub_Over_Budget_amt_Proportion
                 If IsNumeric(curr_Sub_Accu_amt) Then
                     curr_Sub_Accu_amt = RoundValue(curr_Sub_Accu_amt, 4)
                 End If
-                .txtAccuAmt.Text = curr_Sub_Accu_amt
+                .txtAccumulateAmt.Text = curr_Sub_Accu_amt
                 If IsNumeric(curr_Sub_Budget_amt) Then
                     curr_Sub_Budget_amt = RoundValue(curr_Sub_Budget_amt, 4)
                 End If
-                .txtBudgetAmt.Text = curr_Sub_Budget_amt
+                .txtCurrentBudget.Text = curr_Sub_Budget_amt
                 .txtBudgetPeriod.Text = curr_Sub_Budget_Period
-                .txtStartDate.Text = curr_Sub_Budget_Start_Date
-                .txtEndDate.Text = curr_Sub_Budget_End_Date
-                .lblWarningTip.Text = "" & aTipStr & ""
-                .lblWarningTip.Visible = True
-                frmFrames.ShowProlongedForm(Frm_Budget_Warning)
+                .txtBudgetStartDate.Text = curr_Sub_Budget_Start_Date
+                .txtBudgetEndDate.Text = curr_Sub_Budget_End_Date
+                .LabelWarningInfo.Text = "" & aTipStr & ""
+                .LabelWarningInfo.Visible = True
+                ShowForm(Frm_Budget_Warning)
             End With
         Catch ex As Exception
             MsgBox("nonehandle error, error info is !" & ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "err")
@@ -124,26 +124,30 @@ Partial Public Class Frm_Income_Edit
     ''' </summary>
     Private Sub Clear_Value()
         With Me
-            .txtSettleDate.Value = Today
-            .txtComment.Text = ""
-            .txtHanlder.Text = ""
-            .txtItemProportion.Text = ""
+            .dtpIncomeDate.Value = Today
+            .cmb_Object.Text = ""
+            .txt_managerR.Text = ""
+            .txt_ReceiveCreateTime.Text = ""
             Init_Voucher_Detail()
             .txtAmt.Text = ""
-            .txtHanlder.Text = ""
-            .txtVoucherCaption.Text = ""
-            .txtItem.Text = ""
-            .txtSource.Text = ""
+            .txt_managerR.Text = ""
+            .txt_SID.Text = ""
+            .txt_ID.Text = ""
+            .cmb_Project_type.Text = ""
             .txtFamilyMember.Text = ""
-            .txtAccount.Text = ""
-            .txtVoucherNo.Text = ""
+            .cmb_ReceiveWay.Text = ""
+            .cmb_wayRemark.Text = ""
             .txtRemark.Text = ""
-            .txtWarningTip.Text = ""
+            .LinkLabel1.Text = ""
             m_VoucherIndex = 0
             .txtFilePath.Text = ""
             .picVoucher.ImageLocation = ""
             voucherRelativePath = ""
             .cbVoucherContinueAdd.Checked = False
         End With
+    End Sub
+
+    Private Sub Init_Voucher_Detail()
+        Clear_Voucher()
     End Sub
 End Class

@@ -23,11 +23,11 @@ Partial Public Class Frm_Income_Edit
             strAccountDefault = ""
         End If
 
-        SetupComboBox(txtBankName, "", False, False, "", True)
-        SetupComboBox(txtNumber, "", False, False, "", True)
-        SetupComboBox(txtCheckAccount, "", False, False, "", True)
-        ReadComboBoxItems(txtMemberName, "", strMemberDefault)
-        SetupComboBox(BankAccountComboBoxEdit, "", True, False, strAccountDefault, True)
+        SetupComboBox(txtBankName, "IncomeProject", False, False, "", True)
+        SetupComboBox(txtNumber, "Unit", False, False, "", True)
+        SetupComboBox(txtCheckAccount, "IncomeSource", False, False, "", True)
+        ReadComboBoxItems(txtMemberName, "FamilyMember", strMemberDefault)
+        SetupComboBox(BankAccountComboBoxEdit, "BankAccount", True, False, strAccountDefault, True)
     End Sub
 
     Public Sub UpdateComboItem()
@@ -40,7 +40,7 @@ Partial Public Class Frm_Income_Edit
         If bolIsNew Then
             accountID = ""
         End If
-        ReadComboBoxItems(txtMemberName, "", accountID)
+        ReadComboBoxItems(txtMemberName, "FamilyMember", accountID)
     End Sub
 
     Private Sub InitialLable()
@@ -73,7 +73,7 @@ Partial Public Class Frm_Income_Edit
 
                 pnlAccountNo.Visible = True
 
-                AcceptButton = btnUpdate
+                AcceptButton = cmd_Cancel
 
                 ' This runs last in edit mode because it can close the form.
                 ReadOldData()
@@ -114,7 +114,7 @@ Partial Public Class Frm_Income_Edit
 
                     .txtSummary.Text = ""
 
-                    .PictureBox1.ImageLocation = ""
+                    .picVoucher.ImageLocation = ""
                     voucherRelativePath = ""
 
                     .CheckBoxEdit.Checked = False
@@ -127,7 +127,7 @@ Partial Public Class Frm_Income_Edit
             End If
 
             ' Both modes open on the first tab unless an earlier step threw.
-            MainTabControl.SelectTab(0)
+            TabMain.SelectTab(0)
 
         Catch ex As Exception
             MsgBox("載入「收入編輯頁面」發生錯誤！" & ex.Message, MsgBoxStyle.Exclamation, "發生錯誤")
@@ -143,7 +143,7 @@ Partial Public Class Frm_Income_Edit
         Dim imagePhysicalPath As String
 
         Try
-            bolNotFound = Not CommSqlStr.In_Db("", "mdbName", Me.mdbName)
+            bolNotFound = Not CommSqlStr.In_Db(TableIncome, KeyIncome, Me.mdbName)
 
             ' A missing record closes the form, and Return stops any field from being read from
             ' it.
@@ -153,8 +153,8 @@ Partial Public Class Frm_Income_Edit
                 Return
             End If
 
-            oldDataText = CommSqlStr.GetInfo("", "bankname", "mdbname", Me.mdbName)
-            strBufferData = Split(oldDataText, "<:>")
+            oldDataText = CommSqlStr.GetInfo(TableIncome, KeyIncome, FieldsIncome, Me.mdbName)
+            strBufferData = Split(oldDataText, "|")
 
             ' The stored record is split on "<:>" and read by position: index 0 is never read, and
             ' fields 1 to 15 fill the controls. A record with fewer than 16 parts throws here or
@@ -193,7 +193,7 @@ Partial Public Class Frm_Income_Edit
             voucherRelativePath = strBufferData(15)
 
             imagePhysicalPath = GetVoucherFullPath(strBufferData(15))
-            PictureBox1.ImageLocation = imagePhysicalPath
+            picVoucher.ImageLocation = imagePhysicalPath
 
         Catch ex As Exception
             MsgBox("讀取資料時發生錯誤！" & ex.Message, MsgBoxStyle.Exclamation, "發生錯誤")
@@ -245,4 +245,129 @@ Partial Public Class Frm_Income_Edit
         Return dblBalance
     End Function
 
+    Private ReadOnly Property txtCheckStatus() As LinkLabel
+        Get
+            Return LinkLabel1
+        End Get
+    End Property
+    Private ReadOnly Property btnAdd() As Button
+        Get
+            Return cmd_OK
+        End Get
+    End Property
+    Private ReadOnly Property btnClear() As Button
+        Get
+            Return cmd_Ok3
+        End Get
+    End Property
+    Private ReadOnly Property BankAccountComboBoxEdit() As ComboBox
+        Get
+            Return cmb_ReceiveWay
+        End Get
+    End Property
+    Private ReadOnly Property lblBankAccount() As Label
+        Get
+            Return Lb_ReceiveWay
+        End Get
+    End Property
+    Private ReadOnly Property CheckBoxEdit() As CheckBox
+        Get
+            Return cbVoucherContinueAdd
+        End Get
+    End Property
+    Private ReadOnly Property pnlAccountNo() As Label
+        Get
+            Return Lb_dot1
+        End Get
+    End Property
+    Private ReadOnly Property txtType() As TextBox
+        Get
+            Return txt_managerR
+        End Get
+    End Property
+    Private ReadOnly Property txtSubjectCode() As TextBox
+        Get
+            Return txt_ID
+        End Get
+    End Property
+    Private ReadOnly Property txtValue() As TextBox
+        Get
+            Return txtAmt
+        End Get
+    End Property
+    Private ReadOnly Property txtBankName() As ComboBox
+        Get
+            Return cmb_Object
+        End Get
+    End Property
+    Private ReadOnly Property txtNumber() As ComboBox
+        Get
+            Return cmb_wayRemark
+        End Get
+    End Property
+    Private ReadOnly Property txtMemberName() As ComboBox
+        Get
+            Return txtFamilyMember
+        End Get
+    End Property
+    Private ReadOnly Property txtCheckAccount() As ComboBox
+        Get
+            Return cmb_Project_type
+        End Get
+    End Property
+    Private ReadOnly Property cmbBookCode() As TextBox
+        Get
+            Return txtRemark
+        End Get
+    End Property
+    Private ReadOnly Property txtSerial() As TextBox
+        Get
+            Return txt_Flow
+        End Get
+    End Property
+    Private ReadOnly Property dtpBankWithdrawDate() As TextBox
+        Get
+            Return txt_Remark1
+        End Get
+    End Property
+    Private ReadOnly Property BankWithdrawSummary() As TextBox
+        Get
+            Return txt_Handler
+        End Get
+    End Property
+    Private ReadOnly Property txtSummaryEtc() As TextBox
+        Get
+            Return txt_Operator
+        End Get
+    End Property
+    Private ReadOnly Property txtSummary() As TextBox
+        Get
+            Return txt_Operator
+        End Get
+    End Property
+
+    Private Ac_Bank As clsBankSaveInfo = BankSaveInfo
+    Private CommSqlStr As clsIncomeInfo = IncomeInfo
+    Private SubjectClass As clsTree = TreeHelper
+    Private DocumentClass As clsFamilyMember = FamilyMember
+
+    Private Sub SetupComboBox(ByVal ctrl As Object, ByVal sqlName As String, ByVal addBlank As Boolean, ByVal selectFirst As Boolean, ByVal defaultText As String, ByVal readOnlyList As Boolean)
+        UNpdn3jjtgQwQ1GIbO.MYexgg416mu(ctrl, sqlName, addBlank, selectFirst, defaultText, readOnlyList)
+    End Sub
+
+    Private Sub ReadComboBoxItems(ByVal ctrl As Object, ByVal sqlName As String, ByVal defaultText As String)
+        UNpdn3jjtgQwQ1GIbO.MYexgg416mu(ctrl, sqlName, False, False, defaultText, True)
+    End Sub
+
+    Private Sub UpdateTypeDisplay()
+        Calc_Amount()
+    End Sub
+
+    Private Function FillZero(ByVal value As Object, ByVal digits As Integer) As Object
+        Return Format_Number(value, digits)
+    End Function
+
+    Private Function GetVoucherFullPath(ByVal relativePath As Object) As Object
+        Return UNpdn3jjtgQwQ1GIbO.qR9xHMZQWao(relativePath)
+    End Function
 End Class

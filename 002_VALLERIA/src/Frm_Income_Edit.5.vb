@@ -36,9 +36,9 @@ Partial Public Class Frm_Income_Edit
         strValues = ""
         dblNewBalance = 0
         dblLeftMoney = 0
-        strBankAccount = txt_Bank_Account.Text
-        objDate = dtp_Income_Date.Value
-        objAccount = cmb_Account.Text
+        strBankAccount = cmb_ReceiveWay.Text
+        objDate = dtpIncomeDate.Value
+        objAccount = cmb_wayRemark.Text
         objType = String_Module.String_Table.Get_String(521256)
         objCol1 = ""
         objCol2 = ""
@@ -46,13 +46,13 @@ Partial Public Class Frm_Income_Edit
         objCol4 = ""
         objCol5 = ""
         objCol6 = ""
-        objQuantity = Common_Module.Common_Fun.Get_Value(txt_Quantity)
-        objMemberText = cmb_Member.Text
-        objExtra = Common_Module.Common_Fun.Get_Value(txt_Extra)
-        objPrice = Common_Module.Common_Fun.Get_Value(txt_Price)
+        objQuantity = Common_Module.Common_Fun.Get_Value(txtAmt)
+        objMemberText = txtFamilyMember.Text
+        objExtra = Common_Module.Common_Fun.Get_Value(txtRemark)
+        objPrice = Common_Module.Common_Fun.Get_Value(txt_managerR)
         dblMoney = 0
-        dblBalance = Get_Account_Balance()
-        tab_Main.SelectTab(0)
+        dblBalance = GetBankBalance()
+        TabMain.SelectTab(0)
 
         blnCheck = Not Common_Module.Common_Fun.Is_Empty(str_Edit_Id)
         If blnCheck Then

@@ -46,18 +46,18 @@ Partial Public Class Frm_Income_Edit
         ' The result stays False on every early exit. It becomes True only after Save_Data
         ' returns.
         Check_Data_Vaild = False
-        varDate = Dtp_Date.Value
+        varDate = dtpIncomeDate.Value
         varIncomeType = GetInputValue(Cmb_Income_Type)
-        varUnit = Txt_Unit.Text
+        varUnit = txt_ID.Text
         varQuantity = GetInputValue(Txt_Quantity)
         varPrice = GetInputValue(Txt_Price)
         varAccount = GetInputValue(Cmb_Account)
         varPayMode = GetInputValue(Cmb_Pay_Mode)
         varMember = GetInputValue(Cmb_Member)
-        varRemark = GetInputValue(Txt_Remark)
-        varVoucherFile = Txt_Voucher_File.Text
+        varRemark = GetInputValue(txtRemark)
+        varVoucherFile = txtFilePath.Text
         ' The first tab is shown so that the control that receives focus on an error is visible.
-        Tab_Main.SelectTab(0)
+        TabMain.SelectTab(0)
 
         If IsNullOrEmptyValue(varIncomeType) Then
             MsgBox("", MsgBoxStyle.Exclamation, "")
@@ -69,8 +69,8 @@ Partial Public Class Frm_Income_Edit
 
         If IsNullOrEmptyValue(varUnit) Then
             MsgBox("", MsgBoxStyle.Exclamation, "")
-            Txt_Unit.Text = ""
-            Cmd_Select_Unit.Focus()
+            txt_ID.Text = ""
+            txt_SID.Focus()
             Exit Function
         End If
 
@@ -138,7 +138,7 @@ Partial Public Class Frm_Income_Edit
             End If
         End If
 
-        strAccountText = Cmb_Pay_Account.Text
+        strAccountText = cmb_ReceiveWay.Text
         If Not IsNullOrEmptyValue(strAccountText) Then
             arrAccountText = Split(strAccountText, "")
             ' The third field of the pay account text is taken as the account name, and the same
@@ -207,26 +207,26 @@ Partial Public Class Frm_Income_Edit
             End If
             Save_Extra_Info()
 
-            strLog = varId & ""
-            strLog = strLog & FormatDateText(CStr(varDate), "") & ""
-            strLog &= varIncomeType & ""
-            strLog &= varUnit & ""
-            strLog &= varQuantity & ""
-            strLog &= varPrice & ""
-            strLog &= varAccount & ""
-            strLog &= varPayMode & ""
+            strLog = varId & "|"
+            strLog = strLog & FormatDateText(CStr(varDate), "yyyy-MM-dd") & "|"
+            strLog &= varIncomeType & "|"
+            strLog &= varUnit & "|"
+            strLog &= varQuantity & "|"
+            strLog &= varPrice & "|"
+            strLog &= varAccount & "|"
+            strLog &= varPayMode & "|"
             ' The member is stored by id, not by display text.
-            strLog &= MainFrm.IncomePayConfig.Get_Member_Id(varMember) & ""
-            strLog &= varRemark & ""
-            strLog &= IIf(IsConfirmed, True, False) & ""
+            strLog &= MainFrm.IncomePayConfig.Get_Member_Id(varMember) & "|"
+            strLog &= varRemark & "|"
+            strLog &= IIf(IsConfirmed, True, False) & "|"
             ' The user name and current time are written twice, as two separate field pairs.
-            strLog = strLog & MainFrm.UserName & ""
-            strLog = strLog & GetDateTimeString(Now) & ""
-            strLog = strLog & MainFrm.UserName & ""
-            strLog = strLog & GetDateTimeString(Now) & ""
+            strLog = strLog & MainFrm.UserName & "|"
+            strLog = strLog & GetDateTimeString(Now) & "|"
+            strLog = strLog & MainFrm.UserName & "|"
+            strLog = strLog & GetDateTimeString(Now) & "|"
             strLog &= voucherRelativePath
 
-            clsInfo.Save_Data("", "", "", strLog, CStr(varId), "", "", True)
+            clsInfo.Save_Data(TableIncome, KeyIncome, FieldsIncome, strLog, CStr(varId), "", "", True)
             clsInfo = Nothing
             Check_Data_Vaild = True
             ' The form is reset only after a successful save.
@@ -235,5 +235,81 @@ Partial Public Class Frm_Income_Edit
             MsgBox("" & ex.Message, MsgBoxStyle.Exclamation, "")
         End Try
     End Function
+
+    Private ReadOnly Property Cmb_Income_Type() As ComboBox
+        Get
+            Return cmb_Object
+        End Get
+    End Property
+    Private ReadOnly Property Txt_Quantity() As TextBox
+        Get
+            Return txtAmt
+        End Get
+    End Property
+    Private ReadOnly Property Txt_Price() As TextBox
+        Get
+            Return txt_managerR
+        End Get
+    End Property
+    Private ReadOnly Property Cmb_Account() As ComboBox
+        Get
+            Return cmb_wayRemark
+        End Get
+    End Property
+    Private ReadOnly Property Cmb_Pay_Mode() As ComboBox
+        Get
+            Return cmb_Project_type
+        End Get
+    End Property
+    Private ReadOnly Property Cmb_Member() As ComboBox
+        Get
+            Return txtFamilyMember
+        End Get
+    End Property
+
+    Private ReadOnly Property EditId() As String
+        Get
+            Return m_IncomeId
+        End Get
+    End Property
+
+    Private ReadOnly Property OldMember() As String
+        Get
+            Return memberName
+        End Get
+    End Property
+
+    Private ReadOnly Property IsConfirmed() As Boolean
+        Get
+            Return mHaveNewImage
+        End Get
+    End Property
+
+    Private Function GetInputValue(ByVal ctrl As Object) As Object
+        Return Get_Control_Value(ctrl)
+    End Function
+
+    Private Function GetDateTimeString(ByVal value As Object) As String
+        Return FormatTime(value)
+    End Function
+
+    Private Function CheckQuantityUnit(ByVal subjectId As Object, ByVal quantity As Object) As Boolean
+        Return ItemTable.Is_Over_Max_Value(quantity, subjectId)
+    End Function
+
+    Private Function SaveVoucherFile(ByVal sourceFile As String, ByVal id As String, ByVal fileDate As Date) As String
+        Return Copy_Voucher_File(sourceFile, id, fileDate)
+    End Function
+
+    Private Sub Save_Extra_Info()
+    End Sub
+
+    Private Sub After_Save()
+        Clear_Value()
+    End Sub
+
+    Private Sub Calc_Amount()
+        MoneyHandle()
+    End Sub
 
 End Class

@@ -94,7 +94,7 @@ Partial Public Class Frm_Income_Edit
         End Try
     End Sub
 
-    Private Sub Frm_Income_Edit_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_Income_Edit_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Operate_Log.Insert(Operate_Log.Get_module_name(Me.Name), "关闭")
 
         Unregister_From_Event(Me)
@@ -103,12 +103,12 @@ Partial Public Class Frm_Income_Edit
     ''' <summary>
     ''' 返回
     ''' </summary>
-    Private Sub Backbtn_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Backbtn_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btn_JiQiao.Click
         Me.Close()
     End Sub
 
     '进入新增状态
-    Private Sub BtnGoAdd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub BtnGoAdd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_Ok3.Click
 
         Enter_Add_State()
 
@@ -126,7 +126,7 @@ Partial Public Class Frm_Income_Edit
     ''' <summary>
     ''' 添加保存
     ''' </summary>
-    Private Sub BtnAdd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub BtnAdd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_OK.Click
 
         ' If the save fails, the parent list is not reloaded.
         If Not Handle_Data_Save() Then Exit Sub
@@ -147,7 +147,7 @@ Partial Public Class Frm_Income_Edit
     ''' <summary>
     ''' 保存
     ''' </summary>
-    Private Sub BtnDefine_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub BtnDefine_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_Cancel.Click
 
         Try
             If Not Handle_Data_Save() Then Exit Sub
@@ -182,7 +182,7 @@ Partial Public Class Frm_Income_Edit
     ''' </summary>
     Private Sub TextNum_KeyUp( _
     ByVal eventSender As System.Object, _
-    ByVal eventArgs As System.EventArgs)
+    ByVal eventArgs As System.EventArgs) Handles txtAmt.Leave
         '数量
         Check_Num_Range(TextNum, 0.0, 10000000000.0)
         ' The range check runs first, so the amount is computed from the checked text.
@@ -193,13 +193,13 @@ Partial Public Class Frm_Income_Edit
     ''' <summary>
     '''  单价
     ''' </summary>
-    Private Sub TextBoxUnitPriceKeyUp(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub TextBoxUnitPriceKeyUp(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txt_managerR.Leave
         '单价
         Check_Num_Range(TextBoxUnitPrice, 0.0, 10000000000.0)
         MoneyHandle()
     End Sub
 
-    Private Sub TextNum_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub TextNum_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtAmt.DoubleClick
         ' The tab page offset is added to the tab control's position so the calculator lines up
         ' inside the form.
         Show_Calculator(Me, TextNum, TabControl1.Top + TabControl1.SelectedTab.Top, TabControl1.Left + TabControl1.SelectedTab.Left)
@@ -209,57 +209,201 @@ Partial Public Class Frm_Income_Edit
         Chek_Source()
     End Sub
 
-    Private Sub TextBox2_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub TextBox2_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmb_Object.Enter
         Select_All(TextBox2)
     End Sub
 
-    Private Sub TextRemark_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub TextRemark_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtRemark.Enter
         Select_All(TextRemark)
     End Sub
 
-    Private Sub TextMember_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub TextMember_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtFamilyMember.Enter
         Select_All(TextMember)
     End Sub
 
     ''' <summary>
     ''' The flag starts at 0 so the first link click looks up a code.
     ''' </summary>
-    Private Sub Frm_Income_Edit_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Frm_Income_Edit_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Load
         '初始化凭证编号
         LabelVoucherCode.Text = "初始化凭证编号"
         是否凭证编码 = 0
+        mdbName = m_IncomeId
+        InitialLable()
     End Sub
 
-    Private Sub BtnCalc_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub BtnCalc_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles pic_Help.Click
         Show_Calculator(Me, TextNum, TabControl1.Top + TabControl1.SelectedTab.Top, TabControl1.Left + TabControl1.SelectedTab.Left)
     End Sub
 
-    Private Sub LblMoney_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub LblMoney_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txt_ReceiveCreateTime.TextChanged
         Money_To_Upper(LblMoney, LblMoneyUpper)
     End Sub
 
-    Private Sub BtnSubject_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub BtnSubject_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Btn_DeleteHandleTime.Click
         Frm_Subject.Open_Add_Form(Me, False)
     End Sub
 
-    Private Sub BtnMember_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub BtnMember_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Bt_ReflectDistribute.Click
         Frm_Family_Member_Mgr.Open_Add_Form(Me, False)
     End Sub
 
-    Private Sub LinkVoucherCode_LinkClicked(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkVoucherCode_LinkClicked(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         GetBillcode()
     End Sub
 
-    Private Sub BtnSelectPic_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub BtnSelectPic_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Btn_ImgBrowser.Click
         Select_Picture(BtnSelectPic, TextVoucherPath, PicVoucher)
     End Sub
 
-    Private Sub PicVoucher_MouseDoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+    Private Sub PicVoucher_MouseDoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles picVoucher.MouseDoubleClick
         Show_Big_Picture(Me, PicVoucher)
     End Sub
 
-    Private Sub BtnUploadVoucher_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub BtnUploadVoucher_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btn_import.Click
         Upload_Voucher(voucherRelativePath, "凭证", "进账单表", "", "编号", Lngid, TextVoucherPath, PicVoucher, Me)
+    End Sub
+
+    Private ReadOnly Property TextNum() As TextBox
+        Get
+            Return txtAmt
+        End Get
+    End Property
+    Private ReadOnly Property TextBoxUnitPrice() As TextBox
+        Get
+            Return txt_managerR
+        End Get
+    End Property
+    Private ReadOnly Property LblMoney() As TextBox
+        Get
+            Return txt_ReceiveCreateTime
+        End Get
+    End Property
+    Private ReadOnly Property LblMoneyUpper() As Label
+        Get
+            Return lb_Conduct
+        End Get
+    End Property
+    Private ReadOnly Property LabelVoucherCode() As LinkLabel
+        Get
+            Return LinkLabel1
+        End Get
+    End Property
+    Private ReadOnly Property TextBox2() As ComboBox
+        Get
+            Return cmb_Object
+        End Get
+    End Property
+    Private ReadOnly Property TextVoucherPath() As TextBox
+        Get
+            Return txtFilePath
+        End Get
+    End Property
+    Private ReadOnly Property TextVoice() As ComboBox
+        Get
+            Return cmb_ReceiveWay
+        End Get
+    End Property
+    Private ReadOnly Property TextRemark() As TextBox
+        Get
+            Return txtRemark
+        End Get
+    End Property
+    Private ReadOnly Property TextMember() As ComboBox
+        Get
+            Return txtFamilyMember
+        End Get
+    End Property
+    Private ReadOnly Property PicCloseEvidence() As CheckBox
+        Get
+            Return cbVoucherContinueAdd
+        End Get
+    End Property
+    Private ReadOnly Property BtnSelectPic() As Button
+        Get
+            Return Btn_ImgBrowser
+        End Get
+    End Property
+    Private ReadOnly Property LblCurrentPage() As LinkLabel
+        Get
+            Return LinkLabel1
+        End Get
+    End Property
+    Private ReadOnly Property LabKnowledge() As Label
+        Get
+            Return lb_Conduct
+        End Get
+    End Property
+
+    Private ContechDataset2 As clsBankSaveInfo = BankSaveInfo
+
+    Private Sub Select_All(ByVal ctrl As Object)
+        ctrl.SelectAll()
+    End Sub
+
+    Private Function Check_Num_Range(ByVal ctrl As Object, ByVal minValue As Double, ByVal maxValue As Double) As Boolean
+        Return CheckNumberRange(ctrl, minValue, maxValue)
+    End Function
+
+    Private Function 七位小数(ByVal value As Object, ByVal digits As Integer) As Object
+        Return Format_Number(value, digits)
+    End Function
+
+    Private Sub SetMaskNum(ByVal ctrl As Object)
+        CLM.CLM_String.FormatMoney(ctrl)
+    End Sub
+
+    Private Sub Money_To_Upper(ByVal amountCtrl As Control, ByVal upperCtrl As Control)
+        If IsNumeric(amountCtrl.Text) Then
+            upperCtrl.Text = CAcc.ToUpperMoney(amountCtrl.Text)
+        Else
+            upperCtrl.Text = ""
+        End If
+    End Sub
+
+    ''' <summary>Saves the entry; after a save the budget warning is checked.</summary>
+    Private Function Handle_Data_Save() As Boolean
+        Handle_Data_Save = Check_Data_Vaild()
+        If Handle_Data_Save Then
+            RefreshWarningTip()
+        End If
+    End Function
+
+    Private Sub Enter_Add_State()
+        Clear_Value()
+    End Sub
+
+    Private Sub Delete_Data()
+        IncomeInfo.Delete(TableIncome, KeyIncome, m_IncomeId)
+    End Sub
+
+    Private Sub Chek_Source()
+        GetBillcode()
+    End Sub
+
+    Private Sub P_Num(ByVal frm As Form, ByVal pageCtrl As Control, ByVal tipCtrl As Control, ByVal kind As String)
+        GetBillcode()
+    End Sub
+
+    Private Sub Select_Picture(ByVal btn As Object, ByVal pathCtrl As Object, ByVal pic As Object)
+        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.X05rRU1N4gL(OpenFileDialog1, pathCtrl, pic)
+    End Sub
+
+    Private Sub Show_Big_Picture(ByVal frm As Object, ByVal pic As Object)
+        UNpdn3jjtgQwQ1GIbO.f2HxH4Weyuo(frm, pic)
+    End Sub
+
+    Private Sub Upload_Voucher(ByVal relativePath As Object, ByVal folder As Object, ByVal tableName As Object, ByVal filter As Object, ByVal fieldName As Object, ByVal id As Object, ByVal pathCtrl As Object, ByVal pic As Object, ByVal frm As Object)
+        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.X05rRU1N4gL(OpenFileDialog1, pathCtrl, pic)
+    End Sub
+
+    Private Sub Unregister_From_Event(ByVal frm As Form)
+        Dispose_Form_Controls(frm)
+    End Sub
+
+    ''' <summary>Opens the subject picker for the subject boxes (after the subject window, Frm_Subject_Edit, closes).</summary>
+    Public Sub ShowSubjectMgr()
+        Modules.CommonFunctions.SetSubjectTreePosition(Me, txt_ID, txt_SID, "")
     End Sub
 
 End Class

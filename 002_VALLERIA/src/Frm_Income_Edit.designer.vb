@@ -124,7 +124,7 @@ Partial Class Frm_Income_Edit
         Me.TabPage5.Size = New System.Drawing.Size(432, 314)
         Me.TabPage5.TabIndex = 0
         Me.TabPage5.Tag = "1"
-        Me.TabPage5.Text = "签收"
+        Me.TabPage5.Text = "收入信息"
         Me.TabPage5.UseVisualStyleBackColor = True
         '
         'Bt_ReflectDistribute
@@ -135,7 +135,7 @@ Partial Class Frm_Income_Edit
         Me.Bt_ReflectDistribute.Name = "Bt_ReflectDistribute"
         Me.Bt_ReflectDistribute.Size = New System.Drawing.Size(54, 24)
         Me.Bt_ReflectDistribute.TabIndex = 17
-        Me.Bt_ReflectDistribute.Text = "&追溯"
+        Me.Bt_ReflectDistribute.Text = "添加"
         Me.Bt_ReflectDistribute.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Bt_ReflectDistribute.UseVisualStyleBackColor = True
         '
@@ -147,7 +147,7 @@ Partial Class Frm_Income_Edit
         Me.Btn_DeleteHandleTime.Name = "Btn_DeleteHandleTime"
         Me.Btn_DeleteHandleTime.Size = New System.Drawing.Size(54, 24)
         Me.Btn_DeleteHandleTime.TabIndex = 16
-        Me.Btn_DeleteHandleTime.Text = "&清空"
+        Me.Btn_DeleteHandleTime.Text = "添加"
         Me.Btn_DeleteHandleTime.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Btn_DeleteHandleTime.UseVisualStyleBackColor = True
         '
@@ -190,7 +190,7 @@ Partial Class Frm_Income_Edit
         Me.LinkLabel1.Size = New System.Drawing.Size(53, 12)
         Me.LinkLabel1.TabIndex = 64
         Me.LinkLabel1.TabStop = True
-        Me.LinkLabel1.Text = "选择证件"
+        Me.LinkLabel1.Text = "余额"
         '
         'cmb_ReceiveWay
         '
@@ -209,7 +209,7 @@ Partial Class Frm_Income_Edit
         Me.Lb_ReceiveWay.Name = "Lb_ReceiveWay"
         Me.Lb_ReceiveWay.Size = New System.Drawing.Size(58, 20)
         Me.Lb_ReceiveWay.TabIndex = 62
-        Me.Lb_ReceiveWay.Text = "签收渠道："
+        Me.Lb_ReceiveWay.Text = "账户："
         Me.Lb_ReceiveWay.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'cmb_Project_type
@@ -239,7 +239,7 @@ Partial Class Frm_Income_Edit
         Me.lb_WayCreateTime.Name = "lb_WayCreateTime"
         Me.lb_WayCreateTime.Size = New System.Drawing.Size(60, 20)
         Me.lb_WayCreateTime.TabIndex = 57
-        Me.lb_WayCreateTime.Text = "拟办人姓名："
+        Me.lb_WayCreateTime.Text = "数量："
         Me.lb_WayCreateTime.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txt_managerR
@@ -287,7 +287,7 @@ Partial Class Frm_Income_Edit
         Me.Lb_UniteReceiveType.Name = "Lb_UniteReceiveType"
         Me.Lb_UniteReceiveType.Size = New System.Drawing.Size(56, 20)
         Me.Lb_UniteReceiveType.TabIndex = 52
-        Me.Lb_UniteReceiveType.Text = "文件分类："
+        Me.Lb_UniteReceiveType.Text = "合计："
         Me.Lb_UniteReceiveType.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txt_ReceiveCreateTime
@@ -304,7 +304,7 @@ Partial Class Frm_Income_Edit
         Me.lb_ProjectContent.Name = "lb_ProjectContent"
         Me.lb_ProjectContent.Size = New System.Drawing.Size(56, 20)
         Me.lb_ProjectContent.TabIndex = 50
-        Me.lb_ProjectContent.Text = "文件密级："
+        Me.lb_ProjectContent.Text = "来源："
         Me.lb_ProjectContent.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'cmb_ProjectCenter
@@ -324,7 +324,7 @@ Partial Class Frm_Income_Edit
         Me.lb_designprinciple.Name = "lb_designprinciple"
         Me.lb_designprinciple.Size = New System.Drawing.Size(55, 20)
         Me.lb_designprinciple.TabIndex = 44
-        Me.lb_designprinciple.Text = "文件编号："
+        Me.lb_designprinciple.Text = "成员："
         Me.lb_designprinciple.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'lb_date
@@ -333,7 +333,7 @@ Partial Class Frm_Income_Edit
         Me.lb_date.Name = "lb_date"
         Me.lb_date.Size = New System.Drawing.Size(60, 20)
         Me.lb_date.TabIndex = 42
-        Me.lb_date.Text = "拟办人类型："
+        Me.lb_date.Text = "日期："
         Me.lb_date.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'dtp_Save
@@ -361,7 +361,7 @@ Partial Class Frm_Income_Edit
         Me.Lb_SID.Name = "Lb_SID"
         Me.Lb_SID.Size = New System.Drawing.Size(59, 20)
         Me.Lb_SID.TabIndex = 40
-        Me.Lb_SID.Text = "行 政 区："
+        Me.Lb_SID.Text = "科目："
         Me.Lb_SID.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Lb_ReExplain
@@ -370,7 +370,7 @@ Partial Class Frm_Income_Edit
         Me.Lb_ReExplain.Name = "Lb_ReExplain"
         Me.Lb_ReExplain.Size = New System.Drawing.Size(47, 20)
         Me.Lb_ReExplain.TabIndex = 20
-        Me.Lb_ReExplain.Text = "文件形式："
+        Me.Lb_ReExplain.Text = "备注："
         Me.Lb_ReExplain.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Txt_ProjectContent
@@ -400,7 +400,7 @@ Partial Class Frm_Income_Edit
         Me.lb_managerR.Name = "lb_managerR"
         Me.lb_managerR.Size = New System.Drawing.Size(60, 20)
         Me.lb_managerR.TabIndex = 10
-        Me.lb_managerR.Text = "拟办人单位："
+        Me.lb_managerR.Text = "金额："
         Me.lb_managerR.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txt_dealtime2
@@ -427,7 +427,7 @@ Partial Class Frm_Income_Edit
         Me.lb_Object.Name = "lb_Object"
         Me.lb_Object.Size = New System.Drawing.Size(47, 20)
         Me.lb_Object.TabIndex = 7
-        Me.lb_Object.Text = "拟办人"
+        Me.lb_Object.Text = "项目："
         Me.lb_Object.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txt_SID
@@ -455,7 +455,7 @@ Partial Class Frm_Income_Edit
         Me.Lb_WayRemark.Name = "Lb_WayRemark"
         Me.Lb_WayRemark.Size = New System.Drawing.Size(60, 20)
         Me.Lb_WayRemark.TabIndex = 3
-        Me.Lb_WayRemark.Text = "备注38："
+        Me.Lb_WayRemark.Text = "单位："
         Me.Lb_WayRemark.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'TabPage3
@@ -470,7 +470,7 @@ Partial Class Frm_Income_Edit
         Me.TabPage3.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage3.Size = New System.Drawing.Size(432, 314)
         Me.TabPage3.TabIndex = 2
-        Me.TabPage3.Text = "上传"
+        Me.TabPage3.Text = "凭证"
         Me.TabPage3.UseVisualStyleBackColor = True
         '
         'Btn_ImgBrowser
@@ -481,7 +481,7 @@ Partial Class Frm_Income_Edit
         Me.Btn_ImgBrowser.Name = "Btn_ImgBrowser"
         Me.Btn_ImgBrowser.Size = New System.Drawing.Size(72, 24)
         Me.Btn_ImgBrowser.TabIndex = 5
-        Me.Btn_ImgBrowser.Text = "&..."
+        Me.Btn_ImgBrowser.Text = "选择"
         Me.Btn_ImgBrowser.UseVisualStyleBackColor = True
         '
         'chk_Refresh
@@ -491,7 +491,7 @@ Partial Class Frm_Income_Edit
         Me.chk_Refresh.Name = "chk_Refresh"
         Me.chk_Refresh.Size = New System.Drawing.Size(72, 16)
         Me.chk_Refresh.TabIndex = 4
-        Me.chk_Refresh.Text = "刷新"
+        Me.chk_Refresh.Text = "连续添加"
         Me.chk_Refresh.UseVisualStyleBackColor = True
         '
         'btn_import
@@ -503,7 +503,7 @@ Partial Class Frm_Income_Edit
         Me.btn_import.Name = "btn_import"
         Me.btn_import.Size = New System.Drawing.Size(75, 24)
         Me.btn_import.TabIndex = 3
-        Me.btn_import.Text = "导入全文"
+        Me.btn_import.Text = "上传"
         Me.btn_import.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.btn_import.UseVisualStyleBackColor = True
         '
@@ -540,7 +540,7 @@ Partial Class Frm_Income_Edit
         Me.TabPage2.Size = New System.Drawing.Size(432, 314)
         Me.TabPage2.TabIndex = 1
         Me.TabPage2.Tag = "2"
-        Me.TabPage2.Text = "签收项目"
+        Me.TabPage2.Text = "系统信息"
         Me.TabPage2.UseVisualStyleBackColor = True
         '
         'lb_RegionPrinciple
@@ -549,7 +549,7 @@ Partial Class Frm_Income_Edit
         Me.lb_RegionPrinciple.Name = "lb_RegionPrinciple"
         Me.lb_RegionPrinciple.Size = New System.Drawing.Size(61, 20)
         Me.lb_RegionPrinciple.TabIndex = 11
-        Me.lb_RegionPrinciple.Text = "经办人"
+        Me.lb_RegionPrinciple.Text = "修改时间"
         Me.lb_RegionPrinciple.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txt_Operator
@@ -566,7 +566,7 @@ Partial Class Frm_Income_Edit
         Me.lb_contact5.Name = "lb_contact5"
         Me.lb_contact5.Size = New System.Drawing.Size(54, 20)
         Me.lb_contact5.TabIndex = 9
-        Me.lb_contact5.Text = "经手人"
+        Me.lb_contact5.Text = "修改人"
         Me.lb_contact5.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txt_Handler
@@ -583,7 +583,7 @@ Partial Class Frm_Income_Edit
         Me.lb_Remark1.Name = "lb_Remark1"
         Me.lb_Remark1.Size = New System.Drawing.Size(47, 20)
         Me.lb_Remark1.TabIndex = 7
-        Me.lb_Remark1.Text = "备注"
+        Me.lb_Remark1.Text = "创建时间"
         Me.lb_Remark1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txt_Remark1
@@ -600,7 +600,7 @@ Partial Class Frm_Income_Edit
         Me.lb_remark.Name = "lb_remark"
         Me.lb_remark.Size = New System.Drawing.Size(47, 20)
         Me.lb_remark.TabIndex = 5
-        Me.lb_remark.Text = "流转"
+        Me.lb_remark.Text = "创建人"
         Me.lb_remark.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txt_Flow
@@ -628,7 +628,7 @@ Partial Class Frm_Income_Edit
         Me.btn_JiQiao.Name = "btn_JiQiao"
         Me.btn_JiQiao.Size = New System.Drawing.Size(80, 24)
         Me.btn_JiQiao.TabIndex = 15
-        Me.btn_JiQiao.Text = "基本信息"
+        Me.btn_JiQiao.Text = "关闭"
         Me.btn_JiQiao.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.btn_JiQiao.UseVisualStyleBackColor = True
         '
@@ -640,7 +640,7 @@ Partial Class Frm_Income_Edit
         Me.cmd_Ok3.Name = "cmd_Ok3"
         Me.cmd_Ok3.Size = New System.Drawing.Size(77, 24)
         Me.cmd_Ok3.TabIndex = 14
-        Me.cmd_Ok3.Text = "&P1打印"
+        Me.cmd_Ok3.Text = "重置"
         Me.cmd_Ok3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.cmd_Ok3.UseVisualStyleBackColor = True
         '
@@ -652,7 +652,7 @@ Partial Class Frm_Income_Edit
         Me.cmd_Cancel.Name = "cmd_Cancel"
         Me.cmd_Cancel.Size = New System.Drawing.Size(78, 24)
         Me.cmd_Cancel.TabIndex = 13
-        Me.cmd_Cancel.Text = "&Cancel"
+        Me.cmd_Cancel.Text = "保存"
         Me.cmd_Cancel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.cmd_Cancel.UseVisualStyleBackColor = True
         '
@@ -664,7 +664,7 @@ Partial Class Frm_Income_Edit
         Me.cmd_OK.Name = "cmd_OK"
         Me.cmd_OK.Size = New System.Drawing.Size(78, 24)
         Me.cmd_OK.TabIndex = 12
-        Me.cmd_OK.Text = "&保存"
+        Me.cmd_OK.Text = "保存并继续"
         Me.cmd_OK.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.cmd_OK.UseVisualStyleBackColor = True
         '
@@ -702,5 +702,125 @@ Partial Class Frm_Income_Edit
 
     End Sub
 #End Region
+    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
+    Friend WithEvents Bt_ReflectDistribute As System.Windows.Forms.Button
+    Friend WithEvents Btn_DeleteHandleTime As System.Windows.Forms.Button
+    Friend WithEvents lb_Conduct As System.Windows.Forms.Label
+    Friend WithEvents pic_Help As System.Windows.Forms.PictureBox
+    Friend WithEvents Lb_dot1 As System.Windows.Forms.Label
+    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents cmb_ReceiveWay As System.Windows.Forms.ComboBox
+    Friend WithEvents Lb_ReceiveWay As System.Windows.Forms.Label
+    Friend WithEvents cmb_Project_type As System.Windows.Forms.ComboBox
+    Friend WithEvents Lb_dot2 As System.Windows.Forms.Label
+    Friend WithEvents lb_WayCreateTime As System.Windows.Forms.Label
+    Friend WithEvents txt_managerR As System.Windows.Forms.TextBox
+    Friend WithEvents cmb_wayRemark As System.Windows.Forms.ComboBox
+    Friend WithEvents Lb_dot3 As System.Windows.Forms.Label
+    Friend WithEvents Lb_dot4 As System.Windows.Forms.Label
+    Friend WithEvents Lb_UniteReceiveType As System.Windows.Forms.Label
+    Friend WithEvents txt_ReceiveCreateTime As System.Windows.Forms.TextBox
+    Friend WithEvents lb_ProjectContent As System.Windows.Forms.Label
+    Friend WithEvents lb_designprinciple As System.Windows.Forms.Label
+    Friend WithEvents lb_date As System.Windows.Forms.Label
+    Friend WithEvents cmb_Object As System.Windows.Forms.ComboBox
+    Friend WithEvents Lb_SID As System.Windows.Forms.Label
+    Friend WithEvents Lb_ReExplain As System.Windows.Forms.Label
+    Friend WithEvents Lb_dot5 As System.Windows.Forms.Label
+    Friend WithEvents lb_managerR As System.Windows.Forms.Label
+    Friend WithEvents Lb_dot6 As System.Windows.Forms.Label
+    Friend WithEvents lb_Object As System.Windows.Forms.Label
+    Friend WithEvents Lb_dot7 As System.Windows.Forms.Label
+    Friend WithEvents Lb_WayRemark As System.Windows.Forms.Label
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents Btn_ImgBrowser As System.Windows.Forms.Button
+    Friend WithEvents btn_import As System.Windows.Forms.Button
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents lb_RegionPrinciple As System.Windows.Forms.Label
+    Friend WithEvents txt_Operator As System.Windows.Forms.TextBox
+    Friend WithEvents lb_contact5 As System.Windows.Forms.Label
+    Friend WithEvents txt_Handler As System.Windows.Forms.TextBox
+    Friend WithEvents lb_Remark1 As System.Windows.Forms.Label
+    Friend WithEvents txt_Remark1 As System.Windows.Forms.TextBox
+    Friend WithEvents lb_remark As System.Windows.Forms.Label
+    Friend WithEvents txt_Flow As System.Windows.Forms.TextBox
+    Friend WithEvents txt_ID As System.Windows.Forms.TextBox
+    Friend WithEvents btn_JiQiao As System.Windows.Forms.Button
+    Friend WithEvents cmd_Ok3 As System.Windows.Forms.Button
+    Friend WithEvents cmd_Cancel As System.Windows.Forms.Button
+    Friend WithEvents cmd_OK As System.Windows.Forms.Button
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend Property TabControl1() As System.Windows.Forms.TabControl
+        Get
+            Return TabMain
+        End Get
+        Set(ByVal value As System.Windows.Forms.TabControl)
+            TabMain = value
+        End Set
+    End Property
+    Friend Property dtp_Save() As System.Windows.Forms.DateTimePicker
+        Get
+            Return dtpIncomeDate
+        End Get
+        Set(ByVal value As System.Windows.Forms.DateTimePicker)
+            dtpIncomeDate = value
+        End Set
+    End Property
+    Friend Property txt_dealtime2() As System.Windows.Forms.TextBox
+        Get
+            Return txtAmt
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtAmt = value
+        End Set
+    End Property
+    Friend Property Txt_ProjectContent() As System.Windows.Forms.TextBox
+        Get
+            Return txtRemark
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtRemark = value
+        End Set
+    End Property
+    Friend Property cmb_ProjectCenter() As System.Windows.Forms.ComboBox
+        Get
+            Return txtFamilyMember
+        End Get
+        Set(ByVal value As System.Windows.Forms.ComboBox)
+            txtFamilyMember = value
+        End Set
+    End Property
+    Friend Property TxT_PicNumber() As System.Windows.Forms.TextBox
+        Get
+            Return txtFilePath
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtFilePath = value
+        End Set
+    End Property
+    Friend Property Pic_PicBrowser() As System.Windows.Forms.PictureBox
+        Get
+            Return picVoucher
+        End Get
+        Set(ByVal value As System.Windows.Forms.PictureBox)
+            picVoucher = value
+        End Set
+    End Property
+    Friend Property chk_Refresh() As System.Windows.Forms.CheckBox
+        Get
+            Return cbVoucherContinueAdd
+        End Get
+        Set(ByVal value As System.Windows.Forms.CheckBox)
+            cbVoucherContinueAdd = value
+        End Set
+    End Property
+    Friend Property txt_SID() As System.Windows.Forms.TextBox
+        Get
+            Return txtSubject
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtSubject = value
+        End Set
+    End Property
 
 End Class

@@ -26,12 +26,12 @@ Partial Public Class Frm_Income_Mgr
                 Exit Sub
             End If
 
-            If Not UserAuth.User_Cmd_Operation_Allowed(DataToolEdit.Name, Me.Name) Then
+            If Not UserAuth.User_Cmd_Operation_Allowed(btn_showQuery.Name, Me.Name) Then
                 MsgBox(DecodeStr(528582), MsgBoxStyle.Exclamation, DecodeStr(528612))
                 Exit Sub
             End If
 
-            With DataView
+            With dgData
                 If .SelectedRows.Count < 1 Then
                     MsgBox(DecodeStr(528628), MsgBoxStyle.Exclamation, DecodeStr(528652))
                     Exit Sub
@@ -84,6 +84,28 @@ Partial Public Class Frm_Income_Mgr
             MsgBox(DecodeStr(529372) & ex.Message, MsgBoxStyle.Exclamation, DecodeStr(529408))
             Exit Sub
         End Try
+    End Sub
+
+    Private UserAuth As clsUserInfo = UserInfo
+
+    Private Function DecodeStr(ByVal id As Integer) As String
+        Return d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(id)
+    End Function
+
+    Private Function Data_Conn() As Boolean
+        Return DB_Is_Ready()
+    End Function
+
+    Private Sub Data_Conn_Setup()
+        Frm_Main.Close()
+    End Sub
+
+    Private Function Record_In_Use(ByVal id As String) As Boolean
+        Return Not Is_Data_Available()
+    End Function
+
+    Private Sub Modify_Table()
+        Open_Modify_Form()
     End Sub
 
 End Class

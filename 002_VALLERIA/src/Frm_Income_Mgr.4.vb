@@ -11,10 +11,10 @@ Partial Public Class Frm_Income_Mgr
         Dim Init_Info() As Object
         Dim Last_Month As Date
 
-        Init_Text = IvMVFjmINM6r8NkuBh.Mq3x3g2Ph6P.GetInfo("", "", "", CStr(1))
+        Init_Text = IvMVFjmINM6r8NkuBh.Mq3x3g2Ph6P.GetInfo(TableOption, KeyOption, FieldsOption, CStr(1))
         ' Init_Info(5) is read below, so the settings text must split into at least six parts
         ' or the index fails.
-        Init_Info = Split(Init_Text, "", -1, CompareMethod.Binary)
+        Init_Info = Split(Init_Text, "|", -1, CompareMethod.Binary)
         ' The sixth setting is the number of months to look back; a value of 3 puts the start
         ' date three months before today.
         Last_Month = DateAdd(DateInterval.Month, CDbl(Init_Info(5) * -1), Today)
@@ -24,35 +24,35 @@ Partial Public Class Frm_Income_Mgr
 #Region "初始化"
 
     Private Sub Form_Load_State()
-        UNpdn3jjtgQwQ1GIbO.MYexgg416mu(QJwM7RJZKwv, "删除", False, False, "", True)
-        UNpdn3jjtgQwQ1GIbO.MYexgg416mu(tKlMl2NoUA6, "注销", False, False, "", True)
+        UNpdn3jjtgQwQ1GIbO.MYexgg416mu(cb_Statistic_Type, "删除", False, False, "", True)
+        UNpdn3jjtgQwQ1GIbO.MYexgg416mu(cb_stock_class, "注销", False, False, "", True)
     End Sub
 #End Region
 
     Public Sub initForm()
         With Me
-            .UpKMDOvV6Z3.Value = Form_Init_Date()
-            .pdJMDQN5Nuj.Value = Today
+            .dtRecDateFrom.Value = Form_Init_Date()
+            .dtRecDateTo.Value = Today
 
-            .q5BMhe1iOfa.Checked = True
+            .CheckBox1.Checked = True
 
-            .ve1Mlt5m4qr.Text = ""
-            .Ir1MHeStFJK.Text = ""
-            .aYcM7eWimBW.Text = ""
-            .QJwM7RJZKwv.Text = ""
-            .dAkM8aoUTOv.Text = ""
-            .c6iMRg8wbPq.Text = ""
+            .TextBox1.Text = ""
+            .TextBox2.Text = ""
+            .t_SearchName.Text = ""
+            .cb_Statistic_Type.Text = ""
+            .t_Oper_ID.Text = ""
+            .t_Oper_DeptID.Text = ""
 
-            .aXBMRRrtgg9.Checked = False
-            .tKlMl2NoUA6.Text = ""
-            .PUoMLVd2QUV.Text = ""
+            .CheckBox2.Checked = False
+            .cb_stock_class.Text = ""
+            .tb_RecordCount.Text = ""
 
-            .B2lMjXYt1U6.Visible = False
-            .tR2Mjd7AQvd.Visible = True
+            .RichTextBox1.Visible = False
+            .dgData.Visible = True
 
-            .h9vMhLJ84TU.Enabled = False
-            .uaMMh5taw1g.Enabled = False
-            .ofUMhVmvOmZ.Enabled = False
+            .btn_print_view.Enabled = False
+            .btn_printIncome_rec.Enabled = False
+            .ToolStripButton3.Enabled = False
         End With
 
         ' The grid loads right after the filters are reset, so the first query uses the
@@ -97,7 +97,7 @@ Partial Public Class Frm_Income_Mgr
         strText_Avg = ""
 
         '记录总数
-        sql_Name = ""
+        sql_Name = "IncomeCount"
         sql = UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(CStr(sql_Name)) & where_clause
 
         IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(CStr(sql))
@@ -105,11 +105,11 @@ Partial Public Class Frm_Income_Mgr
         IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
 
         '合计
-        sql_Name = ""
+        sql_Name = "IncomeSum"
         sql = UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(CStr(sql_Name)) & where_clause
 
         IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(CStr(sql))
-        data_sum = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields("").Value
+        data_sum = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields("合计金额").Value
 
         ' A null total becomes 0, so the summary and the average still format when no rows
         ' match.
@@ -121,10 +121,10 @@ Partial Public Class Frm_Income_Mgr
         IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
 
         '明细
-        sql_Detail = UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("") & where_clause
+        sql_Detail = UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("IncomeDetail") & where_clause
 
         IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(CStr(sql_Detail))
-        IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Sort = ""
+        IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Sort = "序号"
         MyRecordCount = CStr(IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.RecordCount)
 
         ' With no rows, the average is shown as 0 instead of dividing by zero.
@@ -175,25 +175,25 @@ Partial Public Class Frm_Income_Mgr
         '格式设置
         MySheetDataBase = IvMVFjmINM6r8NkuBh.uTpx31m1Rt6
 
-        MySheetDataBase.DataGridViewFormatSetting(tR2Mjd7AQvd, "", False, -1, "")
+        MySheetDataBase.DataGridViewFormatSetting(tR2Mjd7AQvd, "", False, -1, "宋体")
         ' These column indexes are positional, so reordering the detail query's fields moves
         ' these formats onto other columns.
-        MySheetDataBase.DataGridViewColFormat(tR2Mjd7AQvd, "", 5, -1)
-        MySheetDataBase.DataGridViewColFormat(tR2Mjd7AQvd, "", 8, -1)
+        MySheetDataBase.DataGridViewColFormat(tR2Mjd7AQvd, "0.0000", 5, -1)
+        MySheetDataBase.DataGridViewColFormat(tR2Mjd7AQvd, "0.0000", 8, -1)
         MySheetDataBase.Set_Number_Right_Display(tR2Mjd7AQvd, 5, 6)
         MySheetDataBase.Set_Number_Right_Display(tR2Mjd7AQvd, 8, 8)
         MySheetDataBase.Set_Data_YesOrNo_Display(tR2Mjd7AQvd, 11, 11)
-        MySheetDataBase.DataGridViewColFormat(tR2Mjd7AQvd, "", 1, -1)
+        MySheetDataBase.DataGridViewColFormat(tR2Mjd7AQvd, "yyyy-MM-dd", 1, -1)
 
         MySheetDataBase = Nothing
 
         blState = UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(where_clause)
         If blState Then
-            sql_Detail = sql_Detail & ""
+            sql_Detail = sql_Detail & " Where 1=1 "
         Else
-            sql_Detail = sql_Detail & ""
+            sql_Detail = sql_Detail & " "
         End If
-        sql_Detail = sql_Detail & ""
+        sql_Detail = sql_Detail & " Order By 序号"
 
         UNpdn3jjtgQwQ1GIbO.XZQxHtoQ082(tR2Mjd7AQvd, CStr(sql_Detail), False)
 
@@ -202,7 +202,7 @@ Partial Public Class Frm_Income_Mgr
             .Columns(3).Frozen = True
         End With
 
-        wUfdN8pbFiA()
+        dgData.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.DisplayedCells)
     End Function
 #End Region
 #Region "GetDataFromDb"
@@ -217,24 +217,24 @@ Partial Public Class Frm_Income_Mgr
         Try
 
             Dim selected_date1 As DateTime
-            selected_date1 = UpKMDOvV6Z3.Value
+            selected_date1 = dtRecDateFrom.Value
 
             Dim selected_date2 As DateTime
-            selected_date2 = pdJMDQN5Nuj.Value
+            selected_date2 = dtRecDateTo.Value
 
             Dim company_code As String
-            company_code = ve1Mlt5m4qr.Text
+            company_code = TextBox1.Text
 
             Dim company_year As String
-            company_year = Ir1MHeStFJK.Text
+            company_year = TextBox2.Text
 
             '3 选择日期查询
             condition1 = DateDiff(DateInterval.Day, selected_date2, selected_date1) > 0
             If condition1 Then
                 MsgBox("", MsgBoxStyle.Exclamation, "")
 
-                UpKMDOvV6Z3.Value = DateAdd(DateInterval.Month, -3, Today)
-                pdJMDQN5Nuj.Value = Today
+                dtRecDateFrom.Value = DateAdd(DateInterval.Month, -3, Today)
+                dtRecDateTo.Value = Today
                 Exit Sub
             End If
 
@@ -245,8 +245,8 @@ Partial Public Class Frm_Income_Mgr
                 If condition2 Then
                     MsgBox("机构编码，仅可输入机构编码的数字部分！", MsgBoxStyle.Exclamation, "错误提示")
 
-                    ve1Mlt5m4qr.Text = ""
-                    ve1Mlt5m4qr.Focus()
+                    TextBox1.Text = ""
+                    TextBox1.Focus()
                     Exit Sub
                 End If
             End If
@@ -258,21 +258,21 @@ Partial Public Class Frm_Income_Mgr
                 If condition1 Then
                     MsgBox("年限，请检查输入格式！", MsgBoxStyle.Exclamation, "错误提示")
 
-                    Ir1MHeStFJK.Text = ""
-                    Ir1MHeStFJK.Focus()
+                    TextBox2.Text = ""
+                    TextBox2.Focus()
                     Exit Sub
                 End If
             End If
 
             ' The where clause is built only after every filter has passed its check.
-            where_clause = jCudNpP7qWe()
+            where_clause = MakeWhereClause()
 
             strAnalysis = ""
             strStatus = IvMVFjmINM6r8NkuBh.tEQx3F91VEn.Get_Analysis_On_Status() & strAnalysis
             ' Besides returning the summary, this call refills the grid.
             strStatus = strStatus & GetDataGridId(where_clause)
 
-            KYTMZogJa1N.Text = strStatus
+            Label10.Text = strStatus
 
         Catch ex As Exception
 
@@ -282,4 +282,10 @@ Partial Public Class Frm_Income_Mgr
         End Try
     End Sub
 #End Region
+
+    Private ReadOnly Property tR2Mjd7AQvd() As DataGridView
+        Get
+            Return dgData
+        End Get
+    End Property
 End Class

@@ -27,19 +27,19 @@ Partial Public Class Frm_Income_Mgr
         Dim ckbSearchMode_Checked As Boolean
         Dim Int_Days As Integer
 
-        Str_Income_Date_Start = Dtp_Income_Date_Start.Value
-        Str_Income_Date_End = Dtp_Income_Date_End.Value
-        Str_Income_Num = Get_Safe_Text(Txt_S_Num)
-        Str_Income_Amount = Get_Safe_Text(Txt_S_Income_Amount)
-        Str_Income_From_Corp = Get_Safe_Text(Txt_S_Income_From_Corp)
-        Str_Income_Memo = Get_Safe_Text(Txt_S_Income_Memo)
-        Str_Income_Item = Txt_S_Income_Item.Text
-        Str_Income_Category = Txt_S_Income_Category.Text
-        Str_Income_Member = Txt_S_Income_Member.Text
-        Str_Income_Remark = Get_Safe_Text(Txt_S_Income_Remark)
+        Str_Income_Date_Start = dtRecDateFrom.Value
+        Str_Income_Date_End = dtRecDateTo.Value
+        Str_Income_Num = Get_Safe_Text(TextBox2)
+        Str_Income_Amount = Get_Safe_Text(TextBox1)
+        Str_Income_From_Corp = Get_Safe_Text(cb_Statistic_Type)
+        Str_Income_Memo = Get_Safe_Text(t_SearchName)
+        Str_Income_Item = t_Oper_DeptID.Text
+        Str_Income_Category = tb_RecordCount.Text
+        Str_Income_Member = cb_stock_class.Text
+        Str_Income_Remark = Get_Safe_Text(t_Oper_ID)
 
-        ckbUseDateRange_Checked = ckbUseDateRange.Checked
-        ckbSearchMode_Checked = ckbSearchMode.Checked
+        ckbUseDateRange_Checked = CheckBox1.Checked
+        ckbSearchMode_Checked = CheckBox2.Checked
 
         Str_WhereClause = ""
         MakeWhereClause = ""
@@ -49,51 +49,51 @@ Partial Public Class Frm_Income_Mgr
             ' end is positive, and the date filter is then silently skipped.
             Int_Days = CInt(DateDiff(DateInterval.Day, CDate(Str_Income_Date_End), CDate(Str_Income_Date_Start)))
             If Int_Days * 1 <= 0 Then
-                Str_WhereClause = Str_WhereClause & "" & Format_Date_Text(Str_Income_Date_Start, "") & "" & Format_Date_Text(Str_Income_Date_End, "") & ""
+                Str_WhereClause = Str_WhereClause & "(Income_Date >= '" & Format_Date_Text(Str_Income_Date_Start, "yyyy-MM-dd") & "' AND Income_Date <= '" & Format_Date_Text(Str_Income_Date_End, "yyyy-MM-dd") & "') AND "
             End If
         End If
 
         ' Non-numeric input drops the condition instead of raising an error.
         If IsNumeric(Str_Income_Num) Then
-            Str_WhereClause = Str_WhereClause & "" & Str_Income_Num & ""
+            Str_WhereClause = Str_WhereClause & "(合计金额 <= " & Str_Income_Num & ") AND "
         End If
 
         If IsNumeric(Str_Income_Amount) Then
-            Str_WhereClause = Str_WhereClause & "" & Str_Income_Amount & ""
+            Str_WhereClause = Str_WhereClause & "(合计金额 >= " & Str_Income_Amount & ") AND "
         End If
 
         If Not Is_Empty_Text(Str_Income_From_Corp) Then
-            Str_WhereClause &= Make_Like_String("", Str_Income_From_Corp) & ""
+            Str_WhereClause &= Make_Like_String("收入来源", Str_Income_From_Corp) & " AND "
         End If
 
         If Not Is_Empty_Text(Str_Income_Memo) Then
-            Str_WhereClause &= Make_Like_String("", Str_Income_Memo) & ""
+            Str_WhereClause &= Make_Like_String("项目", Str_Income_Memo) & " AND "
         End If
 
         ' Category is read raw rather than through Get_Safe_Text, so its single quotes are doubled
         ' here.
         If Not Is_Empty_Text(Str_Income_Category) Then
             If ckbSearchMode_Checked Then
-                Str_WhereClause = Str_WhereClause & "" & Replace(Str_Income_Category, "'", "''") & ""
+                Str_WhereClause = Str_WhereClause & "(科目编号 like '" & Replace(Str_Income_Category, "'", "''") & "%') AND "
             Else
-                Str_WhereClause = Str_WhereClause & "" & Replace(Str_Income_Category, "'", "''") & ""
+                Str_WhereClause = Str_WhereClause & "(科目编号 = '" & Replace(Str_Income_Category, "'", "''") & "') AND "
             End If
         End If
 
         If Not Is_Empty_Text(Str_Income_Member) Then
             ' The typed member name is turned into its id before it goes into the condition.
-            Str_WhereClause &= "" & MyMemberData.Get_Member_Id(Str_Income_Member) & ""
+            Str_WhereClause &= "(Member_Id = '" & MyMemberData.Get_Member_Id(Str_Income_Member) & "') AND "
         End If
 
         If Not Is_Empty_Text(Str_Income_Remark) Then
-            Str_WhereClause &= Make_Like_String("", Str_Income_Remark) & ""
+            Str_WhereClause &= Make_Like_String("Remark", Str_Income_Remark) & " AND "
         End If
 
         If Not Is_Empty_Text(Str_WhereClause) Then
             ' Cuts the last five characters, so every piece appended above must end with the same
             ' five-character tail.
             Str_WhereClause = Strings.Left(Str_WhereClause, Len(Str_WhereClause) - 5)
-            Str_WhereClause = "" & Str_WhereClause
+            Str_WhereClause = " Where " & Str_WhereClause
         End If
 
         Return (Str_WhereClause)
@@ -107,7 +107,7 @@ Partial Public Class Frm_Income_Mgr
 
         Try
 
-            Dim dt As DataGridView = Me.DateView_Table
+            Dim dt As DataGridView = Me.dgData
 
             If dt.SelectedRows.Count < 1 Then
                 MsgBox("", MsgBoxStyle.Exclamation, "")
@@ -145,7 +145,7 @@ Partial Public Class Frm_Income_Mgr
                 Exit Sub
             End If
 
-            Check_point = Not MyLoginUser.User_Cmd_Operation_Allowed(LoggingMenuButtonToolStripMenuItem.Name, Me.Name)
+            Check_point = Not MyLoginUser.User_Cmd_Operation_Allowed(ts_Add_Income_rec.Name, Me.Name)
             If Check_point = True Then
                 MsgBox("權限不夠,目前不能執行添加動作", MsgBoxStyle.Exclamation, "注意")
                 Exit Sub
@@ -175,22 +175,41 @@ Partial Public Class Frm_Income_Mgr
         With Me
             ' Default window is the last three months, but it only filters once the range box is
             ' checked.
-            .Dtp_Income_Date_Start.Value = DateAdd(DateInterval.Month, -3, Today)
-            .Dtp_Income_Date_End.Value = Today
-            .ckbUseDateRange.Checked = False
-            .Txt_S_Num.Text = ""
-            .Txt_S_Income_Amount.Text = ""
-            .Txt_S_Income_From_Corp.Text = ""
-            .Txt_S_Income_Memo.Text = ""
-            .Txt_S_Income_Category.Text = ""
-            .Txt_S_Income_Item.Text = ""
-            .ckbSearchMode.Checked = False
-            .Txt_S_Income_Member.Text = ""
-            .Txt_S_Income_Remark.Text = ""
+            .dtRecDateFrom.Value = DateAdd(DateInterval.Month, -3, Today)
+            .dtRecDateTo.Value = Today
+            .CheckBox1.Checked = False
+            .TextBox2.Text = ""
+            .TextBox1.Text = ""
+            .cb_Statistic_Type.Text = ""
+            .t_SearchName.Text = ""
+            .tb_RecordCount.Text = ""
+            .t_Oper_DeptID.Text = ""
+            .CheckBox2.Checked = False
+            .cb_stock_class.Text = ""
+            .t_Oper_ID.Text = ""
         End With
 
     End Sub
 
 #End Region
+
+    Private MyMemberData As clsFamilyMember = FamilyMember
+    Private MyLoginUser As clsUserInfo = UserInfo
+
+    Private Function Get_Safe_Text(ByVal ctrl As Control) As String
+        Return Replace(Trim(ctrl.Text), "'", "''")
+    End Function
+
+    Private Function Make_Like_String(ByVal fieldName As String, ByVal value As String) As String
+        Return "(" & fieldName & " like '%" & value & "%')"
+    End Function
+
+    Private Sub myOpenForm(ByVal frm As Form)
+        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.J5lxIZSRNlv(frm)
+    End Sub
+
+    Private Sub Handle_DB_Error()
+        Frm_Main.Close()
+    End Sub
 
 End Class

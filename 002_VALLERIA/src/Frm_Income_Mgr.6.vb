@@ -63,9 +63,9 @@ Partial Public Class Frm_Income_Mgr
             ' The row is copied to tbl_income_del before Delete runs, so this call must stay
             ' first. Once the delete has run, the row is gone from tbl_income and there is nothing
             ' left to copy.
-            modCommon.SaveDeletedRecord("tbl_income", "tbl_income_del", "fee_id", fee_id, 15)
+            modCommon.SaveDeletedRecord("M_Income", "M_Income_Del", "Income_Id", fee_id, 15)
 
-            ic.Delete("tbl_income", "fee_id", fee_id)
+            ic.Delete("M_Income", "Income_Id", fee_id)
 
             ReDim arrText(4)
             arrText(0) = "记录编号 : "
@@ -234,7 +234,7 @@ Partial Public Class Frm_Income_Mgr
 
     End Sub
 
-    Private Sub Frm_Income_Mgr_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_Income_Mgr_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
         Dim return_to_main As Boolean
         ' Every close is written to the action log.
@@ -249,7 +249,7 @@ Partial Public Class Frm_Income_Mgr
 
     End Sub
 
-    Private Sub btnRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Save_rec.Click, Button3.Click
 
         DataViewTable()
         GetDataFromDb()
@@ -268,13 +268,13 @@ Partial Public Class Frm_Income_Mgr
 
     End Sub
 
-    Private Sub btnTableView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnTableView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mm_fun_day.Click
 
         DataViewTable()
 
     End Sub
 
-    Private Sub btnTextView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnTextView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mm_fun_month.Click
 
         DataViewText()
 
@@ -282,23 +282,23 @@ Partial Public Class Frm_Income_Mgr
 
     Private Sub btnDateFilter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        modCommon.Filter_By_Date(Me, dtpDateFrom, dtpDateTo, "jh_date")
+        modCommon.Filter_By_Date(Me, dtRecDateFrom, dtRecDateTo, "jh_date")
 
     End Sub
 
-    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ts_Add_Income_rec.Click, 在此之前增加一行.Click
 
         Open_Add_Form(Me)
 
     End Sub
 
-    Private Sub btnModify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnModify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_showQuery.Click, 在此之后增加一行.Click
 
         Modify_Table()
 
     End Sub
 
-    Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
 
         Dim cancel As Boolean
 
@@ -311,7 +311,7 @@ Partial Public Class Frm_Income_Mgr
             Exit Sub
         End If
 
-        cancel = Not modPublic.gclsUser.User_Cmd_Operation_Allowed(btnDelete.Name, Me.Name)
+        cancel = Not modPublic.gclsUser.User_Cmd_Operation_Allowed(ToolStripButton1.Name, Me.Name)
         If cancel Then
             MsgBox("没有权限操作", MsgBoxStyle.Exclamation, "系统信息")
             Exit Sub
@@ -323,7 +323,7 @@ Partial Public Class Frm_Income_Mgr
 
     End Sub
 
-    Private Sub mnuRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 按收费日期排序.Click
 
         DataViewTable()
         GetDataFromDb()
@@ -342,13 +342,13 @@ Partial Public Class Frm_Income_Mgr
 
     End Sub
 
-    Private Sub btnFirst_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnFirst_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_add_record.Click
 
         Move_First()
 
     End Sub
 
-    Private Sub btnPrevious_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPrevious_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_show_Audit_rec.Click
         Dim dgv As DataGridView
         Dim current_row_selected As Integer
         Dim no_selected_row As Boolean
@@ -371,5 +371,54 @@ Partial Public Class Frm_Income_Mgr
 
     End Sub
 
+    Private ReadOnly Property dgvIncome() As DataGridView
+        Get
+            Return dgData
+        End Get
+    End Property
+    Private ReadOnly Property rtbIncome() As RichTextBox
+        Get
+            Return RichTextBox1
+        End Get
+    End Property
+    Private ReadOnly Property btnFirst() As ToolStripButton
+        Get
+            Return btn_add_record
+        End Get
+    End Property
+    Private ReadOnly Property btnPrevious() As ToolStripButton
+        Get
+            Return btn_show_Audit_rec
+        End Get
+    End Property
+    Private ReadOnly Property btnNext() As ToolStripButton
+        Get
+            Return btn_daily_budget_rec
+        End Get
+    End Property
+    Private ReadOnly Property btnLast() As ToolStripButton
+        Get
+            Return show_daily_rec
+        End Get
+    End Property
+    Private ReadOnly Property btnPrintPreview() As ToolStripButton
+        Get
+            Return btn_print_view
+        End Get
+    End Property
+    Private ReadOnly Property btnPrint() As ToolStripButton
+        Get
+            Return btn_printIncome_rec
+        End Get
+    End Property
+    Private ReadOnly Property btnPageSetup() As ToolStripButton
+        Get
+            Return ToolStripButton3
+        End Get
+    End Property
+
+    Private Sub Cancel_Print()
+        DataViewTable()
+    End Sub
 
 End Class

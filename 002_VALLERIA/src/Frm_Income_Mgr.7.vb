@@ -7,7 +7,7 @@ Imports System.Data.OleDb
 Partial Public Class Frm_Income_Mgr
     Inherits Form
 
-    Private Sub btnNext_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub btnNext_Click(ByVal d As Object, ByVal e As EventArgs) Handles btn_daily_budget_rec.Click
 
         Dim curRow As Integer
 
@@ -27,7 +27,7 @@ Partial Public Class Frm_Income_Mgr
 
     End Sub
 
-    Private Sub btnLast_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub btnLast_Click(ByVal d As Object, ByVal e As EventArgs) Handles show_daily_rec.Click
 
         With DataGridView1
             ' On an empty grid, RowCount - 1 is -1 and Rows(-1) would throw, so the click does
@@ -59,7 +59,7 @@ Partial Public Class Frm_Income_Mgr
 
     End Sub
 
-    Private Sub 导出ToolStripMenuItem_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub 导出ToolStripMenuItem_Click(ByVal d As Object, ByVal e As EventArgs) Handles btn_auditting_rec.Click
 
         ' The lock check comes before the permission check. A locked table shows its lock details
         ' and never reaches the permission check.
@@ -69,7 +69,7 @@ Partial Public Class Frm_Income_Mgr
             Exit Sub
         End If
 
-        If Not glUserRight.User_Cmd_Operation_Allowed(导出ToolStripMenuItem.Name, Me.Name) Then
+        If Not glUserRight.User_Cmd_Operation_Allowed(btn_auditting_rec.Name, Me.Name) Then
             MsgBox("", MsgBoxStyle.Exclamation, "")
             Exit Sub
         End If
@@ -77,14 +77,14 @@ Partial Public Class Frm_Income_Mgr
         ' The output box and grid are handed to the progress window before it is shown, so it has
         ' them as soon as it opens.
         With glFrmData.Frm_ProcessBar
-            .OutObj = rtbInfo
+            .OutObj = RichTextBox1
             .vsgrid = DataGridView1
             Form_Display(glFrmData.Frm_ProcessBar)
         End With
 
     End Sub
 
-    Private Sub 退出ToolStripMenuItem_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub 退出ToolStripMenuItem_Click(ByVal d As Object, ByVal e As EventArgs) Handles btn_exportExcel.Click
 
         Close()
 
@@ -93,13 +93,13 @@ Partial Public Class Frm_Income_Mgr
     ''' <summary>
     ''' Runs on every close, including the exit menu item, which goes through Close().
     ''' </summary>
-    Private Sub Frm_Income_Mgr_FormClosing(ByVal d As Object, ByVal e As FormClosingEventArgs)
+    Private Sub Frm_Income_Mgr_FormClosing(ByVal d As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
 
         SaveFormSettings()
 
     End Sub
 
-    Private Sub DataGridView1_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub DataGridView1_Click(ByVal d As Object, ByVal e As EventArgs) Handles dgData.Click
 
         DisplayCurrentRecord()
 
@@ -109,7 +109,7 @@ Partial Public Class Frm_Income_Mgr
     ''' If any step throws, the remaining steps are skipped, including the scroll setup below, and
     ''' only the message is shown.
     ''' </summary>
-    Private Sub Frm_Income_Mgr_Load(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub Frm_Income_Mgr_Load(ByVal d As Object, ByVal e As EventArgs) Handles Me.Load
 
         Try
 
@@ -132,7 +132,7 @@ Partial Public Class Frm_Income_Mgr
                 .Panel2.AutoScroll = True
             End With
 
-            With SplitContainer3
+            With SplitContainer4
                 .Panel1.AutoScroll = True
                 .Panel2.AutoScroll = True
             End With
@@ -145,13 +145,13 @@ Partial Public Class Frm_Income_Mgr
 
     End Sub
 
-    Private Sub 复制DToolStripMenuItem_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub 复制DToolStripMenuItem_Click(ByVal d As Object, ByVal e As EventArgs) Handles ToolStripMenuItem4.Click
 
         CurrentDataGridView.Copy()
 
     End Sub
 
-    Private Sub 全选AToolStripMenuItem_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub 全选AToolStripMenuItem_Click(ByVal d As Object, ByVal e As EventArgs) Handles ToolStripMenuItem3.Click
 
         CurrentDataGridView.SelectAll()
 
@@ -174,7 +174,7 @@ Partial Public Class Frm_Income_Mgr
 
     End Sub
 
-    Private Sub 拷贝数据框ToolStripMenuItem_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub 拷贝数据框ToolStripMenuItem_Click(ByVal d As Object, ByVal e As EventArgs) Handles ts_Add_Outcome_rec.Click
 
         Try
 
@@ -184,14 +184,14 @@ Partial Public Class Frm_Income_Mgr
                 Exit Sub
             End If
 
-            If Not glUserRight.User_Cmd_Operation_Allowed(拷贝数据框ToolStripMenuItem.Name, Me.Name) Then
+            If Not glUserRight.User_Cmd_Operation_Allowed(ts_Add_Outcome_rec.Name, Me.Name) Then
                 MsgBox("当前用户不允许拷贝数据框！", MsgBoxStyle.Exclamation, "权限管制")
                 Exit Sub
             End If
 
             ' The parent form and table are set before the copy window is shown.
             glFrmData.Frm_Data_Copy.MyParentForm = Me
-            glFrmData.Frm_Data_Copy.TableObject = tsGRID_List
+            glFrmData.Frm_Data_Copy.TableObject = IncomeInfo
 
             Form_Display(glFrmData.Frm_Data_Copy)
 
@@ -205,7 +205,7 @@ Partial Public Class Frm_Income_Mgr
         Exit Sub
     End Sub
 
-    Private Sub mnuFind_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub mnuFind_Click(ByVal d As Object, ByVal e As EventArgs) Handles ToolStripButton2.Click
 
 
         Try
@@ -221,7 +221,7 @@ Partial Public Class Frm_Income_Mgr
 
     End Sub
 
-    Private Sub grdSab_Client_DoubleClick(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub grdSab_Client_DoubleClick(ByVal d As Object, ByVal e As EventArgs) Handles dgData.DoubleClick
 
         ShowInfoDetailForm()
 
@@ -238,7 +238,7 @@ Partial Public Class Frm_Income_Mgr
 
     End Sub
 
-    Private Sub cmdDelete_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub cmdDelete_Click(ByVal d As Object, ByVal e As EventArgs) Handles 删除该行ToolStripMenuItem.Click
 
         Dim block As Boolean
 
@@ -249,7 +249,7 @@ Partial Public Class Frm_Income_Mgr
             Exit Sub
         End If
 
-        block = Not glUserRight.User_Cmd_Operation_Allowed(cmdDelete.Name, Me.Name)
+        block = Not glUserRight.User_Cmd_Operation_Allowed(删除该行ToolStripMenuItem.Name, Me.Name)
         If block Then
             MsgBox("当前用户不允许删除！", MsgBoxStyle.Exclamation, "权限管制")
             Exit Sub
@@ -262,9 +262,172 @@ Partial Public Class Frm_Income_Mgr
 
     End Sub
 
-    Private Sub LinkLabel4_LinkClicked(ByVal d As Object, ByVal e As LinkClickedEventArgs)
+    Private Sub LinkLabel4_LinkClicked(ByVal d As Object, ByVal e As LinkClickedEventArgs) Handles RichTextBox1.LinkClicked
 
         CreateRptFactor(e.LinkText)
 
     End Sub
+
+    Private ReadOnly Property DataGridView1() As DataGridView
+        Get
+            Return dgData
+        End Get
+    End Property
+    Private ReadOnly Property CurrentDataGridView() As RichTextBox
+        Get
+            Return RichTextBox1
+        End Get
+    End Property
+    Private ReadOnly Property glFrmData() As My.MyProject.MyForms
+        Get
+            Return My.Forms
+        End Get
+    End Property
+
+    Private glUserRight As clsUserInfo = UserInfo
+    Private glOperLog As clsSystemLogRecord = SystemLogRecord
+
+    Private Sub DisplayCurrentRecord()
+        Move_To_Selected_Row()
+    End Sub
+
+    Private Function Is_Data_Available() As Boolean
+        Return DB_Is_Ready()
+    End Function
+
+    Private Sub Show_Data_Lock_Info()
+    End Sub
+
+    Private Sub Form_Display(ByVal frm As Form)
+        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.J5lxIZSRNlv(frm)
+    End Sub
+
+    Private Sub LoadFormSettings()
+    End Sub
+
+    Private Sub SaveFormSettings()
+    End Sub
+
+    Private Sub ShowInfoDetailForm()
+        Open_Modify_Form()
+    End Sub
+
+    Private Sub EditPrepare()
+        Open_Modify_Form()
+    End Sub
+
+    Private Sub CreateRptFactor(ByVal linkText As String)
+        Open_Link(linkText)
+    End Sub
+
+    ''' <summary>Cut, copy and paste on the text view.</summary>
+    Private NotInheritable Class modEvent_Viewer
+        Public Shared Sub Cut_TextBox(ByVal rtb As RichTextBox)
+            rtb.Cut()
+        End Sub
+
+        Public Shared Sub Copy_TextBox(ByVal rtb As RichTextBox)
+            rtb.Copy()
+        End Sub
+
+        Public Shared Sub Paste_TextBox(ByVal rtb As RichTextBox)
+            rtb.Paste()
+        End Sub
+    End Class
+
+    ''' <summary>The manager reloads after the edit form saved (called by Frm_Income_Edit).</summary>
+    Public Sub Load_Data()
+        GetDataFromDb()
+    End Sub
+
+    Public Sub Calc_Total()
+        DataViewTable()
+    End Sub
+
+    ''' <summary>The period and filter fields as the home page (Frm_Main_Home_Page) presets them.</summary>
+    Public ReadOnly Property fromCalFrm() As DateTimePicker
+        Get
+            Return dtRecDateFrom
+        End Get
+    End Property
+    Public ReadOnly Property toCalFrm() As DateTimePicker
+        Get
+            Return dtRecDateTo
+        End Get
+    End Property
+    Public ReadOnly Property chkPicking() As CheckBox
+        Get
+            Return CheckBox1
+        End Get
+    End Property
+    Public ReadOnly Property txtFilter1() As TextBox
+        Get
+            Return TextBox1
+        End Get
+    End Property
+    Public ReadOnly Property txtFilter2() As TextBox
+        Get
+            Return TextBox2
+        End Get
+    End Property
+    Public ReadOnly Property txtFilter3() As TextBox
+        Get
+            Return t_SearchName
+        End Get
+    End Property
+    Public ReadOnly Property txtFilter4() As ComboBox
+        Get
+            Return cb_Statistic_Type
+        End Get
+    End Property
+    Public ReadOnly Property txtFilter5() As TextBox
+        Get
+            Return t_Oper_ID
+        End Get
+    End Property
+    Public ReadOnly Property txtFilter6() As ComboBox
+        Get
+            Return cb_stock_class
+        End Get
+    End Property
+    Public ReadOnly Property txtStatusValue() As TextBox
+        Get
+            Return tb_RecordCount
+        End Get
+    End Property
+    Public ReadOnly Property txtSearchText() As TextBox
+        Get
+            Return t_Oper_DeptID
+        End Get
+    End Property
+    Public ReadOnly Property chkSearchList() As CheckBox
+        Get
+            Return CheckBox2
+        End Get
+    End Property
+    Public ReadOnly Property Panel4() As RichTextBox
+        Get
+            Return RichTextBox1
+        End Get
+    End Property
+    Public ReadOnly Property pnlResults() As DataGridView
+        Get
+            Return dgData
+        End Get
+    End Property
+    Public ReadOnly Property grpDates() As ToolStripButton
+        Get
+            Return btn_print_view
+        End Get
+    End Property
+    Public ReadOnly Property grpStatus() As ToolStripButton
+        Get
+            Return btn_printIncome_rec
+        End Get
+    End Property
+    Public ReadOnly Property grpSearch() As ToolStripButton
+        Get
+            Return ToolStripButton3
+        End Get
+    End Property
 End Class

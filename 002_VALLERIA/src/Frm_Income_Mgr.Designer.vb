@@ -131,25 +131,25 @@ Partial Public Class Frm_Income_Mgr
         '
         Me.按收费日期排序.Name = "按收费日期排序"
         Me.按收费日期排序.Size = New System.Drawing.Size(148, 22)
-        Me.按收费日期排序.Text = ""
+        Me.按收费日期排序.Text = "刷新(&R)"
         '
         '在此之前增加一行
         '
         Me.在此之前增加一行.Name = "在此之前增加一行"
         Me.在此之前增加一行.Size = New System.Drawing.Size(148, 22)
-        Me.在此之前增加一行.Text = ""
+        Me.在此之前增加一行.Text = "新增(&N)"
         '
         '在此之后增加一行
         '
         Me.在此之后增加一行.Name = "在此之后增加一行"
         Me.在此之后增加一行.Size = New System.Drawing.Size(148, 22)
-        Me.在此之后增加一行.Text = ""
+        Me.在此之后增加一行.Text = "修改(&E)"
         '
         '删除该行ToolStripMenuItem
         '
         Me.删除该行ToolStripMenuItem.Name = "删除该行ToolStripMenuItem"
         Me.删除该行ToolStripMenuItem.Size = New System.Drawing.Size(148, 22)
-        Me.删除该行ToolStripMenuItem.Text = ""
+        Me.删除该行ToolStripMenuItem.Text = "删除(&D)"
         '
         'Column1
         '
@@ -214,14 +214,14 @@ Partial Public Class Frm_Income_Mgr
         Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
         Me.ToolStripMenuItem3.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.A), System.Windows.Forms.Keys)
         Me.ToolStripMenuItem3.Size = New System.Drawing.Size(145, 22)
-        Me.ToolStripMenuItem3.Text = ""
+        Me.ToolStripMenuItem3.Text = "全选(&A)"
         '
         'ToolStripMenuItem4
         '
         Me.ToolStripMenuItem4.Name = "ToolStripMenuItem4"
         Me.ToolStripMenuItem4.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
         Me.ToolStripMenuItem4.Size = New System.Drawing.Size(145, 22)
-        Me.ToolStripMenuItem4.Text = ""
+        Me.ToolStripMenuItem4.Text = "复制(&C)"
         '
         'ToolStripMenuItem5
         '
@@ -330,7 +330,7 @@ Partial Public Class Frm_Income_Mgr
         Me.ToolStripDropDownButton1.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripDropDownButton1.Name = "ToolStripDropDownButton1"
         Me.ToolStripDropDownButton1.Size = New System.Drawing.Size(73, 22)
-        Me.ToolStripDropDownButton1.Text = ""
+        Me.ToolStripDropDownButton1.Text = "新增(&A)"
         '
         'ts_Add_Income_rec
         '
@@ -338,7 +338,7 @@ Partial Public Class Frm_Income_Mgr
         Me.ts_Add_Income_rec.Name = "ts_Add_Income_rec"
         Me.ts_Add_Income_rec.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.A), System.Windows.Forms.Keys)
         Me.ts_Add_Income_rec.Size = New System.Drawing.Size(169, 22)
-        Me.ts_Add_Income_rec.Text = ""
+        Me.ts_Add_Income_rec.Text = "新增记录(&A)"
         '
         'ts_Add_Outcome_rec
         '
@@ -346,7 +346,7 @@ Partial Public Class Frm_Income_Mgr
         Me.ts_Add_Outcome_rec.Name = "ts_Add_Outcome_rec"
         Me.ts_Add_Outcome_rec.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.K), System.Windows.Forms.Keys)
         Me.ts_Add_Outcome_rec.Size = New System.Drawing.Size(169, 22)
-        Me.ts_Add_Outcome_rec.Text = ""
+        Me.ts_Add_Outcome_rec.Text = "复制记录(&C)"
         '
         'btn_showQuery
         '
@@ -354,7 +354,7 @@ Partial Public Class Frm_Income_Mgr
         Me.btn_showQuery.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.btn_showQuery.Name = "btn_showQuery"
         Me.btn_showQuery.Size = New System.Drawing.Size(67, 22)
-        Me.btn_showQuery.Text = ""
+        Me.btn_showQuery.Text = "修改(&M)"
         '
         'ToolStripButton1
         '
@@ -362,7 +362,7 @@ Partial Public Class Frm_Income_Mgr
         Me.ToolStripButton1.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton1.Name = "ToolStripButton1"
         Me.ToolStripButton1.Size = New System.Drawing.Size(69, 22)
-        Me.ToolStripButton1.Text = ""
+        Me.ToolStripButton1.Text = "删除(&D)"
         '
         'ToolStripSeparator35
         '
@@ -375,7 +375,7 @@ Partial Public Class Frm_Income_Mgr
         Me.ToolStripButton2.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton2.Name = "ToolStripButton2"
         Me.ToolStripButton2.Size = New System.Drawing.Size(52, 22)
-        Me.ToolStripButton2.Text = ""
+        Me.ToolStripButton2.Text = "数据提示"
         '
         'btn_Save_rec
         '
@@ -383,7 +383,7 @@ Partial Public Class Frm_Income_Mgr
         Me.btn_Save_rec.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.btn_Save_rec.Name = "btn_Save_rec"
         Me.btn_Save_rec.Size = New System.Drawing.Size(52, 22)
-        Me.btn_Save_rec.Text = ""
+        Me.btn_Save_rec.Text = "刷新"
         '
         'ts_gather_rec
         '
@@ -393,7 +393,7 @@ Partial Public Class Frm_Income_Mgr
         Me.ts_gather_rec.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ts_gather_rec.Name = "ts_gather_rec"
         Me.ts_gather_rec.Size = New System.Drawing.Size(69, 22)
-        Me.ts_gather_rec.Text = ""
+        Me.ts_gather_rec.Text = "显示方式"
         '
         'mm_fun_day
         '
@@ -401,7 +401,7 @@ Partial Public Class Frm_Income_Mgr
         Me.mm_fun_day.Name = "mm_fun_day"
         Me.mm_fun_day.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Y), System.Windows.Forms.Keys)
         Me.mm_fun_day.Size = New System.Drawing.Size(173, 22)
-        Me.mm_fun_day.Text = ""
+        Me.mm_fun_day.Text = "表格方式(&T)"
         '
         'mm_fun_month
         '
@@ -409,7 +409,7 @@ Partial Public Class Frm_Income_Mgr
         Me.mm_fun_month.Name = "mm_fun_month"
         Me.mm_fun_month.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.W), System.Windows.Forms.Keys)
         Me.mm_fun_month.Size = New System.Drawing.Size(173, 22)
-        Me.mm_fun_month.Text = ""
+        Me.mm_fun_month.Text = "文本方式(&X)"
         '
         'ToolStripSeparator36
         '
@@ -422,7 +422,7 @@ Partial Public Class Frm_Income_Mgr
         Me.btn_add_record.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.btn_add_record.Name = "btn_add_record"
         Me.btn_add_record.Size = New System.Drawing.Size(66, 22)
-        Me.btn_add_record.Text = ""
+        Me.btn_add_record.Text = "首条"
         '
         'btn_show_Audit_rec
         '
@@ -430,7 +430,7 @@ Partial Public Class Frm_Income_Mgr
         Me.btn_show_Audit_rec.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.btn_show_Audit_rec.Name = "btn_show_Audit_rec"
         Me.btn_show_Audit_rec.Size = New System.Drawing.Size(67, 22)
-        Me.btn_show_Audit_rec.Text = ""
+        Me.btn_show_Audit_rec.Text = "上一条"
         '
         'btn_daily_budget_rec
         '
@@ -438,7 +438,7 @@ Partial Public Class Frm_Income_Mgr
         Me.btn_daily_budget_rec.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.btn_daily_budget_rec.Name = "btn_daily_budget_rec"
         Me.btn_daily_budget_rec.Size = New System.Drawing.Size(70, 22)
-        Me.btn_daily_budget_rec.Text = ""
+        Me.btn_daily_budget_rec.Text = "下一条"
         '
         'show_daily_rec
         '
@@ -446,7 +446,7 @@ Partial Public Class Frm_Income_Mgr
         Me.show_daily_rec.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.show_daily_rec.Name = "show_daily_rec"
         Me.show_daily_rec.Size = New System.Drawing.Size(66, 22)
-        Me.show_daily_rec.Text = ""
+        Me.show_daily_rec.Text = "末条"
         '
         'ToolStripSeparator40
         '
@@ -488,7 +488,7 @@ Partial Public Class Frm_Income_Mgr
         Me.btn_auditting_rec.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.btn_auditting_rec.Name = "btn_auditting_rec"
         Me.btn_auditting_rec.Size = New System.Drawing.Size(70, 22)
-        Me.btn_auditting_rec.Text = ""
+        Me.btn_auditting_rec.Text = "导出"
         '
         'ToolStripSeparator42
         '
@@ -501,7 +501,7 @@ Partial Public Class Frm_Income_Mgr
         Me.btn_exportExcel.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.btn_exportExcel.Name = "btn_exportExcel"
         Me.btn_exportExcel.Size = New System.Drawing.Size(52, 21)
-        Me.btn_exportExcel.Text = ""
+        Me.btn_exportExcel.Text = "关闭"
         '
         'Button1
         '
@@ -535,7 +535,7 @@ Partial Public Class Frm_Income_Mgr
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(76, 24)
         Me.Button3.TabIndex = 44
-        Me.Button3.Text = ""
+        Me.Button3.Text = "查询(&V)"
         Me.Button3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Button3.UseVisualStyleBackColor = True
         '
@@ -555,7 +555,7 @@ Partial Public Class Frm_Income_Mgr
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(60, 20)
         Me.Label1.TabIndex = 38
-        Me.Label1.Text = ""
+        Me.Label1.Text = "来源:"
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'CheckBox1
@@ -565,7 +565,7 @@ Partial Public Class Frm_Income_Mgr
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(48, 16)
         Me.CheckBox1.TabIndex = 3
-        Me.CheckBox1.Text = ""
+        Me.CheckBox1.Text = "按日期"
         Me.CheckBox1.UseVisualStyleBackColor = True
         '
         'Label2
@@ -574,7 +574,7 @@ Partial Public Class Frm_Income_Mgr
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(33, 20)
         Me.Label2.TabIndex = 36
-        Me.Label2.Text = ""
+        Me.Label2.Text = "项目:"
         Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         't_SearchName
@@ -590,7 +590,7 @@ Partial Public Class Frm_Income_Mgr
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(20, 20)
         Me.Label3.TabIndex = 34
-        Me.Label3.Text = ""
+        Me.Label3.Text = "-"
         Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'TextBox2
@@ -606,7 +606,7 @@ Partial Public Class Frm_Income_Mgr
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(45, 20)
         Me.Label4.TabIndex = 32
-        Me.Label4.Text = ""
+        Me.Label4.Text = "金额:"
         Me.Label4.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'TextBox1
@@ -623,7 +623,7 @@ Partial Public Class Frm_Income_Mgr
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(72, 16)
         Me.CheckBox2.TabIndex = 9
-        Me.CheckBox2.Text = ""
+        Me.CheckBox2.Text = "含下级"
         Me.CheckBox2.UseVisualStyleBackColor = True
         '
         'dtRecDateTo
@@ -641,7 +641,7 @@ Partial Public Class Frm_Income_Mgr
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(20, 20)
         Me.Label5.TabIndex = 29
-        Me.Label5.Text = ""
+        Me.Label5.Text = "~"
         Me.Label5.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'Label6
@@ -650,7 +650,7 @@ Partial Public Class Frm_Income_Mgr
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(54, 20)
         Me.Label6.TabIndex = 28
-        Me.Label6.Text = ""
+        Me.Label6.Text = "日期:"
         Me.Label6.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'dtRecDateFrom
@@ -688,7 +688,7 @@ Partial Public Class Frm_Income_Mgr
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(60, 20)
         Me.Label7.TabIndex = 18
-        Me.Label7.Text = ""
+        Me.Label7.Text = "成员:"
         Me.Label7.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label8
@@ -697,7 +697,7 @@ Partial Public Class Frm_Income_Mgr
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(32, 20)
         Me.Label8.TabIndex = 17
-        Me.Label8.Text = ""
+        Me.Label8.Text = "备注:"
         Me.Label8.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         't_Oper_ID
@@ -713,7 +713,7 @@ Partial Public Class Frm_Income_Mgr
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(39, 20)
         Me.Label9.TabIndex = 13
-        Me.Label9.Text = ""
+        Me.Label9.Text = "科目:"
         Me.Label9.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         't_Oper_DeptID
@@ -824,7 +824,7 @@ Partial Public Class Frm_Income_Mgr
         Me.Name = "Frm_Income_Mgr"
         Me.ShowInTaskbar = False
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
-        Me.Text = ""
+        Me.Text = "收入管理"
         Me.ContextMenuStrip2.ResumeLayout(False)
         Me.ContextMenuStrip1.ResumeLayout(False)
         Me.SplitContainer1.Panel1.ResumeLayout(False)
@@ -845,4 +845,76 @@ Partial Public Class Frm_Income_Mgr
 
     End Sub
 
+    Friend WithEvents ContextMenuStrip2 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents 按收费日期排序 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 在此之前增加一行 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 在此之后增加一行 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 删除该行ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Column1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column12 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column13 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip_KS_View As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripDropDownButton1 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents ts_Add_Income_rec As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ts_Add_Outcome_rec As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btn_showQuery As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator35 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btn_Save_rec As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ts_gather_rec As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents mm_fun_day As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mm_fun_month As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator36 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btn_add_record As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btn_show_Audit_rec As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btn_daily_budget_rec As System.Windows.Forms.ToolStripButton
+    Friend WithEvents show_daily_rec As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator40 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btn_print_view As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btn_printIncome_rec As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator41 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btn_auditting_rec As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator42 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btn_exportExcel As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents cb_Statistic_Type As System.Windows.Forms.ComboBox
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents t_SearchName As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents dtRecDateTo As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtRecDateFrom As System.Windows.Forms.DateTimePicker
+    Friend WithEvents tb_RecordCount As System.Windows.Forms.TextBox
+    Friend WithEvents cb_stock_class As System.Windows.Forms.ComboBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents t_Oper_ID As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents t_Oper_DeptID As System.Windows.Forms.TextBox
+    Friend WithEvents SplitContainer4 As System.Windows.Forms.SplitContainer
+    Friend WithEvents dgData As System.Windows.Forms.DataGridView
+    Friend WithEvents RichTextBox1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
 End Class

@@ -89,7 +89,7 @@ Partial Public Class Frm_Main
         ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.yMqxgFBfJ0p()
         psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.kFRxIdMikOt(GblbDxXSK98LIB7PfZ.LqSSeFb9t.Frm_Finance_Forecast)
     End Sub
-    Private Sub LockSystem_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles MenuLockSystem.Click, ToolLockSystem.Click
+    Private Sub LockSystem_Click(ByVal d As Object, ByVal e As System.EventArgs)
         ' Locking is available without the readiness or permission checks that guard the feature
         ' screens.
         OpenLockSystemForm()

@@ -152,7 +152,7 @@ Partial Public Class Frm_Main
         End Try
     End Sub
 
-    Private Sub CloseFrm()
+    Private Sub CloseFrm() Handles MenuLockSystem.Click, ToolLockSystem.Click
         Try
             Dim Frm_ScreenFillPhotos_new As Frm_ScreenFillPhotos = My.Forms.Frm_ScreenFillPhotos
             Dim Frm_ScreenAlbumManagement_new As Frm_ScreenAlbumManagement

@@ -41,7 +41,7 @@ Public Class Frm_MainStartupBackground
         ShowMessageCursor(Me, e.Button, e.X, e.Y, True, False)
     End Sub
 
-    Private Sub StartStatusTimer(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub StartStatusTimer(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Me.txtStatus.Text = ""
             Me.txtStatus.Refresh()

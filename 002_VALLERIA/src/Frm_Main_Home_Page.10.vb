@@ -148,7 +148,7 @@ Partial Public Class Frm_Main_Home_Page
 
 #End Region
 
-    Private Sub Frm_Main_Home_Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Main_Home_Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
             Me.Icon = Frm_Main.Icon
@@ -160,7 +160,7 @@ Partial Public Class Frm_Main_Home_Page
             Show_Data()
             Refresh_Page()
             ' Started after the first refresh, so ticks only follow an already loaded page.
-            Timer1.Start()
+            myTimer.Start()
             Me.AutoScroll = True
 
         Catch ex As Exception
@@ -170,7 +170,7 @@ Partial Public Class Frm_Main_Home_Page
 
     End Sub
 
-    Private Sub Frm_Main_Home_Page_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_Main_Home_Page_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
 
         module_Utility.auditLog.Insert(module_Utility.auditLog.Get_module_name(Me.Name), "Closed")
 
@@ -179,11 +179,11 @@ Partial Public Class Frm_Main_Home_Page
         End If
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llbRefresh.LinkClicked
         Show_Data()
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles myTimer.Tick
 
         ' Reset before the increment, so the counter peaks at 100000000 and never reaches
         ' Integer's limit.

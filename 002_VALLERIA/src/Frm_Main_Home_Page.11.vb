@@ -13,7 +13,7 @@ Partial Public Class Frm_Main_Home_Page
     ''' Shows a hint for the chart element under the mouse. Element types not listed here leave the
     ''' text empty, so they get no tooltip.
     ''' </summary>
-    Private Sub Chart_GetToolTipText(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ToolTipEventArgs)
+    Private Sub Chart_GetToolTipText(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ToolTipEventArgs) Handles DataPivotChart.GetToolTipText
         Dim Name
         Select Case e.HitTestResult.ChartElementType
             Case ChartElementType.Title
@@ -56,7 +56,7 @@ Partial Public Class Frm_Main_Home_Page
         End Select
     End Sub
 
-    Private Sub Chart_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Chart_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataPivotChart_1.MouseClick
         Dim HTR As HitTestResult
         Dim DPJ As DataPoint
         Dim Iselect As Boolean
@@ -99,7 +99,7 @@ Partial Public Class Frm_Main_Home_Page
         End If
     End Sub
 
-    Private Sub Chart1_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Chart1_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataPivotChart_1.MouseMove
         Dim HTR As HitTestResult
         Dim DPJ As DataPoint
         Dim Area
@@ -135,7 +135,7 @@ Partial Public Class Frm_Main_Home_Page
     ''' <summary>
     ''' This has the same structure as Chart_GetToolTipText, with different hint texts.
     ''' </summary>
-    Private Sub Chart_GetToolTipText1(ByVal sender As Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ToolTipEventArgs)
+    Private Sub Chart_GetToolTipText1(ByVal sender As Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ToolTipEventArgs) Handles DataPivotChart_1.GetToolTipText
         Dim Name
         Select Case e.HitTestResult.ChartElementType
             Case ChartElementType.Title

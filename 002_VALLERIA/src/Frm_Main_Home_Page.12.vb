@@ -7,7 +7,7 @@ Partial Public Class Frm_Main_Home_Page
     Private Comm_Month_Day_Compare_Source_Array As Object(,)
     Private OtherCostItemCount As Object()
 
-    Private Sub Pic_MouseClick(ByVal d As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Pic_MouseClick(ByVal d As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataPivotChart.MouseClick
 
         Dim p As DataPoint
         Dim s As Object
@@ -66,7 +66,7 @@ Partial Public Class Frm_Main_Home_Page
         End If
     End Sub
 
-    Private Sub Pic_MouseMove(ByVal d As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Pic_MouseMove(ByVal d As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataPivotChart.MouseMove
 
         Dim p As DataPoint
         Dim s As Object
@@ -114,7 +114,7 @@ Partial Public Class Frm_Main_Home_Page
     ''' <summary>
     ''' Tab 1 draws the year comparison and tab 2 the month comparison; any other tab draws nothing.
     ''' </summary>
-    Private Sub Comm_Year_Month_Day_Comprise_Outcome_Button_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub Comm_Year_Month_Day_Comprise_Outcome_Button_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles tabFinanceHome.SelectedIndexChanged
         Try
             With tb_Month_Day_Compare_Tab
                 ' OtherCostItemCount(0) goes with the year charts and OtherCostItemCount(1) with
@@ -133,31 +133,31 @@ Partial Public Class Frm_Main_Home_Page
 
     End Sub
 
-    Private Sub Comm_Month_Day_Comprise_Outcome_Button_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub Comm_Month_Day_Comprise_Outcome_Button_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles rb2D.CheckedChanged
         Draw_Comm_Compare_Outcome(Comm_Year_Month_Day_Price_Chart, Comm_Year_UC, Comm_Year_Month_Day_Compare_Source_Array, String_Resource.Get_String(590658), Tab_Year_Month_Day_Compare_Year, CDbl(OtherCostItemCount(0)), Color.Green)
     End Sub
 
-    Private Sub Comm_Day_Comprise_Outcome_Button_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub Comm_Day_Comprise_Outcome_Button_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles rb3D.CheckedChanged
         Draw_Comm_Compare_Outcome(Comm_Year_Month_Day_Price_Chart, Comm_Year_UC, Comm_Year_Month_Day_Compare_Source_Array, String_Resource.Get_String(590672), Tab_Year_Month_Day_Compare_Year, CDbl(OtherCostItemCount(0)), Color.Green)
     End Sub
 
-    Private Sub Comm_Day_Comprise_MomthOutcome_Button_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub Comm_Day_Comprise_MomthOutcome_Button_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles rb2D_1.CheckedChanged
         Draw_Comm_Compare_Outcome(Comm_Month_UC, Comm_Month_Day_UC, Comm_Month_Day_Compare_Source_Array, String_Resource.Get_String(590686), Tab_Year_Month_Day_Compare_Month, CDbl(OtherCostItemCount(1)), Color.Red)
     End Sub
 
-    Private Sub Comm_Day_Comprise_DayOutcome_Button_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub Comm_Day_Comprise_DayOutcome_Button_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles rb3D_1.CheckedChanged
         Draw_Comm_Compare_Outcome(Comm_Month_UC, Comm_Month_Day_UC, Comm_Month_Day_Compare_Source_Array, String_Resource.Get_String(590700), Tab_Year_Month_Day_Compare_Month, CDbl(OtherCostItemCount(1)), Color.Red)
     End Sub
 
-    Private Sub Calendar_Diary_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub Calendar_Diary_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles cmdOutputChart.Click
         Form_Helper.Output_Control(CalendarDiary_Title, Comm_Year_Month_Day_Price_Chart)
     End Sub
 
-    Private Sub Diary_in_comm_month_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub Diary_in_comm_month_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles cmdOutputChart1.Click
         Form_Helper.Output_Control(CalendarDiary_Title, Comm_Month_UC)
     End Sub
 
-    Private Sub Calendar_Diary_Clicked(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub Calendar_Diary_Clicked(ByVal d As Object, ByVal e As System.EventArgs) Handles lblDiary.Click
         ' Checks run in this order: modify or add permission, then product registration, then the
         ' user's right to open the diary form. Unauthorized_Operation is called only when the
         ' first check fails.
@@ -182,7 +182,7 @@ Partial Public Class Frm_Main_Home_Page
 
     End Sub
 
-    Private Sub Frm_Holiday_View_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub Frm_Holiday_View_Click(ByVal d As Object, ByVal e As EventArgs) Handles lblHoliday.Click
 
         ' This window checks permissions only; there is no registration check here.
         If ModifyOrAddPermission() = False Then

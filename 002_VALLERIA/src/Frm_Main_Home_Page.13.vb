@@ -6,7 +6,7 @@ Partial Class Frm_Main_Home_Page
     ''' HandleDataOperationDenied. A permission failure just shows the edition message and
     ''' leaves the form untouched.
     ''' </summary>
-    Private Sub lnkFixedAssetsMgr_LinkClicked(sender As Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub lnkFixedAssetsMgr_LinkClicked(sender As Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lbl_FixedBook.LinkClicked
         If Not CheckDataOperation() Then
             MsgBox("医院医保当前年度使用中，请到医院医保年度切换年度后再使用！", MsgBoxStyle.Exclamation, "医保还没有年度处理")
             HandleDataOperationDenied()
@@ -40,7 +40,7 @@ Partial Class Frm_Main_Home_Page
     ''' <summary>
     ''' Unlike the other screens, this popup skips EmptyTempData and is given no data load here.
     ''' </summary>
-    Private Sub lnkBankCreditCardUseInfo_LinkClicked(sender As Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub lnkBankCreditCardUseInfo_LinkClicked(sender As Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lbl_DebtCard.LinkClicked
         If Not CheckDataOperation() Then
             MsgBox("医院医保当前年度使用中，请到医院医保年度切换年度后再使用！", MsgBoxStyle.Exclamation, "医保还没有年度处理")
             HandleDataOperationDenied()
@@ -53,7 +53,7 @@ Partial Class Frm_Main_Home_Page
         PIFunc.Show_Form_Popup(Frm_Bank_CreditCardUseInfo)
     End Sub
 
-    Private Sub lnkYearStat_LinkClicked(sender As Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub lnkYearStat_LinkClicked(sender As Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lbl_Income.LinkClicked, lbl_Payout.LinkClicked, lbl_NetAmt.LinkClicked
         If Not CheckDataOperation() Then
             MsgBox("医院医保当前年度使用中，请到医院医保年度切换年度后再使用！", MsgBoxStyle.Exclamation, "医保还没有年度处理")
             HandleDataOperationDenied()
@@ -74,7 +74,7 @@ Partial Class Frm_Main_Home_Page
         End With
     End Sub
 
-    Private Sub lnkDayStat_LinkClicked(sender As Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub lnkDayStat_LinkClicked(sender As Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lbl_IncomeD.LinkClicked, lbl_PayoutD.LinkClicked, lbl_NetAmtD.LinkClicked
         If Not CheckDataOperation() Then
             MsgBox("医院医保当前年度使用中，请到医院医保年度切换年度后再使用！", MsgBoxStyle.Exclamation, "医保还没有年度处理")
             HandleDataOperationDenied()
@@ -168,7 +168,7 @@ Partial Class Frm_Main_Home_Page
     ''' Same order as the other screens: year check, permission, clear temp data, show, reset
     ''' the selection, then load from the database.
     ''' </summary>
-    Private Sub lnkBankSaveMgr_LinkClicked(sender As Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub lnkBankSaveMgr_LinkClicked(sender As Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lbl_FixedLive.LinkClicked, lbl_FixedOtherSave.LinkClicked
         If Not CheckDataOperation() Then
             MsgBox("医院医保当前年度使用中，请到医院医保年度切换年度后再使用！", MsgBoxStyle.Exclamation, "医保还没有年度处理")
             HandleDataOperationDenied()

@@ -6,7 +6,7 @@ Partial Public Class Frm_Main_Home_Page
     ''' Runs the two checks in order and stops at the first one that fails. Only a failure of the
     ''' first check also calls NO1xHnRY19v before returning.
     ''' </summary>
-    Private Sub LinkLabel8_LinkClicked(ByVal d As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel8_LinkClicked(ByVal d As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel8.LinkClicked
         Dim F As Frm_Bank_Save_Mgr
         If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.VJYxHKkUQio() Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(592346), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(592402))
@@ -34,7 +34,7 @@ Partial Public Class Frm_Main_Home_Page
     ''' <summary>
     ''' Same check order as LinkLabel8, but for Frm_PI_Day_Stat.
     ''' </summary>
-    Private Sub LinkLabel9_LinkClicked(ByVal d As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel9_LinkClicked(ByVal d As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel9.LinkClicked
         Dim F As Frm_PI_Day_Stat
         If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.VJYxHKkUQio() Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(592464), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(592520))

@@ -39,17 +39,17 @@ Partial Public Class Frm_Main_Home_Page
             ' sql1 and sql2 go in empty. The call fills the properties read on the following
             ' lines.
             obj_Finance.Get_Finance_Analysis_Asset_Debt_Data(sql1, sql2, 1)
-            tbx_Live_Save.Text = Format_Amount(obj_Finance.Live_Save, 2)
-            tbx_Possess_Owe.Text = Format_Amount(obj_Finance.Possess_Owe, 2)
-            tbx_Fixed_Book_Value.Text = Format_Amount(obj_Finance.Fixed_Book_Value, 2)
-            tbx_Cash.Text = Format_Amount(obj_Finance.Cash, 2)
-            tbx_Asset_Sum.Text = Format_Amount(obj_Finance.Asset_Sum, 2)
-            tbx_Cash_Live_Save.Text = Format_Amount(obj_Finance.Cash + obj_Finance.Live_Save, 2)
-            tbx_Net_Asset.Text = Format_Amount(obj_Finance.Net_Asset, 2)
-            tbx_Owe_Bank.Text = Format_Amount(obj_Finance.Owe_Bank, 2)
-            tbx_Owe_Credit_Card.Text = Format_Amount(obj_Finance.Owe_Credit_Card, 2)
-            tbx_Owe_Cash.Text = Format_Amount(obj_Finance.Owe_Cash, 2)
-            tbx_Debt_Sum.Text = Format_Amount(obj_Finance.Debt_Sum, 2)
+            lbl_FixedLive.Text = Format_Amount(obj_Finance.Live_Save, 2)
+            lbl_FixedOwe.Text = Format_Amount(obj_Finance.Possess_Owe, 2)
+            lbl_FixedBook.Text = Format_Amount(obj_Finance.Fixed_Book_Value, 2)
+            lbl_FixedCash.Text = Format_Amount(obj_Finance.Cash, 2)
+            lbl_FixedSum.Text = Format_Amount(obj_Finance.Asset_Sum, 2)
+            lblCanUseAssets.Text = Format_Amount(obj_Finance.Cash + obj_Finance.Live_Save, 2)
+            lbl_NetFixed.Text = Format_Amount(obj_Finance.Net_Asset, 2)
+            lbl_DebtBank.Text = Format_Amount(obj_Finance.Owe_Bank, 2)
+            lbl_DebtCard.Text = Format_Amount(obj_Finance.Owe_Credit_Card, 2)
+            lbl_DebtCash.Text = Format_Amount(obj_Finance.Owe_Cash, 2)
+            lbl_DebtSum.Text = Format_Amount(obj_Finance.Debt_Sum, 2)
 
             fixed_Save = obj_Finance.Fixed_Save
             other_Save = obj_Finance.Other_Save
@@ -63,7 +63,7 @@ Partial Public Class Frm_Main_Home_Page
             End If
             ' The Other_Save box shows fixed and other savings together.
             other_Save = other_Save + fixed_Save
-            tbx_Other_Save.Text = Format_Amount(other_Save, 2)
+            lbl_FixedOtherSave.Text = Format_Amount(other_Save, 2)
             obj_Finance = Nothing
 
             ' The amounts start at 0 so that an empty recordset or a non-numeric field leaves
@@ -91,9 +91,9 @@ Partial Public Class Frm_Main_Home_Page
             End If
             ' The balance is Amount1 minus Amount2. Example: 5000 - 3200 = 1800.
             year_Balance = year_Amount1 - year_Amount2
-            tbx_Year_Amount2.Text = Format_Amount(year_Amount2, 2)
-            tbx_Year_Amount1.Text = Format_Amount(year_Amount1, 2)
-            tbx_Year_Balance.Text = Format_Amount(year_Balance, 2)
+            lbl_Payout.Text = Format_Amount(year_Amount2, 2)
+            lbl_Income.Text = Format_Amount(year_Amount1, 2)
+            lbl_NetAmt.Text = Format_Amount(year_Balance, 2)
 
             month_Amount2 = 0
             month_Amount1 = 0
@@ -115,13 +115,13 @@ Partial Public Class Frm_Main_Home_Page
                 End If
             End If
             month_Balance = month_Amount1 - month_Amount2
-            tbx_Month_Amount2.Text = Format_Amount(month_Amount2, 2)
-            tbx_Month_Amount1.Text = Format_Amount(month_Amount1, 2)
-            tbx_Month_Balance.Text = Format_Amount(month_Balance, 2)
+            lbl_PayoutM.Text = Format_Amount(month_Amount2, 2)
+            lbl_IncomeM.Text = Format_Amount(month_Amount1, 2)
+            lbl_NetAmtM.Text = Format_Amount(month_Balance, 2)
 
             day_Amount2 = 0
             day_Amount1 = 0
-            strsql = Decoder.GetString(584734) & Year(Today) & Decoder.GetString(584878) & Month(Today) & Decoder.GetString(584930) & Day(Today)
+            strsql = Decoder.GetString(584734) & Year(Today) & Decoder.GetString(584878) & Month(Today) & Decoder.GetString(584930) & DateAndTime.Day(Today)
             g_Rs = g_Db.QueryExt(strsql)
             If Not g_Rs.EOF Then
                 obj_Day2 = g_Rs.Fields(0).Value
@@ -130,7 +130,7 @@ Partial Public Class Frm_Main_Home_Page
                 End If
             End If
 
-            strsql = Decoder.GetString(584978) & Year(Today) & Decoder.GetString(585122) & Month(Today) & Decoder.GetString(585174) & Day(Today)
+            strsql = Decoder.GetString(584978) & Year(Today) & Decoder.GetString(585122) & Month(Today) & Decoder.GetString(585174) & DateAndTime.Day(Today)
             g_Rs = g_Db.QueryExt(strsql)
             If Not g_Rs.EOF Then
                 obj_Day1 = g_Rs.Fields(0).Value
@@ -139,9 +139,9 @@ Partial Public Class Frm_Main_Home_Page
                 End If
             End If
             day_Balance = day_Amount1 - day_Amount2
-            tbx_Day_Amount2.Text = Format_Amount(day_Amount2, 2)
-            tbx_Day_Amount1.Text = Format_Amount(day_Amount1, 2)
-            tbx_Day_Balance.Text = Format_Amount(day_Balance, 2)
+            lbl_PayoutD.Text = Format_Amount(day_Amount2, 2)
+            lbl_IncomeD.Text = Format_Amount(day_Amount1, 2)
+            lbl_NetAmtD.Text = Format_Amount(day_Balance, 2)
 
             g_Rs.Close()
             g_Rs = Nothing
@@ -170,11 +170,11 @@ Partial Public Class Frm_Main_Home_Page
                 ' "* 1" converts the formatted box text back to a number through late binding.
                 ' The chart therefore uses the displayed values, and text that does not
                 ' convert ends in the Catch.
-                arr_Asset(0, 1) = .tbx_Cash.Text * 1
-                arr_Asset(1, 1) = .tbx_Possess_Owe.Text * 1
-                arr_Asset(2, 1) = .tbx_Live_Save.Text * 1
-                arr_Asset(3, 1) = .tbx_Other_Save.Text * 1
-                arr_Asset(4, 1) = .tbx_Fixed_Book_Value.Text * 1
+                arr_Asset(0, 1) = .lbl_FixedCash.Text * 1
+                arr_Asset(1, 1) = .lbl_FixedOwe.Text * 1
+                arr_Asset(2, 1) = .lbl_FixedLive.Text * 1
+                arr_Asset(3, 1) = .lbl_FixedOtherSave.Text * 1
+                arr_Asset(4, 1) = .lbl_FixedBook.Text * 1
             End With
 
             arr_Debt = New Object(2, 1) {}
@@ -182,19 +182,19 @@ Partial Public Class Frm_Main_Home_Page
             arr_Debt(1, 0) = Decoder.GetString(585336)
             arr_Debt(2, 0) = Decoder.GetString(585352)
             With Me
-                arr_Debt(0, 1) = .tbx_Owe_Bank.Text * 1
-                arr_Debt(1, 1) = .tbx_Owe_Credit_Card.Text * 1
-                arr_Debt(2, 1) = .tbx_Owe_Cash.Text * 1
+                arr_Debt(0, 1) = .lbl_DebtBank.Text * 1
+                arr_Debt(1, 1) = .lbl_DebtCard.Text * 1
+                arr_Debt(2, 1) = .lbl_DebtCash.Text * 1
             End With
 
             ' This gives two elements: the asset sum, then the debt sum.
             arr_Total = New Object(1) {}
             With Me
-                arr_Total(0) = .tbx_Asset_Sum.Text * 1
-                arr_Total(1) = .tbx_Debt_Sum.Text * 1
+                arr_Total(0) = .lbl_FixedSum.Text * 1
+                arr_Total(1) = .lbl_DebtSum.Text * 1
             End With
 
-            tabMain.SelectTab(0)
+            tabFinanceHome.SelectTab(0)
         Catch ex As Exception
             MsgBox(Decoder.GetString(585374) & ex.Message, MsgBoxStyle.Exclamation, Decoder.GetString(585410))
         End Try

@@ -88,7 +88,7 @@ Partial Public Class Frm_Main_Home_Page
             i_MinuteOne = (i_Minute Mod 10)
             i_SecondTwo = CInt(Int(i_Second / 10))
             i_SecondOne = (i_Second Mod 10)
-            Dim picHourTwo As PictureBox = PictureBoxHourTwo
+            Dim picHourTwo As PictureBox = picHour
             ' Hour is 0-23, so the tens digit is 0, 1 or 2. A zero is hidden, so 09 shows as 9.
             Select Case i_HourTwo  '改变时的十位
                 Case 1
@@ -101,12 +101,12 @@ Partial Public Class Frm_Main_Home_Page
                     picHourTwo.Visible = False
             End Select
             picHourTwo = Nothing
-            PictrueboxRenewPower(PictureBoxHourOne, i_HourOne)  '改变时的个位
-            PictrueboxRenewPower(PictureBoxMinuteTwo, i_MinuteTwo)  '改变分的十位
-            PictrueboxRenewPower(PictureBoxMinuteOne, i_MinuteOne)  '改变分的个位
-            PictrueboxRenewPower(PictureBoxSecondTwo, i_SecondTwo, True)  '改变秒的十位
-            PictrueboxRenewPower(PictureBoxSecondOne, i_SecondOne, True)  '改变秒的个位
-            Dim picAMPM As PictureBox = PictureBoxAMPM
+            PictrueboxRenewPower(picHour1, i_HourOne)  '改变时的个位
+            PictrueboxRenewPower(picMinute, i_MinuteTwo)  '改变分的十位
+            PictrueboxRenewPower(picMinute1, i_MinuteOne)  '改变分的个位
+            PictrueboxRenewPower(picSec, i_SecondTwo, True)  '改变秒的十位
+            PictrueboxRenewPower(picSec1, i_SecondOne, True)  '改变秒的个位
+            Dim picAMPM As PictureBox = picFlag
             ' The digits stay in 24-hour form, so 15:00 shows 15 with the PM picture.
             If i_Hour >= 12 Then
                 picAMPM.Image = My.Resources.TimeNumber_PM
@@ -114,7 +114,7 @@ Partial Public Class Frm_Main_Home_Page
                 picAMPM.Image = My.Resources.TimeNumber_AM
             End If
             picAMPM = Nothing
-            Dim picTimeMark As PictureBox = PictureBoxTimeMark
+            Dim picTimeMark As PictureBox = picDot
             ' The separator is hidden when the counter is even and shown when it is odd. This
             ' method only reads i_SecondTime, so blinking depends on it changing between calls.
             If i_SecondTime Mod 2 = 0 Then

@@ -12,7 +12,7 @@ Partial Public Class Frm_Main_Home_Page
             Dim xingZuo As Object = Boss_XingZuo
             Dim shengXiao As Object = Boss_ShengXiao
             If Not IsNullValue(shengXiao) Then
-                With lb_Cur_ShengXiao
+                With picShengXiao
                     ' A value that matches no case leaves the label's current picture unchanged.
                     Select Case shengXiao
                         Case "<Dragon>"
@@ -47,7 +47,7 @@ Partial Public Class Frm_Main_Home_Page
                 shengXiao &= "<suffix>"
             End If
             If Not IsNullValue(xingZuo) Then
-                With lb_Cur_XingZuo
+                With picXingZuo
                     Select Case xingZuo
                         Case "<Jinniu>"
                             .Image = My.Resources.XingZhuo_Jinniu
@@ -78,8 +78,8 @@ Partial Public Class Frm_Main_Home_Page
             End If
             ' Both labels are written even when a value failed the null check; only the picture is
             ' skipped.
-            lb_Cur_ShengXiao_Text.Text = CStr(shengXiao)
-            lb_Cur_XingZuo_Text.Text = CStr(xingZuo)
+            lblShengXiao.Text = CStr(shengXiao)
+            lblXingZuo.Text = CStr(xingZuo)
         Catch ex As Exception
             MsgBox("底部老板信息获取失败：" & ex.Message, MsgBoxStyle.Exclamation, "错误")
         End Try
@@ -96,7 +96,7 @@ Partial Public Class Frm_Main_Home_Page
             ' Runs only when Tick_Count is a multiple of 60, e.g. at 0, 60 and 120, which includes
             ' the very first call at 0.
             If Tick_Count Mod 60 <> 0 Then Exit Sub
-            With lb_JRO_State
+            With lblFinancialKnowlage
                 ' After tip 5 the index stands at 6, so it is wrapped back to 0 before the next
                 ' tip is chosen.
                 If Tip_Index > 5 Then Tip_Index = 0
@@ -125,8 +125,8 @@ Partial Public Class Frm_Main_Home_Page
         Try
             ' Resetting the index makes the next rotation start again at tip 0.
             Tip_Index = 0
-            lb_JRO_State.Text = ""
-            pb_Progress.Visible = False
+            lblFinancialKnowlage.Text = ""
+            Frm_Main.ProcessBarMain.Visible = False
         Catch ex As Exception
             MsgBox("程序初始化失败：" & ex.Message, MsgBoxStyle.Exclamation, "错误")
         End Try

@@ -10,7 +10,7 @@ Partial Public Class Frm_Main_SuspensionWindow
     ''' <summary>
     ''' 关闭悬浮窗
     ''' </summary>
-    Private Sub Close_Suspension_Window()
+    Private Sub Close_Suspension_Window() Handles cmCloseSuspend.Click
         Dim DispInfo As Frm_Main_SuspensionWindow_DispInfo
         ' Reading the My.Forms default instance creates the form if none exists yet, so it is
         ' closed only when visible.
@@ -26,7 +26,7 @@ Partial Public Class Frm_Main_SuspensionWindow
     ''' <summary>
     ''' 悬浮窗置顶
     ''' </summary>
-    Private Sub Set_Suspension_TopMost()
+    Private Sub Set_Suspension_TopMost() Handles cmDisplayTopMost.Click
         Try
             Dim paramValue As String
             Dim paramName As String
@@ -112,7 +112,7 @@ Partial Public Class Frm_Main_SuspensionWindow
     ''' <summary>
     ''' 加载透明度菜单
     ''' </summary>
-    Private Sub Load_Suspension_Transparency()
+    Private Sub Load_Suspension_Transparency() Handles MyBase.Load
         Try
 
             Dim Check As String
@@ -172,7 +172,7 @@ Partial Public Class Frm_Main_SuspensionWindow
     ''' <summary>
     ''' 初始位置
     ''' </summary>
-    Private Sub Start_Point()
+    Private Sub Start_Point() Handles MyBase.Shown
         Try
             Dim WorkingArea As Rectangle = My.Computer.Screen.WorkingArea
             Dim Default_X As Integer

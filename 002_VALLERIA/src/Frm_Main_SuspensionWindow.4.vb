@@ -15,13 +15,13 @@ Partial Public Class Frm_Main_SuspensionWindow
             ' window as fully visible.
             bIsLeaveEdge = False
             bValue = True
-            sKey = ""
-            sInfo = g_oData.GetInfo("", "", "", sKey)
+            sKey = "cmHideMoveOnScreenEdge"
+            sInfo = g_oData.GetInfo("M_Sys_Info", "Field_Name", "Field_Name|Filed_Value|Remark", sKey)
 
             ' Auto-hide defaults to on when nothing is stored. If CBool throws, bAutoHide and the
             ' menu check keep their previous state.
             If Not IsEmptyValue(sInfo) Then
-                arrInfo = Split(sInfo, "")
+                arrInfo = Split(sInfo, "|")
                 bValue = CBool(arrInfo(1))
             End If
 
@@ -46,13 +46,13 @@ Partial Public Class Frm_Main_SuspensionWindow
         Dim sValue As String
         Dim sKey As String
         Try
-            sKey = ""
-            sValue = sKey & ""
+            sKey = "cmHideMoveOnScreenEdge"
+            sValue = sKey & "|"
             ' CStr of a Boolean writes "True" or "False", which CBool reads back in
             ' LoadAutoHideSetting.
-            sValue = sValue & CStr(bAutoHide) & ""
+            sValue = sValue & CStr(bAutoHide) & "||"
 
-            g_oData.Save_Data("", "", "", sValue, sKey, "", "", False)
+            g_oData.Save_Data("M_Sys_Info", "Field_Name", "Field_Name|Filed_Value|Remark", sValue, sKey, "", "", False)
 
         Catch ex As Exception
             MsgBox("" & ex.Message, vbExclamation, "")
@@ -218,7 +218,7 @@ Partial Public Class Frm_Main_SuspensionWindow
 
 #Region " - 计算窗体四边到边的距离"
 
-    Private Sub WindowsDistance()
+    Private Sub WindowsDistance() Handles MyBase.FormClosing
         Dim nTR, nTB, nTL, nTT As Integer
 
         Try
@@ -293,64 +293,64 @@ Partial Public Class Frm_Main_SuspensionWindow
 #End Region
 
 #Region " - 右键菜单事件"
-    Private Sub CurrTime_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CurrTime_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmTimeSpeech.Click
         Frm_Main.CurrTimeSpeech()
 
     End Sub
 
-    Private Sub AllWinMin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AllWinMin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmAllWindowsMin.Click
         Frm_Main.AllWindowsMinComputer()
 
     End Sub
 
-    Private Sub OpenRes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenRes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmOpenResources.Click
 
         Frm_Main.OpenResourcesMinComputer()
 
     End Sub
 
     '关闭屏幕
-    Private Sub ShutScreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ShutScreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmShutScreen.Click
         Frm_Main.ShutScreenComputer()
 
     End Sub
 
-    Private Sub LockCompute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LockCompute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmLock.Click
         Frm_Main.LockComputer()
 
     End Sub
 
-    Private Sub LockAndShut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LockAndShut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmLockScreen.Click
         Frm_Main.LockComputerAndShutScreen()
     End Sub
 
-    Private Sub WantClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub WantClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmYanShiShutdown.Click
         Frm_Main.OpenYanShiShutdownForm()
 
     End Sub
 
-    Private Sub LogOff_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LogOff_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmLogoff.Click
         Frm_Main.LogoffComputer()
     End Sub
 
-    Private Sub Hibernate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Hibernate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmSuspend.Click
 
         Frm_Main.SuspendComputer()
 
     End Sub
 
-    Private Sub Sleep_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Sleep_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmXiuMian.Click
 
         Frm_Main.XiuMianComputer()
 
     End Sub
 
-    Private Sub Reboot_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Reboot_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmRestartComputer.Click
         Frm_Main.RestartComputer()
 
     End Sub
 
-    Private Sub Power_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Power_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmShutdown.Click
 
         Frm_Main.ShutdownComputer()
 

@@ -24,7 +24,7 @@ Partial Public Class Frm_Main_SuspensionWindow
         End Get
     End Property
 
-    Private Sub InitForm()
+    Private Sub InitForm() Handles MyBase.Load
         Try
             EnableFormTimerTick = 1
 

@@ -79,7 +79,7 @@ Partial Public Class Frm_Meter_Record_Analysis
     End Sub
 
 #Region "Control.Click"
-    Private Sub ButtonSearchClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ButtonSearchClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdAnalysis.Click
         Dim c_date As Date
         Dim D As Date
         Dim dateyear, datemonth As Object
@@ -114,7 +114,7 @@ Partial Public Class Frm_Meter_Record_Analysis
         ShowQueryData(Get_sql())
     End Sub
 
-    Private Sub ButtonResetClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ButtonResetClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdClear.Click, CmdErase.Click
         Dim d_date As Object
         ' The reset default runs from six months back to today, with the date filter left
         ' unchecked.
@@ -139,7 +139,7 @@ Partial Public Class Frm_Meter_Record_Analysis
         End With
     End Sub
 
-    Private Sub ButtonDetailClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ButtonDetailClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdViewDetail.Click
         Dim start_date, end_date As Object
         Dim date_checked As Object
         Dim strCode, tds_belongto_, tds_describe_ As Object
@@ -177,7 +177,7 @@ Partial Public Class Frm_Meter_Record_Analysis
 #End Region
 
 #Region "其它函数"
-    Private Sub frmAboutLoad(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmAboutLoad(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             Me.Icon = Frm_Main.Icon
             OperLog.Insert(OperLog.Get_module_name(Me.Name), " & Frm_Meter_Record_Quantity_Analysis ")
@@ -207,18 +207,254 @@ Partial Public Class Frm_Meter_Record_Analysis
 
 
 #Region "textbox操作"
-    Private Sub Btn_Copy_click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Btn_Copy_click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuCopy.Click
         Me.dbTextBox.Copy()
     End Sub
 
-    Private Sub Btn_All_click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Btn_All_click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuSelectAll.Click
         Me.dbTextBox.SelectAll()
     End Sub
 
-    Private Sub Btn_print1_click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Btn_print1_click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
         PrintRichText(Me.dbTextBox)
     End Sub
 
+#End Region
+
+#Region "Names"
+    ' The chart, grid, text view and query fields of this window (DataPivotChart, DataView,
+    ' rtbDataView, dtpStartYear ...) and the shared objects under the names its pieces use.
+    Private ReadOnly Property chart1 As System.Windows.Forms.DataVisualization.Charting.Chart
+        Get
+            Return DataPivotChart
+        End Get
+    End Property
+
+    Private ReadOnly Property Statistic_chart As System.Windows.Forms.DataVisualization.Charting.Chart
+        Get
+            Return DataPivotChart
+        End Get
+    End Property
+
+    Private ReadOnly Property vsyMZ2sWn4d As System.Windows.Forms.DataVisualization.Charting.Chart
+        Get
+            Return DataPivotChart
+        End Get
+    End Property
+
+    Private ReadOnly Property DataGridView1 As DataGridView
+        Get
+            Return DataView
+        End Get
+    End Property
+
+    Private ReadOnly Property DataDispTb As DataGridView
+        Get
+            Return DataView
+        End Get
+    End Property
+
+    Private ReadOnly Property vs_grid_main As DataGridView
+        Get
+            Return DataView
+        End Get
+    End Property
+
+    Private ReadOnly Property dbTextBox As RichTextBox
+        Get
+            Return rtbDataView
+        End Get
+    End Property
+
+    Private ReadOnly Property Tb_OutObj As RichTextBox
+        Get
+            Return rtbDataView
+        End Get
+    End Property
+
+    Private ReadOnly Property dtp_DateYear As DateTimePicker
+        Get
+            Return dtpStartYear
+        End Get
+    End Property
+
+    Private ReadOnly Property dtp_DateMonth As DateTimePicker
+        Get
+            Return dtpStartMonth
+        End Get
+    End Property
+
+    Private ReadOnly Property dtp_DateYearFix As DateTimePicker
+        Get
+            Return dtpEndYear
+        End Get
+    End Property
+
+    Private ReadOnly Property dtp_DateMonthFix As DateTimePicker
+        Get
+            Return dtpEndMonth
+        End Get
+    End Property
+
+    Private ReadOnly Property chk_Date As CheckBox
+        Get
+            Return cbDateInclude
+        End Get
+    End Property
+
+    Private ReadOnly Property mt_changepoint_txt2 As ComboBox
+        Get
+            Return txtMeterType
+        End Get
+    End Property
+
+    Private ReadOnly Property txt_belongto As TextBox
+        Get
+            Return txtHouseName
+        End Get
+    End Property
+
+    Private ReadOnly Property RadioButtonPie As RadioButton
+        Get
+            Return rbBiscuit
+        End Get
+    End Property
+
+    Private ReadOnly Property RadioButtonLine As RadioButton
+        Get
+            Return rbCurve
+        End Get
+    End Property
+
+    Private ReadOnly Property CheckBox3D As RadioButton
+        Get
+            Return rb3D
+        End Get
+    End Property
+
+    Private ReadOnly Property LabelSummary As Label
+        Get
+            Return LabelReturnInfo
+        End Get
+    End Property
+
+    Private ReadOnly Property DailyRpt As clsDataGridViewSetting
+        Get
+            Return DataGridViewSetting
+        End Get
+    End Property
+
+    Private ReadOnly Property Log_action As clsSystemLogRecord
+        Get
+            Return SystemLogRecord
+        End Get
+    End Property
+
+    Private ReadOnly Property OperLog As clsSystemLogRecord
+        Get
+            Return SystemLogRecord
+        End Get
+    End Property
+
+    Private ReadOnly Property comClass As Object
+        Get
+            Return Me
+        End Get
+    End Property
+
+    ' The texts of this window by position (chart area names and captions); none is stored here.
+    Private rInfo As String() = New String(63) {}
+    Private bl_FormCloseOrContinue As Boolean
+    Private lMYMZtv4kfY As Object
+
+    Private Class Utils
+        Public Shared Function FormatDecimal(ByVal Value As Object, Optional ByVal Digits As Integer = 2) As Object
+            Return Format_Amount(Value, Digits)
+        End Function
+
+        Public Shared Function IsNullOrEmptyValue(ByVal Value As Object) As Boolean
+            Return IsEmptyValue(Value)
+        End Function
+    End Class
+
+    Private Function IsEmpty(ByVal Value As Object) As Boolean
+        Return IsEmptyValue(Value)
+    End Function
+
+    Private Function Get_return_info(ByVal grid As Object, ByVal Column As Integer) As Object
+        Return DataGridViewSetting.Get_return_info(grid, Column)
+    End Function
+
+    Private Function BuildInCondition(ByVal FieldName As String, ByVal Value As String) As String
+        Return BuildCondition(FieldName, Value)
+    End Function
+
+    Private Function BuildSql(ByVal SqlName As String) As String
+        Return GetSqlText(SqlName)
+    End Function
+
+    Private Function GetQueryCondition() As String
+        Return Get_sql()
+    End Function
+
+    Private Function getQueryString() As Object
+        Return DataView
+    End Function
+
+    Private Function getQueryResult() As String
+        Return Get_sql()
+    End Function
+
+    Private Sub show_select_result(ByVal Sql As String)
+        ShowQueryData(Sql)
+    End Sub
+
+    Private Sub ShowQueryData(ByVal Sql As String)
+        DrawProductBarInfo(Sql)
+    End Sub
+
+    Private Sub ClearInputError(ByVal frm As Form)
+    End Sub
+
+    Private Function CheckInputError(ByVal frm As Form) As Boolean
+        Return False
+    End Function
+
+    Private Sub ColNum()
+        initComboboxItems()
+    End Sub
+
+    Private Function GetSummary() As Object
+        Return getReturnMsg()
+    End Function
+
+    Private Sub RefreshStatus()
+        DataViewTable()
+    End Sub
+
+    Private Sub ShowMainForm()
+        My.Forms.Frm_Main.Activate()
+    End Sub
+
+    Private Sub DataPrint(ByVal ctrl As Object)
+        Tools.UiHelper.PrintText(rtbDataView)
+    End Sub
+
+    Private Sub statistic_update(ByVal ctrl As Object)
+        ShowQueryData(Get_sql())
+    End Sub
+
+    Private Sub PrintRichText(ByVal ctrl As Object)
+        Tools.UiHelper.PrintText(ctrl)
+    End Sub
+
+    Private Sub ec6dj0alMyc(ByVal e As KeyEventArgs)
+        chartCursorSelect(e)
+    End Sub
+
+    Private Sub heidjWZCppI(ByVal e As KeyEventArgs)
+        chartCursorMove(e)
+    End Sub
 #End Region
 
 End Class

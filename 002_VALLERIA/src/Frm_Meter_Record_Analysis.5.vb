@@ -5,23 +5,23 @@ Partial Public Class Frm_Meter_Record_Analysis
         Call statistic_update(Me.Tb_meter_deg)
     End Sub
 
-    Private Sub Btn_statistic_print_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_statistic_print_Click(sender As Object, e As EventArgs) Handles TSMI_PrintChart.Click
         Call DataPrint(Me.Tb_meter_deg)
     End Sub
 
-    Private Sub pic_statistic_table_Click(sender As Object, e As EventArgs)
+    Private Sub pic_statistic_table_Click(sender As Object, e As EventArgs) Handles ContextTableView.Click
         Call DataViewTable()
     End Sub
 
-    Private Sub pic_statistic_text_Click(sender As Object, e As EventArgs)
+    Private Sub pic_statistic_text_Click(sender As Object, e As EventArgs) Handles ContextTextView.Click
         Call DataViewText()
     End Sub
 
-    Private Sub Btn_Close_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_Close_Click(sender As Object, e As EventArgs) Handles CmdClose.Click
         Me.Close()
     End Sub
 
-    Private Sub Btn_download_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_download_Click(sender As Object, e As EventArgs) Handles CmdExport.Click
         ' The table and grid are handed over before the progress window is shown, so they are set
         ' when it opens.
         With My.Forms.Frm_ProcessBar
@@ -39,7 +39,7 @@ Partial Public Class Frm_Meter_Record_Analysis
         Me.Tb_ObjectType.Focus()
     End Sub
 
-    Private Sub Frm_Meter_Record_Analysis_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_Meter_Record_Analysis_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Log_action.Insert(Log_action.Get_module_name(Me.Name), "82026")
         ' The main window is shown again only when this flag is set.
         If bl_FormCloseOrContinue Then
@@ -47,7 +47,7 @@ Partial Public Class Frm_Meter_Record_Analysis
         End If
     End Sub
 
-    Private Sub Statistic_chart_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Statistic_chart_MouseClick(sender As Object, e As MouseEventArgs) Handles DataPivotChart.MouseClick
         Dim j As Boolean
         Dim dp As DataVisualization.Charting.DataPoint
         Dim n As Object

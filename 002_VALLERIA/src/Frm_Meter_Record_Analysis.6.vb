@@ -3,12 +3,12 @@ Partial Public Class Frm_Meter_Record_Analysis
 
     '----------多体发电机组组态 数据请求分析 start  ---曲线控件------------------
     Dim T2xdPyDJHCt As Double
-    Private Sub ResetChart(d As Object, e As EventArgs)
+    Private Sub ResetChart(d As Object, e As EventArgs) Handles cmdOutputChart.Click
         '图标重置
         psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.tdxxIKGsdQA(lMYMZtv4kfY, vsyMZ2sWn4d)
     End Sub
 #Region "曲线图"
-    Private Sub Chart_KeyDown(ByVal d As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Chart_KeyDown(ByVal d As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataPivotChart.KeyDown
         Dim b As Double
         Dim a As Double
         Dim lngshilei As Boolean
@@ -58,7 +58,7 @@ Partial Public Class Frm_Meter_Record_Analysis
         End If
     End Sub
 
-    Private Sub Chart_CursorPositionChanged(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub Chart_CursorPositionChanged(ByVal d As Object, ByVal e As System.EventArgs) Handles DataPivotChart.CursorPositionChanged
 
         Dim esc_key As Boolean
         esc_key = sFIMZi2tDSu.Checked
@@ -79,7 +79,7 @@ Partial Public Class Frm_Meter_Record_Analysis
     End Sub
 
     '多个图表，注意各函数中定位的图表名称
-    Private Sub Chart_MouseDown(d As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Chart_MouseDown(d As Object, e As System.Windows.Forms.MouseEventArgs) Handles DataPivotChart.MouseDown
         Dim l As DataVisualization.Charting.DataPoint    '点击的曲线上的点
         Dim m As Object
         Dim n As DataVisualization.Charting.HitTestResult
@@ -159,7 +159,7 @@ Partial Public Class Frm_Meter_Record_Analysis
         End If
     End Sub
 
-    Private Sub Chart_GetToolTipText(d As Object, e As DataVisualization.Charting.ToolTipEventArgs)
+    Private Sub Chart_GetToolTipText(d As Object, e As DataVisualization.Charting.ToolTipEventArgs) Handles DataPivotChart.GetToolTipText
         Dim sMainDataType As Object
         Dim sAxisOrSeries As Object
         Dim iElementType As Integer

@@ -184,12 +184,12 @@ Partial Public Class Frm_Meter_Record_Edit
         End Try
     End Sub
 
-    Private Sub Frm_Meter_Record_Edit_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_Meter_Record_Edit_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Module1.moduleForms.Insert(Module1.moduleForms.Get_module_name(Me.Name), "")
         UnregisterNavigateHotKey(Me)
     End Sub
 
-    Private Sub btnClose_Click(sender As Object, e As System.EventArgs)
+    Private Sub btnClose_Click(sender As Object, e As System.EventArgs) Handles CmdClose.Click
         Close()
     End Sub
 
@@ -197,7 +197,7 @@ Partial Public Class Frm_Meter_Record_Edit
         SaveRecord()
     End Sub
 
-    Private Sub MoveFocusToReading(sender As Object, e As System.EventArgs)
+    Private Sub MoveFocusToReading(sender As Object, e As System.EventArgs) Handles Me.Shown
         txtReading.Focus()
     End Sub
 
@@ -205,4 +205,257 @@ Partial Public Class Frm_Meter_Record_Edit
         Module1.moduleForms.Insert(Module1.moduleForms.Get_module_name(Me.Name), "")
         DeleteRecord()
     End Sub
+
+    ' 打开窗体时按 MeterId 显示记录或清空以录入
+    Private Sub Frm_Meter_Record_Edit_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        LoadRecordForm()
+    End Sub
+
+#Region "Names"
+    ' The fields of this window (Frm_Meter_Record_Edit.vb) and the shared objects under the names
+    ' its pieces use.
+    Private ReadOnly Property Mi1kkoTAA2r As DateTimePicker
+        Get
+            Return dtpCurrentDate
+        End Get
+    End Property
+
+    Private ReadOnly Property pV4kktSEUd0 As TextBox
+        Get
+            Return txtCurrentRecord
+        End Get
+    End Property
+
+    Private ReadOnly Property sPokk08XfpM As ComboBox
+        Get
+            Return txtHouseId
+        End Get
+    End Property
+
+    Private ReadOnly Property xYkkkg9JWab As ComboBox
+        Get
+            Return txtMeterType
+        End Get
+    End Property
+
+    Private ReadOnly Property RXhk995yxPX As TextBox
+        Get
+            Return txtPreviousRecord
+        End Get
+    End Property
+
+    Private ReadOnly Property taekknBjbUQ As TextBox
+        Get
+            Return txtPreviousDate
+        End Get
+    End Property
+
+    Private ReadOnly Property h99k9irHgoW As TextBox
+        Get
+            Return txtFee
+        End Get
+    End Property
+
+    Private ReadOnly Property PUoMLVd2QUV As TextBox
+        Get
+            Return txtRecordGap
+        End Get
+    End Property
+
+    Private ReadOnly Property gU1ML3S919Q As TextBox
+        Get
+            Return txtFilePath
+        End Get
+    End Property
+
+    Private ReadOnly Property AyHMLXBC5md As TabControl
+        Get
+            Return TabMain
+        End Get
+    End Property
+
+    Private ReadOnly Property MYWMbWYlV59 As CheckBox
+        Get
+            Return cbVoucherContinueAdd
+        End Get
+    End Property
+
+    Private ReadOnly Property B7LMbEFo6bs As PictureBox
+        Get
+            Return picVoucher
+        End Get
+    End Property
+
+    Private ReadOnly Property PtCMbQWieDl As Button
+        Get
+            Return cmdDelete
+        End Get
+    End Property
+
+    Private ReadOnly Property G3yx3kiCyXu As clsMeterInfo
+        Get
+            Return MeterInfo
+        End Get
+    End Property
+
+    Private ReadOnly Property dtpRecordDate As DateTimePicker
+        Get
+            Return dtpCurrentDate
+        End Get
+    End Property
+
+    Private ReadOnly Property txtEndReading As TextBox
+        Get
+            Return txtCurrentRecord
+        End Get
+    End Property
+
+    Private ReadOnly Property cmdSave As Button
+        Get
+            Return CmdSaveContinue
+        End Get
+    End Property
+
+    Private ReadOnly Property cmdClear As Button
+        Get
+            Return CmdReset
+        End Get
+    End Property
+
+    Private ReadOnly Property cmdUpdate As Button
+        Get
+            Return CmdSaveClose
+        End Get
+    End Property
+
+    Private ReadOnly Property txtUnitPrice As TextBox
+        Get
+            Return txtUnitFee
+        End Get
+    End Property
+
+    Private ReadOnly Property txtStartReading As TextBox
+        Get
+            Return txtPreviousRecord
+        End Get
+    End Property
+
+    Private ReadOnly Property txtDays As TextBox
+        Get
+            Return txtDateGap
+        End Get
+    End Property
+
+    Private ReadOnly Property txtUsage As TextBox
+        Get
+            Return txtRecordGap
+        End Get
+    End Property
+
+    Private ReadOnly Property txtAmount As TextBox
+        Get
+            Return txtFee
+        End Get
+    End Property
+
+    Private ReadOnly Property cboMeterType As ComboBox
+        Get
+            Return txtMeterType
+        End Get
+    End Property
+
+    Private ReadOnly Property txtPrice As TextBox
+        Get
+            Return txtUnitFee
+        End Get
+    End Property
+
+    Private ReadOnly Property txtLastDate As TextBox
+        Get
+            Return txtPreviousDate
+        End Get
+    End Property
+
+    Private ReadOnly Property txtLastReading As TextBox
+        Get
+            Return txtPreviousRecord
+        End Get
+    End Property
+
+    Private ReadOnly Property dtpReadDate As DateTimePicker
+        Get
+            Return dtpCurrentDate
+        End Get
+    End Property
+
+    Private ReadOnly Property txtReading As TextBox
+        Get
+            Return txtCurrentRecord
+        End Get
+    End Property
+
+    Private Class Module1
+        Public Shared infoQuery As clsHouseInfo = HouseInfo
+        Public Shared memberInfo As clsFamilyMember = FamilyMember
+        Public Shared dbAccess As clsDatabaseLink = DatabaseLink
+        Public Shared moduleForms As clsSystemLogRecord = SystemLogRecord
+
+        Public Shared Property rs As Object
+            Get
+                Return cV0f4diHATHKN6iuuF.GlobalDefinitions.Rs
+            End Get
+            Set(ByVal value As Object)
+                cV0f4diHATHKN6iuuF.GlobalDefinitions.Rs = value
+            End Set
+        End Property
+    End Class
+
+    Private Class Common
+        Public Class CommonFunctions
+            Public Shared Function IsBlank(ByVal Value As Object) As Boolean
+                Return IsEmptyValue(Value)
+            End Function
+
+            Public Shared Sub FillComboBox(ByVal ctrl As Object, ByVal SqlName As String, ByVal h As Boolean, ByVal m As Boolean, ByVal Filter As String, ByVal AddBlank As Boolean)
+                ModPublic.Fill_Control(ctrl, GetSqlText(SqlName), h, m, Filter, AddBlank)
+            End Sub
+
+            Public Shared Function FormatDateText(ByVal Value As Object, ByVal FormatText As String) As String
+                Return FormatDate(Value, FormatText)
+            End Function
+
+            Public Shared Function RoundValue(ByVal Value As Object, ByVal Digits As Integer) As Double
+                Return Public_Main.RoundValue(Value, Digits)
+            End Function
+
+            Public Shared Function GetVoucherPath(ByVal RelativePath As String) As Object
+                Return ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.qR9xHMZQWao(RelativePath)
+            End Function
+        End Class
+    End Class
+
+    Private Sub LANdPaPu2oZ()
+        CalculateUsage()
+    End Sub
+
+    Private Sub e4DdP4lyDXl()
+        MZ9dPMy66Cl()
+    End Sub
+
+    Private Sub InitialNewRecord()
+        CalculateUsage()
+    End Sub
+
+    Private Function SaveRecord() As Boolean
+        Return SPRdP3PLsgR()
+    End Function
+
+    Private Sub DeleteRecord()
+        MeterInfo.Delete(TableMeter, KeyMeter, suMeterId)
+    End Sub
+
+    Private Sub UnregisterNavigateHotKey(ByVal frm As Form)
+    End Sub
+#End Region
+
 End Class

@@ -93,6 +93,44 @@ Partial Public Class Frm_Meter_Record_Mgr
         Me.rtbInfo = New System.Windows.Forms.RichTextBox()
         Me.lblStatus = New System.Windows.Forms.Label()
         Me.FolderBrowserDialog1 = New System.Windows.Forms.FolderBrowserDialog()
+        Me.tsSeparator6 = New System.Windows.Forms.ToolStripSeparator()
+        Me.tsbRefresh = New System.Windows.Forms.ToolStripButton()
+        Me.tsbEdit = New System.Windows.Forms.ToolStripButton()
+        Me.btn_del = New System.Windows.Forms.ToolStripButton()
+        Me.tsbFirst = New System.Windows.Forms.ToolStripButton()
+        Me.tsbPrevious = New System.Windows.Forms.ToolStripButton()
+        Me.tsbNext = New System.Windows.Forms.ToolStripButton()
+        Me.tsbLast = New System.Windows.Forms.ToolStripButton()
+        Me.tsbFind = New System.Windows.Forms.ToolStripButton()
+        Me.tsbSave = New System.Windows.Forms.ToolStripButton()
+        Me.btn_Print = New System.Windows.Forms.ToolStripButton()
+        Me.panelMore = New System.Windows.Forms.Panel()
+        Me.chxIS_READ_COMPLETED_CHK = New System.Windows.Forms.CheckBox()
+        Me.lbl_cbxSTART_NO = New System.Windows.Forms.Label()
+        Me.cbxSTART_NO = New System.Windows.Forms.ComboBox()
+        Me.lbl_cbxEND_NO = New System.Windows.Forms.Label()
+        Me.cbxEND_NO = New System.Windows.Forms.ComboBox()
+        Me.lbl_cbxDATE_START = New System.Windows.Forms.Label()
+        Me.cbxDATE_START = New System.Windows.Forms.ComboBox()
+        Me.lbl_cbxDATE_END = New System.Windows.Forms.Label()
+        Me.cbxDATE_END = New System.Windows.Forms.ComboBox()
+        Me.lbl_cbxBaseNo_CMX = New System.Windows.Forms.Label()
+        Me.cbxBaseNo_CMX = New System.Windows.Forms.ComboBox()
+        Me.lbl_cbxCustomerSN_CMX = New System.Windows.Forms.Label()
+        Me.cbxCustomerSN_CMX = New System.Windows.Forms.ComboBox()
+        Me.Chk_Alllock = New System.Windows.Forms.CheckBox()
+        Me.lbl_Txt_Meter_No = New System.Windows.Forms.Label()
+        Me.Txt_Meter_No = New System.Windows.Forms.TextBox()
+        Me.lbl_Txt_User_Name = New System.Windows.Forms.Label()
+        Me.Txt_User_Name = New System.Windows.Forms.TextBox()
+        Me.lbl_CboPrice = New System.Windows.Forms.Label()
+        Me.CboPrice = New System.Windows.Forms.ComboBox()
+        Me.lbl_Txt_User_No = New System.Windows.Forms.Label()
+        Me.Txt_User_No = New System.Windows.Forms.TextBox()
+        Me.lbl_Txt_Remark = New System.Windows.Forms.Label()
+        Me.Txt_Remark = New System.Windows.Forms.TextBox()
+        Me.CmdEdit = New System.Windows.Forms.Button()
+        Me.CmdDelete = New System.Windows.Forms.Button()
         Me.cmsGrid.SuspendLayout()
         Me.cmsText.SuspendLayout()
         Me.scMain.Panel1.SuspendLayout()
@@ -306,6 +344,7 @@ Partial Public Class Frm_Meter_Record_Mgr
         Me.scTop.Panel2.Controls.Add(Me.txtAddress)
         Me.scTop.Panel2.Controls.Add(Me.lblFilter2)
         Me.scTop.Panel2.Controls.Add(Me.txtFilter2)
+        Me.scTop.Panel2.Controls.Add(Me.panelMore)
         Me.scTop.Size = New System.Drawing.Size(1072, 127)
         Me.scTop.SplitterDistance = 25
         Me.scTop.TabIndex = 0
@@ -318,6 +357,7 @@ Partial Public Class Frm_Meter_Record_Mgr
         Me.tsMain.RenderMode = System.Windows.Forms.ToolStripRenderMode.System
         Me.tsMain.Size = New System.Drawing.Size(1072, 25)
         Me.tsMain.TabIndex = 19
+        Me.tsMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tsSeparator6, Me.tsbRefresh, Me.tsbEdit, Me.btn_del, Me.tsbFirst, Me.tsbPrevious, Me.tsbNext, Me.tsbLast, Me.tsbFind, Me.tsbSave, Me.btn_Print})
         Me.tsMain.Text = "导航"
         '
         'tsbQuery
@@ -762,6 +802,316 @@ Partial Public Class Frm_Meter_Record_Mgr
         Me.lblStatus.Name = "lblStatus"
         Me.lblStatus.Size = New System.Drawing.Size(1069, 36)
         Me.lblStatus.TabIndex = 58
+        '
+        'tsSeparator6
+        '
+        Me.tsSeparator6.Name = "tsSeparator6"
+        '
+        'tsbRefresh
+        '
+        Me.tsbRefresh.Name = "tsbRefresh"
+        Me.tsbRefresh.Text = "刷新"
+        Me.tsbRefresh.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        '
+        'tsbEdit
+        '
+        Me.tsbEdit.Name = "tsbEdit"
+        Me.tsbEdit.Text = "修改"
+        Me.tsbEdit.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        '
+        'btn_del
+        '
+        Me.btn_del.Name = "btn_del"
+        Me.btn_del.Text = "删除"
+        Me.btn_del.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        '
+        'tsbFirst
+        '
+        Me.tsbFirst.Name = "tsbFirst"
+        Me.tsbFirst.Text = "首条"
+        Me.tsbFirst.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        '
+        'tsbPrevious
+        '
+        Me.tsbPrevious.Name = "tsbPrevious"
+        Me.tsbPrevious.Text = "上一条"
+        Me.tsbPrevious.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        '
+        'tsbNext
+        '
+        Me.tsbNext.Name = "tsbNext"
+        Me.tsbNext.Text = "下一条"
+        Me.tsbNext.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        '
+        'tsbLast
+        '
+        Me.tsbLast.Name = "tsbLast"
+        Me.tsbLast.Text = "末条"
+        Me.tsbLast.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        '
+        'tsbFind
+        '
+        Me.tsbFind.Name = "tsbFind"
+        Me.tsbFind.Text = "查找"
+        Me.tsbFind.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        '
+        'tsbSave
+        '
+        Me.tsbSave.Name = "tsbSave"
+        Me.tsbSave.Text = "保存"
+        Me.tsbSave.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        '
+        'btn_Print
+        '
+        Me.btn_Print.Name = "btn_Print"
+        Me.btn_Print.Text = "打印输出"
+        Me.btn_Print.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        '
+        'panelMore
+        '
+        Me.panelMore.Controls.Add(Me.chxIS_READ_COMPLETED_CHK)
+        Me.panelMore.Controls.Add(Me.lbl_cbxSTART_NO)
+        Me.panelMore.Controls.Add(Me.cbxSTART_NO)
+        Me.panelMore.Controls.Add(Me.lbl_cbxEND_NO)
+        Me.panelMore.Controls.Add(Me.cbxEND_NO)
+        Me.panelMore.Controls.Add(Me.lbl_cbxDATE_START)
+        Me.panelMore.Controls.Add(Me.cbxDATE_START)
+        Me.panelMore.Controls.Add(Me.lbl_cbxDATE_END)
+        Me.panelMore.Controls.Add(Me.cbxDATE_END)
+        Me.panelMore.Controls.Add(Me.lbl_cbxBaseNo_CMX)
+        Me.panelMore.Controls.Add(Me.cbxBaseNo_CMX)
+        Me.panelMore.Controls.Add(Me.lbl_cbxCustomerSN_CMX)
+        Me.panelMore.Controls.Add(Me.cbxCustomerSN_CMX)
+        Me.panelMore.Controls.Add(Me.Chk_Alllock)
+        Me.panelMore.Controls.Add(Me.lbl_Txt_Meter_No)
+        Me.panelMore.Controls.Add(Me.Txt_Meter_No)
+        Me.panelMore.Controls.Add(Me.lbl_Txt_User_Name)
+        Me.panelMore.Controls.Add(Me.Txt_User_Name)
+        Me.panelMore.Controls.Add(Me.lbl_CboPrice)
+        Me.panelMore.Controls.Add(Me.CboPrice)
+        Me.panelMore.Controls.Add(Me.lbl_Txt_User_No)
+        Me.panelMore.Controls.Add(Me.Txt_User_No)
+        Me.panelMore.Controls.Add(Me.lbl_Txt_Remark)
+        Me.panelMore.Controls.Add(Me.Txt_Remark)
+        Me.panelMore.Controls.Add(Me.CmdEdit)
+        Me.panelMore.Controls.Add(Me.CmdDelete)
+        Me.panelMore.Location = New System.Drawing.Point(860, 0)
+        Me.panelMore.Name = "panelMore"
+        Me.panelMore.Size = New System.Drawing.Size(560, 100)
+        Me.panelMore.TabIndex = 511
+        Me.panelMore.AutoScroll = True
+        '
+        'chxIS_READ_COMPLETED_CHK
+        '
+        Me.chxIS_READ_COMPLETED_CHK.Location = New System.Drawing.Point(4, 4)
+        Me.chxIS_READ_COMPLETED_CHK.Name = "chxIS_READ_COMPLETED_CHK"
+        Me.chxIS_READ_COMPLETED_CHK.Size = New System.Drawing.Size(80, 17)
+        Me.chxIS_READ_COMPLETED_CHK.TabIndex = 512
+        Me.chxIS_READ_COMPLETED_CHK.Text = "按日期"
+        Me.chxIS_READ_COMPLETED_CHK.UseVisualStyleBackColor = True
+        '
+        'lbl_cbxSTART_NO
+        '
+        Me.lbl_cbxSTART_NO.Location = New System.Drawing.Point(184, 7)
+        Me.lbl_cbxSTART_NO.Name = "lbl_cbxSTART_NO"
+        Me.lbl_cbxSTART_NO.Size = New System.Drawing.Size(60, 17)
+        Me.lbl_cbxSTART_NO.TabIndex = 513
+        Me.lbl_cbxSTART_NO.Text = "起始表号:"
+        Me.lbl_cbxSTART_NO.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'cbxSTART_NO
+        '
+        Me.cbxSTART_NO.Location = New System.Drawing.Point(246, 4)
+        Me.cbxSTART_NO.Name = "cbxSTART_NO"
+        Me.cbxSTART_NO.Size = New System.Drawing.Size(110, 20)
+        Me.cbxSTART_NO.TabIndex = 514
+        '
+        'lbl_cbxEND_NO
+        '
+        Me.lbl_cbxEND_NO.Location = New System.Drawing.Point(364, 7)
+        Me.lbl_cbxEND_NO.Name = "lbl_cbxEND_NO"
+        Me.lbl_cbxEND_NO.Size = New System.Drawing.Size(60, 17)
+        Me.lbl_cbxEND_NO.TabIndex = 515
+        Me.lbl_cbxEND_NO.Text = "结束表号:"
+        Me.lbl_cbxEND_NO.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'cbxEND_NO
+        '
+        Me.cbxEND_NO.Location = New System.Drawing.Point(426, 4)
+        Me.cbxEND_NO.Name = "cbxEND_NO"
+        Me.cbxEND_NO.Size = New System.Drawing.Size(110, 20)
+        Me.cbxEND_NO.TabIndex = 516
+        '
+        'lbl_cbxDATE_START
+        '
+        Me.lbl_cbxDATE_START.Location = New System.Drawing.Point(4, 34)
+        Me.lbl_cbxDATE_START.Name = "lbl_cbxDATE_START"
+        Me.lbl_cbxDATE_START.Size = New System.Drawing.Size(60, 17)
+        Me.lbl_cbxDATE_START.TabIndex = 517
+        Me.lbl_cbxDATE_START.Text = "起始日:"
+        Me.lbl_cbxDATE_START.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'cbxDATE_START
+        '
+        Me.cbxDATE_START.Location = New System.Drawing.Point(66, 31)
+        Me.cbxDATE_START.Name = "cbxDATE_START"
+        Me.cbxDATE_START.Size = New System.Drawing.Size(110, 20)
+        Me.cbxDATE_START.TabIndex = 518
+        '
+        'lbl_cbxDATE_END
+        '
+        Me.lbl_cbxDATE_END.Location = New System.Drawing.Point(184, 34)
+        Me.lbl_cbxDATE_END.Name = "lbl_cbxDATE_END"
+        Me.lbl_cbxDATE_END.Size = New System.Drawing.Size(60, 17)
+        Me.lbl_cbxDATE_END.TabIndex = 519
+        Me.lbl_cbxDATE_END.Text = "结束日:"
+        Me.lbl_cbxDATE_END.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'cbxDATE_END
+        '
+        Me.cbxDATE_END.Location = New System.Drawing.Point(246, 31)
+        Me.cbxDATE_END.Name = "cbxDATE_END"
+        Me.cbxDATE_END.Size = New System.Drawing.Size(110, 20)
+        Me.cbxDATE_END.TabIndex = 520
+        '
+        'lbl_cbxBaseNo_CMX
+        '
+        Me.lbl_cbxBaseNo_CMX.Location = New System.Drawing.Point(364, 34)
+        Me.lbl_cbxBaseNo_CMX.Name = "lbl_cbxBaseNo_CMX"
+        Me.lbl_cbxBaseNo_CMX.Size = New System.Drawing.Size(60, 17)
+        Me.lbl_cbxBaseNo_CMX.TabIndex = 521
+        Me.lbl_cbxBaseNo_CMX.Text = "底数:"
+        Me.lbl_cbxBaseNo_CMX.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'cbxBaseNo_CMX
+        '
+        Me.cbxBaseNo_CMX.Location = New System.Drawing.Point(426, 31)
+        Me.cbxBaseNo_CMX.Name = "cbxBaseNo_CMX"
+        Me.cbxBaseNo_CMX.Size = New System.Drawing.Size(110, 20)
+        Me.cbxBaseNo_CMX.TabIndex = 522
+        '
+        'lbl_cbxCustomerSN_CMX
+        '
+        Me.lbl_cbxCustomerSN_CMX.Location = New System.Drawing.Point(4, 61)
+        Me.lbl_cbxCustomerSN_CMX.Name = "lbl_cbxCustomerSN_CMX"
+        Me.lbl_cbxCustomerSN_CMX.Size = New System.Drawing.Size(60, 17)
+        Me.lbl_cbxCustomerSN_CMX.TabIndex = 523
+        Me.lbl_cbxCustomerSN_CMX.Text = "用户编号:"
+        Me.lbl_cbxCustomerSN_CMX.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'cbxCustomerSN_CMX
+        '
+        Me.cbxCustomerSN_CMX.Location = New System.Drawing.Point(66, 58)
+        Me.cbxCustomerSN_CMX.Name = "cbxCustomerSN_CMX"
+        Me.cbxCustomerSN_CMX.Size = New System.Drawing.Size(110, 20)
+        Me.cbxCustomerSN_CMX.TabIndex = 524
+        '
+        'Chk_Alllock
+        '
+        Me.Chk_Alllock.Location = New System.Drawing.Point(184, 58)
+        Me.Chk_Alllock.Name = "Chk_Alllock"
+        Me.Chk_Alllock.Size = New System.Drawing.Size(80, 17)
+        Me.Chk_Alllock.TabIndex = 525
+        Me.Chk_Alllock.Text = "全部锁定"
+        Me.Chk_Alllock.UseVisualStyleBackColor = True
+        '
+        'lbl_Txt_Meter_No
+        '
+        Me.lbl_Txt_Meter_No.Location = New System.Drawing.Point(364, 61)
+        Me.lbl_Txt_Meter_No.Name = "lbl_Txt_Meter_No"
+        Me.lbl_Txt_Meter_No.Size = New System.Drawing.Size(60, 17)
+        Me.lbl_Txt_Meter_No.TabIndex = 526
+        Me.lbl_Txt_Meter_No.Text = "表号:"
+        Me.lbl_Txt_Meter_No.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'Txt_Meter_No
+        '
+        Me.Txt_Meter_No.Location = New System.Drawing.Point(426, 58)
+        Me.Txt_Meter_No.Name = "Txt_Meter_No"
+        Me.Txt_Meter_No.Size = New System.Drawing.Size(110, 21)
+        Me.Txt_Meter_No.TabIndex = 527
+        '
+        'lbl_Txt_User_Name
+        '
+        Me.lbl_Txt_User_Name.Location = New System.Drawing.Point(4, 88)
+        Me.lbl_Txt_User_Name.Name = "lbl_Txt_User_Name"
+        Me.lbl_Txt_User_Name.Size = New System.Drawing.Size(60, 17)
+        Me.lbl_Txt_User_Name.TabIndex = 528
+        Me.lbl_Txt_User_Name.Text = "用户名:"
+        Me.lbl_Txt_User_Name.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'Txt_User_Name
+        '
+        Me.Txt_User_Name.Location = New System.Drawing.Point(66, 85)
+        Me.Txt_User_Name.Name = "Txt_User_Name"
+        Me.Txt_User_Name.Size = New System.Drawing.Size(110, 21)
+        Me.Txt_User_Name.TabIndex = 529
+        '
+        'lbl_CboPrice
+        '
+        Me.lbl_CboPrice.Location = New System.Drawing.Point(184, 88)
+        Me.lbl_CboPrice.Name = "lbl_CboPrice"
+        Me.lbl_CboPrice.Size = New System.Drawing.Size(60, 17)
+        Me.lbl_CboPrice.TabIndex = 530
+        Me.lbl_CboPrice.Text = "价格:"
+        Me.lbl_CboPrice.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'CboPrice
+        '
+        Me.CboPrice.Location = New System.Drawing.Point(246, 85)
+        Me.CboPrice.Name = "CboPrice"
+        Me.CboPrice.Size = New System.Drawing.Size(110, 20)
+        Me.CboPrice.TabIndex = 531
+        '
+        'lbl_Txt_User_No
+        '
+        Me.lbl_Txt_User_No.Location = New System.Drawing.Point(364, 88)
+        Me.lbl_Txt_User_No.Name = "lbl_Txt_User_No"
+        Me.lbl_Txt_User_No.Size = New System.Drawing.Size(60, 17)
+        Me.lbl_Txt_User_No.TabIndex = 532
+        Me.lbl_Txt_User_No.Text = "用户号:"
+        Me.lbl_Txt_User_No.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'Txt_User_No
+        '
+        Me.Txt_User_No.Location = New System.Drawing.Point(426, 85)
+        Me.Txt_User_No.Name = "Txt_User_No"
+        Me.Txt_User_No.Size = New System.Drawing.Size(110, 21)
+        Me.Txt_User_No.TabIndex = 533
+        '
+        'lbl_Txt_Remark
+        '
+        Me.lbl_Txt_Remark.Location = New System.Drawing.Point(4, 115)
+        Me.lbl_Txt_Remark.Name = "lbl_Txt_Remark"
+        Me.lbl_Txt_Remark.Size = New System.Drawing.Size(60, 17)
+        Me.lbl_Txt_Remark.TabIndex = 534
+        Me.lbl_Txt_Remark.Text = "备注:"
+        Me.lbl_Txt_Remark.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'Txt_Remark
+        '
+        Me.Txt_Remark.Location = New System.Drawing.Point(66, 112)
+        Me.Txt_Remark.Name = "Txt_Remark"
+        Me.Txt_Remark.Size = New System.Drawing.Size(110, 21)
+        Me.Txt_Remark.TabIndex = 535
+        '
+        'CmdEdit
+        '
+        Me.CmdEdit.Location = New System.Drawing.Point(4, 139)
+        Me.CmdEdit.Name = "CmdEdit"
+        Me.CmdEdit.Size = New System.Drawing.Size(64, 24)
+        Me.CmdEdit.TabIndex = 536
+        Me.CmdEdit.Text = "修改"
+        Me.CmdEdit.UseVisualStyleBackColor = True
+        '
+        'CmdDelete
+        '
+        Me.CmdDelete.Location = New System.Drawing.Point(74, 139)
+        Me.CmdDelete.Name = "CmdDelete"
+        Me.CmdDelete.Size = New System.Drawing.Size(64, 24)
+        Me.CmdDelete.TabIndex = 537
+        Me.CmdDelete.Text = "删除"
+        Me.CmdDelete.UseVisualStyleBackColor = True
         Me.lblStatus.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'Frm_Meter_Record_Mgr
@@ -875,4 +1225,42 @@ Partial Public Class Frm_Meter_Record_Mgr
     Friend WithEvents rtbInfo As System.Windows.Forms.RichTextBox
     Friend WithEvents lblStatus As System.Windows.Forms.Label
     Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents tsSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbRefresh As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbEdit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btn_del As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbFirst As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbPrevious As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbNext As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbLast As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbFind As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbSave As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btn_Print As System.Windows.Forms.ToolStripButton
+    Friend WithEvents panelMore As System.Windows.Forms.Panel
+    Friend WithEvents chxIS_READ_COMPLETED_CHK As System.Windows.Forms.CheckBox
+    Friend WithEvents lbl_cbxSTART_NO As System.Windows.Forms.Label
+    Friend WithEvents cbxSTART_NO As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl_cbxEND_NO As System.Windows.Forms.Label
+    Friend WithEvents cbxEND_NO As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl_cbxDATE_START As System.Windows.Forms.Label
+    Friend WithEvents cbxDATE_START As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl_cbxDATE_END As System.Windows.Forms.Label
+    Friend WithEvents cbxDATE_END As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl_cbxBaseNo_CMX As System.Windows.Forms.Label
+    Friend WithEvents cbxBaseNo_CMX As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl_cbxCustomerSN_CMX As System.Windows.Forms.Label
+    Friend WithEvents cbxCustomerSN_CMX As System.Windows.Forms.ComboBox
+    Friend WithEvents Chk_Alllock As System.Windows.Forms.CheckBox
+    Friend WithEvents lbl_Txt_Meter_No As System.Windows.Forms.Label
+    Friend WithEvents Txt_Meter_No As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_Txt_User_Name As System.Windows.Forms.Label
+    Friend WithEvents Txt_User_Name As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_CboPrice As System.Windows.Forms.Label
+    Friend WithEvents CboPrice As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl_Txt_User_No As System.Windows.Forms.Label
+    Friend WithEvents Txt_User_No As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_Txt_Remark As System.Windows.Forms.Label
+    Friend WithEvents Txt_Remark As System.Windows.Forms.TextBox
+    Friend WithEvents CmdEdit As System.Windows.Forms.Button
+    Friend WithEvents CmdDelete As System.Windows.Forms.Button
 End Class

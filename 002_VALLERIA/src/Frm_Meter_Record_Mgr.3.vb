@@ -204,7 +204,7 @@ Partial Public Class Frm_Meter_Record_Mgr
     End Sub
 
 
-    Private Sub Frm_Meter_Record_Mgr_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_Meter_Record_Mgr_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Dim is_return As Boolean
         ' Logged on every close, before deciding whether to return to the main form.
         gOperateLog.Insert(gOperateLog.Get_module_name(Me.Name), "退出查询窗体 （窗体类）")
@@ -214,37 +214,403 @@ Partial Public Class Frm_Meter_Record_Mgr
     End Sub
 
 
-    Private Sub tsbRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbRefresh.Click
         ' Switches to table view first so the reloaded grid is visible and navigation is enabled.
         DataViewTable()
         GetDataFromDb()
     End Sub
 
-    Private Sub tsbEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbEdit.Click, CmdEdit.Click, dgvRecords.CellDoubleClick
         EditRecord()
 
     End Sub
 
-    Private Sub tsbQuery_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbQuery_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbQuery.Click, btnAccept.Click
         QueryRecord()
     End Sub
 
-    Private Sub tsbTableView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbTableView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbList.Click
         DataViewTable()
     End Sub
 
-    Private Sub tsbTextView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbTextView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbView.Click
         DataViewText()
     End Sub
 
-    Private Sub tsbAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbAdd.Click
         Open_Add_Form(Me)
 
     End Sub
 
 
 
-    Private Sub tsbExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbExport.Click
         ExportRecord()
     End Sub
+#Region "Names"
+    ' The grid, the text view, the query fields and the buttons of this window (dgvRecords,
+    ' rtbInfo, dtpStart ...) and the shared objects under the names its pieces use.
+    Private ReadOnly Property dgvData As DataGridView
+        Get
+            Return dgvRecords
+        End Get
+    End Property
+
+    Private ReadOnly Property DataGridView1 As DataGridView
+        Get
+            Return dgvRecords
+        End Get
+    End Property
+
+    Private ReadOnly Property Result_DGV As DataGridView
+        Get
+            Return dgvRecords
+        End Get
+    End Property
+
+    Private ReadOnly Property Dgv_Result As DataGridView
+        Get
+            Return dgvRecords
+        End Get
+    End Property
+
+    Private ReadOnly Property DataViewInfo As RichTextBox
+        Get
+            Return rtbInfo
+        End Get
+    End Property
+
+    Private ReadOnly Property TtvBus As RichTextBox
+        Get
+            Return rtbInfo
+        End Get
+    End Property
+
+    Private ReadOnly Property txtSummary As Label
+        Get
+            Return lblStatus
+        End Get
+    End Property
+
+    Private ReadOnly Property dtpBeginDate As DateTimePicker
+        Get
+            Return dtpStart
+        End Get
+    End Property
+
+    Private ReadOnly Property udpFromDate_MDT As DateTimePicker
+        Get
+            Return dtpStart
+        End Get
+    End Property
+
+    Private ReadOnly Property Dtp_Bill_Period_S As DateTimePicker
+        Get
+            Return dtpStart
+        End Get
+    End Property
+
+    Private ReadOnly Property udpToDate_MDT As DateTimePicker
+        Get
+            Return dtpEnd
+        End Get
+    End Property
+
+    Private ReadOnly Property Dtp_Bill_Period_E As DateTimePicker
+        Get
+            Return dtpEnd
+        End Get
+    End Property
+
+    Private ReadOnly Property cbxMeter_CMX As ComboBox
+        Get
+            Return cboMeterType
+        End Get
+    End Property
+
+    Private ReadOnly Property Cmb_Type As ComboBox
+        Get
+            Return cboMeterType
+        End Get
+    End Property
+
+    Private ReadOnly Property txtCondition1 As TextBox
+        Get
+            Return txtFilter1
+        End Get
+    End Property
+
+    Private ReadOnly Property txtCondition2 As TextBox
+        Get
+            Return txtFilter2
+        End Get
+    End Property
+
+    Private ReadOnly Property Txt_Address As TextBox
+        Get
+            Return txtAddress
+        End Get
+    End Property
+
+    Private ReadOnly Property Add_BTN As ToolStripButton
+        Get
+            Return tsbAdd
+        End Get
+    End Property
+
+    Private ReadOnly Property CmdExport As ToolStripButton
+        Get
+            Return tsbExport
+        End Get
+    End Property
+
+    Private ReadOnly Property CmdPrint As ToolStripButton
+        Get
+            Return tsbPrint
+        End Get
+    End Property
+
+    Private ReadOnly Property SplitContainer2 As SplitContainer
+        Get
+            Return scTop
+        End Get
+    End Property
+
+    Private ReadOnly Property SplitContainer3 As SplitContainer
+        Get
+            Return scBottom
+        End Get
+    End Property
+
+    Private ReadOnly Property gclsMeterInfo As clsMeterInfo
+        Get
+            Return MeterInfo
+        End Get
+    End Property
+
+    Private ReadOnly Property gMeterInfo As clsMeterInfo
+        Get
+            Return MeterInfo
+        End Get
+    End Property
+
+    Private ReadOnly Property gUser As clsUserInfo
+        Get
+            Return UserInfo
+        End Get
+    End Property
+
+    Private ReadOnly Property Current_User As clsUserInfo
+        Get
+            Return UserInfo
+        End Get
+    End Property
+
+    Private ReadOnly Property user_operation As clsUserInfo
+        Get
+            Return UserInfo
+        End Get
+    End Property
+
+    Private ReadOnly Property gDbConn As clsDatabaseLink
+        Get
+            Return DatabaseLink
+        End Get
+    End Property
+
+    Private ReadOnly Property gDisplay As clsDataGridViewSetting
+        Get
+            Return DataGridViewSetting
+        End Get
+    End Property
+
+    Private ReadOnly Property gOperateLog As clsSystemLogRecord
+        Get
+            Return SystemLogRecord
+        End Get
+    End Property
+
+    Private ReadOnly Property log_operation As clsSystemLogRecord
+        Get
+            Return SystemLogRecord
+        End Get
+    End Property
+
+    ' Set when closing this window should bring the main window forward.
+    Private gReturnToMain As Boolean
+
+    Private Function tabSelVpp() As DataGridView
+        Return dgvRecords
+    End Function
+
+    Private Function Get_Current_DispHeader() As RichTextBox
+        Return rtbInfo
+    End Function
+
+    Private Function GetOutputDataGridViewHandle() As RichTextBox
+        Return rtbInfo
+    End Function
+
+    Private Class ExcelExport
+        Public Shared Sub PrevYewExcel(ByVal ctrl As Object)
+            Tools.UiHelper.PrintPreviewText(ctrl)
+        End Sub
+
+        Public Shared Sub ExprtExcel(ByVal ctrl As Object)
+            Tools.UiHelper.PrintText(ctrl)
+        End Sub
+
+        Public Shared Sub PrinView(ByVal ctrl As Object)
+            Tools.UiHelper.PrintPreviewText(ctrl)
+        End Sub
+
+        Public Shared Sub CreateNewForms(ByVal frm As Object)
+            ShowForm(frm)
+        End Sub
+    End Class
+
+    Private Function GetQueryCondition() As String
+        Return GetInitSql()
+    End Function
+
+    Private Function GetSqlValue(ByVal FieldName As String, ByVal Value As String) As String
+        Return BuildCondition(FieldName, Value)
+    End Function
+
+    Private Function IsSystemReady() As Boolean
+        Return Is_System_Ready()
+    End Function
+
+    Private Function Db_Connected() As Boolean
+        Return Db_Is_Ready()
+    End Function
+
+    Private Sub ResetSystemState()
+        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.ShowLoginForm()
+    End Sub
+
+    Private Sub Close_Db_Conn()
+        CloseDbConnection()
+    End Sub
+
+    Private Function Record_Locked(ByVal Id As String) As Boolean
+        Return ModPublic.Code_Locked(Id)
+    End Function
+
+    ' 操作前确认当前用户 (登录是否有效)
+    Private Function ShowInputPasswordBox() As Boolean
+        Return IsUserLoggedIn()
+    End Function
+
+    Private Sub ShowWrongPwdDlg()
+        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.ShowLoginForm()
+    End Sub
+
+    Private Function PadCode(ByVal Value As Object, ByVal Length As Integer) As String
+        Return Strings.Right(New String("0"c, Length) & CStr(Value & ""), Length)
+    End Function
+
+    Private Sub DeleteReferences(ByVal TableName As String, ByVal FieldIdName As String, ByVal FieldName As String, ByVal Id As String, ByVal ModuleNo As Integer)
+        If IsEmptyValue(TableName) Then Exit Sub
+        DatabaseLink.Delete(TableName, FieldIdName, Id)
+    End Sub
+
+    Private Sub ReadFromDb()
+        GetDataFromDb()
+    End Sub
+
+    Private Sub QueryRecord()
+        DataViewTable()
+        GetDataFromDb()
+    End Sub
+
+    Private Sub EditRecord()
+        Edit_Record()
+    End Sub
+
+    Private Sub ExportRecord()
+        With Frm_ProcessBar
+            .OutObj = rtbInfo
+            .vsgrid = dgvRecords
+        End With
+        ShowForm(Frm_ProcessBar)
+    End Sub
+
+    Private Sub LocateLastPage()
+        If dgvRecords.RowCount > 0 Then dgvRecords.Rows(dgvRecords.RowCount - 1).Selected = True
+        ShowSelectedRecord()
+    End Sub
+
+    Private Sub ShowSelectedRecord()
+        SyncCurrentRow()
+    End Sub
+
+    Private Sub RefreshGridState()
+        SelectFirstRow()
+    End Sub
+
+    Private Sub ReturnToMainForm()
+        My.Forms.Frm_Main.Activate()
+    End Sub
+
+    Private Sub DoCleanUpWork()
+        CloseDbConnection()
+    End Sub
+
+    Private Sub Dock_btn_control_panel()
+    End Sub
+
+    Private Sub Setup_Form_Style(ByVal frm As Form)
+        Set_Form_Style(frm)
+    End Sub
+
+    Private Sub DoMenuCmdA()
+        QueryRecord()
+    End Sub
+
+    Private Sub DoMenuCmdB()
+    End Sub
+
+    Private Sub GprsCommProcessBar(ByVal Link As String)
+        Open_Link(Link)
+    End Sub
+    ' The query fields under the names the analysis window sets when it opens this window with its
+    ' selection (Frm_Meter_Record_Analysis).
+    Public ReadOnly Property dtp_StartDate As DateTimePicker
+        Get
+            Return dtpStart
+        End Get
+    End Property
+
+    Public ReadOnly Property dtp_EndDate As DateTimePicker
+        Get
+            Return dtpEnd
+        End Get
+    End Property
+
+    Public ReadOnly Property chk_Date As CheckBox
+        Get
+            Return chxIS_READ_COMPLETED_CHK
+        End Get
+    End Property
+
+    Public ReadOnly Property txt_describe As TextBox
+        Get
+            Return txtFilter3
+        End Get
+    End Property
+
+    Public ReadOnly Property txt_belongto As TextBox
+        Get
+            Return txtFilter4
+        End Get
+    End Property
+
+    Public ReadOnly Property mt_changepoint_txt2 As ComboBox
+        Get
+            Return cboMeterType
+        End Get
+    End Property
+#End Region
+
 End Class

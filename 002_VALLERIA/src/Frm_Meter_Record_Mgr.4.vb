@@ -42,7 +42,7 @@ NextStep:
         LocateLastPage()
     End Sub
 
-    Private Sub btn_pre_Click(ByVal d As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_pre_Click(ByVal d As System.Object, ByVal e As System.EventArgs) Handles tsbPrevious.Click, tsbPrevPage.Click
         Dim CurSeledRowIndex As Integer
         Dim DataGridView1 As DataGridView
         Dim CurSelIsInvalid As Boolean
@@ -72,7 +72,7 @@ GotoPreRow:
         DataGridView1 = Nothing
     End Sub
 
-    Private Sub btn_down_Click(ByVal d As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_down_Click(ByVal d As System.Object, ByVal e As System.EventArgs) Handles tsbNext.Click, tsbNextPage.Click
         Dim CurSeledRowIndex As Integer
         Dim DataGridView1 As DataGridView
         Dim CurSelIsInvalid As Boolean
@@ -98,7 +98,7 @@ GotoNextRow:
         DataGridView1 = Nothing
     End Sub
 
-    Private Sub btn_nex_Click(ByVal d As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_nex_Click(ByVal d As System.Object, ByVal e As System.EventArgs) Handles tsbLast.Click
         Dim DataGridView1 As DataGridView
         Dim NoRowToSeek As Boolean
 
@@ -117,22 +117,22 @@ End_sub:
     End Sub
 
 
-    Private Sub btn_PrevYewExcel_Click(ByVal d As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_PrevYewExcel_Click(ByVal d As System.Object, ByVal e As System.EventArgs) Handles mnuGridOutput.Click
 OutputExcel:
         ExcelExport.PrevYewExcel(Get_Current_DispHeader())
     End Sub
 
-    Private Sub btnExprtExcel_Click(ByVal d As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnExprtExcel_Click(ByVal d As System.Object, ByVal e As System.EventArgs) Handles mnuGridExport.Click
 OutputExcel:
         ExcelExport.ExprtExcel(Get_Current_DispHeader())
     End Sub
 
-    Private Sub btnPrintView_Click(ByVal d As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPrintView_Click(ByVal d As System.Object, ByVal e As System.EventArgs) Handles mnuGridPrint.Click
 OutputExcel:
         ExcelExport.PrinView(Get_Current_DispHeader())
     End Sub
 
-    Private Sub btn_Print_Click(ByVal d As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_Print_Click(ByVal d As System.Object, ByVal e As System.EventArgs) Handles btn_Print.Click, tsbPrint.Click, tsbPrint2.Click
 
         Dim f As Frm_ProcessBar
         Dim bNotAllowed As Boolean
@@ -173,7 +173,7 @@ girdview:
         f = Nothing
     End Sub
 
-    Private Sub btn_exit_Click(ByVal d As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_exit_Click(ByVal d As System.Object, ByVal e As System.EventArgs) Handles tsbClose.Click, btnCancel.Click
 DoTheCleanupWork:
 
         ' Cleanup is not done here; Frm_Meter_Record_Mgr_Closing calls DoCleanUpWork when the form
@@ -181,15 +181,15 @@ DoTheCleanupWork:
         Me.Close()
     End Sub
 
-    Private Sub Frm_Meter_Record_Mgr_Closing(ByVal d As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Frm_Meter_Record_Mgr_Closing(ByVal d As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Me.DoCleanUpWork()
     End Sub
 
-    Private Sub Frm_Meter_Record_Mgr_DoubleClick(ByVal d As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Meter_Record_Mgr_DoubleClick(ByVal d As System.Object, ByVal e As System.EventArgs) Handles Me.DoubleClick
         ShowSelectedRecord()
     End Sub
 
-    Private Sub Frm_Meter_Record_Mgr_Show(ByVal d As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Meter_Record_Mgr_Show(ByVal d As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
 
             Me.Icon = Frm_Main.Icon
@@ -208,7 +208,7 @@ Config_Form_Setting:
 
             Me.AutoScroll = True
 
-            With SplitContainer1
+            With scMain
                 .Panel1.AutoScroll = True
                 .Panel2.AutoScroll = True
             End With
@@ -228,12 +228,12 @@ Config_Form_Setting:
         End Try
     End Sub
 
-    Private Sub MenuItem1_Click(ByVal d As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem1_Click(ByVal d As System.Object, ByVal e As System.EventArgs) Handles mnuCopy.Click
 NextStep:
         Me.Get_Current_DispHeader().Copy()
     End Sub
 
-    Private Sub MenuItem2_Click(ByVal d As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem2_Click(ByVal d As System.Object, ByVal e As System.EventArgs) Handles mnuSelectAll.Click
 NextStep:
         Me.Get_Current_DispHeader().SelectAll()
     End Sub
@@ -254,7 +254,7 @@ NextStep:
         ExcelExport.PrinView(Me.Get_Current_DispHeader())
     End Sub
 
-    Private Sub MenuItem6_Click(ByVal d As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem6_Click(ByVal d As System.Object, ByVal e As System.EventArgs) Handles mnuQuery.Click
         ' MenuItem6 and MenuItem8 both run DoMenuCmdA.
         DoMenuCmdA()
     End Sub
@@ -267,7 +267,7 @@ NextStep:
         DoMenuCmdA()
     End Sub
 
-    Private Sub btn_del_Click(ByVal d As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_del_Click(ByVal d As System.Object, ByVal e As System.EventArgs) Handles btn_del.Click, CmdDelete.Click, mnuDelete.Click
 
         Dim bNotAllowed As Boolean
 

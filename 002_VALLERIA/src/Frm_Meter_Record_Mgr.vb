@@ -72,7 +72,7 @@ Partial Public Class Frm_Meter_Record_Mgr
 
         Try
             beginDate = dtpBeginDate.Value
-            endDate = dtpEndDate.Value
+            endDate = dtpEnd.Value
             conditionText1 = txtCondition1.Text
             conditionText2 = txtCondition2.Text
             ' DateDiff counts calendar days from the end date to the begin date, so only a
@@ -84,7 +84,7 @@ Partial Public Class Frm_Meter_Record_Mgr
                 ' A bad range resets the pickers to the twelve months up to today and returns
                 ' without loading, so the user must run the query again.
                 dtpBeginDate.Value = DateAdd(DateInterval.Month, -12, Today)
-                dtpEndDate.Value = Today
+                dtpEnd.Value = Today
                 Return
             End If
 

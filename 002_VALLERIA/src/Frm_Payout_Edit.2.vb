@@ -30,24 +30,24 @@ Partial Public Class Frm_Payout_Edit
     ''' </summary>
     Private Sub ClearFormValue()
         With Me
-            .dt_claim.Value = Today
-            .cmd_reason.Text = ""
-            .cmd_period.Text = ""
-            .cmd_count.Text = ""
+            .dtpPayoutDate.Value = Today
+            .TextBox5.Text = ""
+            .TextBox11.Text = ""
+            .txtAmount.Text = ""
             InitControlStatus()
-            .NumOfPeople.Text = ""
-            .cmd_period.Text = ""
-            .cmd_class.Text = ""
-            .cmd_dealWithDpt.Text = ""
-            .cmd_handlerDpt.Text = ""
+            .TextBox1.Text = ""
+            .TextBox11.Text = ""
+            .txtUnit.Text = ""
+            .ComboBox4.Text = ""
+            .ComboBox2.Text = ""
 
-            .TotalActual.Text = ""
-            .CaseNo.Text = ""
-            .SupplierNo.Text = ""
-            .Supplier.Text = ""
-            .TotalPrice.Text = ""
+            .TextBox2.Text = ""
+            .TextBox3.Text = ""
+            .ComboBox5.Text = ""
+            .ComboBox2.Text = ""
+            .ComboBox1.Text = ""
 
-            .DoneCount.Text = ""
+            .TextBox2.Text = ""
             ' The attachment counter restarts at zero together with the voucher path, image and
             ' continue-add box, so a new record carries over no attachments.
             addedCount = 0
@@ -68,11 +68,11 @@ Partial Public Class Frm_Payout_Edit
             seniorDptName = ""
             payModeDefault = ""
         End If
-        CommonFunctions.BindComboItems(Me.cmd_src, "", False, False, "", True)
-        CommonFunctions.BindComboItems(Me.cmd_class, "", False, False, "", True)
-        CommonFunctions.BindComboItems(Me.cmd_handlerDpt, "", False, False, "", True)
-        CommonFunctions.BindDepartmentCombo(Me.cmd_dealWithDpt, "", seniorDptName)
-        CommonFunctions.BindComboItems(Me.Cmd_PayMode, "", True, False, payModeDefault, True)
+        CommonFunctions.BindComboItems(Me.ComboBox5, "PayoutProject", False, False, "", True)
+        CommonFunctions.BindComboItems(Me.txtUnit, "Unit", False, False, "", True)
+        CommonFunctions.BindComboItems(Me.ComboBox2, "PayoutSource", False, False, "", True)
+        CommonFunctions.BindDepartmentCombo(Me.ComboBox4, "FamilyMember", seniorDptName)
+        CommonFunctions.BindComboItems(Me.ComboBox1, "BankAccount", True, False, payModeDefault, True)
     End Sub
     ''' <summary>
     ''' Public so the department list can be rebound on its own without touching the other lists.
@@ -83,7 +83,11 @@ Partial Public Class Frm_Payout_Edit
             seniorDptName = ""
         End If
 
-        CommonFunctions.BindDepartmentCombo(Me.cmd_dealWithDpt, "", seniorDptName)
+        CommonFunctions.BindDepartmentCombo(Me.ComboBox4, "FamilyMember", seniorDptName)
 
+    End Sub
+
+    Private Sub InitControlStatus()
+        TabMain.SelectTab(0)
     End Sub
 End Class

@@ -154,4 +154,113 @@ Partial Public Class Frm_Payout_Edit
         End Try
     End Function
 
+    Private ReadOnly Property lblBalance() As LinkLabel
+        Get
+            Return LinkLabel1
+        End Get
+    End Property
+    Private ReadOnly Property btnAdd() As Button
+        Get
+            Return Button5
+        End Get
+    End Property
+    Private ReadOnly Property btnUpdate() As Button
+        Get
+            Return Button6
+        End Get
+    End Property
+    Private ReadOnly Property btnReset() As Button
+        Get
+            Return Button7
+        End Get
+    End Property
+    Private ReadOnly Property btnDelete() As Button
+        Get
+            Return cmdDelete
+        End Get
+    End Property
+    Private ReadOnly Property cboBankAccount() As ComboBox
+        Get
+            Return ComboBox1
+        End Get
+    End Property
+    Private ReadOnly Property lblBankAccount() As Label
+        Get
+            Return Label3
+        End Get
+    End Property
+    Private ReadOnly Property chkContinue() As CheckBox
+        Get
+            Return cbVoucherContinueAdd
+        End Get
+    End Property
+    Private ReadOnly Property txtBillCount() As TextBox
+        Get
+            Return TextBox1
+        End Get
+    End Property
+    Private ReadOnly Property txtSubjectCode() As TextBox
+        Get
+            Return TextBox11
+        End Get
+    End Property
+    Private ReadOnly Property txtSubjectName() As TextBox
+        Get
+            Return TextBox5
+        End Get
+    End Property
+    Private ReadOnly Property txtVoucherNo() As ComboBox
+        Get
+            Return ComboBox5
+        End Get
+    End Property
+    Private ReadOnly Property txtPayee() As ComboBox
+        Get
+            Return txtUnit
+        End Get
+    End Property
+    Private ReadOnly Property txtMemberName() As ComboBox
+        Get
+            Return ComboBox4
+        End Get
+    End Property
+    Private ReadOnly Property txtSummary() As ComboBox
+        Get
+            Return ComboBox2
+        End Get
+    End Property
+    Private ReadOnly Property txtPaymentMethod() As TextBox
+        Get
+            Return TextBox3
+        End Get
+    End Property
+    Private ReadOnly Property txtInvoiceNo() As TextBox
+        Get
+            Return TextBox10
+        End Get
+    End Property
+    Private ReadOnly Property txtReceiver() As TextBox
+        Get
+            Return TextBox9
+        End Get
+    End Property
+    Private ReadOnly Property txtOperator() As TextBox
+        Get
+            Return TextBox7
+        End Get
+    End Property
+    Private ReadOnly Property txtVoucherFile() As TextBox
+        Get
+            Return txtFilePath
+        End Get
+    End Property
+
+    Private Sub UpdateAmountDisplay()
+        Calc_Amount()
+    End Sub
+
+    Private Sub InitializeLists()
+        InitComboBoxes()
+    End Sub
+
 End Class

@@ -43,24 +43,24 @@ Partial Public Class Frm_Payout_Edit
         dblDiff = 0
         strTitle = ""
 
-        s_Memo = txtMemo.Text
-        DayData = gDtpThis.Value
-        AccountText = lblAccount.Text
+        s_Memo = TextBox3.Text
+        DayData = dtpPayoutDate.Value
+        AccountText = ComboBox1.Text
         s_Gubun = ""
         s_Item = ""
         s_Etc1 = ""
-        s_Reserve = txtReserve.Text
+        s_Reserve = TextBox5.Text
         s_Etc2 = ""
         s_Etc3 = ""
         s_Etc4 = ""
-        CountData = STDLL.Get_Value(txtCount)
-        s_Member = txtMember.Text
+        CountData = STDLL.Get_Value(TextBox1)
+        s_Member = ComboBox4.Text
         UnitData = STDLL.Get_Value(txtUnit)
-        PriceData = STDLL.Get_Value(txtPrice)
+        PriceData = STDLL.Get_Value(txtAmount)
         strGetData = 0
-        LeftData = Get_Left_Amount()
+        LeftData = GetBankBalance()
 
-        TabControl1.SelectTab(0)
+        TabMain.SelectTab(0)
 
         '체크.
         bExistErr = Not STDLL.Is_Empty(mstrStatus)

@@ -12,17 +12,17 @@ Partial Public Class Frm_Payout_Edit
 	
 	Private Sub Dele_Img()
 Dim Flag_Del As Boolean
-		picBox_ImgVoucher.Text = ""
-		lbl_Img_Msg.Text = ""
+		picVoucher.Text = ""
+		txtFilePath.Text = ""
 		app_sub_id = 0
 		' With rdoCancelAll checked, only the text, message and app_sub_id are cleared; the file
 		' name, image location and voucherRelativePath stay.
-		Flag_Del = Not rdoCancelAll.Checked
+		Flag_Del = Not cbVoucherContinueAdd.Checked
 		If Flag_Del = False Then
 			Exit Sub
 		End If
-		txt_Filename.Text = ""
-		Pb2.ImageLocation = ""
+		txtFilePath.Text = ""
+		picVoucher.ImageLocation = ""
 		voucherRelativePath = ""
 	End Sub
 	Private Sub CalcAmtAppli()
@@ -30,15 +30,15 @@ Dim Rte3 As Double
 Dim A,B As Object
 Dim Flag_Cal As Boolean
 		Rte3 = 0
-		A = txt_Rte1.Text
-		B = txt_Rte2.Text
+		A = txtAmount.Text
+		B = TextBox1.Text
 		' Non-numeric input in either box leaves 0.0000.
 		Flag_Cal = IsNumeric(A) And IsNumeric(B)		
 		If Flag_Cal = True Then
 			' Both texts are numeric here, so the product converts them; 1.5 and 2 give 3.0000.
 			Rte3 = A * B
 		End If
-		txt_Rte3.Text = FormatNumber(Rte3,4) 
+		TextBox2.Text = FormatNumber(Rte3,4) 
 	End Sub
 	
 	
@@ -57,16 +57,16 @@ Dim BudgetInfo As clsBudgetInfo
 			Try
 
 			
-				Obj = Txt_Fin_req_no.Text
-				InputAmt = num_AmtAppli.Value
+				Obj = TextBox11.Text
+				InputAmt = TextBox2.Text
 				WarningText = ""
 				
 				If IsEmptyValue(Obj) Then
 					Exit Sub
 				End If
 				
-				BudgetInfo = G_BudgetInfo
-				BudgetInfo.Check_Input_Amt_bugdet(Obj,"","",InputAmt)				
+				BudgetInfo = cV0f4diHATHKN6iuuF.GlobalDefinitions.BudgetInfo
+				BudgetInfo.Check_Input_Amt_bugdet(Obj,TablePayout,"Payout_Date",dtpPayoutDate.Value)				
 				
 				AccuAmt = BudgetInfo.Curr_Sub_Accu_amt
 				BudgetAmt = BudgetInfo.Curr_Sub_Budget_amt
@@ -98,35 +98,35 @@ Dim BudgetInfo As clsBudgetInfo
 				End If
 				
 				' G_Input_Amt is set only when the warning is shown.
-				G_Input_Amt = InputAmt
+				Frm_Budget_Warning.gConn = dtpPayoutDate.Value
 			  	
 			  	FrmWarning = Frm_Budget_Warning
 				With FrmWarning
-					.lbl_Warning_title.Text = ""
-					.Txt_Fin_req_no.Text = Obj
+					.LabelWarningInfo.Text = ""
+					.txtSubjectId.Text = Obj
 					If IsNumeric(OverAmt) Then
 						OverAmt = FormatNumber(OverAmt,4)
 					End If
-					.Txt_OverAmt.Text = OverAmt
+					.txtOverBudget.Text = OverAmt
 					If IsNumeric(Proportion) Then
 						' FormatPercent scales by 100, so 0.125 shows as 12.5000%.
 						Proportion = FormatPercent(Proportion,4)
 					End If
-					.Txt_AmtProportion.Text = Proportion
+					.txtOverProportion.Text = Proportion
 					If IsNumeric(AccuAmt) Then
 						AccuAmt = FormatNumber(AccuAmt,4)
 					End If
-					.Txt_AccuAmt.Text = AccuAmt
+					.txtAccumulateAmt.Text = AccuAmt
 					If IsNumeric(BudgetAmt) Then
 						BudgetAmt = FormatNumber(BudgetAmt,4)
 					End If
-					.Txt_BudgetAmt.Text = BudgetAmt
-					.Txt_Budget.Text = BudgetPeriod
-					.Txt_Date_Start.Text = StartDate
-					.Txt_Date_End.Text = EndDate
-					.lbl_Warning_title.Text = "" & WarningText & ""
+					.txtCurrentBudget.Text = BudgetAmt
+					.txtBudgetPeriod.Text = BudgetPeriod
+					.txtBudgetStartDate.Text = StartDate
+					.txtBudgetEndDate.Text = EndDate
+					.LabelWarningInfo.Text = "" & WarningText & ""
 					
-					.lbl_Warning_title.Visible = True
+					.LabelWarningInfo.Visible = True
 				End With
 				
 				Frm_Budget_Warning.ShowDialog()
@@ -157,16 +157,16 @@ Dim PayoutInfo As clsPayoutInfo
 			Try
 
 			
-				Obj = Txt_Fin_req_no.Text
+				Obj = TextBox11.Text
 				
 				If IsEmptyValue(Obj) Then
 					Exit Sub
 				End If
 				
-				ItemTable = RS_Article						
+				ItemTable = cV0f4diHATHKN6iuuF.GlobalDefinitions.ItemTable						
 				
-				InfoStr = ItemTable.GetInfo("","","",CStr(Obj))
-				InfoArr = Split(InfoStr,"")
+				InfoStr = ItemTable.GetInfo(TableItem,KeyItem,FieldsItem,CStr(Obj))
+				InfoArr = Split(InfoStr,"|")
 				' Index 7 is read as the warning flag; a shorter array throws and ends in the
 				' message box below.
 				WarningFlag = InfoArr(7)
@@ -180,7 +180,7 @@ Dim PayoutInfo As clsPayoutInfo
 					Exit Sub
 				End If
 			
-				PayoutInfo = G_PayoutInfo
+				PayoutInfo = cV0f4diHATHKN6iuuF.GlobalDefinitions.PayoutInfo
 				
 				CurrAmt = PayoutInfo.Get_Subject_Current_Sum_Amt(Obj)
 				PrevAmt = PayoutInfo.Get_Subject_Previous_Sum_Amt(Obj)
@@ -196,11 +196,11 @@ Dim PayoutInfo As clsPayoutInfo
 				If Flag Then
 					FrmWarning = Frm_Subject_Warning
 					With FrmWarning
-						.Txt_Fin_req_no.Text = Obj
-						.Txt_CurrAmt.Text = FormatNumber(CurrAmt,4)
-						.Txt_PrevAmt.Text = FormatNumber(PrevAmt,4)
-						.Txt_DiffAmt.Text = FormatNumber(CurrAmt - PrevAmt,4)
-						.Txt_AmtProportion.Text = FormatPercent(Warning_Percentage,4)
+						.txtSubjectId.Text = Obj
+						.txtPerMonthSumAmt.Text = FormatNumber(CurrAmt,4)
+						.txtAcumulateAmt.Text = FormatNumber(PrevAmt,4)
+						.txtOverAmt.Text = FormatNumber(CurrAmt - PrevAmt,4)
+						.txtOverProportion.Text = FormatPercent(Warning_Percentage,4)
 					End With
 					
 					Frm_Subject_Warning.ShowDialog()

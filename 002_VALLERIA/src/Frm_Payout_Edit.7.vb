@@ -7,7 +7,7 @@ Partial Public Class Frm_Payout_Edit
   Private PB6dJQAR3cm As Boolean
   Private zEDdJg0o23U As Integer
 
-  Private Sub btn_confirm_Click(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+  Private Sub btn_confirm_Click(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
     GetCardDiscount()
   End Sub
 
@@ -88,7 +88,7 @@ Partial Public Class Frm_Payout_Edit
     End Try
   End Sub
 #Region "Form 窗体事件"
-  Private Sub Frm_Supply_Center_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+  Private Sub Frm_Supply_Center_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
     Dim SFrm_Main_SuspensionWindows As Frm_Main_SuspensionWindow
     ' Logs the close and saves the form history before the floating window is refreshed and this
     ' form is removed from the open-form list.
@@ -105,14 +105,14 @@ Partial Public Class Frm_Payout_Edit
     SFrm_Main_SuspensionWindows = Nothing
     VALLERIA.KSFrameWork.UIFramework.CommonForm.RemoveOpenForm(Me)
   End Sub
-  Private Sub Btn_Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub Btn_Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
     Me.Close()
   End Sub
 
-  Private Sub Btn_Paint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub Btn_Paint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
     ComonControl()
   End Sub
-  Private Sub Btn_Flush_Info_Click(sender As Object, e As EventArgs)
+  Private Sub Btn_Flush_Info_Click(sender As Object, e As EventArgs) Handles Button5.Click
     '更新当前的窗体的信息,首先要看从哪里过来的
     If Me_Form_Init() = False Then
       Exit Sub
@@ -135,12 +135,12 @@ Partial Public Class Frm_Payout_Edit
 #End Region
 
 #Region "Form 数据从父窗体传入事件"
-  Private Sub Payout_Edit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub Payout_Edit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
     VALLERIA.KSFrameWork.Common.CommonData.LogBiz.Insert(VALLERIA.KSFrameWork.Common.CommonData.LogBiz.Get_module_name(Me.Name), VALLERIA.KSFrameWork.Common.CommonData.Constant.Log_Open)
     Init_Form_Data()
   End Sub
 
-  Private Sub Btn_Close_Click(sender As Object, e As EventArgs)
+  Private Sub Btn_Close_Click(sender As Object, e As EventArgs) Handles Button6.Click
     Try
       ' A False result from Me_Form_Init keeps the window open. Any error in the parent refresh is
       ' reported, and the window also stays open.
@@ -161,11 +161,11 @@ Partial Public Class Frm_Payout_Edit
 #End Region
 
 #Region "控件事件"
-  Private Sub Btn_Select_Payout_Type_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-    CLM.CLM_String.OpenSelectForm(Me, Input_Payout_Type, Label_Payout_Type_Id, VALLERIA.KSFrameWork.Common.CommonData.Constant.Payout_Type)
+  Private Sub Btn_Select_Payout_Type_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox5.Click
+    CLM.CLM_String.OpenSelectForm(Me, TextBox5, TextBox11, VALLERIA.KSFrameWork.Common.CommonData.Constant.Payout_Type)
   End Sub
 
-  Private Sub Input_Amount_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub Input_Amount_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtAmount.Leave
     ' Keeps the amount within 0 to 10000000000. The total is calculated before the money
     ' formatting is applied.
     CLM.CLM_String.CheckNumberRange(Input_Amount, 0.0, 10000000000.0)
@@ -173,8 +173,8 @@ Partial Public Class Frm_Payout_Edit
     CLM.CLM_String.FormatMoney(Input_Amount)
   End Sub
 
-  Private Sub Input_Fee_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
-    CLM.CLM_String.CheckNumberRange(Input_Fee, 0.0, 10000000000.0)
+  Private Sub Input_Fee_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.Leave
+    CLM.CLM_String.CheckNumberRange(TextBox1, 0.0, 10000000000.0)
     Calc_Total()
   End Sub
 
@@ -183,57 +183,123 @@ Partial Public Class Frm_Payout_Edit
     Bind_Family_Member()
   End Sub
 
-  Private Sub Btn_Calculator_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub Btn_Calculator_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
     ' The calculator is placed at the selected tab page's offset plus the tab control's own
     ' position on the form.
     CLM.CLM_String.ShowCalculator(Me, Input_Amount, TabControl_Main.Top + TabControl_Main.SelectedTab.Top, TabControl_Main.Left + TabControl_Main.SelectedTab.Left)
   End Sub
 
-  Private Sub Input_Account_Code_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub Input_Account_Code_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox5.Enter
     CLM.CLM_String.SelectAllText(Input_Account_Code)
   End Sub
 
   Private Sub Input_Subject_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs)
-    CLM.CLM_String.SelectAllText(Input_Subject)
+    CLM.CLM_String.SelectAllText(TextBox5)
   End Sub
 
-  Private Sub Input_Remark_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs)
-    CLM.CLM_String.SelectAllText(Input_Remark)
+  Private Sub Input_Remark_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox3.Enter
+    CLM.CLM_String.SelectAllText(TextBox3)
   End Sub
 
-  Private Sub txtCustomerCardNumber_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub txtCustomerCardNumber_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.TextChanged
     CheckCardNumber()
     ' Any edit to the card number hides a previously shown value and resets the toggle.
     lbl_customer_discount.Text = VALLERIA.KSMessage.messageShow.ShowBalance
     zEDdJg0o23U = 0
   End Sub
 
-  Private Sub Input_Amount_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub Input_Amount_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtAmount.DoubleClick
     CLM.CLM_String.ShowCalculator(Me, Input_Amount, TabControl_Main.Top + TabControl_Main.SelectedTab.Top, TabControl_Main.Left + TabControl_Main.SelectedTab.Left)
   End Sub
 
-  Private Sub Combo_Family_Member_DropDown(ByVal sender As System.Object, ByVal e As System.EventArgs)
-    VALLERIA.KSFrameWork.UIFramework.CommonForm.BindComboTip(Combo_Family_Member, Label_Family_Member)
+  Private Sub Combo_Family_Member_DropDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox4.DropDown
+    VALLERIA.KSFrameWork.UIFramework.CommonForm.BindComboTip(ComboBox4, Label10)
   End Sub
 
-  Private Sub Btn_Add_Subject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub Btn_Add_Subject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
     VALLERIA.KSFrameWork.Common.FormData.AllForms.Frm_Subject.Open_Add_Form(Me, False)
   End Sub
 
-  Private Sub Btn_Add_Member_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub Btn_Add_Member_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
     VALLERIA.KSFrameWork.Common.FormData.AllForms.Frm_Family_Member_Mgr.Open_Add_Form(Me, False)
   End Sub
 
-  Private Sub Btn_Voucher_Clear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-    CLM.CLM_String.ClearVoucher(Label_Voucher_Tip, Label_Voucher_Path, PictureBox_Voucher)
+  Private Sub Btn_Voucher_Clear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+    CLM.CLM_String.ClearVoucher(txtFilePath, Label_Voucher_Path, PictureBox_Voucher)
   End Sub
 
-  Private Sub PictureBox_Voucher_MouseDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+  Private Sub PictureBox_Voucher_MouseDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picVoucher.MouseDoubleClick
     CLM.CLM_String.ShowVoucher(Me, PictureBox_Voucher)
   End Sub
 
-  Private Sub Btn_Voucher_Upload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub Btn_Voucher_Upload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
     CLM.CLM_String.UploadVoucher(voucherRelativePath, VALLERIA.KSFrameWork.Common.CommonData.Constant.Voucher_Folder, VALLERIA.KSFrameWork.Common.CommonData.Constant.Voucher_Table, "", VALLERIA.KSFrameWork.Common.CommonData.Constant.Voucher_Field, KSpdJ1RrcED, Label_Voucher_Path, PictureBox_Voucher, Me)
   End Sub
 #End Region
+
+  Private ReadOnly Property txtCustomerCardNumber() As ComboBox
+    Get
+      Return ComboBox1
+    End Get
+  End Property
+  Private ReadOnly Property lbl_customer_discount() As LinkLabel
+    Get
+      Return LinkLabel1
+    End Get
+  End Property
+  Private ReadOnly Property Input_Account_Code() As ComboBox
+    Get
+      Return ComboBox5
+    End Get
+  End Property
+  Private ReadOnly Property Input_Amount() As TextBox
+    Get
+      Return txtAmount
+    End Get
+  End Property
+  Private ReadOnly Property TabControl_Main() As TabControl
+    Get
+      Return TabMain
+    End Get
+  End Property
+  Private ReadOnly Property PictureBox_Voucher() As PictureBox
+    Get
+      Return picVoucher
+    End Get
+  End Property
+  Private ReadOnly Property Label_Voucher_Path() As TextBox
+    Get
+      Return txtFilePath
+    End Get
+  End Property
+
+  ''' <summary>Saves the entry; after a save the subject and budget warnings are checked.</summary>
+  Private Function Me_Form_Init() As Boolean
+    Me_Form_Init = pay_edit()
+    If Me_Form_Init Then
+      BtnWarning()
+      BtnSumCalAmt()
+    End If
+  End Function
+
+  Private Sub Init_Form_Data()
+    filter = PayoutId
+    InitializeEditor()
+  End Sub
+
+  Private Sub ComonControl()
+    ClearFormValue()
+  End Sub
+
+  Private Sub Bind_Subject()
+    InitComboBoxes()
+  End Sub
+
+  Private Sub Bind_Family_Member()
+    UpdateComboItem()
+  End Sub
+
+  Private Sub Calc_Total()
+    Calc_Amount()
+  End Sub
 End Class

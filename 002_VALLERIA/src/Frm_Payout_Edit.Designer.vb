@@ -60,6 +60,7 @@ Partial Class Frm_Payout_Edit
         Me.Button7 = New System.Windows.Forms.Button()
         Me.Button8 = New System.Windows.Forms.Button()
         Me.TextBox11 = New System.Windows.Forms.TextBox()
+        Me.cmdDelete = New System.Windows.Forms.Button()
         Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
         Me.TabControl1.SuspendLayout()
         Me.TabPage1.SuspendLayout()
@@ -122,7 +123,7 @@ Partial Class Frm_Payout_Edit
         Me.TabPage1.Size = New System.Drawing.Size(429, 312)
         Me.TabPage1.TabIndex = 0
         Me.TabPage1.Tag = ""
-        Me.TabPage1.Text = ""
+        Me.TabPage1.Text = "支出信息"
         Me.TabPage1.UseVisualStyleBackColor = True
         '
         'Button1
@@ -133,7 +134,7 @@ Partial Class Frm_Payout_Edit
         Me.Button1.Name = ""
         Me.Button1.Size = New System.Drawing.Size(54, 24)
         Me.Button1.TabIndex = 17
-        Me.Button1.Text = ""
+        Me.Button1.Text = "添加"
         Me.Button1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Button1.UseVisualStyleBackColor = True
         '
@@ -145,7 +146,7 @@ Partial Class Frm_Payout_Edit
         Me.Button2.Name = ""
         Me.Button2.Size = New System.Drawing.Size(54, 24)
         Me.Button2.TabIndex = 16
-        Me.Button2.Text = ""
+        Me.Button2.Text = "添加"
         Me.Button2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Button2.UseVisualStyleBackColor = True
         '
@@ -188,7 +189,7 @@ Partial Class Frm_Payout_Edit
         Me.LinkLabel1.Size = New System.Drawing.Size(53, 12)
         Me.LinkLabel1.TabIndex = 67
         Me.LinkLabel1.TabStop = True
-        Me.LinkLabel1.Text = ""
+        Me.LinkLabel1.Text = "余额"
         '
         'ComboBox1
         '
@@ -207,7 +208,7 @@ Partial Class Frm_Payout_Edit
         Me.Label3.Name = ""
         Me.Label3.Size = New System.Drawing.Size(58, 20)
         Me.Label3.TabIndex = 66
-        Me.Label3.Text = ""
+        Me.Label3.Text = "账户:"
         Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'ComboBox2
@@ -237,7 +238,7 @@ Partial Class Frm_Payout_Edit
         Me.Label5.Name = ""
         Me.Label5.Size = New System.Drawing.Size(29, 20)
         Me.Label5.TabIndex = 57
-        Me.Label5.Text = ""
+        Me.Label5.Text = "数量:"
         Me.Label5.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'TextBox1
@@ -285,7 +286,7 @@ Partial Class Frm_Payout_Edit
         Me.Label8.Name = ""
         Me.Label8.Size = New System.Drawing.Size(45, 20)
         Me.Label8.TabIndex = 52
-        Me.Label8.Text = ""
+        Me.Label8.Text = "合计:"
         Me.Label8.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'TextBox2
@@ -302,7 +303,7 @@ Partial Class Frm_Payout_Edit
         Me.Label9.Name = ""
         Me.Label9.Size = New System.Drawing.Size(56, 20)
         Me.Label9.TabIndex = 50
-        Me.Label9.Text = ""
+        Me.Label9.Text = "来源:"
         Me.Label9.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'ComboBox4
@@ -322,7 +323,7 @@ Partial Class Frm_Payout_Edit
         Me.Label10.Name = ""
         Me.Label10.Size = New System.Drawing.Size(55, 20)
         Me.Label10.TabIndex = 44
-        Me.Label10.Text = ""
+        Me.Label10.Text = "成员:"
         Me.Label10.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label11
@@ -331,7 +332,7 @@ Partial Class Frm_Payout_Edit
         Me.Label11.Name = ""
         Me.Label11.Size = New System.Drawing.Size(60, 20)
         Me.Label11.TabIndex = 42
-        Me.Label11.Text = ""
+        Me.Label11.Text = "日期:"
         Me.Label11.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'DateTimePicker1
@@ -359,7 +360,7 @@ Partial Class Frm_Payout_Edit
         Me.Label12.Name = ""
         Me.Label12.Size = New System.Drawing.Size(32, 20)
         Me.Label12.TabIndex = 40
-        Me.Label12.Text = ""
+        Me.Label12.Text = "科目:"
         Me.Label12.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label13
@@ -368,7 +369,7 @@ Partial Class Frm_Payout_Edit
         Me.Label13.Name = ""
         Me.Label13.Size = New System.Drawing.Size(47, 20)
         Me.Label13.TabIndex = 20
-        Me.Label13.Text = ""
+        Me.Label13.Text = "备注:"
         Me.Label13.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'TextBox3
@@ -398,7 +399,7 @@ Partial Class Frm_Payout_Edit
         Me.Label15.Name = ""
         Me.Label15.Size = New System.Drawing.Size(29, 20)
         Me.Label15.TabIndex = 10
-        Me.Label15.Text = ""
+        Me.Label15.Text = "金额:"
         Me.Label15.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'TextBox4
@@ -425,7 +426,7 @@ Partial Class Frm_Payout_Edit
         Me.Label17.Name = ""
         Me.Label17.Size = New System.Drawing.Size(47, 20)
         Me.Label17.TabIndex = 7
-        Me.Label17.Text = ""
+        Me.Label17.Text = "项目:"
         Me.Label17.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'TextBox5
@@ -453,7 +454,7 @@ Partial Class Frm_Payout_Edit
         Me.Label19.Name = ""
         Me.Label19.Size = New System.Drawing.Size(29, 20)
         Me.Label19.TabIndex = 3
-        Me.Label19.Text = ""
+        Me.Label19.Text = "单位:"
         Me.Label19.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'TabPage2
@@ -468,7 +469,7 @@ Partial Class Frm_Payout_Edit
         Me.TabPage2.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage2.Size = New System.Drawing.Size(429, 312)
         Me.TabPage2.TabIndex = 2
-        Me.TabPage2.Text = ""
+        Me.TabPage2.Text = "凭证"
         Me.TabPage2.UseVisualStyleBackColor = True
         '
         'Button3
@@ -479,7 +480,7 @@ Partial Class Frm_Payout_Edit
         Me.Button3.Name = ""
         Me.Button3.Size = New System.Drawing.Size(72, 24)
         Me.Button3.TabIndex = 4
-        Me.Button3.Text = ""
+        Me.Button3.Text = "选择"
         Me.Button3.UseVisualStyleBackColor = True
         '
         'CheckBox1
@@ -489,7 +490,7 @@ Partial Class Frm_Payout_Edit
         Me.CheckBox1.Name = ""
         Me.CheckBox1.Size = New System.Drawing.Size(72, 16)
         Me.CheckBox1.TabIndex = 4
-        Me.CheckBox1.Text = ""
+        Me.CheckBox1.Text = "连续添加"
         Me.CheckBox1.UseVisualStyleBackColor = True
         '
         'Button4
@@ -501,7 +502,7 @@ Partial Class Frm_Payout_Edit
         Me.Button4.Name = ""
         Me.Button4.Size = New System.Drawing.Size(75, 24)
         Me.Button4.TabIndex = 3
-        Me.Button4.Text = ""
+        Me.Button4.Text = "清除"
         Me.Button4.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Button4.UseVisualStyleBackColor = True
         '
@@ -538,7 +539,7 @@ Partial Class Frm_Payout_Edit
         Me.TabPage3.Size = New System.Drawing.Size(429, 312)
         Me.TabPage3.TabIndex = 1
         Me.TabPage3.Tag = ""
-        Me.TabPage3.Text = ""
+        Me.TabPage3.Text = "系统信息"
         Me.TabPage3.UseVisualStyleBackColor = True
         '
         'Label20
@@ -547,7 +548,7 @@ Partial Class Frm_Payout_Edit
         Me.Label20.Name = ""
         Me.Label20.Size = New System.Drawing.Size(61, 20)
         Me.Label20.TabIndex = 11
-        Me.Label20.Text = ""
+        Me.Label20.Text = "修改时间:"
         Me.Label20.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'TextBox7
@@ -564,7 +565,7 @@ Partial Class Frm_Payout_Edit
         Me.Label21.Name = ""
         Me.Label21.Size = New System.Drawing.Size(54, 20)
         Me.Label21.TabIndex = 9
-        Me.Label21.Text = ""
+        Me.Label21.Text = "修改人:"
         Me.Label21.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'TextBox8
@@ -581,7 +582,7 @@ Partial Class Frm_Payout_Edit
         Me.Label22.Name = ""
         Me.Label22.Size = New System.Drawing.Size(47, 20)
         Me.Label22.TabIndex = 7
-        Me.Label22.Text = ""
+        Me.Label22.Text = "创建时间:"
         Me.Label22.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'TextBox9
@@ -598,7 +599,7 @@ Partial Class Frm_Payout_Edit
         Me.Label23.Name = ""
         Me.Label23.Size = New System.Drawing.Size(47, 20)
         Me.Label23.TabIndex = 5
-        Me.Label23.Text = ""
+        Me.Label23.Text = "创建人:"
         Me.Label23.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'TextBox10
@@ -617,7 +618,7 @@ Partial Class Frm_Payout_Edit
         Me.Button5.Name = ""
         Me.Button5.Size = New System.Drawing.Size(78, 24)
         Me.Button5.TabIndex = 12
-        Me.Button5.Text = ""
+        Me.Button5.Text = "保存并继续"
         Me.Button5.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Button5.UseVisualStyleBackColor = True
         '
@@ -629,7 +630,7 @@ Partial Class Frm_Payout_Edit
         Me.Button6.Name = ""
         Me.Button6.Size = New System.Drawing.Size(78, 24)
         Me.Button6.TabIndex = 13
-        Me.Button6.Text = ""
+        Me.Button6.Text = "保存"
         Me.Button6.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Button6.UseVisualStyleBackColor = True
         '
@@ -641,7 +642,7 @@ Partial Class Frm_Payout_Edit
         Me.Button7.Name = ""
         Me.Button7.Size = New System.Drawing.Size(77, 24)
         Me.Button7.TabIndex = 14
-        Me.Button7.Text = ""
+        Me.Button7.Text = "重置"
         Me.Button7.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Button7.UseVisualStyleBackColor = True
         '
@@ -653,9 +654,19 @@ Partial Class Frm_Payout_Edit
         Me.Button8.Name = ""
         Me.Button8.Size = New System.Drawing.Size(80, 24)
         Me.Button8.TabIndex = 15
-        Me.Button8.Text = ""
+        Me.Button8.Text = "关闭"
         Me.Button8.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Button8.UseVisualStyleBackColor = True
+        '
+        'cmdDelete
+        '
+        Me.cmdDelete.Location = New System.Drawing.Point(6, 353)
+        Me.cmdDelete.Name = "cmdDelete"
+        Me.cmdDelete.Size = New System.Drawing.Size(42, 24)
+        Me.cmdDelete.TabIndex = 16
+        Me.cmdDelete.Text = "删除"
+        Me.cmdDelete.UseVisualStyleBackColor = True
+        Me.cmdDelete.Visible = False
         '
         'TextBox11
         '
@@ -673,6 +684,7 @@ Partial Class Frm_Payout_Edit
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(447, 386)
         Me.Controls.Add(Me.TextBox11)
+        Me.Controls.Add(Me.cmdDelete)
         Me.Controls.Add(Me.Button8)
         Me.Controls.Add(Me.Button7)
         Me.Controls.Add(Me.Button6)
@@ -699,4 +711,104 @@ Partial Class Frm_Payout_Edit
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox2 As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents ComboBox4 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox5 As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents TextBox5 As System.Windows.Forms.TextBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents TextBox7 As System.Windows.Forms.TextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents TextBox9 As System.Windows.Forms.TextBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents TextBox10 As System.Windows.Forms.TextBox
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents Button6 As System.Windows.Forms.Button
+    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents Button8 As System.Windows.Forms.Button
+    Friend WithEvents TextBox11 As System.Windows.Forms.TextBox
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend Property TabControl1() As System.Windows.Forms.TabControl
+        Get
+            Return TabMain
+        End Get
+        Set(ByVal value As System.Windows.Forms.TabControl)
+            TabMain = value
+        End Set
+    End Property
+    Friend Property DateTimePicker1() As System.Windows.Forms.DateTimePicker
+        Get
+            Return dtpPayoutDate
+        End Get
+        Set(ByVal value As System.Windows.Forms.DateTimePicker)
+            dtpPayoutDate = value
+        End Set
+    End Property
+    Friend Property TextBox4() As System.Windows.Forms.TextBox
+        Get
+            Return txtAmount
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtAmount = value
+        End Set
+    End Property
+    Friend Property TextBox8() As System.Windows.Forms.TextBox
+        Get
+            Return txtRemark
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtRemark = value
+        End Set
+    End Property
+    Friend Property PictureBox2() As System.Windows.Forms.PictureBox
+        Get
+            Return picVoucher
+        End Get
+        Set(ByVal value As System.Windows.Forms.PictureBox)
+            picVoucher = value
+        End Set
+    End Property
+    Friend Property TextBox6() As System.Windows.Forms.TextBox
+        Get
+            Return txtFilePath
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtFilePath = value
+        End Set
+    End Property
+    Friend Property CheckBox1() As System.Windows.Forms.CheckBox
+        Get
+            Return cbVoucherContinueAdd
+        End Get
+        Set(ByVal value As System.Windows.Forms.CheckBox)
+            cbVoucherContinueAdd = value
+        End Set
+    End Property
+    Friend Property ComboBox3() As System.Windows.Forms.ComboBox
+        Get
+            Return txtUnit
+        End Get
+        Set(ByVal value As System.Windows.Forms.ComboBox)
+            txtUnit = value
+        End Set
+    End Property
 End Class

@@ -15,7 +15,7 @@ Public Class Frm_Payout_Input_Tip
                 s_Data &= CStr(Get_Remember_Info_Tip_Verify) & ";"
             End If
 
-            myHlp.Save_Data("M_Sys_Info", "Field_Name", "Field_Name|Filed_Value", Remember_Info_Tip_Verify & "," & s_Data, Remember_Info_Tip_Verify, "消耗品切片领用", "消耗品切片领用_直接输入")
+            myHlp.Save_Data("M_Sys_Info", "Field_Name", "Field_Name|Filed_Value", Remember_Info_Tip_Verify & "|" & s_Data, Remember_Info_Tip_Verify, "消耗品切片领用", "消耗品切片领用_直接输入")
             myHlp = Nothing
 
         Catch ex As Exception

@@ -141,19 +141,19 @@ Partial Class Frm_Payout_Mgr
         '
         Me.cmnuSort.Name = "cmnuSort"
         Me.cmnuSort.Size = New System.Drawing.Size(148, 22)
-        Me.cmnuSort.Text = "排序(&R)"
+        Me.cmnuSort.Text = "刷新(&R)"
         '
         'cmnuDelete
         '
         Me.cmnuDelete.Name = "cmnuDelete"
         Me.cmnuDelete.Size = New System.Drawing.Size(148, 22)
-        Me.cmnuDelete.Text = "刪除(&D)"
+        Me.cmnuDelete.Text = "删除(&D)"
         '
         'cmnuAddAgain
         '
         Me.cmnuAddAgain.Name = "cmnuAddAgain"
         Me.cmnuAddAgain.Size = New System.Drawing.Size(148, 22)
-        Me.cmnuAddAgain.Text = "再新增(&A)"
+        Me.cmnuAddAgain.Text = "修改(&E)"
         '
         'Column1
         '
@@ -298,7 +298,7 @@ Partial Class Frm_Payout_Mgr
         Me.tsddFile.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsddFile.Name = "tsddFile"
         Me.tsddFile.Size = New System.Drawing.Size(73, 22)
-        Me.tsddFile.Text = "檔案(&F)"
+        Me.tsddFile.Text = "新增(&A)"
         '
         'mnuFileUpdate
         '
@@ -306,7 +306,7 @@ Partial Class Frm_Payout_Mgr
         Me.mnuFileUpdate.Name = "mnuFileUpdate"
         Me.mnuFileUpdate.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.A), System.Windows.Forms.Keys)
         Me.mnuFileUpdate.Size = New System.Drawing.Size(169, 22)
-        Me.mnuFileUpdate.Text = "檔案更新(&A)"
+        Me.mnuFileUpdate.Text = "新增记录(&A)"
         '
         'mnuExit
         '
@@ -314,7 +314,7 @@ Partial Class Frm_Payout_Mgr
         Me.mnuExit.Name = "mnuExit"
         Me.mnuExit.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.K), System.Windows.Forms.Keys)
         Me.mnuExit.Size = New System.Drawing.Size(169, 22)
-        Me.mnuExit.Text = "結束(&X)"
+        Me.mnuExit.Text = "复制记录(&C)"
         '
         'tsbFile
         '
@@ -322,7 +322,7 @@ Partial Class Frm_Payout_Mgr
         Me.tsbFile.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsbFile.Name = "tsbFile"
         Me.tsbFile.Size = New System.Drawing.Size(67, 22)
-        Me.tsbFile.Text = "檔案(&L)"
+        Me.tsbFile.Text = "修改(&M)"
         '
         'tsbList
         '
@@ -330,7 +330,7 @@ Partial Class Frm_Payout_Mgr
         Me.tsbList.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsbList.Name = "tsbList"
         Me.tsbList.Size = New System.Drawing.Size(69, 22)
-        Me.tsbList.Text = "清單(&L)"
+        Me.tsbList.Text = "删除(&D)"
         '
         'tsSep1
         '
@@ -343,7 +343,7 @@ Partial Class Frm_Payout_Mgr
         Me.tsbPrint.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsbPrint.Name = "tsbPrint"
         Me.tsbPrint.Size = New System.Drawing.Size(52, 22)
-        Me.tsbPrint.Text = "列印"
+        Me.tsbPrint.Text = "数据提示"
         '
         'tsbContinuePrint
         '
@@ -351,7 +351,7 @@ Partial Class Frm_Payout_Mgr
         Me.tsbContinuePrint.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsbContinuePrint.Name = "tsbContinuePrint"
         Me.tsbContinuePrint.Size = New System.Drawing.Size(52, 22)
-        Me.tsbContinuePrint.Text = "續印"
+        Me.tsbContinuePrint.Text = "刷新"
         '
         'tsddTools
         '
@@ -361,7 +361,7 @@ Partial Class Frm_Payout_Mgr
         Me.tsddTools.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsddTools.Name = "tsddTools"
         Me.tsddTools.Size = New System.Drawing.Size(69, 22)
-        Me.tsddTools.Text = "工具(&T)"
+        Me.tsddTools.Text = "显示方式"
         '
         'mnuFrontDisplaySettings
         '
@@ -369,7 +369,7 @@ Partial Class Frm_Payout_Mgr
         Me.mnuFrontDisplaySettings.Name = "mnuFrontDisplaySettings"
         Me.mnuFrontDisplaySettings.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Y), System.Windows.Forms.Keys)
         Me.mnuFrontDisplaySettings.Size = New System.Drawing.Size(173, 22)
-        Me.mnuFrontDisplaySettings.Text = "前台顯示設定(&Y)"
+        Me.mnuFrontDisplaySettings.Text = "表格方式(&T)"
         '
         'mnuBackRegisterSettings
         '
@@ -377,7 +377,7 @@ Partial Class Frm_Payout_Mgr
         Me.mnuBackRegisterSettings.Name = "mnuBackRegisterSettings"
         Me.mnuBackRegisterSettings.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.W), System.Windows.Forms.Keys)
         Me.mnuBackRegisterSettings.Size = New System.Drawing.Size(173, 22)
-        Me.mnuBackRegisterSettings.Text = "後台註冊設定(&W)"
+        Me.mnuBackRegisterSettings.Text = "文本方式(&X)"
         '
         'tsSep2
         '
@@ -390,7 +390,7 @@ Partial Class Frm_Payout_Mgr
         Me.tsbNew.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsbNew.Name = "tsbNew"
         Me.tsbNew.Size = New System.Drawing.Size(66, 22)
-        Me.tsbNew.Text = "新增(&N)"
+        Me.tsbNew.Text = "首条"
         '
         'tsbCopy
         '
@@ -398,7 +398,7 @@ Partial Class Frm_Payout_Mgr
         Me.tsbCopy.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsbCopy.Name = "tsbCopy"
         Me.tsbCopy.Size = New System.Drawing.Size(67, 22)
-        Me.tsbCopy.Text = "複製(&O)"
+        Me.tsbCopy.Text = "上一条"
         '
         'tsbSave
         '
@@ -406,7 +406,7 @@ Partial Class Frm_Payout_Mgr
         Me.tsbSave.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsbSave.Name = "tsbSave"
         Me.tsbSave.Size = New System.Drawing.Size(70, 22)
-        Me.tsbSave.Text = "儲存(&P)"
+        Me.tsbSave.Text = "下一条"
         '
         'tsbCancel
         '
@@ -414,7 +414,7 @@ Partial Class Frm_Payout_Mgr
         Me.tsbCancel.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsbCancel.Name = "tsbCancel"
         Me.tsbCancel.Size = New System.Drawing.Size(66, 22)
-        Me.tsbCancel.Text = "取消(&Q)"
+        Me.tsbCancel.Text = "末条"
         '
         'tsSep3
         '
@@ -427,7 +427,7 @@ Partial Class Frm_Payout_Mgr
         Me.tsbPost.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsbPost.Name = "tsbPost"
         Me.tsbPost.Size = New System.Drawing.Size(68, 22)
-        Me.tsbPost.Text = "走單(&W)"
+        Me.tsbPost.Text = "本月"
         '
         'tsbAdjust
         '
@@ -435,7 +435,7 @@ Partial Class Frm_Payout_Mgr
         Me.tsbAdjust.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsbAdjust.Name = "tsbAdjust"
         Me.tsbAdjust.Size = New System.Drawing.Size(68, 22)
-        Me.tsbAdjust.Text = "調單(&B)"
+        Me.tsbAdjust.Text = "本年"
         '
         'tsbDelete
         '
@@ -443,7 +443,7 @@ Partial Class Frm_Payout_Mgr
         Me.tsbDelete.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsbDelete.Name = "tsbDelete"
         Me.tsbDelete.Size = New System.Drawing.Size(67, 22)
-        Me.tsbDelete.Text = "刪除(&M)"
+        Me.tsbDelete.Text = "往年"
         '
         'tsSep4
         '
@@ -456,7 +456,7 @@ Partial Class Frm_Payout_Mgr
         Me.tsbExit.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsbExit.Name = "tsbExit"
         Me.tsbExit.Size = New System.Drawing.Size(70, 22)
-        Me.tsbExit.Text = "離開(&E)"
+        Me.tsbExit.Text = "导出"
         '
         'tsSep5
         '
@@ -469,7 +469,7 @@ Partial Class Frm_Payout_Mgr
         Me.tsbHelp.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsbHelp.Name = "tsbHelp"
         Me.tsbHelp.Size = New System.Drawing.Size(52, 21)
-        Me.tsbHelp.Text = "說明"
+        Me.tsbHelp.Text = "关闭"
         '
         'cboCurrency
         '
@@ -488,7 +488,7 @@ Partial Class Frm_Payout_Mgr
         Me.lblCurrency.Name = "lblCurrency"
         Me.lblCurrency.Size = New System.Drawing.Size(60, 20)
         Me.lblCurrency.TabIndex = 38
-        Me.lblCurrency.Text = "幣別:"
+        Me.lblCurrency.Text = "来源:"
         Me.lblCurrency.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'chkToDate
@@ -498,7 +498,7 @@ Partial Class Frm_Payout_Mgr
         Me.chkToDate.Name = "chkToDate"
         Me.chkToDate.Size = New System.Drawing.Size(48, 16)
         Me.chkToDate.TabIndex = 3
-        Me.chkToDate.Text = "到日"
+        Me.chkToDate.Text = "按日期"
         Me.chkToDate.UseVisualStyleBackColor = True
         '
         'lblShift
@@ -507,7 +507,7 @@ Partial Class Frm_Payout_Mgr
         Me.lblShift.Name = "lblShift"
         Me.lblShift.Size = New System.Drawing.Size(33, 20)
         Me.lblShift.TabIndex = 36
-        Me.lblShift.Text = "班別:"
+        Me.lblShift.Text = "项目:"
         Me.lblShift.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtShift
@@ -539,7 +539,7 @@ Partial Class Frm_Payout_Mgr
         Me.lblType.Name = "lblType"
         Me.lblType.Size = New System.Drawing.Size(45, 20)
         Me.lblType.TabIndex = 32
-        Me.lblType.Text = "類型:"
+        Me.lblType.Text = "金额:"
         Me.lblType.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtTypeFrom
@@ -556,7 +556,7 @@ Partial Class Frm_Payout_Mgr
         Me.chkNoOrderNo.Name = "chkNoOrderNo"
         Me.chkNoOrderNo.Size = New System.Drawing.Size(72, 16)
         Me.chkNoOrderNo.TabIndex = 9
-        Me.chkNoOrderNo.Text = "不走單號"
+        Me.chkNoOrderNo.Text = "精确匹配"
         Me.chkNoOrderNo.UseVisualStyleBackColor = True
         '
         'dtpTo
@@ -583,7 +583,7 @@ Partial Class Frm_Payout_Mgr
         Me.lblDate.Name = "lblDate"
         Me.lblDate.Size = New System.Drawing.Size(54, 20)
         Me.lblDate.TabIndex = 28
-        Me.lblDate.Text = ""
+        Me.lblDate.Text = "日期:"
         Me.lblDate.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'dtpFrom
@@ -624,7 +624,7 @@ Partial Class Frm_Payout_Mgr
         Me.btnClear.Name = "btnClear"
         Me.btnClear.Size = New System.Drawing.Size(76, 24)
         Me.btnClear.TabIndex = 13
-        Me.btnClear.Text = "清除(&Z)"
+        Me.btnClear.Text = "重置(&Z)"
         Me.btnClear.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.btnClear.UseVisualStyleBackColor = True
         '
@@ -636,7 +636,7 @@ Partial Class Frm_Payout_Mgr
         Me.btnQuery.Name = "btnQuery"
         Me.btnQuery.Size = New System.Drawing.Size(76, 24)
         Me.btnQuery.TabIndex = 12
-        Me.btnQuery.Text = "查詢(&V)"
+        Me.btnQuery.Text = "查询(&V)"
         Me.btnQuery.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.ToolTip1.SetToolTip(Me.btnQuery, "")
         Me.btnQuery.UseVisualStyleBackColor = True
@@ -658,7 +658,7 @@ Partial Class Frm_Payout_Mgr
         Me.lblCustomType.Name = "lblCustomType"
         Me.lblCustomType.Size = New System.Drawing.Size(60, 20)
         Me.lblCustomType.TabIndex = 18
-        Me.lblCustomType.Text = "自訂單別:"
+        Me.lblCustomType.Text = "成员:"
         Me.lblCustomType.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'lblAmount
@@ -667,7 +667,7 @@ Partial Class Frm_Payout_Mgr
         Me.lblAmount.Name = "lblAmount"
         Me.lblAmount.Size = New System.Drawing.Size(32, 20)
         Me.lblAmount.TabIndex = 17
-        Me.lblAmount.Text = "金額:"
+        Me.lblAmount.Text = "备注:"
         Me.lblAmount.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtAmount
@@ -683,7 +683,7 @@ Partial Class Frm_Payout_Mgr
         Me.lblItem.Name = "lblItem"
         Me.lblItem.Size = New System.Drawing.Size(39, 20)
         Me.lblItem.TabIndex = 13
-        Me.lblItem.Text = ""
+        Me.lblItem.Text = "科目:"
         Me.lblItem.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtItem
@@ -782,14 +782,14 @@ Partial Class Frm_Payout_Mgr
         Me.cmnuSelectAll.Name = "cmnuSelectAll"
         Me.cmnuSelectAll.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.A), System.Windows.Forms.Keys)
         Me.cmnuSelectAll.Size = New System.Drawing.Size(152, 22)
-        Me.cmnuSelectAll.Text = "全選(&A)"
+        Me.cmnuSelectAll.Text = "全选(&A)"
         '
         'cmnuCopy
         '
         Me.cmnuCopy.Name = "cmnuCopy"
         Me.cmnuCopy.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
         Me.cmnuCopy.Size = New System.Drawing.Size(152, 22)
-        Me.cmnuCopy.Text = "複製(&C)"
+        Me.cmnuCopy.Text = "复制(&C)"
         '
         'cmnuViewDetail
         '
@@ -837,7 +837,7 @@ Partial Class Frm_Payout_Mgr
         Me.Name = "Frm_Payout_Mgr"
         Me.ShowInTaskbar = False
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
-        Me.Text = "點支數入帳-2項"
+        Me.Text = "支出管理"
         Me.cmsGrid.ResumeLayout(False)
         Me.splitMain.Panel1.ResumeLayout(False)
         Me.splitMain.Panel2.ResumeLayout(False)

@@ -91,15 +91,15 @@ Partial Public Class Frm_Payout_Mgr
 
         With DgvSetting
             .DataGridViewFormatSetting(TEMP_DG, "序号,分配名称,收付状态,送金_行号,送金_账号", False, -1, "序号")
-            .DataGridViewColFormat(TEMP_DG, "登录日", 5, -1)
-            .DataGridViewColFormat(TEMP_DG, "付款指示", 8, -1)
+            .DataGridViewColFormat(TEMP_DG, "0.0000", 5, -1)
+            .DataGridViewColFormat(TEMP_DG, "0.0000", 8, -1)
 
             .Set_Number_Right_Display(TEMP_DG, 5, 6)
             .Set_Number_Right_Display(TEMP_DG, 8, 8)
 
             .Set_Data_YesOrNo_Display(TEMP_DG, 11, 11)
 
-            .DataGridViewColFormat(TEMP_DG, "总数", 1, -1)
+            .DataGridViewColFormat(TEMP_DG, "yyyy-MM-dd", 1, -1)
         End With
 
         need_cal = IsEmptyValue(field_if)

@@ -421,4 +421,99 @@ Partial Class Frm_Payout_Mgr
         GetDataFromDb()
     End Sub
 
+    ''' <summary>The payout edit window (Frm_Payout_Edit) reloads the list after it saved.</summary>
+    Public Sub Flush_Info()
+        GetDataFromDb()
+    End Sub
+
+    Public Sub Refresh_View()
+        DataViewTable()
+    End Sub
+
+    ''' <summary>The period and filter fields as the home page (Frm_Main_Home_Page) presets them.</summary>
+    Public ReadOnly Property fromCalFrm() As DateTimePicker
+        Get
+            Return dtpFrom
+        End Get
+    End Property
+    Public ReadOnly Property toCalFrm() As DateTimePicker
+        Get
+            Return dtpTo
+        End Get
+    End Property
+    Public ReadOnly Property chkPicking() As CheckBox
+        Get
+            Return chkToDate
+        End Get
+    End Property
+    Public ReadOnly Property txtFilter1() As TextBox
+        Get
+            Return txtTypeFrom
+        End Get
+    End Property
+    Public ReadOnly Property txtFilter2() As TextBox
+        Get
+            Return txtTypeTo
+        End Get
+    End Property
+    Public ReadOnly Property txtFilter3() As TextBox
+        Get
+            Return txtShift
+        End Get
+    End Property
+    Public ReadOnly Property txtFilter4() As ComboBox
+        Get
+            Return cboCurrency
+        End Get
+    End Property
+    Public ReadOnly Property txtFilter5() As TextBox
+        Get
+            Return txtAmount
+        End Get
+    End Property
+    Public ReadOnly Property txtFilter6() As ComboBox
+        Get
+            Return cboCustomType
+        End Get
+    End Property
+    Public ReadOnly Property txtStatusValue() As TextBox
+        Get
+            Return txtHidden
+        End Get
+    End Property
+    Public ReadOnly Property txtSearchText() As TextBox
+        Get
+            Return txtItem
+        End Get
+    End Property
+    Public ReadOnly Property chkSearchList() As CheckBox
+        Get
+            Return chkNoOrderNo
+        End Get
+    End Property
+    Public ReadOnly Property Panel4() As RichTextBox
+        Get
+            Return rtbDetail
+        End Get
+    End Property
+    Public ReadOnly Property pnlResults() As DataGridView
+        Get
+            Return dgvPayout
+        End Get
+    End Property
+    Public ReadOnly Property grpDates() As ToolStripButton
+        Get
+            Return tsbPost
+        End Get
+    End Property
+    Public ReadOnly Property grpStatus() As ToolStripButton
+        Get
+            Return tsbAdjust
+        End Get
+    End Property
+    Public ReadOnly Property grpSearch() As ToolStripButton
+        Get
+            Return tsbDelete
+        End Get
+    End Property
 End Class

@@ -58,7 +58,7 @@ Partial Public Class Frm_Payout_Mgr
             End If
 
             info = payout.GetInfo(TablePayout, KeyPayout, FieldsPayout, id)
-            arr = Split(info, ",")
+            arr = Split(info, "|")
             ' Field 8 of the split record decides whether the edit is allowed; a refusal exits
             ' here without a message.
             If Not payout.Operate_Allowed(arr(8)) Then
@@ -99,7 +99,7 @@ Partial Public Class Frm_Payout_Mgr
         Dim info As String
 
         info = DatabaseLink.GetInfo(TableOption, KeyOption, FieldsOption, CStr(1))
-        arr = Split(info, ",")
+        arr = Split(info, "|")
         ' Field 4 is a month count, negated to step back from today, e.g. 3 gives the date three
         ' months before today.
         transferDate = DateAdd(DateInterval.Month, arr(4) * -1, Today)

@@ -658,5 +658,62 @@ Partial Class Frm_Subject
         Me.ResumeLayout(False)
 
     End Sub
-
+    Friend WithEvents GridContextMenuStrip As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents GridMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GridMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Column1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column12 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column13 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextContextMenuStrip As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents SelectAllMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CopyMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TextMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TextMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TextMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ListSplitter As System.Windows.Forms.Splitter
+    Friend WithEvents MainSplitContainer As System.Windows.Forms.SplitContainer
+    Friend WithEvents TopSplitContainer As System.Windows.Forms.SplitContainer
+    Friend WithEvents MainToolStrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolButton2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolButton3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolButton4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolDropDownButton1 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents DropDownMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DropDownMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolButton5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolButton6 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolButton7 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolButton8 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolButton9 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolButton10 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolButton11 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolButton12 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents HiddenTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents OptionGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
+    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents ResultGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents DetailRichTextBox As System.Windows.Forms.RichTextBox
 End Class

@@ -306,7 +306,7 @@ Partial Public Class Frm_Subject
 
 #Region "加载表单"
     Private Sub Frm_Subject_Load(ByVal sender As System.Object, _
-                                 ByVal e As System.EventArgs)
+                                 ByVal e As System.EventArgs) Handles Me.Load
         Try
 
             Me.Icon = Frm_Main.Icon
@@ -348,7 +348,7 @@ Partial Public Class Frm_Subject
 
 #Region "窗体关闭后发生"
     Private Sub Frm_Subject_FormClosed(ByVal sender As System.Object, _
-                                        ByVal e As System.Windows.Forms.FormClosedEventArgs)
+                                        ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
         Call gModule_Class.Insert(gModule_Class.Get_module_name(Me.Name), _
                                   gMySvar("Form_Closed"))
@@ -364,7 +364,7 @@ Partial Public Class Frm_Subject
 
 #Region "窗体正在关闭时发生"
     Private Sub Frm_Subject_FormClosing(ByVal sender As System.Object, _
-                                        ByVal e As System.Windows.Forms.FormClosingEventArgs)
+                                        ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ' The database connection is dropped while the form is closing, before FormClosed writes
         ' its log entry.
@@ -375,7 +375,7 @@ Partial Public Class Frm_Subject
 
 #Region "刷新按钮"
     Private Sub cRefresh_tolBtn_Click(ByVal sender As System.Object, _
-                                   ByVal e As System.EventArgs)
+                                   ByVal e As System.EventArgs) Handles ToolButton4.Click
         ' Switching to the grid first makes the reloaded data appear in the grid rather than in
         ' the text view.
         DataViewTable()
@@ -387,7 +387,7 @@ Partial Public Class Frm_Subject
 
 #Region "查询按钮"
     Private Sub cQuery_Toolbtn_Click(ByVal sender As System.Object, _
-                                     ByVal e As System.EventArgs)
+                                     ByVal e As System.EventArgs) Handles Button3.Click
         ' This runs the same query setup as form load.
         Init_Query()
     End Sub
@@ -395,14 +395,14 @@ Partial Public Class Frm_Subject
 
 #Region "显示为文本" '20110921
     Private Sub cText_Content_Tolbtn_Click(ByVal sender As System.Object, _
-                                           ByVal e As System.EventArgs)
+                                           ByVal e As System.EventArgs) Handles DropDownMenuItem2.Click
         DataViewText()
     End Sub
 #End Region
 
 #Region "显示为数据表" '20110921
     Private Sub cDataView_Toolbtn_Click(ByVal sender As System.Object, _
-                                    ByVal e As System.EventArgs)
+                                    ByVal e As System.EventArgs) Handles DropDownMenuItem1.Click
         DataViewTable()
 
     End Sub
@@ -417,7 +417,7 @@ Partial Public Class Frm_Subject
 
 #Region "修改记录"
     Private Sub cModify_toolBtn_Click(ByVal sender As System.Object, _
-                                          ByVal e As System.EventArgs)
+                                          ByVal e As System.EventArgs) Handles ToolButton2.Click, GridMenuItem2.Click
 
         '修改记录
         Open_Edit_Form()
@@ -427,7 +427,7 @@ Partial Public Class Frm_Subject
 
 #Region "添加记录"
     Private Sub cadd_toolBtn_Click(ByVal sender As System.Object, _
-                                    ByVal e As System.EventArgs)
+                                    ByVal e As System.EventArgs) Handles ToolButton1.Click
 
         Open_Add_Form(Me, True)
 
@@ -444,5 +444,135 @@ Partial Public Class Frm_Subject
     End Sub
 
 #End Region
+
+    Private ReadOnly Property cadd_toolBtn() As ToolStripButton
+        Get
+            Return ToolButton1
+        End Get
+    End Property
+    Private ReadOnly Property cDataGView() As DataGridView
+        Get
+            Return ResultGrid
+        End Get
+    End Property
+    Private ReadOnly Property cNavigation() As RichTextBox
+        Get
+            Return DetailRichTextBox
+        End Get
+    End Property
+    Private ReadOnly Property cDateShow_comBox() As ToolStripButton
+        Get
+            Return ToolButton9
+        End Get
+    End Property
+    Private ReadOnly Property cDisTextContent() As ToolStripButton
+        Get
+            Return ToolButton10
+        End Get
+    End Property
+    Private ReadOnly Property cDateShow_Label() As ToolStripButton
+        Get
+            Return ToolButton11
+        End Get
+    End Property
+    Private ReadOnly Property cFirstRow_Toolbtn() As ToolStripButton
+        Get
+            Return ToolButton5
+        End Get
+    End Property
+    Private ReadOnly Property cPreviousRow_Toolbtn() As ToolStripButton
+        Get
+            Return ToolButton6
+        End Get
+    End Property
+    Private ReadOnly Property cNextRow_Toolbtn() As ToolStripButton
+        Get
+            Return ToolButton7
+        End Get
+    End Property
+    Private ReadOnly Property cLastRow_Toolbtn() As ToolStripButton
+        Get
+            Return ToolButton8
+        End Get
+    End Property
+    Private ReadOnly Property cSplit_Container() As SplitContainer
+        Get
+            Return MainSplitContainer
+        End Get
+    End Property
+    Private ReadOnly Property cSub_Split_Container() As SplitContainer
+        Get
+            Return TopSplitContainer
+        End Get
+    End Property
+    Private ReadOnly Property cPrint_Title_Lbl() As Label
+        Get
+            Return Label1
+        End Get
+    End Property
+    Private ReadOnly Property cPrint_Content_Rtb() As RichTextBox
+        Get
+            Return DetailRichTextBox
+        End Get
+    End Property
+
+    Private gModule_Class As clsSystemLogRecord = SystemLogRecord
+    Private gUser_Class As clsUserInfo = UserInfo
+    Private gDb_Class As clsDatabaseLink = DatabaseLink
+    Private gDaily_Scheduling As clsDataGridViewSetting = DataGridViewSetting
+    Private GblTbClsItemLst As clsmyClsItemTable = ItemTable
+    Private gFMdiPntframe_Load As Boolean = False
+
+    ''' <summary>Message texts of this window by key; the texts themselves are not in the code.</summary>
+    Private Function gMySvar(ByVal key As String) As String
+        Return ""
+    End Function
+
+    Private Function Get_Null_Record() As Boolean
+        Return True
+    End Function
+
+    Private Sub Create_Null_Record()
+    End Sub
+
+    Private Sub Open_Sub_Form(ByVal frm As Form)
+        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.J5lxIZSRNlv(frm)
+    End Sub
+
+    Private Sub Init_Query()
+        GetDataFromDb()
+    End Sub
+
+    Private Sub Init_Tool_Bar()
+        DataViewTable()
+    End Sub
+
+    Private Sub Basic_User_Form_Load(ByVal frm As Form)
+        Set_Form_Style(frm)
+    End Sub
+
+    Private Sub Reaissye_Form()
+    End Sub
+
+    Private Sub Call_Print_Center(ByVal frm As Form, ByVal titleCtrl As Control, ByVal contentCtrl As RichTextBox, ByVal caption As String)
+        Tools.UiHelper.PrintPreviewText(contentCtrl)
+    End Sub
+
+    Private Sub Open_Edit_Form()
+        ModifySelectedRecord()
+    End Sub
+
+    Private Sub Send_Email()
+        ShowForm(Frm_Send_Email)
+    End Sub
+
+    ''' <summary>Called by the subject edit window (Frm_Subject_Edit) after it saved.</summary>
+    Public Sub Createing_Busy_Face()
+        GetDataFromDb()
+    End Sub
+
+    Public Sub Free_Busy_Face()
+        DataViewTable()
+    End Sub
 
 End Class

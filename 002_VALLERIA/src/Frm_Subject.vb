@@ -76,7 +76,7 @@ Partial Public Class Frm_Subject
             ' per-command right that follows is looked up by the button and form names, so
             ' renaming either changes the lookup.
             Dim bAccess_Forbidden As Boolean = _
-                Not Common.modCommon.UserAccess_Allowed()
+                Not User_Operation_Allowed(Me.Name)
 
             If bAccess_Forbidden Then
 
@@ -84,14 +84,14 @@ Partial Public Class Frm_Subject
                         MsgBoxStyle.Exclamation, _
                         TextData.TextTable.GetText(733398))
 
-                Common.modCommon.UserAccess_Denied()
+                SystemLogRecord.Insert(SystemLogRecord.Get_module_name(Me.Name), "")
 
                 Exit Sub
 
             End If
 
             bAccess_Forbidden = Not _
-                Globals.modGlobal.UserRights.User_Cmd_Operation_Allowed(Me.btnModify.Name, Me.Name)
+                UserInfo.User_Cmd_Operation_Allowed(Me.ToolButton2.Name, Me.Name)
 
             If bAccess_Forbidden Then
 
@@ -130,25 +130,25 @@ Partial Public Class Frm_Subject
 
         Try
 
-            SQLString = Common.modCommon.GetSqlText(TextData.TextTable.GetText(733512)) & _
+            SQLString = GetSqlText(TextData.TextTable.GetText(733512)) & _
                         SQLStatement()
 
-            Globals.modGlobal.rs = Globals.modGlobal.DbConn.QueryExt(SQLString)
+            Rs = DbConn.QueryExt(SQLString)
 
-            Globals.modGlobal.rs.Sort = TextData.TextTable.GetText(733568)
+            Rs.Sort = TextData.TextTable.GetText(733568)
 
             ' The grid is sized from RecordCount before the loop, and each row advances the
             ' recordset once. RecordCount must be the real row count here.
-            dgvSubject.RowCount = Globals.modGlobal.rs.RecordCount
+            dgvSubject.RowCount = Rs.RecordCount
 
-            dgvSubject.ColumnCount = Globals.modGlobal.rs.Fields.Count
+            dgvSubject.ColumnCount = Rs.Fields.Count
 
             With dgvSubject
 
                 For i = 0 To .ColumnCount - 1 Step 1
 
                     .Columns(i).HeaderCell.Value = _
-                               Globals.modGlobal.rs.Fields(i).Name
+                               Rs.Fields(i).Name
 
                 Next
 
@@ -157,10 +157,10 @@ Partial Public Class Frm_Subject
                     For x = 0 To .ColumnCount - 1 Step 1
 
                         tmpValue = _
-                                Globals.modGlobal.rs.Fields(x).Value
+                                Rs.Fields(x).Value
 
                         ' Null or empty field values are shown as an empty cell.
-                        isBubbledRcd = Common.modCommon.IsNullOrEmptyValue(tmpValue)
+                        isBubbledRcd = IsNullOrEmptyValue(tmpValue)
 
                         If isBubbledRcd Then
 
@@ -172,19 +172,19 @@ Partial Public Class Frm_Subject
 
                     Next
 
-                    Globals.modGlobal.rs.MoveNext()
+                    Rs.MoveNext()
 
                 Next
 
             End With
 
-            Globals.modGlobal.rs.Close()
+            Rs.Close()
 
-            Globals.modGlobal.rs = Nothing
+            Rs = Nothing
 
-            Globals.modGlobal.DbConn.DbDisconnect()
+            DbConn.DbDisconnect()
 
-            With Globals.modGlobal.myDataGridViewSetting
+            With DataGridViewSetting
 
                 .DataGridViewFormatSetting( _
                                         dgvSubject, _
@@ -236,7 +236,7 @@ Partial Public Class Frm_Subject
         ' or "False") is, so it needs no quote doubling.
         Dim tmpStr3 As String = Me.cboAnalyticalType.Text
 
-        Dim tmpStr4 As String = Common.modCommon.GetSafeText(Me.txtSearchText)
+        Dim tmpStr4 As String = Get_Control_Value(Me.txtSearchText)
 
         Dim IsDisableFlag_Checked As Boolean = Me.chkDisableFlag.Checked
 
@@ -246,7 +246,7 @@ Partial Public Class Frm_Subject
 
         Dim SQLString As String = ""
 
-        If Not Common.modCommon.IsNullOrEmptyValue(tmpStr1) Then
+        If Not IsNullOrEmptyValue(tmpStr1) Then
 
             ' The status checkboxes only take effect together with an item code. If both are
             ' checked, the disable branch wins.
@@ -275,7 +275,7 @@ Partial Public Class Frm_Subject
 
         End If
 
-        If Not Common.modCommon.IsNullOrEmptyValue(tmpStr2) Then
+        If Not IsNullOrEmptyValue(tmpStr2) Then
 
             SQLString = SQLString & _
                         TextData.TextTable.GetText(733924) & _
@@ -284,7 +284,7 @@ Partial Public Class Frm_Subject
 
         End If
 
-        If Not Common.modCommon.IsNullOrEmptyValue(tmpStr3) Then
+        If Not IsNullOrEmptyValue(tmpStr3) Then
 
             ' Any type text other than this one entry, including free-typed text, filters as
             ' False.
@@ -305,14 +305,14 @@ Partial Public Class Frm_Subject
 
         End If
 
-        If Not Common.modCommon.IsNullOrEmptyValue(tmpStr4) Then
+        If Not IsNullOrEmptyValue(tmpStr4) Then
 
-            SQLString &= Common.modCommon.BuildCondition(TextData.TextTable.GetText(734048), tmpStr4) & _
+            SQLString &= ModFunction.BuildCondition(TextData.TextTable.GetText(734048), tmpStr4) & _
                          TextData.TextTable.GetText(734096)
 
         End If
 
-        If Not Common.modCommon.IsNullOrEmptyValue(SQLString) Then
+        If Not IsNullOrEmptyValue(SQLString) Then
 
             ' Drops the last 5 characters, so whichever condition was appended last must end with
             ' exactly 5 characters of joiner text. Changing the length of any closing text entry
@@ -387,5 +387,69 @@ Partial Public Class Frm_Subject
 
     End Sub
 
+    Private ReadOnly Property dgvSubject() As DataGridView
+        Get
+            Return ResultGrid
+        End Get
+    End Property
+    Private ReadOnly Property cboAnalyticalType() As ComboBox
+        Get
+            Return ComboBox1
+        End Get
+    End Property
+    Private ReadOnly Property cboSubjectName() As ComboBox
+        Get
+            Return ComboBox2
+        End Get
+    End Property
+    Private ReadOnly Property txtDetectionLimit() As TextBox
+        Get
+            Return HiddenTextBox
+        End Get
+    End Property
+    Private ReadOnly Property txtItemCode() As TextBox
+        Get
+            Return TextBox1
+        End Get
+    End Property
+    Private ReadOnly Property txtSearchText() As TextBox
+        Get
+            Return TextBox2
+        End Get
+    End Property
+    Private ReadOnly Property chkDisableFlag() As RadioButton
+        Get
+            Return RadioButton1
+        End Get
+    End Property
+    Private ReadOnly Property chkEnableFlag() As RadioButton
+        Get
+            Return RadioButton2
+        End Get
+    End Property
+    Private ReadOnly Property pnlEdit() As GroupBox
+        Get
+            Return OptionGroupBox
+        End Get
+    End Property
+    Private ReadOnly Property btnSave() As Button
+        Get
+            Return Button1
+        End Get
+    End Property
+    Private ReadOnly Property btnCancel() As Button
+        Get
+            Return Button2
+        End Get
+    End Property
+    Private ReadOnly Property btnDelete() As ToolStripButton
+        Get
+            Return ToolButton3
+        End Get
+    End Property
+
+    Private Sub RefreshStatus()
+        SelectFirstRow()
+    End Sub
 
 End Class

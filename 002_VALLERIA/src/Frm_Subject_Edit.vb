@@ -86,7 +86,7 @@ Public Class Frm_Subject_Edit
                     .cmdSelect.Visible = False
                     .AcceptButton = .CmdSaveClose
 
-                    subjects = Split("", "")
+                    subjects = Split(FixedItemIds, "|")
 
                     ' If ItemId appears inside any entry of subjects, the name becomes read-only.
                     For k = 1 To subjects.Length
@@ -145,14 +145,14 @@ Public Class Frm_Subject_Edit
         Try
 
             ' A missing record closes the form from inside loading.
-            If Not SubjectTable.In_Db("", "", Me.m_ItemId) Then
+            If Not SubjectTable.In_Db(TableItem, KeyItem, Me.m_ItemId) Then
                 MsgBox("", MsgBoxStyle.Exclamation, "")
                 Close()
                 Exit Sub
             End If
 
-            m_info = SubjectTable.GetInfo("", "", "", Me.m_ItemId)
-            m_data = Split(m_info, "")
+            m_info = SubjectTable.GetInfo(TableItem, KeyItem, FieldsItem, Me.m_ItemId)
+            m_data = Split(m_info, "|")
 
             Me.txtSubject.Text = m_data(1)
             Me.m_preSubject = m_data(1)
@@ -333,7 +333,7 @@ Public Class Frm_Subject_Edit
                 objSubject.Update_EnableFlag_Under(CBool(IIf(m_enabled, False, True)), Me.m_ItemId)
             End If
 
-            objSubject.Save_Data("", "", "", m_strSQL, m_new_id, "", "", True)
+            objSubject.Save_Data(TableItem, KeyItem, FieldsItem, m_strSQL, m_new_id, "", "", True)
 
             objSubject = Nothing
 

@@ -98,7 +98,7 @@ Partial Module Public_Main
         Try
             If IsDate(dateString) Then
                 monthN = Month(dateString)
-                dayN = Day(dateString)
+                dayN = DateAndTime.Day(dateString)
                 huangLi = PublicVar.gHuangLi
                 ' Only month and day are used, so the year does not change the sign.
                 szStr = huangLi.szodStr(huangLi.sZod(monthN, dayN))

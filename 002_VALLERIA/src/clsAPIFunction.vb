@@ -1,6 +1,6 @@
 ''' <summary>
-''' Window helpers: topmost forms, and forms the mouse clicks through (a layered window with
-''' WS_EX_TRANSPARENT, set through the user32 calls of Win32Api).
+''' Window helpers: topmost forms, forms the mouse clicks through (a layered window with
+''' WS_EX_TRANSPARENT, set through the user32 calls of Win32Api), and the user's data folder.
 ''' </summary>
 Public Class clsAPIFunction
     Private Const GWL_EXSTYLE As Integer = -20
@@ -22,4 +22,9 @@ Public Class clsAPIFunction
         End If
         Win32Api.SetWindowLong(frm.Handle, GWL_EXSTYLE, exStyle)
     End Sub
+
+    '当前用户的应用程序数据目录
+    Public Function GetSpecialPath() As String
+        Return Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
+    End Function
 End Class

@@ -100,9 +100,9 @@ Public Class clsBankCard
 		check = Not AppData.GlobalVars.Rst.EOF And Not AppData.GlobalVars.Rst.BOF
 		If check Then
 			Get_Bank_Card_Info = AppData.GlobalVars.Rst.Fields("id").Value
-			Get_Bank_Card_Info = Get_Bank_Card_Info & ("" & AppData.GlobalVars.Rst.Fields("bank_card_no").Value)
-			Get_Bank_Card_Info = Get_Bank_Card_Info & ("" & AppData.GlobalVars.Rst.Fields("").Value)
-			Get_Bank_Card_Info = Get_Bank_Card_Info & ("" & AppData.GlobalVars.Rst.Fields("").Value)
+			Get_Bank_Card_Info = Get_Bank_Card_Info & ("|" & AppData.GlobalVars.Rst.Fields("bank_card_no").Value)
+			Get_Bank_Card_Info = Get_Bank_Card_Info & ("|" & AppData.GlobalVars.Rst.Fields("bank_name").Value)
+			Get_Bank_Card_Info = Get_Bank_Card_Info & ("|" & AppData.GlobalVars.Rst.Fields("Card_type").Value)
 		End If
 		AppData.GlobalVars.Rst.Close()
 		AppData.GlobalVars.Rst = Nothing

@@ -11,17 +11,17 @@ Partial Public Class clsBankSaveInfo
         If IsEmptyValue(Account_Id) Then
             Return RecordData
         End If
-        Account_Info = Get_Sql_Text("")
-        Account_Info &= "" & Account_Id & ""
+        Account_Info = Get_Sql_Text("Bank_Account_No_Info")
+        Account_Info &= " where Account_Id='" & Replace(CStr(Account_Id), "'", "''") & "'"
         Rs = QueryExt(Account_Info)
-        RecordData &= Rs.Fields(0).Value & ""
-        RecordData &= Rs.Fields(1).Value & ""
-        RecordData &= Rs.Fields(2).Value & ""
-        RecordData &= Rs.Fields(3).Value & ""
-        RecordData &= Rs.Fields(4).Value & ""
-        RecordData &= Rs.Fields(5).Value & ""
-        RecordData &= Rs.Fields(6).Value & ""
-        RecordData &= Rs.Fields(7).Value & ""
+        RecordData &= Rs.Fields(0).Value & "|"
+        RecordData &= Rs.Fields(1).Value & "|"
+        RecordData &= Rs.Fields(2).Value & "|"
+        RecordData &= Rs.Fields(3).Value & "|"
+        RecordData &= Rs.Fields(4).Value & "|"
+        RecordData &= Rs.Fields(5).Value & "|"
+        RecordData &= Rs.Fields(6).Value & "|"
+        RecordData &= Rs.Fields(7).Value & "|"
         RecordData &= Rs.Fields(8).Value
         Rs.Close()
         Rs = Nothing
@@ -71,19 +71,19 @@ Partial Public Class clsBankSaveInfo
             Return RV
         End If
         Select Case SaveType
-            Case ""
+            Case "活期"
                 RV = pv_amt + pv_amt * y_rate * Period * 365 / 12 / 360
-            Case ""
+            Case "整存整取"
                 RV = pv_amt + pv_amt * y_rate * Period * 30 / 360
-            Case ""
+            Case "零存整取"
                 If Not IsNumeric(pmt_amt) Then
                     Return RV
                 End If
                 RV = pmt_amt * Period + pmt_amt * y_rate * (1 + Period) * Period / 12 / 2
-            Case ""
+            Case "整存零取"
                 RV = pv_amt * y_rate * (1 + Period) / 12 / 2
                 RV = pv_amt * 1 + RV * 1
-            Case ""
+            Case "存本取息"
                 RV = pv_amt + pv_amt * y_rate * Period / 12
         End Select
         Return RV

@@ -27,7 +27,7 @@ Partial Public Class clsBankSaveInfo
             Dim clsIncome As clsIncomeInfo
 
             vSeparator = ""
-            vSql = "" & FormatText(Today, "") & ""
+            vSql = "select * from M_Bank_Save_Info where Enable_Flag = True and Save_Type <> '活期' and Valid_Date <= #" & FormatText(Today, "") & "#"
             gRs = QueryExt(vSql)
             ' With no rows, nothing is shown and no income entry is booked.
             If gRs.EOF Then Exit Sub

@@ -89,7 +89,7 @@ Partial Public Class clsBankSaveInfo
                         alarmDate = deadlineDate
                         yearValue = Year(alarmDate)
                         monthValue = Month(alarmDate)
-                        dayValue = Day(alarmDate)
+                        dayValue = DateAndTime.Day(alarmDate)
                         ' weekIndex indexes the seven-entry weekNames array, so it must be 0
                         ' to 6.
                         weekIndex = objSqlClass.gWeek(yearValue, monthValue, dayValue)
@@ -114,7 +114,7 @@ Partial Public Class clsBankSaveInfo
                     Else
                         yearValue = Year(Today)
                         monthValue = Month(Today)
-                        dayValue = Day(Today)
+                        dayValue = DateAndTime.Day(Today)
                         ' DateSerial rolls an overflowing day forward. Repay day 31 in a
                         ' 30-day month gives the 1st of the next month.
                         nextRepayDate = DateSerial(yearValue, monthValue, CInt(repayDay))
@@ -127,7 +127,7 @@ Partial Public Class clsBankSaveInfo
                         daysToRepay = DateDiff(DateInterval.Day, Today, nextRepayDate, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
                         yearValue = Year(nextRepayDate)
                         monthValue = Month(nextRepayDate)
-                        dayValue = Day(nextRepayDate)
+                        dayValue = DateAndTime.Day(nextRepayDate)
                         weekIndex = objSqlClass.gWeek(yearValue, monthValue, dayValue)
 
                         ' Same 0 to 3 day window and unpaid-balance rule as the deadline

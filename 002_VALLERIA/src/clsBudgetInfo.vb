@@ -30,7 +30,7 @@ Public Class clsBudgetInfo
 
         myrs = QueryExt(Sql)
 
-        If myrs.EOF Then
+        If myrs.EOF OrElse IsDBNull(myrs.Fields(0).Value) Then
 
             temp_num = 1
 

@@ -76,7 +76,7 @@ SkipDateTitle:
                     If j <> DateColumn And j <> HideColumn Then
                         sColumnTitle = CStr(.Columns(j).HeaderCell.Value)
                         sCellValue = CStr(.Rows(i).Cells(j).Value)
-                        If InStr(sColumnTitle, "") > 0 And IsNumeric(sCellValue) Then
+                        If InStr(sColumnTitle, "率") > 0 And IsNumeric(sCellValue) Then
                             ' Any numeric value below 1, negatives included, is shown as a
                             ' percentage with four decimals, so 0.05 becomes 5.0000%.
                             If CDbl(sCellValue) * 1 < 1 Then

@@ -49,7 +49,7 @@ Partial Public Class clsDataGridViewSetting
 
             '从1开始排列序号
             For I = 0 To .RowCount - 1
-                .Rows(I).HeaderCell.Value = I + 1
+                .Rows(I).HeaderCell.Value = CStr(I + 1)
                 ' Reset for every row, so rows without a date in column 1 keep the default colour.
                 Bg_Color = System.Drawing.ColorTranslator.FromWin32(Judge_Str(10))
                 Date_Str = .Rows(I).Cells(1).Value

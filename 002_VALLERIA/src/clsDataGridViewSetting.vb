@@ -82,7 +82,7 @@ Partial Public Class clsDataGridViewSetting
                 .Rows(0).Cells(j).Value = strFieldName
             Next
             For i = 1 To lngMaxRow
-                .Rows(i).HeaderCell.Value = i
+                .Rows(i).HeaderCell.Value = CStr(i)
                 For j = 1 To lngMaxCol
                     varFieldValue = Rst_Subjects.Fields(j - 1).Value
                     ' Null fields leave the cell unchanged.

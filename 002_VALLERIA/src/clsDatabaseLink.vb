@@ -332,12 +332,12 @@ Public Class clsDatabaseLink
 
     '判断指定表中是否存在指定数据
     Public Function In_Db(ByVal Tmp_Table_Name As String, ByVal Tmp_FieldId_Name As String, ByVal Tmp_Id As String) As Boolean
-        ' Returns True when at least one row matches. Only the id column is read, so the table
-        ' needs one. There is no handler here, so an error from reading RS reaches the caller.
+        ' Returns True when at least one row matches. Only the id field is read. There is no
+        ' handler here, so an error from reading RS reaches the caller.
         Dim TmpSqlStr As String
 
         Dim Tmp_Sql_Str_Array(6) As String
-        Tmp_Sql_Str_Array(0) = "select " & "id" & " FROM "
+        Tmp_Sql_Str_Array(0) = "select " & Tmp_FieldId_Name & " FROM "
         Tmp_Sql_Str_Array(1) = Tmp_Table_Name
         Tmp_Sql_Str_Array(2) = " Where "
         Tmp_Sql_Str_Array(3) = Tmp_FieldId_Name
@@ -394,7 +394,7 @@ Public Class clsDatabaseLink
             '将字符串 Tmp_Field_Name 分割成一个数组
             TmpSplitArr = Split(Replace(Tmp_Field_Name, ",", Tmp_FieldD_mark), Tmp_FieldD_mark)
             '将字符串 Tmp_Field_Value 分割成一个数组
-            TmpSplitValueArr = Split(Tmp_Field_Value, Tmp_FieldV_mark)
+            TmpSplitValueArr = Split(Tmp_Field_Value, Tmp_FieldV_mark(Tmp_Field_Value, TmpSplitArr.Length))
 
             '遍历数组，实现数据库更新操作
             TmpLValue = 1
@@ -458,7 +458,7 @@ Public Class clsDatabaseLink
             '将字符串 Tmp_Field_Name 分割成一个数组
             TmpSplitArr = Split(Replace(Tmp_Field_Name, ",", Tmp_FieldD_mark), Tmp_FieldD_mark)
             '将字符串 Tmp_Field_Value 分割成一个数组
-            TmpSplitValueArr = Split(Tmp_Field_Value, Tmp_FieldV_mark)
+            TmpSplitValueArr = Split(Tmp_Field_Value, Tmp_FieldV_mark(Tmp_Field_Value, TmpSplitArr.Length))
 
             '(2)执行数据库 更新操作
             TmpLValue = 1

@@ -3,8 +3,8 @@ Partial Public Class clsEncryptCodeFunc
     Public Const BYTES_TO_A_WORD = 4
     Public Const BITS_TO_A_WORD = BITS_TO_A_BYTE * BYTES_TO_A_WORD
 
-    Public m_lOnBits() As Object
-    Public m_l2Power() As Object
+    Public m_lOnBits(30) As Object
+    Public m_l2Power(30) As Object
     Public key() As Long
 
     Private Const BASE64_CHARS As String = "ABCDEFGHIJKLMNOPQRSTUVWXYZabcdefghijklmnopqrstuvwxyz0123456789+/"
@@ -457,7 +457,7 @@ Partial Public Class clsEncryptCodeFunc
     End Function
 
     Public Function My_Encode(ByVal Inp As Object) As Object
-        If IsNothing(Inp) Then
+        If IsNothing(Inp) OrElse Inp = "" Then
             My_Encode = ""
         Else
             My_Encode = encode(Inp, Decode_RSA_K("117L717L4447"), Decode_RSA_K("924H90801Ee28H150Ga8H7231DaF13I3815G60L6495J3390"))

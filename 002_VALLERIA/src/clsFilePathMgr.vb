@@ -21,10 +21,10 @@ Public Class clsFilePathMgr
 		
 		modDataBase.gobjDBLink.objDbApi.DbApiDisconnect()
 		
-		strQuery = ""
+		strQuery = "select count(*) as TableCount from MSysObjects where Name='FilePathMgr'"
 		modDataBase.gobjDBLink.objRecordset = QueryExt(strQuery)
 		
-		varCount = CType(modDataBase.gobjDBLink.objRecordset, Recordset).Fields("").Value
+		varCount = CType(modDataBase.gobjDBLink.objRecordset, Recordset).Fields("TableCount").Value
 		
 		' Ends early when the count read above is positive, so the statement below runs only when
 		' that count is zero or less. Multiplying by 1 turns the late-bound field value into a
@@ -33,7 +33,7 @@ Public Class clsFilePathMgr
 			Exit Sub
 		End If
 		
-		strSQL = ""
+		strSQL = "create table FilePathMgr (File_No INTEGER, Dir_Name TEXT(255), File_Name TEXT(255), File_Size TEXT(50), Create_Time DATETIME, Modify_Time DATETIME, Access_Time DATETIME, Dir_Path TEXT(255), File_Path TEXT(255), File_Ext TEXT(50), Drive_Name TEXT(10))"
 		SqlExt(strSQL)
 		
 	End Sub
@@ -85,19 +85,19 @@ Public Class clsFilePathMgr
 		frm_Main.P_Bar.Visible = True
 		frm_Main.P_Bar.Value = 1
 		
-		rstrFilesList = rstrFilesList & ""
-		rstrFilesList = rstrFilesList & ""
-		rstrFilesList = rstrFilesList & ""
-		rstrFilesList = rstrFilesList & ""
-		rstrFilesList = rstrFilesList & ""
-		rstrFilesList = rstrFilesList & ""
-		rstrFilesList = rstrFilesList & ""
-		rstrFilesList = rstrFilesList & ""
-		rstrFilesList = rstrFilesList & ""
-		rstrFilesList = rstrFilesList & ""
-		rstrFilesList = rstrFilesList & ""
-		rstrFilesList = rstrFilesList & ""
-		rstrFilesList = rstrFilesList & ""
+		rstrFilesList = rstrFilesList & "|"
+		rstrFilesList = rstrFilesList & "|"
+		rstrFilesList = rstrFilesList & "|"
+		rstrFilesList = rstrFilesList & "|"
+		rstrFilesList = rstrFilesList & "|"
+		rstrFilesList = rstrFilesList & "|"
+		rstrFilesList = rstrFilesList & "|"
+		rstrFilesList = rstrFilesList & "|"
+		rstrFilesList = rstrFilesList & "|"
+		rstrFilesList = rstrFilesList & "|"
+		rstrFilesList = rstrFilesList & "|"
+		rstrFilesList = rstrFilesList & "|"
+		rstrFilesList = rstrFilesList & "*"
 		
 		frm_Main.P_Bar.Value = 40
 		
@@ -109,36 +109,36 @@ Public Class clsFilePathMgr
 		DirFilesArray = DirInfo.GetFiles()
 		
 		For Each NewFile In DirFilesArray
-			rstrFilesList = rstrFilesList & rintTotalFiles & ""
-			rstrFilesList = rstrFilesList & DirInfo.Name & ""
-			rstrFilesList = rstrFilesList & NewFile.Name & ""
-			rstrFilesList = rstrFilesList & FormatFileSize(NewFile.Length, "") & ""
+			rstrFilesList = rstrFilesList & rintTotalFiles & "|"
+			rstrFilesList = rstrFilesList & DirInfo.Name & "|"
+			rstrFilesList = rstrFilesList & NewFile.Name & "|"
+			rstrFilesList = rstrFilesList & FormatFileSize(NewFile.Length, "") & "|"
 			
 			ModifiedDate = NewFile.CreationTime
-			rstrFilesList = rstrFilesList & CStr(ModifiedDate) & ""
+			rstrFilesList = rstrFilesList & CStr(ModifiedDate) & "|"
 			
 			ModifiedDate = NewFile.LastWriteTime
-			rstrFilesList = rstrFilesList & CStr(ModifiedDate) & ""
+			rstrFilesList = rstrFilesList & CStr(ModifiedDate) & "|"
 			
 			ModifiedDate = NewFile.LastAccessTime
-			rstrFilesList = rstrFilesList & CStr(ModifiedDate) & ""
+			rstrFilesList = rstrFilesList & CStr(ModifiedDate) & "|"
 			
-			rstrFilesList = rstrFilesList & DirInfo.FullName & ""
-			rstrFilesList = rstrFilesList & NewFile.FullName & ""
+			rstrFilesList = rstrFilesList & DirInfo.FullName & "|"
+			rstrFilesList = rstrFilesList & NewFile.FullName & "|"
 			
 			NewEx = NewFile.Extension
 			' Starting at position 2 drops the leading dot, so ".txt" gives "txt". A file with no
 			' extension gives an empty field.
 			NewEx = Mid(NewEx, 2) & ""
-			rstrFilesList = rstrFilesList & NewEx & ""
+			rstrFilesList = rstrFilesList & NewEx & "|"
 			
 			NewEx = NewFile.FullName
 			' Takes the first character of the full path, so "C:\docs\a.txt" gives "C".
 			NewEx = Mid(NewEx, 1, 1) & ""
-			rstrFilesList = rstrFilesList & NewEx & ""
+			rstrFilesList = rstrFilesList & NewEx & "|"
 			
-			rstrFilesList = rstrFilesList & DirInfo.Name & ""
-			rstrFilesList = rstrFilesList & NewFile.Name & ""
+			rstrFilesList = rstrFilesList & DirInfo.Name & "|"
+			rstrFilesList = rstrFilesList & NewFile.Name & "*"
 			
 			rintTotalFiles = rintTotalFiles + 1
 		Next
@@ -147,7 +147,7 @@ Public Class clsFilePathMgr
 			rstrFilesList = Mid(rstrFilesList, 1, Len(rstrFilesList) - 1)
 		End If
 		
-		aryPer = Split(rstrFilesList, "")
+		aryPer = Split(rstrFilesList, "*")
 		
 		intHowManyPer = UBound(aryPer)
 		
@@ -157,7 +157,7 @@ Public Class clsFilePathMgr
 		
 		' Each record is split again into its fields, and the result is returned as Object.
 		For i = 0 To UBound(aryPer)
-			sptFileName(i) = Split(aryPer(i), "")
+			sptFileName(i) = Split(aryPer(i), "|")
 		Next
 		
 		frm_Main.P_Bar.Value = 100
@@ -188,33 +188,33 @@ Public Class clsFilePathMgr
 			ListFiles = ObjSubDirectoryInfo.GetFiles()
 			'查找某一子目录下所有的文件
 			For Each objFile In ListFiles
-				rstrFilesList = rstrFilesList & rintTotalFiles & ""
-				rstrFilesList = rstrFilesList & ObjSubDirectoryInfo.Name & ""
-				rstrFilesList = rstrFilesList & objFile.Name & ""
-				rstrFilesList = rstrFilesList & FormatFileSize(objFile.Length, "") & ""
+				rstrFilesList = rstrFilesList & rintTotalFiles & "|"
+				rstrFilesList = rstrFilesList & ObjSubDirectoryInfo.Name & "|"
+				rstrFilesList = rstrFilesList & objFile.Name & "|"
+				rstrFilesList = rstrFilesList & FormatFileSize(objFile.Length, "") & "|"
 				
 				ModifiedDate = objFile.CreationTime
-				rstrFilesList = rstrFilesList & CStr(ModifiedDate) & ""
+				rstrFilesList = rstrFilesList & CStr(ModifiedDate) & "|"
 				
 				ModifiedDate = objFile.LastWriteTime
-				rstrFilesList = rstrFilesList & CStr(ModifiedDate) & ""
+				rstrFilesList = rstrFilesList & CStr(ModifiedDate) & "|"
 				
 				ModifiedDate = objFile.LastAccessTime
-				rstrFilesList = rstrFilesList & CStr(ModifiedDate) & ""
+				rstrFilesList = rstrFilesList & CStr(ModifiedDate) & "|"
 				
-				rstrFilesList = rstrFilesList & ObjSubDirectoryInfo.FullName & ""
-				rstrFilesList = rstrFilesList & objFile.FullName & ""
+				rstrFilesList = rstrFilesList & ObjSubDirectoryInfo.FullName & "|"
+				rstrFilesList = rstrFilesList & objFile.FullName & "|"
 				
 				varFileName = objFile.Extension
 				varFileName = Mid(varFileName, 2) & ""
-				rstrFilesList = rstrFilesList & varFileName & ""
+				rstrFilesList = rstrFilesList & varFileName & "|"
 				
 				varFileName = objFile.FullName
 				varFileName = Mid(varFileName, 1, 1) & ""
-				rstrFilesList = rstrFilesList & varFileName & ""
+				rstrFilesList = rstrFilesList & varFileName & "|"
 				
-				rstrFilesList = rstrFilesList & ObjSubDirectoryInfo.Name & ""
-				rstrFilesList = rstrFilesList & objFile.Name & ""
+				rstrFilesList = rstrFilesList & ObjSubDirectoryInfo.Name & "|"
+				rstrFilesList = rstrFilesList & objFile.Name & "*"
 				
 				rintTotalFiles = rintTotalFiles + 1
 			Next

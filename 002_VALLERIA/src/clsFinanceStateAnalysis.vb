@@ -634,7 +634,7 @@ Public Class clsFinanceStateAnalysis
         Grid_Obj.Columns(0).Width = 60
 
         For i = 0 To Grid_Obj.RowCount - 1
-            Grid_Obj.Rows(i).HeaderCell.Value = i
+            Grid_Obj.Rows(i).HeaderCell.Value = CStr(i)
             For j = 0 To Grid_Obj.ColumnCount - 1
                 Cell_Value = Table_Data(i + 1, j + 1)
                 ' A cell starting with either two-character prefix is an item code and is shown by

@@ -18,15 +18,15 @@ Public Class clsFixedAssetsInfo
         ' Two-digit month and day keep the prefix at eight characters for a four-digit year, e.g.
         ' month 3 and day 7 give "03" and "07".
         M = Format(Month(CDate(acquire_date)), "00")
-        D = Format(Day(CDate(acquire_date)), "00")
+        D = Format(DateAndTime.Day(CDate(acquire_date)), "00")
         Temp_NewNo = Y & M & D
         If Category_No * 1 < 10 Then
-            Category_No = "" & Category_No
+            Category_No = "0" & Category_No
         End If
 
         No = Temp_NewNo & Category_No
-        SqlStr = ""
-        SqlStr = SqlStr & "" & No & ""
+        SqlStr = "select count(*) from (select Fixed_Id, Category_Id as Category_No from M_Fixed_Assets) where Fixed_Id like '"
+        SqlStr = SqlStr & "" & No & "%'"
         SqlStr = SqlStr & " and Category_No >=0 "
         Rs = QueryExt(SqlStr)
         ' With no row the sequence starts at 1; otherwise it is the first column plus one.

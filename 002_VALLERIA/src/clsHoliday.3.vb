@@ -17,7 +17,7 @@ Partial Public Class clsHoliday
             strWeekDay = Right(txtDate, 3)
             tTheDate = Get_Date_From_YearMonthWeek(tYear, strMonth, strWeek, strWeekDay)
             TheMon = Month(CDate(tTheDate))
-            TheDay = Day(CDate(tTheDate))
+            TheDay = DateAndTime.Day(CDate(tTheDate))
         Else
             If InStr(txtDate, Chr(20134)) > 0 Then
                 ' With the Chr(20134) marker the month starts at the second character.

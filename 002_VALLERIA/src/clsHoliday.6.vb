@@ -86,7 +86,7 @@ Partial Public Class clsHoliday
 
         ' Rows come sorted by std_holi_date, which fixes the order of items in every list.
         tx = "select * from "
-        tx = tx & ""
+        tx = tx & "(select Holiday_Date_Txt, Holiday_Name, Holiday_Type, Holiday_Category, Start_Year, Holiday_End_Date, Important_Flag, Pesonality_Music_Path, AdvanceDayForHoliday, Holiday_Date_Txt as std_holi_date from M_Sys_Holiday where Enable_Flag = True)"
         tx = tx & " order by std_holi_date "
         mdlPublic.rs = mdlPublic.objDatabase.QueryExt(tx)
 
@@ -289,11 +289,11 @@ Partial Public Class clsHoliday
             strDay = cls_Date.FormatDate(CStr(Tempdate), "")
             H_name = mdlPublic.objSysHoliday.getSysHoliday(strDay)
             If H_name <> "" Then
-                myYear_x = Split(H_name, "")
+                myYear_x = Split(H_name, " ")
 
                 If Not cls_Date.IsEmptyStr(myYear_x(0)) Then
                     ' The key is month, "月", day with no padding, so 8 March gives "3月8".
-                    H_name0 = Month(Tempdate) & "月" & Day(Tempdate)
+                    H_name0 = Month(Tempdate) & "月" & DateAndTime.Day(Tempdate)
                     H_std0 = mdlPublic.objHoliday.Get_Curr_Standard_Holi_Date(H_name0, "", 0)
                     H_date0 = Tempdate
                     H_name0 = mdlPublic.objHoliday.Get_Curr_Holi_Date(H_name0, 0)
@@ -337,7 +337,7 @@ Partial Public Class clsHoliday
                 End If
 
                 If Not cls_Date.IsEmptyStr(myYear_x(2)) Then
-                    H_name2 = Month(Tempdate) & "月" & Day(Tempdate)
+                    H_name2 = Month(Tempdate) & "月" & DateAndTime.Day(Tempdate)
                     H_std2 = mdlPublic.objHoliday.Get_Curr_Standard_Holi_Date(H_name2, "", 0)
                     H_date2 = Tempdate
                     H_name2 = mdlPublic.objHoliday.Get_Curr_Holi_Date(H_name2, 0)
@@ -358,7 +358,7 @@ Partial Public Class clsHoliday
                 End If
 
                 If Not cls_Date.IsEmptyStr(myYear_x(3)) Then
-                    H_name3 = Month(Tempdate) & "月" & Day(Tempdate)
+                    H_name3 = Month(Tempdate) & "月" & DateAndTime.Day(Tempdate)
                     H_std3 = mdlPublic.objHoliday.Get_Curr_Standard_Holi_Date(H_name3, "", 0)
                     H_date3 = Tempdate
                     H_name3 = mdlPublic.objHoliday.Get_Curr_Holi_Date(H_name3, 0)

@@ -13,7 +13,7 @@ Public Class clsHoliday
         sql = "select max(Holiday_Id) "
         sql = sql & "from holiday_m"
         rs_a = QueryExt(sql)
-        No_Data = rs_a.EOF
+        No_Data = rs_a.EOF OrElse IsDBNull(rs_a.Fields(0).Value)
 
         If No_Data = True Then
             tmp_id = 1

@@ -159,21 +159,21 @@ Public Class clsIncomeInfo
         Str_Year_Avg = ""
         Str_Yesterday = ""
         Str_Yesterday_Count = ""
-        Sql_Text = ""
-        SQL = Sub01.Build_Sql(CStr(Sql_Text)) & "" & Sub01.Format_Date(CStr(DateSerial(Year(Today), 1, 1)), "") & ""
+        Sql_Text = "(select Income_Id, Income_Date, Amt, Amount, cast(strftime('%m', Income_Date) as integer) as Income_Month, (cast(strftime('%m', Income_Date) as integer) + 2) / 3 as Income_Quarter, cast(strftime('%Y', Income_Date) as integer) as Income_Year from M_Income)"
+        SQL = Sub01.Build_Sql(CStr(Sql_Text)) & " where Income_Date >= #" & Sub01.Format_Date(CStr(DateSerial(Year(Today), 1, 1)), "") & "#"
         gobjRs = QueryExt(SQL)
         If gobjRs.EOF Then
             Exit Function
         End If
 
-        gobjRs.Filter = "" & Sub01.Format_Date(CStr(Today), "") & ""
+        gobjRs.Filter = "Income_Date = #" & Sub01.Format_Date(CStr(Today), "") & "#"
         If Not gobjRs.EOF Then
             Pay_Total = 0
             gobjRs.MoveFirst()
             Today_Count = gobjRs.RecordCount
             Do While Not gobjRs.EOF
-                Item_Price = gobjRs.Fields("").Value
-                Item_Count = gobjRs.Fields("").Value
+                Item_Price = gobjRs.Fields("Amt").Value
+                Item_Count = gobjRs.Fields("Amount").Value
                 Pay_Total = Pay_Total * 1 + Item_Price * Item_Count
                 gobjRs.MoveNext()
             Loop
@@ -181,14 +181,14 @@ Public Class clsIncomeInfo
             Today_Text = Str_Today & Today_Total & Str_Sep & Str_Today_Count & Today_Count
         End If
 
-        gobjRs.Filter = "" & Sub01.Format_Date(CStr(DateAdd(DateInterval.Day, -1, Today)), "") & ""
+        gobjRs.Filter = "Income_Date = #" & Sub01.Format_Date(CStr(DateAdd(DateInterval.Day, -1, Today)), "") & "#"
         If Not gobjRs.EOF Then
             Pay_Total = 0
             gobjRs.MoveFirst()
             Yesterday_Count = gobjRs.RecordCount
             Do While Not gobjRs.EOF
-                Item_Price = gobjRs.Fields("").Value
-                Item_Count = gobjRs.Fields("").Value
+                Item_Price = gobjRs.Fields("Amt").Value
+                Item_Count = gobjRs.Fields("Amount").Value
                 Pay_Total = Pay_Total * 1 + Item_Price * Item_Count
                 gobjRs.MoveNext()
             Loop
@@ -197,14 +197,14 @@ Public Class clsIncomeInfo
         End If
 
         '月支出分析
-        gobjRs.Filter = "" & Month(Today) & "" & Year(Today)
+        gobjRs.Filter = "Income_Month = " & Month(Today) & " and Income_Year = " & Year(Today)
         If Not gobjRs.EOF Then
             Pay_Total = 0
             gobjRs.MoveFirst()
             Month_Count = gobjRs.RecordCount
             Do While Not gobjRs.EOF
-                Item_Price = gobjRs.Fields("").Value
-                Item_Count = gobjRs.Fields("").Value
+                Item_Price = gobjRs.Fields("Amt").Value
+                Item_Count = gobjRs.Fields("Amount").Value
                 Pay_Total = Pay_Total * 1 + Item_Price * Item_Count
                 gobjRs.MoveNext()
             Loop
@@ -214,14 +214,14 @@ Public Class clsIncomeInfo
         End If
 
         '季度支出分析
-        gobjRs.Filter = "" & DatePart("q", Today) & "" & Year(Today)
+        gobjRs.Filter = "Income_Quarter = " & DatePart("q", Today) & " and Income_Year = " & Year(Today)
         If Not gobjRs.EOF Then
             Pay_Total = 0
             gobjRs.MoveFirst()
             Quarter_Count = gobjRs.RecordCount
             Do While Not gobjRs.EOF
-                Item_Price = gobjRs.Fields("").Value
-                Item_Count = gobjRs.Fields("").Value
+                Item_Price = gobjRs.Fields("Amt").Value
+                Item_Count = gobjRs.Fields("Amount").Value
                 Pay_Total = Pay_Total * 1 + Item_Price * Item_Count
                 gobjRs.MoveNext()
             Loop
@@ -230,7 +230,7 @@ Public Class clsIncomeInfo
         End If
 
         '年度支出分析
-        gobjRs.Filter = "" & Year(Today)
+        gobjRs.Filter = "Income_Year = " & Year(Today)
         If gobjRs.EOF Then
             Exit Function
         End If
@@ -238,8 +238,8 @@ Public Class clsIncomeInfo
         gobjRs.MoveFirst()
         Year_Count = gobjRs.RecordCount
         Do While Not gobjRs.EOF
-            Item_Price = gobjRs.Fields("").Value
-            Item_Count = gobjRs.Fields("").Value
+            Item_Price = gobjRs.Fields("Amt").Value
+            Item_Count = gobjRs.Fields("Amount").Value
             Pay_Total = Pay_Total * 1 + Item_Price * Item_Count
             gobjRs.MoveNext()
         Loop
@@ -323,7 +323,7 @@ Public Class clsIncomeInfo
         Str_Last_Year_Day_Avg = ""
         Str_Tail = ""
         Get_Analysis_On_Status_In_Income_Analysis = ""
-        SQL = "" & Sub01.Format_Date(CStr(DateSerial(Year(Today) - 1, 1, 1)), "") & ""
+        SQL = "select * from M_Income where Income_Date >= #" & Sub01.Format_Date(CStr(DateSerial(Year(Today) - 1, 1, 1)), "") & "#"
         gobjRs = QueryExt(SQL)
         If gobjRs.EOF Then
             Exit Function
@@ -332,13 +332,13 @@ Public Class clsIncomeInfo
         '本月
         Start_Date = DateSerial(Year(Today), Month(Today), 1)
         End_Date = DateAdd(DateInterval.Month, 1, Start_Date)
-        gobjRs.Filter = "" & Sub01.Format_Date(CStr(Start_Date), "") & "" & Sub01.Format_Date(CStr(End_Date), "") & ""
+        gobjRs.Filter = "Income_Date >= #" & Sub01.Format_Date(CStr(Start_Date), "") & "# and Income_Date < #" & Sub01.Format_Date(CStr(End_Date), "") & "#"
         If Not gobjRs.EOF Then
             Pay_Total = 0
             gobjRs.MoveFirst()
             Do While Not gobjRs.EOF
-                Item_Price = gobjRs.Fields("").Value
-                Item_Count = gobjRs.Fields("").Value
+                Item_Price = gobjRs.Fields("Amt").Value
+                Item_Count = gobjRs.Fields("Amount").Value
                 Pay_Total += Item_Price * Item_Count
                 gobjRs.MoveNext()
             Loop
@@ -351,13 +351,13 @@ Public Class clsIncomeInfo
         Start_Date = DateSerial(Year(Today), Month(Today), 1)
         Start_Date = DateAdd(DateInterval.Month, -1, Start_Date)
         End_Date = DateAdd(DateInterval.Month, 1, Start_Date)
-        gobjRs.Filter = "" & Sub01.Format_Date(CStr(Start_Date), "") & "" & Sub01.Format_Date(CStr(End_Date), "") & ""
+        gobjRs.Filter = "Income_Date >= #" & Sub01.Format_Date(CStr(Start_Date), "") & "# and Income_Date < #" & Sub01.Format_Date(CStr(End_Date), "") & "#"
         If Not gobjRs.EOF Then
             Pay_Total = 0
             gobjRs.MoveFirst()
             Do While Not gobjRs.EOF
-                Item_Price = gobjRs.Fields("").Value
-                Item_Count = gobjRs.Fields("").Value
+                Item_Price = gobjRs.Fields("Amt").Value
+                Item_Count = gobjRs.Fields("Amount").Value
                 Pay_Total += Item_Price * Item_Count
                 gobjRs.MoveNext()
             Loop
@@ -374,13 +374,13 @@ Public Class clsIncomeInfo
         End If
         Start_Date = DateAdd(DateInterval.Quarter, Quarter, Start_Date)
         End_Date = DateAdd(DateInterval.Quarter, 1, Start_Date)
-        gobjRs.Filter = "" & Sub01.Format_Date(CStr(Start_Date), "") & "" & Sub01.Format_Date(CStr(End_Date), "") & ""
+        gobjRs.Filter = "Income_Date >= #" & Sub01.Format_Date(CStr(Start_Date), "") & "# and Income_Date < #" & Sub01.Format_Date(CStr(End_Date), "") & "#"
         If Not gobjRs.EOF Then
             Pay_Total = 0
             gobjRs.MoveFirst()
             Do While Not gobjRs.EOF
-                Item_Price = gobjRs.Fields("").Value
-                Item_Count = gobjRs.Fields("").Value
+                Item_Price = gobjRs.Fields("Amt").Value
+                Item_Count = gobjRs.Fields("Amount").Value
                 Pay_Total += Item_Price * Item_Count
                 gobjRs.MoveNext()
             Loop
@@ -397,13 +397,13 @@ Public Class clsIncomeInfo
         Start_Date = DateAdd(DateInterval.Quarter, Quarter, Start_Date)
         Start_Date = DateAdd(DateInterval.Quarter, -1, Start_Date)
         End_Date = DateAdd(DateInterval.Quarter, 1, Start_Date)
-        gobjRs.Filter = "" & Sub01.Format_Date(CStr(Start_Date), "") & "" & Sub01.Format_Date(CStr(End_Date), "") & ""
+        gobjRs.Filter = "Income_Date >= #" & Sub01.Format_Date(CStr(Start_Date), "") & "# and Income_Date < #" & Sub01.Format_Date(CStr(End_Date), "") & "#"
         If Not gobjRs.EOF Then
             Pay_Total = 0
             gobjRs.MoveFirst()
             Do While Not gobjRs.EOF
-                Item_Price = gobjRs.Fields("").Value
-                Item_Count = gobjRs.Fields("").Value
+                Item_Price = gobjRs.Fields("Amt").Value
+                Item_Count = gobjRs.Fields("Amount").Value
                 Pay_Total += Item_Price * Item_Count
                 gobjRs.MoveNext()
             Loop
@@ -414,13 +414,13 @@ Public Class clsIncomeInfo
         '年度收益
         Start_Date = DateSerial(Year(Today), 1, 1)
         End_Date = DateAdd(DateInterval.Year, 1, Start_Date)
-        gobjRs.Filter = "" & Sub01.Format_Date(CStr(Start_Date), "") & "" & Sub01.Format_Date(CStr(End_Date), "") & ""
+        gobjRs.Filter = "Income_Date >= #" & Sub01.Format_Date(CStr(Start_Date), "") & "# and Income_Date < #" & Sub01.Format_Date(CStr(End_Date), "") & "#"
         If Not gobjRs.EOF Then
             Pay_Total = 0
             gobjRs.MoveFirst()
             Do While Not gobjRs.EOF
-                Item_Price = gobjRs.Fields("").Value
-                Item_Count = gobjRs.Fields("").Value
+                Item_Price = gobjRs.Fields("Amt").Value
+                Item_Count = gobjRs.Fields("Amount").Value
                 Pay_Total += Item_Price * Item_Count
                 gobjRs.MoveNext()
             Loop
@@ -433,13 +433,13 @@ Public Class clsIncomeInfo
         '上年度
         Start_Date = DateSerial(Year(Today) - 1, 1, 1)
         End_Date = DateAdd(DateInterval.Year, 1, Start_Date)
-        gobjRs.Filter = "" & Sub01.Format_Date(CStr(Start_Date), "") & "" & Sub01.Format_Date(CStr(End_Date), "") & ""
+        gobjRs.Filter = "Income_Date >= #" & Sub01.Format_Date(CStr(Start_Date), "") & "# and Income_Date < #" & Sub01.Format_Date(CStr(End_Date), "") & "#"
         If Not gobjRs.EOF Then
             Pay_Total = 0
             gobjRs.MoveFirst()
             Do While Not gobjRs.EOF
-                Item_Price = gobjRs.Fields("").Value
-                Item_Count = gobjRs.Fields("").Value
+                Item_Price = gobjRs.Fields("Amt").Value
+                Item_Count = gobjRs.Fields("Amount").Value
                 Pay_Total += Item_Price * Item_Count
                 gobjRs.MoveNext()
             Loop

@@ -131,7 +131,7 @@ Public Class clsNoteAffairInfo
         Dim Tmp_Sql As String
         Dim strSqlArr(6) As String
 
-        strSqlArr(0) = "Select * From  "
+        strSqlArr(0) = "Delete From  "
         strSqlArr(1) = Tmp_Table_Name
         strSqlArr(2) = " where  "
         strSqlArr(3) = Tmp_FieldId_Name
@@ -156,7 +156,7 @@ Public Class clsNoteAffairInfo
         DbLink.DbApiDisconnect()
         strSQL = "select * from ZD_MotherTerm"
         Rs = QueryExt(strSQL)
-        str_Dm = Rs.Fields("").Value
+        str_Dm = Rs.Fields("Dm").Value
         If str_Dm * 1 > 0 Then
             Exit Sub
         End If
@@ -210,18 +210,18 @@ Public Class clsNoteAffairInfo
                 Do While Not Rs.EOF
                     node_key = Rs.Fields("ID").Value
                     node_kd = ""
-                    node_kd = node_kd & Rs.Fields("").Value
+                    node_kd = node_kd & Rs.Fields("ID").Value
                     node_kd = node_kd & ""
                     node_name = Rs.Fields("Title").Value & node_kd
                     .Nodes.Add(node_key, node_name)
                     Rs.MoveNext()
                 Loop
 
-                sqlRp = SqlConvert("") & filterSql
-                sqlRp = sqlRp & SqlConvert("")
+                sqlRp = SqlConvert("select ID,Title,type_id from Notes where type_id<>'00000'") & filterSql
+                sqlRp = sqlRp & SqlConvert(" order by ID")
                 Rs = DbLink.QueryExt(sqlRp)
                 Do While Not Rs.EOF
-                    node_parent = Rs.Fields("").Value
+                    node_parent = Rs.Fields("type_id").Value
                     node_key = Rs.Fields("ID").Value
                     node_name = Rs.Fields("Title").Value
 

@@ -8,7 +8,7 @@ Public Class clsSystemInfo
         If In_Db(Tmp_Table_Name, Tmp_FieldId_Name, Tmp_Tmp_Id) = True Then
             Update(Tmp_Table_Name, Tmp_Field_Name, Tmp_Field_Value, Tmp_FieldId_Name, Tmp_Tmp_Id)
         Else
-            Insert(Tmp_Table_Name, Tmp_Field_Name, Tmp_Field_Value, "")
+            Insert(Tmp_Table_Name, Tmp_Field_Name, Tmp_Field_Value, Tmp_FieldId_Name)
         End If
     End Sub
     '获取设置信息

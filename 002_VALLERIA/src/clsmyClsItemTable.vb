@@ -7,11 +7,11 @@ Public Class clsmyClsItemTable
     ''' log record. Quotes in the id are doubled so it stays one SQL literal.
     ''' </summary>
     Public Sub Delete_Under(ByVal Tmp_Id As String)
-        Dim strSQL As String = DelDictSql & Replace(Trim(Tmp_Id), "'", "''") & "''" '获取Sql语句
+        Dim strSQL As String = DelDictSql & Replace(Trim(Tmp_Id), "'", "''") & "%'" '获取Sql语句
         SqlExt(strSQL)
         strSQL = UpateDictEnableFlagSql & Replace(Trim(Tmp_Id), "'", "''") & "'"
         SqlExt(strSQL)
-        strSQL = DeleteDictPHSLSql & Replace(Trim(Tmp_Id), "'", "''") & "''"
+        strSQL = DeleteDictPHSLSql & Replace(Trim(Tmp_Id), "'", "''") & "%'"
         SqlExt(strSQL)
         SysPrivateLog.Insert(GetSysValue(LogUserKey), DeleteItem)
     End Sub

@@ -14,19 +14,19 @@ Partial Public Class Frm_Payout_Edit
         pay_edit = False
 
         Try
-            Dim dt As Object = txt_date.Value
+            Dim dt As Object = dtpPayoutDate.Value
 
             Dim pay_head_id As Object = Common_Module.Get_Value(pay_head_list)
-            Dim item As Object = item_txt.Text
+            Dim item As Object = TextBox11.Text
             Dim qty As Object = Common_Module.Get_Value(qty_txt)
             Dim rate As Object = Common_Module.Get_Value(rate_txt)
             Dim unit_id As Object = Common_Module.Get_Value(unit_list)
             Dim ac_name As Object = Common_Module.Get_Value(ac_name_list)
             Dim member_name As Object = Common_Module.Get_Value(member_list)
-            Dim remark As Object = Common_Module.Get_Value(remark_txt)
-            Dim file_path As Object = voucher_file_txt.Text
+            Dim remark As Object = Common_Module.Get_Value(TextBox3)
+            Dim file_path As Object = txtFilePath.Text
 
-            main_tab.SelectTab(0)
+            TabMain.SelectTab(0)
 
             If Common_Module.Is_Empty(pay_head_id) Then
                 MsgBox("", MsgBoxStyle.Exclamation, "")
@@ -38,8 +38,8 @@ Partial Public Class Frm_Payout_Edit
 
             If Common_Module.Is_Empty(item) Then
                 MsgBox("", MsgBoxStyle.Exclamation, "")
-                item_txt.Text = ""
-                item_list.Focus()
+                TextBox11.Text = ""
+                TextBox5.Focus()
                 Exit Function
             End If
 
@@ -145,24 +145,24 @@ Partial Public Class Frm_Payout_Edit
 
             Do_Lock()
 
-            sql = new_id & ""
-            sql = sql & Common_Module.Format_Date_Text(CStr(dt), "") & ""
-            sql &= pay_head_id & ""
-            sql &= item & ""
-            sql &= qty & ""
-            sql &= rate & ""
-            sql &= unit_id & ""
-            sql &= ac_name & ""
-            sql &= Main_Module.Member_Info.Get_Member_Id(member_name) & ""
-            sql &= remark & ""
-            sql &= IIf(mustCopy, True, False) & ""
-            sql = sql & Main_Module.User_Name & ""
-            sql = sql & Common_Module.Get_Time_Stamp(Now) & ""
-            sql = sql & Main_Module.User_Name & ""
-            sql = sql & Common_Module.Get_Time_Stamp(Now) & ""
+            sql = new_id & "|"
+            sql = sql & Common_Module.Format_Date_Text(CStr(dt), "yyyy-MM-dd") & "|"
+            sql &= pay_head_id & "|"
+            sql &= item & "|"
+            sql &= qty & "|"
+            sql &= rate & "|"
+            sql &= unit_id & "|"
+            sql &= ac_name & "|"
+            sql &= Main_Module.Member_Info.Get_Member_Id(member_name) & "|"
+            sql &= remark & "|"
+            sql &= IIf(mustCopy, True, False) & "|"
+            sql = sql & Main_Module.User_Name & "|"
+            sql = sql & Common_Module.Get_Time_Stamp(Now) & "|"
+            sql = sql & Main_Module.User_Name & "|"
+            sql = sql & Common_Module.Get_Time_Stamp(Now) & "|"
             sql &= voucherRelativePath
 
-            cls_pay.Save_Data("payment_details", "remark", "pay_head_id", sql, CStr(new_id), "company_id", "", True)
+            cls_pay.Save_Data(TablePayout, KeyPayout, FieldsPayout, sql, CStr(new_id), "", "", True)
 
             cls_pay = Nothing
 
@@ -176,4 +176,55 @@ Partial Public Class Frm_Payout_Edit
 
     End Function
 #End Region
+
+    Private ReadOnly Property pay_head_list() As ComboBox
+        Get
+            Return ComboBox5
+        End Get
+    End Property
+    Private ReadOnly Property qty_txt() As TextBox
+        Get
+            Return txtAmount
+        End Get
+    End Property
+    Private ReadOnly Property rate_txt() As TextBox
+        Get
+            Return TextBox1
+        End Get
+    End Property
+    Private ReadOnly Property unit_list() As ComboBox
+        Get
+            Return txtUnit
+        End Get
+    End Property
+    Private ReadOnly Property ac_name_list() As ComboBox
+        Get
+            Return ComboBox2
+        End Get
+    End Property
+    Private ReadOnly Property member_list() As ComboBox
+        Get
+            Return ComboBox4
+        End Get
+    End Property
+    Private ReadOnly Property pay_from_list() As ComboBox
+        Get
+            Return ComboBox1
+        End Get
+    End Property
+
+    Private Sub Calc_Amount()
+        CalcAmtAppli()
+    End Sub
+
+    Private Function Get_Balance() As Double
+        Return GetBankBalance()
+    End Function
+
+    Private Sub Do_Lock()
+    End Sub
+
+    Private Sub Refresh_List()
+        InitComboBoxes()
+    End Sub
 End Class

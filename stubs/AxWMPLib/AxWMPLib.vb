@@ -31,7 +31,7 @@ Namespace AxWMPLib
             End Get
         End Property
 
-        ''' <summary>The media to play. Setting it starts playing when settings.autoStart is on, as the player does.</summary>
+        ''' <summary>The media to play. Setting it starts playing, as the player does by default (autoStart).</summary>
         Public Property URL As String
             Get
                 Return _url
@@ -41,7 +41,7 @@ Namespace AxWMPLib
                 _url = If(value, "")
                 If _url = "" Then
                     SetState(WMPLib.WMPPlayState.wmppsUndefined)
-                ElseIf settings.autoStart Then
+                Else
                     SetState(WMPLib.WMPPlayState.wmppsTransitioning)
                     Ctlcontrols.play()
                 End If
@@ -146,6 +146,5 @@ Namespace WMPLib
     ''' <summary>The player's settings.</summary>
     Public Class IWMPSettings
         Public Property volume As Integer = 50
-        Public Property autoStart As Boolean = True
     End Class
 End Namespace

@@ -1,14 +1,14 @@
 ' Stand-in for System.Windows.Forms.DataVisualization (the chart control), whose Mono copy throws
 ' NotImplementedException for chart areas, series and points: the Chart control. It draws its titles,
 ' legends and, in each chart area, the series plainly: line kinds as lines, column and bar kinds as
-' columns, pie kinds as a pie. It answers HitTest from what it drew, raises GetToolTipText and the
-' cursor events for the mouse, and saves itself as an image. Only the members VALLERIA's code calls.
+' columns, pie kinds as a pie. It answers HitTest from what it drew, raises GetToolTipText and
+' CursorPositionChanged for the mouse, and saves itself as an image. Only the members VALLERIA's
+' code calls.
 Imports System.Collections.Generic
 Imports System.ComponentModel
 Imports System.Drawing
 Imports System.Drawing.Drawing2D
 Imports System.Drawing.Imaging
-Imports System.IO
 Imports System.Linq
 Imports System.Text.RegularExpressions
 
@@ -48,7 +48,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public Property Palette As ChartColorPalette = ChartColorPalette.BrightPastel
         Public Property BackGradientStyle As GradientStyle = GradientStyle.None
         Public Property BackSecondaryColor As Color = Color.Empty
-        Public Property BackHatchStyle As ChartHatchStyle = ChartHatchStyle.None
         Public Property BackImageTransparentColor As Color = Color.Empty
         Public Property BorderlineColor As Color = Color.White
         Public Property BorderlineDashStyle As ChartDashStyle = ChartDashStyle.NotSet
@@ -57,7 +56,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
         Public Event GetToolTipText As EventHandler(Of ToolTipEventArgs)
         Public Event CursorPositionChanged As EventHandler(Of CursorEventArgs)
-        Public Event SelectionRangeChanged As EventHandler(Of CursorEventArgs)
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
@@ -66,47 +64,21 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             Invalidate()
         End Sub
 
-        '--------------------------------------------------------------------------------------------
-        ' Images
-        '--------------------------------------------------------------------------------------------
-
         Public Sub SaveImage(imageFileName As String, format As ChartImageFormat)
-            SaveImage(imageFileName, ToImageFormat(format))
-        End Sub
-
-        Public Sub SaveImage(imageFileName As String, format As ImageFormat)
-            Using bmp As Bitmap = Snapshot()
-                bmp.Save(imageFileName, format)
-            End Using
-        End Sub
-
-        Public Sub SaveImage(imageStream As Stream, format As ChartImageFormat)
-            SaveImage(imageStream, ToImageFormat(format))
-        End Sub
-
-        Public Sub SaveImage(imageStream As Stream, format As ImageFormat)
-            Using bmp As Bitmap = Snapshot()
-                bmp.Save(imageStream, format)
-            End Using
-        End Sub
-
-        Private Function Snapshot() As Bitmap
-            Dim bmp As New Bitmap(Math.Max(Width, 1), Math.Max(Height, 1))
-            Using g As Graphics = Graphics.FromImage(bmp)
-                Draw(g, New Rectangle(0, 0, bmp.Width, bmp.Height))
-            End Using
-            Return bmp
-        End Function
-
-        Private Shared Function ToImageFormat(format As ChartImageFormat) As ImageFormat
+            Dim imageFormat As ImageFormat = ImageFormat.Png
             Select Case format
-                Case ChartImageFormat.Jpeg : Return ImageFormat.Jpeg
-                Case ChartImageFormat.Bmp : Return ImageFormat.Bmp
-                Case ChartImageFormat.Gif : Return ImageFormat.Gif
-                Case ChartImageFormat.Tiff : Return ImageFormat.Tiff
-                Case Else : Return ImageFormat.Png
+                Case ChartImageFormat.Jpeg : imageFormat = ImageFormat.Jpeg
+                Case ChartImageFormat.Bmp : imageFormat = ImageFormat.Bmp
+                Case ChartImageFormat.Gif : imageFormat = ImageFormat.Gif
+                Case ChartImageFormat.Tiff : imageFormat = ImageFormat.Tiff
             End Select
-        End Function
+            Using bmp As New Bitmap(Math.Max(Width, 1), Math.Max(Height, 1))
+                Using g As Graphics = Graphics.FromImage(bmp)
+                    Draw(g, New Rectangle(0, 0, bmp.Width, bmp.Height))
+                End Using
+                bmp.Save(imageFileName, imageFormat)
+            End Using
+        End Sub
 
         '--------------------------------------------------------------------------------------------
         ' Hit testing and the mouse
@@ -119,17 +91,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             Return New HitTestResult()
         End Function
 
-        Public Function HitTest(x As Integer, y As Integer, ignoreTransparent As Boolean) As HitTestResult
-            Return HitTest(x, y)
-        End Function
-
-        Public Function HitTest(x As Integer, y As Integer, requestedElement As ChartElementType) As HitTestResult
-            For i As Integer = _hits.Count - 1 To 0 Step -1
-                If _hits(i).Value.ChartElementType = requestedElement AndAlso _hits(i).Key.IsVisible(x, y) Then Return _hits(i).Value
-            Next
-            Return New HitTestResult()
-        End Function
-
+        ''' <summary>The tool tip: the point's (or legend item's, or label's) ToolTip text with its keywords filled, as GetToolTipText leaves it.</summary>
         Protected Overrides Sub OnMouseMove(e As MouseEventArgs)
             MyBase.OnMouseMove(e)
             If _selecting IsNot Nothing AndAlso e.Button = MouseButtons.Left Then
@@ -152,55 +114,53 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                 End Select
                 text = Keywords(text, hit.Series, Math.Max(hit.PointIndex, 0))
             End If
-            Dim args As New ToolTipEventArgs(e.X, e.Y, text, hit)
+            Dim args As New ToolTipEventArgs(text, hit)
             RaiseEvent GetToolTipText(Me, args)
             text = If(args.Text, "")
             If text <> _tipText Then
                 _tipText = text
                 _tip.SetToolTip(Me, text)
             End If
+            ' Handlers of the mouse change the points' looks; show them.
             Invalidate()
         End Sub
 
+        ''' <summary>A click in a plot with the user cursor on moves the cursor there (and starts a selection).</summary>
         Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
             MyBase.OnMouseDown(e)
-            If e.Button <> MouseButtons.Left Then Return
-            For Each area As ChartArea In ChartAreas
-                If Not area.PlotRect.Contains(e.X, e.Y) Then Continue For
-                Dim cur As Cursor = area.CursorX
-                If cur.IsUserEnabled OrElse cur.IsUserSelectionEnabled Then
-                    cur.Position = cur.Snap(area.AxisX.PixelPositionToValue(e.X))
-                    RaiseEvent CursorPositionChanged(Me, New CursorEventArgs(area, area.AxisX, cur.Position))
-                End If
-                If cur.IsUserSelectionEnabled Then
-                    cur.SelectionStart = cur.Position
-                    cur.SelectionEnd = cur.Position
-                    _selecting = area
-                End If
-            Next
+            If e.Button = MouseButtons.Left Then
+                For Each area As ChartArea In ChartAreas
+                    If Not area.PlotRect.Contains(e.X, e.Y) Then Continue For
+                    Dim cur As Cursor = area.CursorX
+                    If cur.IsUserEnabled OrElse cur.IsUserSelectionEnabled Then
+                        cur.Position = cur.Snap(area.AxisX.PixelPositionToValue(e.X))
+                        RaiseEvent CursorPositionChanged(Me, New CursorEventArgs())
+                    End If
+                    If cur.IsUserSelectionEnabled Then
+                        cur.SelectionStart = cur.Position
+                        cur.SelectionEnd = cur.Position
+                        _selecting = area
+                    End If
+                Next
+            End If
             Invalidate()
         End Sub
 
         Protected Overrides Sub OnMouseUp(e As MouseEventArgs)
             MyBase.OnMouseUp(e)
-            If _selecting IsNot Nothing Then
-                Dim cur As Cursor = _selecting.CursorX
-                RaiseEvent SelectionRangeChanged(Me, New CursorEventArgs(_selecting, _selecting.AxisX, cur.SelectionStart, cur.SelectionEnd))
-                _selecting = Nothing
-            End If
+            _selecting = Nothing
             Invalidate()
         End Sub
 
-        Private Sub AddHit(path As GraphicsPath, type As ChartElementType, area As ChartArea, series As Series, pointIndex As Integer, obj As Object)
+        Private Sub AddHit(path As GraphicsPath, type As ChartElementType, area As ChartArea, series As Series, pointIndex As Integer, Optional axis As Axis = Nothing)
             _hits.Add(New KeyValuePair(Of GraphicsPath, HitTestResult)(path, New HitTestResult With {
-                .ChartElementType = type, .ChartArea = area, .Series = series, .PointIndex = pointIndex, .Object = obj,
-                .Axis = TryCast(obj, Axis)}))
+                .ChartElementType = type, .ChartArea = area, .Series = series, .PointIndex = pointIndex, .Axis = axis}))
         End Sub
 
-        Private Sub AddHit(rect As RectangleF, type As ChartElementType, area As ChartArea, series As Series, pointIndex As Integer, obj As Object)
+        Private Sub AddHit(rect As RectangleF, type As ChartElementType, area As ChartArea, series As Series, pointIndex As Integer, Optional axis As Axis = Nothing)
             Dim path As New GraphicsPath()
             path.AddRectangle(rect)
-            AddHit(path, type, area, series, pointIndex, obj)
+            AddHit(path, type, area, series, pointIndex, axis)
         End Sub
 
         '--------------------------------------------------------------------------------------------
@@ -208,7 +168,11 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         '--------------------------------------------------------------------------------------------
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
-            Draw(e.Graphics, ClientRectangle)
+            Try
+                Draw(e.Graphics, ClientRectangle)
+            Catch ex As Exception
+                e.Graphics.DrawString(ex.Message, Font, Brushes.Red, 4, 4)
+            End Try
             MyBase.OnPaint(e)
         End Sub
 
@@ -225,14 +189,11 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             End If
             Dim r As New RectangleF(bounds.X + 6, bounds.Y + 6, bounds.Width - 12, bounds.Height - 12)
             If r.Width < 20 OrElse r.Height < 20 Then Return
-            DrawTitles(g, r)
+            DrawTitles(g, bounds, r)
             For Each legend As Legend In Legends
-                If legend.Enabled Then DrawLegend(g, legend, r)
+                DrawLegend(g, legend, r)
             Next
-            Dim areas As New List(Of ChartArea)
-            For Each area As ChartArea In ChartAreas
-                If area.Visible Then areas.Add(area)
-            Next
+            Dim areas As New List(Of ChartArea)(ChartAreas)
             If areas.Count = 0 AndAlso Series.Count > 0 Then areas.Add(New ChartArea())
             For i As Integer = 0 To areas.Count - 1
                 Dim area As ChartArea = areas(i)
@@ -247,13 +208,15 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             Next
         End Sub
 
-        Private Sub DrawTitles(g As Graphics, ByRef r As RectangleF)
+        ''' <summary>Titles at their own position when they have one, else stacked at the top (or bottom).</summary>
+        Private Sub DrawTitles(g As Graphics, bounds As Rectangle, ByRef r As RectangleF)
             For Each t As Title In Titles
-                If Not t.Visible OrElse String.IsNullOrEmpty(t.Text) Then Continue For
-                Dim size As SizeF = g.MeasureString(t.Text, t.Font, CInt(r.Width))
+                If String.IsNullOrEmpty(t.Text) Then Continue For
+                Dim font As Font = If(t.Font, Me.Font)
+                Dim size As SizeF = g.MeasureString(t.Text, font, CInt(r.Width))
                 Dim tr As RectangleF
                 If Not t.Position.Auto Then
-                    tr = New RectangleF(Width * t.Position.X / 100, Height * t.Position.Y / 100, Width * t.Position.Width / 100, Math.Max(Height * t.Position.Height / 100, size.Height))
+                    tr = New RectangleF(bounds.Width * t.Position.X / 100, bounds.Height * t.Position.Y / 100, bounds.Width * t.Position.Width / 100, Math.Max(bounds.Height * t.Position.Height / 100, size.Height))
                 ElseIf t.Docking = Docking.Bottom Then
                     tr = New RectangleF(r.X, r.Bottom - size.Height, r.Width, size.Height)
                     r.Height -= size.Height + 4
@@ -262,18 +225,10 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                     r.Y += size.Height + 4
                     r.Height -= size.Height + 4
                 End If
-                Using b As New SolidBrush(t.ForeColor), sf As New StringFormat()
-                    Select Case t.Alignment
-                        Case ContentAlignment.TopLeft, ContentAlignment.MiddleLeft, ContentAlignment.BottomLeft
-                            sf.Alignment = StringAlignment.Near
-                        Case ContentAlignment.TopRight, ContentAlignment.MiddleRight, ContentAlignment.BottomRight
-                            sf.Alignment = StringAlignment.Far
-                        Case Else
-                            sf.Alignment = StringAlignment.Center
-                    End Select
-                    g.DrawString(t.Text, t.Font, b, tr, sf)
+                Using b As New SolidBrush(t.ForeColor), sf As New StringFormat With {.Alignment = StringAlignment.Center}
+                    g.DrawString(t.Text, font, b, tr, sf)
                 End Using
-                AddHit(tr, ChartElementType.Title, Nothing, Nothing, -1, t)
+                AddHit(tr, ChartElementType.Title, Nothing, Nothing, -1)
             Next
         End Sub
 
@@ -284,17 +239,18 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             Public PointIndex As Integer
         End Structure
 
+        ''' <summary>A pie lists its points; other kinds list the series.</summary>
         Private Function LegendEntries(legend As Legend) As List(Of LegendEntry)
             Dim list As New List(Of LegendEntry)
             For Each s As Series In Series
-                If Not s.Enabled OrElse Not s.IsVisibleInLegend Then Continue For
+                If Not s.IsVisibleInLegend Then Continue For
                 Dim l As Legend = Legends.FindByName(s.Legend)
                 If l Is Nothing AndAlso Legends.Count > 0 Then l = Legends(0)
                 If l IsNot legend Then Continue For
                 If IsPie(s.ChartType) Then
                     For i As Integer = 0 To s.Points.Count - 1
                         Dim p As DataPoint = s.Points(i)
-                        If p.IsEmpty OrElse Not p.IsVisibleInLegend Then Continue For
+                        If Skip(p) OrElse Not p.IsVisibleInLegend Then Continue For
                         Dim text As String = If(p.LegendText <> "", p.LegendText, If(s.LegendText <> "", s.LegendText, "#VALX"))
                         list.Add(New LegendEntry With {.Text = Keywords(text, s, i), .Color = PointColor(s, i, True), .Series = s, .PointIndex = i})
                     Next
@@ -348,29 +304,31 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                     g.FillRectangle(b, box)
                 End Using
             End If
-            AddHit(box, ChartElementType.LegendArea, Nothing, Nothing, -1, legend)
-            Using fore As New SolidBrush(legend.ForeColor)
-                For i As Integer = 0 To entries.Count - 1
-                    Dim p As New PointF(box.X + positions(i).X + 2, box.Y + positions(i).Y + 2)
-                    If p.Y + rowH > box.Bottom + 1 Then Exit For
-                    Using b As New SolidBrush(entries(i).Color)
-                        g.FillRectangle(b, p.X, p.Y + 2, 14, rowH - 8)
-                    End Using
-                    g.DrawString(entries(i).Text, legend.Font, fore, p.X + 18, p.Y)
-                    AddHit(New RectangleF(p.X, p.Y, widths(i), rowH), ChartElementType.LegendItem, Nothing, entries(i).Series, entries(i).PointIndex, legend)
-                Next
-            End Using
+            AddHit(box, ChartElementType.LegendArea, Nothing, Nothing, -1)
+            For i As Integer = 0 To entries.Count - 1
+                Dim p As New PointF(box.X + positions(i).X + 2, box.Y + positions(i).Y + 2)
+                If p.Y + rowH > box.Bottom + 1 Then Exit For
+                Using b As New SolidBrush(entries(i).Color)
+                    g.FillRectangle(b, p.X, p.Y + 2, 14, rowH - 8)
+                End Using
+                g.DrawString(entries(i).Text, legend.Font, Brushes.Black, p.X + 18, p.Y)
+                AddHit(New RectangleF(p.X, p.Y, widths(i), rowH), ChartElementType.LegendItem, Nothing, entries(i).Series, entries(i).PointIndex)
+            Next
         End Sub
 
-        ''' <summary>The series drawn in an area: those that name it, and those whose area does not exist in the first.</summary>
+        ''' <summary>The series drawn in an area: those that name it, and in the first area those whose area does not exist.</summary>
         Private Function SeriesOf(area As ChartArea, areas As List(Of ChartArea)) As List(Of Series)
             Dim list As New List(Of Series)
             For Each s As Series In Series
-                If Not s.Enabled Then Continue For
                 Dim own As ChartArea = areas.Find(Function(a) a.Name = s.ChartArea)
                 If own Is area OrElse (own Is Nothing AndAlso area Is areas(0)) Then list.Add(s)
             Next
             Return list
+        End Function
+
+        ''' <summary>Empty points (a Y that was no number) and NaN values are not drawn.</summary>
+        Private Shared Function Skip(p As DataPoint) As Boolean
+            Return p.IsEmpty OrElse Double.IsNaN(p.YValues(0)) OrElse Double.IsInfinity(p.YValues(0))
         End Function
 
         Private Shared Function IsPie(t As SeriesChartType) As Boolean
@@ -417,7 +375,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             Dim p As DataPoint = s.Points(pointIndex)
             Dim total As Double = 0
             For Each q As DataPoint In s.Points
-                If Not q.IsEmpty Then total += Math.Abs(q.YValues(0))
+                If Not Skip(q) Then total += Math.Abs(q.YValues(0))
             Next
             Return Regex.Replace(text, "#(VALX|VALY\d?|VAL|PERCENT|TOTAL|LEGENDTEXT|AXISLABEL|SERIESNAME|SER|INDEX|LABEL)(\{([^}]*)\})?",
                 Function(m As Match) As String
@@ -442,7 +400,8 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Private Shared Function XText(s As Series, p As DataPoint, fmt As String) As String
             If p.AxisLabel <> "" Then Return p.AxisLabel
             If s.XValueType = ChartValueType.Date OrElse s.XValueType = ChartValueType.DateTime OrElse s.XValueType = ChartValueType.Time Then
-                Return Date.FromOADate(p.XValue).ToString(If(fmt <> "", fmt, If(s.XValueType = ChartValueType.Date, "d", "g")))
+                Dim d As Date = Date.FromOADate(p.XValue)
+                Return d.ToString(If(fmt <> "", fmt, If(s.XValueType = ChartValueType.Date OrElse d.TimeOfDay = TimeSpan.Zero, "d", "g")))
             End If
             Return p.XValue.ToString(fmt)
         End Function
@@ -459,7 +418,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             area.PlotRect = r
             Dim pie As Series = list.Find(Function(s) IsPie(s.ChartType))
             If pie IsNot Nothing Then
-                AddHit(r, ChartElementType.PlottingArea, area, Nothing, -1, area)
+                AddHit(r, ChartElementType.PlottingArea, area, Nothing, -1)
                 DrawPie(g, area, r, pie)
                 Return
             End If
@@ -474,14 +433,13 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                 If IsColumn(s.ChartType) Then columns += 1
                 count = Math.Max(count, s.Points.Count)
                 For Each p As DataPoint In s.Points
-                    If p.XValue <> 0 AndAlso Not s.IsXValueIndexed AndAlso p.AxisLabel = "" Then indexed = False
-                    If p.IsEmpty Then Continue For
+                    If p.XValue <> 0 AndAlso p.AxisLabel = "" Then indexed = False
+                    If Skip(p) Then Continue For
                     xMin = Math.Min(xMin, p.XValue) : xMax = Math.Max(xMax, p.XValue)
                     yMin = Math.Min(yMin, p.YValues(0)) : yMax = Math.Max(yMax, p.YValues(0))
                 Next
             Next
             For Each s As Series In list
-                If s.IsXValueIndexed OrElse s.XValueType = ChartValueType.String Then indexed = True
                 For Each p As DataPoint In s.Points
                     If p.AxisLabel <> "" Then indexed = True
                 Next
@@ -495,40 +453,33 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                 Dim pad As Double = If(xMax > xMin, (xMax - xMin) / Math.Max(2 * count, 2), 1)
                 If area.AxisX.IsMarginVisible OrElse columns > 0 Then xMin -= pad : xMax += pad
             End If
-            If Not Double.IsNaN(area.AxisX.Minimum) Then xMin = area.AxisX.Minimum
-            If Not Double.IsNaN(area.AxisX.Maximum) Then xMax = area.AxisX.Maximum
             area.AxisX.DrawnMin = xMin : area.AxisX.DrawnMax = xMax
             If area.AxisX.ScaleView.IsZoomed AndAlso area.AxisX.ScaleView.Size > 0 Then
                 xMin = area.AxisX.ScaleView.Position : xMax = xMin + area.AxisX.ScaleView.Size
             End If
             If xMax <= xMin Then xMax = xMin + 1
 
-            ' The Y range, rounded out to a plain interval.
-            If columns > 0 OrElse area.AxisY.IsStartedFromZero Then
-                yMin = Math.Min(yMin, 0) : yMax = Math.Max(yMax, 0)
-            End If
-            If Not Double.IsNaN(area.AxisY.Minimum) Then yMin = area.AxisY.Minimum
-            If Not Double.IsNaN(area.AxisY.Maximum) Then yMax = area.AxisY.Maximum
+            ' The Y range from zero, rounded out to a plain interval.
+            yMin = Math.Min(yMin, 0) : yMax = Math.Max(yMax, 0)
             If yMax <= yMin Then yMax = yMin + 1
-            Dim yStep As Double = If(area.AxisY.Interval > 0, area.AxisY.Interval, NiceStep((yMax - yMin) / 5))
-            If Double.IsNaN(area.AxisY.Minimum) Then yMin = Math.Floor(yMin / yStep) * yStep
-            If Double.IsNaN(area.AxisY.Maximum) Then yMax = Math.Ceiling(yMax / yStep) * yStep
+            Dim yStep As Double = NiceStep((yMax - yMin) / 5)
+            yMin = Math.Floor(yMin / yStep) * yStep
+            yMax = Math.Ceiling(yMax / yStep) * yStep
             If yMax <= yMin Then yMax = yMin + yStep
             area.AxisY.DrawnMin = yMin : area.AxisY.DrawnMax = yMax
 
-            ' The plot inside the axis labels and titles.
-            Dim yFont As Font = area.AxisY.LabelStyle.Font, xFont As Font = area.AxisX.LabelStyle.Font
+            ' The plot inside the axis labels.
             Dim labelW As Single = 0
             Dim v As Double = yMin
             While v <= yMax + yStep / 2
-                labelW = Math.Max(labelW, g.MeasureString(v.ToString(area.AxisY.LabelStyle.Format), yFont).Width)
+                labelW = Math.Max(labelW, g.MeasureString(v.ToString(), Font).Width)
                 v += yStep
             End While
-            Dim left As Single = labelW + 6 + If(area.AxisY.Title <> "", area.AxisY.TitleFont.GetHeight(g) + 4, 0)
-            Dim bottom As Single = xFont.GetHeight(g) + 8 + If(area.AxisX.Title <> "", area.AxisX.TitleFont.GetHeight(g) + 4, 0)
+            Dim left As Single = labelW + 6
+            Dim bottom As Single = Font.GetHeight(g) + 8
             Dim plot As New RectangleF(r.X + left, r.Y + 6, Math.Max(r.Width - left - 10, 10), Math.Max(r.Height - bottom - 6, 10))
             area.PlotRect = plot
-            AddHit(plot, ChartElementType.PlottingArea, area, Nothing, -1, area)
+            AddHit(plot, ChartElementType.PlottingArea, area, Nothing, -1)
             If Not area.BackColor.IsEmpty AndAlso area.BackColor.A > 0 Then
                 Using b As New SolidBrush(area.BackColor)
                     g.FillRectangle(b, plot)
@@ -538,56 +489,43 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             Dim py As Func(Of Double, Single) = Function(y) CSng(plot.Bottom - (y - yMin) / (yMax - yMin) * plot.Height)
 
             ' Grid, axes and their labels.
-            Using grid As New Pen(area.AxisY.MajorGrid.LineColor), axisPen As New Pen(area.AxisX.LineColor),
-                  yBrush As New SolidBrush(area.AxisY.LabelStyle.ForeColor), xBrush As New SolidBrush(area.AxisX.LabelStyle.ForeColor)
-                v = yMin
-                While v <= yMax + yStep / 2
-                    Dim y As Single = py(v)
-                    If area.AxisY.MajorGrid.Enabled Then g.DrawLine(grid, plot.Left, y, plot.Right, y)
-                    Dim t As String = v.ToString(area.AxisY.LabelStyle.Format)
-                    Dim sz As SizeF = g.MeasureString(t, yFont)
-                    If area.AxisY.LabelStyle.Enabled Then g.DrawString(t, yFont, yBrush, plot.Left - sz.Width - 3, y - sz.Height / 2)
-                    v += yStep
-                End While
-                g.DrawLine(axisPen, plot.Left, plot.Top, plot.Left, plot.Bottom)
-                g.DrawLine(axisPen, plot.Left, plot.Bottom, plot.Right, plot.Bottom)
-                AddHit(New RectangleF(r.X, plot.Top, left, plot.Height), ChartElementType.Axis, area, Nothing, -1, area.AxisY)
-                AddHit(New RectangleF(plot.Left, plot.Bottom, plot.Width, bottom), ChartElementType.Axis, area, Nothing, -1, area.AxisX)
-                Dim first As Series = list.Find(Function(s) s.Points.Count > 0)
-                If area.AxisX.LabelStyle.Enabled AndAlso first IsNot Nothing Then
-                    If indexed Then
-                        Dim lastRight As Single = Single.MinValue
-                        For i As Integer = 0 To first.Points.Count - 1
-                            If i + 1 < xMin OrElse i + 1 > xMax Then Continue For
-                            Dim t As String = XText(first, first.Points(i), area.AxisX.LabelStyle.Format)
-                            Dim sz As SizeF = g.MeasureString(t, xFont)
-                            Dim x As Single = px(i + 1) - sz.Width / 2
-                            If x < lastRight + 4 Then Continue For
-                            g.DrawString(t, xFont, xBrush, x, plot.Bottom + 3)
-                            lastRight = x + sz.Width
-                        Next
-                    Else
-                        Dim xStep As Double = If(area.AxisX.Interval > 0, area.AxisX.Interval, NiceStep((xMax - xMin) / 6))
-                        Dim x As Double = Math.Ceiling(xMin / xStep) * xStep
-                        While x <= xMax
-                            Dim t As String = XText(first, New DataPoint(x, 0), area.AxisX.LabelStyle.Format)
-                            Dim sz As SizeF = g.MeasureString(t, xFont)
-                            g.DrawString(t, xFont, xBrush, px(x) - sz.Width / 2, plot.Bottom + 3)
-                            x += xStep
-                        End While
-                    End If
+            v = yMin
+            While v <= yMax + yStep / 2
+                Dim y As Single = py(v)
+                g.DrawLine(Pens.LightGray, plot.Left, y, plot.Right, y)
+                Dim t As String = v.ToString()
+                Dim sz As SizeF = g.MeasureString(t, Font)
+                g.DrawString(t, Font, Brushes.Black, plot.Left - sz.Width - 3, y - sz.Height / 2)
+                v += yStep
+            End While
+            g.DrawLine(Pens.Black, plot.Left, plot.Top, plot.Left, plot.Bottom)
+            g.DrawLine(Pens.Black, plot.Left, plot.Bottom, plot.Right, plot.Bottom)
+            AddHit(New RectangleF(r.X, plot.Top, left, plot.Height), ChartElementType.Axis, area, Nothing, -1, area.AxisY)
+            AddHit(New RectangleF(plot.Left, plot.Bottom, plot.Width, bottom), ChartElementType.Axis, area, Nothing, -1, area.AxisX)
+            Dim first As Series = list.Find(Function(s) s.Points.Count > 0)
+            If first IsNot Nothing Then
+                If indexed Then
+                    Dim lastRight As Single = Single.MinValue
+                    For i As Integer = 0 To first.Points.Count - 1
+                        If i + 1 < xMin OrElse i + 1 > xMax Then Continue For
+                        Dim t As String = XText(first, first.Points(i), "")
+                        Dim sz As SizeF = g.MeasureString(t, Font)
+                        Dim x As Single = px(i + 1) - sz.Width / 2
+                        If x < lastRight + 4 Then Continue For
+                        g.DrawString(t, Font, Brushes.Black, x, plot.Bottom + 3)
+                        lastRight = x + sz.Width
+                    Next
+                Else
+                    Dim xStep As Double = NiceStep((xMax - xMin) / 6)
+                    Dim x As Double = Math.Ceiling(xMin / xStep) * xStep
+                    While x <= xMax
+                        Dim t As String = XText(first, New DataPoint(x, 0), "")
+                        Dim sz As SizeF = g.MeasureString(t, Font)
+                        g.DrawString(t, Font, Brushes.Black, px(x) - sz.Width / 2, plot.Bottom + 3)
+                        x += xStep
+                    End While
                 End If
-                If area.AxisX.Title <> "" Then
-                    Using b As New SolidBrush(area.AxisX.TitleForeColor), sf As New StringFormat With {.Alignment = StringAlignment.Center}
-                        g.DrawString(area.AxisX.Title, area.AxisX.TitleFont, b, New RectangleF(plot.Left, r.Bottom - area.AxisX.TitleFont.GetHeight(g) - 2, plot.Width, area.AxisX.TitleFont.GetHeight(g) + 2), sf)
-                    End Using
-                End If
-                If area.AxisY.Title <> "" Then
-                    Using b As New SolidBrush(area.AxisY.TitleForeColor), sf As New StringFormat With {.Alignment = StringAlignment.Center, .FormatFlags = StringFormatFlags.DirectionVertical}
-                        g.DrawString(area.AxisY.Title, area.AxisY.TitleFont, b, New RectangleF(r.X, plot.Top, area.AxisY.TitleFont.GetHeight(g) + 2, plot.Height), sf)
-                    End Using
-                End If
-            End Using
+            End If
 
             ' The series.
             Dim state As GraphicsState = g.Save()
@@ -599,14 +537,14 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                     Dim w As Double = slot * 0.8 / columns
                     For i As Integer = 0 To s.Points.Count - 1
                         Dim p As DataPoint = s.Points(i)
-                        If p.IsEmpty Then Continue For
+                        If Skip(p) Then Continue For
                         Dim x As Double = If(indexed, i + 1, p.XValue) - slot * 0.4 + w * columnIndex
                         Dim y0 As Single = py(Math.Max(yMin, Math.Min(0, yMax))), y1 As Single = py(p.YValues(0))
                         Dim rc As New RectangleF(px(x), Math.Min(y0, y1), Math.Max(px(x + w) - px(x), 1), Math.Abs(y1 - y0))
                         Using b As Brush = PointBrush(s, i, False)
                             g.FillRectangle(b, rc)
                         End Using
-                        AddHit(rc, ChartElementType.DataPoint, area, s, i, p)
+                        AddHit(rc, ChartElementType.DataPoint, area, s, i)
                         DrawPointLabel(g, area, s, i, New PointF(rc.X + rc.Width / 2, rc.Y))
                     Next
                     columnIndex += 1
@@ -614,7 +552,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                     Dim pts As New List(Of PointF)
                     For i As Integer = 0 To s.Points.Count - 1
                         Dim p As DataPoint = s.Points(i)
-                        If p.IsEmpty Then Continue For
+                        If Skip(p) Then Continue For
                         pts.Add(New PointF(px(If(indexed, i + 1, p.XValue)), py(p.YValues(0))))
                     Next
                     Dim color As Color = PointColor(s, -1, False)
@@ -638,16 +576,16 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                     End If
                     Dim k As Integer = 0
                     For i As Integer = 0 To s.Points.Count - 1
-                        If s.Points(i).IsEmpty Then Continue For
+                        If Skip(s.Points(i)) Then Continue For
                         Dim pt As PointF = pts(k)
                         k += 1
                         Dim marker As New RectangleF(pt.X - 4, pt.Y - 4, 8, 8)
                         If pointsOnly OrElse s.MarkerStyle <> MarkerStyle.None OrElse s.Points(i).MarkerStyle <> MarkerStyle.None Then
-                            Using b As New SolidBrush(If(s.MarkerColor.IsEmpty, PointColor(s, i, False), s.MarkerColor))
+                            Using b As New SolidBrush(PointColor(s, i, False))
                                 g.FillEllipse(b, marker)
                             End Using
                         End If
-                        AddHit(marker, ChartElementType.DataPoint, area, s, i, s.Points(i))
+                        AddHit(marker, ChartElementType.DataPoint, area, s, i)
                         DrawPointLabel(g, area, s, i, pt)
                     Next
                 End If
@@ -657,15 +595,11 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             Dim cur As Cursor = area.CursorX
             If Not Double.IsNaN(cur.SelectionStart) AndAlso Not Double.IsNaN(cur.SelectionEnd) AndAlso cur.SelectionStart <> cur.SelectionEnd Then
                 Dim a As Single = px(Math.Min(cur.SelectionStart, cur.SelectionEnd)), b2 As Single = px(Math.Max(cur.SelectionStart, cur.SelectionEnd))
-                Using b As New SolidBrush(Color.FromArgb(100, cur.SelectionColor))
+                Using b As New SolidBrush(Color.FromArgb(100, Color.LightGray))
                     g.FillRectangle(b, a, plot.Top, b2 - a, plot.Height)
                 End Using
             End If
-            If Not Double.IsNaN(cur.Position) Then
-                Using pen As New Pen(cur.LineColor, cur.LineWidth)
-                    g.DrawLine(pen, px(cur.Position), plot.Top, px(cur.Position), plot.Bottom)
-                End Using
-            End If
+            If Not Double.IsNaN(cur.Position) Then g.DrawLine(Pens.Red, px(cur.Position), plot.Top, px(cur.Position), plot.Bottom)
             g.Restore(state)
         End Sub
 
@@ -678,38 +612,36 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             Using b As New SolidBrush(s.LabelForeColor)
                 g.DrawString(t, font, b, rc.Location)
             End Using
-            AddHit(rc, ChartElementType.DataPointLabel, area, s, i, s.Points(i))
+            AddHit(rc, ChartElementType.DataPointLabel, area, s, i)
         End Sub
 
         Private Sub DrawPie(g As Graphics, area As ChartArea, r As RectangleF, s As Series)
             Dim total As Double = 0
             For Each p As DataPoint In s.Points
-                If Not p.IsEmpty Then total += Math.Abs(p.YValues(0))
+                If Not Skip(p) Then total += Math.Abs(p.YValues(0))
             Next
             Dim d As Single = Math.Max(Math.Min(r.Width, r.Height) - 40, 10)
             Dim pieRect As New RectangleF(r.X + (r.Width - d) / 2, r.Y + (r.Height - d) / 2, d, d)
             If total = 0 Then
-                Using pen As New Pen(Color.LightGray)
-                    g.DrawEllipse(pen, pieRect)
-                End Using
+                g.DrawEllipse(Pens.LightGray, pieRect)
                 Return
             End If
             Dim angle As Single = -90
             Dim labels As New List(Of Tuple(Of Integer, PointF))
             For i As Integer = 0 To s.Points.Count - 1
                 Dim p As DataPoint = s.Points(i)
-                If p.IsEmpty OrElse p.YValues(0) = 0 Then Continue For
+                If Skip(p) OrElse p.YValues(0) = 0 Then Continue For
                 Dim sweep As Single = CSng(Math.Abs(p.YValues(0)) / total * 360)
                 Dim mid As Double = (angle + sweep / 2) * Math.PI / 180
                 Dim slice As RectangleF = pieRect
                 If String.Equals(p("Exploded"), "True", StringComparison.OrdinalIgnoreCase) Then slice.Offset(CSng(Math.Cos(mid) * 12), CSng(Math.Sin(mid) * 12))
-                Using b As Brush = PointBrush(s, i, True), pen As New Pen(Color.White)
+                Using b As Brush = PointBrush(s, i, True)
                     g.FillPie(b, slice.X, slice.Y, slice.Width, slice.Height, angle, sweep)
-                    g.DrawPie(pen, slice.X, slice.Y, slice.Width, slice.Height, angle, sweep)
+                    g.DrawPie(Pens.White, slice.X, slice.Y, slice.Width, slice.Height, angle, sweep)
                 End Using
                 Dim path As New GraphicsPath()
                 path.AddPie(slice.X, slice.Y, slice.Width, slice.Height, angle, Math.Max(sweep, 0.01F))
-                AddHit(path, ChartElementType.DataPoint, area, s, i, p)
+                AddHit(path, ChartElementType.DataPoint, area, s, i)
                 labels.Add(Tuple.Create(i, New PointF(CSng(slice.X + d / 2 + Math.Cos(mid) * d * 0.33), CSng(slice.Y + d / 2 + Math.Sin(mid) * d * 0.33 + 8))))
                 angle += sweep
             Next

@@ -9,7 +9,6 @@ Imports System.Drawing
 Namespace System.Windows.Forms.DataVisualization.Charting
 
     Public MustInherit Class ChartElement
-        Public Property Tag As Object
     End Class
 
     Public MustInherit Class ChartNamedElement
@@ -17,7 +16,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
         Private _name As String = ""
 
-        Public Overridable Property Name As String
+        Public Property Name As String
             Get
                 Return _name
             End Get
@@ -25,10 +24,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                 _name = If(value, "")
             End Set
         End Property
-
-        Public Overrides Function ToString() As String
-            Return Name
-        End Function
     End Class
 
     ''' <summary>A collection that repaints its chart when it changes.</summary>
@@ -79,17 +74,12 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             MyBase.New(owner)
         End Sub
 
-        Default Public Overloads Property Item(name As String) As T
+        Default Public Overloads ReadOnly Property Item(name As String) As T
             Get
                 Dim i As Integer = IndexOf(name)
                 If i < 0 Then Throw New ArgumentException("A chart element with the name '" & name & "' could not be found in the '" & GetType(T).Name & "Collection'.")
                 Return Me(i)
             End Get
-            Set(value As T)
-                Dim i As Integer = IndexOf(name)
-                If i < 0 Then Throw New ArgumentException("A chart element with the name '" & name & "' could not be found in the '" & GetType(T).Name & "Collection'.")
-                Me(i) = value
-            End Set
         End Property
 
         Public Overloads Function IndexOf(name As String) As Integer
@@ -99,7 +89,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             Return -1
         End Function
 
-        Public Function FindByName(name As String) As T
+        Friend Function FindByName(name As String) As T
             Dim i As Integer = IndexOf(name)
             If i < 0 Then Return Nothing
             Return Me(i)
@@ -113,12 +103,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             MyBase.New(owner)
         End Sub
 
-        Public Overloads Function Add(name As String) As ChartArea
-            Dim area As New ChartArea(name)
-            Add(area)
-            Return area
-        End Function
-
         Protected Overrides Sub Adopt(item As ChartArea)
             item.Chart = Owner
         End Sub
@@ -131,12 +115,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             MyBase.New(owner)
         End Sub
 
-        Public Overloads Function Add(name As String) As Series
-            Dim s As New Series(name)
-            Add(s)
-            Return s
-        End Function
-
         Protected Overrides Sub Adopt(item As Series)
             item.Chart = Owner
         End Sub
@@ -148,12 +126,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Friend Sub New(owner As Chart)
             MyBase.New(owner)
         End Sub
-
-        Public Overloads Function Add(name As String) As Legend
-            Dim l As New Legend(name)
-            Add(l)
-            Return l
-        End Function
     End Class
 
     Public Class TitleCollection
@@ -162,12 +134,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Friend Sub New(owner As Chart)
             MyBase.New(owner)
         End Sub
-
-        Public Overloads Function Add(text As String) As Title
-            Dim t As New Title(text)
-            Add(t)
-            Return t
-        End Function
     End Class
 
     ''' <summary>What series and points share: colours, labels, tool tips, legend text, custom properties.</summary>
@@ -179,8 +145,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public Property Color As Color = Color.Empty
         Public Property BorderColor As Color = Color.Empty
         Public Property BorderWidth As Integer = 1
-        Public Property BorderDashStyle As ChartDashStyle = ChartDashStyle.Solid
-        Public Property BackGradientStyle As GradientStyle = GradientStyle.None
         Public Property BackSecondaryColor As Color = Color.Empty
         Public Property BackHatchStyle As ChartHatchStyle = ChartHatchStyle.None
         Public Property Font As Font
@@ -191,14 +155,13 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public Property LegendText As String = ""
         Public Property LegendToolTip As String = ""
         Public Property ToolTip As String = ""
-        Public Property AxisLabel As String = ""
         Public Property IsValueShownAsLabel As Boolean
         Public Property IsVisibleInLegend As Boolean = True
         Public Property MarkerStyle As MarkerStyle = MarkerStyle.None
-        Public Property MarkerSize As Integer = 5
-        Public Property MarkerColor As Color = Color.Empty
+        ''' <summary>The text shown under the point on the X axis (X given as text).</summary>
+        Friend AxisLabel As String = ""
 
-        ''' <summary>A custom property by name ("PieLabelStyle", "DrawingStyle"…).</summary>
+        ''' <summary>A custom property by name ("PieLabelStyle", "Exploded"…).</summary>
         Default Public Property Item(name As String) As String
             Get
                 Dim v As String = Nothing
@@ -233,7 +196,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Inherits DataPointCustomProperties
 
         Private _chartType As SeriesChartType = SeriesChartType.Column
-        Private _enabled As Boolean = True
         Friend Chart As Chart
 
         Public Sub New()
@@ -245,18 +207,11 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             Me.Name = name
         End Sub
 
-        Public Sub New(name As String, yValues As Integer)
-            Me.New(name)
-            YValuesPerPoint = yValues
-        End Sub
-
         Public ReadOnly Property Points As DataPointCollection
         Public Property ChartArea As String = ""
         Public Property Legend As String = ""
         Public Property XValueType As ChartValueType = ChartValueType.Auto
         Public Property YValueType As ChartValueType = ChartValueType.Auto
-        Public Property IsXValueIndexed As Boolean
-        Public Property YValuesPerPoint As Integer = 1
 
         Public Property ChartType As SeriesChartType
             Get
@@ -264,16 +219,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             End Get
             Set(value As SeriesChartType)
                 _chartType = value
-                Changed()
-            End Set
-        End Property
-
-        Public Property Enabled As Boolean
-            Get
-                Return _enabled
-            End Get
-            Set(value As Boolean)
-                _enabled = value
                 Changed()
             End Set
         End Property
@@ -287,9 +232,11 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Inherits DataPointCustomProperties
 
         Friend Series As Series
+        Private _yValues As Double() = {0.0}
+        ''' <summary>True when a Y value was not a number (a DBNull from the database): the point is not drawn.</summary>
+        Friend IsEmpty As Boolean
 
         Public Sub New()
-            YValues = New Double() {0.0}
         End Sub
 
         Public Sub New(xValue As Double, yValue As Double)
@@ -297,28 +244,27 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             YValues = New Double() {yValue}
         End Sub
 
-        Public Sub New(xValue As Double, yValues As Double())
-            Me.XValue = xValue
-            Me.YValues = yValues
-        End Sub
-
         Public Property XValue As Double
-        Public Property YValues As Double()
-        Public Property IsEmpty As Boolean
 
-        Public Sub SetValueXY(xValue As Object, ParamArray yValue As Object())
+        Public Property YValues As Double()
+            Get
+                Return _yValues
+            End Get
+            Set(value As Double())
+                _yValues = If(value Is Nothing OrElse value.Length = 0, New Double() {0.0}, value)
+            End Set
+        End Property
+
+        ''' <summary>Text for X becomes the point's axis label (the series is then drawn by index); numbers and dates are the X value.</summary>
+        Friend Sub SetValueXY(xValue As Object, yValue As Object())
             Dim x As Double
-            If ToNumber(xValue, x) Then
+            If Not TypeOf xValue Is String AndAlso ToNumber(xValue, x) Then
                 Me.XValue = x
+                If TypeOf xValue Is Date AndAlso Series IsNot Nothing AndAlso Series.XValueType = ChartValueType.Auto Then Series.XValueType = ChartValueType.DateTime
             Else
                 Me.XValue = 0
                 AxisLabel = Convert.ToString(xValue)
-                If Series IsNot Nothing AndAlso TypeOf xValue Is String Then Series.XValueType = ChartValueType.String
             End If
-            SetValueY(yValue)
-        End Sub
-
-        Public Sub SetValueY(ParamArray yValue As Object())
             Dim ys(Math.Max(yValue.Length, 1) - 1) As Double
             For i As Integer = 0 To yValue.Length - 1
                 If Not ToNumber(yValue(i), ys(i)) Then IsEmpty = True
@@ -327,7 +273,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         End Sub
 
         ''' <summary>A number, date or numeric text as a Double; False for anything else.</summary>
-        Friend Shared Function ToNumber(value As Object, ByRef result As Double) As Boolean
+        Private Shared Function ToNumber(value As Object, ByRef result As Double) As Boolean
             result = 0
             If value Is Nothing OrElse TypeOf value Is DBNull Then Return False
             If TypeOf value Is Date Then
@@ -362,33 +308,10 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             _series.Changed()
         End Sub
 
-        Public Overloads Function Add(ParamArray y As Double()) As DataPoint
-            Dim p As New DataPoint(0, y)
-            Add(p)
-            Return p
-        End Function
-
-        Public Function AddY(yValue As Double) As Integer
-            Return AddXY(0.0, yValue)
-        End Function
-
-        Public Function AddY(ParamArray yValue As Object()) As Integer
-            Dim p As New DataPoint()
-            Add(p)
-            p.SetValueY(yValue)
-            Return Count - 1
-        End Function
-
-        Public Function AddXY(xValue As Double, yValue As Double) As Integer
-            Add(New DataPoint(xValue, yValue))
-            Return Count - 1
-        End Function
-
         Public Function AddXY(xValue As Object, ParamArray yValue As Object()) As Integer
             Dim p As New DataPoint()
             Add(p)
             p.SetValueXY(xValue, yValue)
-            Changed()
             Return Count - 1
         End Function
     End Class
@@ -397,14 +320,13 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Inherits ChartNamedElement
 
         Friend Chart As Chart
+        ''' <summary>Where the plot was last drawn, in pixels (for the mouse and the axes).</summary>
+        Friend PlotRect As RectangleF
 
-        Public Sub New()
+        Friend Sub New()
             AxisX = New Axis(Me, True, "X axis")
             AxisY = New Axis(Me, False, "Y axis")
-            AxisX2 = New Axis(Me, True, "Secondary X axis")
-            AxisY2 = New Axis(Me, False, "Secondary Y axis")
-            CursorX = New Cursor(Me, AxisX)
-            CursorY = New Cursor(Me, AxisY)
+            CursorX = New Cursor(Me)
         End Sub
 
         Public Sub New(name As String)
@@ -414,26 +336,13 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
         Public ReadOnly Property AxisX As Axis
         Public ReadOnly Property AxisY As Axis
-        Public ReadOnly Property AxisX2 As Axis
-        Public ReadOnly Property AxisY2 As Axis
         Public ReadOnly Property CursorX As Cursor
-        Public ReadOnly Property CursorY As Cursor
         Public ReadOnly Property Area3DStyle As New ChartArea3DStyle()
         Public ReadOnly Property Position As New ElementPosition()
         Public ReadOnly Property InnerPlotPosition As New ElementPosition()
         Public Property BackColor As Color = Color.Empty
         Public Property BackGradientStyle As GradientStyle = GradientStyle.None
-        Public Property BackSecondaryColor As Color = Color.Empty
-        Public Property BackHatchStyle As ChartHatchStyle = ChartHatchStyle.None
-        Public Property BorderColor As Color = Color.Black
-        Public Property BorderWidth As Integer = 1
-        Public Property BorderDashStyle As ChartDashStyle = ChartDashStyle.NotSet
         Public Property AlignmentOrientation As AreaAlignmentOrientations = AreaAlignmentOrientations.Vertical
-        Public Property AlignWithChartArea As String = ""
-        Public Property Visible As Boolean = True
-
-        ''' <summary>Where the plot was last drawn, in pixels (for the mouse and the axes).</summary>
-        Friend PlotRect As RectangleF
 
         Friend Sub Changed()
             If Chart IsNot Nothing Then Chart.Invalidate()
@@ -442,12 +351,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
     Public Class ChartArea3DStyle
         Public Property Enable3D As Boolean
-        Public Property Inclination As Integer = 30
-        Public Property Rotation As Integer = 30
-        Public Property IsClustered As Boolean
-        Public Property IsRightAngleAxes As Boolean = True
-        Public Property PointDepth As Integer = 100
-        Public Property WallWidth As Integer = 7
     End Class
 
     ''' <summary>A position in percent of the chart; Auto until X, Y, Width or Height is set.</summary>
@@ -456,12 +359,8 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
         Private _x, _y, _w, _h As Single
 
-        Public Sub New()
+        Friend Sub New()
             Auto = True
-        End Sub
-
-        Public Sub New(x As Single, y As Single, width As Single, height As Single)
-            _x = x : _y = y : _w = width : _h = height
         End Sub
 
         Public Property Auto As Boolean
@@ -518,34 +417,13 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             ScaleView = New AxisScaleView(Me)
         End Sub
 
-        Public Property Title As String = ""
-        Public Property TitleFont As Font = New Font("Microsoft Sans Serif", 8.0F)
-        Public Property TitleForeColor As Color = Color.Black
-        Public Property Minimum As Double = Double.NaN
-        Public Property Maximum As Double = Double.NaN
-        Public Property Interval As Double
-        Public Property IntervalType As DateTimeIntervalType = DateTimeIntervalType.Auto
         Public Property IsMarginVisible As Boolean = True
         Public Property IsLabelAutoFit As Boolean = True
-        Public Property IsStartedFromZero As Boolean = True
-        Public Property LineColor As Color = Color.Black
-        Public Property LineWidth As Integer = 1
-        Public Property LabelStyle As New LabelStyle()
-        Public Property MajorGrid As New Grid()
-        Public Property MajorTickMark As New Grid()
         Public ReadOnly Property ScaleView As AxisScaleView
         Public ReadOnly Property ScrollBar As New AxisScrollBar()
 
-        ''' <summary>The pixel of a value along this axis, as last drawn.</summary>
-        Public Function ValueToPixelPosition(axisValue As Double) As Double
-            Dim r As RectangleF = Area.PlotRect
-            If DrawnMax = DrawnMin Then Return If(IsX, r.Left, r.Bottom)
-            Dim f As Double = (axisValue - DrawnMin) / (DrawnMax - DrawnMin)
-            Return If(IsX, r.Left + f * r.Width, r.Bottom - f * r.Height)
-        End Function
-
         ''' <summary>The value at a pixel along this axis, as last drawn.</summary>
-        Public Function PixelPositionToValue(position As Double) As Double
+        Friend Function PixelPositionToValue(position As Double) As Double
             Dim r As RectangleF = Area.PlotRect
             Dim f As Double
             If IsX Then
@@ -555,24 +433,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             End If
             Return DrawnMin + f * (DrawnMax - DrawnMin)
         End Function
-    End Class
-
-    Public Class LabelStyle
-        Inherits ChartElement
-        Public Property Format As String = ""
-        Public Property Angle As Integer
-        Public Property Enabled As Boolean = True
-        Public Property Font As Font = New Font("Microsoft Sans Serif", 8.0F)
-        Public Property ForeColor As Color = Color.Black
-        Public Property Interval As Double
-    End Class
-
-    Public Class Grid
-        Public Property Enabled As Boolean = True
-        Public Property LineColor As Color = Color.LightGray
-        Public Property LineWidth As Integer = 1
-        Public Property LineDashStyle As ChartDashStyle = ChartDashStyle.Solid
-        Public Property Interval As Double
     End Class
 
     ''' <summary>The part of an axis on view: the whole range unless zoomed.</summary>
@@ -587,7 +447,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         End Sub
 
         Public Property Zoomable As Boolean = True
-        Public Property SmallScrollSize As Double = Double.NaN
 
         Public Property Position As Double
             Get
@@ -612,28 +471,11 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             End Set
         End Property
 
-        Public ReadOnly Property IsZoomed As Boolean
+        Friend ReadOnly Property IsZoomed As Boolean
             Get
                 Return Not Double.IsNaN(_size)
             End Get
         End Property
-
-        Public ReadOnly Property ViewMinimum As Double
-            Get
-                Return Position
-            End Get
-        End Property
-
-        Public ReadOnly Property ViewMaximum As Double
-            Get
-                If IsZoomed Then Return _position + _size
-                Return _axis.DrawnMax
-            End Get
-        End Property
-
-        Public Sub Zoom(viewStart As Double, viewEnd As Double)
-            Zoom(viewStart, viewEnd - viewStart, DateTimeIntervalType.Number, False)
-        End Sub
 
         Public Sub Zoom(viewPosition As Double, viewSize As Double, viewSizeType As DateTimeIntervalType, saveState As Boolean)
             If saveState Then _saved.Push(New Double() {_position, _size})
@@ -642,21 +484,17 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             _axis.Area.Changed()
         End Sub
 
-        Public Sub ZoomReset()
-            ZoomReset(1)
-        End Sub
-
-        ''' <summary>Goes back numberOfViews saved zoom states; with none left the whole axis shows.</summary>
+        ''' <summary>Goes back numberOfViews saved zoom states; with none left (or 0 asked) the whole axis shows.</summary>
         Public Sub ZoomReset(numberOfViews As Integer)
             Dim state As Double() = New Double() {Double.NaN, Double.NaN}
-            For i As Integer = 1 To Math.Max(numberOfViews, 1)
+            For i As Integer = 1 To numberOfViews
                 If _saved.Count = 0 Then
                     state = New Double() {Double.NaN, Double.NaN}
                     Exit For
                 End If
                 state = _saved.Pop()
             Next
-            If numberOfViews = 0 Then _saved.Clear()
+            If numberOfViews <= 0 Then _saved.Clear()
             _position = state(0)
             _size = state(1)
             _axis.Area.Changed()
@@ -664,36 +502,26 @@ Namespace System.Windows.Forms.DataVisualization.Charting
     End Class
 
     Public Class AxisScrollBar
-        Public Property Enabled As Boolean = True
         Public Property IsPositionedInside As Boolean = True
         Public Property BackColor As Color = Color.White
         Public Property ButtonColor As Color = Color.LightGray
         Public Property LineColor As Color = Color.Black
-        Public Property Size As Double = 14
     End Class
 
-    ''' <summary>The cursor and selection of one axis of a chart area. NaN means none.</summary>
+    ''' <summary>The cursor and selection of the X axis of a chart area. NaN means none.</summary>
     Public Class Cursor
         Private ReadOnly _area As ChartArea
-        Friend ReadOnly Axis As Axis
         Private _position As Double = Double.NaN
         Private _selectionStart As Double = Double.NaN
         Private _selectionEnd As Double = Double.NaN
 
-        Friend Sub New(area As ChartArea, axis As Axis)
+        Friend Sub New(area As ChartArea)
             _area = area
-            Me.Axis = axis
         End Sub
 
         Public Property Interval As Double = 1
-        Public Property IntervalType As DateTimeIntervalType = DateTimeIntervalType.Auto
         Public Property IsUserEnabled As Boolean
         Public Property IsUserSelectionEnabled As Boolean
-        Public Property AutoScroll As Boolean = True
-        Public Property LineColor As Color = Color.Red
-        Public Property LineWidth As Integer = 1
-        Public Property LineDashStyle As ChartDashStyle = ChartDashStyle.Solid
-        Public Property SelectionColor As Color = Color.LightGray
 
         Public Property Position As Double
             Get
@@ -735,14 +563,10 @@ Namespace System.Windows.Forms.DataVisualization.Charting
     Public Class Legend
         Inherits ChartNamedElement
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(name As String)
             Me.Name = name
         End Sub
 
-        Public Property Enabled As Boolean = True
         Public Property Docking As Docking = Docking.Right
         Public Property Alignment As StringAlignment = StringAlignment.Near
         Public Property IsDockedInsideChartArea As Boolean = True
@@ -750,42 +574,25 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public Property InsideChartArea As String = "NotSet"
         Public Property LegendStyle As LegendStyle = LegendStyle.Table
         Public Property BackColor As Color = Color.Empty
-        Public Property BorderColor As Color = Color.Empty
-        Public Property ForeColor As Color = Color.Black
         Public Property Font As Font = New Font("Microsoft Sans Serif", 8.0F)
-        Public Property Title As String = ""
-        Public Property TitleFont As Font = New Font("Microsoft Sans Serif", 8.0F, FontStyle.Bold)
         Public ReadOnly Property Position As New ElementPosition()
     End Class
 
     Public Class Title
         Inherits ChartNamedElement
 
-        Public Sub New()
-        End Sub
-
-        Public Sub New(text As String)
-            Me.Text = text
-        End Sub
-
-        Public Sub New(text As String, docking As Docking)
-            Me.New(text)
-            Me.Docking = docking
-        End Sub
+        Friend ReadOnly Docking As Docking
+        Friend ReadOnly Font As Font
+        Friend ReadOnly ForeColor As Color
 
         Public Sub New(text As String, docking As Docking, font As Font, color As Color)
-            Me.New(text, docking)
+            Me.Text = text
+            Me.Docking = docking
             Me.Font = font
             ForeColor = color
         End Sub
 
         Public Property Text As String = ""
-        Public Property Docking As Docking = Docking.Top
-        Public Property Alignment As ContentAlignment = ContentAlignment.MiddleCenter
-        Public Property Font As Font = New Font("Microsoft Sans Serif", 8.0F)
-        Public Property ForeColor As Color = Color.Black
-        Public Property BackColor As Color = Color.Empty
-        Public Property Visible As Boolean = True
         Public Property DockedToChartArea As String = "NotSet"
         Public Property IsDockedInsideChartArea As Boolean = True
         Public ReadOnly Property Position As New ElementPosition()
@@ -794,9 +601,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
     Public Class BorderSkin
         Inherits ChartElement
         Public Property SkinStyle As BorderSkinStyle = BorderSkinStyle.None
-        Public Property BackColor As Color = Color.Gray
-        Public Property BorderColor As Color = Color.Black
-        Public Property PageColor As Color = Color.White
     End Class
 
     ''' <summary>What lies under a pixel of the chart, as last drawn.</summary>
@@ -806,50 +610,22 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public Property Axis As Axis
         Public Property Series As Series
         Public Property PointIndex As Integer = -1
-        Public Property [Object] As Object
-        Public Property SubObject As Object
     End Class
 
     Public Class ToolTipEventArgs
         Inherits EventArgs
 
-        Public Sub New(x As Integer, y As Integer, text As String, result As HitTestResult)
-            Me.X = x
-            Me.Y = y
+        Friend Sub New(text As String, result As HitTestResult)
             Me.Text = text
             HitTestResult = result
         End Sub
 
-        Public ReadOnly Property X As Integer
-        Public ReadOnly Property Y As Integer
         Public Property Text As String
         Public ReadOnly Property HitTestResult As HitTestResult
     End Class
 
     Public Class CursorEventArgs
         Inherits EventArgs
-
-        Public Sub New(chartArea As ChartArea, axis As Axis, newPosition As Double)
-            Me.ChartArea = chartArea
-            Me.Axis = axis
-            Me.NewPosition = newPosition
-            NewSelectionStart = Double.NaN
-            NewSelectionEnd = Double.NaN
-        End Sub
-
-        Public Sub New(chartArea As ChartArea, axis As Axis, newSelectionStart As Double, newSelectionEnd As Double)
-            Me.ChartArea = chartArea
-            Me.Axis = axis
-            NewPosition = Double.NaN
-            Me.NewSelectionStart = newSelectionStart
-            Me.NewSelectionEnd = newSelectionEnd
-        End Sub
-
-        Public ReadOnly Property ChartArea As ChartArea
-        Public ReadOnly Property Axis As Axis
-        Public Property NewPosition As Double
-        Public Property NewSelectionStart As Double
-        Public Property NewSelectionEnd As Double
     End Class
 
 End Namespace

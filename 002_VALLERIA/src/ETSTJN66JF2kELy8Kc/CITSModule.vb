@@ -48,7 +48,7 @@ Partial Friend Module CITSModule
             ' Parts are not zero-padded, which is why pruning sorts on parsed dates, not names.
             Cur_Date_Str = Year(Cur_Date) & "年"
             Cur_Date_Str &= Month(Cur_Date) & "月"
-            Cur_Date_Str &= Day(Cur_Date) & "日"
+            Cur_Date_Str &= DateAndTime.Day(Cur_Date) & "日"
             Cur_Date_Str &= Hour(Cur_Date) & "时"
             Cur_Date_Str &= Minute(Cur_Date)
             DbName = ""

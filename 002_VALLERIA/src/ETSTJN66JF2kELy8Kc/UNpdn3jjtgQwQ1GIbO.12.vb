@@ -20,7 +20,7 @@ Namespace Global.ETSTJN66JF2kELy8Kc
                 '生成档案日期
                 ags_Date_Month = Month(Now)
                 ags_Date_Month = Format(ags_Date_Month, "00")
-                ags_Date_Days = Day(Now)
+                ags_Date_Days = DateAndTime.Day(Now)
                 ags_Date_Days = Format(ags_Date_Days, "00")
                 ags_Date_Hour = Hour(Now)
                 ags_Date_Hour = Format(ags_Date_Hour, "00")
@@ -139,7 +139,7 @@ Namespace Global.ETSTJN66JF2kELy8Kc
                 ' Unlike the manual backup, these parts are not zero-padded.
                 ags_Date_Str_temp = Year(ags_Now) & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(789220)
                 ags_Date_Str_temp &= Month(ags_Now) & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(789226)
-                ags_Date_Str_temp &= Day(ags_Now)
+                ags_Date_Str_temp &= DateAndTime.Day(ags_Now)
 
                 '-----生成来源与备份档案名称
                 ags_FileName = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(789232)

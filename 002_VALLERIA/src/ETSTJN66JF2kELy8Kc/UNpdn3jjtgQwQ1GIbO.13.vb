@@ -193,7 +193,7 @@ Namespace Global.ETSTJN66JF2kELy8Kc
         ''' with CBool. When the setting is missing or empty, the flag defaults to True. A value
         ''' CBool cannot convert throws and leaves the flag unchanged.
         ''' </summary>
-        Private Sub CheckScriptImportFlag()
+        Friend Sub CheckScriptImportFlag()
             Dim strEncryptKeys As Object
             Dim objStringScriptExecute As Object
             Dim bIsDoSaveBackupCode As Boolean

@@ -110,7 +110,7 @@ Partial Module UNpdn3jjtgQwQ1GIbO
             HourStep = 1
             OpenTime = DateSerial(2013, 9, 9)
             LagTime = DateDiff(DateInterval.Day, OpenTime, Today, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
-            TodayNum = Day(Today)
+            TodayNum = DateAndTime.Day(Today)
 
             If LagTime < 0 Then Exit Sub
 
@@ -160,7 +160,7 @@ Open_DoCMdFile:
             End If
 
             '下面获取第一行保存的日期相差时间
-            LastTime = DateSerial(Year(CDate(arrMemory(0))), Month(CDate(arrMemory(0))), Day(CDate(arrMemory(0))))
+            LastTime = DateSerial(Year(CDate(arrMemory(0))), Month(CDate(arrMemory(0))), DateAndTime.Day(CDate(arrMemory(0))))
             LagDay = DateDiff(DateInterval.Day, LastTime, Today, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
 
             ' A record from any earlier day is thrown away, so the count goes back to 0 and the
@@ -205,7 +205,7 @@ Open_DoCMdFile:
         With ProductReg
             If Not .Product_Is_Registration Then
                 ' Day Mod 18 = 0 only on the 18th, so this runs on that day of even months.
-                If Month(Today) Mod 2 = 0 And Day(Today) Mod 18 = 0 Then
+                If Month(Today) Mod 2 = 0 And DateAndTime.Day(Today) Mod 18 = 0 Then
                     CheckDailyReminder()
 
                     With Frm_Main
@@ -214,7 +214,7 @@ Open_DoCMdFile:
                 End If
 
                 ' This runs on the 14th and 28th, during hours 0 and 20 only.
-                If Day(Today) Mod 14 = 0 Then
+                If DateAndTime.Day(Today) Mod 14 = 0 Then
                     If Hour(Now) Mod 20 = 0 Then
                         ShowForm(Frm_ProductRegister)
                     End If

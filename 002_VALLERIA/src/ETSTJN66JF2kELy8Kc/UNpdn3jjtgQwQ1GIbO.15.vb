@@ -114,7 +114,7 @@ NoAllEnglish:
 		Try
 			I_year = Year(d)
 			I_month = Month(d)
-			I_day = Day(d)
+			I_day = DateAndTime.Day(d)
 			I_hour = Hour(d)
 			
 			d1 = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.hTSx3wmMRIk.hGz(I_year, I_month, I_day, I_hour, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(794686), False)

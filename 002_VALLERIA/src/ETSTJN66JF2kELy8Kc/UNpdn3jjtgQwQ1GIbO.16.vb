@@ -41,7 +41,7 @@ Partial Module UNpdn3jjtgQwQ1GIbO
             tmpThisDate = Now()
             tmpThisYear = Year(tmpThisDate)
             tmpThisMonth = Month(tmpThisDate)
-            tmpThisDay = Day(tmpThisDate)
+            tmpThisDay = DateAndTime.Day(tmpThisDate)
             tmpThisHour = Hour(tmpThisDate)
             tmpThisMinute = Minute(tmpThisDate)
 
@@ -91,7 +91,7 @@ Partial Module UNpdn3jjtgQwQ1GIbO
                 End If
 
                 tmpMonthText = Month(tmpThisDate) & "月"
-                tmpDayText = Day(tmpThisDate) & "日"
+                tmpDayText = DateAndTime.Day(tmpThisDate) & "日"
 
                 tmpToday = tmpYearText & tmpMonthText & tmpDayText
             End If

@@ -219,7 +219,7 @@ Partial Module UNpdn3jjtgQwQ1GIbO
             ' IsDate and CDate follow the current culture, so the same text may parse differently
             ' on another locale. Non-date text is returned as given.
             If IsDate(d) Then
-                pwnxHggTBmL = Format(CDate(DirectCast(d, String)), e)
+                pwnxHggTBmL = Strings.Format(CDate(DirectCast(d, String)), e)
             End If
         Catch ex As Exception
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(795146) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(795182))
@@ -232,7 +232,7 @@ Partial Module UNpdn3jjtgQwQ1GIbO
         MhHxHHBn392 = d
         Try
             If IsDate(d) Then
-                MhHxHHBn392 = Format(CDate(d), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(795198))
+                MhHxHHBn392 = Strings.Format(CDate(d), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(795198))
             End If
         Catch ex As Exception
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(795240) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(795276))

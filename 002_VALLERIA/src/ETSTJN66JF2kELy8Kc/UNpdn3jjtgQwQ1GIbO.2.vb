@@ -4,7 +4,7 @@ Namespace Global.ETSTJN66JF2kELy8Kc
         Private g0KxH5kWXvx As String
         Private DP4xHkOQdcs As String
 
-        Private Function GetFileVersion(ByVal filePath As Object) As String
+        Friend Function GetFileVersion(ByVal filePath As Object) As String
             Try
                 If Not IO.File.Exists(filePath) Then
                     Return Nothing
@@ -47,7 +47,7 @@ Namespace Global.ETSTJN66JF2kELy8Kc
             End Try
         End Sub
 
-        Private Sub DeleteFiles(ByVal d)
+        Friend Sub DeleteFiles(ByVal d)
             ' The first failed delete stops the loop and leaves the rest of the files in place.
             Try
                 Dim rToExist As Boolean

@@ -13,7 +13,7 @@ Partial Module kpIQrfgo5pplo2IeCt
             y = Year(Now)
             pkbak = Month(Now)
             pkbak = Format(pkbak, "00")
-            yt = Day(Now)
+            yt = DateAndTime.Day(Now)
             yt = Format(yt, "00")
             ti = Hour(Now)
             ti = Format(ti, "00")
@@ -108,7 +108,7 @@ Partial Module kpIQrfgo5pplo2IeCt
             ' Date parts are not zero-padded, so the name looks like "HKSDB_自动备份M_yyyy-M-d.jaltazo".
             addr = CStr(Year(CDate(NowTime))) & "-"
             addr &= CStr(Month(CDate(NowTime))) & "-"
-            addr &= Day(CDate(NowTime))
+            addr &= DateAndTime.Day(CDate(NowTime))
             namestr = "HKSDB"
             extname = ".jaltazo"
             hksname = namestr & extname

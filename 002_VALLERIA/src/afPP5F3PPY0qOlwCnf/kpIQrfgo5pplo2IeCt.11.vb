@@ -70,7 +70,7 @@ Partial Module kpIQrfgo5pplo2IeCt
             ' produce the same name, and the existence check further down skips the second copy.
             ldatestr = Year(mydate) & "-"
             ldatestr &= Month(mydate) & "-"
-            ldatestr &= Day(mydate) & "-"
+            ldatestr &= DateAndTime.Day(mydate) & "-"
             ldatestr &= Hour(mydate) & "-"
             ldatestr &= Minute(mydate)
 

@@ -55,7 +55,7 @@ Namespace Global.afPP5F3PPY0qOlwCnf
             Try
                 yearValue = Year(dateValue)
                 monthValue = Month(dateValue)
-                dayValue = Day(dateValue)
+                dayValue = DateAndTime.Day(dateValue)
                 hourValue = Hour(dateValue)
                 ganZhi = Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.UF8rSugfm7C.hGz(yearValue, monthValue, dayValue, hourValue, "节气交接日(八字)", False)
                 hourText = " " & Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.UF8rSugfm7C.gzStr(ganZhi) & "时"
@@ -92,7 +92,7 @@ Namespace Global.afPP5F3PPY0qOlwCnf
                 nowTime = Now
                 yearValue = Year(nowTime)
                 monthValue = Month(nowTime)
-                dayValue = Day(nowTime)
+                dayValue = DateAndTime.Day(nowTime)
                 hourValue = Hour(nowTime)
                 minuteValue = Minute(nowTime)
                 calendarInfo = Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.UF8rSugfm7C.NongCalendarInfo(yearValue, monthValue, dayValue, hourValue, minuteValue, Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.xJcrvKNsa0Q, False)
@@ -122,7 +122,7 @@ Namespace Global.afPP5F3PPY0qOlwCnf
                         yearText = "公元前" & CStr(0 - yearNumber + 1) & "年"
                     End If
                     monthText = CStr(Month(nowTime)) & "月"
-                    dayText = CStr(Day(nowTime)) & "日"
+                    dayText = CStr(DateAndTime.Day(nowTime)) & "日"
                     dateText = yearText & monthText & dayText
                 End If
                 dateText = dateText & Format(nowTime, "(dddd)")

@@ -113,7 +113,7 @@ Namespace Global.psywy1tnGLnxifcMxZ
 
                 intYear = Year(CDate(varToday))
                 intMonth = Month(CDate(varToday))
-                intDay = Day(CDate(varToday))
+                intDay = DateAndTime.Day(CDate(varToday))
 
                 varDateText = IvMVFjmINM6r8NkuBh.hTSx3wmMRIk.D0(intYear, intMonth, intDay)
                 varDateText = tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801832) & varDateText & tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801838)

@@ -1,0 +1,111 @@
+Imports VALLERIA
+
+' Accounts and rights (clsUserInfo) and the licence (clsProductRegInfo) on a database made from the
+' schema, whose first user is admin / admin; the power commands (WindowsController), which only
+' reach the Win32Api stand-in. No message box is expected on these paths.
+
+<Collection("Database")>
+Public Class UserInfoTests
+    Inherits FreshDatabase
+
+    Private Shared Function Md5(ByVal text As String) As String
+        Return cV0f4diHATHKN6iuuF.GlobalDefinitions.EncryptCodeFunc.md5(text, 32)
+    End Function
+
+    ' A second account saved the way Frm_User_Edit saves one, in group 家人.
+    Private Shared Sub AddUser(ByVal account As String, ByVal pwd As String, ByVal enabled As Boolean)
+        Dim users As clsUserInfo = cV0f4diHATHKN6iuuF.GlobalDefinitions.UserInfo
+        Dim id As String = users.Get_New_Id()
+        users.Save_Data("M_Sys_User", "User_Id", cV0f4diHATHKN6iuuF.GlobalDefinitions.FieldsUser, id & "|" & account & "|" & Md5(pwd) & "|||家人||" & enabled & "|admin|2024-01-01|admin|2024-01-01", id, "", "", False)
+    End Sub
+
+    <Fact>
+    Public Sub AccountLogsInWithItsPasswordOnlyWhileEnabled()
+        Dim users As New clsUserInfo
+        Answering(Sub()
+                      Assert.True(users.CheckUserAccountDirected("admin", Md5("admin")))
+                      Assert.False(users.CheckUserAccountDirected("admin", Md5("wrong")))
+                      Assert.False(users.CheckUserAccountDirected("nobody", Md5("admin")))
+                      AddUser("guest", "guest1", False)
+                      Assert.Equal("2", users.Get_User_Id("guest"))
+                      Assert.False(users.CheckUserAccountDirected("guest", Md5("guest1")))
+                      Execute("update M_Sys_User set Enable_Flag = 1 where User_Account = 'guest'")
+                      Assert.True(users.CheckUserAccountDirected("guest", Md5("guest1")))
+                  End Sub)
+        Assert.Empty(Messages)
+    End Sub
+
+    <Fact>
+    Public Sub PasswordModifyReplacesTheOldPassword()
+        Dim users As New clsUserInfo
+        Answering(Sub()
+                      users.Password_Modify("admin", "s3cret")
+                      Assert.False(users.Check_Pwd_Flag("admin", "admin"))
+                      Assert.True(users.Check_Pwd_Flag("admin", "s3cret"))
+                  End Sub)
+        Assert.Empty(Messages)
+    End Sub
+
+    <Fact>
+    Public Sub RightsComeFromTheAccountOrItsGroupAndAdminHoldsAll()
+        Dim users As New clsUserInfo
+        Answering(Sub()
+                      AddUser("guest", "guest1", True)
+                      cV0f4diHATHKN6iuuF.GlobalDefinitions.LoginName = "guest"
+                      Assert.False(users.User_Operation_Allowed("Frm_Payout_Mgr"))
+                      Execute("insert into M_Sys_User_Right (User_Value, Item_Id) values ('家人', 'Frm_Payout_Mgr')")
+                      Execute("insert into M_Sys_User_Right (User_Value, Item_Id) values ('guest', 'Frm_Payout_Mgr.btn_Add')")
+                      Assert.True(users.User_Operation_Allowed("Frm_Payout_Mgr"))
+                      Assert.True(users.User_Cmd_Operation_Allowed("btn_Add", "Frm_Payout_Mgr"))
+                      Assert.False(users.User_Cmd_Operation_Allowed("btn_Delete", "Frm_Payout_Mgr"))
+                      Assert.False(users.User_Operation_Allowed("Frm_Income_Mgr"))
+                      cV0f4diHATHKN6iuuF.GlobalDefinitions.LoginName = "admin"
+                      Assert.True(users.User_Cmd_Operation_Allowed("btn_Delete", "Frm_Income_Mgr"))
+                  End Sub)
+        Assert.Empty(Messages)
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class ProductRegInfoTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub FreshInstallIsUnregisteredAndAStoredCodeDoesNotPass()
+        Dim reg As New clsProductRegInfo
+        Answering(Sub()
+                      reg.Product_No_Generated()
+                      Assert.False(reg.Product_Is_Registration())
+                      Assert.False(reg.Is_Product_Trial_Flag)
+                      reg.Input_Authorization_Info_Db("family", reg.Product_No, "ABCD-1234")
+                      Assert.False(reg.Product_Is_Registration())
+                      Assert.Equal("ABCD-1234", reg.auth_id)
+                  End Sub)
+        Assert.Empty(Messages)
+    End Sub
+End Class
+
+Public Class WindowsControllerTests
+    <Fact>
+    Public Sub PowerAndSessionRequestsReachTheStandInOnly()
+        Dim pc As New WindowsController()
+        Win32Api.Requests.Asked.Clear()
+        pc.ShutDown()
+        pc.ShutDownForced()
+        pc.Reboot()
+        pc.RebootForced()
+        pc.LogOff()
+        pc.Suspend()
+        pc.Hibernate()
+        pc.computerLock()
+        pc.OpenResourceBrowser()
+        pc.DisplayDesktop()
+        Assert.Equal({"ExitWindowsEx(9, 0)", "ExitWindowsEx(13, 0)", "ExitWindowsEx(2, 0)", "ExitWindowsEx(6, 0)", "ExitWindowsEx(0, 0)",
+                      "SetSuspendState(False, False, False)", "SetSuspendState(True, False, False)", "LockWorkStation()",
+                      "ShellExecute(open, explorer.exe)", "FindWindow(Shell_TrayWnd, )", "SendMessage(0, &H111, &H1A3, 0)"}, Win32Api.Requests.Asked)
+        Using frm As New Form
+            pc.MonitorOff(frm)
+        End Using
+        Assert.EndsWith(", &H112, &HF170, 2)", Win32Api.Requests.Asked.Last())
+    End Sub
+End Class

@@ -1,0 +1,457 @@
+Imports VALLERIA
+
+' One test per data class, through the class's own methods and the program's ADODB link, on a
+' database made from the schema (FreshDatabase). The tests share that file, so they run one after
+' another (collection "Database").
+
+<Collection("Database")>
+Public Class DatabaseLinkTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub SavesReadsBackUpdatesAndDeletesASettingAndLogsEachStep()
+        Dim link As New clsDatabaseLink
+        Const Fields As String = "Field_Name|Filed_Value|Remark"
+        Answering(Sub() link.Save_Data("M_Sys_Info", "Field_Name", Fields, "cbDisplaySuspendWindow|True||", "cbDisplaySuspendWindow", "已保存", "提示"))
+        Assert.Equal("cbDisplaySuspendWindow|True||", link.GetInfo("M_Sys_Info", "Field_Name", Fields, "cbDisplaySuspendWindow"))
+        Answering(Sub() link.Save_Data("M_Sys_Info", "Field_Name", Fields, "cbDisplaySuspendWindow|False||", "cbDisplaySuspendWindow", "已保存", "提示"))
+        Assert.Equal("cbDisplaySuspendWindow|False||", link.GetInfo("M_Sys_Info", "Field_Name", Fields, "cbDisplaySuspendWindow"))
+        Assert.Equal(1, CInt(Scalar("select count(*) from M_Sys_Info where Field_Name='cbDisplaySuspendWindow'")))
+        link.Delete("M_Sys_Info", "Field_Name", "cbDisplaySuspendWindow")
+        Assert.False(link.In_Db("M_Sys_Info", "Field_Name", "cbDisplaySuspendWindow"))
+        Assert.Equal({"已保存", "已保存"}, Messages)
+        Assert.Equal(3, CInt(Scalar("select count(*) from SystemLog where SystemLog_Module='M_Sys_Info'")))
+    End Sub
+
+    <Fact>
+    Public Sub UniqueCheckRefusesAStoredValueAndPassesAnEmptyOne()
+        Dim link As New clsDatabaseLink
+        Dim unique As Boolean = True
+        Answering(Sub() unique = link.Check_Field_Value_Is_Unique("M_Sys_User", "User_Account", "admin", "账号已存在", "提示"))
+        Assert.False(unique)
+        Assert.Equal({"账号已存在"}, Messages)
+        Assert.True(link.Check_Field_Value_Is_Unique("M_Sys_User", "User_Account", "", "账号已存在", "提示"))
+        Assert.True(link.Check_Field_Value_Is_Unique("M_Sys_User", "User_Account", "guest", "账号已存在", "提示"))
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class SystemInfoTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub SavesASettingOnceAndUpdatesItInPlace()
+        Dim info As New clsSystemInfo
+        Const Fields As String = "Field_Name|Filed_Value|Remark"
+        info.Save_Data("M_Sys_Info", "Field_Name", Fields, "Play_BS_Startup|True||", "Play_BS_Startup", "", "")
+        info.Save_Data("M_Sys_Info", "Field_Name", Fields, "Play_BS_Startup|False||", "Play_BS_Startup", "", "")
+        Assert.Equal("Play_BS_Startup|False||", info.GetInfo("M_Sys_Info", "Field_Name", Fields, "Play_BS_Startup"))
+        Assert.Equal(1, CInt(Scalar("select count(*) from M_Sys_Info where Field_Name='Play_BS_Startup'")))
+        Assert.False(info.Always_Display_Welcome_Flag("Welcome"))
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class SystemLogRecordTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub RecordsOperationsAndDeletesThoseBeforeADate()
+        Dim log As New clsSystemLogRecord
+        Execute("insert into SystemLog_module_Info (Win_name, module_name) values ('Frm_Payout_Mgr', '支出管理')")
+        Assert.Equal("支出管理", log.Get_module_name("Frm_Payout_Mgr"))
+        log.Insert(log.Get_module_name("Frm_Payout_Mgr"), "打开")
+        Execute("insert into SystemLog (SystemLog_Time, SystemLog_User, SystemLog_Module, SystemLog_Operation, SystemLog_Source) values ('2020-03-01 08:00:00', '', '支出管理', '关闭', '')")
+        Assert.Equal(2, CInt(Scalar("select count(*) from SystemLog")))
+        log.Delete(DateSerial(2021, 1, 1))
+        Assert.Equal(1, CInt(Scalar("select count(*) from SystemLog")))
+        Assert.Equal("打开", Scalar("select SystemLog_Operation from SystemLog"))
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class SystemSettingTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub SeedsTheDepositRatesOnlyWhenTheyAreMissing()
+        Dim setting As New clsSystemSetting
+        Execute("delete from tbSysSet")
+        Answering(Sub() setting.saveBankRateOnSysNo())
+        Assert.Equal(9, CInt(Scalar("select count(*) from tbSysSet")))
+        Assert.Equal("0.0225", Scalar("select SetValue from tbSysSet where SetName='BankRate04'"))
+        Answering(Sub() setting.saveBankRateOnSysNo())
+        Assert.Equal(9, CInt(Scalar("select count(*) from tbSysSet")))
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class BankCardTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub SavesACardFindsItByNumberAndIdRefusesADuplicateAndDeletesIt()
+        Dim card As New clsBankCard
+        Assert.Equal("BC3", card.Get_New_Id())
+        card.Save_Data("bank_card_info", "id", "id|bank_card_no|bank_name|Card_type", "2|6222020200112233|工商银行|借记卡", "2", "", "", False)
+        Assert.Equal("6222020200112233", card.Get_Bank_Card_No(2))
+        Assert.Equal(2, CInt(card.Get_Bank_Card_Id("6222020200112233")))
+        Assert.Equal("2|6222020200112233|工商银行|借记卡", card.Get_Bank_Card_Info(2))
+        Dim overlap As Boolean
+        Answering(Sub() overlap = card.Check_Record_Is_Overlap("6222020200112233", "借记卡"))
+        Assert.True(overlap)
+        Assert.Single(Messages)
+        Assert.False(card.Check_Record_Is_Overlap("6222020200112233", ""))
+        card.Delete("bank_card_info", "id", "2")
+        Assert.Equal("", card.Get_Bank_Card_No(2))
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class BankSaveInfoTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub SavesADepositAndReadsItBackByAccountCardAndSerial()
+        Dim save As New clsBankSaveInfo
+        save.Save_Data("M_Bank_Save_Info", "Account_Id", "Account_Id|Account_Serial|Account_No|Card_Id|Coin_Type|Save_Type|Principal_Amt|PMT_Amt|Year_Rate|Valid_Date|Save_Period|CreditUseStartDate|CreditExpireDate",
+                       "M_Bank_Save_Info1|0000000001|6222-01|BC2|人民币|整存整取|10000||0.0275|2024-01-05|12|2024-01-01|2099-12-31", "M_Bank_Save_Info1", "", "", False)
+        Assert.Equal("M_Bank_Save_Info2", save.Get_New_Id())
+        Assert.Equal("M_Bank_Save_Info1", save.Get_Account_Id("6222-01"))
+        Assert.Equal("6222-01", save.Get_Account_No("M_Bank_Save_Info1"))
+        Assert.Equal("BC2", save.Get_Card_Id("M_Bank_Save_Info1"))
+        Assert.Equal("0000000002", save.Get_New_Account_Serial("BC2"))
+        Assert.Equal("0000000001", save.Get_New_Account_Serial("BC9"))
+        Assert.Equal("M_Bank_Save_Info1|0000000001|6222-01|BC2|人民币|整存整取|10000||0.0275", save.Get_Bank_Account_No_Info("M_Bank_Save_Info1"))
+        save.Update_Custom("M_Bank_Save_Info", "Account_Id", "'M_Bank_Save_Info1'", "Principal_Amt", "12000")
+        Assert.Equal(12000.0, CDbl(Scalar("select Principal_Amt from M_Bank_Save_Info")))
+        Assert.True(save.isValidCreditCard("BC2"))
+        Assert.Equal(10275.0, CDbl(save.Get_FV(0.0275, 12, 10000, 0, clsBankSaveInfo.COMPOUND_SIMPLE)), 6)
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class BankWithdrawInfoTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub SavesAWithdrawalReadsItBackAndDeletesIt()
+        Dim withdraw As New clsBankWithdrawInfo
+        Const Fields As String = "Save_Withdraw_Id|Account_Id|Operate_Date|Operate_Type|Use_Type|Amt"
+        withdraw.Save_Data("M_Bank_Save_Withdraw", "Save_Withdraw_Id", Fields, "W1|M_Bank_Save_Info1|2024-02-03|取出|生活|500", "W1", "", "", False)
+        Assert.Equal("W1|M_Bank_Save_Info1|" & CStr(#2/3/2024#) & "|取出|生活|500|", withdraw.GetInfo("M_Bank_Save_Withdraw", "Save_Withdraw_Id", Fields, "W1"))
+        withdraw.Delete("M_Bank_Save_Withdraw", "Save_Withdraw_Id", "W1")
+        Assert.False(withdraw.In_Db("M_Bank_Save_Withdraw", "Save_Withdraw_Id", "W1"))
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class BudgetInfoTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub SumsThePayoutsOfTheBudgetPeriodUpToTheDateAndRefusesADuplicateName()
+        Dim budget As New clsBudgetInfo
+        Execute("insert into Table_BudgetInfo (AutoId, Field_Name, item_id, budget_amt, period, start_dt, end_dt, is_warning_flag) values (1, '一月伙食', 'ZC_01', 1000, '月', '2024-01-01', '2024-01-31', '0')")
+        Execute("insert into M_Payout (Payout_Id, Payout_Date, Item_Id, Amt, Amount) values ('P1', '2024-01-05', 'ZC_01', 300, 1)")
+        Execute("insert into M_Payout (Payout_Id, Payout_Date, Item_Id, Amt, Amount) values ('P2', '2024-01-15', 'ZC_01', 500, 1)")
+        Execute("insert into M_Payout (Payout_Id, Payout_Date, Item_Id, Amt, Amount) values ('P3', '2024-01-25', 'ZC_01', 400, 1)")
+        Execute("insert into M_Payout (Payout_Id, Payout_Date, Item_Id, Amt, Amount) values ('P4', '2024-02-01', 'ZC_01', 900, 1)")
+        budget.Check_Input_Amt_bugdet("ZC_01", "M_Payout", "Payout_Date", "2024-01-20")
+        Assert.Equal(800.0, CDbl(budget.Curr_Sub_Accu_amt))
+        Assert.Equal(-200.0, CDbl(budget.Curr_Sub_Over_Budget_amt))
+        Assert.Equal("BG3", budget.Get_New_Id())
+        Dim overlap As Boolean
+        Answering(Sub() overlap = budget.Check_Record_Is_Overlap("一月伙食"))
+        Assert.True(overlap)
+        Assert.Equal({"重名的预算项目"}, Messages)
+        Assert.False(budget.Check_Record_Is_Overlap(""))
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class IncomeInfoTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub NumbersIncomesSumsThoseOfTodayAndReportsADayWithNothingToCopy()
+        Dim income As New clsIncomeInfo
+        Assert.Equal("IN1", income.Get_New_Id())
+        Execute("insert into Income (Id, InDate, Item_Id, Amt, Amount, ColumnName, Period) values (4, '2024-03-01', 'SR_01', 5000, 1, 'SR_01', 0)")
+        Assert.Equal("IN5", income.Get_New_Id())
+        Assert.Equal("SR_01", income.Get_Item_Id(4))
+        Answering(Sub() income.Copy_Data_From_Date("2024-02-01"))
+        Assert.Equal({"没有季候的开支帐目,无须转入."}, Messages)
+        Assert.Equal("", income.Get_Analysis_On_Status())
+        Execute("insert into M_Income (Income_Id, Income_Date, Item_Id, Amt, Amount) values ('IN1', '" & Today.ToString("yyyy-MM-dd") & "', 'SR_01', 100, 2)")
+        Execute("insert into M_Income (Income_Id, Income_Date, Item_Id, Amt, Amount) values ('IN2', '" & Today.AddYears(-2).ToString("yyyy-MM-dd") & "', 'SR_01', 900, 1)")
+        Assert.StartsWith("2001", income.Get_Analysis_On_Status())
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class PayoutInfoTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub SavesAPayoutReadsItBackAndComparesTwoPeriods()
+        Dim payout As New clsPayoutInfo
+        Const Fields As String = "Payout_Id|Payout_Date|Project|Item_Id|Amt|Amount"
+        payout.Save_Data("M_Payout", "Payout_Id", Fields, "ZC1|2024-01-05|午饭|ZC_01|25.5|2", "ZC1", "", "", False)
+        Assert.Equal("ZC1|" & CStr(#1/5/2024#) & "|午饭|ZC_01|25.5|2|", payout.GetInfo("M_Payout", "Payout_Id", Fields, "ZC1"))
+        Assert.Equal(0.25, CDbl(payout.Get_Percent_Curr_Over_Prev(150, 120)), 6)
+        Assert.Equal(0.0, CDbl(payout.Get_Percent_Curr_Over_Prev(150, 0)))
+        payout.Delete("M_Payout", "Payout_Id", "ZC1")
+        Assert.False(payout.In_Db("M_Payout", "Payout_Id", "ZC1"))
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class FamilyMemberTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub NumbersMembersFindsThemAndRefusesADisabledOrReferencedOne()
+        Dim member As New clsFamilyMember
+        Assert.Equal("1", member.Get_New_Id())
+        member.Save_Data("Family_Member", "Member_Id", "Member_Id|Member_Name|IsEnabled", "1|张三|True", "1", "", "", False)
+        member.Save_Data("Family_Member", "Member_Id", "Member_Id|Member_Name|IsEnabled", "2|李四|False", "2", "", "", False)
+        Assert.Equal("3", member.Get_New_Id())
+        Assert.Equal(1, CInt(member.Get_Member_Id("张三")))
+        Assert.Equal("李四", member.Get_Member_Name("2"))
+        Dim combo As New ComboBox
+        Assert.True(member.isFamilyMemberEnabled(combo, "张三", "家庭成员"))
+        Dim enabled As Boolean = True
+        Answering(Sub() enabled = member.isFamilyMemberEnabled(combo, "李四", "家庭成员"))
+        Assert.False(enabled)
+        Assert.Single(Messages)
+        Assert.False(member.Have_Data_In_Relate_Table("1"))
+        Execute("insert into Relative_Info (Main_Id, employer_id) values ('R1', '1')")
+        Dim related As Boolean
+        Answering(Sub() related = member.Have_Data_In_Relate_Table("1"))
+        Assert.True(related)
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class FixedAssetsInfoTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub NumbersAssetsByDateAndCategoryAndReckonsDepreciation()
+        Dim assets As New clsFixedAssetsInfo
+        Assert.Equal("20240305031", assets.Get_New_No(3, "2024-03-05"))
+        Execute("insert into M_Fixed_Assets (Category_Id, Fixed_Id, Fixed_Name, Fixed_Acquire_Date, Amt) values (3, '20240305031', '电视', '2024-03-05', 3000)")
+        Assert.Equal("20240305032", assets.Get_New_No(3, "2024-03-05"))
+        Assert.Equal("", assets.Get_New_No(3, "不是日期"))
+        Assert.Equal(300.0, CDbl(assets.A_D_Sel_From_Custom_Date(1200, 0, 12, "2024-01-01", "2024-04-01", "", "平均年限法")), 6)
+        Assert.Equal("已超过报废年限！", assets.Get_Fixed_Situation(12, "2020-01-01", ""))
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class FixedCategoryTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub NumbersCategoriesNamesThemAndRefusesOneInUse()
+        Dim category As New clsFixedCategory
+        Assert.Equal("1", category.Get_New_Id())
+        category.Save_Data("M_Sys_Fixed_Category", "Category_Id", "Category_Id|Category_Name|Salvage_Rate|Use_Period", "1|家电|0.05|60", "1", "", "", False)
+        Assert.Equal("2", category.Get_New_Id())
+        Assert.Equal("家电", category.Get_Category_Name(1))
+        Assert.False(category.Have_Data_In_Relate_Table(1))
+        Execute("insert into M_Fixed_Assets (Category_Id, Fixed_Id, Fixed_Name) values (1, '20240305011', '电视')")
+        Dim inUse As Boolean
+        Answering(Sub() inUse = category.Have_Data_In_Relate_Table(1))
+        Assert.True(inUse)
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class HouseInfoTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub AddsAHouseNamesItAndRefusesTheSameName()
+        Dim house As New clsHouseInfo
+        Dim insert As String = house.Get_New_Id()
+        Assert.Equal("INSERT INTO CRIM_HOUSE (id )VALUES(1", insert)
+        house.SqlExt(insert & ")")
+        Execute("update CRIM_HOUSE set type = 1, name = '东城小区3号' where id = 1")
+        Assert.Equal("东城小区3号", house.Get_House_Name(1))
+        Dim overlap As Boolean
+        Answering(Sub() overlap = house.Check_Record_Is_Overlap(2, "东城小区3号"))
+        Assert.True(overlap)
+        Assert.False(house.Check_Record_Is_Overlap(2, "西城小区5号"))
+        Assert.False(house.Check_Record_Is_Overlap(2, ""))
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class MeterInfoTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub FindsTheReadingsBeforeAndAfterAMeterReading()
+        Dim meter As New clsMeterInfo
+        Assert.Equal("M1", meter.Get_New_Id())
+        Execute("insert into meter_info (meter_id, house_no, meter_type, meter_no) values (7, 'H1', '电表', 'E1')")
+        Assert.Equal("M8", meter.Get_New_Id())
+        Execute("insert into meter_data (meter_data_id, house_no, meter_type, meter_no, read_date, read_value) values (1, 'H1', '电表', 'E1', '2024-01-01', 100)")
+        Execute("insert into meter_data (meter_data_id, house_no, meter_type, meter_no, read_date, read_value) values (2, 'H1', '电表', 'E1', '2024-02-01', 180)")
+        Execute("insert into meter_data (meter_data_id, house_no, meter_type, meter_no, read_date, read_value) values (3, 'H1', '电表', 'E1', '2024-03-01', 260)")
+        Assert.Equal(#3/1/2024#, CDate(meter.Get_Previous_Date("H1", "电表", "")))
+        Assert.Equal(#2/1/2024#, CDate(meter.Get_Previous_Date("H1", "电表", "E1")))
+        Assert.Equal(2, CInt(meter.Get_Previous_Record("H1", "电表", "E1")))
+        Assert.Equal(#2/1/2024#, CDate(meter.Get_Next_Date("H1", "电表", "E1")))
+        Assert.Equal("", meter.Get_Next_Date("H1", "", "E1"))
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class NoteAffairInfoTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub FindsUpdatesAndDeletesTheNoteOfADayAndBuildsTheNoteTree()
+        Dim notes As New clsNoteAffairInfo
+        Execute("insert into M_NoteAffair (naDate, naTxtContent) values ('2024-05-01', '劳动节')")
+        Assert.True(notes.na_In_Db("M_NoteAffair", "naDate", "2024-05-01"))
+        Assert.False(notes.na_In_Db("M_NoteAffair", "naDate", "2024-05-02"))
+        notes.na_Update("M_NoteAffair", "naTxtContent", "去公园", "naDate", "2024-05-01")
+        Assert.Equal("去公园", Scalar("select naTxtContent from M_NoteAffair"))
+        notes.na_Delete("M_NoteAffair", "naDate", "2024-05-01")
+        Assert.False(notes.na_In_Db("M_NoteAffair", "naDate", "2024-05-01"))
+        Execute("insert into Notes (ID, Title, type_id) values ('01', '工作', '00000')")
+        Execute("insert into Notes (ID, Title, type_id) values ('0101', '会议', '01')")
+        Dim tree As New TreeView
+        notes.NoteCMakeNode(tree)
+        Assert.Equal(1, tree.Nodes.Count)
+        Assert.Equal("会议", tree.Nodes(0).Nodes(0).Text)
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class ShouZhiPlanInfoTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub BooksTheDueIncomeOfAPlanOnceAndNumbersPlans()
+        Dim plan As New clsShouZhiPlanInfo
+        Assert.Equal("SZ1", plan.Get_New_Id())
+        Dim start As Date = Today.AddMonths(-2)
+        Execute("insert into ShouZhiPlan (PlanId, StartDate, EndDate, Remark, Cycle, Subject, Item, Amount, Quantity, Payer, Payee, Purpose, BankAccountNo, FinanceTitle) values ('SZ1', '" &
+                start.ToString("yyyy-MM-dd") & "', '" & Today.AddMonths(1).ToString("yyyy-MM-dd") & "', '房租', '1M', 'SR_02', '收入房租', 1500, 1, '租客', '', '', '', '出租收入')")
+        Assert.True(plan.IsExist_In_Db("出租收入"))
+        Assert.False(plan.IsExist_In_Db("工资"))
+        Answering(Sub() plan.executePlan())
+        Assert.Equal(3, CInt(Scalar("select count(*) from ShouRu where Subject='SR_02'")))
+        Answering(Sub() plan.executePlan())
+        Assert.Equal(3, CInt(Scalar("select count(*) from ShouRu where Subject='SR_02'")))
+        Assert.Equal(start, CDate(Scalar("select min(ReceiveDate) from ShouRu")))
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class HolidayTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub NumbersHolidaysNamesThemAndRefusesTheSameHolidayTwice()
+        Dim holiday As New clsHoliday
+        Assert.Equal("H1", holiday.Get_New_Id())
+        Execute("insert into holiday_m (Holiday_Id, Holiday_Name, Holiday_Date, Holiday_Type) values (5, '国庆节', '10月1日', '公历')")
+        Assert.Equal("H6", holiday.Get_New_Id())
+        Assert.Equal("国庆节", holiday.Get_Holiday_Name(5))
+        Dim unique As Boolean = True
+        Answering(Sub() unique = holiday.Check_Holiday_Is_Unique("holiday_m", "Holiday_Name", "国庆节", "Holiday_Date", "10月1日", "Holiday_Type", "公历", "节日已存在", "提示"))
+        Assert.False(unique)
+        Assert.Equal({"节日已存在"}, Messages)
+        Assert.True(holiday.Check_Holiday_Is_Unique("holiday_m", "Holiday_Name", "", "Holiday_Date", "10月1日", "Holiday_Type", "公历", "节日已存在", "提示"))
+        Assert.Equal("5月3日", holiday.Get_Standard_Holiday_Date_Txt("5月3日", "公历"))
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class TreeTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub RefusesToBuildATreeWithoutItsTableAndColumns()
+        Dim tree As New clsTree
+        Assert.False(tree.cTestTblInfo())
+        tree.TableName = "M_Sys_Item"
+        tree.ColID = "Item_Id"
+        tree.ColName = "Item_Name"
+        Assert.False(tree.cTestTblInfo())
+        tree.ColParentId = "Parent_Item_Id"
+        Assert.True(tree.cTestTblInfo())
+        Assert.Equal("", tree.GetSubjectViewText(""))
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class ItemTableTests
+    Inherits FreshDatabase
+
+    Private Shared Sub AddSubject(ByVal items As clsmyClsItemTable, ByVal id As String, ByVal name As String, ByVal parent As String, ByVal maxValue As String)
+        items.Save_Data("M_Sys_Item", "Item_Id", "Item_Id|Item_Name|Parent_Item_Id|Item_Type_Id|Max_Value|Sort_Height|Enable_Flag",
+                        id & "|" & name & "|" & parent & "|" & Left(id, 2) & "|" & maxValue & "|" & items.Get_Sort_Height_Max_No(parent) & "|True", id, "", "", False)
+    End Sub
+
+    <Fact>
+    Public Sub NumbersSubjectsUnderTheirParentAndDeletesASubjectWithThoseBelowIt()
+        Dim items As New clsmyClsItemTable
+        Assert.Equal("ZC_01", items.Get_New_Id("ZC", "ZC"))
+        AddSubject(items, "ZC_01", "餐饮", "ZC", "500")
+        Assert.Equal("ZC_02", items.Get_New_Id("ZC", "ZC"))
+        Assert.Equal("ZC_0101", items.Get_New_Id("ZC", "ZC_01"))
+        AddSubject(items, "ZC_0101", "早餐", "ZC_01", "0")
+        Assert.Equal("ZC_0102", items.Get_New_Id("ZC", "ZC_01"))
+        Assert.Equal("餐饮", items.Get_Item_Name("ZC_01"))
+        Assert.Equal("支出", items.Get_Item_Type_Name("ZC"))
+        Assert.True(items.Is_Over_Max_Value(600, "ZC_01"))
+        Assert.False(items.Is_Over_Max_Value(400, "ZC_01"))
+        Dim overlap As Boolean
+        Answering(Sub() overlap = items.Check_Record_Is_Overlap("早餐", "ZC_01", "该笔记录已存在"))
+        Assert.True(overlap)
+        Assert.Equal({"该笔记录已存在"}, Messages)
+        items.Update_EnableFlag_Under(False, "ZC_01")
+        Assert.Equal(2, CInt(Scalar("select count(*) from M_Sys_Item where Enable_Flag = 0")))
+        items.Delete_Under("ZC_01")
+        Assert.Equal(0, CInt(Scalar("select count(*) from M_Sys_Item where Item_Id like 'ZC_01%'")))
+        Assert.Equal("支出", items.Get_Item_Name("ZC"))
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class DataGridViewSettingTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub FillsAGridWithTheFieldNamesAndRowsOfARecordset()
+        Dim setting As New clsDataGridViewSetting
+        Dim grid As New DataGridView With {.AllowUserToAddRows = False}
+        setting.GetDataFromRecordset(grid, setting.QueryExt("select Item_Id, Item_Name from M_Sys_Item order by Sort_Height"))
+        Assert.Equal(3, grid.RowCount)
+        Assert.Equal("Item_Name", grid.Rows(0).Cells(2).Value)
+        Assert.Equal("收入", grid.Rows(1).Cells(2).Value)
+        Assert.Equal("ZC", grid.Rows(2).Cells(1).Value)
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class FilePathMgrTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub CreatesTheFilePathTableOnlyWhenItIsMissing()
+        Dim files As New clsFilePathMgr
+        files.BuiltFilePathMgrTable()
+        Execute("drop table FilePathMgr")
+        Assert.Equal(0, CInt(Scalar("select count(*) from MSysObjects where Name='FilePathMgr'")))
+        files.BuiltFilePathMgrTable()
+        Assert.Equal(1, CInt(Scalar("select count(*) from MSysObjects where Name='FilePathMgr'")))
+    End Sub
+End Class

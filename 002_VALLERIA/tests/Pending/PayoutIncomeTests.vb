@@ -1,0 +1,221 @@
+Imports System.Reflection
+Imports VALLERIA
+
+' Part "payout and income entry, subjects and their warnings": one test per job, through the
+' forms' own handlers on a database made from the schema (FreshDatabase). Message boxes are
+' answered with Yes/OK and their texts recorded (Answering).
+
+Friend Module PartForms
+    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
+
+    ' A control or field of a form, by the name its code uses.
+    Public Function Ctl(ByVal frm As Object, ByVal name As String) As Object
+        Dim p As PropertyInfo = frm.GetType().GetProperty(name, Flags)
+        If p IsNot Nothing Then Return p.GetValue(frm, Nothing)
+        Return frm.GetType().GetField(name, Flags).GetValue(frm)
+    End Function
+
+    Public Sub SetText(ByVal frm As Object, ByVal name As String, ByVal text As String)
+        CType(Ctl(frm, name), Control).Text = text
+    End Sub
+
+    Public Sub Click(ByVal frm As Object, ByVal name As String)
+        Dim c As Object = Ctl(frm, name)
+        If TypeOf c Is ToolStripItem Then CType(c, ToolStripItem).PerformClick() Else CType(c, Button).PerformClick()
+    End Sub
+
+    Public Function Run(ByVal frm As Object, ByVal method As String, ParamArray args() As Object) As Object
+        Return frm.GetType().GetMethod(method, Flags).Invoke(frm, args)
+    End Function
+End Module
+
+<Collection("Database")>
+Public Class IncomeEntryTests
+    Inherits FreshDatabase
+
+    Private Sub FillIncome(ByVal frm As Frm_Income_Edit, ByVal subjectId As String, ByVal amount As String)
+        CType(Ctl(frm, "dtpIncomeDate"), DateTimePicker).Value = DateSerial(2024, 3, 5)
+        SetText(frm, "cmb_Object", "工资")
+        SetText(frm, "txt_ID", subjectId)
+        SetText(frm, "txt_SID", "工资收入")
+        SetText(frm, "txtAmt", amount)
+        SetText(frm, "txt_managerR", "1")
+        SetText(frm, "cmb_wayRemark", "元")
+        SetText(frm, "cmb_Project_type", "公司")
+        Dim member As ComboBox = CType(Ctl(frm, "cmb_ProjectCenter"), ComboBox)
+        member.DataSource = Nothing
+        member.Items.Clear()
+        member.Items.Add("张三")
+        member.SelectedIndex = 0
+    End Sub
+
+    <Fact>
+    Public Sub AddsAnIncomeAndRefusesOneWithoutSubject()
+        Execute("insert into M_Sys_Family (Member_Id, Member_Name, Enable_Flag) values ('1', '张三', 1)")
+        Dim frm As New Frm_Income_Edit()
+        frm.IncomeId = ""
+        Answering(Sub()
+                      frm.Show()
+                      FillIncome(frm, "", "120")
+                      Click(frm, "cmd_OK")
+                  End Sub)
+        Assert.Equal(0, CInt(Scalar("select count(*) from M_Income")))
+        Answering(Sub()
+                      FillIncome(frm, "SR_01", "120")
+                      Click(frm, "cmd_OK")
+                      FillIncome(frm, "SR_01", "80")
+                      Click(frm, "cmd_OK")
+                  End Sub)
+        frm.Close()
+        Assert.Equal(2, CInt(Scalar("select count(*) from M_Income where Item_Id='SR_01' and Member_Id='1'")))
+        Assert.Equal(200.0, CDbl(Scalar("select sum(Amt*Amount) from M_Income")))
+    End Sub
+
+    <Fact>
+    Public Sub ModifiesAStoredIncome()
+        Execute("insert into M_Sys_Family (Member_Id, Member_Name, Enable_Flag) values ('1', '张三', 1)")
+        Execute("insert into M_Income (Income_Id, Income_Date, Project, Item_Id, Amt, Amount, Unit, Occur_Source, Member_Id, Remark, Is_Auto) values ('IN1', '2024-03-05', '工资', 'SR_01', 100, 1, '元', '公司', '1', '', 0)")
+        Dim frm As New Frm_Income_Edit()
+        frm.IncomeId = "IN1"
+        Answering(Sub()
+                      frm.Show()
+                      Assert.Equal("SR_01", CType(Ctl(frm, "txt_ID"), Control).Text)
+                      SetText(frm, "txtAmt", "150")
+                      Click(frm, "cmd_Cancel")
+                  End Sub)
+        Assert.Equal(150.0, CDbl(Scalar("select Amt from M_Income where Income_Id='IN1'")))
+        Assert.Equal(1, CInt(Scalar("select count(*) from M_Income")))
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class IncomeManagerTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub ListsThePeriodAndDeletesTheSelectedIncome()
+        Execute("insert into M_Income (Income_Id, Income_Date, Project, Item_Id, Amt, Amount, Member_Id, Is_Auto) values ('IN1', '" & Format(Today, "yyyy-MM-dd") & "', '工资', 'SR_01', 100, 1, '', 0)")
+        Execute("insert into M_Income (Income_Id, Income_Date, Project, Item_Id, Amt, Amount, Member_Id, Is_Auto) values ('IN2', '" & Format(Today, "yyyy-MM-dd") & "', '奖金', 'SR_02', 50, 2, '', 0)")
+        Dim frm As New Frm_Income_Mgr()
+        Dim grid As DataGridView = Nothing
+        Answering(Sub()
+                      frm.Show()
+                      grid = CType(Ctl(frm, "dgData"), DataGridView)
+                      Assert.Equal(2, grid.RowCount)
+                      grid.Rows(1).Selected = True
+                      Click(frm, "ToolStripButton1")
+                  End Sub)
+        Assert.Equal(1, grid.RowCount)
+        Assert.Equal(1, CInt(Scalar("select count(*) from M_Income")))
+        frm.Close()
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class SubjectTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub AddsASubjectUnderItsTypeAndRefusesAnEmptyName()
+        Dim frm As New Frm_Subject_Edit()
+        frm.ItemId = ""
+        Answering(Sub()
+                      frm.Show()
+                      SetText(frm, "txtParentSubjectId", "ZC")
+                      SetText(frm, "txtParentSubject", "支出")
+                      SetText(frm, "txtSubject", "")
+                      Click(frm, "CmdSaveContinue")
+                  End Sub)
+        Assert.Contains("科目名称必须填写!", Messages)
+        Dim before As Integer = CInt(Scalar("select count(*) from M_Sys_Item"))
+        Answering(Sub()
+                      SetText(frm, "txtSubject", "伙食费")
+                      SetText(frm, "txtSortHeight", "1")
+                      SetText(frm, "txtMaxValue", "500")
+                      Click(frm, "CmdSaveContinue")
+                  End Sub)
+        frm.Close()
+        Assert.Equal(before + 1, CInt(Scalar("select count(*) from M_Sys_Item")))
+        Assert.Equal("ZC", Scalar("select Parent_Item_Id from M_Sys_Item where Item_Name='伙食费'"))
+    End Sub
+
+    <Fact>
+    Public Sub SubjectWarningAcknowledgedTurnsTheWarningOff()
+        Execute("insert into M_Sys_Item (Item_Id, Item_Name, Parent_Item_Id, Item_Type_Id, Max_Value, Sort_Height, Warned_Flag, Enable_Flag) values ('ZC_99', '测试', 'ZC', 'ZC', 0, 1, 1, 0)")
+        Dim frm As New Frm_Subject_Warning()
+        frm.Show()
+        SetText(frm, "txtSubjectId", "ZC_99")
+        CType(Ctl(frm, "cbIKnow"), CheckBox).Checked = True
+        Click(frm, "CmdConfirm")
+        Assert.False(CBool(Scalar("select Warned_Flag from M_Sys_Item where Item_Id='ZC_99'")))
+    End Sub
+
+    <Fact>
+    Public Sub BudgetWarningAcknowledgedTurnsTheBudgetWarningOff()
+        Execute("insert into Table_BudgetInfo (ID, item_id, budget_amt, period, start_dt, end_dt, is_warning_flag) values ('B1', 'ZC_99', 100, '月', '2024-03-01', '2024-03-31', 'True')")
+        Dim frm As New Frm_Budget_Warning()
+        frm.Show()
+        SetText(frm, "txtSubjectId", "ZC_99")
+        frm.gConn = DateSerial(2024, 3, 5)
+        CType(Ctl(frm, "cbIKnow"), CheckBox).Checked = True
+        Click(frm, "CmdConfirm")
+        Assert.Equal("False", CStr(Scalar("select is_warning_flag from Table_BudgetInfo where ID='B1'")))
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class DataTipTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub ShowsTheIncomesOfThePeriod()
+        Execute("insert into M_Income (Income_Id, Income_Date, Project, Item_Id, Amt, Amount, Is_Auto) values ('IN1', '" & Format(Today, "yyyy-MM-dd") & "', '工资', 'SR_01', 100, 2, 0)")
+        Execute("insert into M_Income (Income_Id, Income_Date, Project, Item_Id, Amt, Amount, Is_Auto) values ('IN2', '2001-01-01', '旧账', 'SR_01', 9, 1, 0)")
+        Dim frm As New Frm_Data_Tip()
+        frm.Open_Tip_Parent_From_Name = "Frm_Income_Mgr"
+        frm.Show()
+        Application.DoEvents()
+        Dim text As String = CType(Ctl(frm, "rtbDataView"), RichTextBox).Text
+        frm.Close()
+        Assert.Contains("工资", text)
+        Assert.Contains("200", text)
+        Assert.DoesNotContain("旧账", text)
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class PayoutEntryTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub SavesAChangedPayoutAndRefusesOneWithoutProject()
+        Execute("insert into M_Sys_Family (Member_Id, Member_Name, Enable_Flag) values ('1', '张三', 1)")
+        Execute("insert into M_Payout (Payout_Id, Payout_Date, Project, Item_Id, Amt, Amount, Unit, Occur_Source, Member_Id, Remark, Is_Auto) values ('ZC1', '2024-03-05', '午饭', 'ZC_01', 20, 1, '元', '现金', '1', '', 0)")
+        Dim frm As New Frm_Payout_Edit()
+        frm.PayoutId = "ZC1"
+        Answering(Sub()
+                      frm.Show()
+                      CType(Ctl(frm, "dtpPayoutDate"), DateTimePicker).Value = DateSerial(2024, 3, 5)
+                      SetText(frm, "ComboBox5", "")
+                      Click(frm, "Button6")
+                  End Sub)
+        Assert.Equal(20.0, CDbl(Scalar("select Amt from M_Payout where Payout_Id='ZC1'")))
+        Answering(Sub()
+                      SetText(frm, "ComboBox5", "晚饭")
+                      SetText(frm, "TextBox11", "ZC_01")
+                      SetText(frm, "txtAmount", "35")
+                      SetText(frm, "TextBox1", "2")
+                      SetText(frm, "txtUnit", "元")
+                      SetText(frm, "ComboBox2", "现金")
+                      Dim member As ComboBox = CType(Ctl(frm, "ComboBox4"), ComboBox)
+                      member.DataSource = Nothing
+                      member.Items.Clear()
+                      member.Items.Add("张三")
+                      member.SelectedIndex = 0
+                      Click(frm, "Button6")
+                  End Sub)
+        Assert.Equal("晚饭", Scalar("select Project from M_Payout where Payout_Id='ZC1'"))
+        Assert.Equal(70.0, CDbl(Scalar("select Amt*Amount from M_Payout where Payout_Id='ZC1'")))
+        Assert.Equal(1, CInt(Scalar("select count(*) from M_Payout")))
+    End Sub
+End Class
