@@ -32,7 +32,7 @@ Public Class Frm_BankForeignCurrencyToRMB
         If Not (CheckNumberRange(Me.txtExchangeRate, 0, 10000000000000)) Then Exit Sub
         ' Reached only when both texts passed every check above. For example, 12.5 × 7.12345 =
         ' 89.043125, which shows as 89.0431.
-        txtResultAmt.Text = Round(CDbl(A) * CDbl(B), 4)
+        txtResultAmt.Text = Math.Round(CDbl(A) * CDbl(B), 4)
     End Sub
 
     Private Sub txtAmt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtAmt.TextChanged
@@ -44,6 +44,6 @@ Public Class Frm_BankForeignCurrencyToRMB
     End Sub
 
     Private Sub Frm_BankForeignCurrencyToRMB_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        Stkt_DesActiveForm(Me)
+        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.DVwxIrWlgtT(Me)
     End Sub
 End Class

@@ -28,7 +28,7 @@ Partial Public Class Frm_Bank_Card_Edit
             ' A False result means editing the stored record. The date and first text box are
             ' locked, the carry-over box is hidden, and the record is loaded.
             If RowNotExists Then
-                Text = "Title_A"
+                Text = "修改银行卡"
                 XqdMLt4CGeP.Enabled = False
                 j5bML5MfI1P.ReadOnly = True
                 Bk1MDngp6s6.Enabled = False
@@ -43,7 +43,7 @@ Partial Public Class Frm_Bank_Card_Edit
 
             Else
                 With Me
-                    .Text = "Title_B"
+                    .Text = "新增银行卡"
                     .SRTMLWreNt0.Text = ""
                     .j5bML5MfI1P.Text = ""
                     .m2QMLn5EyBx.Text = ""
@@ -83,7 +83,7 @@ Partial Public Class Frm_Bank_Card_Edit
 
     Private Sub dS7rAFV6OP()
         Try
-            Dim flag As Boolean = Not cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Xh7x33ytf63.In_Db("Bank_Card", "id", tWjy2qk0Fa)
+            Dim flag As Boolean = Not cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Xh7x33ytf63.In_Db(TableBank, KeyBank, tWjy2qk0Fa)
 
             Dim infoStr As String
             Dim infoArr() As Object
@@ -95,12 +95,12 @@ Partial Public Class Frm_Bank_Card_Edit
             Else
                 Dim Relative_Path As String
 
-                infoStr = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Xh7x33ytf63.GetInfo("Bank_Card", "id", "Bank_Card_id", tWjy2qk0Fa)
+                infoStr = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Xh7x33ytf63.GetInfo(TableBank, KeyBank, FieldsBank, tWjy2qk0Fa)
 
                 ' The record is split on commas, so a comma inside any value shifts every later
                 ' index. Fewer than 18 parts throws, and the handler below reports it. Index 0 is
                 ' not used here.
-                infoArr = Split(infoStr, ",")
+                infoArr = Split(infoStr, "|")
 
                 ' Field 5 is converted to a date. Text that cannot be read as one throws before
                 ' any other field is filled.

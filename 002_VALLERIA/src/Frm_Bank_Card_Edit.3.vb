@@ -3,11 +3,7 @@ Imports System.IO
 Partial Public Class Frm_Bank_Card_Edit
     Inherits System.Windows.Forms.Form
 
-    Dim g_bankCardId As String
-
     Public My_Parent_Form As Object
-
-    Private g_Original_Member As String
 
     ''' <summary>
     ''' Returns True only once the record has been passed to Save_Data. A failed check, a No answer
@@ -57,7 +53,7 @@ Partial Public Class Frm_Bank_Card_Edit
             ' it.
             If Is_Empty_Value(g_bankCardId) Then
 
-                If Not g_Bank_Card.Check_Field_Value_Is_Unique("", "", CStr(cardNo), "", "") Then
+                If Not g_Bank_Card.Check_Field_Value_Is_Unique(TableBank, "Card_No", CStr(cardNo), "", "") Then
 
                     txtCard_No.Text = ""
                     txtCard_No.Focus()
@@ -189,29 +185,29 @@ Partial Public Class Frm_Bank_Card_Edit
 
             ' Fields are joined in a fixed order, so reordering them changes what Save_Data
             ' receives.
-            message = id & ""
-            message &= cardNo & ""
-            message &= bankName & ""
-            message &= cardHolder & ""
-            message &= bankBranch & ""
-            message = message & Format_Value(CStr(tranDate), "") & ""
-            message &= g_Member.Get_Member_Id(member) & ""
-            message &= bankCode & ""
-            message &= swiftCode & ""
-            message &= currency & ""
-            message &= cardType & ""
+            message = id & "|"
+            message &= cardNo & "|"
+            message &= bankName & "|"
+            message &= cardHolder & "|"
+            message &= bankBranch & "|"
+            message = message & Format_Value(CStr(tranDate), "") & "|"
+            message &= g_Member.Get_Member_Id(member) & "|"
+            message &= bankCode & "|"
+            message &= swiftCode & "|"
+            message &= currency & "|"
+            message &= cardType & "|"
             ' Stores the inverse of the Disabled box: checked gives False.
-            message &= IIf(isDisabled, False, True) & ""
-            message &= remark & ""
+            message &= IIf(isDisabled, False, True) & "|"
+            message &= remark & "|"
             ' The login user and current time are added twice.
-            message = message & g_Login_User & ""
-            message = message & Format_Date_Time(Now) & ""
-            message = message & g_Login_User & ""
-            message = message & Format_Date_Time(Now) & ""
+            message = message & g_Login_User & "|"
+            message = message & Format_Date_Time(Now) & "|"
+            message = message & g_Login_User & "|"
+            message = message & Format_Date_Time(Now) & "|"
             message &= voucherRelativePath
 
             ''Invoke 'Save_Data' Method
-            bankCard.Save_Data("", "", "", message, CStr(id), "", "", True)
+            bankCard.Save_Data(TableBank, KeyBank, FieldsBank, message, CStr(id), "", "", True)
 
             bankCard = Nothing
 
@@ -224,8 +220,8 @@ Partial Public Class Frm_Bank_Card_Edit
             ' main manager.
             If isOpenedFromMainMgr Then
 
-                CallByName(My_Parent_Form, "", CallType.Method)
-                CallByName(My_Parent_Form, "", CallType.Method)
+                CallByName(My_Parent_Form, "DataViewTable", CallType.Method)
+                CallByName(My_Parent_Form, "GetDataFromDb", CallType.Method)
 
             End If
 
@@ -251,7 +247,7 @@ Partial Public Class Frm_Bank_Card_Edit
 
     End Sub
 
-    Private Sub btnClose_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnClose_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdClose.Click
 
         Me.Close()
 

@@ -6,7 +6,7 @@ Partial Public Class Frm_Bank_Card_Edit
 
     Dim rs_number As String
 
-    Private Sub Frm_Save_Bank_card_Edit_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_Save_Bank_card_Edit_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' The parent is refreshed only when this window was not opened from the main manager. The
         ' flag is then set so a repeated close does not refresh it again.
         If Not isOpenedFromMainMgr Then
@@ -21,7 +21,7 @@ Partial Public Class Frm_Bank_Card_Edit
         Public_Form.Save_Form_State(Me)
     End Sub
 
-    Private Sub Frm_Save_Bank_card_Edit_Save_Button_Click(sender As Object, e As System.EventArgs)
+    Private Sub Frm_Save_Bank_card_Edit_Save_Button_Click(sender As Object, e As System.EventArgs) Handles CmdSaveContinue.Click
         If Not ValidInput() Then
             Exit Sub
         Else
@@ -29,7 +29,7 @@ Partial Public Class Frm_Bank_Card_Edit
         End If
     End Sub
 
-    Private Sub Frm_Save_Bank_card_Edit_Cancel_Button_Click(sender As Object, e As System.EventArgs)
+    Private Sub Frm_Save_Bank_card_Edit_Cancel_Button_Click(sender As Object, e As System.EventArgs) Handles CmdSaveClose.Click
         If Not ValidInput() Then
             Exit Sub
         Else
@@ -148,20 +148,20 @@ Partial Public Class Frm_Bank_Card_Edit
         End Try
     End Sub
 
-    Private Sub Frm_Save_Bank_card_Edit_Owner_Add_Button_Click(sender As Object, e As System.EventArgs)
+    Private Sub Frm_Save_Bank_card_Edit_Owner_Add_Button_Click(sender As Object, e As System.EventArgs) Handles CmdFamilyAdd.Click
         My.Forms.Frm_Family_Member_Mgr.Open_Add_Form(Me, False)
     End Sub
 
-    Private Sub Frm_Save_Bank_card_Edit_Voucher_Select_Button_Click(sender As Object, e As System.EventArgs)
+    Private Sub Frm_Save_Bank_card_Edit_Voucher_Select_Button_Click(sender As Object, e As System.EventArgs) Handles CmdFilePathSelected.Click
         SelectVoucherFile(Frm_Save_Bank_card_Edit_Voucher_OpenFileDialog, Frm_Save_Bank_card_Edit_Voucher_Label, Frm_Save_Bank_card_Edit_Voucher_Textbox)
     End Sub
 
-    Private Sub Frm_Save_Bank_card_Edit_Voucher_Textbox_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Frm_Save_Bank_card_Edit_Voucher_Textbox_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles picVoucher.MouseClick
         OpenVoucherFile(Me, Frm_Save_Bank_card_Edit_Voucher_Textbox)
     End Sub
 
-    Private Sub Frm_Save_Bank_card_Edit_Voucher_Preview_Button_Click(sender As Object, e As EventArgs)
-        OpenImageViewer(voucherRelativePath, "t_bank_card", "憑証", "", "voucher", rs_number, Frm_Save_Bank_card_Edit_Voucher_Label, Frm_Save_Bank_card_Edit_Voucher_Textbox, Me)
+    Private Sub Frm_Save_Bank_card_Edit_Voucher_Preview_Button_Click(sender As Object, e As EventArgs) Handles cmdDelete.Click
+        OpenImageViewer(voucherRelativePath, TableBank, "txtVouchersRelativePath", "", KeyBank, CardId, Frm_Save_Bank_card_Edit_Voucher_Label, Frm_Save_Bank_card_Edit_Voucher_Textbox, Me)
     End Sub
 
     Private Function Sql_Quote(ByVal value As Object) As String

@@ -114,7 +114,7 @@ Partial Class Frm_Bank_Card_Edit
         Me.tabPageMain.Size = New System.Drawing.Size(381, 333)
         Me.tabPageMain.TabIndex = 0
         Me.tabPageMain.Tag = ""
-        Me.tabPageMain.Text = "电器附件"
+        Me.tabPageMain.Text = "银行卡信息"
         Me.tabPageMain.UseVisualStyleBackColor = True
         '
         'btnImport
@@ -125,7 +125,7 @@ Partial Class Frm_Bank_Card_Edit
         Me.btnImport.Name = "btnImport"
         Me.btnImport.Size = New System.Drawing.Size(54, 24)
         Me.btnImport.TabIndex = 73
-        Me.btnImport.Text = "导入"
+        Me.btnImport.Text = "添加"
         Me.btnImport.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.btnImport.UseVisualStyleBackColor = True
         '
@@ -157,7 +157,7 @@ Partial Class Frm_Bank_Card_Edit
         Me.lblResponsible.Name = "lblResponsible"
         Me.lblResponsible.Size = New System.Drawing.Size(56, 20)
         Me.lblResponsible.TabIndex = 52
-        Me.lblResponsible.Text = "责任人员"
+        Me.lblResponsible.Text = "银行电话"
         Me.lblResponsible.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtResponsible
@@ -173,7 +173,7 @@ Partial Class Frm_Bank_Card_Edit
         Me.lblWorkStaff.Name = "lblWorkStaff"
         Me.lblWorkStaff.Size = New System.Drawing.Size(56, 20)
         Me.lblWorkStaff.TabIndex = 50
-        Me.lblWorkStaff.Text = "作业人员"
+        Me.lblWorkStaff.Text = "银行网址"
         Me.lblWorkStaff.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtWorkStaff
@@ -189,7 +189,7 @@ Partial Class Frm_Bank_Card_Edit
         Me.lblDirectCost.Name = "lblDirectCost"
         Me.lblDirectCost.Size = New System.Drawing.Size(56, 20)
         Me.lblDirectCost.TabIndex = 48
-        Me.lblDirectCost.Text = "直接费"
+        Me.lblDirectCost.Text = "客服电话"
         Me.lblDirectCost.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtDirectCost
@@ -205,7 +205,7 @@ Partial Class Frm_Bank_Card_Edit
         Me.lblMaterialsPrice.Name = "lblMaterialsPrice"
         Me.lblMaterialsPrice.Size = New System.Drawing.Size(58, 20)
         Me.lblMaterialsPrice.TabIndex = 46
-        Me.lblMaterialsPrice.Text = "材料费"
+        Me.lblMaterialsPrice.Text = "其他信息"
         Me.lblMaterialsPrice.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtMaterialsPrice
@@ -217,22 +217,20 @@ Partial Class Frm_Bank_Card_Edit
         '
         'cboUnit
         '
-        Me.cboUnit.DisplayMember = "pj_unit"
         Me.cboUnit.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboUnit.FormattingEnabled = True
         Me.cboUnit.Location = New System.Drawing.Point(121, 230)
         Me.cboUnit.Name = "cboUnit"
         Me.cboUnit.Size = New System.Drawing.Size(85, 20)
         Me.cboUnit.TabIndex = 10
-        Me.cboUnit.ValueMember = "pj_unit"
-        '
+                '
         'lblUnit
         '
         Me.lblUnit.Location = New System.Drawing.Point(66, 230)
         Me.lblUnit.Name = "lblUnit"
         Me.lblUnit.Size = New System.Drawing.Size(55, 20)
         Me.lblUnit.TabIndex = 44
-        Me.lblUnit.Text = "施工单位"
+        Me.lblUnit.Text = "持卡人"
         Me.lblUnit.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'lblBidOpenTime
@@ -241,12 +239,12 @@ Partial Class Frm_Bank_Card_Edit
         Me.lblBidOpenTime.Name = "lblBidOpenTime"
         Me.lblBidOpenTime.Size = New System.Drawing.Size(60, 20)
         Me.lblBidOpenTime.TabIndex = 42
-        Me.lblBidOpenTime.Text = "开标时间"
+        Me.lblBidOpenTime.Text = "开户日期"
         Me.lblBidOpenTime.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'dtpBidOpenTime
         '
-        Me.dtpBidOpenTime.CustomFormat = "yyyy-MM-dd HH:mm"
+        Me.dtpBidOpenTime.CustomFormat = "yyyy-MM-dd"
         Me.dtpBidOpenTime.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtpBidOpenTime.Location = New System.Drawing.Point(121, 19)
         Me.dtpBidOpenTime.Name = "dtpBidOpenTime"
@@ -255,22 +253,20 @@ Partial Class Frm_Bank_Card_Edit
         '
         'cboPurpose
         '
-        Me.cboPurpose.DisplayMember = "id"
         Me.cboPurpose.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboPurpose.FormattingEnabled = True
         Me.cboPurpose.Location = New System.Drawing.Point(121, 65)
         Me.cboPurpose.Name = "cboPurpose"
         Me.cboPurpose.Size = New System.Drawing.Size(85, 20)
         Me.cboPurpose.TabIndex = 3
-        Me.cboPurpose.ValueMember = "id"
-        '
+                '
         'lblPurpose
         '
         Me.lblPurpose.Location = New System.Drawing.Point(42, 65)
         Me.lblPurpose.Name = "lblPurpose"
         Me.lblPurpose.Size = New System.Drawing.Size(79, 20)
         Me.lblPurpose.TabIndex = 40
-        Me.lblPurpose.Text = "工程用途"
+        Me.lblPurpose.Text = "卡类型"
         Me.lblPurpose.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'chkConvertToQuota
@@ -280,7 +276,7 @@ Partial Class Frm_Bank_Card_Edit
         Me.chkConvertToQuota.Name = "chkConvertToQuota"
         Me.chkConvertToQuota.Size = New System.Drawing.Size(108, 16)
         Me.chkConvertToQuota.TabIndex = 12
-        Me.chkConvertToQuota.Text = "转为定额卡片 "
+        Me.chkConvertToQuota.Text = "停用"
         Me.chkConvertToQuota.UseVisualStyleBackColor = True
         '
         'lblRemark
@@ -319,7 +315,7 @@ Partial Class Frm_Bank_Card_Edit
         Me.lblProjectName.Name = "lblProjectName"
         Me.lblProjectName.Size = New System.Drawing.Size(60, 20)
         Me.lblProjectName.TabIndex = 10
-        Me.lblProjectName.Text = "工程名称"
+        Me.lblProjectName.Text = "开户银行"
         Me.lblProjectName.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtProjectName
@@ -346,7 +342,7 @@ Partial Class Frm_Bank_Card_Edit
         Me.lblCompanyName.Name = "lblCompanyName"
         Me.lblCompanyName.Size = New System.Drawing.Size(80, 20)
         Me.lblCompanyName.TabIndex = 7
-        Me.lblCompanyName.Text = "单位名称"
+        Me.lblCompanyName.Text = "卡号"
         Me.lblCompanyName.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtCompanyName
@@ -373,7 +369,7 @@ Partial Class Frm_Bank_Card_Edit
         Me.lblSumPrice.Name = "lblSumPrice"
         Me.lblSumPrice.Size = New System.Drawing.Size(60, 20)
         Me.lblSumPrice.TabIndex = 3
-        Me.lblSumPrice.Text = "费用总额"
+        Me.lblSumPrice.Text = "银行地址"
         Me.lblSumPrice.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtSumPrice
@@ -395,7 +391,7 @@ Partial Class Frm_Bank_Card_Edit
         Me.tabPageImage.Padding = New System.Windows.Forms.Padding(3)
         Me.tabPageImage.Size = New System.Drawing.Size(381, 333)
         Me.tabPageImage.TabIndex = 2
-        Me.tabPageImage.Text = "电器附件"
+        Me.tabPageImage.Text = "凭证"
         Me.tabPageImage.UseVisualStyleBackColor = True
         '
         'btnPrint
@@ -406,7 +402,7 @@ Partial Class Frm_Bank_Card_Edit
         Me.btnPrint.Name = "btnPrint"
         Me.btnPrint.Size = New System.Drawing.Size(72, 24)
         Me.btnPrint.TabIndex = 5
-        Me.btnPrint.Text = "打印"
+        Me.btnPrint.Text = "删除凭证"
         Me.btnPrint.UseVisualStyleBackColor = True
         '
         'chkArchived
@@ -416,7 +412,7 @@ Partial Class Frm_Bank_Card_Edit
         Me.chkArchived.Name = "chkArchived"
         Me.chkArchived.Size = New System.Drawing.Size(72, 16)
         Me.chkArchived.TabIndex = 4
-        Me.chkArchived.Text = "完成归档"
+        Me.chkArchived.Text = "保留凭证"
         Me.chkArchived.UseVisualStyleBackColor = True
         '
         'btnRestore
@@ -428,7 +424,7 @@ Partial Class Frm_Bank_Card_Edit
         Me.btnRestore.Name = "btnRestore"
         Me.btnRestore.Size = New System.Drawing.Size(75, 24)
         Me.btnRestore.TabIndex = 3
-        Me.btnRestore.Text = "恢复"
+        Me.btnRestore.Text = "选择"
         Me.btnRestore.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.btnRestore.UseVisualStyleBackColor = True
         '
@@ -465,7 +461,7 @@ Partial Class Frm_Bank_Card_Edit
         Me.tabPageInfo.Size = New System.Drawing.Size(381, 333)
         Me.tabPageInfo.TabIndex = 1
         Me.tabPageInfo.Tag = ""
-        Me.tabPageInfo.Text = "电线电缆"
+        Me.tabPageInfo.Text = "系统信息"
         Me.tabPageInfo.UseVisualStyleBackColor = True
         '
         'lblBuildDate
@@ -474,7 +470,7 @@ Partial Class Frm_Bank_Card_Edit
         Me.lblBuildDate.Name = "lblBuildDate"
         Me.lblBuildDate.Size = New System.Drawing.Size(61, 20)
         Me.lblBuildDate.TabIndex = 11
-        Me.lblBuildDate.Text = "施工日期"
+        Me.lblBuildDate.Text = "修改日期"
         Me.lblBuildDate.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtBuildDate
@@ -491,7 +487,7 @@ Partial Class Frm_Bank_Card_Edit
         Me.lblDocumentNo.Name = "lblDocumentNo"
         Me.lblDocumentNo.Size = New System.Drawing.Size(54, 20)
         Me.lblDocumentNo.TabIndex = 9
-        Me.lblDocumentNo.Text = "文书号"
+        Me.lblDocumentNo.Text = "修改人"
         Me.lblDocumentNo.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtDocumentNo
@@ -508,7 +504,7 @@ Partial Class Frm_Bank_Card_Edit
         Me.lblRegion.Name = "lblRegion"
         Me.lblRegion.Size = New System.Drawing.Size(47, 20)
         Me.lblRegion.TabIndex = 7
-        Me.lblRegion.Text = "行政区划"
+        Me.lblRegion.Text = "创建日期"
         Me.lblRegion.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtRegion
@@ -525,7 +521,7 @@ Partial Class Frm_Bank_Card_Edit
         Me.lblBidding.Name = "lblBidding"
         Me.lblBidding.Size = New System.Drawing.Size(47, 20)
         Me.lblBidding.TabIndex = 5
-        Me.lblBidding.Text = "招投标"
+        Me.lblBidding.Text = "创建人"
         Me.lblBidding.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtBidding
@@ -542,7 +538,7 @@ Partial Class Frm_Bank_Card_Edit
         Me.btnSave.Name = "btnSave"
         Me.btnSave.Size = New System.Drawing.Size(64, 24)
         Me.btnSave.TabIndex = 13
-        Me.btnSave.Text = "保存[ENT]"
+        Me.btnSave.Text = "保存并继续"
         Me.btnSave.UseVisualStyleBackColor = True
         '
         'btnArchive
@@ -551,7 +547,7 @@ Partial Class Frm_Bank_Card_Edit
         Me.btnArchive.Name = "btnArchive"
         Me.btnArchive.Size = New System.Drawing.Size(64, 24)
         Me.btnArchive.TabIndex = 14
-        Me.btnArchive.Text = "归档"
+        Me.btnArchive.Text = "保存并关闭"
         Me.btnArchive.UseVisualStyleBackColor = True
         '
         'btnArchive2
@@ -560,7 +556,7 @@ Partial Class Frm_Bank_Card_Edit
         Me.btnArchive2.Name = "btnArchive2"
         Me.btnArchive2.Size = New System.Drawing.Size(64, 24)
         Me.btnArchive2.TabIndex = 15
-        Me.btnArchive2.Text = "归档"
+        Me.btnArchive2.Text = "重置"
         Me.btnArchive2.UseVisualStyleBackColor = True
         '
         'btnCancel
@@ -569,7 +565,7 @@ Partial Class Frm_Bank_Card_Edit
         Me.btnCancel.Name = "btnCancel"
         Me.btnCancel.Size = New System.Drawing.Size(64, 24)
         Me.btnCancel.TabIndex = 16
-        Me.btnCancel.Text = "取消"
+        Me.btnCancel.Text = "删除"
         Me.btnCancel.UseVisualStyleBackColor = True
         '
         'btnExit
@@ -600,7 +596,7 @@ Partial Class Frm_Bank_Card_Edit
         Me.Name = "Frm_Bank_Card_Edit"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "电器附件定额卡片"
+        Me.Text = "银行卡"
         Me.tabMain.ResumeLayout(False)
         Me.tabPageMain.ResumeLayout(False)
         Me.tabPageMain.PerformLayout()
@@ -612,4 +608,314 @@ Partial Class Frm_Bank_Card_Edit
         Me.ResumeLayout(False)
 
     End Sub
+    ' The layout's names of the controls declared in Frm_Bank_Card_Edit.vb.
+    Private Property tabPageMain As System.Windows.Forms.TabPage
+        Get
+            Return TabPageEdit
+        End Get
+        Set(ByVal value As System.Windows.Forms.TabPage)
+            TabPageEdit = value
+        End Set
+    End Property
+    Private Property tabPageImage As System.Windows.Forms.TabPage
+        Get
+            Return TabPageVouchers
+        End Get
+        Set(ByVal value As System.Windows.Forms.TabPage)
+            TabPageVouchers = value
+        End Set
+    End Property
+    Private Property tabPageInfo As System.Windows.Forms.TabPage
+        Get
+            Return TabPageSystem
+        End Get
+        Set(ByVal value As System.Windows.Forms.TabPage)
+            TabPageSystem = value
+        End Set
+    End Property
+    Private Property btnImport As System.Windows.Forms.Button
+        Get
+            Return CmdFamilyAdd
+        End Get
+        Set(ByVal value As System.Windows.Forms.Button)
+            CmdFamilyAdd = value
+        End Set
+    End Property
+    Private Property txtCompanyName As System.Windows.Forms.TextBox
+        Get
+            Return txtCardNo
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtCardNo = value
+        End Set
+    End Property
+    Private Property cboPurpose As System.Windows.Forms.ComboBox
+        Get
+            Return txtCardType
+        End Get
+        Set(ByVal value As System.Windows.Forms.ComboBox)
+            txtCardType = value
+        End Set
+    End Property
+    Private Property txtProjectName As System.Windows.Forms.TextBox
+        Get
+            Return txtBankName
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtBankName = value
+        End Set
+    End Property
+    Private Property txtSumPrice As System.Windows.Forms.TextBox
+        Get
+            Return txtBankAddress
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtBankAddress = value
+        End Set
+    End Property
+    Private Property dtpBidOpenTime As System.Windows.Forms.DateTimePicker
+        Get
+            Return dtpValidDate
+        End Get
+        Set(ByVal value As System.Windows.Forms.DateTimePicker)
+            dtpValidDate = value
+        End Set
+    End Property
+    Private Property txtResponsible As System.Windows.Forms.TextBox
+        Get
+            Return txtBankPhone
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtBankPhone = value
+        End Set
+    End Property
+    Private Property txtWorkStaff As System.Windows.Forms.TextBox
+        Get
+            Return txtWebsite
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtWebsite = value
+        End Set
+    End Property
+    Private Property txtDirectCost As System.Windows.Forms.TextBox
+        Get
+            Return txtClientPhone
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtClientPhone = value
+        End Set
+    End Property
+    Private Property txtMaterialsPrice As System.Windows.Forms.TextBox
+        Get
+            Return txtOtherInfo
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtOtherInfo = value
+        End Set
+    End Property
+    Private Property cboUnit As System.Windows.Forms.ComboBox
+        Get
+            Return txtCardPerson
+        End Get
+        Set(ByVal value As System.Windows.Forms.ComboBox)
+            txtCardPerson = value
+        End Set
+    End Property
+    Private Property chkConvertToQuota As System.Windows.Forms.CheckBox
+        Get
+            Return cbIsEnabled
+        End Get
+        Set(ByVal value As System.Windows.Forms.CheckBox)
+            cbIsEnabled = value
+        End Set
+    End Property
+    Private Property lblRemark As System.Windows.Forms.Label
+        Get
+            Return LabelRemark
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            LabelRemark = value
+        End Set
+    End Property
+    Private Property lblCompanyName As System.Windows.Forms.Label
+        Get
+            Return LabelParentSubject
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            LabelParentSubject = value
+        End Set
+    End Property
+    Private Property lblProjectName As System.Windows.Forms.Label
+        Get
+            Return LabelSubject
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            LabelSubject = value
+        End Set
+    End Property
+    Private Property lblSumPrice As System.Windows.Forms.Label
+        Get
+            Return LabelSortHeight
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            LabelSortHeight = value
+        End Set
+    End Property
+    Private Property picImage As System.Windows.Forms.PictureBox
+        Get
+            Return picVoucher
+        End Get
+        Set(ByVal value As System.Windows.Forms.PictureBox)
+            picVoucher = value
+        End Set
+    End Property
+    Private Property btnRestore As System.Windows.Forms.Button
+        Get
+            Return CmdFilePathSelected
+        End Get
+        Set(ByVal value As System.Windows.Forms.Button)
+            CmdFilePathSelected = value
+        End Set
+    End Property
+    Private Property chkArchived As System.Windows.Forms.CheckBox
+        Get
+            Return cbVoucherContinueAdd
+        End Get
+        Set(ByVal value As System.Windows.Forms.CheckBox)
+            cbVoucherContinueAdd = value
+        End Set
+    End Property
+    Private Property btnPrint As System.Windows.Forms.Button
+        Get
+            Return cmdDelete
+        End Get
+        Set(ByVal value As System.Windows.Forms.Button)
+            cmdDelete = value
+        End Set
+    End Property
+    Private Property lblBidding As System.Windows.Forms.Label
+        Get
+            Return LabelCreator
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            LabelCreator = value
+        End Set
+    End Property
+    Private Property txtBidding As System.Windows.Forms.TextBox
+        Get
+            Return txtCreator
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtCreator = value
+        End Set
+    End Property
+    Private Property lblRegion As System.Windows.Forms.Label
+        Get
+            Return LabelCreateDate
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            LabelCreateDate = value
+        End Set
+    End Property
+    Private Property txtRegion As System.Windows.Forms.TextBox
+        Get
+            Return txtCreateDate
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtCreateDate = value
+        End Set
+    End Property
+    Private Property lblDocumentNo As System.Windows.Forms.Label
+        Get
+            Return LabelModifier
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            LabelModifier = value
+        End Set
+    End Property
+    Private Property txtDocumentNo As System.Windows.Forms.TextBox
+        Get
+            Return txtModifier
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtModifier = value
+        End Set
+    End Property
+    Private Property lblBuildDate As System.Windows.Forms.Label
+        Get
+            Return LabelModifyDate
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            LabelModifyDate = value
+        End Set
+    End Property
+    Private Property txtBuildDate As System.Windows.Forms.TextBox
+        Get
+            Return txtModifyDate
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtModifyDate = value
+        End Set
+    End Property
+    Private Property btnSave As System.Windows.Forms.Button
+        Get
+            Return CmdSaveContinue
+        End Get
+        Set(ByVal value As System.Windows.Forms.Button)
+            CmdSaveContinue = value
+        End Set
+    End Property
+    Private Property btnArchive As System.Windows.Forms.Button
+        Get
+            Return CmdSaveClose
+        End Get
+        Set(ByVal value As System.Windows.Forms.Button)
+            CmdSaveClose = value
+        End Set
+    End Property
+    Private Property btnArchive2 As System.Windows.Forms.Button
+        Get
+            Return CmdReset
+        End Get
+        Set(ByVal value As System.Windows.Forms.Button)
+            CmdReset = value
+        End Set
+    End Property
+    Private Property btnCancel As System.Windows.Forms.Button
+        Get
+            Return CmdCardCancel
+        End Get
+        Set(ByVal value As System.Windows.Forms.Button)
+            CmdCardCancel = value
+        End Set
+    End Property
+    Private Property btnExit As System.Windows.Forms.Button
+        Get
+            Return CmdClose
+        End Get
+        Set(ByVal value As System.Windows.Forms.Button)
+            CmdClose = value
+        End Set
+    End Property
+    Private Property dlgOpenFile As System.Windows.Forms.OpenFileDialog
+        Get
+            Return ofdVoucher
+        End Get
+        Set(ByVal value As System.Windows.Forms.OpenFileDialog)
+            ofdVoucher = value
+        End Set
+    End Property
+
+    Friend WithEvents lblUnitRequired As System.Windows.Forms.Label
+    Friend WithEvents lblProjectNameRequired As System.Windows.Forms.Label
+    Friend WithEvents lblResponsible As System.Windows.Forms.Label
+    Friend WithEvents lblWorkStaff As System.Windows.Forms.Label
+    Friend WithEvents lblDirectCost As System.Windows.Forms.Label
+    Friend WithEvents lblMaterialsPrice As System.Windows.Forms.Label
+    Friend WithEvents lblUnit As System.Windows.Forms.Label
+    Friend WithEvents lblBidOpenTime As System.Windows.Forms.Label
+    Friend WithEvents lblPurpose As System.Windows.Forms.Label
+    Friend WithEvents lblPurposeRequired As System.Windows.Forms.Label
+    Friend WithEvents lblCompanyNameRequired As System.Windows.Forms.Label
+    Friend WithEvents lblSumPriceRequired As System.Windows.Forms.Label
 End Class

@@ -222,23 +222,23 @@ Partial Public Class Frm_Bank_Card_Mgr
 
     End Sub
 
-    Private Sub btn_Modify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_Modify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolMidify.Click, DataView.CellDoubleClick
         ModifyRecord()
 
     End Sub
 
-    Private Sub btn_DataViewTable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_DataViewTable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolViewWay_Table.Click
         DataViewTable()
 
 
     End Sub
 
-    Private Sub btn_DataViewText_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_DataViewText_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolViewWay_Text.Click
         DataViewText()
 
     End Sub
 
-    Private Sub btn_AddCard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_AddCard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolAdd_Add.Click
         Me.Open_Add_Form(Me, True)
 
     End Sub
@@ -248,7 +248,7 @@ Partial Public Class Frm_Bank_Card_Mgr
 
     End Sub
 
-    Private Sub btn_Delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_Delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolDelete.Click
         Dim flag As Boolean
 
         ' Checks run in a fixed order: data scope, then user permission, then the record-level
@@ -273,7 +273,7 @@ Partial Public Class Frm_Bank_Card_Mgr
         Me.DeleteRecord()
     End Sub
 
-    Private Sub btn_Refresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_Refresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolRefresh.Click
         ' Switches back to table view before the reload, so the refreshed rows are what the user
         ' sees.
         DataViewTable()
@@ -281,19 +281,19 @@ Partial Public Class Frm_Bank_Card_Mgr
 
     End Sub
 
-    Private Sub mnu_DataViewTable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnu_DataViewTable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContextTableView.Click
         DataViewTable()
 
 
     End Sub
 
 
-    Private Sub mnu_DataViewText_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnu_DataViewText_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContextTextView.Click
         DataViewText()
 
     End Sub
 
-    Private Sub Frm_Bank_Card_Mgr_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_Bank_Card_Mgr_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Dim flag As Boolean
 
         ' Logs the close under the module name derived from the form's Name.
@@ -306,12 +306,12 @@ Partial Public Class Frm_Bank_Card_Mgr
         End If
     End Sub
 
-    Private Sub btn_Top_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_Top_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolFirst.Click
         MoveFirst()
 
     End Sub
 
-    Private Sub btn_Up_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_Up_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolPreview.Click
         Dim flag As Boolean
         Dim selectedRowIndex As Integer
         Dim dgv As DataGridView
@@ -337,7 +337,7 @@ Partial Public Class Frm_Bank_Card_Mgr
 
     End Sub
 
-    Private Sub btn_down_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_down_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolNext.Click
         Dim flag As Boolean
         Dim selectedRowIndex As Integer
         Dim dgv As DataGridView
@@ -360,7 +360,7 @@ Partial Public Class Frm_Bank_Card_Mgr
     End Sub
 
 
-    Private Sub btn_Bottom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_Bottom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolLast.Click
         Dim dgv As DataGridView
         Dim flag As Boolean
 

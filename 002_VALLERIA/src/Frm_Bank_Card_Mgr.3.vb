@@ -11,7 +11,7 @@ Partial Public Class Frm_Bank_Card_Mgr
         CutRTFControl(rtb())
     End Sub
 
-    Private Sub BtnPrint_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub BtnPrint_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles DataToolOutData.Click
         Dim h As Frm_ProcessBar
         Dim m As Boolean
         ' Registration is checked before user rights. An unregistered copy opens the register
@@ -38,7 +38,7 @@ Partial Public Class Frm_Bank_Card_Mgr
         h = Nothing
     End Sub
 
-    Private Sub FrmClose_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub FrmClose_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles DataToolCloseForm.Click
         Me.Close()
     End Sub
 
@@ -46,16 +46,16 @@ Partial Public Class Frm_Bank_Card_Mgr
         OpenSaveROTDlg()
     End Sub
 
-    Private Sub FormCheckClose(ByVal d As Object, ByVal e As FormClosingEventArgs)
+    Private Sub FormCheckClose(ByVal d As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         FormtoCheckClose()
     End Sub
 
-    Private Sub NewsearchSTRClick(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub NewsearchSTRClick(ByVal d As Object, ByVal e As System.EventArgs) Handles CmdQuery.Click
         DataViewTable()
         GetDataFromDb()
     End Sub
 
-    Private Sub PgGrid_Rev(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub PgGrid_Rev(ByVal d As Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim myitem As SplitContainer = Nothing
         Dim BaseItems As SplitContainer = Nothing
         Try
@@ -82,15 +82,15 @@ Partial Public Class Frm_Bank_Card_Mgr
         End Try
     End Sub
 
-    Private Sub GNBasic_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub GNBasic_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles CmdReset.Click
         Ado_Search_Click()
     End Sub
 
-    Private Sub MnuRTBCopy_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub MnuRTBCopy_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles ToolStripMenuCopy.Click
         rtb().Copy()
     End Sub
 
-    Private Sub MnuRTBSelAll_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub MnuRTBSelAll_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles ToolStripMenuSelectAll.Click
         rtb().SelectAll()
     End Sub
 
@@ -117,7 +117,7 @@ Partial Public Class Frm_Bank_Card_Mgr
         AddGoodsFromStockSelDlg_Multisel()
     End Sub
 
-    Private Sub TabLLoadingcontrol_Link_Clicked(ByVal d As Object, ByVal e As LinkClickedEventArgs)
+    Private Sub TabLLoadingcontrol_Link_Clicked(ByVal d As Object, ByVal e As LinkClickedEventArgs) Handles rtbDataView.LinkClicked
         User_Services.hyperLinkOperator(e.LinkText)
     End Sub
 End Class

@@ -37,20 +37,20 @@ Partial Public Class Frm_Bank_Card_Mgr
         Try
             cboBank = cboBankName
             strBankName = ""
-            strSplit = ""
+            strSplit = "|"
             With cboCardType
                 .BeginUpdate()
-                arrCardType = Split("", "")
+                arrCardType = Split(CardTypeListWithBlank, "|")
                 .DataSource = arrCardType
                 .EndUpdate()
             End With
             With cboCardState
                 .BeginUpdate()
-                arrCardState = Split("", "")
+                arrCardState = Split(EnableListWithBlank, "|")
                 .DataSource = arrCardState
                 .EndUpdate()
             End With
-            sql = ""
+            sql = "select Member_Name from M_Sys_Family order by Member_Id"
             _bs = g_oDb.QueryExt(sql)
             If _bs.EOF Then
                 arrBankName = Split("", strSplit)
@@ -130,7 +130,7 @@ Partial Public Class Frm_Bank_Card_Mgr
             End If
 
             strWhere = Get_Query_Condition()
-            sql = Get_Sql_Text("") & strWhere
+            sql = Get_Sql_Text("BankCardQuery") & strWhere
 
             ' 执行 SQL 语句并保存查询结果到 _bs 记录集
             _bs = g_oDb.QueryExt(sql)

@@ -88,7 +88,7 @@ Partial Public Class Frm_Bank_Card_Mgr
 
         Dim strsql, selectedCardId As String
         Try
-            Dim selectedDgv = dgvCards
+            Dim selectedDgv = DataView
             If selectedDgv.SelectedRows.Count < 1 Then
                 MsgBox(DecryptString(279670), MsgBoxStyle.Exclamation, DecryptString(279694))
                 Exit Sub

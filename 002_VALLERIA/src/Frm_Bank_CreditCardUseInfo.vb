@@ -44,26 +44,26 @@ Public Class Frm_Bank_CreditCardUseInfo
             ReDim DataArray(TotalNum, 14)
             ' Seeds the totals row so the sums in the loop start from zero, even when the query
             ' returns no records.
-            DataArray(TotalNum, 1) = ""
+            DataArray(TotalNum, 1) = "合計"
             DataArray(TotalNum, 11) = 0
             DataArray(TotalNum, 12) = 0
             DataArray(TotalNum, 13) = 0
 
             For i = 0 To TotalNum - 1
-                PayDay = SysCode.SysModule.Rs.Fields("").Value
-                DataArray(i, 0) = SysCode.SysModule.Rs.Fields("").Value
-                DataArray(i, 1) = SysCode.SysModule.Rs.Fields("").Value
-                DataArray(i, 2) = SysCode.SysModule.Rs.Fields("").Value
-                DataArray(i, 3) = SysCode.SysModule.Rs.Fields("").Value
-                DataArray(i, 4) = SysCode.SysModule.Rs.Fields("").Value
-                DataArray(i, 5) = SysCode.SysModule.Rs.Fields("").Value
-                DataArray(i, 6) = SysCode.SysModule.Rs.Fields("").Value
-                DataArray(i, 7) = SysCode.SysModule.Rs.Fields("").Value
-                DataArray(i, 8) = SysCode.SysModule.Rs.Fields("").Value
-                DataArray(i, 9) = SysCode.SysModule.Rs.Fields("").Value & ""
+                PayDay = SysCode.SysModule.Rs.Fields("還款對象剩餘月數").Value
+                DataArray(i, 0) = SysCode.SysModule.Rs.Fields("案件編號").Value
+                DataArray(i, 1) = SysCode.SysModule.Rs.Fields("信用卡號").Value
+                DataArray(i, 2) = SysCode.SysModule.Rs.Fields("信用額度").Value
+                DataArray(i, 3) = SysCode.SysModule.Rs.Fields("開卡日期").Value
+                DataArray(i, 4) = SysCode.SysModule.Rs.Fields("收付款日期").Value
+                DataArray(i, 5) = SysCode.SysModule.Rs.Fields("到期日期").Value
+                DataArray(i, 6) = SysCode.SysModule.Rs.Fields("持卡人").Value
+                DataArray(i, 7) = SysCode.SysModule.Rs.Fields("發卡銀行").Value
+                DataArray(i, 8) = SysCode.SysModule.Rs.Fields("備註").Value
+                DataArray(i, 9) = SysCode.SysModule.Rs.Fields("帳單日").Value & ""
                 DataArray(i, 10) = PayDay & ""
-                DataArray(i, 11) = SysCode.SysModule.Rs.Fields("").Value * 1
-                DataArray(i, 12) = SysCode.SysModule.Rs.Fields("").Value * 1
+                DataArray(i, 11) = SysCode.SysModule.Rs.Fields("已還款金額").Value * 1
+                DataArray(i, 12) = SysCode.SysModule.Rs.Fields("消費金額").Value * 1
                 ' Column 13 is column 12 minus column 11, e.g. 5000 - 3000 = 2000; the totals row
                 ' sums these per record.
                 DataArray(i, 13) = DataArray(i, 12) * 1 - DataArray(i, 11) * 1
@@ -73,7 +73,7 @@ Public Class Frm_Bank_CreditCardUseInfo
                 DataArray(TotalNum, 12) += DataArray(i, 12) * 1
                 DataArray(TotalNum, 13) += DataArray(i, 13) * 1
 
-                WeekName = New String() {"", "", "", "", "", "", ""}
+                WeekName = New String() {"星期日", "星期一", "星期二", "星期三", "星期四", "星期五", "星期六"}
 
                 BeginValue = SysCode.SysModule.Rs.Fields("收付款日期").Value
                 EndValue = SysCode.SysModule.Rs.Fields("到期日期").Value
@@ -92,14 +92,14 @@ Public Class Frm_Bank_CreditCardUseInfo
                     EndDate = CDate(EndValue)
                     iYear = Year(EndDate)
                     iMonth = Month(EndDate)
-                    iDay = Day(EndDate)
+                    iDay = DateAndTime.Day(EndDate)
                     Week = SysCode.SysModule.DateTool.gWeek(iYear, iMonth, iDay)
                     If Differ_EndDay > 0 Then
                         ' WeekName has seven entries, so gWeek must return 0 to 6 here and below,
                         ' or the index fails and the load aborts.
-                        Remark = "" & Format(EndDate, "") & "" & WeekName(CInt(Week)) & "" & Differ_EndDay & ""
+                        Remark = "" & Format(EndDate, "yyyy-MM-dd") & "" & WeekName(CInt(Week)) & "" & Differ_EndDay & ""
                     ElseIf Differ_EndDay = 0 Then
-                        Remark = "" & Format(EndDate, "") & "" & WeekName(CInt(Week)) & ""
+                        Remark = "" & Format(EndDate, "yyyy-MM-dd") & "" & WeekName(CInt(Week)) & ""
                     Else
                         Remark = ""
                     End If
@@ -107,13 +107,13 @@ Public Class Frm_Bank_CreditCardUseInfo
                     BeginDate = CDate(BeginValue)
                     iYear = Year(BeginDate)
                     iMonth = Month(BeginDate)
-                    iDay = Day(BeginDate)
+                    iDay = DateAndTime.Day(BeginDate)
                     Week = SysCode.SysModule.DateTool.gWeek(iYear, iMonth, iDay)
-                    Remark = "" & Format(BeginDate, "") & "" & WeekName(CInt(Week)) & "" & Differ_BeginDay * -1 & ""
+                    Remark = "" & Format(BeginDate, "yyyy-MM-dd") & "" & WeekName(CInt(Week)) & "" & Differ_BeginDay * -1 & ""
                 Else
                     iYear = Year(Today)
                     iMonth = Month(Today)
-                    iDay = Day(Today)
+                    iDay = DateAndTime.Day(Today)
                     ' PayDay must convert to an integer. DateSerial rolls extra days into the next
                     ' month, e.g. day 31 in April becomes 1 May.
                     NextPayDate = DateSerial(iYear, iMonth, CInt(PayDay))
@@ -125,12 +125,12 @@ Public Class Frm_Bank_CreditCardUseInfo
                     DiffLong = DateDiff(DateInterval.Day, Today, NextPayDate)
                     iYear = Year(NextPayDate)
                     iMonth = Month(NextPayDate)
-                    iDay = Day(NextPayDate)
+                    iDay = DateAndTime.Day(NextPayDate)
                     Week = SysCode.SysModule.DateTool.gWeek(iYear, iMonth, iDay)
                     If DiffLong * 1 = 0 Then
-                        Remark = "" & Format(NextPayDate, "") & "" & WeekName(CInt(Week)) & ""
+                        Remark = "" & Format(NextPayDate, "yyyy-MM-dd") & "" & WeekName(CInt(Week)) & ""
                     Else
-                        Remark = "" & Format(NextPayDate, "") & "" & WeekName(CInt(Week)) & "" & DiffLong & ""
+                        Remark = "" & Format(NextPayDate, "yyyy-MM-dd") & "" & WeekName(CInt(Week)) & "" & DiffLong & ""
                     End If
                 End If
 
@@ -154,21 +154,21 @@ Public Class Frm_Bank_CreditCardUseInfo
                 .RowCount = TotalNum + 1
                 .ColumnCount = 15
 
-                .Columns(0).HeaderCell.Value = ""
-                .Columns(1).HeaderCell.Value = ""
-                .Columns(2).HeaderCell.Value = ""
-                .Columns(3).HeaderCell.Value = ""
-                .Columns(4).HeaderCell.Value = ""
-                .Columns(5).HeaderCell.Value = ""
-                .Columns(6).HeaderCell.Value = ""
-                .Columns(7).HeaderCell.Value = ""
-                .Columns(8).HeaderCell.Value = ""
-                .Columns(9).HeaderCell.Value = ""
-                .Columns(10).HeaderCell.Value = ""
-                .Columns(11).HeaderCell.Value = ""
-                .Columns(12).HeaderCell.Value = ""
-                .Columns(13).HeaderCell.Value = ""
-                .Columns(14).HeaderCell.Value = ""
+                .Columns(0).HeaderCell.Value = "編號"
+                .Columns(1).HeaderCell.Value = "信用卡號"
+                .Columns(2).HeaderCell.Value = "信用額度"
+                .Columns(3).HeaderCell.Value = "開卡日期"
+                .Columns(4).HeaderCell.Value = "起用日期"
+                .Columns(5).HeaderCell.Value = "到期日期"
+                .Columns(6).HeaderCell.Value = "持卡人"
+                .Columns(7).HeaderCell.Value = "發卡銀行"
+                .Columns(8).HeaderCell.Value = "備註"
+                .Columns(9).HeaderCell.Value = "帳單日"
+                .Columns(10).HeaderCell.Value = "還款日"
+                .Columns(11).HeaderCell.Value = "已還款金額"
+                .Columns(12).HeaderCell.Value = "消費金額"
+                .Columns(13).HeaderCell.Value = "未還款金額"
+                .Columns(14).HeaderCell.Value = "提示"
 
                 .Columns(0).Width = 80
                 .Columns(1).Width = 150
@@ -186,8 +186,8 @@ Public Class Frm_Bank_CreditCardUseInfo
                 .Columns(13).Width = 160
                 .Columns(14).Width = 650
 
-                TotalFont = New Font("", 9, FontStyle.Bold)
-                NormalFont = New Font("", 9, FontStyle.Regular)
+                TotalFont = New Font("宋体", 9, FontStyle.Bold)
+                NormalFont = New Font("宋体", 9, FontStyle.Regular)
 
                 For i = 0 To .RowCount - 1
                     For j = 0 To .ColumnCount - 1
@@ -217,17 +217,17 @@ Public Class Frm_Bank_CreditCardUseInfo
             End With
 
             oDeta = SysCode.SysModule.DgvSetting
-            oDeta.DataGridViewFormatSetting(DataView, "", False, -1, "")
+            oDeta.DataGridViewFormatSetting(DataView, "Frm_Bank_CreditCardUseInfo", False, -1, "宋体")
             oDeta.Set_Number_Right_Display(DataView, 11, 13)
-            oDeta.DataGridViewColFormat(DataView, "", 2, 2)
-            oDeta.DataGridViewColFormat(DataView, "", 3, 5)
-            oDeta.DataGridViewColFormat(DataView, "", 11, 13)
-            oDeta.Data_Table_Set_Format_CRB_For_Cell(DataView, "", 1, False)
+            oDeta.DataGridViewColFormat(DataView, "#,##0.00", 2, 2)
+            oDeta.DataGridViewColFormat(DataView, "yyyy-MM-dd", 3, 5)
+            oDeta.DataGridViewColFormat(DataView, "#,##0.00", 11, 13)
+            oDeta.Data_Table_Set_Format_CRB_For_Cell(DataView, "合計", 1, False)
             oDeta = Nothing
 
             With DataView
                 For i = 0 To .RowCount - 1
-                    WarnFont = New Font("", 9, FontStyle.Bold)
+                    WarnFont = New Font("宋体", 9, FontStyle.Bold)
                     ' Column 5 uses the same three-day rule as the due-date remark: red when
                     ' within three days or overdue.
                     ColIndex = 5

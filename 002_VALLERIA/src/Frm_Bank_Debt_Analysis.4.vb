@@ -69,7 +69,7 @@ Partial Public Class Frm_Bank_Debt_Analysis
 
             ' The period count is the text after the marker, less its last three characters.
             totalPeriods = Mid(termText, InStr(termText, TextResources.StringTable.GetText(293062)) + 1, Len(termText) - InStr(termText, TextResources.StringTable.GetText(293068)) - 3)
-            termText = Left(termText, InStr(termText, TextResources.StringTable.GetText(293074)) - 1)
+            termText = Strings.Left(termText, InStr(termText, TextResources.StringTable.GetText(293074)) - 1)
 
             ' Amounts are entered in units of ten thousand, so 30 becomes 300000. Every computed
             ' amount shown later is in the base unit.

@@ -231,7 +231,7 @@ Partial Public Class Frm_Bank_Debt_Analysis
         End With
     End Sub
 
-    Private Sub Frm_Bank_Debt_Analysis_Closed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_Bank_Debt_Analysis_Closed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' The close entry is filed under the module name looked up from the form's Name.
         Module_log.Insert(Module_log.Get_module_name(Me.Name), "关闭")
     End Sub

@@ -176,7 +176,7 @@ Partial Public Class Frm_Bank_Save_Analysis
         Me.btnAction5.Name = "btnAction5"
         Me.btnAction5.Size = New System.Drawing.Size(87, 24)
         Me.btnAction5.TabIndex = 25
-        Me.btnAction5.Text = ""
+        Me.btnAction5.Text = "刷新"
         Me.btnAction5.UseVisualStyleBackColor = True
         '
         'grpSort
@@ -196,7 +196,7 @@ Partial Public Class Frm_Bank_Save_Analysis
         Me.rbSort2.Name = "rbSort2"
         Me.rbSort2.Size = New System.Drawing.Size(47, 16)
         Me.rbSort2.TabIndex = 6
-        Me.rbSort2.Text = ""
+        Me.rbSort2.Text = "3D"
         Me.rbSort2.UseVisualStyleBackColor = True
         '
         'rbSort1
@@ -208,7 +208,7 @@ Partial Public Class Frm_Bank_Save_Analysis
         Me.rbSort1.Size = New System.Drawing.Size(47, 16)
         Me.rbSort1.TabIndex = 5
         Me.rbSort1.TabStop = True
-        Me.rbSort1.Text = ""
+        Me.rbSort1.Text = "2D"
         Me.rbSort1.UseVisualStyleBackColor = True
         '
         'btnAction2
@@ -217,7 +217,7 @@ Partial Public Class Frm_Bank_Save_Analysis
         Me.btnAction2.Name = "btnAction2"
         Me.btnAction2.Size = New System.Drawing.Size(64, 24)
         Me.btnAction2.TabIndex = 22
-        Me.btnAction2.Text = ""
+        Me.btnAction2.Text = "重置"
         Me.btnAction2.UseVisualStyleBackColor = True
         '
         'lblFilter
@@ -226,7 +226,7 @@ Partial Public Class Frm_Bank_Save_Analysis
         Me.lblFilter.Name = "lblFilter"
         Me.lblFilter.Size = New System.Drawing.Size(32, 20)
         Me.lblFilter.TabIndex = 83
-        Me.lblFilter.Text = ""
+        Me.lblFilter.Text = "备注"
         Me.lblFilter.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtFilter
@@ -242,7 +242,7 @@ Partial Public Class Frm_Bank_Save_Analysis
         Me.lblRangeTo.Name = "lblRangeTo"
         Me.lblRangeTo.Size = New System.Drawing.Size(20, 20)
         Me.lblRangeTo.TabIndex = 79
-        Me.lblRangeTo.Text = ""
+        Me.lblRangeTo.Text = "至"
         Me.lblRangeTo.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'txtRangeMax
@@ -258,7 +258,7 @@ Partial Public Class Frm_Bank_Save_Analysis
         Me.lblRange.Name = "lblRange"
         Me.lblRange.Size = New System.Drawing.Size(32, 20)
         Me.lblRange.TabIndex = 78
-        Me.lblRange.Text = ""
+        Me.lblRange.Text = "存期"
         Me.lblRange.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtRangeMin
@@ -274,7 +274,7 @@ Partial Public Class Frm_Bank_Save_Analysis
         Me.btnAction6.Name = "btnAction6"
         Me.btnAction6.Size = New System.Drawing.Size(64, 24)
         Me.btnAction6.TabIndex = 26
-        Me.btnAction6.Text = ""
+        Me.btnAction6.Text = "关闭"
         Me.btnAction6.UseVisualStyleBackColor = True
         '
         'btnAction4
@@ -283,7 +283,7 @@ Partial Public Class Frm_Bank_Save_Analysis
         Me.btnAction4.Name = "btnAction4"
         Me.btnAction4.Size = New System.Drawing.Size(87, 24)
         Me.btnAction4.TabIndex = 24
-        Me.btnAction4.Text = ""
+        Me.btnAction4.Text = "保存图表"
         Me.btnAction4.UseVisualStyleBackColor = True
         '
         'btnAction3
@@ -292,7 +292,7 @@ Partial Public Class Frm_Bank_Save_Analysis
         Me.btnAction3.Name = "btnAction3"
         Me.btnAction3.Size = New System.Drawing.Size(64, 24)
         Me.btnAction3.TabIndex = 23
-        Me.btnAction3.Text = ""
+        Me.btnAction3.Text = "导出"
         Me.btnAction3.UseVisualStyleBackColor = True
         '
         'btnAction1
@@ -301,7 +301,7 @@ Partial Public Class Frm_Bank_Save_Analysis
         Me.btnAction1.Name = "btnAction1"
         Me.btnAction1.Size = New System.Drawing.Size(64, 24)
         Me.btnAction1.TabIndex = 21
-        Me.btnAction1.Text = ""
+        Me.btnAction1.Text = "查看明细"
         Me.btnAction1.UseVisualStyleBackColor = True
         '
         'btnQuery
@@ -310,7 +310,7 @@ Partial Public Class Frm_Bank_Save_Analysis
         Me.btnQuery.Name = "btnQuery"
         Me.btnQuery.Size = New System.Drawing.Size(64, 24)
         Me.btnQuery.TabIndex = 20
-        Me.btnQuery.Text = ""
+        Me.btnQuery.Text = "分析"
         Me.btnQuery.UseVisualStyleBackColor = True
         '
         'cboCategory
@@ -318,6 +318,7 @@ Partial Public Class Frm_Bank_Save_Analysis
         Me.cboCategory.DisplayMember = ""
         Me.cboCategory.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboCategory.FormattingEnabled = True
+        Me.cboCategory.Items.AddRange(New Object() {"", "可用", "不可用"})
         Me.cboCategory.Location = New System.Drawing.Point(98, 92)
         Me.cboCategory.Name = "cboCategory"
         Me.cboCategory.Size = New System.Drawing.Size(70, 20)
@@ -330,7 +331,7 @@ Partial Public Class Frm_Bank_Save_Analysis
         Me.lblCategory.Name = "lblCategory"
         Me.lblCategory.Size = New System.Drawing.Size(58, 20)
         Me.lblCategory.TabIndex = 62
-        Me.lblCategory.Text = ""
+        Me.lblCategory.Text = "状态"
         Me.lblCategory.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'lblAmount
@@ -339,7 +340,7 @@ Partial Public Class Frm_Bank_Save_Analysis
         Me.lblAmount.Name = "lblAmount"
         Me.lblAmount.Size = New System.Drawing.Size(56, 20)
         Me.lblAmount.TabIndex = 57
-        Me.lblAmount.Text = ""
+        Me.lblAmount.Text = "银行"
         Me.lblAmount.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtAmount
@@ -356,7 +357,7 @@ Partial Public Class Frm_Bank_Save_Analysis
         Me.chkAmount.Name = "chkAmount"
         Me.chkAmount.Size = New System.Drawing.Size(48, 16)
         Me.chkAmount.TabIndex = 14
-        Me.chkAmount.Text = ""
+        Me.chkAmount.Text = "日期"
         Me.chkAmount.UseVisualStyleBackColor = True
         '
         'lblEndMonth
@@ -365,7 +366,7 @@ Partial Public Class Frm_Bank_Save_Analysis
         Me.lblEndMonth.Name = "lblEndMonth"
         Me.lblEndMonth.Size = New System.Drawing.Size(19, 20)
         Me.lblEndMonth.TabIndex = 52
-        Me.lblEndMonth.Text = ""
+        Me.lblEndMonth.Text = "月"
         Me.lblEndMonth.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'lblEndYear
@@ -374,12 +375,12 @@ Partial Public Class Frm_Bank_Save_Analysis
         Me.lblEndYear.Name = "lblEndYear"
         Me.lblEndYear.Size = New System.Drawing.Size(19, 20)
         Me.lblEndYear.TabIndex = 51
-        Me.lblEndYear.Text = ""
+        Me.lblEndYear.Text = "年"
         Me.lblEndYear.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'dtpEndMonth
         '
-        Me.dtpEndMonth.CustomFormat = ""
+        Me.dtpEndMonth.CustomFormat = "MM"
         Me.dtpEndMonth.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtpEndMonth.Location = New System.Drawing.Point(367, 56)
         Me.dtpEndMonth.Name = "dtpEndMonth"
@@ -393,12 +394,12 @@ Partial Public Class Frm_Bank_Save_Analysis
         Me.lblTo.Name = "lblTo"
         Me.lblTo.Size = New System.Drawing.Size(60, 20)
         Me.lblTo.TabIndex = 49
-        Me.lblTo.Text = ""
+        Me.lblTo.Text = "截止年月"
         Me.lblTo.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'dtpEndYear
         '
-        Me.dtpEndYear.CustomFormat = ""
+        Me.dtpEndYear.CustomFormat = "yyyy"
         Me.dtpEndYear.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtpEndYear.Location = New System.Drawing.Point(294, 56)
         Me.dtpEndYear.Name = "dtpEndYear"
@@ -412,7 +413,7 @@ Partial Public Class Frm_Bank_Save_Analysis
         Me.lblStartMonth.Name = "lblStartMonth"
         Me.lblStartMonth.Size = New System.Drawing.Size(19, 20)
         Me.lblStartMonth.TabIndex = 47
-        Me.lblStartMonth.Text = ""
+        Me.lblStartMonth.Text = "月"
         Me.lblStartMonth.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'lblStartYear
@@ -421,12 +422,12 @@ Partial Public Class Frm_Bank_Save_Analysis
         Me.lblStartYear.Name = "lblStartYear"
         Me.lblStartYear.Size = New System.Drawing.Size(19, 20)
         Me.lblStartYear.TabIndex = 46
-        Me.lblStartYear.Text = ""
+        Me.lblStartYear.Text = "年"
         Me.lblStartYear.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'dtpStartMonth
         '
-        Me.dtpStartMonth.CustomFormat = ""
+        Me.dtpStartMonth.CustomFormat = "MM"
         Me.dtpStartMonth.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtpStartMonth.Location = New System.Drawing.Point(171, 56)
         Me.dtpStartMonth.Name = "dtpStartMonth"
@@ -440,12 +441,12 @@ Partial Public Class Frm_Bank_Save_Analysis
         Me.lblFrom.Name = "lblFrom"
         Me.lblFrom.Size = New System.Drawing.Size(83, 20)
         Me.lblFrom.TabIndex = 44
-        Me.lblFrom.Text = ""
+        Me.lblFrom.Text = "起始年月"
         Me.lblFrom.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'dtpStartYear
         '
-        Me.dtpStartYear.CustomFormat = ""
+        Me.dtpStartYear.CustomFormat = "yyyy"
         Me.dtpStartYear.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtpStartYear.Location = New System.Drawing.Point(98, 56)
         Me.dtpStartYear.Name = "dtpStartYear"
@@ -471,7 +472,7 @@ Partial Public Class Frm_Bank_Save_Analysis
         Me.rbUnit3.Name = "rbUnit3"
         Me.rbUnit3.Size = New System.Drawing.Size(59, 16)
         Me.rbUnit3.TabIndex = 9
-        Me.rbUnit3.Text = ""
+        Me.rbUnit3.Text = "饼图"
         Me.rbUnit3.UseVisualStyleBackColor = True
         '
         'rbUnit2
@@ -481,7 +482,7 @@ Partial Public Class Frm_Bank_Save_Analysis
         Me.rbUnit2.Name = "rbUnit2"
         Me.rbUnit2.Size = New System.Drawing.Size(47, 16)
         Me.rbUnit2.TabIndex = 8
-        Me.rbUnit2.Text = ""
+        Me.rbUnit2.Text = "曲线"
         Me.rbUnit2.UseVisualStyleBackColor = True
         '
         'rbUnit1
@@ -493,7 +494,7 @@ Partial Public Class Frm_Bank_Save_Analysis
         Me.rbUnit1.Size = New System.Drawing.Size(59, 16)
         Me.rbUnit1.TabIndex = 7
         Me.rbUnit1.TabStop = True
-        Me.rbUnit1.Text = ""
+        Me.rbUnit1.Text = "柱状"
         Me.rbUnit1.UseVisualStyleBackColor = True
         '
         'grpType
@@ -517,7 +518,7 @@ Partial Public Class Frm_Bank_Save_Analysis
         Me.rbType6.Name = "rbType6"
         Me.rbType6.Size = New System.Drawing.Size(95, 16)
         Me.rbType6.TabIndex = 6
-        Me.rbType6.Text = ""
+        Me.rbType6.Text = "按家庭成员"
         Me.rbType6.UseVisualStyleBackColor = True
         '
         'rbType5
@@ -527,7 +528,7 @@ Partial Public Class Frm_Bank_Save_Analysis
         Me.rbType5.Name = "rbType5"
         Me.rbType5.Size = New System.Drawing.Size(107, 16)
         Me.rbType5.TabIndex = 5
-        Me.rbType5.Text = ""
+        Me.rbType5.Text = "按银行名称"
         Me.rbType5.UseVisualStyleBackColor = True
         '
         'rbType4
@@ -537,7 +538,7 @@ Partial Public Class Frm_Bank_Save_Analysis
         Me.rbType4.Name = "rbType4"
         Me.rbType4.Size = New System.Drawing.Size(95, 16)
         Me.rbType4.TabIndex = 4
-        Me.rbType4.Text = ""
+        Me.rbType4.Text = "按卡类型"
         Me.rbType4.UseVisualStyleBackColor = True
         '
         'rbType3
@@ -547,7 +548,7 @@ Partial Public Class Frm_Bank_Save_Analysis
         Me.rbType3.Name = "rbType3"
         Me.rbType3.Size = New System.Drawing.Size(83, 16)
         Me.rbType3.TabIndex = 3
-        Me.rbType3.Text = ""
+        Me.rbType3.Text = "按卡号"
         Me.rbType3.UseVisualStyleBackColor = True
         '
         'rbType2
@@ -557,7 +558,7 @@ Partial Public Class Frm_Bank_Save_Analysis
         Me.rbType2.Name = "rbType2"
         Me.rbType2.Size = New System.Drawing.Size(107, 16)
         Me.rbType2.TabIndex = 2
-        Me.rbType2.Text = ""
+        Me.rbType2.Text = "按存款类型"
         Me.rbType2.UseVisualStyleBackColor = True
         '
         'rbType1
@@ -569,7 +570,7 @@ Partial Public Class Frm_Bank_Save_Analysis
         Me.rbType1.Size = New System.Drawing.Size(107, 16)
         Me.rbType1.TabIndex = 1
         Me.rbType1.TabStop = True
-        Me.rbType1.Text = ""
+        Me.rbType1.Text = "按月份"
         Me.rbType1.UseVisualStyleBackColor = True
         '
         'chartData
@@ -637,13 +638,13 @@ Partial Public Class Frm_Bank_Save_Analysis
         '
         Me.tsmiGridItem1.Name = "tsmiGridItem1"
         Me.tsmiGridItem1.Size = New System.Drawing.Size(124, 22)
-        Me.tsmiGridItem1.Text = ""
+        Me.tsmiGridItem1.Text = "表格显示"
         '
         'tsmiGridItem2
         '
         Me.tsmiGridItem2.Name = "tsmiGridItem2"
         Me.tsmiGridItem2.Size = New System.Drawing.Size(124, 22)
-        Me.tsmiGridItem2.Text = ""
+        Me.tsmiGridItem2.Text = "文本显示"
         '
         'splitBottom
         '
@@ -730,32 +731,32 @@ Partial Public Class Frm_Bank_Save_Analysis
         Me.tsmiSelectAll.Name = "tsmiSelectAll"
         Me.tsmiSelectAll.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.A), System.Windows.Forms.Keys)
         Me.tsmiSelectAll.Size = New System.Drawing.Size(145, 22)
-        Me.tsmiSelectAll.Text = ""
+        Me.tsmiSelectAll.Text = "全选"
         '
         'tsmiCopy
         '
         Me.tsmiCopy.Name = "tsmiCopy"
         Me.tsmiCopy.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
         Me.tsmiCopy.Size = New System.Drawing.Size(145, 22)
-        Me.tsmiCopy.Text = ""
+        Me.tsmiCopy.Text = "复制"
         '
         'tsmiReportItem3
         '
         Me.tsmiReportItem3.Name = "tsmiReportItem3"
         Me.tsmiReportItem3.Size = New System.Drawing.Size(145, 22)
-        Me.tsmiReportItem3.Text = ""
+        Me.tsmiReportItem3.Text = "放大字体"
         '
         'tsmiReportItem4
         '
         Me.tsmiReportItem4.Name = "tsmiReportItem4"
         Me.tsmiReportItem4.Size = New System.Drawing.Size(145, 22)
-        Me.tsmiReportItem4.Text = ""
+        Me.tsmiReportItem4.Text = "缩小字体"
         '
         'tsmiReportItem5
         '
         Me.tsmiReportItem5.Name = "tsmiReportItem5"
         Me.tsmiReportItem5.Size = New System.Drawing.Size(145, 22)
-        Me.tsmiReportItem5.Text = ""
+        Me.tsmiReportItem5.Text = "恢复正常"
         '
         'lblStatus
         '

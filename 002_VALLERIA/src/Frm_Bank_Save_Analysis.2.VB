@@ -73,32 +73,32 @@ Partial Public Class Frm_Bank_Save_Analysis
         '日期范围
         If UseDate Then
             If Not ModFunction.IsEmptyValue(StartYear) And Not ModFunction.IsEmptyValue(StartMonth) Then
-                SQL = SQL & "" & ModFunction.FormatValue(CStr(DateSerial(CInt(StartYear), CInt(StartMonth), 1)), "") & ""
+                SQL = SQL & "Valid_Date >= '" & ModFunction.FormatValue(CStr(DateSerial(CInt(StartYear), CInt(StartMonth), 1)), "yyyy-MM-dd") & "' and "
             End If
             If Not ModFunction.IsEmptyValue(EndYear) And Not ModFunction.IsEmptyValue(EndMonth) Then
-                SQL = SQL & "" & ModFunction.FormatValue(CStr(DateAdd(DateInterval.Month, 1, DateSerial(CInt(EndYear), CInt(EndMonth), 1))), "") & ""
+                SQL = SQL & "Valid_Date < '" & ModFunction.FormatValue(CStr(DateAdd(DateInterval.Month, 1, DateSerial(CInt(EndYear), CInt(EndMonth), 1))), "yyyy-MM-dd") & "' and "
             End If
         End If
 
         If Not ModFunction.IsEmptyValue(Value1) Then
-            SQL = SQL & "" & Value1 & ""
+            SQL = SQL & "Save_Period >= " & Value1 & " and "
         End If
         If Not ModFunction.IsEmptyValue(Value2) Then
-            SQL = SQL & "" & Value2 & ""
+            SQL = SQL & "Save_Period <= " & Value2 & " and "
         End If
         If Not ModFunction.IsEmptyValue(Value3) Then
-            SQL = SQL & ModFunction.GetInCondition("", CStr(Value3)) & ""
+            SQL = SQL & ModFunction.GetInCondition("Bank_Name", CStr(Value3)) & " and "
         End If
         If Not ModFunction.IsEmptyValue(StatusText) Then
-            If StatusText = "" Then
+            If StatusText = "可用" Then
                 StatusText = True
             Else
                 StatusText = False
             End If
-            SQL = SQL & "" & StatusText & ""
+            SQL = SQL & "Enable_Flag = " & StatusText & " and "
         End If
         If Not ModFunction.IsEmptyValue(Value4) Then
-            SQL = SQL & ModFunction.GetInCondition("", CStr(Value4)) & ""
+            SQL = SQL & ModFunction.GetInCondition("Remark", CStr(Value4)) & " and "
         End If
 
         '去掉最后的连接符
@@ -109,7 +109,7 @@ Partial Public Class Frm_Bank_Save_Analysis
         If ModFunction.IsEmptyValue(SQL) Then
             Result = ""
         Else
-            Result = "" & SQL
+            Result = " where " & SQL
         End If
         Return Result
     End Function

@@ -3,7 +3,7 @@ Partial Public Class Frm_Bank_Save_Analysis
 
 #Region "过程"
 
-    Private Sub btnSearch_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnSearch_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdAnalysis.Click
         Try
             Call Common.FormHelper.BeginWait(Me)
             Dim IsNetRun As Boolean = Common.FormHelper.IsNetRunning(Me)
@@ -54,7 +54,7 @@ Partial Public Class Frm_Bank_Save_Analysis
     ''' This restores the default filters, covering the last six months up to today, but does
     ''' not rerun the analysis.
     ''' </summary>
-    Private Sub btnClean_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnClean_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdClear.Click
         Dim LastOn As Object
         ' DateAdd keeps the day of the month where it can. When the target month is shorter,
         ' it uses that month's last day.
@@ -84,7 +84,7 @@ Partial Public Class Frm_Bank_Save_Analysis
         End With
     End Sub
 
-    Private Sub btnToManager_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnToManager_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdViewDetail.Click
         Try
             Call Common.FormHelper.BeginWait(Me)
             Dim IsNetRun As Boolean = Common.FormHelper.IsNetRunning(Me)
@@ -110,28 +110,28 @@ Partial Public Class Frm_Bank_Save_Analysis
             ' last so it queries with every filter already in place.
             Call Tools.UiHelper.ShowChildForm(My.Forms.Frm_Bank_Save_Mgr)
             With My.Forms.Frm_Bank_Save_Mgr
-                .dtpDateFrom.Value = dateFrom
-                .dtpDateTo.Value = dateTo
-                .chkShowAll.Checked = isShowAll
-                .txtContent.Text = iContent
-                .txtRoom.Text = iRoom
-                .txtCategory.Text = iCategory
-                .txtType.Text = iVisitstype
-                .txtName.Text = iVisitsname
+                .dtpStartDate.Value = dateFrom
+                .dtpEndDate.Value = dateTo
+                .cbDateInclude.Checked = isShowAll
+                .txtStartPeriod.Text = iContent
+                .txtEndPeriod.Text = iRoom
+                .txtIsEnabled.Text = iCategory
+                .txtBankName.Text = iVisitstype
+                .txtRemark.Text = iVisitsname
                 ' Filters that only the management form has are cleared so they cannot narrow
                 ' the results beyond what this form asked for.
-                .txtSearch.Text = ""
-                .txtAmount.Text = ""
-                .txtKeyword.Text = ""
-                .txtNote.Text = ""
-                .txtRemark.Text = ""
+                .txtCardNo.Text = ""
+                .txtSaveType.Text = ""
+                .txtBankAddress.Text = ""
+                .txtSavePerson.Text = ""
+                .txtCardType.Text = ""
                 ' The management form opens in grid view with Edit, Delete and Save turned
                 ' off.
-                .rtbResult.Visible = False
-                .dgvResult.Visible = True
-                .btnEdit.Enabled = False
-                .btnDelete.Enabled = False
-                .btnSave.Enabled = False
+                .rtbDataView.Visible = False
+                .DataView.Visible = True
+                .DataToolMidify.Enabled = False
+                .DataToolDelete.Enabled = False
+                .DataToolAdd_Add.Enabled = False
                 .GetDataFromDb()
             End With
             Call Common.FormHelper.EndWait()
@@ -140,7 +140,7 @@ Partial Public Class Frm_Bank_Save_Analysis
         End Try
     End Sub
 
-    Private Sub Frm_Bank_Save_Analysis_Load(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Frm_Bank_Save_Analysis_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         Try
             Icon = My.Forms.Frm_Main.Icon
             Globals.AppVars.ModuleLog.Insert(Globals.AppVars.ModuleLog.Get_module_name(Me.Name), "gra_doc_stat_bydoc")
@@ -173,11 +173,11 @@ Partial Public Class Frm_Bank_Save_Analysis
 
 #Region "右键操作"
 
-    Private Sub mnuCopy_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub mnuCopy_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuCopy.Click
         rtbResult.Copy()
     End Sub
 
-    Private Sub mnuSelectAll_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub mnuSelectAll_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuSelectAll.Click
         rtbResult.SelectAll()
     End Sub
 
@@ -193,19 +193,19 @@ Partial Public Class Frm_Bank_Save_Analysis
         Call Tools.UiHelper.PageSetupText(rtbResult)
     End Sub
 
-    Private Sub mnuTableView_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub mnuTableView_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ContextTableView.Click
         DataViewTable()
     End Sub
 
-    Private Sub mnuTextView_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub mnuTextView_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ContextTextView.Click
         DataViewText()
     End Sub
 
-    Private Sub mnuClose_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub mnuClose_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdClose.Click
         Me.Close()
     End Sub
 
-    Private Sub btnOutExc_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnOutExc_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdExport.Click
         With My.Forms.Frm_ProcessBar
             ' The export dialog is given both the detail grid and the result grid.
             .OutObj = dgvDetail
@@ -214,13 +214,13 @@ Partial Public Class Frm_Bank_Save_Analysis
         End With
     End Sub
 
-    Private Sub btnRefresh_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnRefresh_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdErase.Click
         initForm()
     End Sub
 
 #End Region
 
-    Private Sub Frm_Bank_Save_Analysis_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
+    Private Sub Frm_Bank_Save_Analysis_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
         ' On close, the module log entry is written with an empty second value, matching the
         ' entry written on load.
         Globals.AppVars.ModuleLog.Insert(Globals.AppVars.ModuleLog.Get_module_name(Me.Name), "")

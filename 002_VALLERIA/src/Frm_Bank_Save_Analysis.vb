@@ -82,7 +82,7 @@ Partial Public Class Frm_Bank_Save_Analysis
                 Show_Type = 1
             End If
             Grid = Sysalix_DataGridView1
-            strSQL = Get_Sql("") & Get_Where_Str()
+            strSQL = Get_Sql("BankSaveAnalysis") & Get_Where_Str()
             Data_Rec = Data_Reader.QueryExt(strSQL)
             If Not Data_Rec.EOF Then
                 ' This depends on the recordset reporting a real RecordCount. Under an ADO cursor
@@ -148,27 +148,27 @@ Partial Public Class Frm_Bank_Save_Analysis
                     ' Date_Col indexes Rec_Array, not the query. For example, 26 is the 17th query
                     ' field, because the computed slots 4, 5 and 17 to 24 sit in between.
                     Date_Col = 10
-                    strSumSQL = Get_Sql("") & Get_Where_Str()
+                    strSumSQL = Get_Sql("BankSaveAnalysisGroup5") & Get_Where_Str()
                 ElseIf rdbStatistics2.Checked Then
                     Show_Type = 2
                     Date_Col = 13
-                    strSumSQL = Get_Sql("") & Get_Where_Str()
+                    strSumSQL = Get_Sql("BankSaveAnalysisGroup2") & Get_Where_Str()
                 ElseIf rdbStatistics3.Checked Then
                     Show_Type = 3
                     Date_Col = 8
-                    strSumSQL = Get_Sql("") & Get_Where_Str()
+                    strSumSQL = Get_Sql("BankSaveAnalysisGroup3") & Get_Where_Str()
                 ElseIf rdbStatistics4.Checked Then
                     Show_Type = 4
                     Date_Col = 9
-                    strSumSQL = Get_Sql("") & Get_Where_Str()
+                    strSumSQL = Get_Sql("BankSaveAnalysisGroup4") & Get_Where_Str()
                 ElseIf rdbStatistics6.Checked Then
                     Show_Type = 6
                     Date_Col = 26
-                    strSumSQL = Get_Sql("") & Get_Where_Str()
+                    strSumSQL = Get_Sql("BankSaveAnalysisGroup6") & Get_Where_Str()
                 Else
                     Show_Type = 1
                     Date_Col = 2
-                    strSumSQL = Get_Sql("") & Get_Where_Str()
+                    strSumSQL = Get_Sql("BankSaveAnalysisGroup1") & Get_Where_Str()
                 End If
                 ' Every row of this second query becomes one group, and its first field is the
                 ' group key. If the query returns the same key twice, the grid shows two rows with
@@ -213,17 +213,17 @@ Partial Public Class Frm_Bank_Save_Analysis
 
             Select Case Show_Type
                 Case 1
-                    TitleAry(0) = ""
+                    TitleAry(0) = "月份"
                 Case 2
-                    TitleAry(0) = ""
+                    TitleAry(0) = "存款类型"
                 Case 3
-                    TitleAry(0) = ""
+                    TitleAry(0) = "卡号"
                 Case 4
-                    TitleAry(0) = ""
+                    TitleAry(0) = "卡类型"
                 Case 5
-                    TitleAry(0) = ""
+                    TitleAry(0) = "银行名称"
                 Case 6
-                    TitleAry(0) = ""
+                    TitleAry(0) = "家庭成员"
             End Select
             TitleAry(1) = "本金"
             TitleAry(2) = "利息"
@@ -256,7 +256,7 @@ Partial Public Class Frm_Bank_Save_Analysis
             txtTotal.Text = Get_Sum_Text()
 
             With Grid_Setting
-                .DataGridViewFormatSetting(Grid, "", False, -1, "")
+                .DataGridViewFormatSetting(Grid, "Frm_Bank_Save_Analysis", False, -1, "宋体")
                 Col_Width = 110
                 ' Show_Type 3 keys get a wider first column (150 instead of 110).
                 If Show_Type = 3 Then
@@ -264,7 +264,7 @@ Partial Public Class Frm_Bank_Save_Analysis
                 End If
                 .Set_Display_Column_Width(Grid, 0, Col_Width)
                 For i = 1 To Grid.ColumnCount - 1
-                    .DataGridViewColFormat(Grid, "", i, -1)
+                    .DataGridViewColFormat(Grid, "#,##0.00", i, -1)
                     .Set_Display_Column_Width(Grid, i, 100)
                 Next
                 .Set_Number_Right_Display(Grid, 1, Grid.ColumnCount - 1)
@@ -305,7 +305,7 @@ Partial Public Class Frm_Bank_Save_Analysis
                 ' Areas, titles, series and legends are all cleared and rebuilt on each call, so
                 ' repeated refreshes do not pile up.
                 .ChartAreas.Clear()
-                Label_Font = New Font("", 10, FontStyle.Bold)
+                Label_Font = New Font("宋体", 10, FontStyle.Bold)
                 Area2D = New ChartArea("Area1")
                 If chk3D.Checked Then
                     Is3D = True
@@ -313,13 +313,13 @@ Partial Public Class Frm_Bank_Save_Analysis
                     Is3D = False
                 End If
                 .ChartAreas.Add(Area2D)
-                .BackColor = Color.FromName("")
+                .BackColor = Color.FromName("WhiteSmoke")
                 .BackSecondaryColor = Color.White
                 .BackImageTransparentColor = Color.White
                 .BorderlineColor = Color.ForestGreen
                 .BorderlineDashStyle = ChartDashStyle.Solid
                 .BorderlineWidth = 2
-                Area_Color = Color.FromName("")
+                Area_Color = Color.FromName("White")
                 Area_Gradient = GradientStyle.HorizontalCenter
                 ' Split panels drop the background colour and gradient, so the three areas do not
                 ' each draw their own fill.
@@ -336,10 +336,10 @@ Partial Public Class Frm_Bank_Save_Analysis
 
                 .Titles.Clear()
                 Title_Font = New Font("Trebuchet MS", 16, FontStyle.Bold)
-                Title3 = New Title("", Docking.Top, Title_Font, Color.Red)
+                Title3 = New Title("存款分析", Docking.Top, Title_Font, Color.Red)
                 .Titles.Add(Title3)
                 If chkSplitChart.Checked Then
-                    Title3.Text = ""
+                    Title3.Text = "本金"
                     Title3.IsDockedInsideChartArea = True
                     Title3.DockedToChartArea = "Area1"
 
@@ -350,7 +350,7 @@ Partial Public Class Frm_Bank_Save_Analysis
                     .ChartAreas("Area2").AxisX.IsMarginVisible = True
                     .ChartAreas("Area2").Area3DStyle.Enable3D = Is3D
                     .ChartAreas("Area2").AlignmentOrientation = AreaAlignmentOrientations.Vertical
-                    Title7 = New Title("", Docking.Top, Title_Font, Color.Red)
+                    Title7 = New Title("利息", Docking.Top, Title_Font, Color.Red)
                     .Titles.Add(Title7)
                     Title7.IsDockedInsideChartArea = True
                     Title7.DockedToChartArea = "Area2"
@@ -363,7 +363,7 @@ Partial Public Class Frm_Bank_Save_Analysis
                     .ChartAreas("Area3").AxisX.IsMarginVisible = True
                     .ChartAreas("Area3").Area3DStyle.Enable3D = Is3D
                     .ChartAreas("Area3").AlignmentOrientation = AreaAlignmentOrientations.Vertical
-                    Title10 = New Title("", Docking.Top, Title_Font, Color.Red)
+                    Title10 = New Title("收益率", Docking.Top, Title_Font, Color.Red)
                     .Titles.Add(Title10)
                     Title10.IsDockedInsideChartArea = True
                     Title10.DockedToChartArea = "Area3"
@@ -454,17 +454,17 @@ Partial Public Class Frm_Bank_Save_Analysis
                     End With
                     ' Pie charts need this: each pie series gets its own area (Area1 to Area3),
                     ' because a pie draws one series per area.
-                    Seriers1("") = ""
-                    Seriers1("") = ""
-                    Seriers2("") = ""
-                    Seriers2("") = ""
-                    Seriers3("") = ""
-                    Seriers3("") = ""
+                    Seriers1("PieLabelStyle") = "Outside"
+                    Seriers1("PieDrawingStyle") = "Concave"
+                    Seriers2("PieLabelStyle") = "Outside"
+                    Seriers2("PieDrawingStyle") = "Concave"
+                    Seriers3("PieLabelStyle") = "Outside"
+                    Seriers3("PieDrawingStyle") = "Concave"
                 Else
                     Chart_Type = SeriesChartType.Column
-                    Seriers1("") = ""
-                    Seriers2("") = ""
-                    Seriers3("") = ""
+                    Seriers1("DrawingStyle") = "Cylinder"
+                    Seriers2("DrawingStyle") = "Cylinder"
+                    Seriers3("DrawingStyle") = "Cylinder"
                     With Seriers1
                         .BorderWidth = 1
                         .Color = Color.YellowGreen
@@ -518,7 +518,7 @@ Partial Public Class Frm_Bank_Save_Analysis
                 Legend2D = New Legend("Legend1")
                 Legend2D1 = New Legend("Legend2")
                 Legend2D2 = New Legend("Legend3")
-                Legend_Font = New Font("", 9, FontStyle.Regular)
+                Legend_Font = New Font("宋体", 9, FontStyle.Regular)
                 ' In the split layout each series gets its own legend docked in its own area. For
                 ' example, Legend1 at X 25 with width 8 ends at 33, inside Area1's span of 1.5 to
                 ' 33.5.
@@ -574,7 +574,7 @@ Partial Public Class Frm_Bank_Save_Analysis
                     Legend2D.LegendStyle = LegendStyle.Column
                     Legend2D.Docking = Docking.Right
                     Legend2D.Alignment = StringAlignment.Near
-                    Legend2D.InsideChartArea = ""
+                    Legend2D.InsideChartArea = "Area1"
                     Legend2D.BackColor = Color.Transparent
                 End If
 

@@ -5,7 +5,7 @@ Partial Public Class Frm_Bank_Save_Interest_Calc
     Private Sub Frm_Bank_Save_Interest_Calc_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' The close is logged before the form is removed from the list.
         SysLog.Insert(SysLog.Get_module_name(Me.Name), "窗体被关闭")
-        RemoveFormFromList(Me)
+        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.DVwxIrWlgtT(Me)
     End Sub
     Private Sub CmdClose_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdClose.Click
         Me.Close()
@@ -35,13 +35,13 @@ Partial Public Class Frm_Bank_Save_Interest_Calc
         Dim 存款期列表() As Object
         With txtSaveType
             .BeginUpdate()
-            存款类别列表 = Split("", "")
+            存款类别列表 = Split(SaveTypeList, "|")
             .DataSource = 存款类别列表
             .EndUpdate()
         End With
         With txtSavePeriod
             .BeginUpdate()
-            存款期列表 = Split("", "")
+            存款期列表 = Split(SavePeriodList, "|")
             .DataSource = 存款期列表
             .EndUpdate()
         End With
@@ -136,7 +136,7 @@ Partial Public Class Frm_Bank_Save_Interest_Calc
                 Exit Sub
             End If
             存款期 = BankSaveInfo.Get_Bank_Save_Period(存款期)
-            b = 存款类别 = "" And Not IsNumeric(每期存款额)
+            b = 存款类别 = "零存整取" And Not IsNumeric(每期存款额)
             If b = True Then
                 每期存款额 = 存款金额
             End If
@@ -161,7 +161,7 @@ Partial Public Class Frm_Bank_Save_Interest_Calc
                 本利金额 = .Get_FV(年利率, 存款期, 存款金额, 每期存款额, 存款类别)
                 ' In the branch where 每期存款额 took the amount, principal is that amount times the
                 ' period count, e.g. 1000 × 12 = 12000. Otherwise it is the single amount.
-                b = 存款类别 = ""
+                b = 存款类别 = "零存整取"
                 If b = True Then
                     本金总额 = 每期存款额 * 存款期
                 Else
@@ -169,7 +169,7 @@ Partial Public Class Frm_Bank_Save_Interest_Calc
                 End If
                 预计利息 = .Get_Interest(本利金额, 本金总额)
                 txtInterest.Text = RoundNumber(预计利息, 4)
-                税款 = 预计利息 * InterestTaxRate
+                税款 = 预计利息 * afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.currentBankTaxRate
                 txtTax.Text = RoundNumber(税款, 4)
                 txtRealInterest.Text = RoundNumber(预计利息 - 税款, 4)
                 txtBenliAmt.Text = RoundNumber((本利金额 * 1) - (税款 * 1), 4)
@@ -202,18 +202,18 @@ Partial Public Class Frm_Bank_Save_Interest_Calc
         Dim 存款类别
         Dim b As Boolean
         存款类别 = txtSaveType.Text
-        b = 存款类别 = "" Or 存款类别 = ""
+        b = 存款类别 = "活期" Or 存款类别 = "整存整取"
         If b = True Then
-            存款期列表 = Split("", "")
+            存款期列表 = Split(SavePeriodList, "|")
         Else
-            存款期列表 = Split("", "")
+            存款期列表 = Split(SavePeriodShortList, "|")
         End If
         With txtSavePeriod
             .BeginUpdate()
             .DataSource = 存款期列表
             .EndUpdate()
         End With
-        b = 存款类别 = ""
+        b = 存款类别 = "活期"
         If b = True Then
             txtSavePeriod.Text = ""
         End If
@@ -240,7 +240,7 @@ Partial Public Class Frm_Bank_Save_Interest_Calc
         End Try
     End Sub
     Private Sub txtAmt_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAmt.TextChanged
-        ShowChineseAmount(txtAmt, LabelBigNum)
+        LabelBigNum.Text = afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.eEZrVplCEat(txtAmt.Text)
     End Sub
 
     Private Sub SetAmtFocus(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -254,7 +254,7 @@ Partial Public Class Frm_Bank_Save_Interest_Calc
         If b = True Then
             Exit Sub
         End If
-        删除TextBox中的非数字字符(txtAmt)
+        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.SWNxQlc8xPC(txtAmt)
     End Sub
 
     Private Sub txtAmt_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAmt.DoubleClick
@@ -288,4 +288,18 @@ Partial Public Class Frm_Bank_Save_Interest_Calc
     Private Sub dtpStartDate_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpStartDate.ValueChanged
         获取到期日期()
     End Sub
+#Region "名字"
+    ' 金额、利率的范围检查与数字键盘 (程序的共用过程)
+    Private Function IsTextBoxNumberInRange(ByVal txt As Object, ByVal minValue As Double, ByVal maxValue As Double) As Boolean
+        Return ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.fpXxghNQCRs(txt, minValue, maxValue)
+    End Function
+
+    Private Function CheckTextBoxNumber(ByVal txt As Object, ByVal minValue As Double, ByVal maxValue As Double, ByVal text As String, ByVal n As Boolean, ByVal o As Boolean) As Boolean
+        Return ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.hhpxgxoe5VM(txt, minValue, maxValue, text, n, o)
+    End Function
+
+    Private Sub 若失去焦点则延迟删除TextBox中的非数字字符(ByVal frm As Object, ByVal txt As Object, ByVal yOffset As Integer, ByVal xOffset As Integer)
+        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.O9PxgmtUYuG(frm, txt, yOffset, xOffset)
+    End Sub
+#End Region
 End Class

@@ -16,7 +16,7 @@ Public Class Frm_Bank_Save_Warning
         Try
             Dim tempStr As String = ""
             Dim IsReserveBankAutoSaveNotePrint As Boolean = cbIKnowBankSave.Checked
-            Dim SRF As clsSystemInfo = sysIniFile
+            Dim SRF As clsSystemInfo = SystemInfo
             Dim ctrlName As String = Me.cbIKnowBankSave.Name
             ' The stored value is "control name,value,". Checked stores today's date as
             ' yyyy-MM-dd, and unchecked gives "cbIKnowBankSave,False,".
@@ -26,7 +26,7 @@ Public Class Frm_Bank_Save_Warning
             Else
                 tempStr += CStr(IsReserveBankAutoSaveNotePrint) + ","
             End If
-            SRF.Save_Data("Setting", "Str_Is_ReserveBank_AutoSaveNotePrint", "UISetting", tempStr, ctrlName,
+            SRF.Save_Data(TableSysInfo, KeySysInfo, FieldsSysInfo, tempStr, ctrlName,
             "Is_ReserveBank_AutoSaveNotePrint", "bool")
             SRF = Nothing
         Catch ex As Exception
@@ -72,15 +72,15 @@ Public Class Frm_Bank_Save_Warning
     End Sub
     '放大字体
     Private Sub rtbDataView_ZoomIn(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmMagnify.Click
-        FontMagnify(Me.rtbDataView)
+        Font_Magnify(Me.rtbDataView)
     End Sub
     '缩小字体
     Private Sub rtbDataView_ZoomOut(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmShrink.Click
-        FontShrink(Me.rtbDataView)
+        Font_Shrink(Me.rtbDataView)
     End Sub
     '还原默认字体大小
     Private Sub rtbDataView_Recovery(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmRecovery.Click
-        FontRecovery(Me.rtbDataView)
+        Font_Recover(Me.rtbDataView)
     End Sub
     Private Sub Frm_Bank_Save_Warning_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' A form that was never activated closes without saving the setting.
@@ -103,7 +103,7 @@ Public Class Frm_Bank_Save_Warning
         setFormMovePosition(Me, paintXNum, 4, "Default")
     End Sub
     Private Sub onLinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkClickedEventArgs) Handles rtbDataView.LinkClicked
-        openLink(e.LinkText)
+        Open_Link(e.LinkText)
     End Sub
     ''' <summary>
     ''' This runs on every activation, so the text, position and topmost state are reset each time,
@@ -113,4 +113,22 @@ Public Class Frm_Bank_Save_Warning
         Me.isCurrFormLoadAndOpened = True
         initForm()
     End Sub
+#Region "窗口位置"
+    ' 提示窗口停在屏幕工作区的右下角，横向位置 x 由调用者给出
+    Private Sub setFormInitPosition(ByVal frm As Form, ByVal x As Integer)
+        frm.Location = New Point(x, My.Computer.Screen.WorkingArea.Bottom - frm.Height)
+    End Sub
+
+    ' 移动时保持在工作区之内
+    Private Sub setFormMovePosition(ByVal frm As Form, ByVal x As Integer, ByVal gap As Integer, ByVal positionName As String)
+        Dim area As Rectangle = My.Computer.Screen.WorkingArea
+        If frm.Top + frm.Height > area.Bottom + gap Then
+            frm.Top = area.Bottom - frm.Height
+        End If
+    End Sub
+
+    ' 关闭时的位置：程序不读取它，下次仍由 setFormInitPosition 放置
+    Private Sub setFormClosePosition(ByVal frm As Form, ByVal positionName As String)
+    End Sub
+#End Region
 End Class

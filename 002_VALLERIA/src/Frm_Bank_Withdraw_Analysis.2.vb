@@ -37,26 +37,26 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
             If Not mDataBases.IsDBFieldEmpty(StartYear) And Not mDataBases.IsDBFieldEmpty(StartMonth) Then
                 ' The lower bound is the first day of the start month, so the day part of the
                 ' pickers never matters. The date range only applies while ChkDate is checked.
-                Bank_List_Text = Bank_List_Text & " AND SBTime >= '" & mDataBases.FormatDateText(CStr(DateSerial(CInt(StartYear), CInt(StartMonth), 1)), "") & "'"
+                Bank_List_Text = Bank_List_Text & " AND SBTime >= '" & mDataBases.FormatDateText(CStr(DateSerial(CInt(StartYear), CInt(StartMonth), 1)), "yyyy-MM-dd") & "'"
             End If
             If Not mDataBases.IsDBFieldEmpty(EndYear) And Not mDataBases.IsDBFieldEmpty(EndMonth) Then
                 ' The upper bound is the first day of the month after the end month, so the whole
                 ' end month is included. For example, March 2023 gives 2023-04-01.
-                Bank_List_Text = Bank_List_Text & " AND SBTime <= '" & mDataBases.FormatDateText(CStr(DateAdd(DateInterval.Month, 1, DateSerial(CInt(EndYear), CInt(EndMonth), 1))), "") & "'"
+                Bank_List_Text = Bank_List_Text & " AND SBTime <= '" & mDataBases.FormatDateText(CStr(DateAdd(DateInterval.Month, 1, DateSerial(CInt(EndYear), CInt(EndMonth), 1))), "yyyy-MM-dd") & "'"
             End If
         End If
 
         ' Non-numeric amount text is left out of the condition.
         If IsNumeric(SumsText) Then
-            Bank_List_Text = Bank_List_Text & "" & SumsText & ""
+            Bank_List_Text = Bank_List_Text & " AND Amt >= " & SumsText & ""
         End If
 
         If IsNumeric(IdText) Then
-            Bank_List_Text = Bank_List_Text & "" & IdText & ""
+            Bank_List_Text = Bank_List_Text & " AND Amt <= " & IdText & ""
         End If
 
         If Not mDataBases.IsDBFieldEmpty(BankText) Then
-            Bank_List_Text = Bank_List_Text & mDataBases.BuildLikeText("", CStr(BankText)) & ""
+            Bank_List_Text = Bank_List_Text & mDataBases.BuildLikeText("Account_No", CStr(BankText)) & ""
         End If
 
         '--客户
@@ -66,17 +66,17 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
         End If
 
         If Not mDataBases.IsDBFieldEmpty(BankNumber) Then
-            Bank_List_Text = Bank_List_Text & mDataBases.BuildLikeText("", CStr(BankNumber)) & ""
+            Bank_List_Text = Bank_List_Text & mDataBases.BuildLikeText("Remark", CStr(BankNumber)) & ""
         End If
 
         If Not mDataBases.IsDBFieldEmpty(Bank_List_Text) Then
-            Bank_List_Text = Strings.Left(Bank_List_Text, Len(Bank_List_Text) - 5)
+            Bank_List_Text = Strings.Mid(Bank_List_Text, 6)
         End If
 
         If mDataBases.IsDBFieldEmpty(Bank_List_Text) Then
             Result = ""
         Else
-            Result = "" & Bank_List_Text
+            Result = " where " & Bank_List_Text
         End If
 
         Return Result
@@ -99,7 +99,7 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
         End Try
     End Sub
 
-    Private Sub ActionVisible(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub ActionVisible(ByVal d As Object, ByVal e As System.EventArgs) Handles CmdAnalysis.Click
         Dim EndTime As DateTime
         Dim EndMonth As Object
         Dim EndYear As Object
@@ -147,7 +147,7 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
         LoadBankData(Get_Bank_Statistic())
     End Sub
 
-    Private Sub ActionClearFilter(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub ActionClearFilter(ByVal d As Object, ByVal e As System.EventArgs) Handles CmdClear.Click
         Dim SixMonth As Object
 
         ' The range resets to six months before today through today. Because ChkDate is cleared,

@@ -3,7 +3,7 @@ Imports VALLERIA.m_VBEF
 Partial Public Class Frm_Bank_Withdraw_Analysis
     Inherits System.Windows.Forms.Form
 
-    Private Sub miDetail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub miDetail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdViewDetail.Click
         Try
             ClsFormHelper.BeginAction(Me)
             If ClsFormHelper.IsBusy(Me) Then
@@ -64,14 +64,14 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
             MsgBox("错误:" & ex.Message, MsgBoxStyle.Exclamation, "提示")
         End Try
     End Sub
-    Private Sub Frm_Bank_Withdraw_Analysis_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_Bank_Withdraw_Analysis_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         m_VBEF.SysLog.Insert(m_VBEF.SysLog.Get_module_name(Me.Name), "窗体关闭事件")
         ' Only in MDI mode is focus handed back to the main form.
         If m_VBEF.IsMdiMode = True Then
             ClsFormHelper.FocusMainForm()
         End If
     End Sub
-    Private Sub Frm_Bank_Withdraw_Analysis_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Bank_Withdraw_Analysis_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             ' Use the main form's icon.
             Me.Icon = Frm_Main.Icon
@@ -99,10 +99,10 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
 
     End Sub
     '复制事件
-    Private Sub miCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub miCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuCopy.Click
         Me.rtb_info_detail.Copy()
     End Sub
-    Private Sub miSelectAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub miSelectAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuSelectAll.Click
         Me.rtb_info_detail.SelectAll()
     End Sub
     Private Sub miLeft_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -116,17 +116,17 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
     Private Sub miCenter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ClsPublic.CenterRichTextBox(Me.rtb_info_detail)
     End Sub
-    Private Sub miDataViewTable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub miDataViewTable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContextTableView.Click
         DataViewTable()
     End Sub
-    Private Sub miDataViewText_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub miDataViewText_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContextTextView.Click
         DataViewText()
     End Sub
     '取消
-    Private Sub btn_cance_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_cance_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdClose.Click
         Me.Close()
     End Sub
-    Private Sub btn_forward_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_forward_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdExport.Click
         ' The progress window gets the status label and grid before it is shown.
         With Frm_ProcessBar
             .OutObj = lbl_status
@@ -134,7 +134,7 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
             ClsPublic.ShowForm(Frm_ProcessBar)
         End With
     End Sub
-    Private Sub miReturn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub miReturn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdErase.Click
         ' Re-run initForm to put the view back to its initial state.
         initForm()
     End Sub

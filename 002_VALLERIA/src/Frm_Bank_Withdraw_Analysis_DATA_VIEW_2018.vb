@@ -110,7 +110,7 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
             End If
 
             grid = tR2Mjd7AQvd
-            firstQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(""), rTCifpddPr())
+            firstQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysis"), rTCifpddPr())
             ' This recordset field is shared with the second query, which overwrites it. The
             ' first result must therefore be fully copied into sourceData before that query
             ' runs.
@@ -147,35 +147,35 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
                     ' first query must return at least keyColumn + 1 fields. Type 6, for
                     ' example, needs 18.
                     keyColumn = 9
-                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(""), rTCifpddPr())
+                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysisGroup5"), rTCifpddPr())
                 ElseIf pm7MZOiL8oK.Checked Then
                     reportType = 2
                     keyColumn = 5
-                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(""), rTCifpddPr())
+                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysisGroup2"), rTCifpddPr())
                 ElseIf UCNMZXDpUiY.Checked Then
                     reportType = 3
                     keyColumn = 7
-                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(""), rTCifpddPr())
+                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysisGroup3"), rTCifpddPr())
                 ElseIf meOMZmiugt5.Checked Then
                     reportType = 4
                     keyColumn = 8
-                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(""), rTCifpddPr())
+                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysisGroup4"), rTCifpddPr())
                 ElseIf jKtMZeUhO80.Checked Then
                     reportType = 6
                     keyColumn = 17
-                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(""), rTCifpddPr())
+                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysisGroup6"), rTCifpddPr())
                 ElseIf se1Ml00c3tZ.Checked Then
                     reportType = 7
                     keyColumn = 3
-                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(""), rTCifpddPr())
+                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysisGroup7"), rTCifpddPr())
                 ElseIf zfxMlooLQ12.Checked Then
                     reportType = 8
                     keyColumn = 13
-                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(""), rTCifpddPr())
+                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysisGroup8"), rTCifpddPr())
                 Else
                     reportType = 1
                     keyColumn = 1
-                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(""), rTCifpddPr())
+                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysisGroup1"), rTCifpddPr())
                 End If
 
                 ' The second query supplies one group key per row in field 0. Each key becomes
@@ -249,30 +249,30 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
 
             Select Case reportType
                 Case 1
-                    headers(0) = ""
+                    headers(0) = "月份"
                 Case 2
-                    headers(0) = ""
+                    headers(0) = "存款类型"
                 Case 3
-                    headers(0) = ""
+                    headers(0) = "卡号"
                 Case 4
-                    headers(0) = ""
+                    headers(0) = "卡类型"
                 Case 5
-                    headers(0) = ""
+                    headers(0) = "银行名称"
                 Case 6
-                    headers(0) = ""
+                    headers(0) = "家庭成员"
                 Case 7
-                    headers(0) = ""
+                    headers(0) = "转账账号"
                 Case 8
-                    headers(0) = ""
+                    headers(0) = "存取类型"
             End Select
 
             If reportType <> 7 Then
-                headers(1) = ""
+                headers(1) = "现金"
             Else
-                headers(1) = ""
+                headers(1) = "金额"
             End If
-            headers(2) = ""
-            headers(3) = ""
+            headers(2) = "转账"
+            headers(3) = "差额"
 
             With grid
                 .RowCount = UBound(tableData, 1) + 1
@@ -348,9 +348,9 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
                 ' exactly one row after this point therefore means there was no data.
                 .RowCount += 1
                 If reportType <> 7 Then
-                    totalLabel = ""
+                    totalLabel = "合计"
                 Else
-                    totalLabel = ""
+                    totalLabel = "合计"
                 End If
                 .Rows(.RowCount - 1).Cells(0).Value = totalLabel
                 ' DefaultCellStyle covers the whole column, so this center alignment
@@ -365,7 +365,7 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
             End With
 
             With cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.uTpx31m1Rt6
-                .DataGridViewFormatSetting(grid, "", False, -1, "")
+                .DataGridViewFormatSetting(grid, "Frm_Bank_Withdraw_Analysis", False, -1, "宋体")
                 firstColumnWidth = 110
                 ' Types 3 and 8 get a wider first column, 150 instead of 110. Amount columns
                 ' are 100 wide.
@@ -374,15 +374,15 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
                 End If
                 .Set_Display_Column_Width(grid, 0, firstColumnWidth)
                 For i = 1 To grid.ColumnCount - 1
-                    .DataGridViewColFormat(grid, "", i, -1)
+                    .DataGridViewColFormat(grid, "#,##0.00", i, -1)
                     .Set_Display_Column_Width(grid, i, 100)
                 Next
                 .Set_Number_Right_Display(grid, 1, grid.ColumnCount - 1)
-                .Data_Table_Set_Format_CRB_For_Cell(grid, "", 0, False)
-                .Data_Table_Set_Format_CRB_For_Cell(grid, "", 0, False)
+                .Data_Table_Set_Format_CRB_For_Cell(grid, "合计", 0, False)
+                .Data_Table_Set_Format_CRB_For_Cell(grid, "合计", 0, False)
                 ' Passes the last column index: the difference column for four-column reports,
                 ' the amount column for type 7.
-                .setFuValueCellColorDataTable(grid, grid.ColumnCount - 1, -1, "")
+                .setFuValueCellColorDataTable(grid, grid.ColumnCount - 1, -1, "Red")
             End With
 
             'Нет данных - очищаем диаграмму
@@ -404,7 +404,7 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
 
             ' The pie view uses a flat transparent background. Other views use a
             ' horizontal-center gradient.
-            areaColor = Color.FromName("")
+            areaColor = Color.FromName("White")
             areaGradient = GradientStyle.HorizontalCenter
             If sFIMZi2tDSu.Checked Then
                 areaColor = Color.Transparent
@@ -432,29 +432,29 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
                     seriesNames(0) = headers(1)
 
                     .ChartAreas.Clear()
-                    singleLabelFont = New Font("", 10, FontStyle.Bold)
-                    singleArea = New ChartArea("")
+                    singleLabelFont = New Font("宋体", 10, FontStyle.Bold)
+                    singleArea = New ChartArea("Area1")
                     If BoAMZRsIC8Y.Checked Then
                         singleEnable3D = True
                     Else
                         singleEnable3D = False
                     End If
                     .ChartAreas.Add(singleArea)
-                    .BackColor = Color.FromName("")
+                    .BackColor = Color.FromName("WhiteSmoke")
                     .BackSecondaryColor = Color.White
                     .BackImageTransparentColor = Color.White
                     .BorderlineColor = Color.ForestGreen
                     .BorderlineDashStyle = ChartDashStyle.Solid
                     .BorderlineWidth = 2
-                    .ChartAreas("").BackColor = areaColor
-                    .ChartAreas("").BackGradientStyle = areaGradient
-                    .ChartAreas("").AxisX.IsMarginVisible = True
-                    .ChartAreas("").Area3DStyle.Enable3D = singleEnable3D
+                    .ChartAreas("Area1").BackColor = areaColor
+                    .ChartAreas("Area1").BackGradientStyle = areaGradient
+                    .ChartAreas("Area1").AxisX.IsMarginVisible = True
+                    .ChartAreas("Area1").Area3DStyle.Enable3D = singleEnable3D
                     .Palette = ChartColorPalette.BrightPastel
 
                     .Titles.Clear()
-                    singleTitleFont = New Font("", 16, FontStyle.Bold)
-                    singleTitle = New Title("", Docking.Top, singleTitleFont, Color.Red)
+                    singleTitleFont = New Font("宋体", 16, FontStyle.Bold)
+                    singleTitle = New Title("取款分析", Docking.Top, singleTitleFont, Color.Red)
                     .Titles.Add(singleTitle)
 
                     .Series.Clear()
@@ -471,11 +471,11 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
                         singleSeries.BorderWidth = 1
                         singleSeries.Color = Color.SkyBlue
                         singleSeries.IsVisibleInLegend = True
-                        singleSeries("") = ""
-                        singleSeries("") = ""
+                        singleSeries("PieLabelStyle") = "Outside"
+                        singleSeries("PieDrawingStyle") = "Concave"
                     Else
                         singleChartType = SeriesChartType.Column
-                        singleSeries("") = ""
+                        singleSeries("DrawingStyle") = "Cylinder"
                         singleSeries.BorderWidth = 1
                         singleSeries.Color = Color.YellowGreen
                         singleSeries.IsVisibleInLegend = False
@@ -486,25 +486,25 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
                     singleSeries.IsValueShownAsLabel = True
                     singleSeries.LabelForeColor = Color.Red
 
-                    singleLegend = New Legend("")
+                    singleLegend = New Legend("Legend1")
                     .Legends.Clear()
                     .Legends.Add(singleLegend)
-                    singleSeries.Legend = ""
+                    singleSeries.Legend = "Legend1"
                     singleLegend.IsDockedInsideChartArea = False
-                    singleLegend.DockedToChartArea = ""
+                    singleLegend.DockedToChartArea = "Area1"
                     singleLegend.Alignment = StringAlignment.Near
                     singleLegend.BackColor = Color.Transparent
 
                     ' Pie charts have no axes, so cursor, zoom and scroll bar are set only for
                     ' the spline and column views.
                     If Not sFIMZi2tDSu.Checked Then
-                        .ChartAreas("").CursorX.IsUserEnabled = True
-                        .ChartAreas("").CursorX.IsUserSelectionEnabled = True
-                        .ChartAreas("").AxisX.ScaleView.Zoomable = True
-                        .ChartAreas("").AxisX.ScrollBar.IsPositionedInside = True
-                        .ChartAreas("").AxisX.ScrollBar.BackColor = Color.White
-                        .ChartAreas("").AxisX.ScrollBar.ButtonColor = Color.LightGreen
-                        .ChartAreas("").AxisX.ScrollBar.LineColor = Color.DarkGreen
+                        .ChartAreas("Area1").CursorX.IsUserEnabled = True
+                        .ChartAreas("Area1").CursorX.IsUserSelectionEnabled = True
+                        .ChartAreas("Area1").AxisX.ScaleView.Zoomable = True
+                        .ChartAreas("Area1").AxisX.ScrollBar.IsPositionedInside = True
+                        .ChartAreas("Area1").AxisX.ScrollBar.BackColor = Color.White
+                        .ChartAreas("Area1").AxisX.ScrollBar.ButtonColor = Color.LightGreen
+                        .ChartAreas("Area1").AxisX.ScrollBar.LineColor = Color.DarkGreen
                     End If
 
                     For i = 0 To lastIndex
@@ -549,106 +549,106 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
                     seriesNames(2) = headers(3)
 
                     .ChartAreas.Clear()
-                    labelFont = New Font("", 10, FontStyle.Bold)
-                    areaMain = New ChartArea("")
+                    labelFont = New Font("宋体", 10, FontStyle.Bold)
+                    areaMain = New ChartArea("Area1")
                     If BoAMZRsIC8Y.Checked Then
                         enable3D = True
                     Else
                         enable3D = False
                     End If
                     .ChartAreas.Add(areaMain)
-                    .BackColor = Color.FromName("")
+                    .BackColor = Color.FromName("WhiteSmoke")
                     .BackSecondaryColor = Color.White
                     .BackImageTransparentColor = Color.White
                     .BorderlineColor = Color.ForestGreen
                     .BorderlineDashStyle = ChartDashStyle.Solid
                     .BorderlineWidth = 2
-                    .ChartAreas("").BackColor = areaColor
-                    .ChartAreas("").BackGradientStyle = areaGradient
-                    .ChartAreas("").AxisX.IsMarginVisible = True
-                    .ChartAreas("").Area3DStyle.Enable3D = enable3D
+                    .ChartAreas("Area1").BackColor = areaColor
+                    .ChartAreas("Area1").BackGradientStyle = areaGradient
+                    .ChartAreas("Area1").AxisX.IsMarginVisible = True
+                    .ChartAreas("Area1").Area3DStyle.Enable3D = enable3D
                     ' Only this area turns off label auto-fit. The pie areas added below keep
                     ' the default.
-                    .ChartAreas("").AxisX.IsLabelAutoFit = False
+                    .ChartAreas("Area1").AxisX.IsLabelAutoFit = False
 
                     .Titles.Clear()
-                    titleFont = New Font("", 16, FontStyle.Bold)
-                    titleMain = New Title("", Docking.Top, titleFont, Color.Red)
+                    titleFont = New Font("宋体", 16, FontStyle.Bold)
+                    titleMain = New Title("取款分析", Docking.Top, titleFont, Color.Red)
                     .Titles.Add(titleMain)
 
                     ' A pie area draws only one series, so the pie view gets three areas side
                     ' by side, one per series.
                     If sFIMZi2tDSu.Checked Then
-                        titleMain.Text = ""
+                        titleMain.Text = "现金"
                         titleMain.IsDockedInsideChartArea = True
-                        titleMain.DockedToChartArea = ""
+                        titleMain.DockedToChartArea = "Area1"
 
-                        areaSecond = New ChartArea("")
+                        areaSecond = New ChartArea("Area2")
                         .ChartAreas.Add(areaSecond)
-                        .ChartAreas("").BackColor = areaColor
-                        .ChartAreas("").BackGradientStyle = areaGradient
-                        .ChartAreas("").AxisX.IsMarginVisible = True
-                        .ChartAreas("").Area3DStyle.Enable3D = enable3D
-                        .ChartAreas("").AlignmentOrientation = AreaAlignmentOrientations.Vertical
-                        titleSecond = New Title("", Docking.Top, titleFont, Color.Red)
+                        .ChartAreas("Area2").BackColor = areaColor
+                        .ChartAreas("Area2").BackGradientStyle = areaGradient
+                        .ChartAreas("Area2").AxisX.IsMarginVisible = True
+                        .ChartAreas("Area2").Area3DStyle.Enable3D = enable3D
+                        .ChartAreas("Area2").AlignmentOrientation = AreaAlignmentOrientations.Vertical
+                        titleSecond = New Title("转账", Docking.Top, titleFont, Color.Red)
                         .Titles.Add(titleSecond)
                         titleSecond.IsDockedInsideChartArea = True
-                        titleSecond.DockedToChartArea = ""
-                        .ChartAreas("").AlignmentOrientation = AreaAlignmentOrientations.Horizontal
+                        titleSecond.DockedToChartArea = "Area2"
+                        .ChartAreas("Area2").AlignmentOrientation = AreaAlignmentOrientations.Horizontal
 
-                        areaThird = New ChartArea("")
+                        areaThird = New ChartArea("Area3")
                         .ChartAreas.Add(areaThird)
-                        .ChartAreas("").BackColor = areaColor
-                        .ChartAreas("").BackGradientStyle = areaGradient
-                        .ChartAreas("").AxisX.IsMarginVisible = True
-                        .ChartAreas("").Area3DStyle.Enable3D = enable3D
-                        .ChartAreas("").AlignmentOrientation = AreaAlignmentOrientations.Vertical
-                        titleThird = New Title("", Docking.Top, titleFont, Color.Red)
+                        .ChartAreas("Area3").BackColor = areaColor
+                        .ChartAreas("Area3").BackGradientStyle = areaGradient
+                        .ChartAreas("Area3").AxisX.IsMarginVisible = True
+                        .ChartAreas("Area3").Area3DStyle.Enable3D = enable3D
+                        .ChartAreas("Area3").AlignmentOrientation = AreaAlignmentOrientations.Vertical
+                        titleThird = New Title("差额", Docking.Top, titleFont, Color.Red)
                         .Titles.Add(titleThird)
                         titleThird.IsDockedInsideChartArea = True
-                        titleThird.DockedToChartArea = ""
-                        .ChartAreas("").AlignmentOrientation = AreaAlignmentOrientations.Horizontal
+                        titleThird.DockedToChartArea = "Area3"
+                        .ChartAreas("Area3").AlignmentOrientation = AreaAlignmentOrientations.Horizontal
 
                         ' Positions are percent of the chart. Areas start at 1.5, 33.5 and
                         ' 65.5 with width 32, so each starts where the previous one ends and
                         ' the last ends at 97.5. A height of 90 from Y 5 ends at 95.
-                        .ChartAreas("").Position.X = 1.5
-                        .ChartAreas("").Position.Y = 5
-                        .ChartAreas("").Position.Width = 32
-                        .ChartAreas("").Position.Height = 90
+                        .ChartAreas("Area1").Position.X = 1.5
+                        .ChartAreas("Area1").Position.Y = 5
+                        .ChartAreas("Area1").Position.Width = 32
+                        .ChartAreas("Area1").Position.Height = 90
                         ' The inner plot starts 20 percent down the area, leaving room for the
                         ' title docked at its top.
-                        .ChartAreas("").InnerPlotPosition.X = 1.5
-                        .ChartAreas("").InnerPlotPosition.Y = 20
-                        .ChartAreas("").InnerPlotPosition.Width = 80
-                        .ChartAreas("").InnerPlotPosition.Height = 80
+                        .ChartAreas("Area1").InnerPlotPosition.X = 1.5
+                        .ChartAreas("Area1").InnerPlotPosition.Y = 20
+                        .ChartAreas("Area1").InnerPlotPosition.Width = 80
+                        .ChartAreas("Area1").InnerPlotPosition.Height = 80
                         titleMain.Position.Auto = False
                         titleMain.Position.X = 1.5
                         titleMain.Position.Y = 5
                         titleMain.Position.Width = 32
                         titleMain.Position.Height = 10
 
-                        .ChartAreas("").Position.X = 33.5
-                        .ChartAreas("").Position.Y = 5
-                        .ChartAreas("").Position.Width = 32
-                        .ChartAreas("").Position.Height = 90
-                        .ChartAreas("").InnerPlotPosition.X = 1.5
-                        .ChartAreas("").InnerPlotPosition.Y = 20
-                        .ChartAreas("").InnerPlotPosition.Width = 80
-                        .ChartAreas("").InnerPlotPosition.Height = 80
+                        .ChartAreas("Area2").Position.X = 33.5
+                        .ChartAreas("Area2").Position.Y = 5
+                        .ChartAreas("Area2").Position.Width = 32
+                        .ChartAreas("Area2").Position.Height = 90
+                        .ChartAreas("Area2").InnerPlotPosition.X = 1.5
+                        .ChartAreas("Area2").InnerPlotPosition.Y = 20
+                        .ChartAreas("Area2").InnerPlotPosition.Width = 80
+                        .ChartAreas("Area2").InnerPlotPosition.Height = 80
                         titleSecond.Position.X = 33.5
                         titleSecond.Position.Y = 5
                         titleSecond.Position.Width = 32
                         titleSecond.Position.Height = 10
 
-                        .ChartAreas("").Position.X = 65.5
-                        .ChartAreas("").Position.Y = 5
-                        .ChartAreas("").Position.Width = 32
-                        .ChartAreas("").Position.Height = 90
-                        .ChartAreas("").InnerPlotPosition.X = 1.5
-                        .ChartAreas("").InnerPlotPosition.Y = 20
-                        .ChartAreas("").InnerPlotPosition.Width = 80
-                        .ChartAreas("").InnerPlotPosition.Height = 80
+                        .ChartAreas("Area3").Position.X = 65.5
+                        .ChartAreas("Area3").Position.Y = 5
+                        .ChartAreas("Area3").Position.Width = 32
+                        .ChartAreas("Area3").Position.Height = 90
+                        .ChartAreas("Area3").InnerPlotPosition.X = 1.5
+                        .ChartAreas("Area3").InnerPlotPosition.Y = 20
+                        .ChartAreas("Area3").InnerPlotPosition.Width = 80
+                        .ChartAreas("Area3").InnerPlotPosition.Height = 80
                         titleThird.Position.X = 65.5
                         titleThird.Position.Y = 5
                         titleThird.Position.Width = 32
@@ -682,29 +682,29 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
                         With series1
                             .BorderWidth = 1
                             .Color = Color.SkyBlue
-                            .ChartArea = ""
+                            .ChartArea = "Area1"
                         End With
                         With series2
                             .BorderWidth = 1
                             .Color = Color.Green
-                            .ChartArea = ""
+                            .ChartArea = "Area2"
                         End With
                         With series3
                             .BorderWidth = 1
                             .Color = Color.Pink
-                            .ChartArea = ""
+                            .ChartArea = "Area3"
                         End With
-                        series1("") = ""
-                        series1("") = ""
-                        series2("") = ""
-                        series2("") = ""
-                        series3("") = ""
-                        series3("") = ""
+                        series1("PieLabelStyle") = "Outside"
+                        series1("PieDrawingStyle") = "Concave"
+                        series2("PieLabelStyle") = "Outside"
+                        series2("PieDrawingStyle") = "Concave"
+                        series3("PieLabelStyle") = "Outside"
+                        series3("PieDrawingStyle") = "Concave"
                     Else
                         chartType = SeriesChartType.Column
-                        series1("") = ""
-                        series2("") = ""
-                        series3("") = ""
+                        series1("DrawingStyle") = "Cylinder"
+                        series2("DrawingStyle") = "Cylinder"
+                        series3("DrawingStyle") = "Cylinder"
                         With series1
                             .BorderWidth = 1
                             .Color = Color.YellowGreen
@@ -720,13 +720,13 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
                     End If
 
                     If Not sFIMZi2tDSu.Checked Then
-                        .ChartAreas("").CursorX.IsUserEnabled = True
-                        .ChartAreas("").CursorX.IsUserSelectionEnabled = True
-                        .ChartAreas("").AxisX.ScaleView.Zoomable = True
-                        .ChartAreas("").AxisX.ScrollBar.IsPositionedInside = True
-                        .ChartAreas("").AxisX.ScrollBar.BackColor = Color.White
-                        .ChartAreas("").AxisX.ScrollBar.ButtonColor = Color.LightGreen
-                        .ChartAreas("").AxisX.ScrollBar.LineColor = Color.DarkGreen
+                        .ChartAreas("Area1").CursorX.IsUserEnabled = True
+                        .ChartAreas("Area1").CursorX.IsUserSelectionEnabled = True
+                        .ChartAreas("Area1").AxisX.ScaleView.Zoomable = True
+                        .ChartAreas("Area1").AxisX.ScrollBar.IsPositionedInside = True
+                        .ChartAreas("Area1").AxisX.ScrollBar.BackColor = Color.White
+                        .ChartAreas("Area1").AxisX.ScrollBar.ButtonColor = Color.LightGreen
+                        .ChartAreas("Area1").AxisX.ScrollBar.LineColor = Color.DarkGreen
                     End If
 
                     With series1
@@ -754,22 +754,22 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
                         .IsVisibleInLegend = True
                     End With
 
-                    legendMain = New Legend("")
-                    legendSecond = New Legend("")
-                    legendThird = New Legend("")
-                    legendFont = New Font("", 9, FontStyle.Regular)
+                    legendMain = New Legend("Legend1")
+                    legendSecond = New Legend("Legend2")
+                    legendThird = New Legend("Legend3")
+                    legendFont = New Font("宋体", 9, FontStyle.Regular)
 
                     If sFIMZi2tDSu.Checked Then
                         .Legends.Clear()
                         .Legends.Add(legendMain)
                         .Legends.Add(legendSecond)
                         .Legends.Add(legendThird)
-                        series1.Legend = ""
-                        series2.Legend = ""
-                        series3.Legend = ""
+                        series1.Legend = "Legend1"
+                        series2.Legend = "Legend2"
+                        series3.Legend = "Legend3"
 
                         legendMain.IsDockedInsideChartArea = True
-                        legendMain.DockedToChartArea = ""
+                        legendMain.DockedToChartArea = "Area1"
                         legendMain.BackColor = Color.Transparent
                         ' Legend positions are percent of the whole chart. Width 8 from X 25
                         ' ends at 33, inside the first area's span of 1.5 to 33.5. The other
@@ -781,7 +781,7 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
                         legendMain.Font = legendFont
 
                         legendSecond.IsDockedInsideChartArea = True
-                        legendSecond.DockedToChartArea = ""
+                        legendSecond.DockedToChartArea = "Area2"
                         legendSecond.Alignment = StringAlignment.Near
                         legendSecond.BackColor = Color.Transparent
                         legendSecond.Position.X = 58.5
@@ -791,7 +791,7 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
                         legendSecond.Font = legendFont
 
                         legendThird.IsDockedInsideChartArea = True
-                        legendThird.DockedToChartArea = ""
+                        legendThird.DockedToChartArea = "Area3"
                         legendThird.Alignment = StringAlignment.Near
                         legendThird.BackColor = Color.Transparent
                         legendThird.Position.X = 89
@@ -804,15 +804,15 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
                         ' series.
                         .Legends.Clear()
                         .Legends.Add(legendMain)
-                        series1.Legend = ""
-                        series2.Legend = ""
-                        series3.Legend = ""
+                        series1.Legend = "Legend1"
+                        series2.Legend = "Legend1"
+                        series3.Legend = "Legend1"
                         legendMain.IsDockedInsideChartArea = True
-                        legendMain.DockedToChartArea = ""
+                        legendMain.DockedToChartArea = "Area1"
                         legendMain.LegendStyle = LegendStyle.Column
                         legendMain.Docking = Docking.Right
                         legendMain.Alignment = StringAlignment.Near
-                        legendMain.InsideChartArea = ""
+                        legendMain.InsideChartArea = "Area1"
                         legendMain.BackColor = Color.Transparent
                     End If
 

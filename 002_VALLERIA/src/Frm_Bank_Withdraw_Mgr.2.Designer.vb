@@ -44,6 +44,7 @@ Partial Class Frm_Bank_Withdraw_Mgr
         Me.bbtnFind = New System.Windows.Forms.ToolStripButton()
         Me.bbtnEdit = New System.Windows.Forms.ToolStripButton()
         Me.bbtnDel = New System.Windows.Forms.ToolStripButton()
+        Me.DataToolAdd_Save = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
         Me.bbtnLookStore = New System.Windows.Forms.ToolStripButton()
         Me.bbtnSelect = New System.Windows.Forms.ToolStripDropDownButton()
@@ -248,7 +249,7 @@ Partial Class Frm_Bank_Withdraw_Mgr
         Me.SplitContainer3.SplitterDistance = 25
         Me.SplitContainer3.TabIndex = 0
         'ToolStrip1
-        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.bbtnFind, Me.bbtnEdit, Me.bbtnDel, Me.ToolStripSeparator1, Me.bbtnLookStore, Me.bbtnSelect, Me.ToolStripSeparator2, Me.mnu_ClosePopup, Me.mnu_newRecord, Me.ToolStripButton1, Me.tsbtnFindInList, Me.ToolStripSeparator3, Me.bbtnAdd, Me.bbtnLayout, Me.btnajlr, Me.ToolStripSeparator4, Me.ToolStripButton2, Me.ToolStripSeparator5, Me.mnu_copy})
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.bbtnFind, Me.bbtnEdit, Me.bbtnDel, Me.DataToolAdd_Save, Me.ToolStripSeparator1, Me.bbtnLookStore, Me.bbtnSelect, Me.ToolStripSeparator2, Me.mnu_ClosePopup, Me.mnu_newRecord, Me.ToolStripButton1, Me.tsbtnFindInList, Me.ToolStripSeparator3, Me.bbtnAdd, Me.bbtnLayout, Me.btnajlr, Me.ToolStripSeparator4, Me.ToolStripButton2, Me.ToolStripSeparator5, Me.mnu_copy})
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 0)
         Me.ToolStrip1.Name = "ToolStrip1"
         Me.ToolStrip1.RenderMode = System.Windows.Forms.ToolStripRenderMode.System
@@ -273,6 +274,11 @@ Partial Class Frm_Bank_Withdraw_Mgr
         Me.bbtnDel.Name = "bbtnDel"
         Me.bbtnDel.Size = New System.Drawing.Size(69, 22)
         Me.bbtnDel.Text = "删除(&D)"
+        'DataToolAdd_Save
+        Me.DataToolAdd_Save.Enabled = False
+        Me.DataToolAdd_Save.Name = "DataToolAdd_Save"
+        Me.DataToolAdd_Save.Size = New System.Drawing.Size(36, 22)
+        Me.DataToolAdd_Save.Text = "保存"
         'ToolStripSeparator1
         Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
         Me.ToolStripSeparator1.Size = New System.Drawing.Size(6, 25)
@@ -697,6 +703,7 @@ Partial Class Frm_Bank_Withdraw_Mgr
     Friend WithEvents bbtnFind As System.Windows.Forms.ToolStripButton
     Friend WithEvents bbtnEdit As System.Windows.Forms.ToolStripButton
     Friend WithEvents bbtnDel As System.Windows.Forms.ToolStripButton
+    Friend WithEvents DataToolAdd_Save As System.Windows.Forms.ToolStripButton
     Friend WithEvents bbtnLookStore As System.Windows.Forms.ToolStripButton
     Friend WithEvents bbtnSelect As System.Windows.Forms.ToolStripDropDownButton
     Friend WithEvents tsbtnListDeleteInThisStore As System.Windows.Forms.ToolStripMenuItem

@@ -103,10 +103,10 @@ Partial Public Class Frm_Bank_Withdraw_Mgr
                 End With
 
                 With GridSetting
-                    .DataGridViewFormatSetting(dgvList, "", False, -1, "")
-                    .DataGridViewColFormat(dgvList, "출금금액", 16)
+                    .DataGridViewFormatSetting(dgvList, "Frm_Bank_Withdraw_Mgr", False, -1, "宋体")
+                    .DataGridViewColFormat(dgvList, "#,##0.00", 16)
                     .Set_Number_Right_Display(dgvList, 16, 16)
-                    .DataGridViewColFormat(dgvList, "", 1)
+                    .DataGridViewColFormat(dgvList, "yyyy-MM-dd", 1)
                 End With
 
                 If IsEmptyValue(Filter_Condition) Then
@@ -114,7 +114,7 @@ Partial Public Class Frm_Bank_Withdraw_Mgr
                 Else
                     TextRowValue += ""
                 End If
-                TextRowValue += ""
+                TextRowValue += " Order By CUST_NO"
                 Save_Grid_Query(dgvList, TextRowValue, False)
 
                 With dgvList

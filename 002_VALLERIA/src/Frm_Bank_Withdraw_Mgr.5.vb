@@ -75,31 +75,31 @@ Partial Public Class Frm_Bank_Withdraw_Mgr
     ''' <summary>
     ''' The view is switched before reloading, in the same order as the menu refresh.
     ''' </summary>
-    Private Sub ToolStripButton_Refresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton_Refresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bbtnLookStore.Click
         DataViewTable()
         GetDataFromDb()
     End Sub
     Private Sub ToolStripButton_QueryDetail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Query_Save_Form()
     End Sub
-    Private Sub ToolStripButton_QueryString_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton_QueryString_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQuery.Click, btnSelTime.Click
         Query_String()
     End Sub
-    Private Sub ToolStripButton_DataView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton_DataView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbtnListDeleteInThisStore.Click
         DataViewTable()
     End Sub
-    Private Sub ToolStripButton_Detail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton_Detail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bbtnPrint.Click
         DataViewText()
     End Sub
-    Private Sub ToolStripButton_Add_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton_Add_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bbtnFind.Click, btnConfirm.Click
         Open_Add_Form(Me)
     End Sub
 
-    Private Sub ToolStripButton_Modify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton_Modify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bbtnEdit.Click
         Modify_Record()
     End Sub
 
-    Private Sub ToolStripButton_DeleteRecord_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton_DeleteRecord_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bbtnDel.Click, mnu_Medicine_UpdateDate.Click
         ' Delete applies the same two gates as modify; selection and lock checks are not made
         ' in this handler.
         If Is_Edit_Allowed() = False Then
@@ -120,17 +120,17 @@ Partial Public Class Frm_Bank_Withdraw_Mgr
         DataViewTable()
         GetDataFromDb()
     End Sub
-    Private Sub ToolStripMenuItem_DataView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem_DataView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_book.Click
         DataViewTable()
     End Sub
-    Private Sub ToolStripMenuItem_Detail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem_Detail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_Consumable_EditStore.Click
         DataViewText()
     End Sub
     Private Sub ToolStripButton_ColumnSetting_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Column_Setting()
     End Sub
 
-    Private Sub ToolStripButton_Previous_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton_Previous_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_newRecord.Click
         Dim row_index As Integer
         With DGV_data
             If .SelectedRows.Count < 1 Then
@@ -146,7 +146,7 @@ Partial Public Class Frm_Bank_Withdraw_Mgr
         End With
     End Sub
 
-    Private Sub ToolStripButton_Next_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton_Next_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
         Dim row_index As Integer
         With DGV_data
             If .SelectedRows.Count < 1 Then
@@ -161,7 +161,7 @@ Partial Public Class Frm_Bank_Withdraw_Mgr
         End With
     End Sub
 
-    Private Sub ToolStripButton_Last_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton_Last_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbtnFindInList.Click
         With DGV_data
             ' On an empty grid RowCount - 1 would be -1, so the method returns before
             ' indexing.
@@ -183,7 +183,7 @@ Partial Public Class Frm_Bank_Withdraw_Mgr
         PageSetup_RichText(RichTextBox_Detail)
     End Sub
 
-    Private Sub ToolStripButton_Export_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton_Export_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
         ' Export requires edit rights and the command privilege, not just read access.
         If Is_Edit_Allowed() = False Then
             MsgBox(DecryptText(364030), vbExclamation, DecryptText(364086))
@@ -204,7 +204,7 @@ Partial Public Class Frm_Bank_Withdraw_Mgr
         End With
     End Sub
 
-    Private Sub ToolStripButton_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_copy.Click
         Me.Close()
     End Sub
 
@@ -212,7 +212,7 @@ Partial Public Class Frm_Bank_Withdraw_Mgr
         Show_Current_Record()
     End Sub
 
-    Private Sub Frm_Bank_Withdraw_Mgr_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Bank_Withdraw_Mgr_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             Me.Icon = Frm_Main.Icon
             operateLog.Insert(operateLog.Get_module_name(Me.Name), DecryptText(364148))
@@ -240,10 +240,10 @@ Partial Public Class Frm_Bank_Withdraw_Mgr
         End Try
     End Sub
 
-    Private Sub ToolStripMenuItem_Copy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem_Copy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_Consumable_Copy.Click
         RichTextBox_Detail.Copy()
     End Sub
-    Private Sub ToolStripMenuItem_SelectAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem_SelectAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_copyMainNo.Click
         RichTextBox_Detail.SelectAll()
     End Sub
     Private Sub ToolStripMenuItem_Print_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -255,25 +255,25 @@ Partial Public Class Frm_Bank_Withdraw_Mgr
     Private Sub ToolStripMenuItem_PageSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         PageSetup_RichText(RichTextBox_Detail)
     End Sub
-    Private Sub ToolStripMenuItem_Modify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem_Modify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_Medicine_AddList.Click
         Modify_Record()
     End Sub
     Private Sub ToolStripMenuItem_Summary_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Show_Summary()
     End Sub
 
-    Private Sub Frm_Bank_Withdraw_Mgr_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_Bank_Withdraw_Mgr_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' This runs after FormClosing has saved the form settings.
         If Refresh_On_Close Then
             Refresh_Main_Form()
         End If
     End Sub
 
-    Private Sub Frm_Bank_Withdraw_Mgr_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Frm_Bank_Withdraw_Mgr_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Save_Form_Settings()
     End Sub
 
-    Private Sub DGV_data_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DGV_data_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgvList.DoubleClick
         ' A double-click goes through every Modify_Record gate, so it cannot bypass the
         ' permission checks.
         Modify_Record()

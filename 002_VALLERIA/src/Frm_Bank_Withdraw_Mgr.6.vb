@@ -23,7 +23,7 @@ Partial Public Class Frm_Bank_Withdraw_Mgr
         End If
     End Sub
 
-    Private Sub txtExecl_LinkClicked(ByVal d As System.Object, ByVal e As System.Windows.Forms.LinkClickedEventArgs)
+    Private Sub txtExecl_LinkClicked(ByVal d As System.Object, ByVal e As System.Windows.Forms.LinkClickedEventArgs) Handles richMsg.LinkClicked
         '打开Excel文件
         AppCommon.CommonModule.OpenLinkFile(e.LinkText)
     End Sub

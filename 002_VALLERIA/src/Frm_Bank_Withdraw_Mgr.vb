@@ -13,8 +13,8 @@ Partial Public Class Frm_Bank_Withdraw_Mgr
     ''' the settings entry, so 3 gives today minus three months.
     ''' </summary>
     Private Function GetLastMonthInfo() As Date
-        Dim s As String = SysIni.GetInfo("", "", "", 1)
-        Dim a() As Object = Split(s, "")
+        Dim s As String = SysIni.GetInfo(TableOption, KeyOption, FieldsOption, 1)
+        Dim a() As Object = Split(s, "|")
         ' DateAdd clamps to the month's last day, so 31 March minus one month gives the end of
         ' February.
         Dim NowDate = DateAdd(DateInterval.Month, a(6) * (-1), Today)
@@ -29,13 +29,13 @@ Partial Public Class Frm_Bank_Withdraw_Mgr
         With cboType
             ' BeginUpdate and EndUpdate hold off repainting while the data source is replaced.
             .BeginUpdate()
-            arrList = Split("", "")
+            arrList = Split(OperateTypeListWithBlank, "|")
             .DataSource = arrList
             .EndUpdate()
         End With
         With cboState
             .BeginUpdate()
-            arrList2 = Split("", "")
+            arrList2 = Split(UseTypeListWithBlank, "|")
             .DataSource = arrList2
             .EndUpdate()
         End With
@@ -45,7 +45,7 @@ Partial Public Class Frm_Bank_Withdraw_Mgr
             .DataSource = arrList
             .EndUpdate()
         End With
-        FillComboBox(cboDept, "", False, False, "", True)
+        FillComboBox(cboDept, "FamilyMemberCode")
     End Sub
 
     '设置日期
@@ -57,14 +57,14 @@ Partial Public Class Frm_Bank_Withdraw_Mgr
             .dtpEnd.Value = Today
             .chkDate.Checked = True
             .txtBillNo.Text = ""
-            .txtBankName.Text = ""
+            .txtProvider.Text = ""
             .cboType.Text = ""
             .txtAccount.Text = ""
             .cboDept.Text = ""
             .cboState.Text = ""
             .txtOperator.Text = ""
             .cboMode.Text = ""
-            .txtRemark.Text = ""
+            .tstbSB.Text = ""
             .pnlDetail.Visible = False
             .DataPageSet.Visible = True
             .DataToolAdd_Save.Enabled = False
@@ -76,10 +76,10 @@ Partial Public Class Frm_Bank_Withdraw_Mgr
 
     '查询
     Private Function GetSearchCondition() As Object
-        Dim strPart1 As Object = ""
-        Dim strTail As Object = ""
-        Dim strHead As Object = ""
-        Dim strPart2 As Object = ""
+        Dim strPart1 As Object = "，"
+        Dim strTail As Object = " 元"
+        Dim strHead As Object = "共有记录: "
+        Dim strPart2 As Object = "合计金额(元): "
         Dim objGrid As Object = DataPageSet
         Dim retInfo As Object
         Dim arrInfo() As Object
@@ -91,7 +91,7 @@ Partial Public Class Frm_Bank_Withdraw_Mgr
             If IsNullValue(retInfo) Then
                 retInfo = ""
             End If
-            arrInfo = Split(retInfo, "")
+            arrInfo = Split(retInfo, ",")
             fieldName = arrInfo(0)
             fieldValue = arrInfo(1)
         End With

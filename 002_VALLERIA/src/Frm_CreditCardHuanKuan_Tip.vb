@@ -17,15 +17,15 @@ Public Class Frm_CreditCardHuanKuan_Tip
             strKey = cbIKnowForCreditCardHuanKuan.Name
             strValue = ""
             objSystemInfo = SystemInfo
-            strValue = strValue & strKey & ""
+            strValue = strValue & strKey & "|"
             ' A tick stores today's date in the current culture's short-date form; otherwise the
             ' Boolean is stored as "False".
             If blnChecked Then
-                strValue = strValue & CStr(Today) & ""
+                strValue = strValue & CStr(Today) & "|"
             Else
-                strValue = strValue & CStr(blnChecked) & ""
+                strValue = strValue & CStr(blnChecked) & "|"
             End If
-            objSystemInfo.Save_Data("", "", "", strValue, strKey, "", "")
+            objSystemInfo.Save_Data(TableSysInfo, KeySysInfo, FieldsSysInfo, strValue, strKey, "", "")
             objSystemInfo = Nothing
         Catch ex As Exception
             MsgBox("" & ex.Message, MsgBoxStyle.Exclamation, "")

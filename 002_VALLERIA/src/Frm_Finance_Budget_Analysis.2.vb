@@ -30,26 +30,26 @@ Partial Public Class Frm_Finance_Budget_Analysis
 
         If e.KeyCode = Keys.Right Then
             If CursorXPosition = Double.NaN Then
-                CursorXPosition = DataPivotChart.ChartAreas("").CursorX.Position
+                CursorXPosition = DataPivotChart.ChartAreas("ChartArea1").CursorX.Position
             End If
-            temp_cursor = DataPivotChart.ChartAreas("").CursorX
+            temp_cursor = DataPivotChart.ChartAreas("ChartArea1").CursorX
             ' Steps the cursor one Interval to the right. For example, Position 5 with Interval 1
             ' becomes 6.
-            temp_cursor.Position = temp_cursor.Position + DataPivotChart.ChartAreas("").CursorX.Interval
+            temp_cursor.Position = temp_cursor.Position + DataPivotChart.ChartAreas("ChartArea1").CursorX.Interval
         ElseIf e.KeyCode = Keys.Left Then
             If CursorXPosition = Double.NaN Then
-                CursorXPosition = DataPivotChart.ChartAreas("").CursorX.Position
+                CursorXPosition = DataPivotChart.ChartAreas("ChartArea1").CursorX.Position
             End If
-            temp_cursor = DataPivotChart.ChartAreas("").CursorX
-            temp_cursor.Position = temp_cursor.Position - DataPivotChart.ChartAreas("").CursorX.Interval
+            temp_cursor = DataPivotChart.ChartAreas("ChartArea1").CursorX
+            temp_cursor.Position = temp_cursor.Position - DataPivotChart.ChartAreas("ChartArea1").CursorX.Interval
         End If
 
         Call RefreshDataViewSelection()
 
         ' The selection spans from the anchor to the cursor's new position. Any key other than
         ' Left or Right leaves the cursor where it is but still resets these bounds.
-        DataPivotChart.ChartAreas("").CursorX.SelectionStart = CursorXPosition
-        DataPivotChart.ChartAreas("").CursorX.SelectionEnd = DataPivotChart.ChartAreas("").CursorX.Position
+        DataPivotChart.ChartAreas("ChartArea1").CursorX.SelectionStart = CursorXPosition
+        DataPivotChart.ChartAreas("ChartArea1").CursorX.SelectionEnd = DataPivotChart.ChartAreas("ChartArea1").CursorX.Position
     End Sub
 
 End Class

@@ -56,7 +56,7 @@ Partial Public Class Frm_Finance_Budget_Analysis
             ' from the previous run.
             Chart_DataGridView.RowCount = 0
 
-            SQL = "" & SEL
+            SQL = "select Item_Id as PurchaseType, Budget_Name as MEMO, Start_Date, End_Date, Period, Amt from M_Budget_Info" & SEL
             Modules.RecordsetID.rsDAT = Modules.RecordsetID.DB.QueryExt(SQL)
             Modules.RecordsetID.rsDAT.Sort = " Order by PurchaseType ,MEMO"
 
@@ -71,24 +71,24 @@ Partial Public Class Frm_Finance_Budget_Analysis
 
             ' Row 0 becomes the grid's column headers. The chart later reads those headers back as
             ' its series names.
-            Data_Arr(0, 1) = ""
-            Data_Arr(0, 2) = ""
-            Data_Arr(0, 3) = ""
-            Data_Arr(0, 4) = ""
-            Data_Arr(0, 5) = ""
-            Data_Arr(0, 6) = ""
-            Data_Arr(0, 7) = ""
-            Data_Arr(0, 8) = ""
-            Data_Arr(0, 9) = ""
+            Data_Arr(0, 1) = "科目编号"
+            Data_Arr(0, 2) = "科目名称"
+            Data_Arr(0, 3) = "开始日期"
+            Data_Arr(0, 4) = "结束日期"
+            Data_Arr(0, 5) = "预算周期"
+            Data_Arr(0, 6) = "预算金额"
+            Data_Arr(0, 7) = "实际金额"
+            Data_Arr(0, 8) = "差额"
+            Data_Arr(0, 9) = "差额比率"
 
             ' Exactly one MoveNext per pass keeps array row i aligned with the i-th record.
             ' Columns 2 and 7 to 9 are filled by the later passes.
             For i = 1 To Rec_Count
-                Data_Arr(i, 1) = Modules.RecordsetID.rsDAT.Fields("").Value
-                Data_Arr(i, 3) = Modules.RecordsetID.rsDAT.Fields("").Value
-                Data_Arr(i, 4) = Modules.RecordsetID.rsDAT.Fields("").Value
-                Data_Arr(i, 5) = Modules.RecordsetID.rsDAT.Fields("").Value
-                Data_Arr(i, 6) = Modules.RecordsetID.rsDAT.Fields("").Value
+                Data_Arr(i, 1) = Modules.RecordsetID.rsDAT.Fields("PurchaseType").Value
+                Data_Arr(i, 3) = Modules.RecordsetID.rsDAT.Fields("Start_Date").Value
+                Data_Arr(i, 4) = Modules.RecordsetID.rsDAT.Fields("End_Date").Value
+                Data_Arr(i, 5) = Modules.RecordsetID.rsDAT.Fields("Period").Value
+                Data_Arr(i, 6) = Modules.RecordsetID.rsDAT.Fields("Amt").Value
                 Modules.RecordsetID.rsDAT.MoveNext()
             Next
 
@@ -100,21 +100,21 @@ Partial Public Class Frm_Finance_Budget_Analysis
 
             ' The second query replaces rsDAT. It is filtered once per budget line rather than
             ' queried again per line.
-            SQL = ""
+            SQL = "select Item_Id, Payout_Date, Amt, Amount from M_Payout"
             Modules.RecordsetID.rsDAT = Modules.RecordsetID.DB.QueryExt(SQL)
             For i = 1 To Rec_Count
                 ' Only lines that pass this test get an actual total. For other rows, columns 7 to
                 ' 9 stay unset and show blank in the grid.
-                If Strings.Left(Data_Arr(i, 1), 2) = "" Then
+                If Strings.Left(Data_Arr(i, 1), 2) = "ZC" Then
                     Total = 0
                     ' Setting Filter moves to the first matching record. Each line's loop
                     ' therefore starts from the top of its own subset. With no matching record,
                     ' EOF is true at once and Total stays 0.
-                    Modules.RecordsetID.rsDAT.Filter = "" & Data_Arr(i, 1) & "" & Tools.StringTool.FormatValue(Data_Arr(i, 3), "") & "" & Tools.StringTool.FormatValue(Data_Arr(i, 4), "") & ""
+                    Modules.RecordsetID.rsDAT.Filter = "Item_Id = '" & Data_Arr(i, 1) & "' and Payout_Date >= #" & Tools.StringTool.FormatValue(Data_Arr(i, 3), "") & "# and Payout_Date <= #" & Tools.StringTool.FormatValue(Data_Arr(i, 4), "") & "#"
                     Do While Not Modules.RecordsetID.rsDAT.EOF
                         ' Each matching record adds the product of two fields. For example,
                         ' records 3 × 20 and 2 × 5 give 70.
-                        Total = Total + Modules.RecordsetID.rsDAT.Fields("").Value * Modules.RecordsetID.rsDAT.Fields("").Value
+                        Total = Total + Modules.RecordsetID.rsDAT.Fields("Amt").Value * Modules.RecordsetID.rsDAT.Fields("Amount").Value
                         Modules.RecordsetID.rsDAT.MoveNext()
                     Loop
                     Data_Arr(i, 7) = Total
@@ -125,14 +125,14 @@ Partial Public Class Frm_Finance_Budget_Analysis
                 End If
             Next
 
-            SQL = ""
+            SQL = "select Item_Id, Income_Date, Amt, Amount from M_Income"
             Modules.RecordsetID.rsDAT = Modules.RecordsetID.DB.QueryExt(SQL)
             For i = 1 To Rec_Count
-                If Strings.Left(Data_Arr(i, 1), 2) = "" Then
+                If Strings.Left(Data_Arr(i, 1), 2) = "SR" Then
                     Total = 0
-                    Modules.RecordsetID.rsDAT.Filter = "" & Data_Arr(i, 1) & "" & Tools.StringTool.FormatValue(Data_Arr(i, 3), "") & "" & Tools.StringTool.FormatValue(Data_Arr(i, 4), "") & ""
+                    Modules.RecordsetID.rsDAT.Filter = "Item_Id = '" & Data_Arr(i, 1) & "' and Income_Date >= #" & Tools.StringTool.FormatValue(Data_Arr(i, 3), "") & "# and Income_Date <= #" & Tools.StringTool.FormatValue(Data_Arr(i, 4), "") & "#"
                     Do While Not Modules.RecordsetID.rsDAT.EOF
-                        Total = Total + Modules.RecordsetID.rsDAT.Fields("").Value * Modules.RecordsetID.rsDAT.Fields("").Value
+                        Total = Total + Modules.RecordsetID.rsDAT.Fields("Amt").Value * Modules.RecordsetID.rsDAT.Fields("Amount").Value
                         Modules.RecordsetID.rsDAT.MoveNext()
                     Loop
                     Data_Arr(i, 7) = Total
@@ -280,7 +280,7 @@ Partial Public Class Frm_Finance_Budget_Analysis
                 ' repeated queries never stack chart elements.
                 .ChartAreas.Clear()
                 Font_Label = New Font("", 10, FontStyle.Bold)
-                Area1 = New ChartArea("")
+                Area1 = New ChartArea("ChartArea1")
                 If CheckBox_3D.Checked Then
                     Is3D = True
                 Else
@@ -303,11 +303,11 @@ Partial Public Class Frm_Finance_Budget_Analysis
                     Area_Gradient = GradientStyle.None
                 End If
 
-                .ChartAreas("").BackColor = Area_Color
-                .ChartAreas("").BackGradientStyle = Area_Gradient
-                .ChartAreas("").AxisX.IsMarginVisible = True
-                .ChartAreas("").Area3DStyle.Enable3D = Is3D
-                .ChartAreas("").AxisX.IsLabelAutoFit = False
+                .ChartAreas("ChartArea1").BackColor = Area_Color
+                .ChartAreas("ChartArea1").BackGradientStyle = Area_Gradient
+                .ChartAreas("ChartArea1").AxisX.IsMarginVisible = True
+                .ChartAreas("ChartArea1").Area3DStyle.Enable3D = Is3D
+                .ChartAreas("ChartArea1").AxisX.IsLabelAutoFit = False
 
                 .Titles.Clear()
                 Font_Title = New Font("", 16, FontStyle.Bold)
@@ -321,71 +321,71 @@ Partial Public Class Frm_Finance_Budget_Analysis
                 If RadioButton_Pie.Checked Then
                     Title1.Text = ""
                     Title1.IsDockedInsideChartArea = True
-                    Title1.DockedToChartArea = ""
+                    Title1.DockedToChartArea = "ChartArea1"
 
-                    Area2 = New ChartArea("")
+                    Area2 = New ChartArea("ChartArea2")
                     .ChartAreas.Add(Area2)
-                    .ChartAreas("").BackColor = Area_Color
-                    .ChartAreas("").BackGradientStyle = Area_Gradient
-                    .ChartAreas("").AxisX.IsMarginVisible = True
-                    .ChartAreas("").Area3DStyle.Enable3D = Is3D
-                    .ChartAreas("").AlignmentOrientation = AreaAlignmentOrientations.Vertical
+                    .ChartAreas("ChartArea2").BackColor = Area_Color
+                    .ChartAreas("ChartArea2").BackGradientStyle = Area_Gradient
+                    .ChartAreas("ChartArea2").AxisX.IsMarginVisible = True
+                    .ChartAreas("ChartArea2").Area3DStyle.Enable3D = Is3D
+                    .ChartAreas("ChartArea2").AlignmentOrientation = AreaAlignmentOrientations.Vertical
                     Title2 = New Title("", Docking.Top, Font_Title, Color.Red)
                     .Titles.Add(Title2)
                     Title2.IsDockedInsideChartArea = True
-                    Title2.DockedToChartArea = ""
-                    .ChartAreas("").AlignmentOrientation = AreaAlignmentOrientations.Horizontal
+                    Title2.DockedToChartArea = "ChartArea2"
+                    .ChartAreas("ChartArea2").AlignmentOrientation = AreaAlignmentOrientations.Horizontal
 
-                    Area3 = New ChartArea("")
+                    Area3 = New ChartArea("ChartArea3")
                     .ChartAreas.Add(Area3)
-                    .ChartAreas("").BackColor = Area_Color
-                    .ChartAreas("").BackGradientStyle = Area_Gradient
-                    .ChartAreas("").AxisX.IsMarginVisible = True
-                    .ChartAreas("").Area3DStyle.Enable3D = Is3D
-                    .ChartAreas("").AlignmentOrientation = AreaAlignmentOrientations.Vertical
+                    .ChartAreas("ChartArea3").BackColor = Area_Color
+                    .ChartAreas("ChartArea3").BackGradientStyle = Area_Gradient
+                    .ChartAreas("ChartArea3").AxisX.IsMarginVisible = True
+                    .ChartAreas("ChartArea3").Area3DStyle.Enable3D = Is3D
+                    .ChartAreas("ChartArea3").AlignmentOrientation = AreaAlignmentOrientations.Vertical
                     Title3 = New Title("", Docking.Top, Font_Title, Color.Red)
                     .Titles.Add(Title3)
                     Title3.IsDockedInsideChartArea = True
-                    Title3.DockedToChartArea = ""
-                    .ChartAreas("").AlignmentOrientation = AreaAlignmentOrientations.Horizontal
+                    Title3.DockedToChartArea = "ChartArea3"
+                    .ChartAreas("ChartArea3").AlignmentOrientation = AreaAlignmentOrientations.Horizontal
 
                     ' Each plot sits 20 down inside its area, leaving room for the docked title
                     ' above it.
-                    .ChartAreas("").Position.X = 1.5
-                    .ChartAreas("").Position.Y = 5
-                    .ChartAreas("").Position.Width = 32
-                    .ChartAreas("").Position.Height = 90
-                    .ChartAreas("").InnerPlotPosition.X = 1.5
-                    .ChartAreas("").InnerPlotPosition.Y = 20
-                    .ChartAreas("").InnerPlotPosition.Width = 80
-                    .ChartAreas("").InnerPlotPosition.Height = 80
+                    .ChartAreas("ChartArea1").Position.X = 1.5
+                    .ChartAreas("ChartArea1").Position.Y = 5
+                    .ChartAreas("ChartArea1").Position.Width = 32
+                    .ChartAreas("ChartArea1").Position.Height = 90
+                    .ChartAreas("ChartArea1").InnerPlotPosition.X = 1.5
+                    .ChartAreas("ChartArea1").InnerPlotPosition.Y = 20
+                    .ChartAreas("ChartArea1").InnerPlotPosition.Width = 80
+                    .ChartAreas("ChartArea1").InnerPlotPosition.Height = 80
                     Title1.Position.Auto = False
                     Title1.Position.X = 1.5
                     Title1.Position.Y = 5
                     Title1.Position.Width = 32
                     Title1.Position.Height = 10
 
-                    .ChartAreas("").Position.X = 33.5
-                    .ChartAreas("").Position.Y = 5
-                    .ChartAreas("").Position.Width = 32
-                    .ChartAreas("").Position.Height = 90
-                    .ChartAreas("").InnerPlotPosition.X = 1.5
-                    .ChartAreas("").InnerPlotPosition.Y = 20
-                    .ChartAreas("").InnerPlotPosition.Width = 80
-                    .ChartAreas("").InnerPlotPosition.Height = 80
+                    .ChartAreas("ChartArea2").Position.X = 33.5
+                    .ChartAreas("ChartArea2").Position.Y = 5
+                    .ChartAreas("ChartArea2").Position.Width = 32
+                    .ChartAreas("ChartArea2").Position.Height = 90
+                    .ChartAreas("ChartArea2").InnerPlotPosition.X = 1.5
+                    .ChartAreas("ChartArea2").InnerPlotPosition.Y = 20
+                    .ChartAreas("ChartArea2").InnerPlotPosition.Width = 80
+                    .ChartAreas("ChartArea2").InnerPlotPosition.Height = 80
                     Title2.Position.X = 33.5
                     Title2.Position.Y = 5
                     Title2.Position.Width = 32
                     Title2.Position.Height = 10
 
-                    .ChartAreas("").Position.X = 65.5
-                    .ChartAreas("").Position.Y = 5
-                    .ChartAreas("").Position.Width = 32
-                    .ChartAreas("").Position.Height = 90
-                    .ChartAreas("").InnerPlotPosition.X = 1.5
-                    .ChartAreas("").InnerPlotPosition.Y = 20
-                    .ChartAreas("").InnerPlotPosition.Width = 80
-                    .ChartAreas("").InnerPlotPosition.Height = 80
+                    .ChartAreas("ChartArea3").Position.X = 65.5
+                    .ChartAreas("ChartArea3").Position.Y = 5
+                    .ChartAreas("ChartArea3").Position.Width = 32
+                    .ChartAreas("ChartArea3").Position.Height = 90
+                    .ChartAreas("ChartArea3").InnerPlotPosition.X = 1.5
+                    .ChartAreas("ChartArea3").InnerPlotPosition.Y = 20
+                    .ChartAreas("ChartArea3").InnerPlotPosition.Width = 80
+                    .ChartAreas("ChartArea3").InnerPlotPosition.Height = 80
                     Title3.Position.X = 65.5
                     Title3.Position.Y = 5
                     Title3.Position.Width = 32
@@ -418,17 +418,17 @@ Partial Public Class Frm_Finance_Budget_Analysis
                     With Series1
                         .BorderWidth = 1
                         .Color = Color.SkyBlue
-                        .ChartArea = ""
+                        .ChartArea = "ChartArea1"
                     End With
                     With Series2
                         .BorderWidth = 1
                         .Color = Color.Green
-                        .ChartArea = ""
+                        .ChartArea = "ChartArea2"
                     End With
                     With Series3
                         .BorderWidth = 1
                         .Color = Color.Pink
-                        .ChartArea = ""
+                        .ChartArea = "ChartArea3"
                     End With
                     Series1("") = ""
                     Series1("") = ""
@@ -458,13 +458,13 @@ Partial Public Class Frm_Finance_Budget_Analysis
                 ' Zooming, selection and the scroll bar only apply to axis-based charts; pie areas
                 ' have no X axis.
                 If Not RadioButton_Pie.Checked Then
-                    .ChartAreas("").CursorX.IsUserEnabled = True
-                    .ChartAreas("").CursorX.IsUserSelectionEnabled = True
-                    .ChartAreas("").AxisX.ScaleView.Zoomable = True
-                    .ChartAreas("").AxisX.ScrollBar.IsPositionedInside = True
-                    .ChartAreas("").AxisX.ScrollBar.BackColor = Color.White
-                    .ChartAreas("").AxisX.ScrollBar.ButtonColor = Color.LightGreen
-                    .ChartAreas("").AxisX.ScrollBar.LineColor = Color.DarkGreen
+                    .ChartAreas("ChartArea1").CursorX.IsUserEnabled = True
+                    .ChartAreas("ChartArea1").CursorX.IsUserSelectionEnabled = True
+                    .ChartAreas("ChartArea1").AxisX.ScaleView.Zoomable = True
+                    .ChartAreas("ChartArea1").AxisX.ScrollBar.IsPositionedInside = True
+                    .ChartAreas("ChartArea1").AxisX.ScrollBar.BackColor = Color.White
+                    .ChartAreas("ChartArea1").AxisX.ScrollBar.ButtonColor = Color.LightGreen
+                    .ChartAreas("ChartArea1").AxisX.ScrollBar.LineColor = Color.DarkGreen
                 End If
 
                 With Series1
@@ -492,9 +492,9 @@ Partial Public Class Frm_Finance_Budget_Analysis
                     .IsVisibleInLegend = True
                 End With
 
-                Legend1 = New Legend("")
-                Legend2 = New Legend("")
-                Legend3 = New Legend("")
+                Legend1 = New Legend("Legend1")
+                Legend2 = New Legend("Legend2")
+                Legend3 = New Legend("Legend3")
                 Font_Legend = New Font("", 9, FontStyle.Regular)
 
                 ' Pie mode gives each area its own legend along the right edge of its column. 25 +
@@ -505,12 +505,12 @@ Partial Public Class Frm_Finance_Budget_Analysis
                     .Legends.Add(Legend1)
                     .Legends.Add(Legend2)
                     .Legends.Add(Legend3)
-                    Series1.Legend = ""
-                    Series2.Legend = ""
-                    Series3.Legend = ""
+                    Series1.Legend = "Legend1"
+                    Series2.Legend = "Legend2"
+                    Series3.Legend = "Legend3"
 
                     Legend1.IsDockedInsideChartArea = True
-                    Legend1.DockedToChartArea = ""
+                    Legend1.DockedToChartArea = "ChartArea1"
                     Legend1.BackColor = Color.Transparent
                     Legend1.Position.X = 25
                     Legend1.Position.Y = 10
@@ -519,7 +519,7 @@ Partial Public Class Frm_Finance_Budget_Analysis
                     Legend1.Font = Font_Legend
 
                     Legend2.IsDockedInsideChartArea = True
-                    Legend2.DockedToChartArea = ""
+                    Legend2.DockedToChartArea = "ChartArea2"
                     Legend2.Alignment = StringAlignment.Near
                     Legend2.BackColor = Color.Transparent
                     Legend2.Position.X = 58.5
@@ -529,7 +529,7 @@ Partial Public Class Frm_Finance_Budget_Analysis
                     Legend2.Font = Font_Legend
 
                     Legend3.IsDockedInsideChartArea = True
-                    Legend3.DockedToChartArea = ""
+                    Legend3.DockedToChartArea = "ChartArea3"
                     Legend3.Alignment = StringAlignment.Near
                     Legend3.BackColor = Color.Transparent
                     Legend3.Position.X = 89
@@ -540,16 +540,16 @@ Partial Public Class Frm_Finance_Budget_Analysis
                 Else
                     .Legends.Clear()
                     .Legends.Add(Legend1)
-                    Series1.Legend = ""
-                    Series2.Legend = ""
-                    Series3.Legend = ""
+                    Series1.Legend = "Legend1"
+                    Series2.Legend = "Legend1"
+                    Series3.Legend = "Legend1"
 
                     Legend1.IsDockedInsideChartArea = True
-                    Legend1.DockedToChartArea = ""
+                    Legend1.DockedToChartArea = "ChartArea1"
                     Legend1.LegendStyle = LegendStyle.Column
                     Legend1.Docking = Docking.Right
                     Legend1.Alignment = StringAlignment.Near
-                    Legend1.InsideChartArea = ""
+                    Legend1.InsideChartArea = "ChartArea1"
                     Legend1.BackColor = Color.Transparent
                 End If
 

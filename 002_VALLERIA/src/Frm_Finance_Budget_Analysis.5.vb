@@ -19,17 +19,17 @@ Partial Public Class Frm_Finance_Budget_Analysis
         ' The date clause is added only when Chk_Date is ticked, even though both dates are always
         ' read.
         If 按日期 = True Then
-            条件 = 条件 & "" & FormatDate(CStr(开始日期), "") & "" & FormatDate(CStr(结束日期), "") & ""
+            条件 = 条件 & "(Start_Date >= #" & FormatDate(CStr(开始日期), "") & "# and End_Date <= #" & FormatDate(CStr(结束日期), "") & "#) and "
         End If
         If Not IsEmptyValue(项目) Then
             If 精确匹配 = True Then
-                条件 = 条件 & "" & Replace(CStr(项目), "'", "''") & ""
+                条件 = 条件 & "(Item_Id = '" & Replace(CStr(项目), "'", "''") & "') and "
             Else
-                条件 = 条件 & "" & Replace(CStr(项目), "'", "''") & ""
+                条件 = 条件 & "(Item_Id like '" & Replace(CStr(项目), "'", "''") & "%') and "
             End If
         End If
         If Not IsEmptyValue(人员) Then
-            条件 = 条件 & "" & Member_Function.Get_Member_Id(人员) & ""
+            条件 = 条件 & "(Member_Id = '" & Member_Function.Get_Member_Id(人员) & "') and "
         End If
         If Not IsEmptyValue(条件) Then
             条件 = Strings.Left(CStr(条件), Len(条件) - 5)
@@ -37,7 +37,7 @@ Partial Public Class Frm_Finance_Budget_Analysis
         If IsEmptyValue(条件) Then
             返回值 = ""
         Else
-            返回值 = "" & 条件
+            返回值 = " where " & 条件
         End If
         Return 返回值
     End Function
@@ -66,7 +66,7 @@ Partial Public Class Frm_Finance_Budget_Analysis
 
 
 #Region "设置报表格式属性"
-    Private Sub Frm_Finance_Budget_Analysis_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Finance_Budget_Analysis_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Me.Icon = Frm_Main.Icon
             SystemModule.Insert(SystemModule.Get_module_name(Me.Name), "打开")
@@ -90,7 +90,7 @@ Partial Public Class Frm_Finance_Budget_Analysis
         End Try
     End Sub
 
-    Private Sub Frm_Finance_Budget_Analysis_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_Finance_Budget_Analysis_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         ' The close is logged before full screen is left.
         SystemModule.Insert(SystemModule.Get_module_name(Me.Name), "关闭")
         Dim 全屏状态 = FullSCreen
@@ -100,17 +100,17 @@ Partial Public Class Frm_Finance_Budget_Analysis
     End Sub
 #End Region
 #Region "复制文本中数据"
-    Private Sub 复制ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 复制ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles XHToolStripMenuItem.Click
         Me.rtbPrint.Copy()
     End Sub
 #End Region
 #Region "全选文本中数据"
-    Private Sub 全选ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 全选ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZTPFToolStripMenuItem1.Click
         Me.rtbPrint.SelectAll()
     End Sub
 #End Region
 #Region "预览"
-    Private Sub PrintPreviewStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PrintPreviewStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem3.Click
         PrintReportPreview(Me.rtbPrint)
     End Sub
 #End Region
@@ -120,22 +120,22 @@ Partial Public Class Frm_Finance_Budget_Analysis
     End Sub
 #End Region
 #Region "直接输出到Excel"
-    Private Sub ExcelStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ExcelStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem5.Click
         ' Excel output takes the text view's content, not the grid's.
         PrintToExecl(Me.rtbPrint)
     End Sub
 #End Region
 #Region "数据表布局方式"
-    Private Sub DataViewTable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DataViewTable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
         DataViewTable()
     End Sub
-    Private Sub DataDivText_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DataDivText_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
         DataViewText()
     End Sub
 #End Region
 
 #Region "查询数据"
-    Private Sub ToolStripButtonSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButtonSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lcj.Click
         Dim 开始日期, 结束日期 As Object
         Dim 天数 As Integer
         Dim 按日期, 项目, 人员, 精确匹配 As Object
@@ -171,11 +171,11 @@ Partial Public Class Frm_Finance_Budget_Analysis
     End Sub
 #End Region
 
-    Private Sub btn_Reset_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btn_Reset_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ltx.Click
         SetDefaultConditions()
     End Sub
 
-    Private Sub toolStripButton_Export_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub toolStripButton_Export_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ltj.Click
         With Frm_ProcessBar
             ' Export works from the grid, unlike print and Excel, which use the text box.
             .OutObj = Me.OutObject
@@ -190,7 +190,7 @@ Partial Public Class Frm_Finance_Budget_Analysis
     End Sub
 #End Region
 
-    Private Sub btn_show_Click(sender As Object, e As EventArgs)
+    Private Sub btn_show_Click(sender As Object, e As EventArgs) Handles TextBox2.Click
         Sort_Input_Data(Me, Txt_Item, Lst_Item, "")
     End Sub
 

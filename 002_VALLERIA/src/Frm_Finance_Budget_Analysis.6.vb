@@ -8,7 +8,7 @@ Partial Public Class Frm_Finance_Budget_Analysis
     ''' Labels at most one point per series, choosing the series by the name of the element under
     ''' the cursor.
     ''' </summary>
-    Private Sub Chart1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Chart1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataGridView3.MouseMove
         Dim IsShowLabel As Boolean
         Dim Chart1XySeries As Object
         Dim thisDataPoint As DataPoint

@@ -90,7 +90,7 @@ Partial Public Class Frm_Finance_Budget_Analysis
         End If
     End Sub
 
-    Private Sub Form_MouseDown(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Form_MouseDown(ByVal sender As Object, ByVal e As EventArgs) Handles DataGridView3.MouseDown
         If ToolStripMenuItem4.Checked = True Then
             Exit Sub
         End If
@@ -105,7 +105,7 @@ Partial Public Class Frm_Finance_Budget_Analysis
         T5Suo9yYTq = Chart1.ChartAreas("ChartArea1").CursorX.Position
     End Sub
 
-    Private Sub Chart1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub Chart1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles DataGridView3.KeyDown
         Dim pk As Boolean
         Dim pos As Double
         Dim pos2 As Double
@@ -159,7 +159,7 @@ Partial Public Class Frm_Finance_Budget_Analysis
         End If
     End Sub
 
-    Private Sub Chart1_GetToolTipText(ByVal sender As Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ToolTipEventArgs)
+    Private Sub Chart1_GetToolTipText(ByVal sender As Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ToolTipEventArgs) Handles DataGridView3.GetToolTipText
         ' Element types not listed here leave e.Text unchanged.
         Select Case e.HitTestResult.ChartElementType
             Case ChartElementType.Title
@@ -202,7 +202,7 @@ Partial Public Class Frm_Finance_Budget_Analysis
         End Select
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ltd.Click
         rtbPrint.Print(PrintDocument1, Chart1)
     End Sub
 

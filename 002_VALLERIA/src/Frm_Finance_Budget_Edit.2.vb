@@ -7,7 +7,7 @@ Partial Public Class Frm_Finance_Budget_Edit
 
 
 #Region "Functions"
-    Private Sub Init()
+    Private Sub Init() Handles MyBase.Load
         LoadLists()
 
         ' A non-empty code means an existing entry, shown read-only.
@@ -63,7 +63,7 @@ Partial Public Class Frm_Finance_Budget_Edit
         Dim Data() As Object
         Try
 
-            If AppData.Globals.Db.In_Db("t_Finance_Budget_Item", "BudgetID", m_Code) = False Then
+            If AppData.Globals.Db.In_Db(TableBudget, KeyBudget, m_Code) = False Then
                 MsgBox("该预算记录不存在!", 48 + 0, Title)
                 ' Exit straight away so no fields are read for a missing row.
                 Me.Close()
@@ -71,7 +71,7 @@ Partial Public Class Frm_Finance_Budget_Edit
 
             Else
 
-                ss = AppData.Globals.Db.GetInfo("t_Finance_Budget_Item", "BudgetID", "*", m_Code)
+                ss = AppData.Globals.Db.GetInfo(TableBudget, KeyBudget, FieldsBudget, m_Code)
                 ' Fields are read by position from the pipe-joined row: 2 subject code, 3 amount,
                 ' 4 status text, 5 date, 7 preparer ID, 8 year, 9 to 14 flags and notes.
                 Data = Split(ss, "|")
@@ -117,7 +117,7 @@ Partial Public Class Frm_Finance_Budget_Edit
                     .CheckValid.Checked = Data(9)
                     .Txt_BgBm.Text = Data(11)
                     .txt_BgDesc.Text = Data(12)
-                    .Txt_Remark.Text = Data(13)
+                    .txt_签收.Text = Data(13)
                     .Txt_Memo.Text = Data(14)
                 End With
 

@@ -1,10 +1,6 @@
 Partial Public Class Frm_Finance_Budget_Edit
     Inherits Form
 
-    Private type_id_f As String
-    Private period_value_f As Double
-    Private budget_mode_f As String
-
     Private Function save_data() As Boolean
         Dim sql_str As String
         Dim confirm_msg As String
@@ -152,30 +148,30 @@ Partial Public Class Frm_Finance_Budget_Edit
             End If
 
             If type_1_checked Then
-                budget_type = ""
+                budget_type = "待审核"
             ElseIf type_3_checked Then
-                budget_type = ""
+                budget_type = "未审核"
             Else
-                budget_type = ""
+                budget_type = "已审核"
             End If
 
-            sql_str = record_id & ""
-            sql_str &= modGlobal.g_item_info.Get_Item_Name(item_code) & "" & item_code & "" & modFunction.Format_Value(start_date, "") & ""
-            sql_str &= item_code & ""
-            sql_str &= start_value & ""
-            sql_str &= budget_type & ""
-            sql_str &= modFunction.Format_Value(start_date, "") & ""
-            sql_str &= modFunction.Format_Value(end_date, "") & ""
-            sql_str &= modGlobal.g_member_info.Get_Member_Id(member_id) & ""
-            sql_str &= warn_value & ""
-            sql_str &= refresh_amt_flag & ""
-            sql_str &= IIf(is_enabled_flag, False, True) & ""
-            sql_str &= modGlobal.g_login_user & ""
-            sql_str &= modFunction.Get_Time_String(Now) & ""
-            sql_str &= modGlobal.g_login_user & ""
+            sql_str = record_id & "|"
+            sql_str &= modGlobal.g_item_info.Get_Item_Name(item_code) & "" & item_code & "" & modFunction.Format_Value(start_date, "") & "|"
+            sql_str &= item_code & "|"
+            sql_str &= start_value & "|"
+            sql_str &= budget_type & "|"
+            sql_str &= modFunction.Format_Value(start_date, "") & "|"
+            sql_str &= modFunction.Format_Value(end_date, "") & "|"
+            sql_str &= modGlobal.g_member_info.Get_Member_Id(member_id) & "|"
+            sql_str &= warn_value & "|"
+            sql_str &= refresh_amt_flag & "|"
+            sql_str &= IIf(is_enabled_flag, False, True) & "|"
+            sql_str &= modGlobal.g_login_user & "|"
+            sql_str &= modFunction.Get_Time_String(Now) & "|"
+            sql_str &= modGlobal.g_login_user & "|"
             sql_str &= modFunction.Get_Time_String(Now)
 
-            budgetInfo.Save_Data("", "", "", sql_str, record_id, "", "", True)
+            budgetInfo.Save_Data(TableBudget, KeyBudget, FieldsBudget, sql_str, record_id, "", "", True)
             budgetInfo = Nothing
 
             save_data = True

@@ -7,7 +7,7 @@ Partial Public Class Frm_Finance_Budget_Edit
 
 #Region "控件事件、函数"
 
-    Private Sub Frm_Finance_Budget_Edit_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_Finance_Budget_Edit_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         g_Log.Insert(g_Log.Get_module_name(Me.Name), "")
         Delete_Help_Info(Me)
     End Sub
@@ -16,15 +16,15 @@ Partial Public Class Frm_Finance_Budget_Edit
         Close()
     End Sub
 
-    Private Sub btnClear_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnClear_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_生成.Click
         Clear_Input()
     End Sub
 
-    Private Sub lblAmount_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lblAmount_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl_预算编号.Click
         txtAmount.Focus()
     End Sub
 
-    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_采集.Click, btn_保存.Click
         ' The action is logged before saving, whatever the save's outcome.
         g_Log.Insert(g_Log.Get_module_name(Me.Name), "")
         Save_Budget()
@@ -43,7 +43,7 @@ Partial Public Class Frm_Finance_Budget_Edit
         txtAmount.Focus()
     End Sub
 
-    Private Sub btnExit_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_放弃.Click
         Dim objTemp As Object
         Try
             If Not Confirm_Discard() Then Exit Sub
@@ -61,33 +61,33 @@ Partial Public Class Frm_Finance_Budget_Edit
         End Try
     End Sub
 
-    Private Sub btnSelectParent_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnSelectParent_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_Select1.Click
         Show_Select_Form(Me, txtParentCode, txtParentName, "")
     End Sub
 
-    Private Sub txtAmount_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtAmount_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_预算编号.Leave
         ' The range is checked on the raw text before Format_Number reformats it.
         Check_Number_Range(txtAmount, 0.0, 10000000000.0)
         Format_Number(txtAmount)
     End Sub
 
-    Private Sub rdoPeriod1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rdoPeriod1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdo_本段.CheckedChanged
         Refresh_Period()
     End Sub
 
-    Private Sub rdoPeriod2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rdoPeriod2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdo_网内.CheckedChanged
         Refresh_Period()
     End Sub
 
-    Private Sub rdoPeriod3_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rdoPeriod3_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdo_网外.CheckedChanged
         Refresh_Period()
     End Sub
 
-    Private Sub dtpStartDate_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dtpStartDate_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtp_时间.ValueChanged
         Refresh_Period()
     End Sub
 
-    Private Sub txtParentCode_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtParentCode_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_Hidden.Leave
         Dim objCode As Object
         Dim objPeriod As Object
         objCode = txtParentCode.Text
@@ -118,15 +118,15 @@ Partial Public Class Frm_Finance_Budget_Edit
             End If
             dtpStartDate.Value = CDate(.get_curr_parent_s_date)
             objPeriod = .get_curr_parent_period
-            If objPeriod = "" Then
+            If objPeriod = "待审核" Then
                 rdoPeriod3.Checked = False
                 rdoPeriod2.Checked = False
                 rdoPeriod1.Checked = True
-            ElseIf objPeriod = "" Then
+            ElseIf objPeriod = "已审核" Then
                 rdoPeriod3.Checked = False
                 rdoPeriod2.Checked = True
                 rdoPeriod1.Checked = False
-            ElseIf objPeriod = "" Then
+            ElseIf objPeriod = "未审核" Then
                 rdoPeriod3.Checked = True
                 rdoPeriod2.Checked = False
                 rdoPeriod1.Checked = False
@@ -142,21 +142,21 @@ Partial Public Class Frm_Finance_Budget_Edit
         End With
     End Sub
 
-    Private Sub btnCalculator_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnCalculator_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles pic_Hint.Click
         ' The tab page's position is relative to tabMain, so both offsets are added; tabMain.Top
         ' 40 plus page Top 22 gives 62.
         Show_Calculator(Me, txtAmount, tabMain.Top + tabMain.SelectedTab.Top, tabMain.Left + tabMain.SelectedTab.Left)
     End Sub
 
-    Private Sub txtAmount_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtAmount_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_预算编号.DoubleClick
         Show_Calculator(Me, txtAmount, tabMain.Top + tabMain.SelectedTab.Top, tabMain.Left + tabMain.SelectedTab.Left)
     End Sub
 
-    Private Sub txtAmount_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtAmount_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_预算编号.TextChanged
         Show_Amount_Tip(txtAmount, lblAmountTip)
     End Sub
 
-    Private Sub btnAddMember_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnAddMember_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_Select2.Click
         My.Forms.Frm_Family_Member_Mgr.Open_Add_Form(Me, False)
     End Sub
 

@@ -516,6 +516,8 @@ Partial Class Frm_Finance_Budget_Edit
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "预算金额录入"
+        Me.dtpStartDate = Me.dtp_时间
+        Me.TabMain = Me.tp_预算方案
         Me.tp_预算方案.ResumeLayout(False)
         Me.TabPage_方案一.ResumeLayout(False)
         Me.TabPage_方案一.PerformLayout()

@@ -797,6 +797,9 @@ Partial Class Frm_Finance_Budget_Mgr
         Me.ShowInTaskbar = False
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
         Me.Text = "添加、修改预算"
+        Me.txtRemark = Me.TextBox_Adg_num_psn
+        Me.SplitContainer1 = Me.SplitContainer_Up
+        Me.splitContainer2 = Me.SplitContainer_Bottom
         Me.ContextMenuStrip_DgvMain.ResumeLayout(False)
         Me.ContextMenuStrip_Remark.ResumeLayout(False)
         Me.SplitContainer_Main.Panel1.ResumeLayout(False)
@@ -817,4 +820,82 @@ Partial Class Frm_Finance_Budget_Mgr
         Me.ResumeLayout(False)
 
     End Sub
+    Friend WithEvents ToolStripMenuItem_cde_change As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_AlterHistory As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuStrip_DgvMain As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem_edit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_delete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_add As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_Affix As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn12 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn13 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ContextMenuStrip_Remark As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem_Remark1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_Remark2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_Remark3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_Remark4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_Remark5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Splitter_Main As System.Windows.Forms.Splitter
+    Friend WithEvents SplitContainer_Main As System.Windows.Forms.SplitContainer
+    Friend WithEvents SplitContainer_Bottom As System.Windows.Forms.SplitContainer
+    Friend WithEvents ToolStrip_Top As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripButton_adg_month As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton_printPreview As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton_Title As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton_Adg_key As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton_Department_type As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents ToolStripMenuItem_CtrlShift_Y_Add_Department_Type As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_CtrlW_Copy_Department_Type As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator_cl_apl_typ_end As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton_Adg_num_psn As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton_Adg_number As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton_Adg_date As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton_Adg_Exec_status As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator_Adg_number As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton_Adg_Exec_schdule As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton_Adg_Exec_status_show As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton_Adg_Exec_schdule_show As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator_Adg_date As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton_Month_End As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator_Month_End As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton_Cde As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Button_Other As System.Windows.Forms.Button
+    Friend WithEvents Button_Add As System.Windows.Forms.Button
+    Friend WithEvents Button_Save_attachment As System.Windows.Forms.Button
+    Friend WithEvents GroupBox_Code As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButton_Department As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton_Share_Department As System.Windows.Forms.RadioButton
+    Friend WithEvents CheckBox_used_code As System.Windows.Forms.CheckBox
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents TextBox_Title As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Adg_number As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Adg_key As System.Windows.Forms.TextBox
+    Friend WithEvents DateTimePicker_Adg_end_date As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label_Adg_end_date As System.Windows.Forms.Label
+    Friend WithEvents Label_Adg_start_date As System.Windows.Forms.Label
+    Friend WithEvents DateTimePicker_Adg_start_date As System.Windows.Forms.DateTimePicker
+    Friend WithEvents TextBox_Adg_id As System.Windows.Forms.TextBox
+    Friend WithEvents ComboBox_Adg_type As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_Adg_type As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents TextBox_Adg_num_psn As System.Windows.Forms.TextBox
+    Friend WithEvents Label_Cde As System.Windows.Forms.Label
+    Friend WithEvents TextBox_Cde As System.Windows.Forms.TextBox
+    Friend WithEvents SplitContainer_Up As System.Windows.Forms.SplitContainer
+    Friend WithEvents DataGridView_Main As System.Windows.Forms.DataGridView
+    Friend WithEvents RichTextBox_Remark As System.Windows.Forms.RichTextBox
+    Friend WithEvents Label_Caption As System.Windows.Forms.Label
+    Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
 End Class

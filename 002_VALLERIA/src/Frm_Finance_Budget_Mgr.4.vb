@@ -44,12 +44,12 @@ Partial Public Class Frm_Finance_Budget_Mgr
                 Exit Sub
             End If
             With moBudgetInfo
-                If Not .In_Db("", "", id) Then
+                If Not .In_Db(TableBudget, KeyBudget, id) Then
                     MsgBox("", MsgBoxStyle.Exclamation, "")
                     Exit Sub
                 End If
-                Dim strInfo As String = .GetInfo("", "", "", id)
-                Dim info() As Object = Split(strInfo, "")
+                Dim strInfo As String = .GetInfo(TableBudget, KeyBudget, FieldsBudget, id)
+                Dim info() As Object = Split(strInfo, "|")
                 ' The Catch below reports any failure in these lookups as an "Open Form error"
                 ' message.
                 If Not .Operate_Allowed(info(2), info(7)) Then Exit Sub
@@ -62,7 +62,7 @@ Partial Public Class Frm_Finance_Budget_Mgr
         End Try
     End Sub
 
-    Private Sub Frm_Finance_Budget_Mgr_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_Finance_Budget_Mgr_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         ' Logs the window's closing, mirroring the entry logged on load.
         moProc.Insert(moProc.Get_module_name(Me.Name), "")
 
@@ -82,7 +82,7 @@ Partial Public Class Frm_Finance_Budget_Mgr
         Load_Data()
     End Sub
 
-    Private Sub bt_Query_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub bt_Query_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Save_attachment.Click
         Query_Data()
     End Sub
 
@@ -100,15 +100,15 @@ Partial Public Class Frm_Finance_Budget_Mgr
         Print_Report(Me, RTB1_DataSource, RTB2_Target, "")
     End Sub
 
-    Private Sub bt_add_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub bt_add_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton_adg_month.Click
         Open_Add_Form(Me)
     End Sub
 
-    Private Sub bt_mod_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub bt_mod_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton_printPreview.Click, ToolStripMenuItem_edit.Click
         Modify_Selected()
     End Sub
 
-    Private Sub bt_del_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub bt_del_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton_Title.Click, ToolStripMenuItem_delete.Click
         ' Uses the same connection and right checks as Modify_Selected. Here there is no Try, so
         ' errors from DeleteRecord are not caught in this handler.
         If Not CheckConnection() Then
@@ -124,7 +124,7 @@ Partial Public Class Frm_Finance_Budget_Mgr
         DeleteRecord()
     End Sub
 
-    Private Sub ToolBt_refresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolBt_refresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton_Adg_key.Click
         DataViewTable()
         GetDataFromDb()
     End Sub
@@ -138,12 +138,12 @@ Partial Public Class Frm_Finance_Budget_Mgr
         DataViewText()
     End Sub
 
-    Private Sub Bt_First_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Bt_First_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton_Adg_num_psn.Click
         Move_First()
 
     End Sub
 
-    Private Sub Bt_Up_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Bt_Up_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton_Adg_number.Click
         Dim SelectedID As Integer
         With DataGridView_datasource
             If .SelectedRows.Count < 1 Then Exit Sub
@@ -158,7 +158,7 @@ Partial Public Class Frm_Finance_Budget_Mgr
 
     End Sub
 
-    Private Sub Bt_Down_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Bt_Down_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton_Adg_date.Click
         Dim SelectedID As Integer
         With DataGridView_datasource
             If .SelectedRows.Count < 1 Then Exit Sub
@@ -171,7 +171,7 @@ Partial Public Class Frm_Finance_Budget_Mgr
         End With
     End Sub
 
-    Private Sub Bt_Last_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Bt_Last_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton_Adg_Exec_status.Click
         With DataGridView_datasource
             ' An empty grid is left alone.
             If .RowCount < 1 Then Exit Sub
@@ -180,19 +180,19 @@ Partial Public Class Frm_Finance_Budget_Mgr
         End With
     End Sub
 
-    Private Sub Menu_Style_Table_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Menu_Style_Table_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_CtrlShift_Y_Add_Department_Type.Click
         Rtb_Style_Table(Current_Rtb())
     End Sub
 
-    Private Sub Menu_Style_Text_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Menu_Style_Text_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_CtrlW_Copy_Department_Type.Click
         Rtb_Style_Text(Current_Rtb())
     End Sub
 
-    Private Sub Menu_Style_Plain_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Menu_Style_Plain_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_Remark5.Click
         Rtb_Style_Plain(Current_Rtb())
     End Sub
 
-    Private Sub Bt_Export_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Bt_Export_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton_Month_End.Click
         If Not CheckConnection() Then
             MsgBox("", MsgBoxStyle.Exclamation, "")
             ReConnect()
@@ -211,23 +211,23 @@ Partial Public Class Frm_Finance_Budget_Mgr
         End With
     End Sub
 
-    Private Sub Bt_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Bt_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton_Cde.Click
         Me.Close()
 
     End Sub
 
-    Private Sub Frm_Finance_Budget_Mgr_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Frm_Finance_Budget_Mgr_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' Any pending edit is cancelled before the window closes.
         Cancel_Edit()
 
     End Sub
 
-    Private Sub DataGridView_datasource_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DataGridView_datasource_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridView_Main.Click
         Show_Record()
 
     End Sub
 
-    Private Sub Frm_Finance_Budget_Mgr_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Finance_Budget_Mgr_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Me.Icon = Frm_Main.Icon
             ' Logs the window's opening before any data is loaded.
@@ -256,19 +256,19 @@ Partial Public Class Frm_Finance_Budget_Mgr
 
     End Sub
 
-    Private Sub ToolBtn_copy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolBtn_copy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_Remark2.Click
         Current_Rtb().Copy()
     End Sub
 
-    Private Sub ToolBtn_selAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolBtn_selAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_Remark1.Click
         Current_Rtb().SelectAll()
     End Sub
 
-    Private Sub ToolBtn_Style_showTable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolBtn_Style_showTable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_add.Click
         Rtb_Style_Table(Current_Rtb())
     End Sub
 
-    Private Sub ToolBtn_Style_showText_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolBtn_Style_showText_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_Affix.Click
         Rtb_Style_Text(Current_Rtb())
     End Sub
 

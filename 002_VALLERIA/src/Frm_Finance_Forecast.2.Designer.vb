@@ -358,6 +358,8 @@ Partial Class Frm_Finance_Forecast
         Me.ShowInTaskbar = False
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
         Me.Text = "财务结转"
+        Me.DataView = Me.dgvData
+        Me.rtbDataView = Me.TextBox_Log
         Me.ContextMenuStrip_dgv.ResumeLayout(False)
         Me.SplitContainer1.Panel1.ResumeLayout(False)
         Me.SplitContainer1.Panel1.PerformLayout()
@@ -370,4 +372,37 @@ Partial Class Frm_Finance_Forecast
         Me.ResumeLayout(False)
 
     End Sub
+    Friend WithEvents 接收门诊数据ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 接收住院数据ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuStrip_dgv As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents 复制单元格ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 导出ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Column1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column12 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column13 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Button_Query As System.Windows.Forms.Button
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton3 As System.Windows.Forms.RadioButton
+    Friend WithEvents Button_Transfer As System.Windows.Forms.Button
+    Friend WithEvents Button_Calc As System.Windows.Forms.Button
+    Friend WithEvents dgvData As System.Windows.Forms.DataGridView
+    Friend WithEvents TextBox_Log As System.Windows.Forms.RichTextBox
+    Friend WithEvents ContextMenuStrip1_Print As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents 复制ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 剪贴ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 清空ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 打印ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
 End Class

@@ -43,25 +43,25 @@ Partial Public Class Frm_Finance_Forecast
                 Period(2, 2) = "" & Year(DateAdd(DateInterval.Year, -1, Today))
             Case 2
                 PeriodName = ""
-                Period(1, 1) = "" & Year(Today) & "" & DatePart("", Today)
-                Period(1, 2) = "" & Year(DateAdd(DateInterval.Quarter, -1, Today)) & "" & DatePart("", DateAdd(DateInterval.Quarter, -1, Today))
-                Period(2, 1) = "" & Year(Today) & "" & DatePart("", Today)
-                Period(2, 2) = "" & Year(DateAdd(DateInterval.Quarter, -1, Today)) & "" & DatePart("", DateAdd(DateInterval.Quarter, -1, Today))
+                Period(1, 1) = "" & Year(Today) & "Q" & DatePart("q", Today)
+                Period(1, 2) = "" & Year(DateAdd(DateInterval.Quarter, -1, Today)) & "Q" & DatePart("q", DateAdd(DateInterval.Quarter, -1, Today))
+                Period(2, 1) = "" & Year(Today) & "Q" & DatePart("q", Today)
+                Period(2, 2) = "" & Year(DateAdd(DateInterval.Quarter, -1, Today)) & "Q" & DatePart("q", DateAdd(DateInterval.Quarter, -1, Today))
             Case 3
                 PeriodName = ""
-                Period(1, 1) = "" & Year(Today) & "" & Month(Today)
+                Period(1, 1) = "" & Year(Today) & "-" & Month(Today)
                 ' Year and month are both read from the same shifted date, so in January the
                 ' previous period becomes December of the year before.
-                Period(1, 2) = "" & Year(DateAdd(DateInterval.Month, -1, Today)) & "" & Month(DateAdd(DateInterval.Month, -1, Today))
-                Period(2, 1) = "" & Year(Today) & "" & Month(Today)
-                Period(2, 2) = "" & Year(DateAdd(DateInterval.Month, -1, Today)) & "" & Month(DateAdd(DateInterval.Month, -1, Today))
+                Period(1, 2) = "" & Year(DateAdd(DateInterval.Month, -1, Today)) & "-" & Month(DateAdd(DateInterval.Month, -1, Today))
+                Period(2, 1) = "" & Year(Today) & "-" & Month(Today)
+                Period(2, 2) = "" & Year(DateAdd(DateInterval.Month, -1, Today)) & "-" & Month(DateAdd(DateInterval.Month, -1, Today))
         End Select
 
-        SqlPart = ""
+        SqlPart = "select Item_Id, count(*) as Times, sum(Amt * Amount) as Total from M_Income where '"
         ' Period(x, 1) holds the current period key and Period(x, 2) the previous one; data sets 1
         ' and 2 use the same keys.
         SqlStr = Sql_Convert(SqlPart) & Period(1, 1)
-        SqlPart = ""
+        SqlPart = "' in (strftime('%Y', Income_Date), strftime('%Y', Income_Date) || 'Q' || ((cast(strftime('%m', Income_Date) as integer) + 2) / 3), strftime('%Y', Income_Date) || '-' || cast(strftime('%m', Income_Date) as integer)) group by Item_Id"
         SqlStr = SqlStr & Sql_Convert(SqlPart)
         Rs = DB.QueryExt(SqlStr)
         ' The array is sized from RecordCount, so the recordset must report its real row count.
@@ -75,9 +75,9 @@ Partial Public Class Frm_Finance_Forecast
             Rs.MoveNext()
         Next
 
-        SqlPart = ""
+        SqlPart = "select Item_Id, count(*) as Times, sum(Amt * Amount) as Total from M_Payout where '"
         SqlStr = Sql_Convert(SqlPart) & Period(2, 1)
-        SqlPart = ""
+        SqlPart = "' in (strftime('%Y', Payout_Date), strftime('%Y', Payout_Date) || 'Q' || ((cast(strftime('%m', Payout_Date) as integer) + 2) / 3), strftime('%Y', Payout_Date) || '-' || cast(strftime('%m', Payout_Date) as integer)) group by Item_Id"
         SqlStr = SqlStr & Sql_Convert(SqlPart)
         Rs = DB.QueryExt(SqlStr)
         CountB = Rs.RecordCount
@@ -89,9 +89,9 @@ Partial Public Class Frm_Finance_Forecast
             Rs.MoveNext()
         Next
 
-        SqlPart = ""
+        SqlPart = "select Item_Id, count(*) as Times, sum(Amt * Amount) as Total from M_Income where '"
         SqlStr = Sql_Convert(SqlPart) & Period(1, 2)
-        SqlPart = ""
+        SqlPart = "' in (strftime('%Y', Income_Date), strftime('%Y', Income_Date) || 'Q' || ((cast(strftime('%m', Income_Date) as integer) + 2) / 3), strftime('%Y', Income_Date) || '-' || cast(strftime('%m', Income_Date) as integer)) group by Item_Id"
         SqlStr = SqlStr & Sql_Convert(SqlPart)
         Rs = DB.QueryExt(SqlStr)
         CountA = Rs.RecordCount
@@ -103,9 +103,9 @@ Partial Public Class Frm_Finance_Forecast
             Rs.MoveNext()
         Next
 
-        SqlPart = ""
+        SqlPart = "select Item_Id, count(*) as Times, sum(Amt * Amount) as Total from M_Payout where '"
         SqlStr = Sql_Convert(SqlPart) & Period(2, 2)
-        SqlPart = ""
+        SqlPart = "' in (strftime('%Y', Payout_Date), strftime('%Y', Payout_Date) || 'Q' || ((cast(strftime('%m', Payout_Date) as integer) + 2) / 3), strftime('%Y', Payout_Date) || '-' || cast(strftime('%m', Payout_Date) as integer)) group by Item_Id"
         SqlStr = SqlStr & Sql_Convert(SqlPart)
         Rs = DB.QueryExt(SqlStr)
         CountB = Rs.RecordCount

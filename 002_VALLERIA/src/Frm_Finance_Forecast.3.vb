@@ -10,7 +10,7 @@ Partial Public Class Frm_Finance_Forecast
 
 
 #Region " 窗体关闭事件 "
-    Private Sub Frm_Finance_Forecast_FormClosed(ByVal d As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_Finance_Forecast_FormClosed(ByVal d As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         Frm_Module.Insert(Frm_Module.Get_module_name(Me.Name), "窗体关闭")
         ' The close routine runs only while G_boo_ShowTask is set; the close is logged either way.
         If G_boo_ShowTask Then
@@ -21,7 +21,7 @@ Partial Public Class Frm_Finance_Forecast
 
 
 #Region " 窗体加载事件 "
-    Private Sub Frm_Finance_Forecast_Load(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Finance_Forecast_Load(ByVal d As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Any failure stops the remaining layout steps and shows a message, but the form still
         ' opens.
         Try
@@ -49,7 +49,7 @@ Partial Public Class Frm_Finance_Forecast
         ' Closing raises FormClosed, which logs the close.
         Me.Close()
     End Sub
-    Private Sub TSB_PrintView_Amount_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub TSB_PrintView_Amount_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles Button_Transfer.Click, 导出ToolStripMenuItem.Click
         Dim mFrm_ProcessBar As Frm_ProcessBar
         mFrm_ProcessBar = Frm_ProcessBar
         mFrm_ProcessBar.OutObj = RE_Output
@@ -57,19 +57,19 @@ Partial Public Class Frm_Finance_Forecast
         Y_rtePrint.Print_Preview(Frm_ProcessBar)
         mFrm_ProcessBar = Nothing
     End Sub
-    Private Sub TSB_Export_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub TSB_Export_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles 接收门诊数据ToolStripMenuItem.Click
         Me.DataViewTable()
     End Sub
-    Private Sub TSB_Comment_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub TSB_Comment_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles 接收住院数据ToolStripMenuItem.Click
         Me.DataViewText()
 
     End Sub
-    Private Sub TSB_RefreshData_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub TSB_RefreshData_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles Button_Query.Click
         ' Switch to the table view first, then reload the figures into it.
         Me.DataViewTable()
         Me.Show_Data()
     End Sub
-    Private Sub TSB_Print_Amount_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub TSB_Print_Amount_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles Button_Calc.Click
         ' Same as refresh.
         Me.DataViewTable()
         Me.Show_Data()
@@ -85,10 +85,10 @@ Partial Public Class Frm_Finance_Forecast
 
 #Region "RichTextBox编辑"
 
-    Private Sub CMO_Copy_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub CMO_Copy_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles 复制ToolStripMenuItem.Click
         REPrint.Copy()
     End Sub
-    Private Sub CMO_SelectAll_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub CMO_SelectAll_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles 全选ToolStripMenuItem.Click
         REPrint.SelectAll()
     End Sub
     Private Sub CMO_SearchFromInternet_Click(ByVal d As Object, ByVal e As System.EventArgs)
@@ -100,7 +100,7 @@ Partial Public Class Frm_Finance_Forecast
     Private Sub CMO_Translation_Click(ByVal d As Object, ByVal e As System.EventArgs)
         Y_rtePrint.Edit_Translation(REPrint)
     End Sub
-    Private Sub ShowText_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub ShowText_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles RadioButton1.Click, RadioButton2.Click, RadioButton3.Click
         DataViewTable()
         Show_Data()
     End Sub

@@ -34,7 +34,7 @@ Partial Public Class Frm_FixedAssets_Mgr
             DateDistance = DateDiff(DateInterval.Day, CDate(EndDate), CDate(FromDate))
             If DateDistance <= 0 Then
                 ' between includes both the start and the end dates.
-                sql = sql & "(DataDict_FixedAssets.BoughtDate between cDate('" & FormatDateString(FromDate, "yyyy-MM-dd") & "') and cDate('" & FormatDateString(EndDate, "yyyy-MM-dd") & "')) and "
+                sql = sql & "(Fixed_Acquire_Date between cDate('" & FormatDateString(FromDate, "yyyy-MM-dd") & "') and cDate('" & FormatDateString(EndDate, "yyyy-MM-dd") & "')) and "
             End If
         End If
         If Not IsNullOrEmptyValue(SelectTypeText) Then
@@ -58,13 +58,13 @@ Partial Public Class Frm_FixedAssets_Mgr
         If Not IsNullOrEmptyValue(SearchKey) Then
             ' Quotes are doubled so the text stays inside the literal, and the trailing % makes
             ' this a prefix match.
-            sql = sql & "(NO like '" & Replace(SearchKey, "'", "''") & "%') and "
+            sql = sql & "(Fixed_Id like '" & Replace(SearchKey, "'", "''") & "%') and "
         End If
         If Not IsNullOrEmptyValue(FixedNamePart) Then
-            sql = sql & "(FixedName like '" & Replace(FixedNamePart, "'", "''") & "%') and "
+            sql = sql & "(Fixed_Name like '" & Replace(FixedNamePart, "'", "''") & "%') and "
         End If
         If Not IsNullOrEmptyValue(XingHaoPart) Then
-            sql &= BuildLikeCondition("XingHao", XingHaoPart) & " and "
+            sql &= BuildLikeCondition("Fixed_Type_Model", XingHaoPart) & " and "
         End If
         If Not IsNullOrEmptyValue(BoughtCodePart) Then
             sql = sql & "(BoughtCode like '" & Replace(BoughtCodePart, "'", "''") & "%') and "

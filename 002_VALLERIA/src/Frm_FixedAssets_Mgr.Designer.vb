@@ -645,6 +645,7 @@ Partial Class Frm_FixedAssets_Mgr
         '
         Me.lbl_txtBoughtCodePart.Location = New System.Drawing.Point(621, 90)
         Me.lbl_txtBoughtCodePart.Name = "lbl_txtBoughtCodePart"
+        Me.lbl_txtBoughtCodePart.Visible = False
         Me.lbl_txtBoughtCodePart.Size = New System.Drawing.Size(64, 17)
         Me.lbl_txtBoughtCodePart.TabIndex = 60
         Me.lbl_txtBoughtCodePart.Text = "购置单号:"
@@ -654,6 +655,7 @@ Partial Class Frm_FixedAssets_Mgr
         '
         Me.txtBoughtCodePart.Location = New System.Drawing.Point(687, 87)
         Me.txtBoughtCodePart.Name = "txtBoughtCodePart"
+        Me.txtBoughtCodePart.Visible = False
         Me.txtBoughtCodePart.Size = New System.Drawing.Size(130, 21)
         Me.txtBoughtCodePart.TabIndex = 61
         '
@@ -661,6 +663,7 @@ Partial Class Frm_FixedAssets_Mgr
         '
         Me.lbl_txtBrand_Part.Location = New System.Drawing.Point(6, 117)
         Me.lbl_txtBrand_Part.Name = "lbl_txtBrand_Part"
+        Me.lbl_txtBrand_Part.Visible = False
         Me.lbl_txtBrand_Part.Size = New System.Drawing.Size(64, 17)
         Me.lbl_txtBrand_Part.TabIndex = 62
         Me.lbl_txtBrand_Part.Text = "品牌:"
@@ -670,6 +673,7 @@ Partial Class Frm_FixedAssets_Mgr
         '
         Me.txtBrand_Part.Location = New System.Drawing.Point(72, 114)
         Me.txtBrand_Part.Name = "txtBrand_Part"
+        Me.txtBrand_Part.Visible = False
         Me.txtBrand_Part.Size = New System.Drawing.Size(130, 20)
         Me.txtBrand_Part.TabIndex = 63
         '
@@ -677,6 +681,7 @@ Partial Class Frm_FixedAssets_Mgr
         '
         Me.lbl_txtInoutType.Location = New System.Drawing.Point(211, 117)
         Me.lbl_txtInoutType.Name = "lbl_txtInoutType"
+        Me.lbl_txtInoutType.Visible = False
         Me.lbl_txtInoutType.Size = New System.Drawing.Size(64, 17)
         Me.lbl_txtInoutType.TabIndex = 64
         Me.lbl_txtInoutType.Text = "出入类型:"
@@ -686,6 +691,7 @@ Partial Class Frm_FixedAssets_Mgr
         '
         Me.txtInoutType.Location = New System.Drawing.Point(277, 114)
         Me.txtInoutType.Name = "txtInoutType"
+        Me.txtInoutType.Visible = False
         Me.txtInoutType.Size = New System.Drawing.Size(130, 20)
         Me.txtInoutType.TabIndex = 65
         '
@@ -693,6 +699,7 @@ Partial Class Frm_FixedAssets_Mgr
         '
         Me.lbl_txtDepartmentName.Location = New System.Drawing.Point(416, 117)
         Me.lbl_txtDepartmentName.Name = "lbl_txtDepartmentName"
+        Me.lbl_txtDepartmentName.Visible = False
         Me.lbl_txtDepartmentName.Size = New System.Drawing.Size(64, 17)
         Me.lbl_txtDepartmentName.TabIndex = 66
         Me.lbl_txtDepartmentName.Text = "部门:"
@@ -702,6 +709,7 @@ Partial Class Frm_FixedAssets_Mgr
         '
         Me.txtDepartmentName.Location = New System.Drawing.Point(482, 114)
         Me.txtDepartmentName.Name = "txtDepartmentName"
+        Me.txtDepartmentName.Visible = False
         Me.txtDepartmentName.Size = New System.Drawing.Size(130, 20)
         Me.txtDepartmentName.TabIndex = 67
         '
@@ -709,6 +717,7 @@ Partial Class Frm_FixedAssets_Mgr
         '
         Me.lbl_txtProvider_Part.Location = New System.Drawing.Point(621, 117)
         Me.lbl_txtProvider_Part.Name = "lbl_txtProvider_Part"
+        Me.lbl_txtProvider_Part.Visible = False
         Me.lbl_txtProvider_Part.Size = New System.Drawing.Size(64, 17)
         Me.lbl_txtProvider_Part.TabIndex = 68
         Me.lbl_txtProvider_Part.Text = "供应商:"
@@ -718,6 +727,7 @@ Partial Class Frm_FixedAssets_Mgr
         '
         Me.txtProvider_Part.Location = New System.Drawing.Point(687, 114)
         Me.txtProvider_Part.Name = "txtProvider_Part"
+        Me.txtProvider_Part.Visible = False
         Me.txtProvider_Part.Size = New System.Drawing.Size(130, 21)
         Me.txtProvider_Part.TabIndex = 69
         '
@@ -725,6 +735,7 @@ Partial Class Frm_FixedAssets_Mgr
         '
         Me.lbl_cbxSelectType.Location = New System.Drawing.Point(6, 144)
         Me.lbl_cbxSelectType.Name = "lbl_cbxSelectType"
+        Me.lbl_cbxSelectType.Visible = False
         Me.lbl_cbxSelectType.Size = New System.Drawing.Size(64, 17)
         Me.lbl_cbxSelectType.TabIndex = 70
         Me.lbl_cbxSelectType.Text = "查询类型:"
@@ -734,6 +745,7 @@ Partial Class Frm_FixedAssets_Mgr
         '
         Me.cbxSelectType.Location = New System.Drawing.Point(72, 141)
         Me.cbxSelectType.Name = "cbxSelectType"
+        Me.cbxSelectType.Visible = False
         Me.cbxSelectType.Size = New System.Drawing.Size(130, 20)
         Me.cbxSelectType.TabIndex = 71
         '

@@ -8,7 +8,7 @@ Partial Public Class Frm_I_P_Balance_Analysis
     ''' and chart kind (pie, line, or bar otherwise). Every period kind fills Balance_Array_1 in the
     ''' same order: the income query, then the expense query, then the balance.
     ''' </summary>
-    Private Sub Frm_Report_Chart_Click(ByVal sender As Object, ByVal e As Object)
+    Private Sub Frm_Report_Chart_Click(ByVal sender As Object, ByVal e As Object) Handles CmdAnalysis.Click
 
         ' Declared without a type, so this is an Object array. It is redimensioned below for each
         ' period kind.

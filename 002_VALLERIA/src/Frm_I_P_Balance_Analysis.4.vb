@@ -8,7 +8,7 @@ Partial Public Class Frm_I_P_Balance_Analysis
     ''' index 1, and any other name index 0. A bar gets DrawingStyle=Cylinder and a legend entry
     ''' gets Emboss.
     ''' </summary>
-    Private Sub chart1_MouseClick(ByVal d As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub chart1_MouseClick(ByVal d As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataPivotChart.MouseClick
 
         Dim dbenable As Boolean
         Dim dp1 As DataPoint
@@ -115,7 +115,7 @@ Partial Public Class Frm_I_P_Balance_Analysis
     ''' Hover highlight using the same name-to-series mapping as the click handler. Every point is
     ''' first reset to the unhighlighted look, so only the point under the cursor stays hatched.
     ''' </summary>
-    Private Sub chart1_MouseMove(ByVal d As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub chart1_MouseMove(ByVal d As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataPivotChart.MouseMove
 
         Dim dp1 As DataPoint
         Dim chartArea As Object

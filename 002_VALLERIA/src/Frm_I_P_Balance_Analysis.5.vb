@@ -4,7 +4,7 @@ Partial Class Frm_I_P_Balance_Analysis
     Inherits System.Windows.Forms.Form
     Private lastCursorX As Double
 
-    Private Sub chkCursorLock_CheckedChanged(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub chkCursorLock_CheckedChanged(ByVal d As Object, ByVal e As System.EventArgs) Handles chkCursorLock.CheckedChanged
         ' The cursor position is saved only when the lock is released, so key moves start from
         ' where the cursor stands now.
         If Not chkCursorLock.Checked Then
@@ -71,7 +71,7 @@ Partial Class Frm_I_P_Balance_Analysis
             End If
         End If
     End Sub
-    Private Sub chtBalance_GetToolTipText(ByVal d As Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ToolTipEventArgs)
+    Private Sub chtBalance_GetToolTipText(ByVal d As Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ToolTipEventArgs) Handles DataPivotChart.GetToolTipText
 
         Dim v As Object
 
@@ -118,7 +118,7 @@ Partial Class Frm_I_P_Balance_Analysis
                 e.Text = ""
         End Select
     End Sub
-    Private Sub Frm_I_P_Balance_Analysis_FormClosed(ByVal d As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_I_P_Balance_Analysis_FormClosed(ByVal d As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
         Common.GlobalVars.FormRecorder.Insert(Common.GlobalVars.FormRecorder.Get_module_name(Me.Name), "FormClosed.ac")
 
@@ -127,7 +127,7 @@ Partial Class Frm_I_P_Balance_Analysis
         End If
 
     End Sub
-    Private Sub btnExportChart_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub btnExportChart_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles cmdOutputChart.Click
 
 
         Common.ChartHelper.ExportChart(pnlChart, chtBalance)

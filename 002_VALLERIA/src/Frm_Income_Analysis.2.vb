@@ -95,11 +95,11 @@ Partial Public Class Frm_Income_Analysis
     End Sub
 
     Private Sub Init_TextBoxes()
-        ModTools.Bind_TextBox(txt_Deal, "", False, False, "", True)
-        ModTools.Bind_TextBox(txt_Units, "", False, False, "", True)
+        ModTools.Bind_TextBox(txt_Deal, "FamilyMember", False, False, "", True)
+        ModTools.Bind_TextBox(txt_Units, "IncomeSource", False, False, "", True)
     End Sub
 
-    Private Sub Initialize()
+    Private Sub Initialize() Handles CmdClear.Click
 
         Dim firstDay As Date = DateSerial(Year(Today), Month(Today), 1)
         dtpStart_Order.Value = firstDay

@@ -58,31 +58,31 @@ Partial Public Class Frm_Income_Analysis
 
         If rbtnMR.Checked Then
             If Not ModFunction.IsEmptyValue(beginYear) And Not ModFunction.IsEmptyValue(beginMonth) Then
-                sqlWhere = sqlWhere & "" & ModFunction.FormatDate(CStr(DateSerial(CInt(beginYear), CInt(beginMonth), 1)), "") & ""
+                sqlWhere = sqlWhere & "Income_Date >= #" & ModFunction.FormatDate(CStr(DateSerial(CInt(beginYear), CInt(beginMonth), 1)), "") & "# and "
             End If
             If Not ModFunction.IsEmptyValue(endYear) And Not ModFunction.IsEmptyValue(endMonth) Then
-                sqlWhere = sqlWhere & "" & ModFunction.FormatDate(CStr(DateAdd(DateInterval.Month, 1, DateSerial(CInt(endYear), CInt(endMonth), 1))), "") & ""
+                sqlWhere = sqlWhere & "Income_Date < #" & ModFunction.FormatDate(CStr(DateAdd(DateInterval.Month, 1, DateSerial(CInt(endYear), CInt(endMonth), 1))), "") & "# and "
             End If
         End If
 
         If Not ModFunction.IsEmptyValue(condition2) Then
-            sqlWhere = sqlWhere & ModFunction.BuildCondition("", CStr(condition2)) & ""
+            sqlWhere = sqlWhere & ModFunction.BuildCondition("Project = ", CStr(condition2)) & " and "
         End If
 
         If Not ModFunction.IsEmptyValue(itemName) Then
             If exactMatch = -1 Then
-                sqlWhere = sqlWhere & "" & itemName & ""
+                sqlWhere = sqlWhere & "Item_Id like '" & itemName & "*' and "
             Else
-                sqlWhere = sqlWhere & "" & itemName & ""
+                sqlWhere = sqlWhere & "Item_Id = '" & itemName & "' and "
             End If
         End If
 
         If Not ModFunction.IsEmptyValue(condition1) Then
-            sqlWhere = sqlWhere & ModFunction.BuildCondition("", CStr(condition1)) & ""
+            sqlWhere = sqlWhere & ModFunction.BuildCondition("Occur_Source = ", CStr(condition1)) & " and "
         End If
 
         If Not ModFunction.IsEmptyValue(memberName) Then
-            sqlWhere = sqlWhere & "" & ModGlobal.MemberHelper.Get_Member_Id(memberName) & ""
+            sqlWhere = sqlWhere & "Member_Id = '" & ModGlobal.MemberHelper.Get_Member_Id(memberName) & "' and "
         End If
 
         If Not ModFunction.IsEmptyValue(sqlWhere) Then
@@ -92,7 +92,7 @@ Partial Public Class Frm_Income_Analysis
         If ModFunction.IsEmptyValue(sqlWhere) Then
             sqlMonthSql = ""
         Else
-            sqlMonthSql = "" & sqlWhere
+            sqlMonthSql = " where " & sqlWhere
         End If
 
         Return sqlMonthSql
@@ -117,7 +117,7 @@ Partial Public Class Frm_Income_Analysis
     End Sub
 
 
-    Private Sub Frm_Income_Analysis_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Income_Analysis_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             Me.Icon = Frm_Main.Icon
             ModGlobal.OperationLog.Insert(ModGlobal.OperationLog.Get_module_name(Me.Name), "软件打开-模块")
@@ -146,7 +146,7 @@ Partial Public Class Frm_Income_Analysis
 
 
     End Sub
-    Private Sub Frm_Income_Analysis_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_Income_Analysis_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ModGlobal.OperationLog.Insert(ModGlobal.OperationLog.Get_module_name(Me.Name), "模块-关闭")
         Dim Bol_quit As Boolean = ModGlobal.IsQuitting
         If Bol_quit Then
@@ -155,31 +155,31 @@ Partial Public Class Frm_Income_Analysis
 
     End Sub
 
-    Private Sub mnuEditCopy_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mnuEditCopy_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuCopy.Click
         Me.XXTAB.Copy()   '复制
     End Sub
 
-    Private Sub mnuEditSelAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mnuEditSelAll_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuSelectAll.Click
         Me.XXTAB.SelectAll()  '全选
     End Sub
 
-    Private Sub mnuCopyPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mnuCopyPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem3.Click
         ModPrint.CopyToPrint(Me.XXTAB)
     End Sub
 
-    Private Sub CommandButtonPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CommandButtonPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem4.Click
         ModPrint.PrintContent(Me.XXTAB())
     End Sub
 
-    Private Sub CommandButtonExport_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CommandButtonExport_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem5.Click
         ModPrint.ExportContent(Me.XXTAB())
     End Sub
 
-    Private Sub rbtnTable_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rbtnTable_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ContextTableView.Click
         DataViewTable()
     End Sub
 
-    Private Sub rbtnText_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rbtnText_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ContextTextView.Click
         DataViewText()
     End Sub
 End Class

@@ -187,7 +187,7 @@ Partial Class Frm_Income_Period_Compare_Stat
         Me.btnDelete.Name = "zccMjDpAnSx"
         Me.btnDelete.Size = New System.Drawing.Size(93, 24)
         Me.btnDelete.TabIndex = 10
-        Me.btnDelete.Text = "删除(&X)"
+        Me.btnDelete.Text = "导出(&E)"
         Me.btnDelete.UseVisualStyleBackColor = True
         '
         'btnQuery
@@ -250,7 +250,7 @@ Partial Class Frm_Income_Period_Compare_Stat
         Me.chkInsertBefore.Name = "eqaMn93MSEJ"
         Me.chkInsertBefore.Size = New System.Drawing.Size(72, 16)
         Me.chkInsertBefore.TabIndex = 7
-        Me.chkInsertBefore.Text = "在前面添行"
+        Me.chkInsertBefore.Text = "包含下级"
         Me.chkInsertBefore.UseVisualStyleBackColor = True
         '
         'lblSubject
@@ -286,7 +286,7 @@ Partial Class Frm_Income_Period_Compare_Stat
         Me.lblMode.Name = "DkPMDe6wRfr"
         Me.lblMode.Size = New System.Drawing.Size(60, 20)
         Me.lblMode.TabIndex = 53
-        Me.lblMode.Text = "分析方式"
+        Me.lblMode.Text = "来源"
         Me.lblMode.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'grpPeriod
@@ -307,7 +307,7 @@ Partial Class Frm_Income_Period_Compare_Stat
         Me.rdoBillNo.Size = New System.Drawing.Size(48, 16)
         Me.rdoBillNo.TabIndex = 3
         Me.rdoBillNo.TabStop = True
-        Me.rdoBillNo.Text = "单号"
+        Me.rdoBillNo.Text = "季"
         Me.rdoBillNo.UseVisualStyleBackColor = True
         '
         'rdoYear
@@ -317,7 +317,7 @@ Partial Class Frm_Income_Period_Compare_Stat
         Me.rdoYear.Size = New System.Drawing.Size(47, 16)
         Me.rdoYear.TabIndex = 2
         Me.rdoYear.TabStop = True
-        Me.rdoYear.Text = "本年"
+        Me.rdoYear.Text = "年"
         Me.rdoYear.UseVisualStyleBackColor = True
         '
         'rdoMonth
@@ -327,7 +327,7 @@ Partial Class Frm_Income_Period_Compare_Stat
         Me.rdoMonth.Size = New System.Drawing.Size(48, 16)
         Me.rdoMonth.TabIndex = 1
         Me.rdoMonth.TabStop = True
-        Me.rdoMonth.Text = "当月"
+        Me.rdoMonth.Text = "月"
         Me.rdoMonth.UseVisualStyleBackColor = True
         '
         'dgvData
@@ -382,13 +382,13 @@ Partial Class Frm_Income_Period_Compare_Stat
         '
         Me.StripMenuPrintPreview.Name = "U28MjEP6rvU"
         Me.StripMenuPrintPreview.Size = New System.Drawing.Size(124, 22)
-        Me.StripMenuPrintPreview.Text = "打印预览"
+        Me.StripMenuPrintPreview.Text = "表格"
         '
         'StripMenuCurrentPrinter
         '
         Me.StripMenuCurrentPrinter.Name = "vfsMjQgDhWS"
         Me.StripMenuCurrentPrinter.Size = New System.Drawing.Size(124, 22)
-        Me.StripMenuCurrentPrinter.Text = "当前打印机"
+        Me.StripMenuCurrentPrinter.Text = "文本"
         '
         'rtbReport
         '
@@ -454,7 +454,7 @@ Partial Class Frm_Income_Period_Compare_Stat
         Me.Name = "Frm_Income_Period_Compare_Stat"
         Me.ShowInTaskbar = False
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
-        Me.Text = "累年数据比较"
+        Me.Text = "收入期间比较"
         Me.SplitContainer1.Panel1.ResumeLayout(False)
         Me.SplitContainer1.Panel1.PerformLayout()
         Me.SplitContainer1.Panel2.ResumeLayout(False)
@@ -467,4 +467,21 @@ Partial Class Frm_Income_Period_Compare_Stat
         Me.ResumeLayout(False)
 
     End Sub
+
+    Friend WithEvents Column1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column12 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column13 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents StripMenuCopyAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StripMenuExport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StripMenuSaveAs As System.Windows.Forms.ToolStripMenuItem
 End Class

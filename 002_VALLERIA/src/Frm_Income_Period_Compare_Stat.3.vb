@@ -32,20 +32,20 @@ Partial Public Class Frm_Income_Period_Compare_Stat
             '查询条件
             Wherestr = ""
             If Not Is_Null_Or_Empty(ItemStr) Then
-                Wherestr &= Build_Condition("", CStr(ItemStr)) & ""
+                Wherestr &= Build_Condition("Occur_Source = ", CStr(ItemStr)) & " and "
             End If
             If Not Is_Null_Or_Empty(QueryText) Then
                 If ExactFlag Then
-                    Wherestr &= "" & Replace(QueryText, "'", "''") & ""
+                    Wherestr &= "Item_Id like '" & Replace(QueryText, "'", "''") & "*' and "
                 Else
-                    Wherestr &= "" & Replace(QueryText, "'", "''") & ""
+                    Wherestr &= "Item_Id = '" & Replace(QueryText, "'", "''") & "' and "
                 End If
             End If
             If Not Is_Null_Or_Empty(Wherestr) Then
                 ' Drops the last five characters, so each appended condition must end with a
                 ' five-character joiner.
                 Wherestr = Strings.Left(Wherestr, Len(Wherestr) - 5)
-                Wherestr = "" & Wherestr
+                Wherestr = " and " & Wherestr
             End If
 
             '查询期间
@@ -66,24 +66,24 @@ Partial Public Class Frm_Income_Period_Compare_Stat
             End If
 
             Dim ColumnStr(4) As String
-            ColumnStr(0) = ""
+            ColumnStr(0) = " and Income_Date >= #"
             ColumnStr(1) = Format_Date_Str(CStr(DateValue1), "")
-            ColumnStr(2) = ""
+            ColumnStr(2) = "# and Income_Date < #"
             ColumnStr(3) = Format_Date_Str(CStr(DateValue2), "")
-            ColumnStr(4) = ""
+            ColumnStr(4) = "#"
             DateStr = String.Concat(ColumnStr)
 
             If CheckMonth.Checked Then
-                Headstr = ""
-                Endstr = ""
+                Headstr = "SELECT strftime('%Y%m', Income_Date) AS Income_Month, Sum(Amt * Amount) AS Amount FROM M_Income WHERE Income_Date IS NOT NULL"
+                Endstr = " GROUP BY strftime('%Y%m', Income_Date) ORDER BY 1"
                 SQLstr = Headstr & DateStr & Wherestr & Endstr
             ElseIf Check3Month.Checked Then
-                Headstr = ""
-                Endstr = ""
+                Headstr = "SELECT strftime('%Y', Income_Date) || '-' || ((strftime('%m', Income_Date) + 2) / 3) AS Income_Quarter, Sum(Amt * Amount) AS Amount FROM M_Income WHERE Income_Date IS NOT NULL"
+                Endstr = " GROUP BY strftime('%Y', Income_Date) || '-' || ((strftime('%m', Income_Date) + 2) / 3) ORDER BY 1"
                 SQLstr = Headstr & DateStr & Wherestr & Endstr
             Else
-                Headstr = ""
-                Endstr = ""
+                Headstr = "SELECT strftime('%Y', Income_Date) AS Income_Year, Sum(Amt * Amount) AS Amount FROM M_Income WHERE Income_Date IS NOT NULL"
+                Endstr = " GROUP BY strftime('%Y', Income_Date) ORDER BY 1"
                 SQLstr = Headstr & DateStr & Wherestr & Endstr
             End If
 
@@ -120,7 +120,7 @@ Partial Public Class Frm_Income_Period_Compare_Stat
                 ' returns periods before the start date. This strips the first five characters of
                 ' the prefixed filter so it can be given a different prefix.
                 Wherestr = Strings.Right(Wherestr, Len(Wherestr) - 5)
-                Wherestr = "" & Wherestr
+                Wherestr = " and " & Wherestr
             End If
             SQLstr = Headstr & Wherestr & Endstr
             Public_Rs = Public_Db.QueryExt(SQLstr)
@@ -137,7 +137,7 @@ Partial Public Class Frm_Income_Period_Compare_Stat
                     CmpDate = DateAdd(DateInterval.Year, -1, DateSerial(ADYears, ADmonth, 1))
                     YearStr = Year(CDate(CmpDate)) & Format(Month(CDate(CmpDate)), "00")
 
-                    Public_Rs.Filter = "" & PrevStr
+                    Public_Rs.Filter = "Income_Month = " & PrevStr
                     ' After setting Filter, EOF means no row matched that period.
                     If Public_Rs.EOF Then
                         TMPData(CmpRow, 2) = 0
@@ -152,7 +152,7 @@ Partial Public Class Frm_Income_Period_Compare_Stat
                         TMPData(CmpRow, 3) = (TMPData(CmpRow, 1) - TMPData(CmpRow, 2)) / TMPData(CmpRow, 2)
                     End If
 
-                    Public_Rs.Filter = "" & YearStr
+                    Public_Rs.Filter = "Income_Month = " & YearStr
                     If Public_Rs.EOF Then
                         TMPData(CmpRow, 4) = 0
                     Else
@@ -183,11 +183,11 @@ Partial Public Class Frm_Income_Period_Compare_Stat
                     ' The first month of the quarter steps back one quarter. For example, Q1 2023
                     ' becomes 2022-10-01, so the previous quarter is Q4 2022.
                     CmpDate = DateAdd(DateInterval.Quarter, -1, DateSerial(ADYears, ADmonth, 1))
-                    PrevStr = Year(CDate(CmpDate)) & "" & DatePart("", CmpDate) & ""
+                    PrevStr = Year(CDate(CmpDate)) & "-" & DatePart("q", CmpDate) & ""
                     CmpDate = DateAdd(DateInterval.Year, -1, DateSerial(ADYears, ADmonth, 1))
-                    YearStr = Year(CDate(CmpDate)) & "" & DatePart("", CmpDate) & ""
+                    YearStr = Year(CDate(CmpDate)) & "-" & DatePart("q", CmpDate) & ""
 
-                    Public_Rs.Filter = "" & PrevStr
+                    Public_Rs.Filter = "Income_Quarter = " & PrevStr
                     If Public_Rs.EOF Then
                         TMPData(CmpRow, 2) = 0
                     Else
@@ -199,7 +199,7 @@ Partial Public Class Frm_Income_Period_Compare_Stat
                         TMPData(CmpRow, 3) = (TMPData(CmpRow, 1) - TMPData(CmpRow, 2)) / TMPData(CmpRow, 2)
                     End If
 
-                    Public_Rs.Filter = "" & YearStr
+                    Public_Rs.Filter = "Income_Quarter = " & YearStr
                     If Public_Rs.EOF Then
                         TMPData(CmpRow, 4) = 0
                     Else
@@ -218,7 +218,7 @@ Partial Public Class Frm_Income_Period_Compare_Stat
                     CmpDate = DateAdd(DateInterval.Year, -1, DateSerial(ADYears, 1, 1))
                     PrevStr = Year(CDate(CmpDate)) & ""
 
-                    Public_Rs.Filter = "" & PrevStr
+                    Public_Rs.Filter = "Income_Year = " & PrevStr
                     If Public_Rs.EOF Then
                         TMPData(CmpRow, 2) = 0
                     Else

@@ -1,7 +1,7 @@
 Partial Public Class Frm_Income_Period_Compare_Stat
     Inherits System.Windows.Forms.Form
 
-    Private Sub Frm_Income_Period_Compare_Stat_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Income_Period_Compare_Stat_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
         ' Any failure during setup is only shown in a message box, so the form still opens.
         Try
@@ -26,7 +26,7 @@ Partial Public Class Frm_Income_Period_Compare_Stat
 
     End Sub
 
-    Private Sub Frm_Income_Period_Compare_Stat_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_Income_Period_Compare_Stat_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         sys_log.Insert(sys_log.Get_module_name(Me.Name), "보고서 >> 전월 및 전년 수입실적 비교" & "-프로그램 종료")
 
         ' The form XML is rebuilt only when this flag is set, after the close is logged.
@@ -35,11 +35,11 @@ Partial Public Class Frm_Income_Period_Compare_Stat
         End If
     End Sub
 
-    Private Sub LINK_DataAccess1_EventClose(sender As Object, e As EventArgs)
+    Private Sub LINK_DataAccess1_EventClose(sender As Object, e As EventArgs) Handles CmdClose.Click
         Me.Close()
     End Sub
 
-    Private Sub udtStartDate_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub udtStartDate_ValueChanged(sender As Object, e As EventArgs) Handles CmdQuery.Click
         Show_Data()
     End Sub
 
@@ -59,30 +59,30 @@ Partial Public Class Frm_Income_Period_Compare_Stat
     End Sub
 
 
-    Private Sub 데이터복사ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub 데이터복사ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuCopy.Click
         seekGrid.Copy()
     End Sub
 
-    Private Sub 모두선택ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub 모두선택ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuSelectAll.Click
         seekGrid.SelectAll()
     End Sub
 
-    Private Sub 엑셀로내보내기ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub 엑셀로내보내기ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles StripMenuExport.Click
         Call Export_Excel(seekGrid)
     End Sub
 
     Private Sub ToolStripMenuItem11_Click(sender As System.Object, e As System.EventArgs)
         Call Print_Grid(seekGrid)
     End Sub
-    Private Sub ToolStripMenuItem30_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ToolStripMenuItem30_Click(sender As System.Object, e As System.EventArgs) Handles StripMenuSaveAs.Click
         Call Export_Document(seekGrid)
     End Sub
 
-    Private Sub DataViewTextMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub DataViewTextMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ContextTextView.Click
         DataViewText()
     End Sub
 
-    Private Sub DataViewTableMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub DataViewTableMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ContextTableView.Click
         DataViewTable()
     End Sub
 
@@ -97,7 +97,7 @@ Partial Public Class Frm_Income_Period_Compare_Stat
         Call Change_Period()
     End Sub
 
-    Private Sub btnSearch_Click(sender As Object, e As EventArgs)
+    Private Sub btnSearch_Click(sender As Object, e As EventArgs) Handles CmdOutFile.Click
         Dim grid_obj_Frm As Frm_ProcessBar
         ' Frm_ProcessBar is the default form instance, so the settings below land on the same
         ' object that Show_ProcessBar receives; they must be set before that call.

@@ -35,7 +35,7 @@ Partial Public Class Frm_Income_Period_Compare_Stat
 
     Private Sub InitialComboList()
         '主要功能：初始化新添加的几个combo
-        FormatCombo.ComboAddTypeItem(txtOccurSource, "", False, False, "", True)
+        FormatCombo.ComboAddTypeItem(txtOccurSource, "IncomeSource", False, False, "", True)
     End Sub
     ''' <summary>
     ''' Runs the combo setup and sets the default one-year range and table view before Show_Data, so

@@ -145,9 +145,9 @@ Public Class Frm_Income_Subject_Stat
                 Date_e = DateSerial(Year(Date_e), 1, 1)
                 Date_e = DateAdd(DateInterval.Year, 1, Date_e)
             End If
-            strWhere = "" & FormatDateStr(Date_s, "") & "" & FormatDateStr(Date_e, "") & ""
+            strWhere = "Income_Date >= #" & FormatDateStr(Date_s, "") & "# and Income_Date < #" & FormatDateStr(Date_e, "") & "# and "
             If Not IsNullOrEmptyValue(in_Save_Str) Then
-                strWhere &= MakeCondition("", in_Save_Str) & ""
+                strWhere &= MakeCondition("Occur_Source = ", in_Save_Str) & " and "
             End If
             If Not IsNullOrEmptyValue(strWhere) Then
                 ' Cuts exactly 5 characters off the end, so changing what is appended above
@@ -155,20 +155,20 @@ Public Class Frm_Income_Subject_Stat
                 strWhere = Microsoft.VisualBasic.Left(strWhere, Len(strWhere) - 5)
             End If
             If rbDayReport.Checked Then
-                strHead = ""
-                strTail = ""
+                strHead = "SELECT date(Income_Date) AS Income_Day" & StatPivot.Columns("select Item_Id, Item_Name from M_Sys_Item where Parent_Item_Id = 'SR' order by Sort_Height, Item_Id", "Item_Id like '{0}%'", "Amt * Amount") & " FROM M_Income WHERE "
+                strTail = " GROUP BY date(Income_Date) ORDER BY 1"
                 strSql = strHead & strWhere & strTail
             ElseIf rbMonthReport.Checked Then
-                strHead = ""
-                strTail = ""
+                strHead = "SELECT strftime('%Y-%m', Income_Date) AS Income_Month" & StatPivot.Columns("select Item_Id, Item_Name from M_Sys_Item where Parent_Item_Id = 'SR' order by Sort_Height, Item_Id", "Item_Id like '{0}%'", "Amt * Amount") & " FROM M_Income WHERE "
+                strTail = " GROUP BY strftime('%Y-%m', Income_Date) ORDER BY 1"
                 strSql = strHead & strWhere & strTail
             ElseIf rbQuarterReport.Checked Then
-                strHead = ""
-                strTail = ""
+                strHead = "SELECT strftime('%Y', Income_Date) || '-Q' || ((strftime('%m', Income_Date) + 2) / 3) AS Income_Quarter" & StatPivot.Columns("select Item_Id, Item_Name from M_Sys_Item where Parent_Item_Id = 'SR' order by Sort_Height, Item_Id", "Item_Id like '{0}%'", "Amt * Amount") & " FROM M_Income WHERE "
+                strTail = " GROUP BY strftime('%Y', Income_Date) || '-Q' || ((strftime('%m', Income_Date) + 2) / 3) ORDER BY 1"
                 strSql = strHead & strWhere & strTail
             Else
-                strHead = ""
-                strTail = ""
+                strHead = "SELECT strftime('%Y', Income_Date) AS Income_Year" & StatPivot.Columns("select Item_Id, Item_Name from M_Sys_Item where Parent_Item_Id = 'SR' order by Sort_Height, Item_Id", "Item_Id like '{0}%'", "Amt * Amount") & " FROM M_Income WHERE "
+                strTail = " GROUP BY strftime('%Y', Income_Date) ORDER BY 1"
                 strSql = strHead & strWhere & strTail
             End If
             DB_Access.rs_data = DB_Access.db_conn.QueryExt(strSql)
@@ -311,7 +311,7 @@ Public Class Frm_Income_Subject_Stat
     End Sub
 
     Private Sub changing_selectOffice()
-        initcbxData(txtOccurSource, "item_id", False, False, "", True)
+        initcbxData(txtOccurSource, "IncomeSource", False, False, "", True)
     End Sub
 
     Private Sub Init_Condition()

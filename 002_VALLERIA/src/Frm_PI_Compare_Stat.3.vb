@@ -3,7 +3,7 @@ Imports System.Windows.Forms.DataVisualization.Charting
 Partial Public Class Frm_PI_Compare_Stat
     Inherits System.Windows.Forms.Form
 
-    Private Sub Frm_PI_Compare_Stat_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub Frm_PI_Compare_Stat_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
         Try
             Me.Icon = Frm_Main.Icon
 
@@ -30,7 +30,7 @@ Partial Public Class Frm_PI_Compare_Stat
         End Try
     End Sub
 
-    Private Sub Frm_PI_Compare_Stat_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_PI_Compare_Stat_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Dim lc_bag As Boolean
 
         ' The close is logged before the Save_Flag check, so it is recorded even when control
@@ -46,11 +46,11 @@ Partial Public Class Frm_PI_Compare_Stat
         Call save_control()
     End Sub
 
-    Private Sub Bt_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Bt_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdClose.Click
         Me.Close()
     End Sub
 
-    Private Sub Bt_Refresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Bt_Refresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdQuery.Click
         Call Show_Data()
     End Sub
 
@@ -76,19 +76,19 @@ Partial Public Class Frm_PI_Compare_Stat
 
     End Sub
 
-    Private Sub Copy_LS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Copy_LS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuCopy.Click
         CHART_Screen.Copy()
     End Sub
 
-    Private Sub SelectAll_LS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SelectAll_LS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuSelectAll.Click
         CHART_Screen.SelectAll()
     End Sub
 
-    Private Sub RConnect_LS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RConnect_LS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
         Call COMMON.Print(CHART_Screen)
     End Sub
 
-    Private Sub RConPound_LS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RConPound_LS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
         Call COMMON.OpenPrintSetting(CHART_Screen)
     End Sub
 
@@ -96,11 +96,11 @@ Partial Public Class Frm_PI_Compare_Stat
         Call COMMON.FastPrint(CHART_Screen)
     End Sub
 
-    Private Sub Bt_Data_Text_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Bt_Data_Text_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ContextTextView.Click
         Call DataViewText()
     End Sub
 
-    Private Sub Bt_Data_Tabl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Bt_Data_Tabl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContextTableView.Click
         Call DataViewTable()
     End Sub
 
@@ -124,7 +124,7 @@ Partial Public Class Frm_PI_Compare_Stat
         Call Show_Stat_Data()
     End Sub
 
-    Private Sub Bt_Excel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Bt_Excel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdOutFile.Click
         Dim HX As Frm_ProcessBar
 
         ' Frm_ProcessBar here is the form's default instance, so the OutObj and vsgrid set through

@@ -198,7 +198,7 @@ Partial Class Frm_PI_Day_Stat
         Me.Btn_Select.Name = "Btn_Select"
         Me.Btn_Select.Size = New System.Drawing.Size(74, 24)
         Me.Btn_Select.TabIndex = 5
-        Me.Btn_Select.Text = "相关(&S)"
+        Me.Btn_Select.Text = "关闭(&X)"
         Me.Btn_Select.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Btn_Select.UseVisualStyleBackColor = True
         '
@@ -266,7 +266,7 @@ Partial Class Frm_PI_Day_Stat
         Me.Name = "Frm_PI_Day_Stat"
         Me.ShowInTaskbar = False
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
-        Me.Text = "门诊工作量统计"
+        Me.Text = "日收支统计"
         Me.Frame_szt1.Panel1.ResumeLayout(False)
         Me.Frame_szt1.Panel2.ResumeLayout(False)
         CType(Me.Frame_szt1, System.ComponentModel.ISupportInitialize).EndInit()
@@ -275,4 +275,21 @@ Partial Class Frm_PI_Day_Stat
         Me.ResumeLayout(False)
 
     End Sub
+
+    Friend WithEvents Column1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column13 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column14 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Menu_Print As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_PatientList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_RegisteredList As System.Windows.Forms.ToolStripMenuItem
 End Class

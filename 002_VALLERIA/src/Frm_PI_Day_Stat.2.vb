@@ -35,9 +35,9 @@ Partial Public Class Frm_PI_Day_Stat
             End If
 
             '第一次查询
-            tmpSqlWhere = "" & PubModule.DateToStr(Tempdate1, "") & "" & PubModule.DateToStr(tmpdate2, "") & ""
-            tmpSqlHead = ""
-            tmpSqlTail = ""
+            tmpSqlWhere = "Payout_Date >= #" & PubModule.DateToStr(Tempdate1, "") & "# and date(Payout_Date) <= #" & PubModule.DateToStr(tmpdate2, "") & "#"
+            tmpSqlHead = "SELECT i.Item_Name AS Item_Name, Count(p.V) AS Times, Sum(p.V) AS Amount FROM M_Sys_Item i INNER JOIN (SELECT Item_Id, Amt * Amount AS V FROM M_Payout WHERE "
+            tmpSqlTail = ") p ON p.Item_Id LIKE i.Item_Id || '%' WHERE i.Parent_Item_Id = 'ZC' GROUP BY i.Item_Id, i.Item_Name ORDER BY i.Sort_Height, i.Item_Id"
             tmpSql = tmpSqlHead & tmpSqlWhere & tmpSqlTail
             AccessDB.PubRs = AccessDB.Qfwx.QueryExt(tmpSql)
             ' Row 0 holds field names and rows 1 to RecordCount hold records. RecordCount must
@@ -93,9 +93,9 @@ Partial Public Class Frm_PI_Day_Stat
             shValueArray(0, tmpCols) = ""
 
             '第二次查询
-            tmpSqlWhere = "" & PubModule.DateToStr(Tempdate1, "") & "" & PubModule.DateToStr(tmpdate2, "") & ""
-            tmpSqlHead = ""
-            tmpSqlTail = ""
+            tmpSqlWhere = "Income_Date >= #" & PubModule.DateToStr(Tempdate1, "") & "# and date(Income_Date) <= #" & PubModule.DateToStr(tmpdate2, "") & "#"
+            tmpSqlHead = "SELECT i.Item_Name AS Item_Name, Count(p.V) AS Times, Sum(p.V) AS Amount FROM M_Sys_Item i INNER JOIN (SELECT Item_Id, Amt * Amount AS V FROM M_Income WHERE "
+            tmpSqlTail = ") p ON p.Item_Id LIKE i.Item_Id || '%' WHERE i.Parent_Item_Id = 'SR' GROUP BY i.Item_Id, i.Item_Name ORDER BY i.Sort_Height, i.Item_Id"
             tmpSql = tmpSqlHead & tmpSqlWhere & tmpSqlTail
             AccessDB.PubRs = AccessDB.Qfwx.QueryExt(tmpSql)
             ' The second query uses the same layout: header row, data rows, then a totals row

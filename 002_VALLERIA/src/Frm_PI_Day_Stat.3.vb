@@ -32,10 +32,10 @@ Partial Public Class Frm_PI_Day_Stat
         dtBegin = Today
         dtEnd = Today
 
-        sqlBegin1 = ""
-        sqlEnd1 = ""
-        sqlBegin2 = ""
-        sqlEnd2 = ""
+        sqlBegin1 = "select Min(Payout_Date) from M_Payout"
+        sqlEnd1 = "select Max(Payout_Date) from M_Payout"
+        sqlBegin2 = "select Min(Income_Date) from M_Income"
+        sqlEnd2 = "select Max(Income_Date) from M_Income"
 
         ' Each query's result is read only from the first field of its first row; the four values
         ' are two begin candidates and two end candidates.
@@ -95,7 +95,7 @@ Partial Public Class Frm_PI_Day_Stat
         End If
 
         Select Case selType
-            Case ""
+            Case "本月"
                 periodStart = DateSerial(Year(Today), Month(Today), 1)
                 DateTimePicker_Begin.Value = CDate(periodStart)
                 ' Each end date is the day before the next period starts, so month lengths and
@@ -103,47 +103,47 @@ Partial Public Class Frm_PI_Day_Stat
                 ' the 1st of month 7 to the last day of month 9.
                 periodStart = DateAdd(DateInterval.Month, 1, CDate(periodStart))
                 DateTimePicker_End.Value = DateAdd(DateInterval.Day, -1, CDate(periodStart))
-            Case ""
+            Case "本季度"
                 periodStart = DateSerial(Year(Today), CInt(quarterMonth), 1)
                 DateTimePicker_Begin.Value = CDate(periodStart)
                 periodStart = DateAdd(DateInterval.Quarter, 1, CDate(periodStart))
                 DateTimePicker_End.Value = DateAdd(DateInterval.Day, -1, CDate(periodStart))
-            Case ""
+            Case "本年度"
                 periodStart = DateSerial(Year(Today), 1, 1)
                 DateTimePicker_Begin.Value = CDate(periodStart)
                 periodStart = DateAdd(DateInterval.Year, 1, CDate(periodStart))
                 DateTimePicker_End.Value = DateAdd(DateInterval.Day, -1, CDate(periodStart))
-            Case ""
+            Case "上月"
                 periodStart = DateSerial(Year(Today), Month(Today), 1)
                 DateTimePicker_End.Value = DateAdd(DateInterval.Day, -1, CDate(periodStart))
                 ' Stepping back from the first of this month crosses into the prior year in month
                 ' 1.
                 periodStart = DateAdd(DateInterval.Month, -1, CDate(periodStart))
                 DateTimePicker_Begin.Value = CDate(periodStart)
-            Case ""
+            Case "上季度"
                 periodStart = DateSerial(Year(Today), CInt(quarterMonth), 1)
                 DateTimePicker_End.Value = DateAdd(DateInterval.Day, -1, CDate(periodStart))
                 periodStart = DateAdd(DateInterval.Quarter, -1, CDate(periodStart))
                 DateTimePicker_Begin.Value = CDate(periodStart)
-            Case ""
+            Case "上年度"
                 periodStart = DateSerial(Year(Today), 1, 1)
                 DateTimePicker_End.Value = DateAdd(DateInterval.Day, -1, CDate(periodStart))
                 periodStart = DateAdd(DateInterval.Year, -1, CDate(periodStart))
                 DateTimePicker_Begin.Value = CDate(periodStart)
-            Case ""
+            Case "近半年"
                 DateTimePicker_End.Value = DateAdd(DateInterval.Day, -1, Today)
                 ' DateAdd clamps to the target month's last day when the same day number does not
                 ' exist there.
                 periodStart = DateAdd(DateInterval.Month, -6, Today)
                 DateTimePicker_Begin.Value = CDate(periodStart)
-            Case ""
+            Case "近一年"
                 DateTimePicker_End.Value = DateAdd(DateInterval.Day, -1, Today)
                 periodStart = DateAdd(DateInterval.Year, -1, Today)
                 DateTimePicker_Begin.Value = CDate(periodStart)
-            Case ""
+            Case "今天"
                 DateTimePicker_Begin.Value = Today
                 DateTimePicker_End.Value = Today
-            Case ""
+            Case "全部"
                 DateTimePicker_Begin.Value = dtBegin
                 DateTimePicker_End.Value = dtEnd
         End Select
@@ -152,7 +152,7 @@ Partial Public Class Frm_PI_Day_Stat
 
     End Sub
 
-    Private Sub Event_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Event_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
         Try
 
@@ -178,7 +178,7 @@ Partial Public Class Frm_PI_Day_Stat
 
     End Sub
 
-    Private Sub Form_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Form_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
         AppLog.Insert(AppLog.Get_module_name(Me.Name), "查询医院日调度模块关闭")
 
@@ -190,31 +190,31 @@ Partial Public Class Frm_PI_Day_Stat
 
     End Sub
 
-    Private Sub CMD_close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CMD_close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdClose.Click
         Close()
     End Sub
 
-    Private Sub CMD_Find_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CMD_Find_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdQuery.Click
         Show_Data()
     End Sub
 
-    Private Sub 复制ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 复制ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuCopy.Click
         RichTextBox_Result.Copy()
     End Sub
 
-    Private Sub 全选ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 全选ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuSelectAll.Click
         RichTextBox_Result.SelectAll()
     End Sub
 
-    Private Sub ComboBox_Type_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox_Type_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDateSelected.SelectedValueChanged
         updateTypeSelected()
     End Sub
 
-    Private Sub CMD_save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CMD_save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_PatientList.Click
         rtbPrint_dll.rtbPrint.SaveRtf(RichTextBox_Result)
     End Sub
 
-    Private Sub CMD_print_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CMD_print_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Print.Click
         rtbPrint_dll.rtbPrint.PrintRtf(RichTextBox_Result)
     End Sub
 

@@ -27,10 +27,10 @@ Partial Public Class Frm_PI_Day_Stat
         Dim tmpItems() As Object
         Dim tmpList As Object
 
-        tmpList = ""
+        tmpList = "本月|本季度|本年度|上月|上季度|上年度|近半年|近一年|今天|全部"
         With ComboType
             .BeginUpdate()
-            tmpItems = Split(CStr(tmpList), "")
+            tmpItems = Split(CStr(tmpList), "|")
             .DataSource = tmpItems
             .EndUpdate()
         End With

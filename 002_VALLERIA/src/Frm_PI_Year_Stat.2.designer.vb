@@ -39,6 +39,8 @@ Partial Class Frm_PI_Year_Stat
         Me.mnuCut = New ToolStripMenuItem
         Me.mnuPaste = New ToolStripMenuItem
         Me.mnuSaveToFile = New ToolStripMenuItem
+        Me.cmdPrevYear = New Button
+        Me.cmdNextYear = New Button
         CType(Me.SplitContainer1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SplitContainer1.Panel1.SuspendLayout()
         Me.SplitContainer1.Panel2.SuspendLayout()
@@ -137,6 +139,8 @@ Partial Class Frm_PI_Year_Stat
         Me.SplitContainer1.Panel1.Controls.Add(Me.lblYear)
         Me.SplitContainer1.Panel1.Controls.Add(Me.grpMode)
         Me.SplitContainer1.Panel1.Controls.Add(Me.btnExcel)
+        Me.SplitContainer1.Panel1.Controls.Add(Me.cmdPrevYear)
+        Me.SplitContainer1.Panel1.Controls.Add(Me.cmdNextYear)
         '
         'SplitContainer1.Panel2
         '
@@ -254,6 +258,24 @@ Partial Class Frm_PI_Year_Stat
         Me.btnExcel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.btnExcel.UseVisualStyleBackColor = True
         '
+        'cmdPrevYear
+        '
+        Me.cmdPrevYear.Location = New System.Drawing.Point(224, 19)
+        Me.cmdPrevYear.Name = "cmdPrevYear"
+        Me.cmdPrevYear.Size = New System.Drawing.Size(20, 24)
+        Me.cmdPrevYear.TabIndex = 9
+        Me.cmdPrevYear.Text = "<"
+        Me.cmdPrevYear.UseVisualStyleBackColor = True
+        '
+        'cmdNextYear
+        '
+        Me.cmdNextYear.Location = New System.Drawing.Point(648, 19)
+        Me.cmdNextYear.Name = "cmdNextYear"
+        Me.cmdNextYear.Size = New System.Drawing.Size(20, 24)
+        Me.cmdNextYear.TabIndex = 10
+        Me.cmdNextYear.Text = ">"
+        Me.cmdNextYear.UseVisualStyleBackColor = True
+        '
         'rtbResult
         '
         Me.rtbResult.BackColor = System.Drawing.SystemColors.Window
@@ -318,7 +340,7 @@ Partial Class Frm_PI_Year_Stat
         Me.Name = "Frm_PI_Year_Stat"
         Me.ShowInTaskbar = False
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
-        Me.Text = "按年份分析就诊人次"
+        Me.Text = "年收支统计"
         Me.SplitContainer1.Panel1.ResumeLayout(False)
         Me.SplitContainer1.Panel2.ResumeLayout(False)
         CType(Me.SplitContainer1, System.ComponentModel.ISupportInitialize).EndInit()
@@ -328,4 +350,24 @@ Partial Class Frm_PI_Year_Stat
         Me.ResumeLayout(False)
 
     End Sub
+
+    Friend WithEvents mnuClear As ToolStripMenuItem
+    Friend WithEvents DataGridViewTextBoxColumn1 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn7 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn8 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn9 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn10 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn11 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn12 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn13 As DataGridViewTextBoxColumn
+    Friend WithEvents btnPrint As Button
+    Friend WithEvents btnExcel As Button
+    Friend WithEvents mnuCut As ToolStripMenuItem
+    Friend WithEvents mnuPaste As ToolStripMenuItem
+    Friend WithEvents mnuSaveToFile As ToolStripMenuItem
 End Class

@@ -28,18 +28,18 @@ Partial Public Class Frm_PI_Year_Stat
             EndDate = DateSerial(Year_1, 12, 31)
 
             '查询本年数据
-            SqlDate = "" & FormatDate(StartDate, "") & "" & FormatDate(EndDate, "") & ""
+            SqlDate = "Payout_Date >= #" & FormatDate(StartDate, "") & "# and date(Payout_Date) <= #" & FormatDate(EndDate, "") & "#"
             If Opt_Month.Checked Then
-                SqlHead = ""
-                SqlTail = ""
+                SqlHead = "SELECT i.Item_Name AS Item_Name, Sum((p.M = 1) * p.V) AS [1], Sum((p.M = 2) * p.V) AS [2], Sum((p.M = 3) * p.V) AS [3], Sum((p.M = 4) * p.V) AS [4], Sum((p.M = 5) * p.V) AS [5], Sum((p.M = 6) * p.V) AS [6], Sum((p.M = 7) * p.V) AS [7], Sum((p.M = 8) * p.V) AS [8], Sum((p.M = 9) * p.V) AS [9], Sum((p.M = 10) * p.V) AS [10], Sum((p.M = 11) * p.V) AS [11], Sum((p.M = 12) * p.V) AS [12] FROM M_Sys_Item i INNER JOIN (SELECT Item_Id, CAST(strftime('%m', Payout_Date) AS INTEGER) AS M, Amt * Amount AS V FROM M_Payout WHERE "
+                SqlTail = ") p ON p.Item_Id LIKE i.Item_Id || '%' WHERE i.Parent_Item_Id = 'ZC' GROUP BY i.Item_Id, i.Item_Name ORDER BY i.Sort_Height, i.Item_Id"
                 SqlText = SqlHead & SqlDate & SqlTail
             ElseIf Opt_Quarter.Checked Then
-                SqlHead = ""
-                SqlTail = ""
+                SqlHead = "SELECT i.Item_Name AS Item_Name, Sum((p.M = 1) * p.V) AS [1], Sum((p.M = 2) * p.V) AS [2], Sum((p.M = 3) * p.V) AS [3], Sum((p.M = 4) * p.V) AS [4] FROM M_Sys_Item i INNER JOIN (SELECT Item_Id, (CAST(strftime('%m', Payout_Date) AS INTEGER) + 2) / 3 AS M, Amt * Amount AS V FROM M_Payout WHERE "
+                SqlTail = ") p ON p.Item_Id LIKE i.Item_Id || '%' WHERE i.Parent_Item_Id = 'ZC' GROUP BY i.Item_Id, i.Item_Name ORDER BY i.Sort_Height, i.Item_Id"
                 SqlText = SqlHead & SqlDate & SqlTail
             Else
-                SqlHead = ""
-                SqlTail = ""
+                SqlHead = "SELECT i.Item_Name AS Item_Name, Count(p.V) AS [1], Sum(p.V) AS [2] FROM M_Sys_Item i INNER JOIN (SELECT Item_Id, 1 AS M, Amt * Amount AS V FROM M_Payout WHERE "
+                SqlTail = ") p ON p.Item_Id LIKE i.Item_Id || '%' WHERE i.Parent_Item_Id = 'ZC' GROUP BY i.Item_Id, i.Item_Name ORDER BY i.Sort_Height, i.Item_Id"
                 SqlText = SqlHead & SqlDate & SqlTail
             End If
             Rs = DB.QueryExt(SqlText)
@@ -83,18 +83,18 @@ Partial Public Class Frm_PI_Year_Stat
             Data1(0, ColCnt) = ""
 
             ' Same year range as the first query; only the query text differs.
-            SqlDate = "" & FormatDate(StartDate, "") & "" & FormatDate(EndDate, "") & ""
+            SqlDate = "Income_Date >= #" & FormatDate(StartDate, "") & "# and date(Income_Date) <= #" & FormatDate(EndDate, "") & "#"
             If Opt_Month.Checked Then
-                SqlHead = ""
-                SqlTail = ""
+                SqlHead = "SELECT i.Item_Name AS Item_Name, Sum((p.M = 1) * p.V) AS [1], Sum((p.M = 2) * p.V) AS [2], Sum((p.M = 3) * p.V) AS [3], Sum((p.M = 4) * p.V) AS [4], Sum((p.M = 5) * p.V) AS [5], Sum((p.M = 6) * p.V) AS [6], Sum((p.M = 7) * p.V) AS [7], Sum((p.M = 8) * p.V) AS [8], Sum((p.M = 9) * p.V) AS [9], Sum((p.M = 10) * p.V) AS [10], Sum((p.M = 11) * p.V) AS [11], Sum((p.M = 12) * p.V) AS [12] FROM M_Sys_Item i INNER JOIN (SELECT Item_Id, CAST(strftime('%m', Income_Date) AS INTEGER) AS M, Amt * Amount AS V FROM M_Income WHERE "
+                SqlTail = ") p ON p.Item_Id LIKE i.Item_Id || '%' WHERE i.Parent_Item_Id = 'SR' GROUP BY i.Item_Id, i.Item_Name ORDER BY i.Sort_Height, i.Item_Id"
                 SqlText = SqlHead & SqlDate & SqlTail
             ElseIf Opt_Quarter.Checked Then
-                SqlHead = ""
-                SqlTail = ""
+                SqlHead = "SELECT i.Item_Name AS Item_Name, Sum((p.M = 1) * p.V) AS [1], Sum((p.M = 2) * p.V) AS [2], Sum((p.M = 3) * p.V) AS [3], Sum((p.M = 4) * p.V) AS [4] FROM M_Sys_Item i INNER JOIN (SELECT Item_Id, (CAST(strftime('%m', Income_Date) AS INTEGER) + 2) / 3 AS M, Amt * Amount AS V FROM M_Income WHERE "
+                SqlTail = ") p ON p.Item_Id LIKE i.Item_Id || '%' WHERE i.Parent_Item_Id = 'SR' GROUP BY i.Item_Id, i.Item_Name ORDER BY i.Sort_Height, i.Item_Id"
                 SqlText = SqlHead & SqlDate & SqlTail
             Else
-                SqlHead = ""
-                SqlTail = ""
+                SqlHead = "SELECT i.Item_Name AS Item_Name, Count(p.V) AS [1], Sum(p.V) AS [2] FROM M_Sys_Item i INNER JOIN (SELECT Item_Id, 1 AS M, Amt * Amount AS V FROM M_Income WHERE "
+                SqlTail = ") p ON p.Item_Id LIKE i.Item_Id || '%' WHERE i.Parent_Item_Id = 'SR' GROUP BY i.Item_Id, i.Item_Name ORDER BY i.Sort_Height, i.Item_Id"
                 SqlText = SqlHead & SqlDate & SqlTail
             End If
             Rs = DB.QueryExt(SqlText)

@@ -5,7 +5,7 @@ Imports System.Drawing.Printing
 Partial Public Class Frm_PI_Year_Stat
     Inherits Form
 
-    Private Sub Frm_PI_Year_Stat_Load(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Frm_PI_Year_Stat_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         Try
             Me.Icon = My.Forms.Frm_Main.Icon
             ' Opening is logged before initForm, so it is recorded even if setup then fails.
@@ -22,7 +22,7 @@ Partial Public Class Frm_PI_Year_Stat
         End Try
     End Sub
 
-    Private Sub Frm_PI_Year_Stat_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
+    Private Sub Frm_PI_Year_Stat_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
         ModPublic.SysLog.Insert(ModPublic.SysLog.Get_module_name(Me.Name), "关闭")
         ' Memory is released only when the global flag is set, and only after the closing entry is
         ' logged.
@@ -31,15 +31,15 @@ Partial Public Class Frm_PI_Year_Stat
         End If
     End Sub
 
-    Private Sub Bt_Exit_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Bt_Exit_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdClose.Click
         Me.Close()
     End Sub
 
-    Private Sub BT_Query_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub BT_Query_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdQuery.Click
         Call Show_Data()
     End Sub
 
-    Private Sub Bt_last_month_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Bt_last_month_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdPrevYear.Click
         Try
             Dim temp As Object
             temp = DTP_Date_From().Value
@@ -57,7 +57,7 @@ Partial Public Class Frm_PI_Year_Stat
         End Try
     End Sub
 
-    Private Sub Bt_next_month_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Bt_next_month_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdNextYear.Click
         Try
             Dim temp As Object
             temp = DTP_Date_From().Value
@@ -70,15 +70,15 @@ Partial Public Class Frm_PI_Year_Stat
         End Try
     End Sub
 
-    Private Sub Copy_Result_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Copy_Result_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuCopy.Click
         Rtb_Result().Copy()
     End Sub
 
-    Private Sub Select_All_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Select_All_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuSelectAll.Click
         Rtb_Result().SelectAll()
     End Sub
 
-    Private Sub Word_Print_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Word_Print_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnPrint.Click
         RtbPrinter.PrintRtb(Rtb_Result())
     End Sub
 

@@ -53,6 +53,7 @@ Partial Class Frm_Payout_Period_Compare_Stat
         Me.menu_print = New System.Windows.Forms.ToolStripMenuItem()
         Me.txtCsvEncoding = New System.Windows.Forms.TextBox()
         Me.FolderBrowserDialog1 = New System.Windows.Forms.FolderBrowserDialog()
+        Me.ContextTableView = New System.Windows.Forms.ToolStripMenuItem()
         CType(Me.SplitContainer3, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SplitContainer3.Panel1.SuspendLayout()
         Me.SplitContainer3.Panel2.SuspendLayout()
@@ -174,7 +175,7 @@ Partial Class Frm_Payout_Period_Compare_Stat
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(93, 24)
         Me.Button2.TabIndex = 10
-        Me.Button2.Text = "印刷プレビュー"
+        Me.Button2.Text = "关闭(&X)"
         Me.Button2.UseVisualStyleBackColor = True
         '
         'Btn_view
@@ -185,7 +186,7 @@ Partial Class Frm_Payout_Period_Compare_Stat
         Me.Btn_view.Name = "Btn_view"
         Me.Btn_view.Size = New System.Drawing.Size(76, 24)
         Me.Btn_view.TabIndex = 9
-        Me.Btn_view.Text = "集計（F12）"
+        Me.Btn_view.Text = "查询(&Q)"
         Me.Btn_view.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Btn_view.UseVisualStyleBackColor = True
         '
@@ -197,7 +198,7 @@ Partial Class Frm_Payout_Period_Compare_Stat
         Me.Btn_export.Name = "Btn_export"
         Me.Btn_export.Size = New System.Drawing.Size(74, 23)
         Me.Btn_export.TabIndex = 11
-        Me.Btn_export.Text = "Btn_export"
+        Me.Btn_export.Text = "导出(&E)"
         Me.Btn_export.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Btn_export.UseVisualStyleBackColor = True
         '
@@ -227,7 +228,7 @@ Partial Class Frm_Payout_Period_Compare_Stat
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(19, 20)
         Me.Label2.TabIndex = 59
-        Me.Label2.Text = "Label2"
+        Me.Label2.Text = "来源"
         Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'Rad_Y
@@ -237,7 +238,7 @@ Partial Class Frm_Payout_Period_Compare_Stat
         Me.Rad_Y.Name = "Rad_Y"
         Me.Rad_Y.Size = New System.Drawing.Size(72, 16)
         Me.Rad_Y.TabIndex = 7
-        Me.Rad_Y.Text = "1月～12月"
+        Me.Rad_Y.Text = "包含下级"
         Me.Rad_Y.UseVisualStyleBackColor = True
         '
         'Label3
@@ -246,7 +247,7 @@ Partial Class Frm_Payout_Period_Compare_Stat
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(31, 20)
         Me.Label3.TabIndex = 56
-        Me.Label3.Text = "ﾀｲﾄﾙ"
+        Me.Label3.Text = "科目"
         Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Txt_Title
@@ -273,7 +274,7 @@ Partial Class Frm_Payout_Period_Compare_Stat
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(60, 20)
         Me.Label1.TabIndex = 53
-        Me.Label1.Text = "集計期間"
+        Me.Label1.Text = "日期"
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Panel10
@@ -294,7 +295,7 @@ Partial Class Frm_Payout_Period_Compare_Stat
         Me.rad_Earn_CaclPath_G.Size = New System.Drawing.Size(48, 16)
         Me.rad_Earn_CaclPath_G.TabIndex = 3
         Me.rad_Earn_CaclPath_G.TabStop = True
-        Me.rad_Earn_CaclPath_G.Text = "rad_Earn_CaclPath_G"
+        Me.rad_Earn_CaclPath_G.Text = "年"
         Me.rad_Earn_CaclPath_G.UseVisualStyleBackColor = True
         '
         'rad_Earn_CaclPath_YM
@@ -304,7 +305,7 @@ Partial Class Frm_Payout_Period_Compare_Stat
         Me.rad_Earn_CaclPath_YM.Size = New System.Drawing.Size(47, 16)
         Me.rad_Earn_CaclPath_YM.TabIndex = 2
         Me.rad_Earn_CaclPath_YM.TabStop = True
-        Me.rad_Earn_CaclPath_YM.Text = "カナ"
+        Me.rad_Earn_CaclPath_YM.Text = "季"
         Me.rad_Earn_CaclPath_YM.UseVisualStyleBackColor = True
         '
         'rad_Earn_CaclPath_YYMM
@@ -314,7 +315,7 @@ Partial Class Frm_Payout_Period_Compare_Stat
         Me.rad_Earn_CaclPath_YYMM.Size = New System.Drawing.Size(48, 16)
         Me.rad_Earn_CaclPath_YYMM.TabIndex = 1
         Me.rad_Earn_CaclPath_YYMM.TabStop = True
-        Me.rad_Earn_CaclPath_YYMM.Text = "年月"
+        Me.rad_Earn_CaclPath_YYMM.Text = "月"
         Me.rad_Earn_CaclPath_YYMM.UseVisualStyleBackColor = True
         '
         'DataGridView1
@@ -362,6 +363,7 @@ Partial Class Frm_Payout_Period_Compare_Stat
         'ContextMenuStripx
         '
         Me.ContextMenuStripx.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.menu_editcopy, Me.menu_browser})
+        Me.ContextMenuStripx.Items.Add(Me.ContextTableView)
         Me.ContextMenuStripx.Name = "ContextMenuStripx"
         Me.ContextMenuStripx.Size = New System.Drawing.Size(125, 48)
         '
@@ -375,7 +377,13 @@ Partial Class Frm_Payout_Period_Compare_Stat
         '
         Me.menu_browser.Name = "menu_browser"
         Me.menu_browser.Size = New System.Drawing.Size(124, 22)
-        Me.menu_browser.Text = "ブラウザ表示"
+        Me.menu_browser.Text = "文本"
+        '
+        'ContextTableView
+        '
+        Me.ContextTableView.Name = "ContextTableView"
+        Me.ContextTableView.Size = New System.Drawing.Size(152, 22)
+        Me.ContextTableView.Text = "表格"
         '
         'Txt_Memo
         '
@@ -400,32 +408,32 @@ Partial Class Frm_Payout_Period_Compare_Stat
         Me.Menu_EditSelectAll.Name = "Menu_EditSelectAll"
         Me.Menu_EditSelectAll.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.A), System.Windows.Forms.Keys)
         Me.Menu_EditSelectAll.Size = New System.Drawing.Size(145, 22)
-        Me.Menu_EditSelectAll.Text = "全て選択"
+        Me.Menu_EditSelectAll.Text = "全选"
         '
         'Menu_EditCopy
         '
         Me.Menu_EditCopy.Name = "Menu_EditCopy"
         Me.Menu_EditCopy.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
         Me.Menu_EditCopy.Size = New System.Drawing.Size(145, 22)
-        Me.Menu_EditCopy.Text = "ｸﾘｯﾌﾟﾎﾞｰﾄﾞへ"
+        Me.Menu_EditCopy.Text = "复制"
         '
         'menu_PageSetup
         '
         Me.menu_PageSetup.Name = "menu_PageSetup"
         Me.menu_PageSetup.Size = New System.Drawing.Size(145, 22)
-        Me.menu_PageSetup.Text = "印刷設定"
+        Me.menu_PageSetup.Text = "页面设置"
         '
         'menu_saveAs
         '
         Me.menu_saveAs.Name = "menu_saveAs"
         Me.menu_saveAs.Size = New System.Drawing.Size(145, 22)
-        Me.menu_saveAs.Text = "名前を付けて保存"
+        Me.menu_saveAs.Text = "另存为"
         '
         'menu_print
         '
         Me.menu_print.Name = "menu_print"
         Me.menu_print.Size = New System.Drawing.Size(145, 22)
-        Me.menu_print.Text = "印刷"
+        Me.menu_print.Text = "打印"
         '
         'txtCsvEncoding
         '
@@ -451,7 +459,7 @@ Partial Class Frm_Payout_Period_Compare_Stat
         Me.Name = "Frm_Payout_Period_Compare_Stat"
         Me.ShowInTaskbar = False
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
-        Me.Text = "支給日別集計表比較"
+        Me.Text = "支出期间比较"
         Me.SplitContainer3.Panel1.ResumeLayout(False)
         Me.SplitContainer3.Panel1.PerformLayout()
         Me.SplitContainer3.Panel2.ResumeLayout(False)
@@ -465,4 +473,21 @@ Partial Class Frm_Payout_Period_Compare_Stat
         Me.PerformLayout()
 
     End Sub
+
+    Friend WithEvents Column1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column12 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column13 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents menu_PageSetup As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu_saveAs As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu_print As System.Windows.Forms.ToolStripMenuItem
 End Class

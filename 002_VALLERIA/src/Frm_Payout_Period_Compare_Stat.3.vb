@@ -55,14 +55,14 @@ Partial Public Class Frm_Payout_Period_Compare_Stat
 
             TEMP_Str = ""
             If Not Is_Empty_Str(Category_Str) Then
-                TEMP_Str &= Get_Condition_String("", Category_Str) & ""
+                TEMP_Str &= Get_Condition_String("Occur_Source = ", Category_Str) & " and "
             End If
 
             If Not Is_Empty_Str(Keyword_Str) Then
                 If Exact_Match Then
-                    TEMP_Str &= "" & Keyword_Str & ""
+                    TEMP_Str &= "Item_Id like '" & Keyword_Str & "*' and "
                 Else
-                    TEMP_Str &= "" & Keyword_Str & ""
+                    TEMP_Str &= "Item_Id = '" & Keyword_Str & "' and "
                 End If
             End If
 
@@ -70,7 +70,7 @@ Partial Public Class Frm_Payout_Period_Compare_Stat
                 ' Cuts the last five characters, so every condition appended above must end with a
                 ' five-character separator.
                 TEMP_Str = Strings.Left(TEMP_Str, Len(TEMP_Str) - 5)
-                TEMP_Str = "" & TEMP_Str
+                TEMP_Str = " and " & TEMP_Str
             End If
 
             If Rdo_Month.Checked Then
@@ -89,19 +89,19 @@ Partial Public Class Frm_Payout_Period_Compare_Stat
                 Tend_Date = DateAdd(DateInterval.Year, 1, Tend_Date)
             End If
 
-            TEMP_Str_Date = "" & Format_Date_Str(Tbegin_Date, "") & "" & Format_Date_Str(Tend_Date, "") & ""
+            TEMP_Str_Date = " and Payout_Date >= #" & Format_Date_Str(Tbegin_Date, "") & "# and Payout_Date < #" & Format_Date_Str(Tend_Date, "") & "#"
 
             If Rdo_Month.Checked Then
-                TEMP_Str_Head = ""
-                TEMP_Str_Tail = ""
+                TEMP_Str_Head = "SELECT strftime('%Y%m', Payout_Date) AS Payout_Month, Sum(Amt * Amount) AS Amount FROM M_Payout WHERE Payout_Date IS NOT NULL"
+                TEMP_Str_Tail = " GROUP BY strftime('%Y%m', Payout_Date) ORDER BY 1"
                 Sql_Str = TEMP_Str_Head & TEMP_Str_Date & TEMP_Str & TEMP_Str_Tail
             ElseIf Rdo_Quarter.Checked Then
-                TEMP_Str_Head = ""
-                TEMP_Str_Tail = ""
+                TEMP_Str_Head = "SELECT strftime('%Y', Payout_Date) || '-' || ((strftime('%m', Payout_Date) + 2) / 3) AS Payout_Quarter, Sum(Amt * Amount) AS Amount FROM M_Payout WHERE Payout_Date IS NOT NULL"
+                TEMP_Str_Tail = " GROUP BY strftime('%Y', Payout_Date) || '-' || ((strftime('%m', Payout_Date) + 2) / 3) ORDER BY 1"
                 Sql_Str = TEMP_Str_Head & TEMP_Str_Date & TEMP_Str & TEMP_Str_Tail
             Else
-                TEMP_Str_Head = ""
-                TEMP_Str_Tail = ""
+                TEMP_Str_Head = "SELECT strftime('%Y', Payout_Date) AS Payout_Year, Sum(Amt * Amount) AS Amount FROM M_Payout WHERE Payout_Date IS NOT NULL"
+                TEMP_Str_Tail = " GROUP BY strftime('%Y', Payout_Date) ORDER BY 1"
                 Sql_Str = TEMP_Str_Head & TEMP_Str_Date & TEMP_Str & TEMP_Str_Tail
             End If
 
@@ -136,7 +136,7 @@ Partial Public Class Frm_Payout_Period_Compare_Stat
                 ' Drops the first five characters of the filter text before it is reused without
                 ' the date condition.
                 TEMP_Str = Strings.Right(TEMP_Str, Len(TEMP_Str) - 5)
-                TEMP_Str = "" & TEMP_Str
+                TEMP_Str = " and " & TEMP_Str
             End If
 
             ' The date range is left out here, so this lookup set spans all periods and can find
@@ -153,13 +153,13 @@ Partial Public Class Frm_Payout_Period_Compare_Stat
                     ' Going back one month from January rolls into December of the year before, so
                     ' 2024-01 looks up 2023-12.
                     tmp_Date_1 = DateAdd(DateInterval.Month, -1, DateSerial(Year_Str, Month_Value, 1))
-                    Prev_Key = Year(tmp_Date_1) & Format(Month(tmp_Date_1), "")
+                    Prev_Key = Year(tmp_Date_1) & Format(Month(tmp_Date_1), "00")
                     tmp_Date_1 = DateAdd(DateInterval.Year, -1, DateSerial(Year_Str, Month_Value, 1))
-                    Last_Year_Key = Year(tmp_Date_1) & Format(Month(tmp_Date_1), "")
+                    Last_Year_Key = Year(tmp_Date_1) & Format(Month(tmp_Date_1), "00")
 
                     ' Filter leaves EOF when the period has no row, and a missing period counts as
                     ' 0.
-                    rsCHARTSOURCE.Filter = "" & Prev_Key
+                    rsCHARTSOURCE.Filter = "Payout_Month = " & Prev_Key
                     If rsCHARTSOURCE.EOF Then
                         Stat_Data_Matrix(Row_i, 2) = 0
                     Else
@@ -174,7 +174,7 @@ Partial Public Class Frm_Payout_Period_Compare_Stat
                         Stat_Data_Matrix(Row_i, 3) = (Stat_Data_Matrix(Row_i, 1) - Stat_Data_Matrix(Row_i, 2)) / Stat_Data_Matrix(Row_i, 2)
                     End If
 
-                    rsCHARTSOURCE.Filter = "" & Last_Year_Key
+                    rsCHARTSOURCE.Filter = "Payout_Month = " & Last_Year_Key
                     If rsCHARTSOURCE.EOF Then
                         Stat_Data_Matrix(Row_i, 4) = 0
                     Else
@@ -205,11 +205,11 @@ Partial Public Class Frm_Payout_Period_Compare_Stat
 
                     ' The quarter before Q1 is Q4 of the previous year.
                     tmp_Date_1 = DateAdd(DateInterval.Quarter, -1, DateSerial(Year_Str, Month_Value, 1))
-                    Prev_Key = Year(tmp_Date_1) & "" & DatePart("", tmp_Date_1) & ""
+                    Prev_Key = Year(tmp_Date_1) & "-" & DatePart("q", tmp_Date_1) & ""
                     tmp_Date_1 = DateAdd(DateInterval.Year, -1, DateSerial(Year_Str, Month_Value, 1))
-                    Last_Year_Key = Year(tmp_Date_1) & "" & DatePart("", tmp_Date_1) & ""
+                    Last_Year_Key = Year(tmp_Date_1) & "-" & DatePart("q", tmp_Date_1) & ""
 
-                    rsCHARTSOURCE.Filter = "" & Prev_Key
+                    rsCHARTSOURCE.Filter = "Payout_Quarter = " & Prev_Key
                     If rsCHARTSOURCE.EOF Then
                         Stat_Data_Matrix(Row_i, 2) = 0
                     Else
@@ -222,7 +222,7 @@ Partial Public Class Frm_Payout_Period_Compare_Stat
                         Stat_Data_Matrix(Row_i, 3) = (Stat_Data_Matrix(Row_i, 1) - Stat_Data_Matrix(Row_i, 2)) / Stat_Data_Matrix(Row_i, 2)
                     End If
 
-                    rsCHARTSOURCE.Filter = "" & Last_Year_Key
+                    rsCHARTSOURCE.Filter = "Payout_Quarter = " & Last_Year_Key
                     If rsCHARTSOURCE.EOF Then
                         Stat_Data_Matrix(Row_i, 4) = 0
                     Else
@@ -242,7 +242,7 @@ Partial Public Class Frm_Payout_Period_Compare_Stat
                     tmp_Date_1 = DateAdd(DateInterval.Year, -1, DateSerial(Year_Str, 1, 1))
                     Prev_Key = Year(tmp_Date_1) & ""
 
-                    rsCHARTSOURCE.Filter = "" & Prev_Key
+                    rsCHARTSOURCE.Filter = "Payout_Year = " & Prev_Key
                     If rsCHARTSOURCE.EOF Then
                         Stat_Data_Matrix(Row_i, 2) = 0
                     Else

@@ -8,7 +8,7 @@ Partial Public Class Frm_Payout_Period_Compare_Stat
     ''' Logs the open before reading settings, so it is recorded even if a later step throws;
     ''' any error is shown in a message box and the form stays open.
     ''' </summary>
-    Private Sub subFrm_Local_CanShu_Load(sender As Object, e As EventArgs)
+    Private Sub subFrm_Local_CanShu_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
             Me.Icon = Frm_Main.Icon
 
@@ -20,7 +20,7 @@ Partial Public Class Frm_Payout_Period_Compare_Stat
             GLUI.Split(Me)
 
             Me.AutoScroll = True '双滚动条
-            With Splitter1
+            With SplitMainArea
                 .Panel1.AutoScroll = True
                 .Panel2.AutoScroll = True '双滚动条
             End With
@@ -32,7 +32,7 @@ Partial Public Class Frm_Payout_Period_Compare_Stat
     ''' <summary>
     ''' The close is always logged; the main screen is shown again only when bExit is set.
     ''' </summary>
-    Private Sub Frm_Local_BingQu_FormClosed(sender As Object, e As FormClosedEventArgs)
+    Private Sub Frm_Local_BingQu_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         '写入数据库
         Sj_Heart_Yh.Insert(Sj_Heart_Yh.Get_module_name(Me.Name), G9.Get(665916))
         If bExit Then
@@ -40,11 +40,11 @@ Partial Public Class Frm_Payout_Period_Compare_Stat
         End If
     End Sub
 
-    Private Sub 关闭ToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub 关闭ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CmdClose.Click
         Me.Close()
     End Sub
 
-    Private Sub BtnDataQuery_Click(sender As Object, e As EventArgs)
+    Private Sub BtnDataQuery_Click(sender As Object, e As EventArgs) Handles CmdQuery.Click
         Show_Data()
     End Sub
 
@@ -69,11 +69,11 @@ Partial Public Class Frm_Payout_Period_Compare_Stat
     End Sub
 
 
-    Private Sub CopyToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub CopyToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ToolStripMenuCopy.Click
         rtbPrint1.Copy()
     End Sub
 
-    Private Sub SelectAllToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub SelectAllToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ToolStripMenuSelectAll.Click
         rtbPrint1.SelectAll()
     End Sub
 
@@ -85,15 +85,15 @@ Partial Public Class Frm_Payout_Period_Compare_Stat
         UiTool.SetFont(rtbPrint1)
     End Sub
 
-    Private Sub PageSetupToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub PageSetupToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles menu_PageSetup.Click
         UiTool.PageSetup(rtbPrint1)
     End Sub
 
-    Private Sub DataViewTextToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub DataViewTextToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ContextTextView.Click
         DataViewText()
     End Sub
 
-    Private Sub DataViewTableToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub DataViewTableToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ContextTableView.Click
         DataViewTable()
     End Sub
 
@@ -113,7 +113,7 @@ Partial Public Class Frm_Payout_Period_Compare_Stat
         SheetShow_Graphic()
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs)
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles CmdOutFile.Click
 
         Dim locXm As Frm_ProcessBar
         locXm = Frm_ProcessBar

@@ -21,7 +21,7 @@ Partial Public Class Frm_Payout_Period_Compare_Stat
     End Sub
 
     Private Sub LoadOccurSource()
-        ComboFillData(Me.txtOccurSource, "作業科目資料維護工具-放款出帳檔", False, False, "", True)
+        ComboFillData(Me.txtOccurSource, "PayoutSource", False, False, "", True)
     End Sub
 
     Private Sub InitDefaultQuery()

@@ -30,7 +30,7 @@ Public Class Frm_Payout_Subject_Stat
 
     Private Sub Set_ComboBoxLeft_Data()
         '-----设置设备功能下拉列表box数据源
-        MYclsBindingSource(Me.txtOccurSource, "Select ItemID,ItemName  From T3m27y99Hj3g56hBas4c11Item order by itemid", False, False, "", True)
+        MYclsBindingSource(Me.txtOccurSource, "PayoutSource", False, False, "", True)
     End Sub
 
 #Region "处理月、季、年切换"
@@ -100,10 +100,10 @@ Public Class Frm_Payout_Subject_Stat
                 end_date = DateAdd(DateInterval.Year, 1, end_date)
             End If
 
-            s = "" & FormatSqlDate(begin_date, "") & "" & FormatSqlDate(end_date, "") & ""
+            s = "Payout_Date >= #" & FormatSqlDate(begin_date, "") & "# and Payout_Date < #" & FormatSqlDate(end_date, "") & "# and "
 
             If Not IsBlank(source_id) Then
-                s &= BuildWhereItem("", source_id) & ""
+                s &= BuildWhereItem("Occur_Source = ", source_id) & " and "
             End If
 
             ' Cuts the last five characters off the condition, so every piece appended to s has to
@@ -113,20 +113,20 @@ Public Class Frm_Payout_Subject_Stat
             End If
 
             If Me.rbDayReport.Checked = True Then
-                sql_head = ""
-                sql_tail = ""
+                sql_head = "SELECT date(Payout_Date) AS Payout_Day" & StatPivot.Columns("select Item_Id, Item_Name from M_Sys_Item where Parent_Item_Id = 'ZC' order by Sort_Height, Item_Id", "Item_Id like '{0}%'", "Amt * Amount") & " FROM M_Payout WHERE "
+                sql_tail = " GROUP BY date(Payout_Date) ORDER BY 1"
                 SQL = sql_head & s & sql_tail
             ElseIf Me.rbMonthReport.Checked = True Then
-                sql_head = ""
-                sql_tail = ""
+                sql_head = "SELECT strftime('%Y-%m', Payout_Date) AS Payout_Month" & StatPivot.Columns("select Item_Id, Item_Name from M_Sys_Item where Parent_Item_Id = 'ZC' order by Sort_Height, Item_Id", "Item_Id like '{0}%'", "Amt * Amount") & " FROM M_Payout WHERE "
+                sql_tail = " GROUP BY strftime('%Y-%m', Payout_Date) ORDER BY 1"
                 SQL = sql_head & s & sql_tail
             ElseIf Me.rbQuarterReport.Checked = True Then
-                sql_head = ""
-                sql_tail = ""
+                sql_head = "SELECT strftime('%Y', Payout_Date) || '-Q' || ((strftime('%m', Payout_Date) + 2) / 3) AS Payout_Quarter" & StatPivot.Columns("select Item_Id, Item_Name from M_Sys_Item where Parent_Item_Id = 'ZC' order by Sort_Height, Item_Id", "Item_Id like '{0}%'", "Amt * Amount") & " FROM M_Payout WHERE "
+                sql_tail = " GROUP BY strftime('%Y', Payout_Date) || '-Q' || ((strftime('%m', Payout_Date) + 2) / 3) ORDER BY 1"
                 SQL = sql_head & s & sql_tail
             Else
-                sql_head = ""
-                sql_tail = ""
+                sql_head = "SELECT strftime('%Y', Payout_Date) AS Payout_Year" & StatPivot.Columns("select Item_Id, Item_Name from M_Sys_Item where Parent_Item_Id = 'ZC' order by Sort_Height, Item_Id", "Item_Id like '{0}%'", "Amt * Amount") & " FROM M_Payout WHERE "
+                sql_tail = " GROUP BY strftime('%Y', Payout_Date) ORDER BY 1"
                 SQL = sql_head & s & sql_tail
             End If
 

@@ -90,11 +90,11 @@ Public Class Frm_Payout_UseType_Stat
             End If
 
             ReDim SQLCmd_Arr(4)
-            SQLCmd_Arr(0) = ""
+            SQLCmd_Arr(0) = "Payout_Date >= #"
             SQLCmd_Arr(1) = Format_Date_String(CStr(Datetime_start), "")
-            SQLCmd_Arr(2) = ""
+            SQLCmd_Arr(2) = "# and Payout_Date < #"
             SQLCmd_Arr(3) = Format_Date_String(CStr(Datatime_end), "")
-            SQLCmd_Arr(4) = ""
+            SQLCmd_Arr(4) = "# and "
             LikeFmt = String.Concat(SQLCmd_Arr)
 
             '是否按类别统计
@@ -104,9 +104,9 @@ Public Class Frm_Payout_UseType_Stat
                 If Do_Action Then
                     ' Single quotes are doubled because the category id is pasted into the SQL
                     ' text as a literal.
-                    LikeFmt = LikeFmt & ("" & Replace(CStr(Subject_Id), "'", "''") & "")
+                    LikeFmt = LikeFmt & ("Item_Id like '" & Replace(CStr(Subject_Id), "'", "''") & "*' and ")
                 Else
-                    LikeFmt = LikeFmt & ("" & Replace(CStr(Subject_Id), "'", "''") & "")
+                    LikeFmt = LikeFmt & ("Item_Id = '" & Replace(CStr(Subject_Id), "'", "''") & "' and ")
                 End If
             End If
 
@@ -118,20 +118,20 @@ Public Class Frm_Payout_UseType_Stat
             End If
 
             If rbDayReport.Checked Then
-                SQL_Cmd_Head = ""
-                SQL_Cmd_Tail = ""
+                SQL_Cmd_Head = "SELECT date(Payout_Date) AS Payout_Day" & StatPivot.Columns(GetSqlStr("PayoutProject"), "Project = '{0}'", "Amt * Amount") & " FROM M_Payout WHERE "
+                SQL_Cmd_Tail = " GROUP BY date(Payout_Date) ORDER BY 1"
                 SQL_Cmd = SQL_Cmd_Head & LikeFmt & SQL_Cmd_Tail
             ElseIf rbMonthReport.Checked Then
-                SQL_Cmd_Head = ""
-                SQL_Cmd_Tail = ""
+                SQL_Cmd_Head = "SELECT strftime('%Y-%m', Payout_Date) AS Payout_Month" & StatPivot.Columns(GetSqlStr("PayoutProject"), "Project = '{0}'", "Amt * Amount") & " FROM M_Payout WHERE "
+                SQL_Cmd_Tail = " GROUP BY strftime('%Y-%m', Payout_Date) ORDER BY 1"
                 SQL_Cmd = SQL_Cmd_Head & LikeFmt & SQL_Cmd_Tail
             ElseIf rbQuarterReport.Checked Then
-                SQL_Cmd_Head = ""
-                SQL_Cmd_Tail = ""
+                SQL_Cmd_Head = "SELECT strftime('%Y', Payout_Date) || '-Q' || ((strftime('%m', Payout_Date) + 2) / 3) AS Payout_Quarter" & StatPivot.Columns(GetSqlStr("PayoutProject"), "Project = '{0}'", "Amt * Amount") & " FROM M_Payout WHERE "
+                SQL_Cmd_Tail = " GROUP BY strftime('%Y', Payout_Date) || '-Q' || ((strftime('%m', Payout_Date) + 2) / 3) ORDER BY 1"
                 SQL_Cmd = SQL_Cmd_Head & LikeFmt & SQL_Cmd_Tail
             Else
-                SQL_Cmd_Head = ""
-                SQL_Cmd_Tail = ""
+                SQL_Cmd_Head = "SELECT strftime('%Y', Payout_Date) AS Payout_Year" & StatPivot.Columns(GetSqlStr("PayoutProject"), "Project = '{0}'", "Amt * Amount") & " FROM M_Payout WHERE "
+                SQL_Cmd_Tail = " GROUP BY strftime('%Y', Payout_Date) ORDER BY 1"
                 SQL_Cmd = SQL_Cmd_Head & LikeFmt & SQL_Cmd_Tail
             End If
 

@@ -24,13 +24,13 @@ Partial Public Class Frm_ShouZhiPlan_Add
             B_Begin = DTB_Begin.Value
             B_Year = Year(B_Begin)
             B_Month = Month(B_Begin)
-            B_Day = Day(B_Begin)
+            B_Day = DateAndTime.Day(B_Begin)
             B_temp3 = "" & B_Year & Format(B_Month, "00") & Format(B_Day, "00")
 
             B_Date = DTB_Date.Value
             B_Year = Year(B_Date)
             B_Month = Month(B_Date)
-            B_Day = Day(B_Date)
+            B_Day = DateAndTime.Day(B_Date)
             ' Appends the end date after the begin date, each as an 8-digit year-month-day block,
             ' so the range is 16 digits.
             B_temp3 = B_temp3 & "" & B_Year & Format(B_Month, "00") & Format(B_Day, "00")

@@ -150,35 +150,35 @@ Partial Public Class Frm_ShouZhiPlan_Add
         End Try
     End Sub
 
-    Private Sub Frm_ShouZhiPlan_Add_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Frm_ShouZhiPlan_Add_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Oper_Log.Insert(Oper_Log.Get_module_name(Me.Name), StrRes.Get_String(726358))
         Init_Form()
         Load_Data()
     End Sub
 
-    Private Sub Frm_ShouZhiPlan_Add_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_ShouZhiPlan_Add_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         ' The close is logged before the form is removed from the open-form list.
         Oper_Log.Insert(Oper_Log.Get_module_name(Me.Name), StrRes.Get_String(726366))
         Remove_Form(Me)
     End Sub
 
-    Private Sub btn_Reset_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btn_Reset_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdReset.Click
         Clear_Form()
         Update_Summary()
     End Sub
 
-    Private Sub btn_Save_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btn_Save_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdSaveContinue.Click
         If Save_Plan() Then
         End If
     End Sub
 
-    Private Sub btn_SaveClose_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btn_SaveClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdSaveClose.Click
         ' The form closes only after a successful save, so a failed save keeps the entries.
         If Save_Plan() = False Then Exit Sub
         Me.Close()
     End Sub
 
-    Private Sub cb_Type_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cb_Type_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtOccurFreq.TextChanged
         ' For this type the end date is forced to equal the start date.
         If cb_Type.Text = StrRes.Get_String(726374) Then
             dtp_EndDate.Value = dtp_StartDate.Value
@@ -186,7 +186,7 @@ Partial Public Class Frm_ShouZhiPlan_Add
         Update_Summary()
     End Sub
 
-    Private Sub btn_Close_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btn_Close_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdClose.Click
         Me.Close()
     End Sub
 
@@ -194,31 +194,31 @@ Partial Public Class Frm_ShouZhiPlan_Add
         Load_Data()
     End Sub
 
-    Private Sub cb_Member_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cb_Member_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFamilyMember.Click
         Show_DropDown(cb_Member)
     End Sub
 
-    Private Sub cb_Subject_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cb_Subject_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtProject.Click
         Show_DropDown(cb_Subject)
     End Sub
 
-    Private Sub cb_Account_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cb_Account_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAccountNo.Click
         Show_DropDown(cb_Account)
     End Sub
 
-    Private Sub tb_Code_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tb_Code_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSubject.Click
         Show_SelectList(Me, tb_Code, lst_Code, "")
     End Sub
 
-    Private Sub tb_Quantity_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tb_Quantity_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAmount.Enter
         Set_Cursor(Me, tb_Quantity, 0, 0)
     End Sub
 
-    Private Sub tb_Quantity_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tb_Quantity_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAmount.Click
         Set_Cursor(Me, tb_Quantity, 0, 0)
     End Sub
 
-    Private Sub tb_Quantity_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tb_Quantity_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAmount.Leave
         ' The range check runs before the amount is worked out, and the quantity is reformatted
         ' only after that.
         Check_Range(tb_Quantity, 0, 10000000000.0)
@@ -226,7 +226,7 @@ Partial Public Class Frm_ShouZhiPlan_Add
         Format_Number(tb_Quantity)
     End Sub
 
-    Private Sub tb_CardData_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tb_CardData_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb_CardData.TextChanged
         ' Any change to the swipe data drops a previously linked card and resets cardFlag, so the
         ' next link click reads the card again.
         Check_CardData()
@@ -234,7 +234,7 @@ Partial Public Class Frm_ShouZhiPlan_Add
         cardFlag = 0
     End Sub
 
-    Private Sub tb_Code_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tb_Code_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSubjectId.TextChanged
         Dim code As String = tb_Code.Text
         If Is_Empty(code) Then Exit Sub
         ' Only the first two characters decide the branch. Mid returns the whole text when it is
@@ -247,48 +247,48 @@ Partial Public Class Frm_ShouZhiPlan_Add
         End If
     End Sub
 
-    Private Sub cb_Member_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cb_Member_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFamilyMember.SelectedIndexChanged
         Update_Summary()
     End Sub
 
-    Private Sub cb_Subject_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cb_Subject_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtProject.SelectedIndexChanged
         Update_Summary()
     End Sub
 
-    Private Sub lnk_ReadCard_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub lnk_ReadCard_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel_Amt.LinkClicked
         Read_CardInfo()
     End Sub
 
-    Private Sub cb_Account_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cb_Account_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAccountNo.SelectedIndexChanged
         Update_Summary()
     End Sub
 
-    Private Sub tb_Price_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tb_Price_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAmt.Leave
         Check_Range(tb_Price, 0, 10000000000.0)
         Calc_Amount()
     End Sub
 
-    Private Sub dtp_StartDate_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dtp_StartDate_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpStartDate.ValueChanged
         Update_Summary()
     End Sub
 
-    Private Sub tb_Amount_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tb_Amount_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTotalAmt.TextChanged
         Show_Money_Upper(tb_Amount, lb_AmountText)
     End Sub
 
-    Private Sub lnk_AddMember_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lnk_AddMember_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdFamilyAdd.Click
         My.Forms.Frm_Family_Member_Mgr.Open_Add_Form(Me, False)
     End Sub
 
-    Private Sub lnk_AddSubject_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lnk_AddSubject_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdSubjectAdd.Click
         My.Forms.Frm_Subject.Open_Add_Form(Me, False)
     End Sub
 
-    Private Sub tb_CardId_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tb_CardId_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb_CardId.MouseEnter
         Set_ToolTip(tb_CardId, helpText, True)
     End Sub
 
-    Private Sub tb_CardId_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tb_CardId_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb_CardId.Click
         Try
             Dim tip_help As System.Windows.Forms.ToolTip = Me.ToolTip_Main
             tip_help.Show(helpText, tb_CardId)

@@ -1,7 +1,7 @@
 Partial Class Frm_ShouZhiPlan_Add
     Inherits System.Windows.Forms.Form
 
-    Private Sub Frm_ShouZhiPlan_Add_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub Frm_ShouZhiPlan_Add_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         Try
             WWBB_TooltipOBJ.Hide(Me)
         Catch ex As Exception
@@ -13,7 +13,7 @@ Partial Class Frm_ShouZhiPlan_Add
     ''' <summary>
     ''' Fires on every pointer move over the cancel button, so the tooltip is hidden repeatedly.
     ''' </summary>
-    Private Sub btn_cancel_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub btn_cancel_MouseMove(sender As Object, e As MouseEventArgs) Handles CmdClose.MouseMove
         Try
             WWBB_TooltipOBJ.Hide(Me)
         Catch ex As Exception

@@ -55,6 +55,8 @@ Partial Class Frm_ShouZhiPlan_Add
         Me.btnQueryGuiDang = New System.Windows.Forms.Button
         Me.Label7 = New System.Windows.Forms.Label
         Me.toolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+        Me.tb_CardData = New System.Windows.Forms.TextBox
+        Me.tb_CardId = New System.Windows.Forms.TextBox
         CType(Me.txtPlanSum, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -551,12 +553,31 @@ Partial Class Frm_ShouZhiPlan_Add
         Me.toolTip1.IsBalloon = True
         Me.toolTip1.ShowAlways = True
         '
+        'tb_CardData
+        '
+        Me.tb_CardData.Location = New System.Drawing.Point(263, 138)
+        Me.tb_CardData.Name = "tb_CardData"
+        Me.tb_CardData.Size = New System.Drawing.Size(100, 21)
+        Me.tb_CardData.TabIndex = 214
+        Me.tb_CardData.Visible = False
+        '
+        'tb_CardId
+        '
+        Me.tb_CardId.Location = New System.Drawing.Point(263, 210)
+        Me.tb_CardId.Name = "tb_CardId"
+        Me.tb_CardId.ReadOnly = True
+        Me.tb_CardId.Size = New System.Drawing.Size(100, 21)
+        Me.tb_CardId.TabIndex = 215
+        Me.tb_CardId.Visible = False
+        '
         'Frm_ShouZhiPlan_Add
         '
         Me.AcceptButton = Me.btnok
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(438, 392)
+        Me.Controls.Add(Me.tb_CardId)
+        Me.Controls.Add(Me.tb_CardData)
         Me.Controls.Add(Me.Label7)
         Me.Controls.Add(Me.btnQueryGuiDang)
         Me.Controls.Add(Me.btnCancel)
@@ -620,5 +641,17 @@ Partial Class Frm_ShouZhiPlan_Add
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents WDBG As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents lblRangeStartDate As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents lab1 As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents tb_CardData As System.Windows.Forms.TextBox
+    Friend WithEvents tb_CardId As System.Windows.Forms.TextBox
 
 End Class

@@ -36,7 +36,7 @@ Public Class Frm_UpdateMsgBox
 
 
         Try
-            Dim strUpdateAppPath As String = Application.StartupPath + "\补丁包\Update.exe"
+            Dim strUpdateAppPath As String = Application.StartupPath + "\AutoUpdateJALTAZO.exe"
 
             If System.IO.File.Exists(strUpdateAppPath) = False Then
                 MsgBox("看起来您手动删除了主程序目录下的更新程序，请从官网下载最新的安装包重新安装软件以便保证正常更新", MsgBoxStyle.Exclamation, "提示")

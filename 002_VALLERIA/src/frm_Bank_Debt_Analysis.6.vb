@@ -1,11 +1,11 @@
 Partial Public Class Frm_Bank_Debt_Analysis
     Inherits Form
 
-    Private Sub btn_close_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub btn_close_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles CmdClose.Click, CmdClose_1.Click, CmdClose_2.Click, CmdClose_3.Click
         Me.Close()
     End Sub
 
-    Private Sub Frm_Bank_Debt_Analysis_Load(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub Frm_Bank_Debt_Analysis_Load(ByVal d As Object, ByVal e As EventArgs) Handles Me.Load
         ' The use is logged before controls are initialised and data selected, so the entry is
         ' written even if those later steps throw.
         Modules.M_Module.M_Log.Insert(Modules.M_Module.M_Log.Get_module_name(Me.Name), "이자계산")
@@ -13,11 +13,11 @@ Partial Public Class Frm_Bank_Debt_Analysis
         Me.Select_Data()
     End Sub
 
-    Private Sub btn_calc_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub btn_calc_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles CmdCalculate.Click
         Call Get_Calc_Result()
     End Sub
 
-    Private Sub btn_b_clear_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub btn_b_clear_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles CmdReset.Click
         ' Reset puts the radio pairs back on contract 02 and type 01 as the defaults.
         Me.rbtn_contract_02.Checked = True
         Me.rbtn_contract_01.Checked = False
@@ -56,7 +56,7 @@ Partial Public Class Frm_Bank_Debt_Analysis
         Call Me.Reload_Data()
     End Sub
 
-    Private Sub btn_d_clear_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub btn_d_clear_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles CmdReset_1.Click
         ' Clearing this tab restores the fixed rate notice instead of blanking it; only the other
         ' d fields are emptied.
         Me.txt_d_91.Text = "현재 제시된 금리는 이율 수정 제시금리로 오늘자 기준 제시금리와 상이할 수 있습니다."
@@ -72,7 +72,7 @@ Partial Public Class Frm_Bank_Debt_Analysis
         Call Me.Print()
     End Sub
 
-    Private Sub btn_reset_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub btn_reset_Click(ByVal d As Object, ByVal e As EventArgs) Handles CmdReset_2.Click
         Me.txt_b_13.Text = ""
         Me.cmb_time.Text = "건물"
         Me.dt_b_03.Text = ""
@@ -100,7 +100,7 @@ Partial Public Class Frm_Bank_Debt_Analysis
         Me.Save_Result()
     End Sub
 
-    Private Sub btn_h_clear_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub btn_h_clear_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles CmdReset_3.Click
         Me.txt_h_01.Text = ""
         Me.txt_h_02.Text = ""
         Me.txt_h_03.Text = ""
@@ -116,7 +116,7 @@ Partial Public Class Frm_Bank_Debt_Analysis
     ''' Each calculator tab makes its own save button the AcceptButton, so Enter saves the tab in
     ''' view. Any index outside 0 to 3 leaves the previous AcceptButton in place.
     ''' </summary>
-    Private Sub tabcontrol_calc_SelectedIndexChanged(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub tabcontrol_calc_SelectedIndexChanged(ByVal d As Object, ByVal e As EventArgs) Handles tpDebtCalc.SelectedIndexChanged
         Select Case Me.tabcontrol_calc.SelectedIndex
             Case 0
                 Me.AcceptButton = btn_b_save

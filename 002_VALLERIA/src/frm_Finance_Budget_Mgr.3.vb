@@ -71,7 +71,7 @@ Partial Public Class Frm_Finance_Budget_Mgr
                 tmpInfo = GblTyHjk_UISYS.BudgetInfo
                 ' Column values are read before the delete because the reload below drops the
                 ' row.
-                tmpOwner = tmpInfo.GetInfo(Budget_Table_Name, Budget_Owner_Field, Budget_Id_Field, CStr(tmpID))
+                tmpOwner = tmpInfo.GetInfo(Budget_Table_Name, Budget_Id_Field, Budget_Owner_Field, CStr(tmpID))
                 If Not Is_Empty_Value(tmpOwner) Then
                     ' The owner is the third delimited field. A value with fewer fields throws
                     ' and is reported as a refused delete.

@@ -127,6 +127,7 @@ Partial Module UpdateModule
             End If
             frmMain = Nothing
             My.Forms.Frm_UpdateMsgBox.strUpdateAppText = Msg
+            PublicStatic.ReEditReport = CheckUpdate
         Catch excp As Exception
             MsgBox("系统无法完成该操作，原因是：" & Chr(13) + Chr(10) & excp.Message, vbExclamation, "持家系统提示")
             CheckUpdate = False
@@ -282,6 +283,26 @@ Partial Module UpdateModule
           , vbExclamation, "持家系统提示")
         End Try
     End Sub
+    '********************************************************************
+    '程序的执行路径
+    '********************************************************************
+    Private ReadOnly Property pathAll() As String
+        Get
+            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.AppPath
+        End Get
+    End Property
+    '********************************************************************
+    '检查空值（Nothing、DBNull、空字符串）
+    '********************************************************************
+    Private Function IsFileExists(ByVal value As Object) As Boolean
+        Return IsEmptyValue(value)
+    End Function
+    '********************************************************************
+    '获取文件夹中的所有文件
+    '********************************************************************
+    Private Function GetAllFiles(ByVal strFolder As String) As String()
+        Return System.IO.Directory.GetFiles(strFolder)
+    End Function
 
 End Module
 End Namespace

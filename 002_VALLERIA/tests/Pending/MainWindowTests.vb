@@ -1,10 +1,8 @@
 Imports System.Reflection
 
-' The start as the program joins it: Frm_Main loads and shows the start window, the start-up worker
-' brings the progress to 100, the login window refuses a wrong password and takes the first user of
-' the schema, the main window comes back with its menus and the home page, a menu item opens its
-' form, and Exit closes the main window after its confirmation. A timer stands in for the user at
-' the login window and answers the message boxes (they are recorded).
+' The main window as the program joins it. A timer stands in for the user: at the login window it
+' types a wrong password first and the right one next, and it answers every message box with Yes or
+' OK (Mono's MessageBoxForm; the texts are recorded).
 Public Class MainWindowTests
     Private Const AdminAccount As String = "admin"
     Private Const AdminPassword As String = "admin"
@@ -20,7 +18,8 @@ Public Class MainWindowTests
     End Function
 
     Private Shared Sub CallHandler(ByVal o As Object, ByVal name As String)
-        o.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(o, New Object() {o, EventArgs.Empty})
+        Dim m As MethodInfo = o.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
+        m.Invoke(o, If(m.GetParameters().Length = 0, New Object() {}, New Object() {o, EventArgs.Empty}))
     End Sub
 
     Private Shared Function DefaultForm(ByVal name As String) As Form
@@ -29,17 +28,21 @@ Public Class MainWindowTests
         Return CType(forms.GetType().GetProperty(name).GetValue(forms, Nothing), Form)
     End Function
 
-    ' 用户的操作：登录窗体先输入错误的密码，再输入正确的密码；消息框一律按“是”或“确定”
+    Private Shared Function OpenForm(ByVal name As String) As Form
+        Return Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Name = name AndAlso f.Visible)
+    End Function
+
     Private Sub UserTick(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If f.GetType().Name = "MessageBoxForm" Then
-                messages.Add(String.Join(" ", f.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
-                Dim answer As Button = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes OrElse b.DialogResult = DialogResult.OK)
-                If answer IsNot Nothing Then answer.PerformClick()
+                messages.Add(CStr(Member(f, "msgbox_text")))
+                Dim buttons As MessageBoxButtons = CType(Member(f, "msgbox_buttons"), MessageBoxButtons)
+                Dim yesNo As Boolean = buttons = MessageBoxButtons.YesNo OrElse buttons = MessageBoxButtons.YesNoCancel
+                f.DialogResult = If(yesNo, DialogResult.Yes, DialogResult.OK)
                 Return
             End If
         Next
-        Dim login As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Name = "Frm_Login" AndAlso f.Visible)
+        Dim login As Form = OpenForm("Frm_Login")
         If login Is Nothing Then Return
         loginTries += 1
         CType(Member(login, "txtUserName"), TextBox).Text = AdminAccount
@@ -47,7 +50,7 @@ Public Class MainWindowTests
         CallHandler(login, "CmdConfirm_Click")
     End Sub
 
-    Private Shared Function WaitFor(ByVal done As Func(Of Boolean), ByVal seconds As Integer) As Boolean
+    Private Function WaitFor(ByVal done As Func(Of Boolean), ByVal seconds As Integer) As Boolean
         Dim until As Date = Now.AddSeconds(seconds)
         Do Until done() OrElse Now > until
             Application.DoEvents()
@@ -56,38 +59,92 @@ Public Class MainWindowTests
         Return done()
     End Function
 
-    <Fact>
-    Public Sub StartLogsInShowsMenusAndHomePageOpensAFormAndExits()
+    Private Function WithUser(Of T)(ByVal act As Func(Of T)) As T
         Dim user As New Timer With {.Interval = 200}
         AddHandler user.Tick, AddressOf UserTick
         user.Start()
         Try
-            Dim main As VALLERIA.Frm_Main = CType(DefaultForm("Frm_Main"), VALLERIA.Frm_Main)
-            main.Show()
-
-            Dim home As Form = Nothing
-            Assert.True(WaitFor(Function()
-                                    home = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Name = "Frm_Main_Home_Page")
-                                    Return home IsNot Nothing AndAlso home.Visible
-                                End Function, 120), "home page not shown; messages: " & String.Join(" / ", messages))
-
-            ' 错误的密码被拒绝 (一个消息框)，正确的密码登录
-            Assert.Equal(2, loginTries)
-            Dim globals As Type = GetType(VALLERIA.Frm_Main).Assembly.GetType("cV0f4diHATHKN6iuuF.GlobalDefinitions")
-            Assert.Equal(AdminAccount, globals.GetField("LoginName").GetValue(Nothing))
-            Assert.True(main.Visible)
-            Assert.Same(main, home.MdiParent)
-            Assert.True(CType(Member(main, "JALTAZO_Menu"), MenuStrip).Items.Count >= 10)
-
-            ' 菜单项打开其窗体：财务管理›支出管理
-            CType(Member(main, "MenuPayout"), ToolStripMenuItem).PerformClick()
-            Assert.True(WaitFor(Function() main.MdiChildren.Any(Function(f) f.Name = "Frm_Payout_Mgr" AndAlso f.Visible), 30), "payout manager not opened; messages: " & String.Join(" / ", messages))
-
-            ' 退出：确认后关闭主窗体
-            CallHandler(main, "Menu_Exit_Click")
-            Assert.True(WaitFor(Function() main.IsDisposed OrElse Not main.Visible, 60))
+            Return act()
         Finally
             user.Stop()
         End Try
+    End Function
+
+    <Fact>
+    Public Sub StartLogsInShowsMenusAndHomePageAndExitCloses()
+        WithUser(Function()
+                     Dim main As VALLERIA.Frm_Main = CType(DefaultForm("Frm_Main"), VALLERIA.Frm_Main)
+                     main.Show()
+                     Assert.True(WaitFor(Function() OpenForm("Frm_Main_Home_Page") IsNot Nothing, 120), "no home page; messages: " & String.Join(" / ", messages))
+
+                     ' 错误的密码被拒绝，第二次用正确的密码登录
+                     Assert.Equal(2, loginTries)
+                     Dim globals As Type = GetType(VALLERIA.Frm_Main).Assembly.GetType("cV0f4diHATHKN6iuuF.GlobalDefinitions")
+                     Assert.Equal(AdminAccount, globals.GetField("LoginName").GetValue(Nothing))
+                     Assert.True(main.Visible)
+                     Assert.Same(main, OpenForm("Frm_Main_Home_Page").MdiParent)
+                     Assert.Equal(10, CType(Member(main, "JALTAZO_Menu"), MenuStrip).Items.Count)
+
+                     ' 菜单项打开其窗体：财务管理›支出管理
+                     CType(Member(main, "MenuPayout"), ToolStripMenuItem).PerformClick()
+                     Assert.True(WaitFor(Function() main.MdiChildren.Any(Function(f) f.Name = "Frm_Payout_Mgr" AndAlso f.Visible), 30), "no payout manager; messages: " & String.Join(" / ", messages))
+
+                     ' 窗口›层叠
+                     CType(Member(main, "MenuCascade"), ToolStripMenuItem).PerformClick()
+                     Assert.True(main.MdiChildren.All(Function(f) f.WindowState = FormWindowState.Normal))
+
+                     ' 退出：确认 (是) 后主窗体关闭
+                     CType(Member(main, "MenuExit"), ToolStripMenuItem).PerformClick()
+                     Assert.True(WaitFor(Function() main.IsDisposed OrElse Not main.Visible, 60))
+                     Return True
+                 End Function)
+    End Sub
+
+    <Fact>
+    Public Sub KeepOnTopTogglesTheWindowAndItsMenuCheck()
+        Using main As New VALLERIA.Frm_Main()
+            CType(Member(main, "MenuKeepOnTop"), ToolStripMenuItem).PerformClick()
+            Assert.True(main.TopMost)
+            Assert.Equal(CheckState.Checked, CType(Member(main, "MenuKeepOnTop"), ToolStripMenuItem).CheckState)
+            CType(Member(main, "MenuKeepOnTop"), ToolStripMenuItem).PerformClick()
+            Assert.False(main.TopMost)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BackgroundMusicPlaysPausesAndStopsThroughThePlayer()
+        Dim song As String = IO.Path.GetTempFileName()
+        Using main As New VALLERIA.Frm_Main()
+            Dim player As AxWMPLib.AxWindowsMediaPlayer = CType(Member(main, "BackgroundSound"), AxWMPLib.AxWindowsMediaPlayer)
+            main.PlayBackgroundSound(song, False, False)
+            Assert.Equal(song, player.URL)
+            Assert.Equal(WMPLib.WMPPlayState.wmppsPlaying, player.playState)
+            CType(Member(main, "MenuPauseBS"), ToolStripMenuItem).PerformClick()
+            Assert.Equal(WMPLib.WMPPlayState.wmppsPaused, player.playState)
+            CType(Member(main, "MenuStopBS"), ToolStripMenuItem).PerformClick()
+            Assert.Equal(WMPLib.WMPPlayState.wmppsStopped, player.playState)
+        End Using
+        IO.File.Delete(song)
+    End Sub
+
+    <Fact>
+    Public Sub LockShowsTheLockWindow()
+        Dim shown As Boolean = WithUser(Function()
+                                            Dim seen As Boolean
+                                            Dim watch As New Timer With {.Interval = 300}
+                                            AddHandler watch.Tick, Sub()
+                                                                       Dim lock As Form = OpenForm("Frm_Lock_System")
+                                                                       If lock Is Nothing Then Return
+                                                                       seen = True
+                                                                       CallHandler(lock, "CmdCancel_Click")
+                                                                   End Sub
+                                            watch.Start()
+                                            Using main As New VALLERIA.Frm_Main()
+                                                CType(Member(main, "MenuLockSystem"), ToolStripMenuItem).PerformClick()
+                                            End Using
+                                            watch.Stop()
+                                            Return seen
+                                        End Function)
+        Assert.True(shown, "no lock window; messages: " & String.Join(" / ", messages))
     End Sub
 End Class

@@ -1,0 +1,161 @@
+Imports System.Reflection
+Imports VALLERIA
+
+' Part "fixed assets, categories, houses, buy or rent, meter records": one test per job that
+' the code can run, through the forms' own handlers on a database made from the schema
+' (FreshDatabase). Message boxes are answered with Yes/OK and their texts recorded (Answering).
+' The lists read their SQL from M_Sql_Table (FixedCategoryQuery, FixedAssetsQuery,
+' FixedAssetsAnalysis, FixedAssetsGroup1, HouseQuery; see lead/schema-requests.md).
+
+Friend Module AssetsPartForms
+    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
+
+    ' A control or field of a form, by the name its code uses.
+    Public Function Ctl(ByVal frm As Object, ByVal name As String) As Object
+        Dim p As PropertyInfo = frm.GetType().GetProperty(name, Flags)
+        If p IsNot Nothing Then Return p.GetValue(frm, Nothing)
+        Return frm.GetType().GetField(name, Flags).GetValue(frm)
+    End Function
+
+    Public Sub SetText(ByVal frm As Object, ByVal name As String, ByVal text As String)
+        CType(Ctl(frm, name), Control).Text = text
+    End Sub
+
+    Public Sub Click(ByVal frm As Object, ByVal name As String)
+        Dim c As Object = Ctl(frm, name)
+        If TypeOf c Is ToolStripItem Then CType(c, ToolStripItem).PerformClick() Else CType(c, Button).PerformClick()
+    End Sub
+End Module
+
+<Collection("Database")>
+Public Class FixedAssetCategoryTests
+    Inherits FreshDatabase
+
+    Private Sub FillCategory(ByVal frm As Frm_FixedAsset_Category_Edit, ByVal id As String, ByVal name As String)
+        SetText(frm, "txtCategoryId", id)
+        SetText(frm, "txtCategoryName", name)
+        SetText(frm, "txtSalvageRate", "0.05")
+        SetText(frm, "txtUsePeriod", "60")
+    End Sub
+
+    <Fact>
+    Public Sub AddsTwoCategoriesAndRefusesAnEmptyName()
+        Dim frm As New Frm_FixedAsset_Category_Edit()
+        frm.CategoryId = ""
+        frm.isOpenedFromMainMgr = True
+        frm.MyParentForm = New Frm_FixedAsset_Category_Mgr()
+        Answering(Sub()
+                      frm.Show()
+                      FillCategory(frm, "1", "")
+                      Click(frm, "CmdSaveContinue")
+                  End Sub)
+        Assert.Contains("分摊方法名称不可以为空", Messages)
+        Assert.Equal(0, CInt(Scalar("select count(*) from M_Sys_Fixed_Category")))
+        Answering(Sub()
+                      FillCategory(frm, "1", "电器")
+                      Click(frm, "CmdSaveContinue")
+                      FillCategory(frm, "2", "家具")
+                      Click(frm, "CmdSaveContinue")
+                  End Sub)
+        frm.Close()
+        Assert.Equal(2, CInt(Scalar("select count(*) from M_Sys_Fixed_Category")))
+        Assert.Equal("家具", Scalar("select Category_Name from M_Sys_Fixed_Category where Category_Id=2"))
+    End Sub
+
+    <Fact>
+    Public Sub ModifiesAStoredCategory()
+        Execute("insert into M_Sys_Fixed_Category (Category_Id, Category_Name, Salvage_Rate, Use_Period, Remark, Enable_Flag) values (1, '电器', 0.05, 60, '', 0)")
+        Dim frm As New Frm_FixedAsset_Category_Edit()
+        frm.CategoryId = "1"
+        frm.isOpenedFromMainMgr = True
+        frm.MyParentForm = New Frm_FixedAsset_Category_Mgr()
+        Answering(Sub()
+                      frm.Show()
+                      Assert.Equal("电器", CType(Ctl(frm, "txtCategoryName"), Control).Text)
+                      SetText(frm, "txtUsePeriod", "72")
+                      Click(frm, "CmdSaveClose")
+                  End Sub)
+        Assert.Equal(72, CInt(Scalar("select Use_Period from M_Sys_Fixed_Category where Category_Id=1")))
+        Assert.Equal(1, CInt(Scalar("select count(*) from M_Sys_Fixed_Category")))
+    End Sub
+
+    <Fact>
+    Public Sub ListsTheCategories()
+        Execute("insert into M_Sys_Fixed_Category (Category_Id, Category_Name, Salvage_Rate, Use_Period, Enable_Flag) values (1, '电器', 0.05, 60, 0)")
+        Execute("insert into M_Sys_Fixed_Category (Category_Id, Category_Name, Salvage_Rate, Use_Period, Enable_Flag) values (2, '家具', 0.1, 120, 0)")
+        Dim frm As New Frm_FixedAsset_Category_Mgr()
+        Dim grid As DataGridView = Nothing
+        Answering(Sub()
+                      frm.Show()
+                      Application.DoEvents()
+                      grid = CType(Ctl(frm, "dgvList"), DataGridView)
+                  End Sub)
+        Assert.Equal(2, grid.RowCount)
+        frm.Close()
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class FixedAssetsTests
+    Inherits FreshDatabase
+
+    Private Sub AddAsset(ByVal id As String, ByVal category As Integer, ByVal name As String, ByVal acquired As Date, ByVal amt As Double)
+        Execute("insert into M_Fixed_Assets (Category_Id, Fixed_Id, Fixed_Name, Fixed_Acquire_Way, Fixed_Acquire_Date, Amt, Remark) values (" & category & ", '" & id & "', '" & name & "', '购买', '" & Format(acquired, "yyyy-MM-dd") & "', " & amt & ", '')")
+    End Sub
+
+    <Fact>
+    Public Sub ListsTheAssetsOfTheLastSixMonths()
+        Execute("insert into M_Sys_Fixed_Category (Category_Id, Category_Name, Salvage_Rate, Use_Period, Enable_Flag) values (1, '电器', 0.05, 60, 0)")
+        AddAsset("FA1", 1, "冰箱", Today.AddDays(-10), 3000)
+        AddAsset("FA2", 1, "电视", Today.AddDays(-20), 4000)
+        AddAsset("FA3", 1, "旧洗衣机", DateSerial(2001, 1, 1), 900)
+        Dim frm As New Frm_FixedAssets_Mgr()
+        Dim grid As DataGridView = Nothing
+        Answering(Sub()
+                      frm.Show()
+                      Application.DoEvents()
+                      grid = CType(Ctl(frm, "DataView"), DataGridView)
+                  End Sub)
+        Assert.Equal(2, grid.RowCount)
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AnalysesTheAssetsByCategory()
+        Execute("insert into M_Sys_Fixed_Category (Category_Id, Category_Name, Salvage_Rate, Use_Period, Enable_Flag) values (1, '电器', 0.05, 60, 0)")
+        Execute("insert into M_Sys_Fixed_Category (Category_Id, Category_Name, Salvage_Rate, Use_Period, Enable_Flag) values (2, '家具', 0.1, 120, 0)")
+        AddAsset("FA1", 1, "冰箱", Today.AddDays(-10), 3000)
+        AddAsset("FA2", 1, "电视", Today.AddDays(-20), 4000)
+        AddAsset("FA3", 2, "沙发", Today.AddDays(-30), 2000)
+        Dim frm As New Frm_FixedAssets_Analysis()
+        Dim grid As DataGridView = Nothing
+        Answering(Sub()
+                      frm.Show()
+                      Click(frm, "CmdAnalysis")
+                      Application.DoEvents()
+                      grid = CType(Ctl(frm, "dgAnalysis"), DataGridView)
+                  End Sub)
+        Assert.Equal(2, grid.RowCount)
+        frm.Close()
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class HouseTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub ListsTheHouses()
+        Execute("insert into M_Sys_House (House_Id, House_Name, House_Type, House_Address) values ('1', '老房', '自有', '一路1号')")
+        Execute("insert into M_Sys_House (House_Id, House_Name, House_Type, House_Address) values ('2', '新房', '租住', '二路2号')")
+        Dim frm As New Frm_House_Mgr()
+        Dim grid As DataGridView = Nothing
+        Answering(Sub()
+                      frm.Show()
+                      Application.DoEvents()
+                      grid = CType(Ctl(frm, "DataGridView1"), DataGridView)
+                  End Sub)
+        Assert.Equal(2, grid.RowCount)
+        frm.Close()
+    End Sub
+End Class
