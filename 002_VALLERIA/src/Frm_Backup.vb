@@ -2,8 +2,8 @@ Imports VALLERIA.Common.GlobalModule
 Imports VALLERIA.Utility.CommonFunctions
 Imports VALLERIA.FormBase.FormBaseModule
 ''' <summary>
-''' Dialog with two tabs: backup copies frscale.mdb into the chosen folder, and restore copies a
-''' chosen .mdb back beside it. Each tab's confirm button is the Enter key target while that tab is
+''' Dialog with two tabs: backup copies the database (DB\HKSDB.jaltazo) into the chosen folder, and
+''' restore copies a chosen backup back beside it. Each tab's confirm button is the Enter key target while that tab is
 ''' shown.
 ''' </summary>
 Public Class Frm_Backup
@@ -80,13 +80,13 @@ Public Class Frm_Backup
             '以当前时间生成备份文件名
             time_str = Year(now_time) & "-"
             time_str &= Month(now_time) & "-"
-            time_str &= Day(now_time) & "_"
+            time_str &= DateAndTime.Day(now_time) & "_"
             time_str &= Hour(now_time) & "-"
             time_str &= Minute(now_time) & "-"
             time_str &= Second(now_time)
 
-            db_name = "frscale"
-            db_ext = ".mdb"
+            db_name = DbName
+            db_ext = DbExtension
             source_db_name = db_name & db_ext
             source_db_folder = AccessDiskPath & "\DB\"
             source_db_path = source_db_folder & source_db_name
@@ -224,7 +224,7 @@ Public Class Frm_Backup
 
             With ofdBackup
                 '过滤器
-                .Filter = "数据库文件|*.mdb"
+                .Filter = "数据库文件|*" & DbExtension
                 .FileName = ""
 
                 .Title = "选择数据库备份文件"
@@ -291,9 +291,9 @@ Public Class Frm_Backup
         Try
             file_path_selected = txtFilePath.Text
 
-            db_name = "frscale"
-            db_ext = ".mdb"
-            ' Restore does not overwrite frscale.mdb. It writes frscale_recovery.mdb into the same
+            db_name = DbName
+            db_ext = DbExtension
+            ' Restore does not overwrite HKSDB.jaltazo. It writes HKSDB_recovery.jaltazo into the same
             ' folder, deleting any earlier one first.
             target_file_name = db_name & "_recovery" & db_ext
             target_folder = AccessDiskPath & "\DB\"
@@ -373,11 +373,11 @@ Public Class Frm_Backup
                 path = dragee(dragee.Length - 1)
                 If IsNullOrEmptyValue(path) Then Exit Sub
 
-                ' The extension check ignores case, so ".MDB" is accepted. Existence is not
+                ' The extension check ignores case, so ".JALTAZO" is accepted. Existence is not
                 ' checked here; DoRecovery checks it before copying.
-                file_name_extended = Strings.Right(path, 4)
+                file_name_extended = Strings.Right(path, Len(DbExtension))
                 file_name_extended = LCase(file_name_extended)
-                If file_name_extended <> ".mdb" Then Exit Sub
+                If file_name_extended <> DbExtension Then Exit Sub
 
                 get_current_tabPage = TabControlBackupRecovery
                 ' A dropped file always switches to the restore tab, which also moves the Enter

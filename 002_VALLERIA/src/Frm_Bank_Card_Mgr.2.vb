@@ -25,13 +25,13 @@ Partial Public Class Frm_Bank_Card_Mgr
 
             ObjBank_Card = ModCommon.objBankCard
 
-            ' The returned value is either a single item or a comma-joined list. For a list, only
+            ' The returned value is either a single item or a "|"-joined list. For a list, only
             ' the seventh field (index 6) goes to the permission check. A list with fewer than
             ' seven fields throws, and the Catch below reports it.
-            pw = ObjBank_Card.GetInfo("Operation_Allow", "zndka", "ID", ID)
+            pw = ObjBank_Card.GetInfo(TableBank, KeyBank, FieldsBank, ID)
             flag = Not ActiveXDllCLS.Is_Single_Value(pw)
             If flag Then
-                pwItems = Split(CStr(pw), ",")
+                pwItems = Split(CStr(pw), "|")
                 pw = pwItems(6)
             End If
 
@@ -70,7 +70,7 @@ Partial Public Class Frm_Bank_Card_Mgr
             ' The log entry is written before the delete. If Delete throws, the entry remains and
             ' the grid is not reloaded.
             ActiveXDllCLS.Write_Operation_Log("零用卡管理", "删除", "删除零用卡记录", ID, 17)
-            ObjBank_Card.Delete("zndka", "ID", ID)
+            ObjBank_Card.Delete(TableBank, KeyBank, ID)
 
             ReDim message(4)
             message(0) = "已删除以下选中组号的记录：" & vbCrLf

@@ -11,11 +11,11 @@ Partial Public Class Frm_Bank_Save_Analysis
         Dim Field0, Field1, Field2, Field3 As Object
         Dim clsSetting As clsDataGridViewSetting
 
-        SQL_Sep = ""
-        SQL_Start = ""
-        SQL_Part1 = ""
-        SQL_Part2 = ""
-        SQL_Part3 = ""
+        SQL_Sep = "，"
+        SQL_Start = "共有记录: "
+        SQL_Part1 = "本金合计: "
+        SQL_Part2 = "利息合计: "
+        SQL_Part3 = "收益率合计: "
         DGV = DGV_Data
         clsSetting = ModPublic.DgvSetting
 
@@ -23,7 +23,7 @@ Partial Public Class Frm_Bank_Save_Analysis
         If ModFunction.IsEmptyValue(ColInfo) Then
             ColInfo = ""
         End If
-        arrInfo = Split(CStr(ColInfo), "")
+        arrInfo = Split(CStr(ColInfo), ",")
         Field0 = arrInfo(0)
         Field1 = arrInfo(1)
 
@@ -31,14 +31,14 @@ Partial Public Class Frm_Bank_Save_Analysis
         If ModFunction.IsEmptyValue(ColInfo) Then
             ColInfo = ""
         End If
-        arrInfo = Split(CStr(ColInfo), "")
+        arrInfo = Split(CStr(ColInfo), ",")
         Field2 = arrInfo(1)
 
         ColInfo = clsSetting.Get_return_info(DGV, 3)
         If ModFunction.IsEmptyValue(ColInfo) Then
             ColInfo = ""
         End If
-        arrInfo = Split(CStr(ColInfo), "")
+        arrInfo = Split(CStr(ColInfo), ",")
         Field3 = arrInfo(1)
 
         clsSetting = Nothing

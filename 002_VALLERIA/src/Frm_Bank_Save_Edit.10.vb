@@ -1,7 +1,7 @@
 Partial Class Frm_Bank_Save_Edit
     Inherits System.Windows.Forms.Form
 
-    Private Sub OpenForeignCurrency_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenForeignCurrency_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdForeignCurrencyToRMB.Click
         Dim foreignAmount As String
         foreignAmount = amgMI5ahMPL.Text
         If IsNumeric(foreignAmount) Then
@@ -17,7 +17,7 @@ Partial Class Frm_Bank_Save_Edit
     Private Sub ClearUseData_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Call MIcMw8CJ28()
     End Sub
-    Private Sub ShowOptions_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ShowOptions_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbIsAutoTransferSave.CheckedChanged
         ' The options appear only when the box is both checked and visible, so a checked box on a
         ' hidden panel still keeps them hidden.
         If (PEJMxW2OV6t.Checked = True) And (PEJMxW2OV6t.Visible = True) Then
@@ -28,11 +28,11 @@ Partial Class Frm_Bank_Save_Edit
             abEMxamvEq3.Visible = False
         End If
     End Sub
-    Private Sub SetDivTotalAmount_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SetDivTotalAmount_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNumber.Click
         ' The position adds the selected page's offset to the tab control's own offset.
         Call ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.O9PxgmtUYuG(Me, r9MMI0A6KmP, AyHMLXBC5md.Top + AyHMLXBC5md.SelectedTab.Top, AyHMLXBC5md.Left + AyHMLXBC5md.SelectedTab.Left)
     End Sub
-    Private Sub AmountLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub AmountLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLimitBank.Leave
         Dim AccountBalance As Double
         Dim amounts As Boolean
         ' If the check on mJPMIRUoJy3 with bounds 0 and 10000000000000.0 fails, leave at once, so
@@ -57,7 +57,7 @@ Partial Class Frm_Bank_Save_Edit
         Call ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.SWNxQlc8xPC(mJPMIRUoJy3)
     End Sub
 
-    Private Sub SetDivAmount_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SetDivAmount_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNumber1.Click
         Call ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.O9PxgmtUYuG(Me, mJPMIRUoJy3, AyHMLXBC5md.Top + AyHMLXBC5md.SelectedTab.Top, AyHMLXBC5md.Left + AyHMLXBC5md.SelectedTab.Left)
     End Sub
     ''' <summary>
@@ -69,19 +69,19 @@ Partial Class Frm_Bank_Save_Edit
     Private Sub CopyColour_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Call psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.celxIqSWUcE(r9MMI0A6KmP, oSYMxlQ7N2D)
     End Sub
-    Private Sub OpenBankCardMgr_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenBankCardMgr_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdCardAdd.Click
         Call My.Forms.Frm_Bank_Card_Mgr.Open_Add_Form(Me, False)
     End Sub
-    Private Sub CheckBank_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub CheckBank_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel_Amt.LinkClicked
         Call jHVMmFZovM()
     End Sub
-    Private Sub OpenPath_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenPath_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
         Call ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.v9oxH3cY0g7(PtCMbQWieDl, gU1ML3S919Q, B7LMbEFo6bs)
     End Sub
-    Private Sub CreateUserControl_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub CreateUserControl_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picVoucher.MouseClick
         Call ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.f2HxH4Weyuo(Me, B7LMbEFo6bs)
     End Sub
-    Private Sub InputByScan_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub InputByScan_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdFilePathSelected.Click
         Call ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.jmixHarDxOM(voucherRelativePath, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(318300), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(318336), "", d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(318386), iVoXq5MA9w, gU1ML3S919Q, B7LMbEFo6bs, Me)
     End Sub
 

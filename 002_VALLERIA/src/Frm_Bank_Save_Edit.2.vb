@@ -88,34 +88,34 @@ Partial Public Class Frm_Bank_Save_Edit
             .BeginUpdate()
             ' Items are split on the two-character pair ChrW(1) & ChrW(1), so a lone ChrW(1) stays
             ' inside an item.
-            arrCurrency = Split("", ChrW(1) & ChrW(1))
+            arrCurrency = Split(Replace(CoinTypeList, "|", ChrW(1) & ChrW(1)), ChrW(1) & ChrW(1))
             .DataSource = arrCurrency
             .EndUpdate()
         End With
 
         With Me.cmbVoucherClass
             .BeginUpdate()
-            arrVoucherClass = Split("", ChrW(1) & ChrW(1))
+            arrVoucherClass = Split(Replace(SaveTypeList, "|", ChrW(1) & ChrW(1)), ChrW(1) & ChrW(1))
             .DataSource = arrVoucherClass
             .EndUpdate()
         End With
 
         With Me.cmbPayType
             .BeginUpdate()
-            arrPayType = Split("", ChrW(1) & ChrW(1))
+            arrPayType = Split(Replace(SavePeriodList, "|", ChrW(1) & ChrW(1)), ChrW(1) & ChrW(1))
             .DataSource = arrPayType
             .EndUpdate()
         End With
 
         With Me.cmbSettleMode
             .BeginUpdate()
-            arrSettleMode = Split("", ChrW(1) & ChrW(1))
+            arrSettleMode = Split(Replace(TransferSavePeriodList, "|", ChrW(1) & ChrW(1)), ChrW(1) & ChrW(1))
             .DataSource = arrSettleMode
             .EndUpdate()
         End With
 
-        myLoadComboBox(Me.cmbClass, "", True, False, strWhereClass, True)
-        myLoadComboBox(Me.cmbAccountName, "", True, False, strWhereAccount, True)
+        myLoadComboBox(Me.cmbClass, "BankCardNoList", True, False, strWhereClass, True)
+        myLoadComboBox(Me.cmbAccountName, "BankLiveAccountList", True, False, strWhereAccount, True)
     End Sub
 
     ''' <summary>
@@ -128,7 +128,7 @@ Partial Public Class Frm_Bank_Save_Edit
         If myIsNotEmpty(m_AccountId) Then
             strWhere = ""
         End If
-        myLoadComboBox(Me.cmbClass, "", True, False, strWhere, True)
+        myLoadComboBox(Me.cmbClass, "BankCardNoList", True, False, strWhere, True)
     End Sub
 
     Private Sub LoadAccountName()
@@ -138,7 +138,7 @@ Partial Public Class Frm_Bank_Save_Edit
         If myIsNotEmpty(m_AccountId) Then
             strWhere = ""
         End If
-        myLoadComboBox(Me.cmbAccountName, "", True, False, strWhere, True)
+        myLoadComboBox(Me.cmbAccountName, "BankLiveAccountList", True, False, strWhere, True)
         ' Set after the reload so the refilled list does not overwrite it.
         Me.cmbAccountName.Text = funName
     End Sub

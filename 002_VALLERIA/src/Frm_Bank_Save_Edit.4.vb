@@ -3,7 +3,6 @@ Imports ADODB
 Partial Public Class Frm_Bank_Save_Edit
     Inherits Form
 
-    Private iVoXq5MA9w As String
     Private HCAXSoK0vQ As Object
     Private nKOXrub72y As Double
     Private fGQXyXkAlN As Double
@@ -16,16 +15,16 @@ Partial Public Class Frm_Bank_Save_Edit
         Dim dueDate As Date
         Try
             ' When the record is not in the database the form closes and nothing below runs.
-            If Not SharedData.PublicObjects.BankQuery.In_Db("", "", iVoXq5MA9w) Then
+            If Not SharedData.PublicObjects.BankQuery.In_Db(TableBankSave, KeyBankSave, iVoXq5MA9w) Then
                 MsgBox("", MsgBoxStyle.Exclamation, "")
                 Close()
                 Exit Sub
             End If
 
-            infoText = SharedData.PublicObjects.BankQuery.GetInfo("", "", "", iVoXq5MA9w)
+            infoText = SharedData.PublicObjects.BankQuery.GetInfo(TableBankSave, KeyBankSave, FieldsBankSave, iVoXq5MA9w)
             ' Fields are read by position up to index 25. A shorter record throws, and the Catch
             ' below reports it with the form partly filled.
-            saveInfo = Split(infoText, "")
+            saveInfo = Split(infoText, "|")
 
             '向控件实例加载信息
             wCBMxDnAf1o.Text = saveInfo(5)
@@ -126,22 +125,22 @@ Partial Public Class Frm_Bank_Save_Edit
             ' The list is filled only when there is no current record key.
             If Not CommonTools.CommonFunctions.IsEmptyValue(iVoXq5MA9w) Then Exit Sub
 
-            listItems = Split("", "")
+            listItems = Split(FixedSaveTypeList, "|")
             selectedText = j5bML5MfI1P.Text
 
             If Not CommonTools.CommonFunctions.IsEmptyValue(selectedText) Then
-                textParts = Split(CStr(selectedText), "")
+                textParts = Split(CStr(selectedText), "-")
                 ' Single quotes are doubled before the key is joined into the SQL text.
                 accountKey = Replace(CStr(textParts(2)), "'", "''")
-                conditionText = accountKey & ""
-                queryText = "" & conditionText & ""
+                conditionText = accountKey & "' and b.Save_Type = '活期'"
+                queryText = "select count(*) as n from M_Bank_Save_Info b, M_Sys_Bank c where b.Card_Id = c.Card_Id and c.Card_No = '" & conditionText & ""
                 SharedData.PublicObjects.QueryRecordset = SharedData.PublicObjects.Database.QueryExt(CStr(queryText))
                 If Not SharedData.PublicObjects.QueryRecordset.EOF Then
-                    typeValue = SharedData.PublicObjects.QueryRecordset.Fields("").Value
+                    typeValue = SharedData.PublicObjects.QueryRecordset.Fields("n").Value
                     ' Multiplying by 1 forces a numeric compare. A zero value swaps in the other
                     ' list.
                     If typeValue * 1 = 0 Then
-                        listItems = Split("", "")
+                        listItems = Split(SaveTypeList, "|")
                     End If
                 End If
                 ' The connection is closed whether or not a row was found.
@@ -175,11 +174,11 @@ Partial Public Class Frm_Bank_Save_Edit
                 ' Empty text returns 0. After an error the function also returns 0.
                 If isEmptyText Then Exit Function
                 '获取银行账号ID
-                textParts = Split(CStr(comboText), "")
+                textParts = Split(CStr(comboText), "-")
                 ' The account key is the third segment, so text with fewer segments throws.
                 accountKey = textParts(2)
                 accountId = SharedData.PublicObjects.BankQuery.Get_Account_Id(accountKey)
-                accountInfo = Split(CStr(SharedData.PublicObjects.BankQuery.Get_Bank_Account_No_Info(accountId)), "")
+                accountInfo = Split(CStr(SharedData.PublicObjects.BankQuery.Get_Bank_Account_No_Info(accountId)), "|")
                 GetBankAccountValue = CDbl(accountInfo(3))
             End With
         Catch lerror As Exception

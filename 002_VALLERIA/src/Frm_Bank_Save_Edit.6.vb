@@ -56,9 +56,9 @@ Partial Public Class Frm_Bank_Save_Edit
                     Return
                 End If
 
-                ' The third "|" field is the record number; with fewer than three fields the index
+                ' The third "-" field is the record number; with fewer than three fields the index
                 ' throws, which lands in the message box below.
-                lDetype = Split(CStr(lDealDate), "|")
+                lDetype = Split(CStr(lDealDate), "-")
 
                 Dim lRecordNum As Object = lDetype(2)
                 Dim lDealCardId As Object = cls_Bank_Card_Info.Get_Bank_Card_Id(lRecordNum)

@@ -46,9 +46,9 @@ Partial Public Class Frm_Bank_Save_Edit
             m_money = Me.Text_Save_Money.Text
             m_adjust_value = Me.Text_Adjust_Value.Text
 
-            ' For a penalty ("违约金") adjustment with no numeric adjust value, the deposit amount
-            ' itself is used as the adjust value.
-            If m_bank_adjust = "违约金" And Not IsNumeric(m_adjust_value) Then
+            ' For a periodic deposit ("零存整取") with no numeric per-period amount, the deposit
+            ' amount itself is used as the per-period amount.
+            If m_bank_adjust = "零存整取" And Not IsNumeric(m_adjust_value) Then
                 m_adjust_value = m_money
             End If
 
@@ -90,9 +90,9 @@ Partial Public Class Frm_Bank_Save_Edit
             '计算期满的本息
             m_fv = m_bank_save_info.Get_FV(m_rate, m_period, m_money, m_adjust_value, m_bank_adjust)
             Me.Text_FV.Text = ModPublic.Round_Num(m_fv, 4)
-            ' For a partial ("部分") adjustment the principal base is the per-period amount times
+            ' For a periodic deposit ("零存整取") the principal base is the per-period amount times
             ' the periods, e.g. 1000 × 12 = 12000.
-            If m_bank_adjust = "部分" Then
+            If m_bank_adjust = "零存整取" Then
                 m_tmp = m_adjust_value * m_period
             Else
                 m_tmp = m_money

@@ -12,12 +12,12 @@ Partial Public Class Frm_Bank_Save_Edit
             Save_Type = wCBMxDnAf1o.Text
 
             ' These two types share the first period and option lists.
-            If Save_Type = "<type_1>" Or Save_Type = "<type_2>" Then
-                Period_List = Split("<period_list_1>", "<sep>")
-                Item_List = Split("<item_list_1>", "<sep>")
+            If Save_Type = "活期" Or Save_Type = "整存整取" Then
+                Period_List = Split(SavePeriodList, "|")
+                Item_List = Split(TransferSavePeriodList, "|")
             Else
-                Period_List = Split("<period_list_2>", "<sep>")
-                Item_List = Split("<item_list_2>", "<sep>")
+                Period_List = Split(SavePeriodShortList, "|")
+                Item_List = Split(TransferSavePeriodShortList, "|")
             End If
 
             With sjvMxEdBMNe
@@ -34,17 +34,17 @@ Partial Public Class Frm_Bank_Save_Edit
                 .EndUpdate()
             End With
 
-            If Save_Type = "<type_3>" Then
+            If Save_Type = "活期" Then
                 PEJMxW2OV6t.Visible = False
                 ' For this type the check box is hidden but forced to Checked.
                 PEJMxW2OV6t.Checked = True
                 Kind = m2QMLn5EyBx.Text
-                If Kind = "<kind_1>" Then
+                If Kind = "信用卡" Then
                     ' The period text is set after both lists are rebound, so binding the new data
                     ' source does not replace it.
-                    sjvMxEdBMNe.Text = "<period_1>"
+                    sjvMxEdBMNe.Text = "5年存期"
                 Else
-                    sjvMxEdBMNe.Text = "<period_2>"
+                    sjvMxEdBMNe.Text = "1年存期"
                 End If
             Else
                 PEJMxW2OV6t.Visible = True
@@ -69,7 +69,7 @@ Partial Public Class Frm_Bank_Save_Edit
             Kind = m2QMLn5EyBx.Text
 
             If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(Kind) Then
-                If Kind = "<kind_2>" Then
+                If Kind = "信用卡" Then
                     ' For this kind the interest box shows "0.0" and no rate lookup runs.
                     cBbMfci0IGy.Text = Format(0.0, "0.0")
                     Return
@@ -124,7 +124,7 @@ Partial Public Class Frm_Bank_Save_Edit
                 .uPiMxIZ480c.Visible = False
                 .AI3Mxdclofu.Visible = False
                 .QSvMxVj3FJw.Visible = False
-                .IxXMxh7MdUq.Text = "<caption_1>"
+                .IxXMxh7MdUq.Text = "本金"
 
                 ' The type and period lists are re-enabled here and disabled again once a card is
                 ' accepted below.
@@ -150,15 +150,15 @@ Partial Public Class Frm_Bank_Save_Edit
             Card_Code = Card_No_Arr(2)
             Card_Type = Card_No_Arr(1)
 
-            If Card_Type <> "<card_type>" Then
+            If Card_Type <> "信用卡" Then
                 If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(iVoXq5MA9w) = True Then
                     mJPMIRUoJy3.Text = ""
                 End If
             Else
                 ' Single quotes in the code are doubled because the code is placed inside a quoted
                 ' SQL literal.
-                Sql_Part = Replace(CStr(Card_Code), "'", "''") & "<sql_2>"
-                Sql = "<sql_1>" & Sql_Part & "<sql_3>"
+                Sql_Part = Replace(CStr(Card_Code), "'", "''") & "'"
+                Sql = "select b.Account_Id from M_Bank_Save_Info b, M_Sys_Bank c where b.Card_Id = c.Card_Id and c.Card_No = '" & Sql_Part & ""
                 cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(CStr(Sql))
 
                 ' The duplicate warning needs both a returned row and KntxQzGMOsb holding for
@@ -189,7 +189,7 @@ Partial Public Class Frm_Bank_Save_Edit
                         .QSvMxVj3FJw.Visible = True
                         .uPiMxIZ480c.Visible = True
                         .AI3Mxdclofu.Visible = True
-                        .IxXMxh7MdUq.Text = "<caption_2>"
+                        .IxXMxh7MdUq.Text = "已用额度"
 
                         If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(iVoXq5MA9w) = True Then
                             .wCBMxDnAf1o.Enabled = False

@@ -49,7 +49,7 @@ Partial Public Class Frm_Bank_Save_Edit
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(317912) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(317948))
         End Try
     End Sub
-    Private Sub Frm_Bank_Save_Edit_FormClosed(sender As Object, e As FormClosedEventArgs)
+    Private Sub Frm_Bank_Save_Edit_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         Try
             If Not isOpenedFromMainMgr Then
                 ' The parent's method is called by name at run time, so a missing or renamed
@@ -64,7 +64,7 @@ Partial Public Class Frm_Bank_Save_Edit
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(318006) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(318042))
         End Try
     End Sub
-    Private Sub Btn_Close_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_Close_Click(sender As Object, e As EventArgs) Handles CmdClose.Click
         Me.Close()
     End Sub
     Private Sub Btn_Execute_Click(sender As Object, e As EventArgs)
@@ -77,7 +77,7 @@ Partial Public Class Frm_Bank_Save_Edit
         cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.moix3PpjLHF.Insert(cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.moix3PpjLHF.Get_module_name(Me.Name), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(318058))
         aG7MiqXJoi()
     End Sub
-    Private Sub Btn_Save_Next_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_Save_Next_Click(sender As Object, e As EventArgs) Handles CmdSaveContinue.Click
         Try
             If Not zYqMb7R1EG() Then
                 Exit Sub
@@ -94,34 +94,34 @@ Partial Public Class Frm_Bank_Save_Edit
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(318066) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(318102))
         End Try
     End Sub
-    Private Sub Btn_Save_Close_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_Save_Close_Click(sender As Object, e As EventArgs) Handles CmdSaveClose.Click
         If Not zYqMb7R1EG() Then
             Exit Sub
         End If
         Close()
     End Sub
-    Private Sub Btn_Next_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_Next_Click(sender As Object, e As EventArgs) Handles dtpValidDate.ValueChanged
         jxRMAkfB83()
         MIcMw8CJ28()
     End Sub
-    Private Sub Btn_Check_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_Check_Click(sender As Object, e As EventArgs) Handles txtCardNo.SelectedValueChanged
         Check_Account_Code()
         i20MTx41ol()
         KFiMsEs9VY()
         F1eMkDZoSO()
     End Sub
-    Private Sub Btn_Reset_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_Reset_Click(sender As Object, e As EventArgs) Handles txtSavePeriod.SelectedValueChanged
         jxRMAkfB83()
         MIcMw8CJ28()
         Y9kM7e1UOe()
     End Sub
-    Private Sub Btn_New_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_New_Click(sender As Object, e As EventArgs) Handles txtSaveType.SelectedValueChanged
         omCMcmt76r()
         MIcMw8CJ28()
         KFiMsEs9VY()
         Y9kM7e1UOe()
     End Sub
-    Private Sub Btn_Transfer_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_Transfer_Click(sender As Object, e As EventArgs) Handles CmdTranferLiveSave.Click
         ' The first check comes before the permission check. When it fails, the message is shown
         ' and NO1xHnRY19v runs before leaving.
         If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.VJYxHKkUQio() Then
@@ -169,7 +169,7 @@ Partial Public Class Frm_Bank_Save_Edit
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(318236) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(318272))
         End Try
     End Sub
-    Private Sub Txt_Amount_Validated(sender As Object, e As EventArgs)
+    Private Sub Txt_Amount_Validated(sender As Object, e As EventArgs) Handles txtPrincipalAmt.Validated
         Dim d_Diff As Double
         ' Amounts outside 0 to 10,000,000,000,000 stop here, before the remaining amount is worked
         ' out.

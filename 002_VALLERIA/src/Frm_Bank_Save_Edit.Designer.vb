@@ -158,7 +158,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Btn_Cencles.Name = "Btn_Cencles"
         Me.Btn_Cencles.Size = New System.Drawing.Size(64, 24)
         Me.Btn_Cencles.TabIndex = 24
-        Me.Btn_Cencles.Text = "取消"
+        Me.Btn_Cencles.Text = "保存并继续"
         Me.Btn_Cencles.UseVisualStyleBackColor = True
         '
         'Tp_Base
@@ -176,7 +176,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Tp_Base.Padding = New System.Windows.Forms.Padding(3)
         Me.Tp_Base.Size = New System.Drawing.Size(656, 329)
         Me.Tp_Base.TabIndex = 3
-        Me.Tp_Base.Text = "基本信息"
+        Me.Tp_Base.Text = "系统信息"
         Me.Tp_Base.UseVisualStyleBackColor = True
         '
         'Label1
@@ -185,7 +185,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(61, 20)
         Me.Label1.TabIndex = 27
-        Me.Label1.Text = ""
+        Me.Label1.Text = "修改日期"
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'TextBox1
@@ -226,7 +226,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Lb_Display_Class_Kind.Name = "Lb_Display_Class_Kind"
         Me.Lb_Display_Class_Kind.Size = New System.Drawing.Size(54, 20)
         Me.Lb_Display_Class_Kind.TabIndex = 26
-        Me.Lb_Display_Class_Kind.Text = "检案类别:"
+        Me.Lb_Display_Class_Kind.Text = "修改人"
         Me.Lb_Display_Class_Kind.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'LB_Display_CLASS_NAME
@@ -235,7 +235,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.LB_Display_CLASS_NAME.Name = "LB_Display_CLASS_NAME"
         Me.LB_Display_CLASS_NAME.Size = New System.Drawing.Size(47, 20)
         Me.LB_Display_CLASS_NAME.TabIndex = 25
-        Me.LB_Display_CLASS_NAME.Text = "鉴定委托书N:"
+        Me.LB_Display_CLASS_NAME.Text = "创建日期"
         Me.LB_Display_CLASS_NAME.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'LB_Display_CLASS_CODE
@@ -244,7 +244,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.LB_Display_CLASS_CODE.Name = "LB_Display_CLASS_CODE"
         Me.LB_Display_CLASS_CODE.Size = New System.Drawing.Size(47, 20)
         Me.LB_Display_CLASS_CODE.TabIndex = 24
-        Me.LB_Display_CLASS_CODE.Text = "鉴定委托书C代:"
+        Me.LB_Display_CLASS_CODE.Text = "创建人"
         Me.LB_Display_CLASS_CODE.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'TP_HJPL02
@@ -285,7 +285,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.TP_HJPL02.Padding = New System.Windows.Forms.Padding(3)
         Me.TP_HJPL02.Size = New System.Drawing.Size(656, 329)
         Me.TP_HJPL02.TabIndex = 2
-        Me.TP_HJPL02.Text = "页3"
+        Me.TP_HJPL02.Text = "收益"
         Me.TP_HJPL02.UseVisualStyleBackColor = True
         '
         'Label2
@@ -294,7 +294,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(56, 20)
         Me.Label2.TabIndex = 144
-        Me.Label2.Text = ""
+        Me.Label2.Text = "到期税后本息"
         Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'TextBox3
@@ -423,7 +423,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(79, 20)
         Me.Label3.TabIndex = 142
-        Me.Label3.Text = ""
+        Me.Label3.Text = "税后本息"
         Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label4
@@ -433,7 +433,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(57, 20)
         Me.Label4.TabIndex = 140
-        Me.Label4.Text = ""
+        Me.Label4.Text = "税后利息"
         Me.Label4.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label5
@@ -442,7 +442,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(77, 20)
         Me.Label5.TabIndex = 138
-        Me.Label5.Text = ""
+        Me.Label5.Text = "本金收益率"
         Me.Label5.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label6
@@ -452,7 +452,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(75, 20)
         Me.Label6.TabIndex = 136
-        Me.Label6.Text = ""
+        Me.Label6.Text = "本息收益率"
         Me.Label6.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label7
@@ -461,7 +461,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(77, 20)
         Me.Label7.TabIndex = 134
-        Me.Label7.Text = ""
+        Me.Label7.Text = "本金收益率"
         Me.Label7.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label8
@@ -471,7 +471,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(77, 20)
         Me.Label8.TabIndex = 132
-        Me.Label8.Text = ""
+        Me.Label8.Text = "本息收益率"
         Me.Label8.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label9
@@ -491,7 +491,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(100, 20)
         Me.Label10.TabIndex = 129
-        Me.Label10.Text = ""
+        Me.Label10.Text = "利息税"
         Me.Label10.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label11
@@ -500,7 +500,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(90, 20)
         Me.Label11.TabIndex = 127
-        Me.Label11.Text = ""
+        Me.Label11.Text = "到期税后利息"
         Me.Label11.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label12
@@ -509,7 +509,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(102, 20)
         Me.Label12.TabIndex = 125
-        Me.Label12.Text = ""
+        Me.Label12.Text = "到期利息税"
         Me.Label12.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label13
@@ -518,7 +518,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(58, 20)
         Me.Label13.TabIndex = 123
-        Me.Label13.Text = ""
+        Me.Label13.Text = "到期利息"
         Me.Label13.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label14
@@ -527,7 +527,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(58, 20)
         Me.Label14.TabIndex = 121
-        Me.Label14.Text = ""
+        Me.Label14.Text = "到期本息"
         Me.Label14.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label15
@@ -536,7 +536,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(121, 20)
         Me.Label15.TabIndex = 119
-        Me.Label15.Text = ""
+        Me.Label15.Text = "利息税率"
         Me.Label15.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label16
@@ -545,7 +545,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(58, 20)
         Me.Label16.TabIndex = 117
-        Me.Label16.Text = ""
+        Me.Label16.Text = "当前利息"
         Me.Label16.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label17
@@ -554,7 +554,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(58, 20)
         Me.Label17.TabIndex = 115
-        Me.Label17.Text = ""
+        Me.Label17.Text = "当前本息"
         Me.Label17.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Tp_Data
@@ -627,7 +627,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Tp_Data.Size = New System.Drawing.Size(656, 329)
         Me.Tp_Data.TabIndex = 0
         Me.Tp_Data.Tag = ""
-        Me.Tp_Data.Text = "基础资料"
+        Me.Tp_Data.Text = "存款信息"
         Me.Tp_Data.UseVisualStyleBackColor = True
         '
         'Button1
@@ -638,7 +638,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(54, 24)
         Me.Button1.TabIndex = 29
-        Me.Button1.Text = ""
+        Me.Button1.Text = "添加"
         Me.Button1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Button1.UseVisualStyleBackColor = True
         '
@@ -657,7 +657,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(19, 20)
         Me.Label18.TabIndex = 197
-        Me.Label18.Text = ""
+        Me.Label18.Text = "日"
         Me.Label18.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label19
@@ -666,7 +666,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(19, 20)
         Me.Label19.TabIndex = 196
-        Me.Label19.Text = ""
+        Me.Label19.Text = "日"
         Me.Label19.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'PictureBox2
@@ -700,7 +700,7 @@ Partial Class Frm_Bank_Save_Edit
         '
         'DateTimePicker1
         '
-        Me.DateTimePicker1.CustomFormat = ""
+        Me.DateTimePicker1.CustomFormat = "yyyy-MM-dd"
         Me.DateTimePicker1.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DateTimePicker1.Location = New System.Drawing.Point(422, 195)
         Me.DateTimePicker1.Name = "DateTimePicker1"
@@ -709,7 +709,7 @@ Partial Class Frm_Bank_Save_Edit
         '
         'DateTimePicker2
         '
-        Me.DateTimePicker2.CustomFormat = ""
+        Me.DateTimePicker2.CustomFormat = "yyyy-MM-dd"
         Me.DateTimePicker2.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DateTimePicker2.Location = New System.Drawing.Point(422, 171)
         Me.DateTimePicker2.Name = "DateTimePicker2"
@@ -722,7 +722,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(77, 20)
         Me.Label20.TabIndex = 194
-        Me.Label20.Text = ""
+        Me.Label20.Text = "账单日"
         Me.Label20.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label21
@@ -731,7 +731,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(43, 20)
         Me.Label21.TabIndex = 193
-        Me.Label21.Text = ""
+        Me.Label21.Text = "还款日"
         Me.Label21.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label22
@@ -740,7 +740,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(88, 20)
         Me.Label22.TabIndex = 192
-        Me.Label22.Text = ""
+        Me.Label22.Text = "信用额度"
         Me.Label22.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'TextBox18
@@ -858,7 +858,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(145, 17)
         Me.Label23.TabIndex = 191
-        Me.Label23.Text = ""
+        Me.Label23.Text = "可用余额"
         Me.Label23.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label24
@@ -867,7 +867,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(60, 20)
         Me.Label24.TabIndex = 190
-        Me.Label24.Text = ""
+        Me.Label24.Text = "启用日期"
         Me.Label24.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label25
@@ -876,7 +876,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(86, 20)
         Me.Label25.TabIndex = 187
-        Me.Label25.Text = ""
+        Me.Label25.Text = "有效期至"
         Me.Label25.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'PictureBox3
@@ -905,7 +905,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(78, 20)
         Me.Label26.TabIndex = 99
-        Me.Label26.Text = ""
+        Me.Label26.Text = "转存期"
         Me.Label26.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'LinkLabel1
@@ -918,7 +918,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.LinkLabel1.Size = New System.Drawing.Size(53, 12)
         Me.LinkLabel1.TabIndex = 97
         Me.LinkLabel1.TabStop = True
-        Me.LinkLabel1.Text = "LinkLabel1"
+        Me.LinkLabel1.Text = "余额"
         '
         'Cb_Seacrch_HJPL04
         '
@@ -937,7 +937,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(58, 20)
         Me.Label27.TabIndex = 96
-        Me.Label27.Text = ""
+        Me.Label27.Text = "活期账户"
         Me.Label27.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Cb_Search_HJPL03
@@ -957,7 +957,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(68, 20)
         Me.Label28.TabIndex = 94
-        Me.Label28.Text = ""
+        Me.Label28.Text = "银行地址"
         Me.Label28.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label29
@@ -966,7 +966,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(68, 20)
         Me.Label29.TabIndex = 92
-        Me.Label29.Text = ""
+        Me.Label29.Text = "开户银行"
         Me.Label29.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label30
@@ -975,7 +975,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(68, 20)
         Me.Label30.TabIndex = 90
-        Me.Label30.Text = ""
+        Me.Label30.Text = "户名"
         Me.Label30.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label31
@@ -984,7 +984,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(68, 20)
         Me.Label31.TabIndex = 88
-        Me.Label31.Text = ""
+        Me.Label31.Text = "卡类型"
         Me.Label31.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label32
@@ -993,7 +993,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(80, 20)
         Me.Label32.TabIndex = 86
-        Me.Label32.Text = ""
+        Me.Label32.Text = "转存说明"
         Me.Label32.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label33
@@ -1002,7 +1002,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(68, 20)
         Me.Label33.TabIndex = 68
-        Me.Label33.Text = ""
+        Me.Label33.Text = "倒计时"
         Me.Label33.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label34
@@ -1011,7 +1011,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(58, 20)
         Me.Label34.TabIndex = 66
-        Me.Label34.Text = ""
+        Me.Label34.Text = "到期日"
         Me.Label34.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label35
@@ -1022,7 +1022,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(12, 20)
         Me.Label35.TabIndex = 64
-        Me.Label35.Text = ""
+        Me.Label35.Text = "*"
         Me.Label35.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label36
@@ -1033,7 +1033,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(12, 20)
         Me.Label36.TabIndex = 63
-        Me.Label36.Text = ""
+        Me.Label36.Text = "*"
         Me.Label36.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label37
@@ -1044,7 +1044,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(12, 20)
         Me.Label37.TabIndex = 62
-        Me.Label37.Text = ""
+        Me.Label37.Text = "*"
         Me.Label37.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'CheckBox1
@@ -1054,7 +1054,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(72, 16)
         Me.CheckBox1.TabIndex = 16
-        Me.CheckBox1.Text = ""
+        Me.CheckBox1.Text = "自动转存"
         Me.CheckBox1.UseVisualStyleBackColor = True
         '
         'ComboBox2
@@ -1074,7 +1074,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(59, 20)
         Me.Label38.TabIndex = 60
-        Me.Label38.Text = ""
+        Me.Label38.Text = "存款类型"
         Me.Label38.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label39
@@ -1085,7 +1085,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(12, 20)
         Me.Label39.TabIndex = 59
-        Me.Label39.Text = ""
+        Me.Label39.Text = "*"
         Me.Label39.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'ComboBox3
@@ -1106,7 +1106,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(32, 20)
         Me.Label40.TabIndex = 57
-        Me.Label40.Text = ""
+        Me.Label40.Text = "币种"
         Me.Label40.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label41
@@ -1115,7 +1115,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(58, 20)
         Me.Label41.TabIndex = 50
-        Me.Label41.Text = ""
+        Me.Label41.Text = "本金"
         Me.Label41.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label42
@@ -1124,7 +1124,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(56, 20)
         Me.Label42.TabIndex = 48
-        Me.Label42.Text = ""
+        Me.Label42.Text = "年利率"
         Me.Label42.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label43
@@ -1133,7 +1133,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(58, 20)
         Me.Label43.TabIndex = 46
-        Me.Label43.Text = ""
+        Me.Label43.Text = "存期"
         Me.Label43.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label44
@@ -1142,12 +1142,12 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label44.Name = "Label44"
         Me.Label44.Size = New System.Drawing.Size(70, 20)
         Me.Label44.TabIndex = 42
-        Me.Label44.Text = ""
+        Me.Label44.Text = "存入日期"
         Me.Label44.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'DateTimePicker3
         '
-        Me.DateTimePicker3.CustomFormat = ""
+        Me.DateTimePicker3.CustomFormat = "yyyy-MM-dd"
         Me.DateTimePicker3.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DateTimePicker3.Location = New System.Drawing.Point(91, 17)
         Me.DateTimePicker3.Name = "DateTimePicker3"
@@ -1171,7 +1171,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(75, 20)
         Me.Label45.TabIndex = 40
-        Me.Label45.Text = ""
+        Me.Label45.Text = "银行卡号"
         Me.Label45.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'CheckBox2
@@ -1181,7 +1181,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(192, 16)
         Me.CheckBox2.TabIndex = 19
-        Me.CheckBox2.Text = ""
+        Me.CheckBox2.Text = "停用"
         Me.CheckBox2.UseVisualStyleBackColor = True
         '
         'Label46
@@ -1190,7 +1190,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(47, 20)
         Me.Label46.TabIndex = 20
-        Me.Label46.Text = ""
+        Me.Label46.Text = "备注"
         Me.Label46.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label47
@@ -1201,7 +1201,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(12, 20)
         Me.Label47.TabIndex = 15
-        Me.Label47.Text = ""
+        Me.Label47.Text = "*"
         Me.Label47.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label48
@@ -1210,7 +1210,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(47, 20)
         Me.Label48.TabIndex = 7
-        Me.Label48.Text = ""
+        Me.Label48.Text = "账号"
         Me.Label48.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Tc_DataUpdate
@@ -1237,7 +1237,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.TP_HJPL01.Padding = New System.Windows.Forms.Padding(3)
         Me.TP_HJPL01.Size = New System.Drawing.Size(656, 329)
         Me.TP_HJPL01.TabIndex = 4
-        Me.TP_HJPL01.Text = "HJPL01"
+        Me.TP_HJPL01.Text = "凭证"
         Me.TP_HJPL01.UseVisualStyleBackColor = True
         '
         'Btn_In_Put
@@ -1248,7 +1248,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Btn_In_Put.Name = "Btn_In_Put"
         Me.Btn_In_Put.Size = New System.Drawing.Size(72, 24)
         Me.Btn_In_Put.TabIndex = 5
-        Me.Btn_In_Put.Text = "导入"
+        Me.Btn_In_Put.Text = "删除"
         Me.Btn_In_Put.UseVisualStyleBackColor = True
         '
         'CheckBox3
@@ -1258,7 +1258,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.CheckBox3.Name = "CheckBox3"
         Me.CheckBox3.Size = New System.Drawing.Size(72, 16)
         Me.CheckBox3.TabIndex = 4
-        Me.CheckBox3.Text = ""
+        Me.CheckBox3.Text = "保留凭证"
         Me.CheckBox3.UseVisualStyleBackColor = True
         '
         'Btn_New
@@ -1270,7 +1270,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Btn_New.Name = "Btn_New"
         Me.Btn_New.Size = New System.Drawing.Size(75, 24)
         Me.Btn_New.TabIndex = 3
-        Me.Btn_New.Text = "新增"
+        Me.Btn_New.Text = "选择"
         Me.Btn_New.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Btn_New.UseVisualStyleBackColor = True
         '
@@ -1299,7 +1299,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Btn_Selected.Name = "Btn_Selected"
         Me.Btn_Selected.Size = New System.Drawing.Size(78, 24)
         Me.Btn_Selected.TabIndex = 25
-        Me.Btn_Selected.Text = "修改"
+        Me.Btn_Selected.Text = "保存并关闭"
         Me.Btn_Selected.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Btn_Selected.UseVisualStyleBackColor = True
         '
@@ -1311,7 +1311,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Btn_Add_HJPL03.Name = "Btn_Add_HJPL03"
         Me.Btn_Add_HJPL03.Size = New System.Drawing.Size(80, 24)
         Me.Btn_Add_HJPL03.TabIndex = 28
-        Me.Btn_Add_HJPL03.Text = "新增"
+        Me.Btn_Add_HJPL03.Text = "关闭"
         Me.Btn_Add_HJPL03.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Btn_Add_HJPL03.UseVisualStyleBackColor = True
         '
@@ -1323,7 +1323,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Btn_Delete.Name = "Btn_Delete"
         Me.Btn_Delete.Size = New System.Drawing.Size(77, 24)
         Me.Btn_Delete.TabIndex = 27
-        Me.Btn_Delete.Text = "删除"
+        Me.Btn_Delete.Text = "外币折算"
         Me.Btn_Delete.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Btn_Delete.UseVisualStyleBackColor = True
         '
@@ -1335,7 +1335,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Btn_Con_Save.Name = "Btn_Con_Save"
         Me.Btn_Con_Save.Size = New System.Drawing.Size(78, 24)
         Me.Btn_Con_Save.TabIndex = 26
-        Me.Btn_Con_Save.Text = "确定"
+        Me.Btn_Con_Save.Text = "活期转存"
         Me.Btn_Con_Save.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Btn_Con_Save.UseVisualStyleBackColor = True
         '
@@ -1360,7 +1360,7 @@ Partial Class Frm_Bank_Save_Edit
         Me.Name = "Frm_Bank_Save_Edit"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "基础资料维护"
+        Me.Text = "银行存款"
         Me.Tp_Base.ResumeLayout(False)
         Me.Tp_Base.PerformLayout()
         Me.TP_HJPL02.ResumeLayout(False)
@@ -1379,35 +1379,6 @@ Partial Class Frm_Bank_Save_Edit
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents Btn_Selected As System.Windows.Forms.Button
-    Friend WithEvents Txt_Cur_Data_Num As System.Windows.Forms.TextBox
-    Friend WithEvents Btn_Con_Save As System.Windows.Forms.Button
-    Friend WithEvents Tp_Data As System.Windows.Forms.TabPage
-    Friend WithEvents Lb_UpDate As System.Windows.Forms.Label
-    Friend WithEvents Txt_DisPlay_HJPL04 As System.Windows.Forms.TextBox
-    Friend WithEvents Txt_DisPlay_HJPL03 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
-    Friend WithEvents Lb_Display_Class_Kind As System.Windows.Forms.Label
-    Friend WithEvents LB_Display_CLASS_NAME As System.Windows.Forms.Label
-    Friend WithEvents LB_Display_CLASS_CODE As System.Windows.Forms.Label
-    Friend WithEvents TP_HJPL01 As System.Windows.Forms.TabPage
-    Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox4 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox5 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox6 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox7 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox8 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox9 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox10 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox11 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox12 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox13 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox14 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox15 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox16 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox17 As System.Windows.Forms.TextBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
@@ -1423,79 +1394,711 @@ Partial Class Frm_Bank_Save_Edit
     Friend WithEvents Label14 As System.Windows.Forms.Label
     Friend WithEvents Label15 As System.Windows.Forms.Label
     Friend WithEvents Label16 As System.Windows.Forms.Label
-    Friend WithEvents TP_HJPL02 As System.Windows.Forms.TabPage
-    Friend WithEvents Btn_Delete As System.Windows.Forms.Button
     Friend WithEvents Label17 As System.Windows.Forms.Label
-    Friend WithEvents Label18 As System.Windows.Forms.Label
-    Friend WithEvents Label19 As System.Windows.Forms.Label
-    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
-    Friend WithEvents NumericUpDown1 As System.Windows.Forms.NumericUpDown
-    Friend WithEvents NumericUpDown2 As System.Windows.Forms.NumericUpDown
-    Friend WithEvents DateTimePicker1 As System.Windows.Forms.DateTimePicker
-    Friend WithEvents DateTimePicker2 As System.Windows.Forms.DateTimePicker
-    Friend WithEvents Label20 As System.Windows.Forms.Label
-    Friend WithEvents Label21 As System.Windows.Forms.Label
-    Friend WithEvents Label22 As System.Windows.Forms.Label
-    Friend WithEvents TextBox18 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox19 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox20 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox21 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox22 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox23 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox24 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox25 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox26 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox27 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox28 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox29 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox30 As System.Windows.Forms.TextBox
-    Friend WithEvents Label23 As System.Windows.Forms.Label
-    Friend WithEvents Label24 As System.Windows.Forms.Label
-    Friend WithEvents Label25 As System.Windows.Forms.Label
-    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
-    Friend WithEvents Cb_Seacrch_HJPL04 As System.Windows.Forms.ComboBox
-    Friend WithEvents Label26 As System.Windows.Forms.Label
-    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
-    Friend WithEvents Cb_Search_HJPL03 As System.Windows.Forms.ComboBox
-    Friend WithEvents Label27 As System.Windows.Forms.Label
-    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
     Friend WithEvents Label28 As System.Windows.Forms.Label
     Friend WithEvents Label29 As System.Windows.Forms.Label
     Friend WithEvents Label30 As System.Windows.Forms.Label
     Friend WithEvents Label31 As System.Windows.Forms.Label
-    Friend WithEvents Label32 As System.Windows.Forms.Label
     Friend WithEvents Label33 As System.Windows.Forms.Label
     Friend WithEvents Label34 As System.Windows.Forms.Label
     Friend WithEvents Label35 As System.Windows.Forms.Label
     Friend WithEvents Label36 As System.Windows.Forms.Label
     Friend WithEvents Label37 As System.Windows.Forms.Label
-    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
-    Friend WithEvents ComboBox2 As System.Windows.Forms.ComboBox
     Friend WithEvents Label38 As System.Windows.Forms.Label
     Friend WithEvents Label39 As System.Windows.Forms.Label
-    Friend WithEvents ComboBox3 As System.Windows.Forms.ComboBox
     Friend WithEvents Label40 As System.Windows.Forms.Label
-    Friend WithEvents Label41 As System.Windows.Forms.Label
     Friend WithEvents Label42 As System.Windows.Forms.Label
     Friend WithEvents Label43 As System.Windows.Forms.Label
     Friend WithEvents Label44 As System.Windows.Forms.Label
-    Friend WithEvents DateTimePicker3 As System.Windows.Forms.DateTimePicker
-    Friend WithEvents ComboBox4 As System.Windows.Forms.ComboBox
     Friend WithEvents Label45 As System.Windows.Forms.Label
-    Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
-    Friend WithEvents Label46 As System.Windows.Forms.Label
-    Friend WithEvents Label47 As System.Windows.Forms.Label
     Friend WithEvents Label48 As System.Windows.Forms.Label
-    Friend WithEvents Tc_DataUpdate As System.Windows.Forms.TabControl
-    Friend WithEvents Tp_Base As System.Windows.Forms.TabPage
-    Friend WithEvents Btn_Add_HJPL03 As System.Windows.Forms.Button
-    Friend WithEvents CheckBox3 As System.Windows.Forms.CheckBox
-    Friend WithEvents Btn_Cencles As System.Windows.Forms.Button
-    Friend WithEvents TextBox31 As System.Windows.Forms.TextBox
-    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
-    Friend WithEvents Btn_Reset As System.Windows.Forms.Button
-    Friend WithEvents Button1 As System.Windows.Forms.Button
-    Friend WithEvents Btn_In_Put As System.Windows.Forms.Button
-    Friend WithEvents Btn_New As System.Windows.Forms.Button
-    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    ' The layout's names of the controls declared in Frm_Bank_Save_Edit.vb.
+    Private Property Txt_Cur_Data_Num As System.Windows.Forms.TextBox
+        Get
+            Return txtPmtAmt
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtPmtAmt = value
+        End Set
+    End Property
+    Private Property Btn_Reset As System.Windows.Forms.Button
+        Get
+            Return CmdReset
+        End Get
+        Set(ByVal value As System.Windows.Forms.Button)
+            CmdReset = value
+        End Set
+    End Property
+    Private Property Btn_Cencles As System.Windows.Forms.Button
+        Get
+            Return CmdSaveContinue
+        End Get
+        Set(ByVal value As System.Windows.Forms.Button)
+            CmdSaveContinue = value
+        End Set
+    End Property
+    Private Property Btn_Selected As System.Windows.Forms.Button
+        Get
+            Return CmdSaveClose
+        End Get
+        Set(ByVal value As System.Windows.Forms.Button)
+            CmdSaveClose = value
+        End Set
+    End Property
+    Private Property Btn_Con_Save As System.Windows.Forms.Button
+        Get
+            Return CmdTranferLiveSave
+        End Get
+        Set(ByVal value As System.Windows.Forms.Button)
+            CmdTranferLiveSave = value
+        End Set
+    End Property
+    Private Property Btn_Delete As System.Windows.Forms.Button
+        Get
+            Return cmdForeignCurrencyToRMB
+        End Get
+        Set(ByVal value As System.Windows.Forms.Button)
+            cmdForeignCurrencyToRMB = value
+        End Set
+    End Property
+    Private Property Btn_Add_HJPL03 As System.Windows.Forms.Button
+        Get
+            Return CmdClose
+        End Get
+        Set(ByVal value As System.Windows.Forms.Button)
+            CmdClose = value
+        End Set
+    End Property
+    Private Property Tc_DataUpdate As System.Windows.Forms.TabControl
+        Get
+            Return TabMain
+        End Get
+        Set(ByVal value As System.Windows.Forms.TabControl)
+            TabMain = value
+        End Set
+    End Property
+    Private Property Tp_Data As System.Windows.Forms.TabPage
+        Get
+            Return TabPageEdit
+        End Get
+        Set(ByVal value As System.Windows.Forms.TabPage)
+            TabPageEdit = value
+        End Set
+    End Property
+    Private Property TP_HJPL02 As System.Windows.Forms.TabPage
+        Get
+            Return TabPageFinance
+        End Get
+        Set(ByVal value As System.Windows.Forms.TabPage)
+            TabPageFinance = value
+        End Set
+    End Property
+    Private Property Tp_Base As System.Windows.Forms.TabPage
+        Get
+            Return TabPageSystem
+        End Get
+        Set(ByVal value As System.Windows.Forms.TabPage)
+            TabPageSystem = value
+        End Set
+    End Property
+    Private Property TP_HJPL01 As System.Windows.Forms.TabPage
+        Get
+            Return TabPageVouchers
+        End Get
+        Set(ByVal value As System.Windows.Forms.TabPage)
+            TabPageVouchers = value
+        End Set
+    End Property
+    Private Property Txt_DisPlay_HJPL04 As System.Windows.Forms.TextBox
+        Get
+            Return txtCreator
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtCreator = value
+        End Set
+    End Property
+    Private Property TextBox2 As System.Windows.Forms.TextBox
+        Get
+            Return txtCreateDate
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtCreateDate = value
+        End Set
+    End Property
+    Private Property Txt_DisPlay_HJPL03 As System.Windows.Forms.TextBox
+        Get
+            Return txtModifier
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtModifier = value
+        End Set
+    End Property
+    Private Property TextBox1 As System.Windows.Forms.TextBox
+        Get
+            Return txtModifyDate
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtModifyDate = value
+        End Set
+    End Property
+    Private Property LB_Display_CLASS_CODE As System.Windows.Forms.Label
+        Get
+            Return LabelCreator
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            LabelCreator = value
+        End Set
+    End Property
+    Private Property LB_Display_CLASS_NAME As System.Windows.Forms.Label
+        Get
+            Return LabelCreateDate
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            LabelCreateDate = value
+        End Set
+    End Property
+    Private Property Lb_Display_Class_Kind As System.Windows.Forms.Label
+        Get
+            Return LabelModifier
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            LabelModifier = value
+        End Set
+    End Property
+    Private Property Label1 As System.Windows.Forms.Label
+        Get
+            Return LabelModifyDate
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            LabelModifyDate = value
+        End Set
+    End Property
+    Private Property PictureBox1 As System.Windows.Forms.PictureBox
+        Get
+            Return picVoucher
+        End Get
+        Set(ByVal value As System.Windows.Forms.PictureBox)
+            picVoucher = value
+        End Set
+    End Property
+    Private Property TextBox31 As System.Windows.Forms.TextBox
+        Get
+            Return txtFilePath
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtFilePath = value
+        End Set
+    End Property
+    Private Property CheckBox3 As System.Windows.Forms.CheckBox
+        Get
+            Return cbVoucherContinueAdd
+        End Get
+        Set(ByVal value As System.Windows.Forms.CheckBox)
+            cbVoucherContinueAdd = value
+        End Set
+    End Property
+    Private Property Btn_In_Put As System.Windows.Forms.Button
+        Get
+            Return cmdDelete
+        End Get
+        Set(ByVal value As System.Windows.Forms.Button)
+            cmdDelete = value
+        End Set
+    End Property
+    Private Property Btn_New As System.Windows.Forms.Button
+        Get
+            Return CmdFilePathSelected
+        End Get
+        Set(ByVal value As System.Windows.Forms.Button)
+            CmdFilePathSelected = value
+        End Set
+    End Property
+    Private Property OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+        Get
+            Return ofdVoucher
+        End Get
+        Set(ByVal value As System.Windows.Forms.OpenFileDialog)
+            ofdVoucher = value
+        End Set
+    End Property
+    Private Property TextBox17 As System.Windows.Forms.TextBox
+        Get
+            Return txtCurrentFV
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtCurrentFV = value
+        End Set
+    End Property
+    Private Property TextBox16 As System.Windows.Forms.TextBox
+        Get
+            Return txtCurrentInterest
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtCurrentInterest = value
+        End Set
+    End Property
+    Private Property TextBox15 As System.Windows.Forms.TextBox
+        Get
+            Return txtTaxRate
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtTaxRate = value
+        End Set
+    End Property
+    Private Property TextBox10 As System.Windows.Forms.TextBox
+        Get
+            Return txtInterestTax
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtInterestTax = value
+        End Set
+    End Property
+    Private Property TextBox5 As System.Windows.Forms.TextBox
+        Get
+            Return txtCurrRealInterest
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtCurrRealInterest = value
+        End Set
+    End Property
+    Private Property TextBox4 As System.Windows.Forms.TextBox
+        Get
+            Return txtCurrRealFV
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtCurrRealFV = value
+        End Set
+    End Property
+    Private Property TextBox9 As System.Windows.Forms.TextBox
+        Get
+            Return txtCurrProfitRateInFV
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtCurrProfitRateInFV = value
+        End Set
+    End Property
+    Private Property TextBox8 As System.Windows.Forms.TextBox
+        Get
+            Return txtCurrProfitRateInPrincipal
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtCurrProfitRateInPrincipal = value
+        End Set
+    End Property
+    Private Property TextBox14 As System.Windows.Forms.TextBox
+        Get
+            Return txtTotalFV
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtTotalFV = value
+        End Set
+    End Property
+    Private Property TextBox13 As System.Windows.Forms.TextBox
+        Get
+            Return txtTotalInterest
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtTotalInterest = value
+        End Set
+    End Property
+    Private Property TextBox12 As System.Windows.Forms.TextBox
+        Get
+            Return txtInterestTax1
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtInterestTax1 = value
+        End Set
+    End Property
+    Private Property TextBox11 As System.Windows.Forms.TextBox
+        Get
+            Return txtCurrRealInterest1
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtCurrRealInterest1 = value
+        End Set
+    End Property
+    Private Property TextBox3 As System.Windows.Forms.TextBox
+        Get
+            Return txtCurrRealFV1
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtCurrRealFV1 = value
+        End Set
+    End Property
+    Private Property TextBox7 As System.Windows.Forms.TextBox
+        Get
+            Return txtTotalProfitRateInFV
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtTotalProfitRateInFV = value
+        End Set
+    End Property
+    Private Property TextBox6 As System.Windows.Forms.TextBox
+        Get
+            Return txtTotalProfitRateInPrincipal
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtTotalProfitRateInPrincipal = value
+        End Set
+    End Property
+    Private Property DateTimePicker3 As System.Windows.Forms.DateTimePicker
+        Get
+            Return dtpValidDate
+        End Get
+        Set(ByVal value As System.Windows.Forms.DateTimePicker)
+            dtpValidDate = value
+        End Set
+    End Property
+    Private Property TextBox30 As System.Windows.Forms.TextBox
+        Get
+            Return txtAccountNo
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtAccountNo = value
+        End Set
+    End Property
+    Private Property ComboBox4 As System.Windows.Forms.ComboBox
+        Get
+            Return txtCardNo
+        End Get
+        Set(ByVal value As System.Windows.Forms.ComboBox)
+            txtCardNo = value
+        End Set
+    End Property
+    Private Property Button1 As System.Windows.Forms.Button
+        Get
+            Return CmdCardAdd
+        End Get
+        Set(ByVal value As System.Windows.Forms.Button)
+            CmdCardAdd = value
+        End Set
+    End Property
+    Private Property TextBox23 As System.Windows.Forms.TextBox
+        Get
+            Return txtCardType
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtCardType = value
+        End Set
+    End Property
+    Private Property TextBox22 As System.Windows.Forms.TextBox
+        Get
+            Return txtPerson
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtPerson = value
+        End Set
+    End Property
+    Private Property TextBox21 As System.Windows.Forms.TextBox
+        Get
+            Return txtBankName
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtBankName = value
+        End Set
+    End Property
+    Private Property TextBox20 As System.Windows.Forms.TextBox
+        Get
+            Return txtBankAddress
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtBankAddress = value
+        End Set
+    End Property
+    Private Property ComboBox3 As System.Windows.Forms.ComboBox
+        Get
+            Return txtCoinType
+        End Get
+        Set(ByVal value As System.Windows.Forms.ComboBox)
+            txtCoinType = value
+        End Set
+    End Property
+    Private Property ComboBox2 As System.Windows.Forms.ComboBox
+        Get
+            Return txtSaveType
+        End Get
+        Set(ByVal value As System.Windows.Forms.ComboBox)
+            txtSaveType = value
+        End Set
+    End Property
+    Private Property Cb_Search_HJPL03 As System.Windows.Forms.ComboBox
+        Get
+            Return txtSavePeriod
+        End Get
+        Set(ByVal value As System.Windows.Forms.ComboBox)
+            txtSavePeriod = value
+        End Set
+    End Property
+    Private Property TextBox26 As System.Windows.Forms.TextBox
+        Get
+            Return txtEndDate
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtEndDate = value
+        End Set
+    End Property
+    Private Property TextBox25 As System.Windows.Forms.TextBox
+        Get
+            Return txtCountDown
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtCountDown = value
+        End Set
+    End Property
+    Private Property TextBox27 As System.Windows.Forms.TextBox
+        Get
+            Return txtPrincipalAmt
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtPrincipalAmt = value
+        End Set
+    End Property
+    Private Property PictureBox3 As System.Windows.Forms.PictureBox
+        Get
+            Return btnNumber
+        End Get
+        Set(ByVal value As System.Windows.Forms.PictureBox)
+            btnNumber = value
+        End Set
+    End Property
+    Private Property Lb_UpDate As System.Windows.Forms.Label
+        Get
+            Return LabelBigNum
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            LabelBigNum = value
+        End Set
+    End Property
+    Private Property TextBox28 As System.Windows.Forms.TextBox
+        Get
+            Return txtYearRate
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtYearRate = value
+        End Set
+    End Property
+    Private Property TextBox29 As System.Windows.Forms.TextBox
+        Get
+            Return txtRemark
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtRemark = value
+        End Set
+    End Property
+    Private Property Label46 As System.Windows.Forms.Label
+        Get
+            Return LabelRemark
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            LabelRemark = value
+        End Set
+    End Property
+    Private Property Label41 As System.Windows.Forms.Label
+        Get
+            Return lblPrincipal
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            lblPrincipal = value
+        End Set
+    End Property
+    Private Property Cb_Seacrch_HJPL04 As System.Windows.Forms.ComboBox
+        Get
+            Return txtAccountNo_1
+        End Get
+        Set(ByVal value As System.Windows.Forms.ComboBox)
+            txtAccountNo_1 = value
+        End Set
+    End Property
+    Private Property Label27 As System.Windows.Forms.Label
+        Get
+            Return LabelAccount
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            LabelAccount = value
+        End Set
+    End Property
+    Private Property CheckBox1 As System.Windows.Forms.CheckBox
+        Get
+            Return cbIsAutoTransferSave
+        End Get
+        Set(ByVal value As System.Windows.Forms.CheckBox)
+            cbIsAutoTransferSave = value
+        End Set
+    End Property
+    Private Property LinkLabel1 As System.Windows.Forms.LinkLabel
+        Get
+            Return LinkLabel_Amt
+        End Get
+        Set(ByVal value As System.Windows.Forms.LinkLabel)
+            LinkLabel_Amt = value
+        End Set
+    End Property
+    Private Property ComboBox1 As System.Windows.Forms.ComboBox
+        Get
+            Return txtAutoTransferSavePeriod
+        End Get
+        Set(ByVal value As System.Windows.Forms.ComboBox)
+            txtAutoTransferSavePeriod = value
+        End Set
+    End Property
+    Private Property Label26 As System.Windows.Forms.Label
+        Get
+            Return lblAutoTransferSave
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            lblAutoTransferSave = value
+        End Set
+    End Property
+    Private Property TextBox24 As System.Windows.Forms.TextBox
+        Get
+            Return txtTransferSaveIlluminate
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtTransferSaveIlluminate = value
+        End Set
+    End Property
+    Private Property Label32 As System.Windows.Forms.Label
+        Get
+            Return LabelTransferSaveIlluminate
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            LabelTransferSaveIlluminate = value
+        End Set
+    End Property
+    Private Property DateTimePicker2 As System.Windows.Forms.DateTimePicker
+        Get
+            Return dtpStartDate
+        End Get
+        Set(ByVal value As System.Windows.Forms.DateTimePicker)
+            dtpStartDate = value
+        End Set
+    End Property
+    Private Property DateTimePicker1 As System.Windows.Forms.DateTimePicker
+        Get
+            Return dtpExpireDate
+        End Get
+        Set(ByVal value As System.Windows.Forms.DateTimePicker)
+            dtpExpireDate = value
+        End Set
+    End Property
+    Private Property NumericUpDown2 As System.Windows.Forms.NumericUpDown
+        Get
+            Return nudBillDay
+        End Get
+        Set(ByVal value As System.Windows.Forms.NumericUpDown)
+            nudBillDay = value
+        End Set
+    End Property
+    Private Property NumericUpDown1 As System.Windows.Forms.NumericUpDown
+        Get
+            Return nudRepaymentDay
+        End Get
+        Set(ByVal value As System.Windows.Forms.NumericUpDown)
+            nudRepaymentDay = value
+        End Set
+    End Property
+    Private Property TextBox18 As System.Windows.Forms.TextBox
+        Get
+            Return txtLimitBank
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtLimitBank = value
+        End Set
+    End Property
+    Private Property PictureBox2 As System.Windows.Forms.PictureBox
+        Get
+            Return btnNumber1
+        End Get
+        Set(ByVal value As System.Windows.Forms.PictureBox)
+            btnNumber1 = value
+        End Set
+    End Property
+    Private Property TextBox19 As System.Windows.Forms.TextBox
+        Get
+            Return txtAmtCurrent
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtAmtCurrent = value
+        End Set
+    End Property
+    Private Property Label24 As System.Windows.Forms.Label
+        Get
+            Return lblCredit
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            lblCredit = value
+        End Set
+    End Property
+    Private Property Label25 As System.Windows.Forms.Label
+        Get
+            Return lblCredit1
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            lblCredit1 = value
+        End Set
+    End Property
+    Private Property Label20 As System.Windows.Forms.Label
+        Get
+            Return lblCredit2
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            lblCredit2 = value
+        End Set
+    End Property
+    Private Property Label21 As System.Windows.Forms.Label
+        Get
+            Return lblCredit3
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            lblCredit3 = value
+        End Set
+    End Property
+    Private Property Label22 As System.Windows.Forms.Label
+        Get
+            Return lblCredit4
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            lblCredit4 = value
+        End Set
+    End Property
+    Private Property Label23 As System.Windows.Forms.Label
+        Get
+            Return lblCredit5
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            lblCredit5 = value
+        End Set
+    End Property
+    Private Property Label19 As System.Windows.Forms.Label
+        Get
+            Return lblDay
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            lblDay = value
+        End Set
+    End Property
+    Private Property Label18 As System.Windows.Forms.Label
+        Get
+            Return lblDay1
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            lblDay1 = value
+        End Set
+    End Property
+    Private Property CheckBox2 As System.Windows.Forms.CheckBox
+        Get
+            Return cbIsEnabled
+        End Get
+        Set(ByVal value As System.Windows.Forms.CheckBox)
+            cbIsEnabled = value
+        End Set
+    End Property
+    Private Property Label47 As System.Windows.Forms.Label
+        Get
+            Return Label233
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            Label233 = value
+        End Set
+    End Property
 End Class

@@ -8,15 +8,15 @@ Partial Public Class Frm_Bank_Save_Mgr
         Dim DTUnit() As Object
         Dim DTFunType() As Object
         tbDeviceUnit.BeginUpdate()
-        DtData = Split("", ",", , CompareMethod.Binary)
+        DtData = Split(Replace(SaveTypeListWithBlank, "|", ","), ",", , CompareMethod.Binary)
         tbDeviceUnit.DataSource = DtData
         tbDeviceUnit.EndUpdate()
         tbBelongUnit.BeginUpdate()
-        DTUnit = Split("", ",", , CompareMethod.Binary)
+        DTUnit = Split(Replace(EnableListWithBlank, "|", ","), ",", , CompareMethod.Binary)
         tbBelongUnit.DataSource = DTUnit
         tbBelongUnit.EndUpdate()
         tbDeviceType.BeginUpdate()
-        DTFunType = Split("", ",", , CompareMethod.Binary)
+        DTFunType = Split(Replace(CardTypeListWithBlank, "|", ","), ",", , CompareMethod.Binary)
         tbDeviceType.DataSource = DTFunType
         tbDeviceType.EndUpdate()
         ShowTip(tbQueryText, "", False, False, "", True)

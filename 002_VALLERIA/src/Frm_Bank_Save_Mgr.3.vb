@@ -72,7 +72,7 @@ Partial Public Class Frm_Bank_Save_Mgr
 			End If
 			
 			Condition_SQL = Get_Query_Condition_SQL()
-			Query_SQL = Mod_Common_Func.Get_Query_SQL("") & Condition_SQL
+			Query_SQL = Mod_Common_Func.Get_Query_SQL("BankSaveQuery") & Condition_SQL
 			Mod_Global_Var.ADODB_Recordset = Mod_Global_Var.DB_Access.QueryExt(Query_SQL)
 			
 			JobMgr_DataGridView = Bank_Save_DataGridView
@@ -242,11 +242,11 @@ Partial Public Class Frm_Bank_Save_Mgr
 			Show_Summary_Data()
 			
 			Analysis_Status = Mod_Global_Var.A_Bank_Info.Get_Analysis_On_Status()
-			' An empty status becomes an empty string before it is converted and split.
+			' An empty status becomes ";" (two empty parts) before it is converted and split.
 			If Mod_Common_Func.Is_Empty_Data(Analysis_Status) Then
-				Analysis_Status = ""
+				Analysis_Status = ";"
 			End If
-			tmpData_Array = Split(CStr(Analysis_Status), "")
+			tmpData_Array = Split(CStr(Analysis_Status), ";")
 			Separator_Str = ""
 			Status_Text = tmpData_Array(0) & Separator_Str
 			Status_Text &= tmpData_Array(1) & Separator_Str

@@ -86,7 +86,7 @@ Partial Public Class Frm_Bank_Save_Mgr
         ' account number. While it is set, the account number text is ignored.
         If isNotLiveSave Then
             isNotLiveSave = False
-            FilterStr = FilterStr & STR_AND & BankType_EN_OutSaveCardMoneyDate_Text & STR_SMALLER_EQUAL_PRE & QUOTE_PRE & "" & QUOTE_PRE
+            FilterStr = FilterStr & STR_AND & BankType_EN_OutSaveCardMoneyDate_Text & STR_SMALLER_EQUAL_PRE & QUOTE_PRE & "0" & QUOTE_PRE
         Else
             If Not CommonLib.Utils.IsEmptyValue(AccountNo_Str) Then
                 FilterStr = FilterStr & " And " & BankType_EN_AccountNo & " like '%" & Replace(AccountNo_Str, "'", "''") & "%'"
@@ -97,7 +97,7 @@ Partial Public Class Frm_Bank_Save_Mgr
             FilterStr = FilterStr & " And " & BankType_EN_ContactName & " like '%" & Replace(ContactName_Str, "'", "''") & "%'"
         End If
         If Not CommonLib.Utils.IsEmptyValue(ProExpiedDate_Str) Then
-            If ProExpiedDate_Str = "" Then
+            If ProExpiedDate_Str = "可用" Then
                 Remark = True
             Else
                 Remark = False
@@ -115,7 +115,7 @@ Partial Public Class Frm_Bank_Save_Mgr
         End If
 
         If Not CommonLib.Utils.IsEmptyValue(FilterStr) Then
-            FilterStr = Strings.Left(FilterStr, Len(FilterStr) - 5)
+            FilterStr = " where " & Mid(FilterStr, 6)
         End If
         result = FilterStr
         Return result

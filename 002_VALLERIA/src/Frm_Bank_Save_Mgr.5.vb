@@ -99,13 +99,12 @@ Partial Public Class Frm_Bank_Save_Mgr
 
             t_clsBankSaveInfo = gBankSaveInfo
 
-            ' status_info is split on single spaces and only the fourth token goes to
-            ' Operate_Allowed. Fewer than four tokens throws, and the Catch below reports it. An
-            ' empty value is passed on unsplit.
-            tmp_Info = t_clsBankSaveInfo.GetInfo("bank_save", "id", "status_info", tmp_Bank_Save_Id)
+            ' The record is split on "|" and only its fourth field (the card) goes to
+            ' Operate_Allowed. An empty value is passed on unsplit.
+            tmp_Info = t_clsBankSaveInfo.GetInfo(TableBankSave, KeyBankSave, FieldsBankSave, tmp_Bank_Save_Id)
             tmpResult = (LIB_Is_Empty(tmp_Info) = False)
             If tmpResult Then
-                tmp_Info_Arr = Split(tmp_Info, " ")
+                tmp_Info_Arr = Split(tmp_Info, "|")
                 tmp_Info = tmp_Info_Arr(3)
             End If
 
@@ -141,8 +140,8 @@ Partial Public Class Frm_Bank_Save_Mgr
 
             ' Related attachment data is removed first, then the deposit row. Both are keyed by
             ' the id read from the selected row.
-            LIB_Delete_Relate_Data("bank_save", "id", "attachment", tmp_Bank_Save_Id, 25)
-            t_clsBankSaveInfo.Delete("bank_save", "id", tmp_Bank_Save_Id)
+            LIB_Delete_Relate_Data(TableBankSave, KeyBankSave, "txtVouchersRelativePath", tmp_Bank_Save_Id, 25)
+            t_clsBankSaveInfo.Delete(TableBankSave, KeyBankSave, tmp_Bank_Save_Id)
 
             ReDim tmp_Str(4)
             tmp_Str(0) = "已删除存款记录【"

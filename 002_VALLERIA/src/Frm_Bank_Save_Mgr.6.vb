@@ -9,7 +9,7 @@ Partial Public Class Frm_Bank_Save_Mgr
         Call lc_SetSheet()
     End Sub
 
-    Private Sub Text_LinkClicked(ByVal d As Object, ByVal e As System.Windows.Forms.LinkClickedEventArgs)
+    Private Sub Text_LinkClicked(ByVal d As Object, ByVal e As System.Windows.Forms.LinkClickedEventArgs) Handles rtbDataView.LinkClicked
         ' The clicked link text is passed unchanged to the shared helper, which opens it.
         ShellHelper.Launcher.OpenLink(e.LinkText)
     End Sub

@@ -129,13 +129,13 @@ Partial Class Frm_Bank_Save_Mgr
         '
         Me.包含冲销单复制单ToolStripMenuItem.Name = "包含冲销单复制单ToolStripMenuItem"
         Me.包含冲销单复制单ToolStripMenuItem.Size = New System.Drawing.Size(124, 22)
-        Me.包含冲销单复制单ToolStripMenuItem.Text = "选中行打印"
+        Me.包含冲销单复制单ToolStripMenuItem.Text = "表格显示"
         '
         '仅包含单笔信息ToolStripMenuItem
         '
         Me.仅包含单笔信息ToolStripMenuItem.Name = "仅包含单笔信息ToolStripMenuItem"
         Me.仅包含单笔信息ToolStripMenuItem.Size = New System.Drawing.Size(124, 22)
-        Me.仅包含单笔信息ToolStripMenuItem.Text = "选中行复制"
+        Me.仅包含单笔信息ToolStripMenuItem.Text = "文本显示"
         '
         'Column1
         '
@@ -200,32 +200,32 @@ Partial Class Frm_Bank_Save_Mgr
         Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
         Me.ToolStripMenuItem3.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.A), System.Windows.Forms.Keys)
         Me.ToolStripMenuItem3.Size = New System.Drawing.Size(145, 22)
-        Me.ToolStripMenuItem3.Text = ""
+        Me.ToolStripMenuItem3.Text = "全选"
         '
         'ToolStripMenuItem4
         '
         Me.ToolStripMenuItem4.Name = "ToolStripMenuItem4"
         Me.ToolStripMenuItem4.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
         Me.ToolStripMenuItem4.Size = New System.Drawing.Size(145, 22)
-        Me.ToolStripMenuItem4.Text = ""
+        Me.ToolStripMenuItem4.Text = "复制"
         '
         'ToolStripMenuItem5
         '
         Me.ToolStripMenuItem5.Name = "ToolStripMenuItem5"
         Me.ToolStripMenuItem5.Size = New System.Drawing.Size(145, 22)
-        Me.ToolStripMenuItem5.Text = ""
+        Me.ToolStripMenuItem5.Text = "放大"
         '
         'ToolStripMenuItem6
         '
         Me.ToolStripMenuItem6.Name = "ToolStripMenuItem6"
         Me.ToolStripMenuItem6.Size = New System.Drawing.Size(145, 22)
-        Me.ToolStripMenuItem6.Text = ""
+        Me.ToolStripMenuItem6.Text = "缩小"
         '
         'ToolStripMenuItem7
         '
         Me.ToolStripMenuItem7.Name = "ToolStripMenuItem7"
         Me.ToolStripMenuItem7.Size = New System.Drawing.Size(145, 22)
-        Me.ToolStripMenuItem7.Text = ""
+        Me.ToolStripMenuItem7.Text = "还原"
         '
         'Splitter1
         '
@@ -316,7 +316,7 @@ Partial Class Frm_Bank_Save_Mgr
         Me.label12.Name = "label12"
         Me.label12.Size = New System.Drawing.Size(66, 20)
         Me.label12.TabIndex = 43
-        Me.label12.Text = "主单号"
+        Me.label12.Text = "是否可用"
         Me.label12.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'cbosjlbmc
@@ -336,7 +336,7 @@ Partial Class Frm_Bank_Save_Mgr
         Me.label5.Name = "label5"
         Me.label5.Size = New System.Drawing.Size(53, 20)
         Me.label5.TabIndex = 41
-        Me.label5.Text = "时间类别"
+        Me.label5.Text = "存款人"
         Me.label5.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'label3
@@ -345,7 +345,7 @@ Partial Class Frm_Bank_Save_Mgr
         Me.label3.Name = "label3"
         Me.label3.Size = New System.Drawing.Size(56, 20)
         Me.label3.TabIndex = 40
-        Me.label3.Text = ""
+        Me.label3.Text = "银行地址"
         Me.label3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'TextBox1
@@ -372,7 +372,7 @@ Partial Class Frm_Bank_Save_Mgr
         Me.label7.Name = "label7"
         Me.label7.Size = New System.Drawing.Size(60, 20)
         Me.label7.TabIndex = 38
-        Me.label7.Text = "结算方式"
+        Me.label7.Text = "存款类型"
         Me.label7.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'CheckBox1
@@ -382,7 +382,7 @@ Partial Class Frm_Bank_Save_Mgr
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(48, 16)
         Me.CheckBox1.TabIndex = 3
-        Me.CheckBox1.Text = ""
+        Me.CheckBox1.Text = "按日期"
         Me.CheckBox1.UseVisualStyleBackColor = True
         '
         'label4
@@ -391,7 +391,7 @@ Partial Class Frm_Bank_Save_Mgr
         Me.label4.Name = "label4"
         Me.label4.Size = New System.Drawing.Size(33, 20)
         Me.label4.TabIndex = 36
-        Me.label4.Text = ""
+        Me.label4.Text = "卡号"
         Me.label4.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'TextBox2
@@ -407,7 +407,7 @@ Partial Class Frm_Bank_Save_Mgr
         Me.label13.Name = "label13"
         Me.label13.Size = New System.Drawing.Size(20, 20)
         Me.label13.TabIndex = 34
-        Me.label13.Text = "对方户名"
+        Me.label13.Text = "至"
         Me.label13.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'txtxzklb
@@ -423,7 +423,7 @@ Partial Class Frm_Bank_Save_Mgr
         Me.label2.Name = "label2"
         Me.label2.Size = New System.Drawing.Size(32, 20)
         Me.label2.TabIndex = 32
-        Me.label2.Text = "顺序"
+        Me.label2.Text = "存期"
         Me.label2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtJzpzh
@@ -435,7 +435,7 @@ Partial Class Frm_Bank_Save_Mgr
         '
         'cboJzlbmc
         '
-        Me.cboJzlbmc.CustomFormat = ""
+        Me.cboJzlbmc.CustomFormat = "yyyy-MM-dd"
         Me.cboJzlbmc.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.cboJzlbmc.Location = New System.Drawing.Point(186, 20)
         Me.cboJzlbmc.Name = "cboJzlbmc"
@@ -448,7 +448,7 @@ Partial Class Frm_Bank_Save_Mgr
         Me.label8.Name = "label8"
         Me.label8.Size = New System.Drawing.Size(20, 20)
         Me.label8.TabIndex = 29
-        Me.label8.Text = "制单日期"
+        Me.label8.Text = "至"
         Me.label8.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'label36
@@ -457,12 +457,12 @@ Partial Class Frm_Bank_Save_Mgr
         Me.label36.Name = "label36"
         Me.label36.Size = New System.Drawing.Size(56, 20)
         Me.label36.TabIndex = 28
-        Me.label36.Text = "业务类别"
+        Me.label36.Text = "存入日期"
         Me.label36.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'cboJflbmc
         '
-        Me.cboJflbmc.CustomFormat = ""
+        Me.cboJflbmc.CustomFormat = "yyyy-MM-dd"
         Me.cboJflbmc.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.cboJflbmc.Location = New System.Drawing.Point(80, 20)
         Me.cboJflbmc.Name = "cboJflbmc"
@@ -475,7 +475,7 @@ Partial Class Frm_Bank_Save_Mgr
         Me.btnTuichu.Name = "btnTuichu"
         Me.btnTuichu.Size = New System.Drawing.Size(64, 24)
         Me.btnTuichu.TabIndex = 16
-        Me.btnTuichu.Text = "退出"
+        Me.btnTuichu.Text = "清空"
         Me.btnTuichu.UseVisualStyleBackColor = True
         '
         'btnXiugai
@@ -484,7 +484,7 @@ Partial Class Frm_Bank_Save_Mgr
         Me.btnXiugai.Name = "btnXiugai"
         Me.btnXiugai.Size = New System.Drawing.Size(64, 24)
         Me.btnXiugai.TabIndex = 15
-        Me.btnXiugai.Text = "修改"
+        Me.btnXiugai.Text = "重置"
         Me.btnXiugai.UseVisualStyleBackColor = True
         '
         'btnQueding
@@ -493,7 +493,7 @@ Partial Class Frm_Bank_Save_Mgr
         Me.btnQueding.Name = "btnQueding"
         Me.btnQueding.Size = New System.Drawing.Size(64, 24)
         Me.btnQueding.TabIndex = 14
-        Me.btnQueding.Text = "确定"
+        Me.btnQueding.Text = "查询"
         Me.btnQueding.UseVisualStyleBackColor = True
         '
         'ComboBox1
@@ -513,7 +513,7 @@ Partial Class Frm_Bank_Save_Mgr
         Me.label14.Name = "label14"
         Me.label14.Size = New System.Drawing.Size(43, 20)
         Me.label14.TabIndex = 18
-        Me.label14.Text = "借贷标志"
+        Me.label14.Text = "卡类型"
         Me.label14.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'label6
@@ -522,7 +522,7 @@ Partial Class Frm_Bank_Save_Mgr
         Me.label6.Name = "label6"
         Me.label6.Size = New System.Drawing.Size(32, 20)
         Me.label6.TabIndex = 17
-        Me.label6.Text = "事由"
+        Me.label6.Text = "备注"
         Me.label6.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'TextBox3
@@ -538,7 +538,7 @@ Partial Class Frm_Bank_Save_Mgr
         Me.label11.Name = "label11"
         Me.label11.Size = New System.Drawing.Size(56, 20)
         Me.label11.TabIndex = 13
-        Me.label11.Text = "经手人"
+        Me.label11.Text = "开户银行"
         Me.label11.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'cboJfdxmc
@@ -650,7 +650,7 @@ Partial Class Frm_Bank_Save_Mgr
         Me.ToolStripButton1.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton1.Name = "ToolStripButton1"
         Me.ToolStripButton1.Size = New System.Drawing.Size(68, 22)
-        Me.ToolStripButton1.Text = ""
+        Me.ToolStripButton1.Text = "新增"
         '
         'ToolStripButton2
         '
@@ -658,7 +658,7 @@ Partial Class Frm_Bank_Save_Mgr
         Me.ToolStripButton2.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton2.Name = "ToolStripButton2"
         Me.ToolStripButton2.Size = New System.Drawing.Size(67, 22)
-        Me.ToolStripButton2.Text = ""
+        Me.ToolStripButton2.Text = "修改"
         '
         'ToolStripButton3
         '
@@ -666,7 +666,7 @@ Partial Class Frm_Bank_Save_Mgr
         Me.ToolStripButton3.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton3.Name = "ToolStripButton3"
         Me.ToolStripButton3.Size = New System.Drawing.Size(69, 22)
-        Me.ToolStripButton3.Text = ""
+        Me.ToolStripButton3.Text = "删除"
         '
         'ToolStripSeparator1
         '
@@ -679,7 +679,7 @@ Partial Class Frm_Bank_Save_Mgr
         Me.ToolStripButtonQX.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButtonQX.Name = "ToolStripButtonQX"
         Me.ToolStripButtonQX.Size = New System.Drawing.Size(52, 22)
-        Me.ToolStripButtonQX.Text = "取消选择"
+        Me.ToolStripButtonQX.Text = "刷新"
         '
         'ToolStripDropDownButton3
         '
@@ -689,7 +689,7 @@ Partial Class Frm_Bank_Save_Mgr
         Me.ToolStripDropDownButton3.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripDropDownButton3.Name = "ToolStripDropDownButton3"
         Me.ToolStripDropDownButton3.Size = New System.Drawing.Size(69, 22)
-        Me.ToolStripDropDownButton3.Text = "撤消记帐"
+        Me.ToolStripDropDownButton3.Text = "显示方式"
         '
         '已选择所有收入ToolStripMenuItem2
         '
@@ -697,14 +697,14 @@ Partial Class Frm_Bank_Save_Mgr
         Me.已选择所有收入ToolStripMenuItem2.Name = "已选择所有收入ToolStripMenuItem2"
         Me.已选择所有收入ToolStripMenuItem2.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Y), System.Windows.Forms.Keys)
         Me.已选择所有收入ToolStripMenuItem2.Size = New System.Drawing.Size(173, 22)
-        Me.已选择所有收入ToolStripMenuItem2.Text = "收入撤销记帐"
+        Me.已选择所有收入ToolStripMenuItem2.Text = "表格"
         '
         '已选择所有支出ToolStripMenuItem2
         '
         Me.已选择所有支出ToolStripMenuItem2.Name = "已选择所有支出ToolStripMenuItem2"
         Me.已选择所有支出ToolStripMenuItem2.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.W), System.Windows.Forms.Keys)
         Me.已选择所有支出ToolStripMenuItem2.Size = New System.Drawing.Size(173, 22)
-        Me.已选择所有支出ToolStripMenuItem2.Text = "支出撤销记帐"
+        Me.已选择所有支出ToolStripMenuItem2.Text = "文本"
         '
         'ToolStripSeparator2
         '
@@ -717,7 +717,7 @@ Partial Class Frm_Bank_Save_Mgr
         Me.ToolStripButtonZF.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButtonZF.Name = "ToolStripButtonZF"
         Me.ToolStripButtonZF.Size = New System.Drawing.Size(66, 22)
-        Me.ToolStripButtonZF.Text = "作废单据"
+        Me.ToolStripButtonZF.Text = "首条"
         '
         'ToolStripButtonTC
         '
@@ -725,7 +725,7 @@ Partial Class Frm_Bank_Save_Mgr
         Me.ToolStripButtonTC.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButtonTC.Name = "ToolStripButtonTC"
         Me.ToolStripButtonTC.Size = New System.Drawing.Size(67, 22)
-        Me.ToolStripButtonTC.Text = "退出"
+        Me.ToolStripButtonTC.Text = "上一条"
         '
         'ToolStripButton4
         '
@@ -733,7 +733,7 @@ Partial Class Frm_Bank_Save_Mgr
         Me.ToolStripButton4.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton4.Name = "ToolStripButton4"
         Me.ToolStripButton4.Size = New System.Drawing.Size(70, 22)
-        Me.ToolStripButton4.Text = ""
+        Me.ToolStripButton4.Text = "下一条"
         '
         'ToolStripButtonBC
         '
@@ -741,7 +741,7 @@ Partial Class Frm_Bank_Save_Mgr
         Me.ToolStripButtonBC.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButtonBC.Name = "ToolStripButtonBC"
         Me.ToolStripButtonBC.Size = New System.Drawing.Size(66, 22)
-        Me.ToolStripButtonBC.Text = "保存"
+        Me.ToolStripButtonBC.Text = "末条"
         '
         'ToolStripSeparator3
         '
@@ -754,7 +754,7 @@ Partial Class Frm_Bank_Save_Mgr
         Me.ToolStriBCMBxsp.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStriBCMBxsp.Name = "ToolStriBCMBxsp"
         Me.ToolStriBCMBxsp.Size = New System.Drawing.Size(68, 22)
-        Me.ToolStriBCMBxsp.Text = "消审批"
+        Me.ToolStriBCMBxsp.Text = "放大"
         '
         'ToolStripButtonCJ
         '
@@ -762,7 +762,7 @@ Partial Class Frm_Bank_Save_Mgr
         Me.ToolStripButtonCJ.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButtonCJ.Name = "ToolStripButtonCJ"
         Me.ToolStripButtonCJ.Size = New System.Drawing.Size(68, 22)
-        Me.ToolStripButtonCJ.Text = "查看"
+        Me.ToolStripButtonCJ.Text = "缩小"
         '
         'ToolStriBCMBshenh
         '
@@ -770,7 +770,7 @@ Partial Class Frm_Bank_Save_Mgr
         Me.ToolStriBCMBshenh.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStriBCMBshenh.Name = "ToolStriBCMBshenh"
         Me.ToolStriBCMBshenh.Size = New System.Drawing.Size(67, 22)
-        Me.ToolStriBCMBshenh.Text = "审核"
+        Me.ToolStriBCMBshenh.Text = "还原"
         '
         'ToolStripSeparator4
         '
@@ -783,7 +783,7 @@ Partial Class Frm_Bank_Save_Mgr
         Me.ToolStripButtonXD.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButtonXD.Name = "ToolStripButtonXD"
         Me.ToolStripButtonXD.Size = New System.Drawing.Size(70, 22)
-        Me.ToolStripButtonXD.Text = "修订"
+        Me.ToolStripButtonXD.Text = "导出"
         '
         'ToolStripSeparator5
         '
@@ -796,7 +796,7 @@ Partial Class Frm_Bank_Save_Mgr
         Me.ToolStripButtonSC.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButtonSC.Name = "ToolStripButtonSC"
         Me.ToolStripButtonSC.Size = New System.Drawing.Size(52, 22)
-        Me.ToolStripButtonSC.Text = "删除"
+        Me.ToolStripButtonSC.Text = "关闭"
         '
         'Frm_Bank_Save_Mgr
         '
@@ -813,7 +813,7 @@ Partial Class Frm_Bank_Save_Mgr
         Me.Name = "Frm_Bank_Save_Mgr"
         Me.ShowInTaskbar = False
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
-        Me.Text = "银行单据管理"
+        Me.Text = "银行存款管理"
         Me.ContextMenuStrip1.ResumeLayout(False)
         Me.ContextMenuStrip2.ResumeLayout(False)
         Me.SplitContainer1.Panel1.ResumeLayout(False)
@@ -837,84 +837,540 @@ Partial Class Frm_Bank_Save_Mgr
     End Sub
     Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents 包含冲销单复制单ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents 仅包含单笔信息ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents Column1 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Column2 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Column3 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Column4 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Column5 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Column6 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Column7 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Column8 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Column9 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Column10 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Column11 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Column12 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Column13 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents ContextMenuStrip2 As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Splitter1 As System.Windows.Forms.Splitter
-    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
-    Friend WithEvents SplitContainer2 As System.Windows.Forms.SplitContainer
-    Friend WithEvents cbozjzh As System.Windows.Forms.ComboBox
-    Friend WithEvents label12 As System.Windows.Forms.Label
-    Friend WithEvents cbosjlbmc As System.Windows.Forms.ComboBox
     Friend WithEvents label5 As System.Windows.Forms.Label
     Friend WithEvents label3 As System.Windows.Forms.Label
-    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
-    Friend WithEvents txtzfzh As System.Windows.Forms.ComboBox
     Friend WithEvents label7 As System.Windows.Forms.Label
-    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
     Friend WithEvents label4 As System.Windows.Forms.Label
-    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
     Friend WithEvents label13 As System.Windows.Forms.Label
-    Friend WithEvents txtxzklb As System.Windows.Forms.TextBox
     Friend WithEvents label2 As System.Windows.Forms.Label
-    Friend WithEvents txtJzpzh As System.Windows.Forms.TextBox
-    Friend WithEvents cboJzlbmc As System.Windows.Forms.DateTimePicker
     Friend WithEvents label8 As System.Windows.Forms.Label
     Friend WithEvents label36 As System.Windows.Forms.Label
-    Friend WithEvents cboJflbmc As System.Windows.Forms.DateTimePicker
-    Friend WithEvents btnTuichu As System.Windows.Forms.Button
-    Friend WithEvents btnXiugai As System.Windows.Forms.Button
-    Friend WithEvents btnQueding As System.Windows.Forms.Button
-    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
     Friend WithEvents label14 As System.Windows.Forms.Label
-    Friend WithEvents label6 As System.Windows.Forms.Label
-    Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
-    Friend WithEvents label11 As System.Windows.Forms.Label
-    Friend WithEvents cboJfdxmc As System.Windows.Forms.TextBox
     Friend WithEvents SplitContainer3 As System.Windows.Forms.SplitContainer
-    Friend WithEvents dataGridView1 As System.Windows.Forms.DataGridView
-    Friend WithEvents RichTextBox1 As System.Windows.Forms.RichTextBox
-    Friend WithEvents label1 As System.Windows.Forms.Label
-    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
-    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
-    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
-    Friend WithEvents ToolStripButton3 As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ToolStripButtonQX As System.Windows.Forms.ToolStripButton
-    Friend WithEvents ToolStripDropDownButton3 As System.Windows.Forms.ToolStripDropDownButton
-    Friend WithEvents 已选择所有收入ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents 已选择所有支出ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ToolStripButtonZF As System.Windows.Forms.ToolStripButton
-    Friend WithEvents ToolStripButtonTC As System.Windows.Forms.ToolStripButton
-    Friend WithEvents ToolStripButton4 As System.Windows.Forms.ToolStripButton
-    Friend WithEvents ToolStripButtonBC As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ToolStriBCMBxsp As System.Windows.Forms.ToolStripButton
-    Friend WithEvents ToolStripButtonCJ As System.Windows.Forms.ToolStripButton
-    Friend WithEvents ToolStriBCMBshenh As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ToolStripButtonXD As System.Windows.Forms.ToolStripButton
-    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ToolStripButtonSC As System.Windows.Forms.ToolStripButton
-    Friend WithEvents folderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
+    ' The layout's names of the controls declared in Frm_Bank_Save_Mgr.vb.
+    Private Property ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+        Get
+            Return DataContextMenu
+        End Get
+        Set(ByVal value As System.Windows.Forms.ContextMenuStrip)
+            DataContextMenu = value
+        End Set
+    End Property
+    Private Property 包含冲销单复制单ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+        Get
+            Return ContextTableView
+        End Get
+        Set(ByVal value As System.Windows.Forms.ToolStripMenuItem)
+            ContextTableView = value
+        End Set
+    End Property
+    Private Property 仅包含单笔信息ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+        Get
+            Return ContextTextView
+        End Get
+        Set(ByVal value As System.Windows.Forms.ToolStripMenuItem)
+            ContextTextView = value
+        End Set
+    End Property
+    Private Property Column1 As System.Windows.Forms.DataGridViewTextBoxColumn
+        Get
+            Return ItemIdDataGridViewTextBoxColumn
+        End Get
+        Set(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+            ItemIdDataGridViewTextBoxColumn = value
+        End Set
+    End Property
+    Private Property Column2 As System.Windows.Forms.DataGridViewTextBoxColumn
+        Get
+            Return ItemNameDataGridViewTextBoxColumn
+        End Get
+        Set(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+            ItemNameDataGridViewTextBoxColumn = value
+        End Set
+    End Property
+    Private Property Column3 As System.Windows.Forms.DataGridViewTextBoxColumn
+        Get
+            Return ParentItemIdDataGridViewTextBoxColumn
+        End Get
+        Set(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+            ParentItemIdDataGridViewTextBoxColumn = value
+        End Set
+    End Property
+    Private Property Column4 As System.Windows.Forms.DataGridViewTextBoxColumn
+        Get
+            Return ItemRemarkDataGridViewTextBoxColumn
+        End Get
+        Set(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+            ItemRemarkDataGridViewTextBoxColumn = value
+        End Set
+    End Property
+    Private Property Column5 As System.Windows.Forms.DataGridViewTextBoxColumn
+        Get
+            Return ItemTypeIdDataGridViewTextBoxColumn
+        End Get
+        Set(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+            ItemTypeIdDataGridViewTextBoxColumn = value
+        End Set
+    End Property
+    Private Property Column6 As System.Windows.Forms.DataGridViewTextBoxColumn
+        Get
+            Return MaxValueDataGridViewTextBoxColumn
+        End Get
+        Set(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+            MaxValueDataGridViewTextBoxColumn = value
+        End Set
+    End Property
+    Private Property Column7 As System.Windows.Forms.DataGridViewTextBoxColumn
+        Get
+            Return SortHeightDataGridViewTextBoxColumn
+        End Get
+        Set(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+            SortHeightDataGridViewTextBoxColumn = value
+        End Set
+    End Property
+    Private Property Column8 As System.Windows.Forms.DataGridViewTextBoxColumn
+        Get
+            Return WarnedFlagDataGridViewTextBoxColumn
+        End Get
+        Set(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+            WarnedFlagDataGridViewTextBoxColumn = value
+        End Set
+    End Property
+    Private Property Column9 As System.Windows.Forms.DataGridViewTextBoxColumn
+        Get
+            Return EnableFlagDataGridViewTextBoxColumn
+        End Get
+        Set(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+            EnableFlagDataGridViewTextBoxColumn = value
+        End Set
+    End Property
+    Private Property Column10 As System.Windows.Forms.DataGridViewTextBoxColumn
+        Get
+            Return CreatorDataGridViewTextBoxColumn
+        End Get
+        Set(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+            CreatorDataGridViewTextBoxColumn = value
+        End Set
+    End Property
+    Private Property Column11 As System.Windows.Forms.DataGridViewTextBoxColumn
+        Get
+            Return CreateDateDataGridViewTextBoxColumn
+        End Get
+        Set(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+            CreateDateDataGridViewTextBoxColumn = value
+        End Set
+    End Property
+    Private Property Column12 As System.Windows.Forms.DataGridViewTextBoxColumn
+        Get
+            Return ModifierDataGridViewTextBoxColumn
+        End Get
+        Set(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+            ModifierDataGridViewTextBoxColumn = value
+        End Set
+    End Property
+    Private Property Column13 As System.Windows.Forms.DataGridViewTextBoxColumn
+        Get
+            Return ModifyDateDataGridViewTextBoxColumn
+        End Get
+        Set(ByVal value As System.Windows.Forms.DataGridViewTextBoxColumn)
+            ModifyDateDataGridViewTextBoxColumn = value
+        End Set
+    End Property
+    Private Property ContextMenuStrip2 As System.Windows.Forms.ContextMenuStrip
+        Get
+            Return CopyContextMenu
+        End Get
+        Set(ByVal value As System.Windows.Forms.ContextMenuStrip)
+            CopyContextMenu = value
+        End Set
+    End Property
+    Private Property ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+        Get
+            Return ToolStripMenuSelectAll
+        End Get
+        Set(ByVal value As System.Windows.Forms.ToolStripMenuItem)
+            ToolStripMenuSelectAll = value
+        End Set
+    End Property
+    Private Property ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+        Get
+            Return ToolStripMenuCopy
+        End Get
+        Set(ByVal value As System.Windows.Forms.ToolStripMenuItem)
+            ToolStripMenuCopy = value
+        End Set
+    End Property
+    Private Property ToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+        Get
+            Return ToolStripMenuMagnify
+        End Get
+        Set(ByVal value As System.Windows.Forms.ToolStripMenuItem)
+            ToolStripMenuMagnify = value
+        End Set
+    End Property
+    Private Property ToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+        Get
+            Return ToolStripMenuShrink
+        End Get
+        Set(ByVal value As System.Windows.Forms.ToolStripMenuItem)
+            ToolStripMenuShrink = value
+        End Set
+    End Property
+    Private Property ToolStripMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+        Get
+            Return ToolStripMenuRecovery
+        End Get
+        Set(ByVal value As System.Windows.Forms.ToolStripMenuItem)
+            ToolStripMenuRecovery = value
+        End Set
+    End Property
+    Private Property SplitContainer1 As System.Windows.Forms.SplitContainer
+        Get
+            Return SplitMainArea
+        End Get
+        Set(ByVal value As System.Windows.Forms.SplitContainer)
+            SplitMainArea = value
+        End Set
+    End Property
+    Private Property SplitContainer2 As System.Windows.Forms.SplitContainer
+        Get
+            Return SplitTitle
+        End Get
+        Set(ByVal value As System.Windows.Forms.SplitContainer)
+            SplitTitle = value
+        End Set
+    End Property
+    Private Property cbozjzh As System.Windows.Forms.ComboBox
+        Get
+            Return txtIsEnabled
+        End Get
+        Set(ByVal value As System.Windows.Forms.ComboBox)
+            txtIsEnabled = value
+        End Set
+    End Property
+    Private Property label12 As System.Windows.Forms.Label
+        Get
+            Return LabelIsEnabled
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            LabelIsEnabled = value
+        End Set
+    End Property
+    Private Property cbosjlbmc As System.Windows.Forms.ComboBox
+        Get
+            Return txtSavePerson
+        End Get
+        Set(ByVal value As System.Windows.Forms.ComboBox)
+            txtSavePerson = value
+        End Set
+    End Property
+    Private Property TextBox1 As System.Windows.Forms.TextBox
+        Get
+            Return txtBankAddress
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtBankAddress = value
+        End Set
+    End Property
+    Private Property txtzfzh As System.Windows.Forms.ComboBox
+        Get
+            Return txtSaveType
+        End Get
+        Set(ByVal value As System.Windows.Forms.ComboBox)
+            txtSaveType = value
+        End Set
+    End Property
+    Private Property CheckBox1 As System.Windows.Forms.CheckBox
+        Get
+            Return cbDateInclude
+        End Get
+        Set(ByVal value As System.Windows.Forms.CheckBox)
+            cbDateInclude = value
+        End Set
+    End Property
+    Private Property TextBox2 As System.Windows.Forms.TextBox
+        Get
+            Return txtCardNo
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtCardNo = value
+        End Set
+    End Property
+    Private Property txtxzklb As System.Windows.Forms.TextBox
+        Get
+            Return txtEndPeriod
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtEndPeriod = value
+        End Set
+    End Property
+    Private Property txtJzpzh As System.Windows.Forms.TextBox
+        Get
+            Return txtStartPeriod
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtStartPeriod = value
+        End Set
+    End Property
+    Private Property cboJzlbmc As System.Windows.Forms.DateTimePicker
+        Get
+            Return dtpEndDate
+        End Get
+        Set(ByVal value As System.Windows.Forms.DateTimePicker)
+            dtpEndDate = value
+        End Set
+    End Property
+    Private Property cboJflbmc As System.Windows.Forms.DateTimePicker
+        Get
+            Return dtpStartDate
+        End Get
+        Set(ByVal value As System.Windows.Forms.DateTimePicker)
+            dtpStartDate = value
+        End Set
+    End Property
+    Private Property btnTuichu As System.Windows.Forms.Button
+        Get
+            Return CmdClear
+        End Get
+        Set(ByVal value As System.Windows.Forms.Button)
+            CmdClear = value
+        End Set
+    End Property
+    Private Property btnXiugai As System.Windows.Forms.Button
+        Get
+            Return CmdReset
+        End Get
+        Set(ByVal value As System.Windows.Forms.Button)
+            CmdReset = value
+        End Set
+    End Property
+    Private Property btnQueding As System.Windows.Forms.Button
+        Get
+            Return CmdQuery
+        End Get
+        Set(ByVal value As System.Windows.Forms.Button)
+            CmdQuery = value
+        End Set
+    End Property
+    Private Property ComboBox1 As System.Windows.Forms.ComboBox
+        Get
+            Return txtCardType
+        End Get
+        Set(ByVal value As System.Windows.Forms.ComboBox)
+            txtCardType = value
+        End Set
+    End Property
+    Private Property label6 As System.Windows.Forms.Label
+        Get
+            Return LabelRemark
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            LabelRemark = value
+        End Set
+    End Property
+    Private Property TextBox3 As System.Windows.Forms.TextBox
+        Get
+            Return txtRemark
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtRemark = value
+        End Set
+    End Property
+    Private Property label11 As System.Windows.Forms.Label
+        Get
+            Return LabelSubject
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            LabelSubject = value
+        End Set
+    End Property
+    Private Property cboJfdxmc As System.Windows.Forms.TextBox
+        Get
+            Return txtBankName
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtBankName = value
+        End Set
+    End Property
+    Private Property dataGridView1 As System.Windows.Forms.DataGridView
+        Get
+            Return DataView
+        End Get
+        Set(ByVal value As System.Windows.Forms.DataGridView)
+            DataView = value
+        End Set
+    End Property
+    Private Property RichTextBox1 As System.Windows.Forms.RichTextBox
+        Get
+            Return rtbDataView
+        End Get
+        Set(ByVal value As System.Windows.Forms.RichTextBox)
+            rtbDataView = value
+        End Set
+    End Property
+    Private Property label1 As System.Windows.Forms.Label
+        Get
+            Return LabelReturnInfo
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            LabelReturnInfo = value
+        End Set
+    End Property
+    Private Property ToolStrip1 As System.Windows.Forms.ToolStrip
+        Get
+            Return DataTool
+        End Get
+        Set(ByVal value As System.Windows.Forms.ToolStrip)
+            DataTool = value
+        End Set
+    End Property
+    Private Property ToolStripButton1 As System.Windows.Forms.ToolStripButton
+        Get
+            Return DataToolAdd_Add
+        End Get
+        Set(ByVal value As System.Windows.Forms.ToolStripButton)
+            DataToolAdd_Add = value
+        End Set
+    End Property
+    Private Property ToolStripButton2 As System.Windows.Forms.ToolStripButton
+        Get
+            Return DataToolMidify
+        End Get
+        Set(ByVal value As System.Windows.Forms.ToolStripButton)
+            DataToolMidify = value
+        End Set
+    End Property
+    Private Property ToolStripButton3 As System.Windows.Forms.ToolStripButton
+        Get
+            Return DataToolDelete
+        End Get
+        Set(ByVal value As System.Windows.Forms.ToolStripButton)
+            DataToolDelete = value
+        End Set
+    End Property
+    Private Property ToolStripButtonQX As System.Windows.Forms.ToolStripButton
+        Get
+            Return DataToolRefresh
+        End Get
+        Set(ByVal value As System.Windows.Forms.ToolStripButton)
+            DataToolRefresh = value
+        End Set
+    End Property
+    Private Property ToolStripDropDownButton3 As System.Windows.Forms.ToolStripDropDownButton
+        Get
+            Return DataToolViewWay
+        End Get
+        Set(ByVal value As System.Windows.Forms.ToolStripDropDownButton)
+            DataToolViewWay = value
+        End Set
+    End Property
+    Private Property 已选择所有收入ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+        Get
+            Return DataToolViewWay_Table
+        End Get
+        Set(ByVal value As System.Windows.Forms.ToolStripMenuItem)
+            DataToolViewWay_Table = value
+        End Set
+    End Property
+    Private Property 已选择所有支出ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+        Get
+            Return DataToolViewWay_Text
+        End Get
+        Set(ByVal value As System.Windows.Forms.ToolStripMenuItem)
+            DataToolViewWay_Text = value
+        End Set
+    End Property
+    Private Property ToolStripButtonZF As System.Windows.Forms.ToolStripButton
+        Get
+            Return DataToolFirst
+        End Get
+        Set(ByVal value As System.Windows.Forms.ToolStripButton)
+            DataToolFirst = value
+        End Set
+    End Property
+    Private Property ToolStripButtonTC As System.Windows.Forms.ToolStripButton
+        Get
+            Return DataToolPreview
+        End Get
+        Set(ByVal value As System.Windows.Forms.ToolStripButton)
+            DataToolPreview = value
+        End Set
+    End Property
+    Private Property ToolStripButton4 As System.Windows.Forms.ToolStripButton
+        Get
+            Return DataToolNext
+        End Get
+        Set(ByVal value As System.Windows.Forms.ToolStripButton)
+            DataToolNext = value
+        End Set
+    End Property
+    Private Property ToolStripButtonBC As System.Windows.Forms.ToolStripButton
+        Get
+            Return DataToolLast
+        End Get
+        Set(ByVal value As System.Windows.Forms.ToolStripButton)
+            DataToolLast = value
+        End Set
+    End Property
+    Private Property ToolStriBCMBxsp As System.Windows.Forms.ToolStripButton
+        Get
+            Return DataToolMagnify
+        End Get
+        Set(ByVal value As System.Windows.Forms.ToolStripButton)
+            DataToolMagnify = value
+        End Set
+    End Property
+    Private Property ToolStripButtonCJ As System.Windows.Forms.ToolStripButton
+        Get
+            Return DataToolShrink
+        End Get
+        Set(ByVal value As System.Windows.Forms.ToolStripButton)
+            DataToolShrink = value
+        End Set
+    End Property
+    Private Property ToolStriBCMBshenh As System.Windows.Forms.ToolStripButton
+        Get
+            Return DataToolRecover
+        End Get
+        Set(ByVal value As System.Windows.Forms.ToolStripButton)
+            DataToolRecover = value
+        End Set
+    End Property
+    Private Property ToolStripButtonXD As System.Windows.Forms.ToolStripButton
+        Get
+            Return DataToolOutData
+        End Get
+        Set(ByVal value As System.Windows.Forms.ToolStripButton)
+            DataToolOutData = value
+        End Set
+    End Property
+    Private Property ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+        Get
+            Return ToolSep5
+        End Get
+        Set(ByVal value As System.Windows.Forms.ToolStripSeparator)
+            ToolSep5 = value
+        End Set
+    End Property
+    Private Property ToolStripButtonSC As System.Windows.Forms.ToolStripButton
+        Get
+            Return DataToolCloseForm
+        End Get
+        Set(ByVal value As System.Windows.Forms.ToolStripButton)
+            DataToolCloseForm = value
+        End Set
+    End Property
+    Private Property folderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
+        Get
+            Return Out_Dg
+        End Get
+        Set(ByVal value As System.Windows.Forms.FolderBrowserDialog)
+            Out_Dg = value
+        End Set
+    End Property
 End Class

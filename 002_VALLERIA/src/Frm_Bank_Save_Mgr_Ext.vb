@@ -48,14 +48,14 @@ Partial Public Class Frm_Bank_Save_Mgr
             With g_BankSaveInfo
                 ' Confirms the selected key still exists, since the grid may be out of date after
                 ' another user's change.
-                If Not .In_Db("", "", StrMainFieldValue_Selected) Then
+                If Not .In_Db(TableBankSave, KeyBankSave, StrMainFieldValue_Selected) Then
                     MsgBox("", vbOKOnly + vbExclamation, "")
                     Exit Sub
                 End If
 
-                ResualtText = .GetInfo("", "", "", StrMainFieldValue_Selected)
+                ResualtText = .GetInfo(TableBankSave, KeyBankSave, FieldsBankSave, StrMainFieldValue_Selected)
 
-                ary_Bank = Split(ResualtText, "")
+                ary_Bank = Split(ResualtText, "|")
 
                 ' The fourth field of the record text decides whether this record may be changed.
                 If Not .Operate_Allowed(ary_Bank(3)) Then
@@ -74,7 +74,7 @@ Partial Public Class Frm_Bank_Save_Mgr
 
     End Sub
 
-    Private Sub Frm_Bank_Save_Mgr_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_Bank_Save_Mgr_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         g_Log.Insert(g_Log.Get_module_name(Me.Name), "")
         ' The database is closed only when the global setting asks for it. Otherwise the
         ' connection stays open for other forms.
@@ -83,43 +83,43 @@ Partial Public Class Frm_Bank_Save_Mgr
         End If
     End Sub
 
-    Private Sub btn_Query_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_Query_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdQuery.Click, DataToolRefresh.Click
         DataViewTable()
         ' Table view is shown before loading so the fresh rows are visible.
         GetDataFromDb()
     End Sub
 
-    Private Sub btn_Init_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_Init_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdReset.Click
         initForm()
     End Sub
 
-    Private Sub btn_Clear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_Clear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdClear.Click
 
         ClearContentSelected()
     End Sub
 
-    Private Sub btn_View_Table_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_View_Table_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolViewWay_Table.Click
 
         DataViewTable()
 
     End Sub
 
-    Private Sub btn_View_Text_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_View_Text_Click(sender As System.Object, e As System.EventArgs) Handles DataToolViewWay_Text.Click
 
         DataViewText()
     End Sub
 
 
-    Private Sub btn_Add_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_Add_Click(sender As System.Object, e As System.EventArgs) Handles DataToolAdd_Add.Click
         Open_Add_Form(Me, True)
     End Sub
 
-    Private Sub btn_Modify_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_Modify_Click(sender As System.Object, e As System.EventArgs) Handles DataToolMidify.Click, DataView.CellDoubleClick
         Modify_Record()
     End Sub
 
 
-    Private Sub btn_Delete_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_Delete_Click(sender As System.Object, e As System.EventArgs) Handles DataToolDelete.Click
         If Not Db_Is_Ready() Then
             MsgBox("", vbOKOnly + vbExclamation, "")
             Db_Reconnect()
@@ -142,11 +142,11 @@ Partial Public Class Frm_Bank_Save_Mgr
         GetDataFromDb()
     End Sub
 
-    Private Sub mnu_View_Table_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnu_View_Table_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContextTableView.Click
         DataViewTable()
     End Sub
 
-    Private Sub mnu_View_Text_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnu_View_Text_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContextTextView.Click
         DataViewText()
     End Sub
 
@@ -154,7 +154,7 @@ Partial Public Class Frm_Bank_Save_Mgr
         Run_Command()
     End Sub
 
-    Private Sub btn_Previous_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_Previous_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolPreview.Click
         Dim RowIndex As Integer
 
         With dgv_Bank_Save
@@ -172,7 +172,7 @@ Partial Public Class Frm_Bank_Save_Mgr
         End With
     End Sub
 
-    Private Sub btn_Next_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_Next_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolNext.Click
         Dim RowIndex As Integer
 
         Try
@@ -194,7 +194,7 @@ Partial Public Class Frm_Bank_Save_Mgr
         End Try
     End Sub
 
-    Private Sub btn_Last_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_Last_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolLast.Click
         With dgv_Bank_Save
             If .RowCount < 1 Then
                 Exit Sub
@@ -217,7 +217,7 @@ Partial Public Class Frm_Bank_Save_Mgr
         Ctl_Delete(GetObjFocus())
     End Sub
 
-    Private Sub btn_Output_Click(sender As Object, e As EventArgs)
+    Private Sub btn_Output_Click(sender As Object, e As EventArgs) Handles DataToolOutData.Click
         If Not Db_Is_Ready() Then
             MsgBox("", vbOKOnly + vbExclamation, "")
             Db_Reconnect()
@@ -238,21 +238,21 @@ Partial Public Class Frm_Bank_Save_Mgr
         End With
     End Sub
 
-    Private Sub btn_Close_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_Close_Click(sender As System.Object, e As System.EventArgs) Handles DataToolCloseForm.Click
         Close()
     End Sub
 
-    Private Sub Frm_Bank_Save_Mgr_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Frm_Bank_Save_Mgr_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' FormClosing runs before FormClosed, so the layout is saved before the close is logged
         ' and the database closed.
         Save_Form_Layout()
     End Sub
 
-    Private Sub dgv_Bank_Save_Click(sender As Object, e As System.EventArgs)
+    Private Sub dgv_Bank_Save_Click(sender As Object, e As System.EventArgs) Handles DataView.Click
         Show_Selected_Record()
     End Sub
 
-    Private Sub Frm_Bank_Save_Mgr_Shown(sender As Object, e As System.EventArgs)
+    Private Sub Frm_Bank_Save_Mgr_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
 
 
         ' All setup is in one Try. A failure in any step skips the steps after it, including the
@@ -290,13 +290,13 @@ Partial Public Class Frm_Bank_Save_Mgr
 
 
     End Sub
-    Private Sub GetSelectedContent_Click(sender As Object, e As EventArgs)
+    Private Sub GetSelectedContent_Click(sender As Object, e As EventArgs) Handles ToolStripMenuCopy.Click
 
         GetObjFocus().Copy()
 
     End Sub
 
-    Private Sub ChooseAll_Click(sender As Object, e As EventArgs)
+    Private Sub ChooseAll_Click(sender As Object, e As EventArgs) Handles ToolStripMenuSelectAll.Click
         GetObjFocus().SelectAll()
     End Sub
 

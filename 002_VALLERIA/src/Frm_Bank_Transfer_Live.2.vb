@@ -56,14 +56,14 @@ Partial Public Class Frm_Bank_Transfer_Live
                 Exit Sub
             End If
 
-            Period_Lst = Split(CStr(Year_Month), "")
+            Period_Lst = Split(CStr(Year_Month), "-")
 
             ' A period text with fewer than three parts throws here, and the Catch reports it.
             Account_In_Id = Period_Lst(2)
 
             Account_In_Id = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Aa7x391wJIF.Get_Account_Id(Account_In_Id)
 
-            Account_Info = Split(CStr(cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Aa7x391wJIF.Get_Bank_Account_No_Info(Account_In_Id)), "")
+            Account_Info = Split(CStr(cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Aa7x391wJIF.Get_Bank_Account_No_Info(Account_In_Id)), "|")
 
             Balance_Money = Account_Info(3)
 
@@ -85,7 +85,7 @@ Partial Public Class Frm_Bank_Transfer_Live
             Balance_Money = Balance_Money + Money_Data
 
             Bank_Save_Info = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Aa7x391wJIF
-            Bank_Save_Info.Update_Custom("", "", CStr(Account_In_Id), "", CStr(Balance_Money))
+            Bank_Save_Info.Update_Custom(TableBankSave, KeyBankSave, CStr(Account_In_Id), "Principal_Amt", CStr(Balance_Money))
             Bank_Save_Info = Nothing
 
             Income_Info = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.tEQx3F91VEn
@@ -109,26 +109,26 @@ Partial Public Class Frm_Bank_Transfer_Live
             Memo_Data = Memo_Data & ("" & TableCol(6) & Split_Str)
             Memo_Data = Memo_Data & ("" & TableCol(7) & Split_Str)
 
-            Remark_Data = Remark_Data & Income_Id & ""
-            Remark_Data = Remark_Data & ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.pwnxHggTBmL(CStr(Today), "'") + " "
-            Remark_Data &= ""
-            Remark_Data &= ""
+            Remark_Data = Remark_Data & Income_Id & "|"
+            Remark_Data = Remark_Data & ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.pwnxHggTBmL(CStr(Today), "yyyy-MM-dd") + "|"
+            Remark_Data &= "|"
+            Remark_Data &= "|"
             ' The record stores Total_Pay here, while the balance was raised by Money_Data.
-            Remark_Data = Remark_Data & CStr(Total_Pay) & ""
-            Remark_Data &= ""
-            Remark_Data &= ""
-            Remark_Data &= ""
-            Remark_Data &= ""
-            Remark_Data = Remark_Data & (Memo_Data & "")
-            Remark_Data &= ""
-            Remark_Data = Remark_Data & cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.gUIxIwNelRQ & ""
+            Remark_Data = Remark_Data & CStr(Total_Pay) & "|"
+            Remark_Data &= "1|"
+            Remark_Data &= "|"
+            Remark_Data &= "|"
+            Remark_Data &= "|"
+            Remark_Data = Remark_Data & (Memo_Data & "|")
+            Remark_Data &= "True|"
+            Remark_Data = Remark_Data & cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.gUIxIwNelRQ & "|"
             ' Each Now call is made separately, so the two timestamps can differ slightly.
-            Remark_Data = Remark_Data & ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.MhHxHHBn392(Now) & ""
-            Remark_Data = Remark_Data & cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.gUIxIwNelRQ & ""
-            Remark_Data = Remark_Data & ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.MhHxHHBn392(Now) & ""
+            Remark_Data = Remark_Data & ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.MhHxHHBn392(Now) & "|"
+            Remark_Data = Remark_Data & cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.gUIxIwNelRQ & "|"
+            Remark_Data = Remark_Data & ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.MhHxHHBn392(Now) & "|"
             Remark_Data &= ""
 
-            Income_Info.Save_Data("Bank_Transfer_Live", "", "", Remark_Data, Income_Id, Save_Type, "", True)          '20120710
+            Income_Info.Save_Data(TableIncome, KeyIncome, FieldsIncome, Remark_Data, Income_Id, Save_Type, "", True)          '20120710
 
             Income_Info = Nothing                                                        '20120710
 
@@ -136,11 +136,11 @@ Partial Public Class Frm_Bank_Transfer_Live
 
             MsgBox("", MsgBoxStyle.Exclamation, "")
 
-            sSQL = "" & CvB9zPNYbG & ""
+            sSQL = "update M_Bank_Save_Info set Enable_Flag = False where Account_Id = '" & CvB9zPNYbG & "'"
 
             cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.SqlExt(CStr(sSQL))        '20120710
 
-            sSQL = "" & CvB9zPNYbG & ""
+            sSQL = "update M_Bank_Save_Info set Is_Auto_Transfer_Save = False where Account_Id = '" & CvB9zPNYbG & "'"
 
             cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.SqlExt(CStr(sSQL))
 

@@ -17,7 +17,7 @@ Partial Public Class Frm_Bank_Transfer_Live
                 interval = BankSaveInfo.Get_Bank_Save_Period(interval)
                 '现值
                 PV = .TxtPrincipal.Text
-                Live_Rate = .TxtLiveRate.Text
+                Live_Rate = afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.currentBankSavingRate
                 Year_Rate = .TxtYearRate.Text
                 Fineshdate = .TxtFinishDate.Text
                 Paid_Interest = .TxtPaidInterest.Text
@@ -32,13 +32,13 @@ Partial Public Class Frm_Bank_Transfer_Live
                 ' Past maturity, the deposit is valued at its fixed-term rate up to the finish
                 ' date, then that total accrues from the day after the finish date to today.
                 If todayDays > 0 Then
-                    FV = .Get_Current_FV(Save_Mode, StartingDate, interval, PV, Year_Rate, Live_Rate)
-                    FV = .Get_Custom_Date_FV(Save_Mode, days_diff, Today, FV, "", "")
+                    FV = .Get_Current_FV(Year_Rate, StartingDate, interval, PV, "", Save_Mode)
+                    FV = .Get_Custom_Date_FV(Live_Rate, days_diff, Today, FV, "", "活期")
                 ElseIf todayDays = 0 Then
-                    FV = .Get_Current_FV(Save_Mode, StartingDate, interval, PV, Year_Rate, Live_Rate)
+                    FV = .Get_Current_FV(Year_Rate, StartingDate, interval, PV, "", Save_Mode)
                 Else
                     ' Before maturity, the principal is valued from the start date to today.
-                    FV = .Get_Custom_Date_FV(Save_Mode, StartingDate, Today, PV, "", "")
+                    FV = .Get_Custom_Date_FV(Live_Rate, StartingDate, Today, PV, "", "活期")
                 End If
             End With
 
@@ -53,7 +53,7 @@ Partial Public Class Frm_Bank_Transfer_Live
 
             TxtInterest.Text = Round_Num(Interest, 4)
             TxtTotal.Text = Round_Num(FV, 4)
-            TxtInterestTax.Text = Round_Num(Interest_Tax, 4)
+            txtInterestTaxLive.Text = Round_Num(Interest_Tax, 4)
             TxtNetInterest.Text = Round_Num(Net_Interest, 4)
             TxtNetTotal.Text = Round_Num(Net_Total, 4)
 
@@ -106,13 +106,13 @@ Partial Public Class Frm_Bank_Transfer_Live
         Main_Compute()
     End Sub
 
-    Private Sub Frm_Bank_Transfer_Live_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Bank_Transfer_Live_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Operate_Log.Insert(Operate_Log.Get_module_name(Name), "模块->|储蓄|<-被打开")
         Init_Form()
         Main()
     End Sub
 
-    Private Sub BtnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdClose.Click
         Close()
     End Sub
 
@@ -124,7 +124,7 @@ Partial Public Class Frm_Bank_Transfer_Live
         TxtSavedValue.Text = "[自动更新]"
     End Sub
 
-    Private Sub Frm_Bank_Transfer_Live_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_Bank_Transfer_Live_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Operate_Log.Insert(Operate_Log.Get_module_name(Name), "模块->|储蓄|<-被关闭")
         DestroyObject(Me)
     End Sub

@@ -82,7 +82,7 @@ Partial Class Frm_Bank_Transfer_Live
         Me.lblExternalNo.Name = "lblExternalNo"
         Me.lblExternalNo.Size = New System.Drawing.Size(68, 20)
         Me.lblExternalNo.TabIndex = 119
-        Me.lblExternalNo.Text = "外部编号"
+        Me.lblExternalNo.Text = "银行地址"
         Me.lblExternalNo.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtExternalNo
@@ -101,7 +101,7 @@ Partial Class Frm_Bank_Transfer_Live
         Me.lblTestPurpose.Name = "lblTestPurpose"
         Me.lblTestPurpose.Size = New System.Drawing.Size(68, 20)
         Me.lblTestPurpose.TabIndex = 118
-        Me.lblTestPurpose.Text = "检验目的"
+        Me.lblTestPurpose.Text = "开户银行"
         Me.lblTestPurpose.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtTestPurpose
@@ -118,7 +118,7 @@ Partial Class Frm_Bank_Transfer_Live
         Me.lblInfo2.Name = "lblInfo2"
         Me.lblInfo2.Size = New System.Drawing.Size(68, 20)
         Me.lblInfo2.TabIndex = 117
-        Me.lblInfo2.Text = "lblInfo2"
+        Me.lblInfo2.Text = "户名"
         Me.lblInfo2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtInfo2
@@ -135,7 +135,7 @@ Partial Class Frm_Bank_Transfer_Live
         Me.lblInfo1.Name = "lblInfo1"
         Me.lblInfo1.Size = New System.Drawing.Size(68, 20)
         Me.lblInfo1.TabIndex = 116
-        Me.lblInfo1.Text = "lblInfo1"
+        Me.lblInfo1.Text = "卡类型"
         Me.lblInfo1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtInfo1
@@ -152,7 +152,7 @@ Partial Class Frm_Bank_Transfer_Live
         Me.lblHbsag.Name = "lblHbsag"
         Me.lblHbsag.Size = New System.Drawing.Size(58, 20)
         Me.lblHbsag.TabIndex = 115
-        Me.lblHbsag.Text = "HBSAG"
+        Me.lblHbsag.Text = "到期日"
         Me.lblHbsag.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtHbsag
@@ -169,12 +169,12 @@ Partial Class Frm_Bank_Transfer_Live
         Me.lblInpatientNo.Name = "lblInpatientNo"
         Me.lblInpatientNo.Size = New System.Drawing.Size(60, 20)
         Me.lblInpatientNo.TabIndex = 108
-        Me.lblInpatientNo.Text = "住院号"
+        Me.lblInpatientNo.Text = "存入日期"
         Me.lblInpatientNo.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'dtpInpatientNo
         '
-        Me.dtpInpatientNo.CustomFormat = "ECV"
+        Me.dtpInpatientNo.CustomFormat = "yyyy-MM-dd"
         Me.dtpInpatientNo.Enabled = False
         Me.dtpInpatientNo.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtpInpatientNo.Location = New System.Drawing.Point(91, 19)
@@ -188,7 +188,7 @@ Partial Class Frm_Bank_Transfer_Live
         Me.lblName.Name = "lblName"
         Me.lblName.Size = New System.Drawing.Size(47, 20)
         Me.lblName.TabIndex = 101
-        Me.lblName.Text = "姓名"
+        Me.lblName.Text = "账号"
         Me.lblName.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtName
@@ -205,7 +205,7 @@ Partial Class Frm_Bank_Transfer_Live
         Me.lblMobile.Name = "lblMobile"
         Me.lblMobile.Size = New System.Drawing.Size(68, 20)
         Me.lblMobile.TabIndex = 127
-        Me.lblMobile.Text = "手机号码"
+        Me.lblMobile.Text = "倒计时"
         Me.lblMobile.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtMobile
@@ -222,7 +222,7 @@ Partial Class Frm_Bank_Transfer_Live
         Me.lblSample.Name = "lblSample"
         Me.lblSample.Size = New System.Drawing.Size(35, 20)
         Me.lblSample.TabIndex = 124
-        Me.lblSample.Text = "标本"
+        Me.lblSample.Text = "本金"
         Me.lblSample.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtSample
@@ -239,7 +239,7 @@ Partial Class Frm_Bank_Transfer_Live
         Me.lblRequestTime.Name = "lblRequestTime"
         Me.lblRequestTime.Size = New System.Drawing.Size(56, 20)
         Me.lblRequestTime.TabIndex = 123
-        Me.lblRequestTime.Text = "申请时间"
+        Me.lblRequestTime.Text = "年利率"
         Me.lblRequestTime.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtRequestTime
@@ -256,7 +256,7 @@ Partial Class Frm_Bank_Transfer_Live
         Me.lblPinyinCode.Name = "lblPinyinCode"
         Me.lblPinyinCode.Size = New System.Drawing.Size(52, 20)
         Me.lblPinyinCode.TabIndex = 143
-        Me.lblPinyinCode.Text = "拼音码"
+        Me.lblPinyinCode.Text = "税后本息"
         Me.lblPinyinCode.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtPinyinCode
@@ -274,7 +274,7 @@ Partial Class Frm_Bank_Transfer_Live
         Me.lblRemarks.Name = "lblRemarks"
         Me.lblRemarks.Size = New System.Drawing.Size(57, 20)
         Me.lblRemarks.TabIndex = 141
-        Me.lblRemarks.Text = "备注"
+        Me.lblRemarks.Text = "税后利息"
         Me.lblRemarks.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtRemarks
@@ -291,7 +291,7 @@ Partial Class Frm_Bank_Transfer_Live
         Me.lblDiagnosis.Name = "lblDiagnosis"
         Me.lblDiagnosis.Size = New System.Drawing.Size(54, 20)
         Me.lblDiagnosis.TabIndex = 139
-        Me.lblDiagnosis.Text = "诊断"
+        Me.lblDiagnosis.Text = "本金收益率"
         Me.lblDiagnosis.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtDiagnosis
@@ -308,7 +308,7 @@ Partial Class Frm_Bank_Transfer_Live
         Me.lblSerialNo.Name = "lblSerialNo"
         Me.lblSerialNo.Size = New System.Drawing.Size(56, 20)
         Me.lblSerialNo.TabIndex = 137
-        Me.lblSerialNo.Text = "流水号"
+        Me.lblSerialNo.Text = "本息收益率"
         Me.lblSerialNo.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtSerialNo
@@ -325,7 +325,7 @@ Partial Class Frm_Bank_Transfer_Live
         Me.lblReportTime.Name = "lblReportTime"
         Me.lblReportTime.Size = New System.Drawing.Size(100, 20)
         Me.lblReportTime.TabIndex = 135
-        Me.lblReportTime.Text = "报告时间"
+        Me.lblReportTime.Text = "利息税"
         Me.lblReportTime.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtReportTime
@@ -342,7 +342,7 @@ Partial Class Frm_Bank_Transfer_Live
         Me.lblSampleSource.Name = "lblSampleSource"
         Me.lblSampleSource.Size = New System.Drawing.Size(121, 20)
         Me.lblSampleSource.TabIndex = 133
-        Me.lblSampleSource.Text = "标本来源"
+        Me.lblSampleSource.Text = "当前利息"
         Me.lblSampleSource.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtSampleSource
@@ -359,7 +359,7 @@ Partial Class Frm_Bank_Transfer_Live
         Me.lblInfo5.Name = "lblInfo5"
         Me.lblInfo5.Size = New System.Drawing.Size(58, 20)
         Me.lblInfo5.TabIndex = 131
-        Me.lblInfo5.Text = "lblInfo5"
+        Me.lblInfo5.Text = "当前本息"
         Me.lblInfo5.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtInfo5
@@ -376,7 +376,7 @@ Partial Class Frm_Bank_Transfer_Live
         Me.lblDoctor.Name = "lblDoctor"
         Me.lblDoctor.Size = New System.Drawing.Size(58, 20)
         Me.lblDoctor.TabIndex = 129
-        Me.lblDoctor.Text = "临床医生"
+        Me.lblDoctor.Text = "利息税率"
         Me.lblDoctor.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtDoctor
@@ -404,7 +404,7 @@ Partial Class Frm_Bank_Transfer_Live
         Me.lblReportCheck.Name = "lblReportCheck"
         Me.lblReportCheck.Size = New System.Drawing.Size(116, 20)
         Me.lblReportCheck.TabIndex = 145
-        Me.lblReportCheck.Text = "检验报告检查"
+        Me.lblReportCheck.Text = "转入活期账户"
         Me.lblReportCheck.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'lblBirthday
@@ -413,7 +413,7 @@ Partial Class Frm_Bank_Transfer_Live
         Me.lblBirthday.Name = "lblBirthday"
         Me.lblBirthday.Size = New System.Drawing.Size(115, 20)
         Me.lblBirthday.TabIndex = 151
-        Me.lblBirthday.Text = "生日"
+        Me.lblBirthday.Text = "转活期利息税"
         Me.lblBirthday.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtBirthday
@@ -430,7 +430,7 @@ Partial Class Frm_Bank_Transfer_Live
         Me.lblWard.Name = "lblWard"
         Me.lblWard.Size = New System.Drawing.Size(119, 20)
         Me.lblWard.TabIndex = 149
-        Me.lblWard.Text = "病区"
+        Me.lblWard.Text = "转活期税后本息"
         Me.lblWard.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtWard
@@ -447,7 +447,7 @@ Partial Class Frm_Bank_Transfer_Live
         Me.lblInfo6.Name = "lblInfo6"
         Me.lblInfo6.Size = New System.Drawing.Size(117, 20)
         Me.lblInfo6.TabIndex = 147
-        Me.lblInfo6.Text = "lblInfo6"
+        Me.lblInfo6.Text = "转活期税后利息"
         Me.lblInfo6.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtInfo6
@@ -466,7 +466,7 @@ Partial Class Frm_Bank_Transfer_Live
         Me.btnOK.Name = "btnOK"
         Me.btnOK.Size = New System.Drawing.Size(78, 24)
         Me.btnOK.TabIndex = 30
-        Me.btnOK.Text = "[确定]"
+        Me.btnOK.Text = "确定"
         Me.btnOK.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.btnOK.UseVisualStyleBackColor = True
         '
@@ -557,7 +557,7 @@ Partial Class Frm_Bank_Transfer_Live
         Me.lblOrderPosition.Name = "lblOrderPosition"
         Me.lblOrderPosition.Size = New System.Drawing.Size(113, 20)
         Me.lblOrderPosition.TabIndex = 158
-        Me.lblOrderPosition.Text = "检验在医嘱中位置"
+        Me.lblOrderPosition.Text = "转活期本息"
         Me.lblOrderPosition.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtOrderPosition
@@ -574,7 +574,7 @@ Partial Class Frm_Bank_Transfer_Live
         Me.lblSampleStatus.Name = "lblSampleStatus"
         Me.lblSampleStatus.Size = New System.Drawing.Size(113, 20)
         Me.lblSampleStatus.TabIndex = 160
-        Me.lblSampleStatus.Text = "样本状态"
+        Me.lblSampleStatus.Text = "转活期利息"
         Me.lblSampleStatus.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtSampleStatus
@@ -591,7 +591,7 @@ Partial Class Frm_Bank_Transfer_Live
         Me.lblPrintCount.Name = "lblPrintCount"
         Me.lblPrintCount.Size = New System.Drawing.Size(78, 20)
         Me.lblPrintCount.TabIndex = 162
-        Me.lblPrintCount.Text = "已打印次数"
+        Me.lblPrintCount.Text = "银行卡号"
         Me.lblPrintCount.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtPrintCount
@@ -608,7 +608,7 @@ Partial Class Frm_Bank_Transfer_Live
         Me.lblInfo3.Name = "lblInfo3"
         Me.lblInfo3.Size = New System.Drawing.Size(58, 20)
         Me.lblInfo3.TabIndex = 164
-        Me.lblInfo3.Text = "lblInfo3"
+        Me.lblInfo3.Text = "币种"
         Me.lblInfo3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtInfo3
@@ -625,7 +625,7 @@ Partial Class Frm_Bank_Transfer_Live
         Me.lblInfo4.Name = "lblInfo4"
         Me.lblInfo4.Size = New System.Drawing.Size(58, 20)
         Me.lblInfo4.TabIndex = 166
-        Me.lblInfo4.Text = "lblInfo4"
+        Me.lblInfo4.Text = "存款类型"
         Me.lblInfo4.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtInfo4
@@ -642,7 +642,7 @@ Partial Class Frm_Bank_Transfer_Live
         Me.lblResultTime.Name = "lblResultTime"
         Me.lblResultTime.Size = New System.Drawing.Size(58, 20)
         Me.lblResultTime.TabIndex = 168
-        Me.lblResultTime.Text = "结果时间"
+        Me.lblResultTime.Text = "存期"
         Me.lblResultTime.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtResultTime
@@ -663,7 +663,7 @@ Partial Class Frm_Bank_Transfer_Live
         Me.lnkLink.Size = New System.Drawing.Size(53, 12)
         Me.lnkLink.TabIndex = 169
         Me.lnkLink.TabStop = True
-        Me.lnkLink.Text = "LinkLabel"
+        Me.lnkLink.Text = "余额"
         '
         'lblPriorityReport
         '
@@ -673,7 +673,7 @@ Partial Class Frm_Bank_Transfer_Live
         Me.lblPriorityReport.Name = "lblPriorityReport"
         Me.lblPriorityReport.Size = New System.Drawing.Size(146, 20)
         Me.lblPriorityReport.TabIndex = 171
-        Me.lblPriorityReport.Text = "优先检查报告"
+        Me.lblPriorityReport.Text = "损失的利息"
         Me.lblPriorityReport.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtPriorityReport
@@ -763,9 +763,442 @@ Partial Class Frm_Bank_Transfer_Live
         Me.Name = "Frm_Bank_Transfer_Live"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "报告结果录入"
+        Me.Text = "活期转存"
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
     End Sub
+    ' The layout's names of the controls declared in Frm_Bank_Transfer_Live.vb.
+    Private Property dtpInpatientNo As System.Windows.Forms.DateTimePicker
+        Get
+            Return dtpValidDate
+        End Get
+        Set(ByVal value As System.Windows.Forms.DateTimePicker)
+            dtpValidDate = value
+        End Set
+    End Property
+    Private Property txtName As System.Windows.Forms.TextBox
+        Get
+            Return txtAccountNo
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtAccountNo = value
+        End Set
+    End Property
+    Private Property txtPrintCount As System.Windows.Forms.TextBox
+        Get
+            Return txtCardNo
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtCardNo = value
+        End Set
+    End Property
+    Private Property txtInfo1 As System.Windows.Forms.TextBox
+        Get
+            Return txtCardType
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtCardType = value
+        End Set
+    End Property
+    Private Property txtInfo2 As System.Windows.Forms.TextBox
+        Get
+            Return txtPerson
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtPerson = value
+        End Set
+    End Property
+    Private Property txtTestPurpose As System.Windows.Forms.TextBox
+        Get
+            Return txtBankName
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtBankName = value
+        End Set
+    End Property
+    Private Property txtExternalNo As System.Windows.Forms.TextBox
+        Get
+            Return txtBankAddress
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtBankAddress = value
+        End Set
+    End Property
+    Private Property txtInfo3 As System.Windows.Forms.TextBox
+        Get
+            Return txtCoinType
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtCoinType = value
+        End Set
+    End Property
+    Private Property txtInfo4 As System.Windows.Forms.TextBox
+        Get
+            Return txtSaveType
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtSaveType = value
+        End Set
+    End Property
+    Private Property txtResultTime As System.Windows.Forms.TextBox
+        Get
+            Return txtSavePeriod
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtSavePeriod = value
+        End Set
+    End Property
+    Private Property txtHbsag As System.Windows.Forms.TextBox
+        Get
+            Return txtEndDate
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtEndDate = value
+        End Set
+    End Property
+    Private Property txtMobile As System.Windows.Forms.TextBox
+        Get
+            Return txtCountDown
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtCountDown = value
+        End Set
+    End Property
+    Private Property txtSample As System.Windows.Forms.TextBox
+        Get
+            Return txtPrincipalAmt
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtPrincipalAmt = value
+        End Set
+    End Property
+    Private Property txtRequestTime As System.Windows.Forms.TextBox
+        Get
+            Return txtYearRate
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtYearRate = value
+        End Set
+    End Property
+    Private Property txtDoctor As System.Windows.Forms.TextBox
+        Get
+            Return txtTaxRate
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtTaxRate = value
+        End Set
+    End Property
+    Private Property txtInfo5 As System.Windows.Forms.TextBox
+        Get
+            Return txtCurrentFV
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtCurrentFV = value
+        End Set
+    End Property
+    Private Property txtSampleSource As System.Windows.Forms.TextBox
+        Get
+            Return txtCurrentInterest
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtCurrentInterest = value
+        End Set
+    End Property
+    Private Property txtReportTime As System.Windows.Forms.TextBox
+        Get
+            Return txtInterestTax
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtInterestTax = value
+        End Set
+    End Property
+    Private Property txtRemarks As System.Windows.Forms.TextBox
+        Get
+            Return txtCurrRealInterest
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtCurrRealInterest = value
+        End Set
+    End Property
+    Private Property txtPinyinCode As System.Windows.Forms.TextBox
+        Get
+            Return txtCurrRealFV
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtCurrRealFV = value
+        End Set
+    End Property
+    Private Property txtSerialNo As System.Windows.Forms.TextBox
+        Get
+            Return txtCurrProfitRateInFV
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtCurrProfitRateInFV = value
+        End Set
+    End Property
+    Private Property txtDiagnosis As System.Windows.Forms.TextBox
+        Get
+            Return txtCurrProfitRateInPrincipal
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtCurrProfitRateInPrincipal = value
+        End Set
+    End Property
+    Private Property txtOrderPosition As System.Windows.Forms.TextBox
+        Get
+            Return txtCurrentFVLive
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtCurrentFVLive = value
+        End Set
+    End Property
+    Private Property txtSampleStatus As System.Windows.Forms.TextBox
+        Get
+            Return txtCurrentInterestLive
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtCurrentInterestLive = value
+        End Set
+    End Property
+    Private Property txtBirthday As System.Windows.Forms.TextBox
+        Get
+            Return txtInterestTaxLive
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtInterestTaxLive = value
+        End Set
+    End Property
+    Private Property txtInfo6 As System.Windows.Forms.TextBox
+        Get
+            Return txtCurrRealInterestLive
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtCurrRealInterestLive = value
+        End Set
+    End Property
+    Private Property txtWard As System.Windows.Forms.TextBox
+        Get
+            Return txtCurrRealFVLive
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtCurrRealFVLive = value
+        End Set
+    End Property
+    Private Property txtPriorityReport As System.Windows.Forms.TextBox
+        Get
+            Return txtLossOfInterest
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtLossOfInterest = value
+        End Set
+    End Property
+    Private Property txtHidden As System.Windows.Forms.TextBox
+        Get
+            Return txtPmtAmt
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtPmtAmt = value
+        End Set
+    End Property
+    Private Property cboReportCheck As System.Windows.Forms.ComboBox
+        Get
+            Return txtCardNoLive
+        End Get
+        Set(ByVal value As System.Windows.Forms.ComboBox)
+            txtCardNoLive = value
+        End Set
+    End Property
+    Private Property btnOK As System.Windows.Forms.Button
+        Get
+            Return CmdConfirm
+        End Get
+        Set(ByVal value As System.Windows.Forms.Button)
+            CmdConfirm = value
+        End Set
+    End Property
+    Private Property btnExit As System.Windows.Forms.Button
+        Get
+            Return CmdClose
+        End Get
+        Set(ByVal value As System.Windows.Forms.Button)
+            CmdClose = value
+        End Set
+    End Property
+    Private Property lnkLink As System.Windows.Forms.LinkLabel
+        Get
+            Return LinkLabel_Amt
+        End Get
+        Set(ByVal value As System.Windows.Forms.LinkLabel)
+            LinkLabel_Amt = value
+        End Set
+    End Property
+    Private Property tlpTop As System.Windows.Forms.TableLayoutPanel
+        Get
+            Return TableLine1
+        End Get
+        Set(ByVal value As System.Windows.Forms.TableLayoutPanel)
+            TableLine1 = value
+        End Set
+    End Property
+    Private Property tlpDivider1 As System.Windows.Forms.TableLayoutPanel
+        Get
+            Return TableLayoutPanel1
+        End Get
+        Set(ByVal value As System.Windows.Forms.TableLayoutPanel)
+            TableLayoutPanel1 = value
+        End Set
+    End Property
+    Private Property tlpDivider2 As System.Windows.Forms.TableLayoutPanel
+        Get
+            Return TableLayoutPanel2
+        End Get
+        Set(ByVal value As System.Windows.Forms.TableLayoutPanel)
+            TableLayoutPanel2 = value
+        End Set
+    End Property
+    Private Property tlpPanel1 As System.Windows.Forms.TableLayoutPanel
+        Get
+            Return TableLayoutPanel3
+        End Get
+        Set(ByVal value As System.Windows.Forms.TableLayoutPanel)
+            TableLayoutPanel3 = value
+        End Set
+    End Property
+    Private Property tlpPanel2 As System.Windows.Forms.TableLayoutPanel
+        Get
+            Return TableLayoutPanel4
+        End Get
+        Set(ByVal value As System.Windows.Forms.TableLayoutPanel)
+            TableLayoutPanel4 = value
+        End Set
+    End Property
+    Private Property lblInpatientNo As System.Windows.Forms.Label
+        Get
+            Return Label5
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            Label5 = value
+        End Set
+    End Property
+    Private Property lblName As System.Windows.Forms.Label
+        Get
+            Return Label233
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            Label233 = value
+        End Set
+    End Property
+    Private Property lblPrintCount As System.Windows.Forms.Label
+        Get
+            Return Label3
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            Label3 = value
+        End Set
+    End Property
+    Private Property lblInfo1 As System.Windows.Forms.Label
+        Get
+            Return Label16
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            Label16 = value
+        End Set
+    End Property
+    Private Property lblInfo2 As System.Windows.Forms.Label
+        Get
+            Return Label15
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            Label15 = value
+        End Set
+    End Property
+    Private Property lblTestPurpose As System.Windows.Forms.Label
+        Get
+            Return Label8
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            Label8 = value
+        End Set
+    End Property
+    Private Property lblExternalNo As System.Windows.Forms.Label
+        Get
+            Return Label2
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            Label2 = value
+        End Set
+    End Property
+    Private Property lblInfo3 As System.Windows.Forms.Label
+        Get
+            Return Label11
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            Label11 = value
+        End Set
+    End Property
+    Private Property lblInfo4 As System.Windows.Forms.Label
+        Get
+            Return Label13
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            Label13 = value
+        End Set
+    End Property
+    Private Property lblResultTime As System.Windows.Forms.Label
+        Get
+            Return Label34
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            Label34 = value
+        End Set
+    End Property
+    Private Property lblHbsag As System.Windows.Forms.Label
+        Get
+            Return Label18
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            Label18 = value
+        End Set
+    End Property
+    Private Property lblMobile As System.Windows.Forms.Label
+        Get
+            Return Label17
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            Label17 = value
+        End Set
+    End Property
+    Private Property lblSample As System.Windows.Forms.Label
+        Get
+            Return Label4
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            Label4 = value
+        End Set
+    End Property
+    Private Property lblRequestTime As System.Windows.Forms.Label
+        Get
+            Return Label1
+        End Get
+        Set(ByVal value As System.Windows.Forms.Label)
+            Label1 = value
+        End Set
+    End Property
+
+    Friend WithEvents lblDoctor As System.Windows.Forms.Label
+    Friend WithEvents lblInfo5 As System.Windows.Forms.Label
+    Friend WithEvents lblSampleSource As System.Windows.Forms.Label
+    Friend WithEvents lblReportTime As System.Windows.Forms.Label
+    Friend WithEvents lblRemarks As System.Windows.Forms.Label
+    Friend WithEvents lblPinyinCode As System.Windows.Forms.Label
+    Friend WithEvents lblSerialNo As System.Windows.Forms.Label
+    Friend WithEvents lblDiagnosis As System.Windows.Forms.Label
+    Friend WithEvents lblOrderPosition As System.Windows.Forms.Label
+    Friend WithEvents lblSampleStatus As System.Windows.Forms.Label
+    Friend WithEvents lblBirthday As System.Windows.Forms.Label
+    Friend WithEvents lblInfo6 As System.Windows.Forms.Label
+    Friend WithEvents lblWard As System.Windows.Forms.Label
+    Friend WithEvents lblPriorityReport As System.Windows.Forms.Label
+    Friend WithEvents lblReportCheck As System.Windows.Forms.Label
 End Class

@@ -29,7 +29,7 @@ Partial Class Frm_Bank_Withdraw_Edit
             .txt_Document_No.Text = ""
             .txt_Pre_Document_No.Text = ""
             .txt_Other_Information.Text = ""
-            .Lbl_Info.Text = "Info"
+            .Lbl_Info.Text = ""
             .Txt_Voucher_Path.Text = ""
             .Pic_Voucher.ImageLocation = ""
 
@@ -64,14 +64,14 @@ Partial Class Frm_Bank_Withdraw_Edit
                 .BeginUpdate()
                 ' These fixed labels are also the defaults set for new entries and the values
                 ' shown from stored records. Renaming one affects all three.
-                arrWithdraw_Type = Split("Type 1|Type 2", "|")
+                arrWithdraw_Type = Split(UseTypeList, "|")
                 .DataSource = arrWithdraw_Type
                 .EndUpdate()
             End With
 
             With cmb_Currency
                 .BeginUpdate()
-                arrCurrency = Split("Currency 1|Currency 2", "|")
+                arrCurrency = Split(OperateTypeList, "|")
                 .DataSource = arrCurrency
                 .EndUpdate()
             End With
@@ -149,12 +149,12 @@ Partial Class Frm_Bank_Withdraw_Edit
                     .Txt_Amount.Text = ""
                     .cmb_Member_Name.Text = ""
                     ' The defaults must match entries in the lists loaded by Load_Combo_Item.
-                    .cmb_Currency.Text = "Currency 1"
+                    .cmb_Currency.Text = "取出"
                     .Txt_Cash_Withdraw_No.Text = ""
                     .Cmb_Item_Id.Text = ""
                     .txt_Alias.Text = ""
                     .Txt_Description.Text = ""
-                    .cmb_Withdraw_Type.Text = "Type 1"
+                    .cmb_Withdraw_Type.Text = "生活"
                     .Txt_Member_Id.Text = ""
 
                     .dtp_Date.Enabled = True
@@ -181,7 +181,7 @@ Partial Class Frm_Bank_Withdraw_Edit
                 Set_Default_Value()
             End If
 
-            Lbl_Info.Text = "Info"
+            Lbl_Info.Text = ""
 
             Button_Visible()
             Display_Form_Text()
@@ -209,7 +209,7 @@ Partial Class Frm_Bank_Withdraw_Edit
                 Exit Sub
             End If
 
-            strInfo = cls_Bank_Save_Account_FullText_column.GetInfo(TableName_Save_Account_Text, FullText_Bank, "COLUMN_LIST", strTrancation_No)
+            strInfo = cls_Bank_Save_Account_FullText_column.GetInfo(TableName_Save_Account_Text, FullText_Bank, FieldsBankWithdraw, strTrancation_No)
 
             ' The record is a pipe-delimited string read by fixed position, so it must hold at
             ' least 18 fields (indexes 0 to 17). Fewer fields raise an exception, which the

@@ -144,10 +144,10 @@ Partial Public Class Frm_Bank_Withdraw_Edit
             ' box.
             currentDataToControlArray = Split(selectedText)
             currentdata = currentDataToControlArray(2)
-            accountId = BankWithdrawInfo.Get_Account_Id(currentdata)
+            accountId = BankSaveInfo.Get_Account_Id(currentdata)
             ' The info string is split on "_" and needs at least nine fields: 0 number, 1 name, 2
             ' manager, 3 principal. Fields 3 to 8 feed the value calculation.
-            dataToControlArray = Split(BankWithdrawInfo.Get_Bank_Account_No_Info(accountId), "_")
+            dataToControlArray = Split(BankSaveInfo.Get_Bank_Account_No_Info(accountId), "_")
             With Me
                 .txtBankAccountNo.Text = dataToControlArray(0)
                 .txtAccountName.Text = dataToControlArray(1)
@@ -155,7 +155,7 @@ Partial Public Class Frm_Bank_Withdraw_Edit
                 .txtPrincipal.Text = FormatValue(dataToControlArray(3), 4)
                 ' Arguments are passed in the order 5, 7, 6, 3, 4, 8, not ascending. Keep this
                 ' order when editing.
-                currentdata = BankWithdrawInfo.Get_Current_FV(dataToControlArray(5), dataToControlArray(7), dataToControlArray(6), dataToControlArray(3), dataToControlArray(4), dataToControlArray(8))
+                currentdata = BankSaveInfo.Get_Current_FV(dataToControlArray(5), dataToControlArray(7), dataToControlArray(6), dataToControlArray(3), dataToControlArray(4), dataToControlArray(8))
                 .txtCurrentValue.Text = FormatValue(currentdata, 4)
             End With
             aBankWithdrawInfo = Nothing

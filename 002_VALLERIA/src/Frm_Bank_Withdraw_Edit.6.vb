@@ -33,18 +33,18 @@ Partial Public Class Frm_Bank_Withdraw_Edit
                             .Panel_Cheque.Visible = False
                         End If
                     End If
-                    .Label_Amount_Caption.Text = "[caption: no account]"
-                    .Label_Amount_Note.Text = "[note: no account]"
+                    .Label_Amount_Caption.Text = "金额"
+                    .Label_Amount_Note.Text = ""
                 End With
                 Exit Sub
             End If
 
             ' The account number is the third separator-delimited part of the combo text. Fewer
             ' than three parts throws, and the Catch reports it.
-            Dim my_parts() As Object = Split(my_account_text, "[separator]")
+            Dim my_parts() As Object = Split(my_account_text, " ")
             Dim my_selected_acc_no As Object = my_parts(2)
             Dim my_account_id As Object = g_cls_main.gcls_window.Get_Account_Id(my_selected_acc_no)
-            Dim my_array() As Object = Split(g_cls_main.gcls_window.Get_Bank_Account_No_Info(my_account_id), "[separator]")
+            Dim my_array() As Object = Split(g_cls_main.gcls_window.Get_Bank_Account_No_Info(my_account_id), "|")
             With Me
                 .TextBox_Account_Title.Text = my_array(0)
                 .TextBox_Bank_Name.Text = my_array(1)
@@ -61,19 +61,19 @@ Partial Public Class Frm_Bank_Withdraw_Edit
                         Dim my_acc_db_info As Object = g_cls_main.gcls_window.GetInfo("account_id", "bank_acc_holder", "account_no", CStr(my_account_id))
                         Dim my_db_array() As Object = Split(my_acc_db_info, "[separator]")
                         .TextBox_Amount.Text = Format_Amount(my_db_array(7), 4)
-                        .Label_Amount_Caption.Text = "[caption: new]"
-                        .Label_Amount_Note.Text = "[note: new]"
+                        .Label_Amount_Caption.Text = "金额"
+                        .Label_Amount_Note.Text = ""
                     Else
-                        .Label_Amount_Caption.Text = "[caption: edit]"
-                        .Label_Amount_Note.Text = "[note: edit]"
+                        .Label_Amount_Caption.Text = "金额"
+                        .Label_Amount_Note.Text = ""
                     End If
                     .TextBox_Amount.Enabled = False
                     .Panel_Cheque.Visible = False
                 Else
                     .TextBox_Amount.Enabled = True
                     .Panel_Cheque.Visible = True
-                    .Label_Amount_Caption.Text = "[caption: other]"
-                    .Label_Amount_Note.Text = "[note: other]"
+                    .Label_Amount_Caption.Text = "金额"
+                    .Label_Amount_Note.Text = ""
                 End If
             End With
             my_account_info = Nothing
@@ -106,7 +106,7 @@ Partial Public Class Frm_Bank_Withdraw_Edit
         End Try
     End Sub
 
-    Private Sub Me_ko_band_karo_Check_kar_ky_kesey(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Me_ko_band_karo_Check_kar_ky_kesey(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdClose.Click
         Close()
     End Sub
 
@@ -118,14 +118,14 @@ Partial Public Class Frm_Bank_Withdraw_Edit
         TextBox_Amount.Focus()
     End Sub
 
-    Private Sub Btn_New_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Btn_New_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdReset.Click
         g_cls_main.gcls_activity.Insert(g_cls_main.gcls_activity.Get_module_name(Me.Name), "[activity]")
         ' Cleared before Reset_Form so no running total carries into the new record.
         total_value = 0
         Reset_Form()
     End Sub
 
-    Private Sub Btn_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Btn_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdSaveContinue.Click
         ' The caller is refreshed only after a successful save. The parent is late-bound, so it
         ' must expose Load_Data and Update_Totals.
         If Not Save_Record() Then Exit Sub
@@ -143,7 +143,7 @@ Partial Public Class Frm_Bank_Withdraw_Edit
         Load_Account_Details()
     End Sub
 
-    Private Sub Btn_Save_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Btn_Save_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdSaveClose.Click
         Try
             If Not Save_Record() Then Exit Sub
             With My_Parent_Form
@@ -158,31 +158,31 @@ Partial Public Class Frm_Bank_Withdraw_Edit
         End Try
     End Sub
 
-    Private Sub Card_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Card_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtAccountNo.Leave
         ' A rejected card is cleared here first, so the refresh and balance use the empty value.
         Check_Card_No()
         Refresh_Card_Info()
         Update_Balance()
     End Sub
 
-    Private Sub Account_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Account_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtAccountNo.SelectedIndexChanged
         Load_Account_Details()
     End Sub
 
-    Private Sub Date_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Date_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpOperateDate.ValueChanged
         Fill_Account_List()
     End Sub
 
-    Private Sub Amount_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Amount_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtAmt.Enter
         Select_All_Text(TextBox_Amount)
     End Sub
 
-    Private Sub Amount_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Amount_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtAmt.DoubleClick
         ' Places the calculator at the selected tab page's offset inside the form.
         Show_Calculator(Me, TextBox_Amount, TabControl_Main.Top + TabControl_Main.SelectedTab.Top, TabControl_Main.Left + TabControl_Main.SelectedTab.Left)
     End Sub
 
-    Private Sub Withdraw_Type_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Withdraw_Type_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtOperateType.SelectedIndexChanged
         Dim my_withdraw_type As Object = KryptonComboBox_Withdraw_Type.Text
         ' An empty type re-enables the cheque inputs but leaves panel visibility and the balance
         ' unchanged.
@@ -208,11 +208,11 @@ Partial Public Class Frm_Bank_Withdraw_Edit
         Open_Account_List()
     End Sub
 
-    Private Sub Button_Calculator_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button_Calculator_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNumber.Click
         Show_Calculator(Me, TextBox_Amount, TabControl_Main.Top + TabControl_Main.SelectedTab.Top, TabControl_Main.Left + TabControl_Main.SelectedTab.Left)
     End Sub
 
-    Private Sub Amount_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Amount_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtAmt.TextChanged
         Show_Amount_In_Words(TextBox_Amount, Label_Amount_In_Words)
     End Sub
 #End Region

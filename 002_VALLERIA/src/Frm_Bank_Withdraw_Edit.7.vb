@@ -3,15 +3,15 @@ Partial Public Class Frm_Bank_Withdraw_Edit
 
     Private m_sVoucherNumb As String
     ''传递过来的文件路径
-    Private Sub Frm_Bank_Withdraw_Edit_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_Bank_Withdraw_Edit_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Tracking releases this form only once it has closed, so an open editor stays registered
         ' with its withdrawal record.
         FormTracking.Temporary.DestroyingWithdraw(Me)
     End Sub
-    Private Sub Btn_Add_Family_Member_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Btn_Add_Family_Member_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdFamilyAdd.Click
         Frm_Family_Member_Mgr.Open_Add_Form(Me, False)
     End Sub
-    Private Sub Btn_Add_Security_Msg_Provider_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Btn_Add_Security_Msg_Provider_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdBankSaveAdd.Click
         ' This button opens the bank-deposit entry form, whatever its name says.
         Frm_Bank_Save_Mgr.Open_Add_Form(Me, False)
     End Sub
@@ -22,7 +22,7 @@ Partial Public Class Frm_Bank_Withdraw_Edit
         ' This handles MouseClick, so only a mouse click starts the flow.
         Common.cExpID.FlowAccess(Me, GetFlowName())
     End Sub
-    Private Sub Btn_files_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Btn_files_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdFilePathSelected.Click
         ' Uploads go under voucherRelativePath, which the caller sets.
         Common.cExpID.ShowUploadBaseFrm(voucherRelativePath, TextResources.TextTable.GetText(355552), TextResources.TextTable.GetText(355596), "", TextResources.TextTable.GetText(355646), m_sVoucherNumb, GetEmployeeID(), GetFlowName(), Me)
     End Sub

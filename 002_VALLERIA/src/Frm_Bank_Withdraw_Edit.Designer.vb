@@ -172,7 +172,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Tab_InputInfo.Size = New System.Drawing.Size(710, 325)
         Me.Tab_InputInfo.TabIndex = 0
         Me.Tab_InputInfo.Tag = ""
-        Me.Tab_InputInfo.Text = "入力画面"
+        Me.Tab_InputInfo.Text = "存取信息"
         Me.Tab_InputInfo.UseVisualStyleBackColor = True
         '
         'Btn_Search1
@@ -227,7 +227,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.LinkLabel1.Size = New System.Drawing.Size(53, 12)
         Me.LinkLabel1.TabIndex = 138
         Me.LinkLabel1.TabStop = True
-        Me.LinkLabel1.Text = ""
+        Me.LinkLabel1.Text = "计算器"
         '
         'Lb_Mark137
         '
@@ -237,7 +237,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Lb_Mark137.Name = "Lb_Mark137"
         Me.Lb_Mark137.Size = New System.Drawing.Size(12, 20)
         Me.Lb_Mark137.TabIndex = 137
-        Me.Lb_Mark137.Text = ""
+        Me.Lb_Mark137.Text = "*"
         Me.Lb_Mark137.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Lb_Mark136
@@ -248,7 +248,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Lb_Mark136.Name = "Lb_Mark136"
         Me.Lb_Mark136.Size = New System.Drawing.Size(12, 20)
         Me.Lb_Mark136.TabIndex = 136
-        Me.Lb_Mark136.Text = ""
+        Me.Lb_Mark136.Text = "*"
         Me.Lb_Mark136.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Lb_Mark135
@@ -259,7 +259,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Lb_Mark135.Name = "Lb_Mark135"
         Me.Lb_Mark135.Size = New System.Drawing.Size(12, 20)
         Me.Lb_Mark135.TabIndex = 135
-        Me.Lb_Mark135.Text = ""
+        Me.Lb_Mark135.Text = "*"
         Me.Lb_Mark135.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Lb_Mark134
@@ -270,7 +270,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Lb_Mark134.Name = "Lb_Mark134"
         Me.Lb_Mark134.Size = New System.Drawing.Size(12, 20)
         Me.Lb_Mark134.TabIndex = 134
-        Me.Lb_Mark134.Text = ""
+        Me.Lb_Mark134.Text = "*"
         Me.Lb_Mark134.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Lb_Mark133
@@ -281,7 +281,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Lb_Mark133.Name = "Lb_Mark133"
         Me.Lb_Mark133.Size = New System.Drawing.Size(12, 20)
         Me.Lb_Mark133.TabIndex = 133
-        Me.Lb_Mark133.Text = ""
+        Me.Lb_Mark133.Text = "*"
         Me.Lb_Mark133.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Lb_Mark132
@@ -292,7 +292,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Lb_Mark132.Name = "Lb_Mark132"
         Me.Lb_Mark132.Size = New System.Drawing.Size(12, 20)
         Me.Lb_Mark132.TabIndex = 132
-        Me.Lb_Mark132.Text = ""
+        Me.Lb_Mark132.Text = "*"
         Me.Lb_Mark132.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Lb_Mark131
@@ -303,7 +303,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Lb_Mark131.Name = "Lb_Mark131"
         Me.Lb_Mark131.Size = New System.Drawing.Size(12, 20)
         Me.Lb_Mark131.TabIndex = 131
-        Me.Lb_Mark131.Text = ""
+        Me.Lb_Mark131.Text = "*"
         Me.Lb_Mark131.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Lb_Mark130
@@ -314,7 +314,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Lb_Mark130.Name = "Lb_Mark130"
         Me.Lb_Mark130.Size = New System.Drawing.Size(12, 20)
         Me.Lb_Mark130.TabIndex = 130
-        Me.Lb_Mark130.Text = ""
+        Me.Lb_Mark130.Text = "*"
         Me.Lb_Mark130.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Lb_Mark129
@@ -325,7 +325,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Lb_Mark129.Name = "Lb_Mark129"
         Me.Lb_Mark129.Size = New System.Drawing.Size(12, 20)
         Me.Lb_Mark129.TabIndex = 129
-        Me.Lb_Mark129.Text = ""
+        Me.Lb_Mark129.Text = "*"
         Me.Lb_Mark129.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Lb_128
@@ -334,7 +334,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Lb_128.Name = "Lb_128"
         Me.Lb_128.Size = New System.Drawing.Size(57, 20)
         Me.Lb_128.TabIndex = 128
-        Me.Lb_128.Text = ""
+        Me.Lb_128.Text = "转账银行"
         Me.Lb_128.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Tb_22
@@ -350,7 +350,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Lb_110_Bank_Agent.Name = "Lb_110_Bank_Agent"
         Me.Lb_110_Bank_Agent.Size = New System.Drawing.Size(60, 20)
         Me.Lb_110_Bank_Agent.TabIndex = 126
-        Me.Lb_110_Bank_Agent.Text = "銀行代理人"
+        Me.Lb_110_Bank_Agent.Text = "用途说明"
         Me.Lb_110_Bank_Agent.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'TB_110_Agent
@@ -368,7 +368,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Lb_124.Name = "Lb_124"
         Me.Lb_124.Size = New System.Drawing.Size(57, 20)
         Me.Lb_124.TabIndex = 124
-        Me.Lb_124.Text = ""
+        Me.Lb_124.Text = "转账户名"
         Me.Lb_124.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'TB_111_Comment
@@ -384,7 +384,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Lb_122.Name = "Lb_122"
         Me.Lb_122.Size = New System.Drawing.Size(57, 20)
         Me.Lb_122.TabIndex = 122
-        Me.Lb_122.Text = ""
+        Me.Lb_122.Text = "转账账号"
         Me.Lb_122.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Tb_20
@@ -400,7 +400,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Lb_120.Name = "Lb_120"
         Me.Lb_120.Size = New System.Drawing.Size(47, 20)
         Me.Lb_120.TabIndex = 120
-        Me.Lb_120.Text = ""
+        Me.Lb_120.Text = "备注"
         Me.Lb_120.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Tb_19_Memo
@@ -431,7 +431,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Lb_107_Credited_Amount.Name = "Lb_107_Credited_Amount"
         Me.Lb_107_Credited_Amount.Size = New System.Drawing.Size(46, 20)
         Me.Lb_107_Credited_Amount.TabIndex = 118
-        Me.Lb_107_Credited_Amount.Text = "名義"
+        Me.Lb_107_Credited_Amount.Text = "经办人"
         Me.Lb_107_Credited_Amount.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Lb_103_Check_No_Cancel_Bank_Acnt
@@ -440,7 +440,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Lb_103_Check_No_Cancel_Bank_Acnt.Name = "Lb_103_Check_No_Cancel_Bank_Acnt"
         Me.Lb_103_Check_No_Cancel_Bank_Acnt.Size = New System.Drawing.Size(33, 20)
         Me.Lb_103_Check_No_Cancel_Bank_Acnt.TabIndex = 116
-        Me.Lb_103_Check_No_Cancel_Bank_Acnt.Text = "金額"
+        Me.Lb_103_Check_No_Cancel_Bank_Acnt.Text = "金额"
         Me.Lb_103_Check_No_Cancel_Bank_Acnt.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'TB_106_Amount
@@ -456,7 +456,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Lb_114.Name = "Lb_114"
         Me.Lb_114.Size = New System.Drawing.Size(60, 20)
         Me.Lb_114.TabIndex = 114
-        Me.Lb_114.Text = ""
+        Me.Lb_114.Text = "转存存款人"
         Me.Lb_114.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Tb_15
@@ -473,7 +473,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Lb_112.Name = "Lb_112"
         Me.Lb_112.Size = New System.Drawing.Size(35, 20)
         Me.Lb_112.TabIndex = 112
-        Me.Lb_112.Text = ""
+        Me.Lb_112.Text = "转存余额"
         Me.Lb_112.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Tb_107_Cancel_Item
@@ -506,7 +506,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Lb_108.Name = "Lb_108"
         Me.Lb_108.Size = New System.Drawing.Size(74, 20)
         Me.Lb_108.TabIndex = 108
-        Me.Lb_108.Text = ""
+        Me.Lb_108.Text = "转存币种"
         Me.Lb_108.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Tb_12
@@ -523,7 +523,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Lb_105_Confirm_date2.Name = "Lb_105_Confirm_date2"
         Me.Lb_105_Confirm_date2.Size = New System.Drawing.Size(59, 20)
         Me.Lb_105_Confirm_date2.TabIndex = 107
-        Me.Lb_105_Confirm_date2.Text = "引落日付"
+        Me.Lb_105_Confirm_date2.Text = "转存本金"
         Me.Lb_105_Confirm_date2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Lb_104
@@ -532,7 +532,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Lb_104.Name = "Lb_104"
         Me.Lb_104.Size = New System.Drawing.Size(100, 20)
         Me.Lb_104.TabIndex = 106
-        Me.Lb_104.Text = "手数料必須"
+        Me.Lb_104.Text = "转存卡号"
         Me.Lb_104.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Cmb_10
@@ -553,7 +553,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Lb_104_Bank_Slip_No.Name = "Lb_104_Bank_Slip_No"
         Me.Lb_104_Bank_Slip_No.Size = New System.Drawing.Size(77, 20)
         Me.Lb_104_Bank_Slip_No.TabIndex = 104
-        Me.Lb_104_Bank_Slip_No.Text = "銀行伝票番号"
+        Me.Lb_104_Bank_Slip_No.Text = "转存账号"
         Me.Lb_104_Bank_Slip_No.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Cmb_9
@@ -574,7 +574,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Lb_103_Check_No.Name = "Lb_103_Check_No"
         Me.Lb_103_Check_No.Size = New System.Drawing.Size(60, 20)
         Me.Lb_103_Check_No.TabIndex = 102
-        Me.Lb_103_Check_No.Text = "手形番号"
+        Me.Lb_103_Check_No.Text = "用途"
         Me.Lb_103_Check_No.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Cmb_8
@@ -595,7 +595,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Lb_108_Exchange_Rate.Name = "Lb_108_Exchange_Rate"
         Me.Lb_108_Exchange_Rate.Size = New System.Drawing.Size(60, 20)
         Me.Lb_108_Exchange_Rate.TabIndex = 100
-        Me.Lb_108_Exchange_Rate.Text = "Exchange"
+        Me.Lb_108_Exchange_Rate.Text = "存取类型"
         Me.Lb_108_Exchange_Rate.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Lb_111_Bank_Item
@@ -604,7 +604,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Lb_111_Bank_Item.Name = "Lb_111_Bank_Item"
         Me.Lb_111_Bank_Item.Size = New System.Drawing.Size(60, 20)
         Me.Lb_111_Bank_Item.TabIndex = 98
-        Me.Lb_111_Bank_Item.Text = "摘要"
+        Me.Lb_111_Bank_Item.Text = "存款人"
         Me.Lb_111_Bank_Item.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Tb_7
@@ -637,7 +637,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Lb_90.Name = "Lb_90"
         Me.Lb_90.Size = New System.Drawing.Size(60, 20)
         Me.Lb_90.TabIndex = 90
-        Me.Lb_90.Text = ""
+        Me.Lb_90.Text = "币种"
         Me.Lb_90.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Tb_4
@@ -665,7 +665,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Lb_107_Credited_Acct.Name = "Lb_107_Credited_Acct"
         Me.Lb_107_Credited_Acct.Size = New System.Drawing.Size(36, 20)
         Me.Lb_107_Credited_Acct.TabIndex = 57
-        Me.Lb_107_Credited_Acct.Text = "入金金額"
+        Me.Lb_107_Credited_Acct.Text = "本金"
         Me.Lb_107_Credited_Acct.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Lb_104_Charge_Clerk
@@ -674,7 +674,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Lb_104_Charge_Clerk.Name = "Lb_104_Charge_Clerk"
         Me.Lb_104_Charge_Clerk.Size = New System.Drawing.Size(35, 20)
         Me.Lb_104_Charge_Clerk.TabIndex = 50
-        Me.Lb_104_Charge_Clerk.Text = "担当者ＣＤ"
+        Me.Lb_104_Charge_Clerk.Text = "当前余额"
         Me.Lb_104_Charge_Clerk.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'tb_104_Clerk
@@ -691,7 +691,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Lb_100_Bank2.Name = "Lb_100_Bank2"
         Me.Lb_100_Bank2.Size = New System.Drawing.Size(60, 20)
         Me.Lb_100_Bank2.TabIndex = 42
-        Me.Lb_100_Bank2.Text = "銀行"
+        Me.Lb_100_Bank2.Text = "存取日期"
         Me.Lb_100_Bank2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'DTP_103_Cheque_Date
@@ -709,7 +709,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Lb_102_Credited_Bank_Acct.Name = "Lb_102_Credited_Bank_Acct"
         Me.Lb_102_Credited_Bank_Acct.Size = New System.Drawing.Size(75, 20)
         Me.Lb_102_Credited_Bank_Acct.TabIndex = 40
-        Me.Lb_102_Credited_Bank_Acct.Text = "入金銀行口座"
+        Me.Lb_102_Credited_Bank_Acct.Text = "卡号"
         Me.Lb_102_Credited_Bank_Acct.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Lb_7
@@ -718,7 +718,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Lb_7.Name = "Lb_7"
         Me.Lb_7.Size = New System.Drawing.Size(56, 20)
         Me.Lb_7.TabIndex = 7
-        Me.Lb_7.Text = ""
+        Me.Lb_7.Text = "存款账号"
         Me.Lb_7.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'TabPage2
@@ -733,7 +733,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.TabPage2.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage2.Size = New System.Drawing.Size(710, 325)
         Me.TabPage2.TabIndex = 3
-        Me.TabPage2.Text = "画面２"
+        Me.TabPage2.Text = "凭证"
         Me.TabPage2.UseVisualStyleBackColor = True
         '
         'Btn_Tab2_5
@@ -744,7 +744,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Btn_Tab2_5.Name = "Btn_Tab2_5"
         Me.Btn_Tab2_5.Size = New System.Drawing.Size(72, 24)
         Me.Btn_Tab2_5.TabIndex = 5
-        Me.Btn_Tab2_5.Text = ""
+        Me.Btn_Tab2_5.Text = "删除"
         Me.Btn_Tab2_5.UseVisualStyleBackColor = True
         '
         'Chk_Tab2
@@ -754,7 +754,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Chk_Tab2.Name = "Chk_Tab2"
         Me.Chk_Tab2.Size = New System.Drawing.Size(72, 16)
         Me.Chk_Tab2.TabIndex = 4
-        Me.Chk_Tab2.Text = ""
+        Me.Chk_Tab2.Text = "保留凭证"
         Me.Chk_Tab2.UseVisualStyleBackColor = True
         '
         'Btn_Tab2_3
@@ -766,7 +766,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Btn_Tab2_3.Name = "Btn_Tab2_3"
         Me.Btn_Tab2_3.Size = New System.Drawing.Size(75, 24)
         Me.Btn_Tab2_3.TabIndex = 3
-        Me.Btn_Tab2_3.Text = ""
+        Me.Btn_Tab2_3.Text = "选择文件"
         Me.Btn_Tab2_3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Btn_Tab2_3.UseVisualStyleBackColor = True
         '
@@ -802,7 +802,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Tab_ShowInfo.Padding = New System.Windows.Forms.Padding(3)
         Me.Tab_ShowInfo.Size = New System.Drawing.Size(710, 325)
         Me.Tab_ShowInfo.TabIndex = 2
-        Me.Tab_ShowInfo.Text = "表示"
+        Me.Tab_ShowInfo.Text = "系统信息"
         Me.Tab_ShowInfo.UseVisualStyleBackColor = True
         '
         'Lb_Show_19
@@ -811,7 +811,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Lb_Show_19.Name = "Lb_Show_19"
         Me.Lb_Show_19.Size = New System.Drawing.Size(61, 20)
         Me.Lb_Show_19.TabIndex = 19
-        Me.Lb_Show_19.Text = ""
+        Me.Lb_Show_19.Text = "修改时间"
         Me.Lb_Show_19.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Tb_103_Is_Tran_Bank
@@ -828,7 +828,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Lb_Show_18.Name = "Lb_Show_18"
         Me.Lb_Show_18.Size = New System.Drawing.Size(54, 20)
         Me.Lb_Show_18.TabIndex = 18
-        Me.Lb_Show_18.Text = ""
+        Me.Lb_Show_18.Text = "修改人"
         Me.Lb_Show_18.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Tb_Show_14
@@ -845,7 +845,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Lb_Show_17.Name = "Lb_Show_17"
         Me.Lb_Show_17.Size = New System.Drawing.Size(47, 20)
         Me.Lb_Show_17.TabIndex = 17
-        Me.Lb_Show_17.Text = ""
+        Me.Lb_Show_17.Text = "创建时间"
         Me.Lb_Show_17.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'TB_105_Bank_Serial_Number
@@ -862,7 +862,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Lb_Show_16.Name = "Lb_Show_16"
         Me.Lb_Show_16.Size = New System.Drawing.Size(47, 20)
         Me.Lb_Show_16.TabIndex = 16
-        Me.Lb_Show_16.Text = ""
+        Me.Lb_Show_16.Text = "创建人"
         Me.Lb_Show_16.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'TB_101_Credited_Bank
@@ -881,7 +881,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.btn_cancel.Name = "btn_cancel"
         Me.btn_cancel.Size = New System.Drawing.Size(80, 24)
         Me.btn_cancel.TabIndex = 26
-        Me.btn_cancel.Text = ""
+        Me.btn_cancel.Text = "关闭"
         Me.btn_cancel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.btn_cancel.UseVisualStyleBackColor = True
         '
@@ -893,7 +893,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Btn_Func2.Name = "Btn_Func2"
         Me.Btn_Func2.Size = New System.Drawing.Size(77, 24)
         Me.Btn_Func2.TabIndex = 25
-        Me.Btn_Func2.Text = ""
+        Me.Btn_Func2.Text = "重置"
         Me.Btn_Func2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Btn_Func2.UseVisualStyleBackColor = True
         '
@@ -905,7 +905,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Btn_Func3.Name = "Btn_Func3"
         Me.Btn_Func3.Size = New System.Drawing.Size(78, 24)
         Me.Btn_Func3.TabIndex = 24
-        Me.Btn_Func3.Text = ""
+        Me.Btn_Func3.Text = "保存并关闭"
         Me.Btn_Func3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Btn_Func3.UseVisualStyleBackColor = True
         '
@@ -917,7 +917,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.ShuKin_Btn.Name = "ShuKin_Btn"
         Me.ShuKin_Btn.Size = New System.Drawing.Size(78, 24)
         Me.ShuKin_Btn.TabIndex = 23
-        Me.ShuKin_Btn.Text = ""
+        Me.ShuKin_Btn.Text = "保存并继续"
         Me.ShuKin_Btn.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.ShuKin_Btn.UseVisualStyleBackColor = True
         '
@@ -939,7 +939,7 @@ Partial Class Frm_Bank_Withdraw_Edit
         Me.Name = "Frm_Bank_Withdraw_Edit"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "振込入金"
+        Me.Text = "银行存取"
         Me.TbAll.ResumeLayout(False)
         Me.Tab_InputInfo.ResumeLayout(False)
         Me.Tab_InputInfo.PerformLayout()

@@ -123,19 +123,19 @@ Partial Class Frm_Bank_Withdraw_Mgr
         'mnu_book
         Me.mnu_book.Name = "mnu_book"
         Me.mnu_book.Size = New System.Drawing.Size(148, 22)
-        Me.mnu_book.Text = "入账与库存同步"
+        Me.mnu_book.Text = "表格显示"
         'mnu_Consumable_EditStore
         Me.mnu_Consumable_EditStore.Name = "mnu_Consumable_EditStore"
         Me.mnu_Consumable_EditStore.Size = New System.Drawing.Size(148, 22)
-        Me.mnu_Consumable_EditStore.Text = "删除所选行"
+        Me.mnu_Consumable_EditStore.Text = "文本显示"
         'mnu_Medicine_AddList
         Me.mnu_Medicine_AddList.Name = "mnu_Medicine_AddList"
         Me.mnu_Medicine_AddList.Size = New System.Drawing.Size(148, 22)
-        Me.mnu_Medicine_AddList.Text = "入库明细..."
+        Me.mnu_Medicine_AddList.Text = "修改"
         'mnu_Medicine_UpdateDate
         Me.mnu_Medicine_UpdateDate.Name = "mnu_Medicine_UpdateDate"
         Me.mnu_Medicine_UpdateDate.Size = New System.Drawing.Size(148, 22)
-        Me.mnu_Medicine_UpdateDate.Text = "库存同步更新"
+        Me.mnu_Medicine_UpdateDate.Text = "删除"
         'dgv_CMBH_Column
         Me.dgv_CMBH_Column.Name = "dgv_CMBH_Column"
         'dgv_JGMC_Column
@@ -170,24 +170,24 @@ Partial Class Frm_Bank_Withdraw_Mgr
         Me.mnu_copyMainNo.Name = "mnu_copyMainNo"
         Me.mnu_copyMainNo.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.A), System.Windows.Forms.Keys)
         Me.mnu_copyMainNo.Size = New System.Drawing.Size(145, 22)
-        Me.mnu_copyMainNo.Text = "复制入库单号"
+        Me.mnu_copyMainNo.Text = "全选"
         'mnu_Consumable_Copy
         Me.mnu_Consumable_Copy.Name = "mnu_Consumable_Copy"
         Me.mnu_Consumable_Copy.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
         Me.mnu_Consumable_Copy.Size = New System.Drawing.Size(145, 22)
-        Me.mnu_Consumable_Copy.Text = "复制入库单"
+        Me.mnu_Consumable_Copy.Text = "复制"
         'mnu_Medicine_Copy
         Me.mnu_Medicine_Copy.Name = "mnu_Medicine_Copy"
         Me.mnu_Medicine_Copy.Size = New System.Drawing.Size(145, 22)
-        Me.mnu_Medicine_Copy.Text = "从库存复制"
+        Me.mnu_Medicine_Copy.Text = "放大字体"
         'mnu_print
         Me.mnu_print.Name = "mnu_print"
         Me.mnu_print.Size = New System.Drawing.Size(145, 22)
-        Me.mnu_print.Text = "打印入库单"
+        Me.mnu_print.Text = "缩小字体"
         'mnu_Consumable_Add
         Me.mnu_Consumable_Add.Name = "mnu_Consumable_Add"
         Me.mnu_Consumable_Add.Size = New System.Drawing.Size(145, 22)
-        Me.mnu_Consumable_Add.Text = "新增行(&A)"
+        Me.mnu_Consumable_Add.Text = "恢复正常"
         'Splitter1
         Me.Splitter1.Location = New System.Drawing.Point(0, 0)
         Me.Splitter1.Name = "Splitter1"
@@ -261,7 +261,7 @@ Partial Class Frm_Bank_Withdraw_Mgr
         Me.bbtnFind.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.bbtnFind.Name = "bbtnFind"
         Me.bbtnFind.Size = New System.Drawing.Size(68, 22)
-        Me.bbtnFind.Text = "查询(&F)"
+        Me.bbtnFind.Text = "新增(&A)"
         'bbtnEdit
         Me.bbtnEdit.Image = My.Resources.Resources.AppIcon_20
         Me.bbtnEdit.ImageTransparentColor = System.Drawing.Color.Magenta
@@ -287,7 +287,7 @@ Partial Class Frm_Bank_Withdraw_Mgr
         Me.bbtnLookStore.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.bbtnLookStore.Name = "bbtnLookStore"
         Me.bbtnLookStore.Size = New System.Drawing.Size(52, 22)
-        Me.bbtnLookStore.Text = "查询库存(D)"
+        Me.bbtnLookStore.Text = "刷新(&R)"
         'bbtnSelect
         Me.bbtnSelect.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
         Me.bbtnSelect.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tsbtnListDeleteInThisStore, Me.bbtnPrint})
@@ -295,18 +295,18 @@ Partial Class Frm_Bank_Withdraw_Mgr
         Me.bbtnSelect.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.bbtnSelect.Name = "bbtnSelect"
         Me.bbtnSelect.Size = New System.Drawing.Size(69, 22)
-        Me.bbtnSelect.Text = "选择(&S)"
+        Me.bbtnSelect.Text = "显示方式"
         'tsbtnListDeleteInThisStore
         Me.tsbtnListDeleteInThisStore.Image = My.Resources.Resources.AppIcon_19
         Me.tsbtnListDeleteInThisStore.Name = "tsbtnListDeleteInThisStore"
         Me.tsbtnListDeleteInThisStore.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Y), System.Windows.Forms.Keys)
         Me.tsbtnListDeleteInThisStore.Size = New System.Drawing.Size(173, 22)
-        Me.tsbtnListDeleteInThisStore.Text = "删"
+        Me.tsbtnListDeleteInThisStore.Text = "表格"
         'bbtnPrint
         Me.bbtnPrint.Name = "bbtnPrint"
         Me.bbtnPrint.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.W), System.Windows.Forms.Keys)
         Me.bbtnPrint.Size = New System.Drawing.Size(173, 22)
-        Me.bbtnPrint.Text = "打印(&W)"
+        Me.bbtnPrint.Text = "文本"
         'ToolStripSeparator2
         Me.ToolStripSeparator2.Name = "ToolStripSeparator2"
         Me.ToolStripSeparator2.Size = New System.Drawing.Size(6, 25)
@@ -315,25 +315,25 @@ Partial Class Frm_Bank_Withdraw_Mgr
         Me.mnu_ClosePopup.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.mnu_ClosePopup.Name = "mnu_ClosePopup"
         Me.mnu_ClosePopup.Size = New System.Drawing.Size(66, 22)
-        Me.mnu_ClosePopup.Text = "弹窗"
+        Me.mnu_ClosePopup.Text = "首条"
         'mnu_newRecord
         Me.mnu_newRecord.Image = My.Resources.Resources.AppIcon_75
         Me.mnu_newRecord.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.mnu_newRecord.Name = "mnu_newRecord"
         Me.mnu_newRecord.Size = New System.Drawing.Size(67, 22)
-        Me.mnu_newRecord.Text = "新建(&N)"
+        Me.mnu_newRecord.Text = "上一条"
         'ToolStripButton1
         Me.ToolStripButton1.Image = My.Resources.Resources.AppIcon_76
         Me.ToolStripButton1.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton1.Name = "ToolStripButton1"
         Me.ToolStripButton1.Size = New System.Drawing.Size(70, 22)
-        Me.ToolStripButton1.Text = ""
+        Me.ToolStripButton1.Text = "下一条"
         'tsbtnFindInList
         Me.tsbtnFindInList.Image = My.Resources.Resources.AppIcon_77
         Me.tsbtnFindInList.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsbtnFindInList.Name = "tsbtnFindInList"
         Me.tsbtnFindInList.Size = New System.Drawing.Size(66, 22)
-        Me.tsbtnFindInList.Text = "查找(&F)"
+        Me.tsbtnFindInList.Text = "末条"
         'ToolStripSeparator3
         Me.ToolStripSeparator3.Name = "ToolStripSeparator3"
         Me.ToolStripSeparator3.Size = New System.Drawing.Size(6, 25)
@@ -342,19 +342,19 @@ Partial Class Frm_Bank_Withdraw_Mgr
         Me.bbtnAdd.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.bbtnAdd.Name = "bbtnAdd"
         Me.bbtnAdd.Size = New System.Drawing.Size(68, 22)
-        Me.bbtnAdd.Text = "添加(&A)"
+        Me.bbtnAdd.Text = "放大"
         'bbtnLayout
         Me.bbtnLayout.Image = My.Resources.Resources.AppIcon_100
         Me.bbtnLayout.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.bbtnLayout.Name = "bbtnLayout"
         Me.bbtnLayout.Size = New System.Drawing.Size(68, 22)
-        Me.bbtnLayout.Text = "布局(&L)"
+        Me.bbtnLayout.Text = "缩小"
         'btnajlr
         Me.btnajlr.Image = My.Resources.Resources.AppIcon_101
         Me.btnajlr.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.btnajlr.Name = "btnajlr"
         Me.btnajlr.Size = New System.Drawing.Size(67, 22)
-        Me.btnajlr.Text = "按计量"
+        Me.btnajlr.Text = "恢复"
         'ToolStripSeparator4
         Me.ToolStripSeparator4.Name = "ToolStripSeparator4"
         Me.ToolStripSeparator4.Size = New System.Drawing.Size(6, 25)
@@ -363,7 +363,7 @@ Partial Class Frm_Bank_Withdraw_Mgr
         Me.ToolStripButton2.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton2.Name = "ToolStripButton2"
         Me.ToolStripButton2.Size = New System.Drawing.Size(70, 22)
-        Me.ToolStripButton2.Text = ""
+        Me.ToolStripButton2.Text = "导出"
         'ToolStripSeparator5
         Me.ToolStripSeparator5.Name = "ToolStripSeparator5"
         Me.ToolStripSeparator5.Size = New System.Drawing.Size(6, 25)
@@ -372,7 +372,7 @@ Partial Class Frm_Bank_Withdraw_Mgr
         Me.mnu_copy.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.mnu_copy.Name = "mnu_copy"
         Me.mnu_copy.Size = New System.Drawing.Size(52, 22)
-        Me.mnu_copy.Text = "复制"
+        Me.mnu_copy.Text = "关闭"
         'btnConfirm
         Me.btnConfirm.Image = My.Resources.Resources.AppIcon_16
         Me.btnConfirm.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -418,7 +418,7 @@ Partial Class Frm_Bank_Withdraw_Mgr
         Me.lblInvoiceTitle.Name = "lblInvoiceTitle"
         Me.lblInvoiceTitle.Size = New System.Drawing.Size(60, 20)
         Me.lblInvoiceTitle.TabIndex = 50
-        Me.lblInvoiceTitle.Text = "发票抬头"
+        Me.lblInvoiceTitle.Text = "账号"
         Me.lblInvoiceTitle.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         'txtProvider
         Me.txtProvider.Location = New System.Drawing.Point(267, 59)
@@ -439,7 +439,7 @@ Partial Class Frm_Bank_Withdraw_Mgr
         Me.lblStockStore.Name = "lblStockStore"
         Me.lblStockStore.Size = New System.Drawing.Size(46, 20)
         Me.lblStockStore.TabIndex = 47
-        Me.lblStockStore.Text = "入库仓库"
+        Me.lblStockStore.Text = "用途"
         Me.lblStockStore.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         'cmebNeedDeptName
         Me.cmebNeedDeptName.DisplayMember = "Depot_name"
@@ -456,7 +456,7 @@ Partial Class Frm_Bank_Withdraw_Mgr
         Me.lblNeedDeptName.Name = "lblNeedDeptName"
         Me.lblNeedDeptName.Size = New System.Drawing.Size(72, 20)
         Me.lblNeedDeptName.TabIndex = 43
-        Me.lblNeedDeptName.Text = "申请科室/部门："
+        Me.lblNeedDeptName.Text = "家庭成员："
         Me.lblNeedDeptName.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         'cboInvoiceCategory
         Me.cboInvoiceCategory.DisplayMember = "dict_name"
@@ -473,7 +473,7 @@ Partial Class Frm_Bank_Withdraw_Mgr
         Me.lblInvoiceCategory.Name = "lblInvoiceCategory"
         Me.lblInvoiceCategory.Size = New System.Drawing.Size(60, 20)
         Me.lblInvoiceCategory.TabIndex = 38
-        Me.lblInvoiceCategory.Text = "发票类型"
+        Me.lblInvoiceCategory.Text = "存取类型"
         Me.lblInvoiceCategory.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         'chkIsLimitTime
         Me.chkIsLimitTime.AutoSize = True
@@ -481,14 +481,14 @@ Partial Class Frm_Bank_Withdraw_Mgr
         Me.chkIsLimitTime.Name = "chkIsLimitTime"
         Me.chkIsLimitTime.Size = New System.Drawing.Size(48, 16)
         Me.chkIsLimitTime.TabIndex = 3
-        Me.chkIsLimitTime.Text = "查询"
+        Me.chkIsLimitTime.Text = "按日期"
         Me.chkIsLimitTime.UseVisualStyleBackColor = True
         'lblRCR
         Me.lblRCR.Location = New System.Drawing.Point(514, 21)
         Me.lblRCR.Name = "lblRCR"
         Me.lblRCR.Size = New System.Drawing.Size(59, 20)
         Me.lblRCR.TabIndex = 36
-        Me.lblRCR.Text = "入册登记人"
+        Me.lblRCR.Text = "录入人"
         Me.lblRCR.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         'tstbApplyCode
         Me.tstbApplyCode.Location = New System.Drawing.Point(575, 20)
@@ -500,7 +500,7 @@ Partial Class Frm_Bank_Withdraw_Mgr
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(20, 20)
         Me.Label3.TabIndex = 34
-        Me.Label3.Text = ""
+        Me.Label3.Text = "记录号"
         Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         'txtBillCode
         Me.txtBillCode.Location = New System.Drawing.Point(444, 20)
@@ -512,7 +512,7 @@ Partial Class Frm_Bank_Withdraw_Mgr
         Me.lblAmount.Name = "lblAmount"
         Me.lblAmount.Size = New System.Drawing.Size(32, 20)
         Me.lblAmount.TabIndex = 32
-        Me.lblAmount.Text = "￥"
+        Me.lblAmount.Text = "户名"
         Me.lblAmount.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         'txtAmount
         Me.txtAmount.Location = New System.Drawing.Point(356, 20)
@@ -531,14 +531,14 @@ Partial Class Frm_Bank_Withdraw_Mgr
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(20, 20)
         Me.Label4.TabIndex = 29
-        Me.Label4.Text = ""
+        Me.Label4.Text = "至"
         Me.Label4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         'lblApplyCode
         Me.lblApplyCode.Location = New System.Drawing.Point(8, 21)
         Me.lblApplyCode.Name = "lblApplyCode"
         Me.lblApplyCode.Size = New System.Drawing.Size(63, 20)
         Me.lblApplyCode.TabIndex = 28
-        Me.lblApplyCode.Text = "采购单号："
+        Me.lblApplyCode.Text = "存取日期："
         Me.lblApplyCode.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         'tstapTime
         Me.tstapTime.CustomFormat = "yyyy-MM-dd"
@@ -552,14 +552,14 @@ Partial Class Frm_Bank_Withdraw_Mgr
         Me.lblApplyTime.Name = "lblApplyTime"
         Me.lblApplyTime.Size = New System.Drawing.Size(54, 20)
         Me.lblApplyTime.TabIndex = 18
-        Me.lblApplyTime.Text = "采购日期："
+        Me.lblApplyTime.Text = "银行："
         Me.lblApplyTime.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         'Label_jz
         Me.Label_jz.Location = New System.Drawing.Point(489, 58)
         Me.Label_jz.Name = "Label_jz"
         Me.Label_jz.Size = New System.Drawing.Size(32, 20)
         Me.Label_jz.TabIndex = 17
-        Me.Label_jz.Text = "结账:"
+        Me.Label_jz.Text = "备注:"
         Me.Label_jz.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         'tstbSB
         Me.tstbSB.Location = New System.Drawing.Point(522, 58)
@@ -653,7 +653,7 @@ Partial Class Frm_Bank_Withdraw_Mgr
         Me.Name = "Frm_Bank_Withdraw_Mgr"
         Me.ShowInTaskbar = False
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
-        Me.Text = "提现单管理"
+        Me.Text = "银行存取管理"
         Me.ContextMenuStrip2.ResumeLayout(False)
         Me.ContextMenuStrip1.ResumeLayout(False)
         Me.SplitContainer2.Panel1.ResumeLayout(False)

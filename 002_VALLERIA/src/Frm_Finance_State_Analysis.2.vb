@@ -161,14 +161,14 @@ Partial Public Class Frm_Finance_State_Analysis
     ''' <summary>
     ''' 关闭窗体
     ''' </summary>
-    Private Sub Button_button_util_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button_button_util_Click(sender As System.Object, e As System.EventArgs) Handles CmdClose.Click
         Me.Close()
     End Sub
 
     ''' <summary>
     ''' 清空时间
     ''' </summary>
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles CmdClear.Click
         ' Clearing the dates does not rerun the analysis, so the figures on screen stay until the
         ' next refresh.
         cmbFTime.Text = ""
@@ -180,7 +180,7 @@ Partial Public Class Frm_Finance_State_Analysis
     ''' </summary>
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
-    Private Sub Frm_Income_State_Analysis_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_Income_State_Analysis_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         Module_Log.Insert(Module_Log.Get_module_name(Me.Name), "")
     End Sub
     ''' <summary>
@@ -188,7 +188,7 @@ Partial Public Class Frm_Finance_State_Analysis
     ''' </summary>
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
-    Private Sub Frm_Income_State_Analysis_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub Frm_Income_State_Analysis_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Module_Log.Insert(Module_Log.Get_module_name(Me.Name), "")
         ' The date boxes are filled before the refresh, because the analysis reads its period from
         ' their Text.
@@ -201,7 +201,7 @@ Partial Public Class Frm_Finance_State_Analysis
     ''' </summary>
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
-    Private Sub tmiCopy_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub tmiCopy_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuCopy.Click
         ' Copy takes only the current selection; with nothing selected nothing is copied, which is
         ' why Select All exists.
         RichTextBox_Display.Copy()
@@ -211,7 +211,7 @@ Partial Public Class Frm_Finance_State_Analysis
     ''' </summary>
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
-    Private Sub tmiSelectAll_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub tmiSelectAll_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuSelectAll.Click
         RichTextBox_Display.SelectAll()
     End Sub
     ''' <summary>
@@ -240,14 +240,14 @@ Partial Public Class Frm_Finance_State_Analysis
         PrintView(RichTextBox_Display)
     End Sub
 
-    Private Sub DataGridView1_Current_State_Analysis_SelectionChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub DataGridView1_Current_State_Analysis_SelectionChanged(sender As System.Object, e As System.EventArgs) Handles ContextTableView.Click
         DataViewTable()
     End Sub
-    Private Sub DataGridView2_Current_State_Analysis_SelectionChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub DataGridView2_Current_State_Analysis_SelectionChanged(sender As System.Object, e As System.EventArgs) Handles ContextTextView.Click
         DataViewText()
     End Sub
 
-    Private Sub Tabpage_Data_State_Analysis_SelectionChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub Tabpage_Data_State_Analysis_SelectionChanged(sender As System.Object, e As System.EventArgs) Handles CmdRefresh.Click
         DataViewTable()
         ' The full analysis reruns on each selection change.
         Analysis_Financial_State()

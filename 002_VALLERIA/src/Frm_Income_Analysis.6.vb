@@ -15,7 +15,7 @@ Partial Public Class Frm_Income_Analysis
 #Region "事件"
 
     '日期选择
-    Private Sub DateSelect_Changed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DateSelect_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdAnalysis.Click
         Dim dtEndDate As Date
         Dim vMon2, vYear2 As Object
         Dim dtStartDate As Date
@@ -60,7 +60,7 @@ Partial Public Class Frm_Income_Analysis
     End Sub
 
     '右键查询，数据查询
-    Private Sub mnuQuery_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mnuQuery_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdViewDetail.Click
         Dim dtEnd, strMon, ChkAll, ChkSub, strYear, strType, dtStart, strDoc As Object
         Try
 
@@ -128,7 +128,7 @@ Partial Public Class Frm_Income_Analysis
     End Sub
 
     '曲线
-    Private Sub mnuGraph_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mnuGraph_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdExport.Click
         Dim FrmP As Frm_ProcessBar
 
         FrmP = Frm_ProcessBar
@@ -146,16 +146,16 @@ Partial Public Class Frm_Income_Analysis
 
     End Sub
 
-    Private Sub cmdClose_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmdClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdClose.Click
         Me.Close()
     End Sub
 
     '查询
-    Private Sub cmdQuery_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmdQuery_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSubject.Enter
         QueryResult(Me, cmbDoctor, txtOpCmnt, "")
     End Sub
 
-    Private Sub chkCursor_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkCursor_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCursor.CheckedChanged
 
         If chkCursor.Checked Then Exit Sub
 
@@ -168,7 +168,7 @@ Partial Public Class Frm_Income_Analysis
 
     End Sub
 
-    Private Sub Chart_GetToolTipText(ByVal sender As Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ToolTipEventArgs)
+    Private Sub Chart_GetToolTipText(ByVal sender As Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ToolTipEventArgs) Handles DataPivotChart.GetToolTipText
 
         Dim strValue As Object
 

@@ -152,7 +152,7 @@ Partial Public Class Frm_Income_Analysis
 
     End Sub
 
-    Private Sub Chart_Process_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub Chart_Process_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles cmdOutputChart.Click
         ChartHelper.ProcessChart(Panel1, chart)
     End Sub
 

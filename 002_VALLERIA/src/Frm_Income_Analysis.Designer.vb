@@ -77,6 +77,7 @@ Partial Class Frm_Income_Analysis
         Me.Label12 = New System.Windows.Forms.Label()
         Me.FolderBrowserDialog1 = New System.Windows.Forms.FolderBrowserDialog()
         Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog()
+        Me.chkCursor = New System.Windows.Forms.CheckBox()
         Me.SplitContainerMain.Panel1.SuspendLayout()
         Me.SplitContainerMain.Panel2.SuspendLayout()
         Me.SplitContainerMain.SuspendLayout()
@@ -160,6 +161,7 @@ Partial Class Frm_Income_Analysis
         Me.SplitContainerTop.Panel1.Controls.Add(Me.DateTimePicker1)
         Me.SplitContainerTop.Panel1.Controls.Add(Me.GroupBox2)
         Me.SplitContainerTop.Panel1.Controls.Add(Me.GroupBox1)
+        Me.SplitContainerTop.Panel1.Controls.Add(Me.chkCursor)
         '
         'SplitContainerTop.Panel2
         '
@@ -167,6 +169,16 @@ Partial Class Frm_Income_Analysis
         Me.SplitContainerTop.Size = New System.Drawing.Size(1087, 305)
         Me.SplitContainerTop.SplitterDistance = 124
         Me.SplitContainerTop.TabIndex = 0
+        '
+        'chkCursor
+        '
+        Me.chkCursor.AutoSize = True
+        Me.chkCursor.Location = New System.Drawing.Point(760, 60)
+        Me.chkCursor.Name = "chkCursor"
+        Me.chkCursor.Size = New System.Drawing.Size(48, 16)
+        Me.chkCursor.TabIndex = 40
+        Me.chkCursor.Text = "交互"
+        Me.chkCursor.UseVisualStyleBackColor = True
         '
         'Button4
         '
@@ -815,4 +827,8 @@ Partial Class Frm_Income_Analysis
 
     End Sub
 
+    Friend WithEvents chkCursor As System.Windows.Forms.CheckBox
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
 End Class

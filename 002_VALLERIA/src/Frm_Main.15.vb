@@ -60,7 +60,7 @@ Partial Public Class Frm_Main
                 Dim jjj4 As Frm_Calendar_Diary
                 jjj4 = Frm_Calendar_Diary
                 If jjj4.Visible Then
-                    jjj4.Lbl_Date_Time.Text = Format(Now, "yyyy-MM-dd") & " " & Get_Hour_Name(Hour(Now))
+                    jjj4.lbTime.Text = Format(Now, "yyyy-MM-dd") & " " & Get_Hour_Name(Hour(Now))
                 End If
                 jjj4 = Nothing
                 '节假日提醒窗体超过40秒自动关闭
@@ -95,11 +95,11 @@ Partial Public Class Frm_Main
                     End If
                     If Not Is_Null_Or_Empty_Str(jjj7.strCompletePercent) Then
                         Dim str交班提示 As String = jjj7.rtInfoStart + jjj7.strCompletePercent
-                        jjj7.Lbl_Info.Text = str交班提示
-                        jjj7.Lbl_Info.Refresh()
+                        jjj7.rtbDataView.Text = str交班提示
+                        jjj7.rtbDataView.Refresh()
                         If InStr(jjj7.strCompletePercent, "") > 0 Then
                             jjj7.strCompletePercent = ""
-                            jjj7.Lbl_Info.Text = jjj7.rtDisplayString
+                            jjj7.rtbDataView.Text = jjj7.rtDisplayString
                         End If
                     End If
                 End If

@@ -335,7 +335,7 @@ Partial Public Class Frm_Main
         NoteFormIsOped = (FrmNoteFind.isNoteAffairFindFormOpened) And (Not FrmNoteFind.Focused)
 
         If (NoteFormIsOped = True) Then
-            Frm_NoteAffairInfo.numberEditor.Focus()
+            Frm_NoteAffairInfo.txtNoteInfo.Focus()
         End If
         FrmNoteFind = Nothing
     End Sub

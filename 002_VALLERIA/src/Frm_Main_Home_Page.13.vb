@@ -69,7 +69,7 @@ Partial Class Frm_Main_Home_Page
         ' covers the current year as of today, not whatever the reused form last held.
         With Frm_PI_Year_Stat
             .chkCurrentYear.Checked = True
-            .dtpDate.Value = Today
+            .dtpYear.Value = Today
             .Show_Data()
         End With
     End Sub
@@ -89,9 +89,9 @@ Partial Class Frm_Main_Home_Page
         ' Start and end are both set to Today before Show_Data, giving a one-day range.
         ' Setting only one would leave the other at its previous value.
         With Frm_PI_Day_Stat
-            .lbDAY.Text = "当日"
-            .dtpDate.Value = Today
-            .dtpDateEnd.Value = Today
+            .txtDateSelected.Text = "当日"
+            .dtpStartDate.Value = Today
+            .dtpEndDate.Value = Today
             .Show_Data()
         End With
     End Sub

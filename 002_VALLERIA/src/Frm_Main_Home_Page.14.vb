@@ -49,7 +49,7 @@ Partial Public Class Frm_Main_Home_Page
         ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.yMqxgFBfJ0p()
         psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.kFRxIdMikOt(My.Forms.Frm_PI_Day_Stat)
         F = My.Forms.Frm_PI_Day_Stat
-        F.txtCurDate.Text = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(592582)
+        F.txtDateSelected.Text = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(592582)
         F.updateTypeSelected()
         F.Show_Data()
         F = Nothing

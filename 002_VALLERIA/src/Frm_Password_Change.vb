@@ -89,7 +89,7 @@ Public Class Frm_Password_Change
         End With
     End Sub
 
-    Private Sub Frm_Password_Change_Init(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Password_Change_Init(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         objLog.Insert(objLog.Get_module_name(Me.Name), "Init")
         Call int_form_init()
     End Sub

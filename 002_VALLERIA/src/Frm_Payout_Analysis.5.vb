@@ -91,18 +91,18 @@ Partial Public Class Frm_Payout_Analysis
         Date_Check = chkDate.Checked
         If Date_Check Then
             If Not Is_Empty_Value(First_Year) And Not Is_Empty_Value(First_Month) Then
-                trnString = trnString & "" & ToDate_Format(CStr(DateSerial(CInt(First_Year), CInt(First_Month), 1)), "") & ""
+                trnString = trnString & "Payout_Date >= #" & ToDate_Format(CStr(DateSerial(CInt(First_Year), CInt(First_Month), 1)), "") & "# and "
             End If
             If Not Is_Empty_Value(Last_Year) And Not Is_Empty_Value(Last_Month) Then
                 ' The end bound is the first day of the month after the chosen last month, so
                 ' the whole last month is included. Month 12 rolls over to month 1 of the next
                 ' year.
-                trnString = trnString & "" & ToDate_Format(CStr(DateAdd(DateInterval.Month, 1, DateSerial(CInt(Last_Year), CInt(Last_Month), 1))), "") & ""
+                trnString = trnString & "Payout_Date < #" & ToDate_Format(CStr(DateAdd(DateInterval.Month, 1, DateSerial(CInt(Last_Year), CInt(Last_Month), 1))), "") & "# and "
             End If
         End If
 
         If Not Is_Empty_Value(Condition_1) Then
-            trnString = trnString & Get_In_Condition("", CStr(Condition_1)) & ""
+            trnString = trnString & Get_In_Condition("Project = ", CStr(Condition_1)) & " and "
         End If
 
         ' IsNumeric is checked first so CDec cannot fail on free text.
@@ -113,19 +113,19 @@ Partial Public Class Frm_Payout_Analysis
             ' Checked is Boolean, and VB converts True to -1, so this branch runs when the box
             ' is ticked.
             If Over_Check = -1 Then
-                trnString = trnString & "" & Amount_Text & ""
+                trnString = trnString & "Amt * Amount >= " & Amount_Text & " and "
             Else
-                trnString = trnString & "" & Amount_Text & ""
+                trnString = trnString & "Amt * Amount <= " & Amount_Text & " and "
             End If
         End If
 
         If Not Is_Empty_Value(Condition_2) Then
-            trnString = trnString & Get_In_Condition("", CStr(Condition_2)) & ""
+            trnString = trnString & Get_In_Condition("Occur_Source = ", CStr(Condition_2)) & " and "
         End If
 
         If Not Is_Empty_Value(Member_Text) Then
             ' The typed member text is turned into an id before it goes into the condition.
-            trnString = trnString & "" & xMemberFunction.Get_Member_Id(Member_Text) & ""
+            trnString = trnString & "Member_Id = '" & xMemberFunction.Get_Member_Id(Member_Text) & "' and "
         End If
 
         If Not Is_Empty_Value(trnString) Then
@@ -136,7 +136,7 @@ Partial Public Class Frm_Payout_Analysis
         If Is_Empty_Value(trnString) Then
             Get_QueryString = ""
         Else
-            Get_QueryString = "" & trnString
+            Get_QueryString = " where " & trnString
         End If
     End Function
 
@@ -159,7 +159,7 @@ Partial Public Class Frm_Payout_Analysis
         End Try
     End Sub
 
-    Private Sub Frm_Trnfomation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Trnfomation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             Me.Icon = Frm_Main.Icon
             ' The "Search" entry here pairs with the "Close" entry written when the form
@@ -190,40 +190,40 @@ Partial Public Class Frm_Payout_Analysis
         End Try
     End Sub
 
-    Private Sub frm_Closed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub frm_Closed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         moduleListener.Insert(moduleListener.Get_module_name(Me.Name), "Close")
         If xAutorefresh = True Then
             Set_Menu_Active()
         End If
     End Sub
 
-    Private Sub OnDataGridCopy(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnDataGridCopy(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuCopy.Click
         Me.Txt_output.Copy()
     End Sub
 
-    Private Sub OnSelectAll(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnSelectAll(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuSelectAll.Click
         Me.Txt_output.SelectAll()
     End Sub
 
-    Private Sub OnHorzPrint(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnHorzPrint(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem5.Click
         GetDailyHorzPrintTextContent(Me.Txt_output)
     End Sub
 
-    Private Sub OnVertPrint(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnVertPrint(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem6.Click
         GetDailyVertPrintTextContent(Me.Txt_output)
     End Sub
 
-    Private Sub OnOnePrint(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnOnePrint(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem7.Click
         GetOnePrintTextContent(Me.Txt_output)
     End Sub
 
 
-    Private Sub DataTableCheck(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DataTableCheck(ByVal sender As Object, ByVal e As EventArgs) Handles ContextTableView.Click
         DataViewTable()
 
     End Sub
 
-    Private Sub DataTextCheck(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DataTextCheck(ByVal sender As Object, ByVal e As EventArgs) Handles ContextTextView.Click
         DataViewText()
 
     End Sub

@@ -6,7 +6,7 @@ Partial Public Class Frm_Payout_Analysis
     ''' </summary>
     Private CursorPosX As Double
 
-    Private Sub cmdSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdAnalysis.Click
         Dim StartDate As Date
         Dim EndDate As Date
         Dim StartYear As Object, StartMonth As Object, EndYear As Object, EndMonth As Object
@@ -51,11 +51,11 @@ Partial Public Class Frm_Payout_Analysis
         End Try
     End Sub
 
-    Private Sub cmdInit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdInit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdClear.Click
         InitScreen()
     End Sub
 
-    Private Sub Btnedit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Btnedit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdViewDetail.Click
         Dim StartDate As Object, EndDate As Object
         Dim DetailChecked As Object, SubjectCode As Object, Retired As Object
         Dim SubjectName As Object, SubjectText As Object
@@ -112,7 +112,7 @@ Partial Public Class Frm_Payout_Analysis
         End Try
     End Sub
 
-    Private Sub cmdExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrint.Click
         With Frm_ProcessBar
             ' The export uses the grid exactly as it stands now, even if no search has been run.
             .OutObj = GetOutObj()
@@ -121,11 +121,11 @@ Partial Public Class Frm_Payout_Analysis
         End With
     End Sub
 
-    Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdClose.Click
         Me.Close()
     End Sub
 
-    Private Sub cmdSubject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdSubject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSubject.Enter
         ShowSubjectSearch(Me, Me.txtSubjectCode, Me.txtSubjectName, "")
     End Sub
 
@@ -141,7 +141,7 @@ Partial Public Class Frm_Payout_Analysis
         CursorPosX = Me.Chart_Cns1.ChartAreas("X1").CursorX.Position
     End Sub
 
-    Private Sub Chart_Cns1_ToolTipFormat(ByVal sender As Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ToolTipEventArgs)
+    Private Sub Chart_Cns1_ToolTipFormat(ByVal sender As Object, ByVal e As System.Windows.Forms.DataVisualization.Charting.ToolTipEventArgs) Handles DataPivotChart.GetToolTipText
         Dim AxisNm As Object
 
         ' Element types not listed here leave the tooltip text unchanged.

@@ -56,7 +56,7 @@ Partial Public Class Frm_Payout_Analysis
     End Sub
 
 
-    Private Sub chart1_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub chart1_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles DataPivotChart.MouseDown
         Dim IsSelected As Boolean
         Dim D As System.Windows.Forms.DataVisualization.Charting.DataPoint
         Dim chart_area As Object
@@ -97,7 +97,7 @@ Partial Public Class Frm_Payout_Analysis
     End Sub
 
 
-    Private Sub chart1_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub chart1_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs) Handles DataPivotChart.MouseMove
         Dim D As System.Windows.Forms.DataVisualization.Charting.DataPoint
         Dim bb As Object
         Dim htr As HitTestResult = Me.chart1.HitTest(e.X, e.Y)

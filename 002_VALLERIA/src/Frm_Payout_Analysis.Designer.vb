@@ -77,6 +77,7 @@ Partial Class Frm_Payout_Analysis
         Me.txt_HOSPTEXT = New System.Windows.Forms.TextBox()
         Me.FolderBrowserDialog1 = New System.Windows.Forms.FolderBrowserDialog()
         Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog()
+        Me.ChkIsInZoomState = New System.Windows.Forms.CheckBox()
         Me.SplitContainer1.Panel1.SuspendLayout()
         Me.SplitContainer1.Panel2.SuspendLayout()
         Me.SplitContainer1.SuspendLayout()
@@ -158,6 +159,7 @@ Partial Class Frm_Payout_Analysis
         Me.SplitContainer2.Panel1.Controls.Add(Me.dtpAC_SDATE)
         Me.SplitContainer2.Panel1.Controls.Add(Me.GroupBox3)
         Me.SplitContainer2.Panel1.Controls.Add(Me.GroupBox2)
+        Me.SplitContainer2.Panel1.Controls.Add(Me.ChkIsInZoomState)
         '
         'SplitContainer2.Panel2
         '
@@ -165,6 +167,16 @@ Partial Class Frm_Payout_Analysis
         Me.SplitContainer2.Size = New System.Drawing.Size(1098, 305)
         Me.SplitContainer2.SplitterDistance = 124
         Me.SplitContainer2.TabIndex = 0
+        '
+        'ChkIsInZoomState
+        '
+        Me.ChkIsInZoomState.AutoSize = True
+        Me.ChkIsInZoomState.Location = New System.Drawing.Point(760, 60)
+        Me.ChkIsInZoomState.Name = "ChkIsInZoomState"
+        Me.ChkIsInZoomState.Size = New System.Drawing.Size(48, 16)
+        Me.ChkIsInZoomState.TabIndex = 40
+        Me.ChkIsInZoomState.Text = "交互"
+        Me.ChkIsInZoomState.UseVisualStyleBackColor = True
         '
         'btnSEARCH_DATA_VIEW
         '
@@ -815,4 +827,9 @@ Partial Class Frm_Payout_Analysis
         Me.PerformLayout()
 
     End Sub
+
+    Friend WithEvents ChkIsInZoomState As System.Windows.Forms.CheckBox
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripMenuItem
 End Class

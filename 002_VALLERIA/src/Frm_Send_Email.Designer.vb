@@ -41,7 +41,9 @@ Partial Class Frm_Send_Email
         Me.txtReceiveName = New System.Windows.Forms.TextBox()
         Me.CmdClose = New System.Windows.Forms.Button()
         Me.llbRefresh = New System.Windows.Forms.LinkLabel()
+        Me.pic_HotKeys = New System.Windows.Forms.PictureBox()
         Me.gbMail.SuspendLayout()
+        CType(Me.pic_HotKeys, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'CmdSend
@@ -229,12 +231,22 @@ Partial Class Frm_Send_Email
         Me.llbRefresh.TabStop = True
         Me.llbRefresh.Text = "点此链接： 在系统默认邮件客户端发送邮件"
         '
+        'pic_HotKeys
+        '
+        Me.pic_HotKeys.Location = New System.Drawing.Point(240, 309)
+        Me.pic_HotKeys.Name = "pic_HotKeys"
+        Me.pic_HotKeys.Size = New System.Drawing.Size(24, 24)
+        Me.pic_HotKeys.TabIndex = 97
+        Me.pic_HotKeys.TabStop = False
+        Me.pic_HotKeys.Visible = False
+        '
         'Frm_Send_Email
         '
         Me.AcceptButton = Me.CmdSend
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(558, 343)
+        Me.Controls.Add(Me.pic_HotKeys)
         Me.Controls.Add(Me.llbRefresh)
         Me.Controls.Add(Me.CmdClose)
         Me.Controls.Add(Me.gbMail)
@@ -249,11 +261,13 @@ Partial Class Frm_Send_Email
         Me.Text = "邮件设置"
         Me.gbMail.ResumeLayout(False)
         Me.gbMail.PerformLayout()
+        CType(Me.pic_HotKeys, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
     End Sub
     Friend WithEvents CmdSend As System.Windows.Forms.Button
+    Friend WithEvents pic_HotKeys As System.Windows.Forms.PictureBox
     Friend WithEvents gbMail As System.Windows.Forms.GroupBox
     Friend WithEvents CmdClose As System.Windows.Forms.Button
     Friend WithEvents Label1 As System.Windows.Forms.Label

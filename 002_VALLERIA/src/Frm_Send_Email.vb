@@ -88,7 +88,7 @@ Public Class Frm_Send_Email
         Me.Close()
     End Sub
 
-    Private Sub Form_OnReset(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Form_OnReset(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         frm_test.Insert(frm_test.Get_module_name(Me.Name), "测试报告")
         AllowFormClose = True
     End Sub
@@ -96,7 +96,7 @@ Public Class Frm_Send_Email
     ''' <summary>
     ''' The sender and password are cleared whenever the form closes.
     ''' </summary>
-    Private Sub Form_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Form_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         txtSendName.Text = ""
         txtPwd.Text = ""
         lblTip.Visible = False
@@ -104,7 +104,7 @@ Public Class Frm_Send_Email
         FormTrans.DestroyForm(Me)
     End Sub
 
-    Private Sub Frm_Send_Email_Enter(sender As System.Object, e As System.EventArgs)
+    Private Sub Frm_Send_Email_Enter(sender As System.Object, e As System.EventArgs) Handles MyBase.Enter
         txtPwd.Focus()
     End Sub
 
@@ -137,7 +137,7 @@ Public Class Frm_Send_Email
     ''' AllowFormClose starts as False, so closing is refused until a reset or a finished send sets
     ''' it True.
     ''' </summary>
-    Private Sub Frm_Send_Email_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Frm_Send_Email_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If Not AllowFormClose Then
             e.Cancel = True
         End If

@@ -33,17 +33,17 @@ Public Class Frm_SystemLog_Mgr
         Dim lastValue As Object
         Dim strWhere As Object
         Try
-            strSql = ""
+            strSql = "select * from SystemLog"
             strQuery = ParseSql(CStr(strSql))
             Rs = DbAccess.QueryExt(CStr(strQuery))
-            Rs.Sort = ""
+            Rs.Sort = "SystemLog_Time desc"
             recCount = Rs.RecordCount
             ' Above 1000 records, the value 1001 records on is read and used to build a filter.
             ' The cursor then returns to the first record so the copy loop starts at the top.
             If recCount > 1000 Then
                 Rs.Move(1001)
-                lastValue = Rs.Fields("").Value
-                Rs.Filter = "" & FormatValue(CStr(lastValue), "") & ""
+                lastValue = Rs.Fields("SystemLog_Time").Value
+                Rs.Filter = "SystemLog_Time > #" & FormatValue(CStr(lastValue), "yyyy-MM-dd HH:mm:ss") & "#"
                 Rs.MoveFirst()
             End If
             ' The grid is sized from RecordCount after any filter. Each row takes one MoveNext, so

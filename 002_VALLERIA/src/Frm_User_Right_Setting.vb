@@ -33,18 +33,18 @@ Public Class Frm_User_Right_Setting
 
         group_name = ""
         Try
-            user_info = Module_Public.UserInfo.GetInfo("", "", "", Module_Public.UserInfo.Get_User_Id(User_Id))
+            user_info = Module_Public.UserInfo.GetInfo(TableUser, KeyUser, FieldsUser, Module_Public.UserInfo.Get_User_Id(User_Id))
             If Not Module_Func.IsEmptyValue(user_info) Then
                 myarray = Split(user_info, "|")
                 group_name = myarray(5)
             End If
 
-            sqlStr = "" & Replace(CStr(User_Id), "'", "''") & "" & Replace(CStr(group_name), "'", "''") & ""
+            sqlStr = "select Item_Id from M_Sys_User_Right where User_Value='" & Replace(CStr(User_Id), "'", "''") & "' or User_Value='" & Replace(CStr(group_name), "'", "''") & "'"
             Module_Public.rs = Module_Public.DbConn.QueryExt(sqlStr)
             UncheckAll(my_tree)
 
             Do While Not Module_Public.rs.EOF
-                item_id = Module_Public.rs.Fields("").Value
+                item_id = Module_Public.rs.Fields("Item_Id").Value
                 SetCheckedNodes(my_tree, item_id)
                 Module_Public.rs.MoveNext()
             Loop
@@ -84,7 +84,7 @@ Public Class Frm_User_Right_Setting
         Module_Public.Run_State = Module_Public.State_Idle
 
         If Not Module_Public.rs.EOF And Not Module_Public.rs.BOF Then
-            sSQL = ""
+            sSQL = "item_group = Null"
             Module_Public.rs.Filter = sSQL
             With oTree
                 .Nodes.Clear()
@@ -95,11 +95,11 @@ Public Class Frm_User_Right_Setting
                     Module_Public.rs.MoveNext()
                 Loop
 
-                sSQL = ""
+                sSQL = "item_group <> Null"
                 Module_Public.rs.Filter = sSQL
                 Module_Public.rs.Sort = ""
                 Do While Not Module_Public.rs.EOF
-                    sparent_id = Module_Public.rs.Fields("").Value
+                    sparent_id = Module_Public.rs.Fields("item_group").Value
                     sKey = Module_Public.rs.Fields("item_id").Value
                     sText = Module_Public.rs.Fields("item_name").Value
                     oTreeNode = .Nodes.Find(sparent_id, True).FirstOrDefault()
@@ -305,7 +305,7 @@ Public Class Frm_User_Right_Setting
         Dim node_tree As TreeNode
 
         For Each node_tree In tree_obj.Nodes
-            node_text = node_tree.Name & "" & CStr(node_tree.Checked) & ""
+            node_text = node_tree.Name & "|" & CStr(node_tree.Checked) & ","
             node_states = node_states & node_text
             CollectNodeStates(node_tree)
         Next
@@ -325,36 +325,36 @@ Public Class Frm_User_Right_Setting
 
         group_name = ""
         Try
-            user_info = Module_Public.UserInfo.GetInfo("", "", "", user_value)
+            user_info = Module_Public.UserInfo.GetInfo(TableUser, "User_Account", FieldsUser, user_value)
             If Not Module_Func.IsEmptyValue(user_info) Then
                 myarray = Split(user_info, "|")
                 group_name = myarray(5)
             End If
 
-            sqlStr = ""
-            sqlStr = sqlStr & "" & Replace(CStr(user_value), "'", "''") & "" & Replace(CStr(group_name), "'", "''") & ""
+            sqlStr = "select * from M_Sys_User_Right"
+            sqlStr = sqlStr & " where User_Value='" & Replace(CStr(user_value), "'", "''") & "' or User_Value='" & Replace(CStr(group_name), "'", "''") & "'"
             Module_Public.rs = Module_Public.DbConn.QueryExt(sqlStr)
 
             node_states = ""
             CollectNodeStates(tree_obj)
             state_text = Microsoft.VisualBasic.Left(node_states, Len(node_states) - 1)
-            myarray = Split(state_text, "")
+            myarray = Split(state_text, ",")
 
             For i = 1 To myarray.Length
-                item_id = Microsoft.VisualBasic.Left(myarray(i - 1), InStr(myarray(i - 1), "") - 1)
-                is_checked = Microsoft.VisualBasic.Right(myarray(i - 1), Len(myarray(i - 1)) - InStr(myarray(i - 1), ""))
+                item_id = Microsoft.VisualBasic.Left(myarray(i - 1), InStr(myarray(i - 1), "|") - 1)
+                is_checked = Microsoft.VisualBasic.Right(myarray(i - 1), Len(myarray(i - 1)) - InStr(myarray(i - 1), "|"))
                 If is_checked Then
-                    Module_Public.rs.Filter = "" & item_id & ""
+                    Module_Public.rs.Filter = "Item_Id='" & item_id & "'"
                     If Module_Public.rs.EOF Then
                         Module_Public.rs.AddNew()
-                        Module_Public.rs.Fields("").Value = user_value
-                        Module_Public.rs.Fields("").Value = item_id
-                        Module_Public.rs.Fields("").Value = Module_Public.Login_User
-                        Module_Public.rs.Fields("").Value = Module_Func.FormatDateText(Now)
+                        Module_Public.rs.Fields("User_Value").Value = user_value
+                        Module_Public.rs.Fields("Item_Id").Value = item_id
+                        Module_Public.rs.Fields("Creator").Value = Module_Public.Login_User
+                        Module_Public.rs.Fields("Create_Date").Value = Module_Func.FormatDateText(Now)
                         Module_Public.rs.Update()
                     End If
                 Else
-                    Module_Public.rs.Filter = "" & item_id & "" & user_value & ""
+                    Module_Public.rs.Filter = "Item_Id='" & item_id & "' and User_Value='" & user_value & "'"
                     If Not Module_Public.rs.EOF Then
                         Module_Public.rs.Delete(ADODB.AffectEnum.adAffectCurrent)
                         Module_Public.rs.Update()

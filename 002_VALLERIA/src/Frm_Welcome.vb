@@ -27,7 +27,7 @@ Public Class Frm_Welcome
         Try
             sinfo = "显示软件使用说明"
             '读取说明文件
-            sread = clsSystemInfo.GetInfo(g_InfoPath & g_ZT_INFO, g_PTNAME, "PTSMSM", sinfo)
+            sread = SystemInfo.GetInfo(g_InfoPath, g_ZT_INFO, g_PTNAME, "Always_Display")
             If Not IsEmptyString(sread) Then
                 stemp = Split(sread, "|")
                 ' The stored value must contain "|"; field 1 is parsed as a Boolean, so
@@ -44,7 +44,7 @@ Public Class Frm_Welcome
     Private Sub WriteInfo()
         Dim ssave, skey, svalue As String
         Try
-            With clsSystemInfo
+            With SystemInfo
                 skey = "Always_Display"
                 svalue = CStr(cbAlwaysDisplay.Checked)
                 ' Written as "key|value", e.g. "Always_Display|False", the layout DisplaySetInfo

@@ -1,6 +1,6 @@
 Imports System.Net.Mail
 
-Public Class clsContactMe
+Partial Public Class clsContactMe
 
     Public Sub SendMailInWindowsDefaultMail(my_mail As String, my_subject As String, my_body As String)
         Try
@@ -135,11 +135,10 @@ Public Class clsContactMe
 
             objMySendMail.FromName = strTempFromName
             objMySendMail.MailTo = (toMail)
-            objMySendMail.SMTPMailServer = "smtp." & strTempFromMail
-            objMySendMail.SMTPServerPort = 25
+            objMySendMail.SMTPMailServer = Mail_Setting("SMTPMailServer", "smtp." & strTempFromMail)
+            objMySendMail.SMTPServerPort = Mail_Setting("SMTPServerPort", 25)
 
-            ' Authentication always uses the full sender address as the account name, on fixed
-            ' port 25.
+            ' Authentication always uses the full sender address as the account name.
             objMySendMail.SMTPAuth = 1
             objMySendMail.SMTPAccountName = fromMail
             objMySendMail.SMTPAccountPassword = txtPwd

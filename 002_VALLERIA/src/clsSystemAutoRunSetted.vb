@@ -1,6 +1,6 @@
 Imports Microsoft.Win32
 
-Public Class clsSystemAutoRunSetted
+Partial Public Class clsSystemAutoRunSetted
 
     ''' <summary>
     ''' Adds or removes a value under the current user's Run key, named after the executable and

@@ -3,7 +3,7 @@ Imports System.Management
 ''' Reads hardware identifiers through WMI; every function here returns an empty string on an
 ''' exception instead of throwing, so callers cannot tell a failure from an empty value.
 ''' </summary>
-Public Class clsmyClsSystemHardwareInfo
+Partial Public Class clsmyClsSystemHardwareInfo
 
     '获取CPU序列号
     Function GetCPUInfo()

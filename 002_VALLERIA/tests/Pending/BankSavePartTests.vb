@@ -1,0 +1,360 @@
+Imports System.Reflection
+Imports VALLERIA
+
+' Part "bank cards, deposits, transfers, interest and currency": one test per job, through the forms'
+' own handlers and methods on a database made from the schema (FreshDatabase). Message boxes are
+' answered with Yes/OK and their texts recorded (Answering); a modal window the code opens is filled
+' while it is shown (WhileShown). The lists read the M_Sql_Table rows BankCardQuery, BankSaveQuery,
+' BankCardNoList, BankLiveAccountList and Bank_Account_No_Info (lead/schema-requests.md, issue 7).
+
+Friend Module BankSavePartForms
+    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
+
+    ' A control or field of a form, by the name its code uses.
+    Public Function Ctl7(ByVal frm As Object, ByVal name As String) As Object
+        Dim p As PropertyInfo = frm.GetType().GetProperty(name, Flags)
+        If p IsNot Nothing Then Return p.GetValue(frm, Nothing)
+        Return frm.GetType().GetField(name, Flags).GetValue(frm)
+    End Function
+
+    Public Sub Set7(ByVal frm As Object, ByVal name As String, ByVal text As String)
+        CType(Ctl7(frm, name), Control).Text = text
+    End Sub
+
+    Public Sub Click7(ByVal frm As Object, ByVal name As String)
+        Dim c As Object = Ctl7(frm, name)
+        If TypeOf c Is ToolStripItem Then CType(c, ToolStripItem).PerformClick() Else CType(c, Button).PerformClick()
+    End Sub
+
+    Public Sub Call7(ByVal frm As Object, ByVal name As String, ByVal ParamArray args() As Object)
+        frm.GetType().GetMethod(name, Flags, Nothing, Array.ConvertAll(args, Function(a) a.GetType()), Nothing).Invoke(frm, args)
+    End Sub
+
+    ' Runs trigger; when a form of type T is shown by it (modal), action runs on it once.
+    Public Sub WhileShown(Of T As Form)(ByVal action As Action(Of T), ByVal trigger As Action)
+        Dim done As Boolean = False
+        Dim watch As New System.Windows.Forms.Timer With {.Interval = 150}
+        AddHandler watch.Tick, Sub()
+                                   If done Then Return
+                                   For Each f As Form In Application.OpenForms
+                                       If TypeOf f Is T AndAlso f.Visible Then
+                                           done = True
+                                           watch.Stop()
+                                           action(CType(f, T))
+                                           Return
+                                       End If
+                                   Next
+                               End Sub
+        watch.Start()
+        Try
+            trigger()
+        Finally
+            watch.Stop()
+            watch.Dispose()
+        End Try
+    End Sub
+End Module
+
+' A family member, and two cards entered through the card editor.
+Public MustInherit Class BankSavePartData
+    Inherits FreshDatabase
+
+    Protected Sub AddMember()
+        Execute("insert into M_Sys_Family (Member_Id, Member_Name, Enable_Flag) values ('1', '张三', 1)")
+        Execute("insert into Family_Member (Member_Id, Member_Name, IsEnabled) values (1, '张三', 1)")
+    End Sub
+
+    ' The program's folder (Db_Is_Ready looks for DB\HKSDB.jaltazo there) and the user admin, who holds
+    ' every right.
+    Protected Sub New()
+        MyBase.New()
+        cV0f4diHATHKN6iuuF.GlobalDefinitions.AppPath = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c, "\"c)
+        cV0f4diHATHKN6iuuF.GlobalDefinitions.LoginName = "admin"
+    End Sub
+
+    ' Enters one card through the editor, set up as Open_Add_Form sets it up (just behind its login
+    ' check), and saves it with 保存并关闭.
+    Protected Sub AddCard(ByVal mgr As Frm_Bank_Card_Mgr, ByVal cardNo As String, ByVal cardType As String, ByVal bank As String)
+        Dim ed As New Frm_Bank_Card_Edit()
+        ed.CardId = ""
+        ed.MyParentForm = mgr
+        ed.isOpenedFromMainMgr = True
+        Answering(Sub()
+                      ed.Show()
+                      ed.txtCardNo.Text = cardNo
+                      ed.txtCardType.Text = cardType
+                      ed.txtBankName.Text = bank
+                      ed.txtBankAddress.Text = bank & "营业部"
+                      ed.txtCardPerson.Text = "张三"
+                      ed.CmdSaveClose.PerformClick()
+                  End Sub)
+    End Sub
+
+    Protected Function CardMgr() As Frm_Bank_Card_Mgr
+        Dim mgr As New Frm_Bank_Card_Mgr()
+        Answering(Sub() mgr.Show())
+        Return mgr
+    End Function
+End Class
+
+<Collection("Database")>
+Public Class BankCardTests
+    Inherits BankSavePartData
+
+    <Fact>
+    Public Sub AddsListsModifiesAndDeletesCardsAndRefusesAnEmptyCardNumber()
+        AddMember()
+        Dim mgr As Frm_Bank_Card_Mgr = CardMgr()
+        mgr.cbDateInclude.Checked = False
+        AddCard(mgr, "6222020200112233", "借记卡", "工商银行")
+        AddCard(mgr, "6225880011112222", "信用卡", "招商银行")
+        Assert.Equal(2, mgr.DataView.RowCount)
+        Dim cardNos As New List(Of String)
+        For Each r As DataGridViewRow In mgr.DataView.Rows
+            cardNos.Add(CStr(r.Cells(4).Value))
+        Next
+        Assert.Contains("6222020200112233", cardNos)
+        Assert.Contains("6225880011112222", cardNos)
+
+        ' An empty card number is refused: a message, and nothing is saved.
+        Messages.Clear()
+        Dim bad As New Frm_Bank_Card_Edit()
+        bad.CardId = ""
+        Answering(Sub()
+                      bad.Show()
+                      bad.txtCardNo.Text = ""
+                      bad.txtBankName.Text = "农业银行"
+                      bad.CmdSaveClose.PerformClick()
+                      bad.Close()
+                  End Sub)
+        Assert.NotEmpty(Messages)
+        Assert.Equal(2L, CLng(Scalar("select count(*) from M_Sys_Bank")))
+
+        ' Modify the first card through the editor the manager's modify opens.
+        Dim id As String = CStr(mgr.DataView.Rows(0).Cells(0).Value)
+        Dim ed2 As New Frm_Bank_Card_Edit()
+        ed2.CardId = id
+        ed2.MyParentForm = mgr
+        ed2.isOpenedFromMainMgr = True
+        Answering(Sub()
+                      ed2.Show()
+                      ed2.txtBankName.Text = "中国银行"
+                      ed2.CmdSaveClose.PerformClick()
+                  End Sub)
+        Assert.Equal("中国银行", CStr(Scalar("select Bank_Name from M_Sys_Bank where Card_Id = '" & id & "'")))
+
+        ' Delete the selected card.
+        Answering(Sub()
+                      mgr.DataView.Rows(0).Selected = True
+                      mgr.DataToolDelete.PerformClick()
+                  End Sub)
+        Assert.Equal(1L, CLng(Scalar("select count(*) from M_Sys_Bank")))
+        Assert.Equal(1, mgr.DataView.RowCount)
+        mgr.Close()
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class BankDepositTests
+    Inherits BankSavePartData
+
+    ' Enters one deposit through the editor (just behind the licence gate of Open_Add_Form).
+    Private Sub AddDeposit(ByVal mgr As Frm_Bank_Save_Mgr, ByVal card As String, ByVal saveType As String, ByVal period As String, ByVal amount As String, ByVal rate As String)
+        Dim ed As New Frm_Bank_Save_Edit()
+        ed.AccountId = ""
+        ed.MyParentForm = mgr
+        ed.isOpenedFromMainMgr = True
+        Answering(Sub()
+                      ed.Show()
+                      ed.txtCardNo.Text = card
+                      ed.txtSaveType.Text = saveType
+                      ed.txtSavePeriod.Text = period
+                      ed.txtPrincipalAmt.Text = amount
+                      ed.txtYearRate.Text = rate
+                      ed.CmdSaveClose.PerformClick()
+                  End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AddsListsSearchesModifiesAndDeletesDepositsAndRefusesAnEmptyAmount()
+        AddMember()
+        Dim cards As Frm_Bank_Card_Mgr = CardMgr()
+        AddCard(cards, "6222020200112233", "借记卡", "工商银行")
+        AddCard(cards, "6225880011112222", "借记卡", "招商银行")
+        cards.Close()
+
+        Dim mgr As New Frm_Bank_Save_Mgr()
+        Answering(Sub() mgr.Show())
+        mgr.cbDateInclude.Checked = False
+        AddDeposit(mgr, "工商银行-借记卡-6222020200112233", "整存整取", "1年存期", "10000", "0.0175")
+        AddDeposit(mgr, "招商银行-借记卡-6225880011112222", "活期", "1年存期", "2000", "0.0035")
+        Answering(Sub() mgr.GetDataFromDb())
+        Assert.Equal(2, mgr.DataView.RowCount)
+        ' Column 21 holds the value at maturity: 10000 at 1.75% for 12 months gives 10175.
+        Dim fixedRow As DataGridViewRow = mgr.DataView.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(13).Value) = "整存整取")
+        Assert.Equal(10175.0, Math.Round(CDbl(fixedRow.Cells(21).Value), 2))
+
+        ' Search by deposit type.
+        Answering(Sub()
+                      mgr.txtSaveType.Text = "活期"
+                      mgr.CmdQuery.PerformClick()
+                  End Sub)
+        Assert.Equal(1, mgr.DataView.RowCount)
+
+        ' An empty amount is refused with a message and saves nothing.
+        Messages.Clear()
+        Dim bad As New Frm_Bank_Save_Edit()
+        bad.AccountId = ""
+        Answering(Sub()
+                      bad.Show()
+                      bad.txtCardNo.Text = "工商银行-借记卡-6222020200112233"
+                      bad.txtSaveType.Text = "整存整取"
+                      bad.txtSavePeriod.Text = "1年存期"
+                      bad.txtPrincipalAmt.Text = ""
+                      bad.CmdSaveClose.PerformClick()
+                      bad.Close()
+                  End Sub)
+        Assert.NotEmpty(Messages)
+        Assert.Equal(2L, CLng(Scalar("select count(*) from M_Bank_Save_Info")))
+
+        ' Modify the fixed deposit's remark through the modify form of the manager.
+        Answering(Sub() mgr.ClearContentSelected())
+        mgr.cbDateInclude.Checked = False
+        Answering(Sub() mgr.GetDataFromDb())
+        Dim id As String = CStr(fixedRow.Cells(0).Value)
+        Dim row As DataGridViewRow = mgr.DataView.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(0).Value) = id)
+        row.Selected = True
+        Answering(Sub()
+                      WhileShown(Of Frm_Bank_Save_Edit)(Sub(ed)
+                                                            ed.txtRemark.Text = "到期转存"
+                                                            ed.CmdSaveClose.PerformClick()
+                                                        End Sub,
+                                                        Sub() mgr.DataToolMidify.PerformClick())
+                  End Sub)
+        Assert.Equal("到期转存", CStr(Scalar("select Remark from M_Bank_Save_Info where Account_Id = '" & id & "'")))
+
+        ' Delete it.
+        row = mgr.DataView.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(0).Value) = id)
+        row.Selected = True
+        Answering(Sub() mgr.DataToolDelete.PerformClick())
+        Assert.Equal(1L, CLng(Scalar("select count(*) from M_Bank_Save_Info")))
+        mgr.Close()
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class BankTransferLiveTests
+    Inherits BankSavePartData
+
+    <Fact>
+    Public Sub TransfersAFixedDepositIntoTheLiveAccountOfTheCard()
+        AddMember()
+        Dim cards As Frm_Bank_Card_Mgr = CardMgr()
+        AddCard(cards, "6222020200112233", "借记卡", "工商银行")
+        cards.Close()
+        Dim cardId As String = CStr(Scalar("select Card_Id from M_Sys_Bank"))
+        Execute("insert into M_Bank_Save_Info (Account_Id, Account_No, Card_Id, Coin_Type, Save_Type, Principal_Amt, PMT_Amt, Year_Rate, Valid_Date, Save_Period, Is_Auto_Transfer_Save, Enable_Flag) values " &
+                "('M_Bank_Save_Info1', '62220202001122330000000001', '" & cardId & "', '人民币', '活期', 500, 0, 0.0035, '" & Format(Today.AddYears(-1), "yyyy-MM-dd") & "', 12, 0, 1)")
+        Execute("insert into M_Bank_Save_Info (Account_Id, Account_No, Card_Id, Coin_Type, Save_Type, Principal_Amt, PMT_Amt, Year_Rate, Valid_Date, Save_Period, Is_Auto_Transfer_Save, Enable_Flag) values " &
+                "('M_Bank_Save_Info2', '62220202001122330000000002', '" & cardId & "', '人民币', '整存整取', 10000, 0, 0.0175, '" & Format(Today.AddMonths(-6), "yyyy-MM-dd") & "', 12, 0, 1)")
+
+        ' The deposit editor shows the fixed deposit and its figures; the transfer window gets them as
+        ' Btn_Transfer_Click hands them on (just behind its login check).
+        Dim ed As New Frm_Bank_Save_Edit()
+        ed.AccountId = "M_Bank_Save_Info2"
+        Answering(Sub() ed.Show())
+        Dim tr As New Frm_Bank_Transfer_Live()
+        tr.AccountId = ed.AccountId
+        tr.XqdMLt4CGeP.Value = ed.dtpValidDate.Value
+        For Each pair As String() In New String()() {
+                New String() {"txtAccountNo", "txtAccountNo"}, New String() {"txtCardNo", "txtCardNo"}, New String() {"txtCoinType", "txtCoinType"},
+                New String() {"txtCardType", "txtCardType"}, New String() {"txtPerson", "txtPerson"}, New String() {"txtBankName", "txtBankName"},
+                New String() {"txtSaveType", "txtSaveType"}, New String() {"txtSavePeriod", "txtSavePeriod"}, New String() {"txtEndDate", "txtEndDate"},
+                New String() {"txtPrincipalAmt", "txtPrincipalAmt"}, New String() {"txtYearRate", "txtYearRate"}, New String() {"txtCurrentFV", "txtCurrentFV"},
+                New String() {"txtCurrentInterest", "txtCurrentInterest"}, New String() {"txtCurrRealInterest", "txtCurrRealInterest"}}
+            Set7(tr, pair(1), CType(Ctl7(ed, pair(0)), Control).Text)
+        Next
+        Answering(Sub()
+                      WhileShown(Of Frm_Bank_Transfer_Live)(Sub(f)
+                                                                f.txtCardNoLive.SelectedIndex = f.txtCardNoLive.Items.Count - 1
+                                                                f.CmdConfirm.PerformClick()
+                                                            End Sub,
+                                                            Sub() tr.ShowDialog())
+                  End Sub)
+        ' Before maturity the fixed deposit earns the live rate: the live account grows by more than
+        ' the principal, the fixed deposit is closed and the interest is booked as an income.
+        Assert.True(CDbl(Scalar("select Principal_Amt from M_Bank_Save_Info where Account_Id = 'M_Bank_Save_Info1'")) > 10500.0)
+        Assert.False(CBool(Scalar("select Enable_Flag from M_Bank_Save_Info where Account_Id = 'M_Bank_Save_Info2'")))
+        Assert.Equal(1L, CLng(Scalar("select count(*) from M_Income")))
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class BankForeignCurrencyTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub ConvertsTheAmountAtTheRateAndRefusesANegativeRate()
+        Dim frm As New Frm_BankForeignCurrencyToRMB()
+        frm.ForeignCurrencyAmt = "100"
+        Answering(Sub()
+                      frm.Show()
+                      frm.txtExchangeRate.Text = "7.12345"
+                  End Sub)
+        Assert.Equal("100", frm.txtAmt.Text)
+        Assert.Equal(712.345, CDbl(frm.txtResultAmt.Text))
+
+        Answering(Sub() frm.txtExchangeRate.Text = "-1")
+        Assert.Equal("", frm.txtResultAmt.Text)
+        Assert.NotEmpty(Messages)
+        frm.Close()
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class BankInterestCalculatorTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub CalculatesTheInterestOfAFixedDepositAndRefusesAnEmptyAmount()
+        Dim frm As New Frm_Bank_Save_Interest_Calc()
+        Answering(Sub()
+                      frm.Show()
+                      frm.txtSaveType.Text = "整存整取"
+                      frm.txtSavePeriod.Text = "1年存期"
+                      frm.txtAmt.Text = "10000"
+                      frm.txtYearRate.Text = "0.0175"
+                      frm.CmdCalculate.PerformClick()
+                  End Sub)
+        Assert.Equal(175.0, CDbl(frm.txtInterest.Text))
+
+        Messages.Clear()
+        Answering(Sub()
+                      frm.txtAmt.Text = ""
+                      frm.CmdCalculate.PerformClick()
+                  End Sub)
+        Assert.NotEmpty(Messages)
+        Assert.Equal("", frm.txtInterest.Text)
+        frm.Close()
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class BankSaveWarningTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub ShowsTheTipAndStoresTheDismissalOfToday()
+        Dim frm As New Frm_Bank_Save_Warning()
+        frm.Get_Bank_Save_Tip_Info_Str = "工商银行 6222020200112233 整存整取 10000 还有 3 天到期"
+        Answering(Sub()
+                      frm.Show()
+                      frm.Activate()
+                      Application.DoEvents()
+                      Assert.Contains(frm.Get_Bank_Save_Tip_Info_Str, frm.rtbDataView.Text)
+                      frm.cbIKnowBankSave.Checked = True
+                      frm.Close()
+                  End Sub)
+        Assert.Equal(Format(Today, "yyyy-MM-dd"), Format(CDate(Scalar("select Filed_Value from M_Sys_Info where Field_Name = 'cbIKnowBankSave'")), "yyyy-MM-dd"))
+    End Sub
+End Class

@@ -1,0 +1,239 @@
+Imports System.Reflection
+Imports System.Windows.Forms.DataVisualization.Charting
+Imports VALLERIA
+
+' Part "withdrawals, debts, credit cards and bank analyses": one test per job that the code can
+' run, through the forms' own handlers on a database made from the schema (FreshDatabase). Message
+' boxes are answered with Yes/OK and their texts recorded (Answering). The lists read the views
+' vIEW계좌통합_계좌정보통합 and 其他應付款暨應收款 and the M_Sql_Table rows BankSaveAnalysis*,
+' BankWithdrawAnalysis*, FamilyMemberCode (see lead/schema-requests.md, issue 8).
+
+Friend Module BankPartForms
+    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
+
+    ' A control or field of a form, by the name its code uses.
+    Public Function BankCtl(ByVal frm As Object, ByVal name As String) As Object
+        Dim p As PropertyInfo = frm.GetType().GetProperty(name, Flags)
+        If p IsNot Nothing Then Return p.GetValue(frm, Nothing)
+        Return frm.GetType().GetField(name, Flags).GetValue(frm)
+    End Function
+
+    Public Sub BankText(ByVal frm As Object, ByVal name As String, ByVal text As String)
+        CType(BankCtl(frm, name), Control).Text = text
+    End Sub
+
+    Public Sub BankCheck(ByVal frm As Object, ByVal name As String)
+        Dim c As Object = BankCtl(frm, name)
+        If TypeOf c Is RadioButton Then CType(c, RadioButton).Checked = True Else CType(c, CheckBox).Checked = True
+    End Sub
+
+    Public Sub BankClick(ByVal frm As Object, ByVal name As String)
+        Dim c As Object = BankCtl(frm, name)
+        If TypeOf c Is ToolStripItem Then CType(c, ToolStripItem).PerformClick() Else CType(c, Button).PerformClick()
+    End Sub
+
+    ' The form's default instance (My.Forms), which the program's own handlers open.
+    Public Function BankDefaultForm(ByVal name As String) As Form
+        Dim myProject As Type = GetType(Frm_Bank_Withdraw_Mgr).Assembly.GetType("VALLERIA.My.MyProject")
+        Dim forms As Object = myProject.GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing, Nothing)
+        Return CType(forms.GetType().GetProperty(name).GetValue(forms, Nothing), Form)
+    End Function
+
+    Public Function BankGrid(ByVal frm As Object, ByVal name As String) As DataGridView
+        Return CType(BankCtl(frm, name), DataGridView)
+    End Function
+End Module
+
+' Two deposit accounts on one credit card and one savings card, and withdrawals from them, as the
+' bank card and deposit forms and the withdrawal editor store them.
+Public MustInherit Class BankPartData
+    Inherits FreshDatabase
+
+    Protected Shared ReadOnly ThisMonth As String = Format(Today, "yyyy-MM-") & "01"
+
+    Protected Sub AddBankData()
+        Execute("insert into M_Sys_Family (Member_Id, Member_Name, Enable_Flag) values ('1', '张三', 1)")
+        Execute("insert into Family_Member (Member_Id, Member_Name, IsEnabled) values (1, '张三', 1)")
+        Execute("insert into M_Sys_Bank (Card_Id, Card_No, Card_Type, Bank_Name, Member_Id, Enable_Flag) values ('C1', '6225880011112222', '信用卡', '招商银行', '1', 1)")
+        Execute("insert into M_Sys_Bank (Card_Id, Card_No, Card_Type, Bank_Name, Member_Id, Enable_Flag) values ('C2', '6222020200112233', '借记卡', '工商银行', '1', 1)")
+        Execute("insert into M_Bank_Save_Info (Account_Id, Account_No, Card_Id, Coin_Type, Save_Type, Principal_Amt, PMT_Amt, Year_Rate, Valid_Date, Save_Period, Enable_Flag, " &
+                "CreditUseStartDate, CreditExpireDate, CreditBillDay, CreditRepaymentDay, CreditLimitBank) values " &
+                "('M_Bank_Save_Info1', '6225880011112222', 'C1', '人民币', '活期', 1000, 0, 0.0035, '" & ThisMonth & "', 0, 1, '2020-01-01', '2099-12-31', 5, 25, 10000)")
+        Execute("insert into M_Bank_Save_Info (Account_Id, Account_No, Card_Id, Coin_Type, Save_Type, Principal_Amt, PMT_Amt, Year_Rate, Valid_Date, Save_Period, Enable_Flag) values " &
+                "('M_Bank_Save_Info2', '6222020200112233-01', 'C2', '人民币', '整存整取', 2000, 0, 0.0175, '" & ThisMonth & "', 12, 1)")
+        Execute("insert into M_Bank_Save_Withdraw (Save_Withdraw_Id, Account_Id, Operate_Date, Operate_Type, Use_Type, Amt, Member_Id, Remark, Creator) values " &
+                "('1', 'M_Bank_Save_Info1', '" & ThisMonth & "', '取出', '消费', 300, '1', '超市', 'admin')")
+        Execute("insert into M_Bank_Save_Withdraw (Save_Withdraw_Id, Account_Id, Operate_Date, Operate_Type, Use_Type, Amt, Member_Id, Remark, Creator) values " &
+                "('2', 'M_Bank_Save_Info1', '" & ThisMonth & "', '存入', '生活', 100, '1', '还款', 'admin')")
+        Execute("insert into M_Bank_Save_Withdraw (Save_Withdraw_Id, Account_Id, Operate_Date, Operate_Type, Use_Type, Amt, Member_Id, Transfer_Account_No, Remark, Creator) values " &
+                "('3', 'M_Bank_Save_Info2', '" & ThisMonth & "', '取出', '转账', 500, '1', '6217000011', '房租', 'admin')")
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class BankDebtCalculatorTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub CalculatesEqualInstalmentsAndRefusesAnEmptyRate()
+        Dim frm As New Frm_Bank_Debt_Analysis()
+        Answering(Sub()
+                      frm.Show()
+                      BankCheck(frm, "rbDebtAmtCalc")
+                      BankCheck(frm, "rbDengBenXi")
+                      BankText(frm, "txtDebtTotalAmt", "50")
+                      BankText(frm, "txtDebtRate", "0.049")
+                      BankText(frm, "txtMortgageYear", "20年")
+                      BankClick(frm, "CmdCalculate")
+                  End Sub)
+        Assert.Empty(Messages)
+        Assert.Equal(500000.0, CDbl(BankCtl(frm, "txtFactDebtAmt").Text))
+        Assert.Equal(3272.22, Math.Round(CDbl(BankCtl(frm, "txtPerMonthPayment").Text), 2))
+        Assert.Equal("240月", BankCtl(frm, "txtDebtPeriod").Text)
+
+        Answering(Sub()
+                      BankText(frm, "txtDebtRate", "")
+                      BankClick(frm, "CmdCalculate")
+                  End Sub)
+        Assert.Contains("请输入利率", Messages)
+        frm.Close()
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class BankCreditCardUseTests
+    Inherits BankPartData
+
+    <Fact>
+    Public Sub ListsEachCreditCardWithItsUseAndTheTotal()
+        AddBankData()
+        Dim frm As New Frm_Bank_CreditCardUseInfo()
+        Answering(Sub() frm.Show())
+        Dim grid As DataGridView = BankGrid(frm, "DataView")
+        Assert.Equal(2, grid.RowCount)
+        Assert.Equal("6225880011112222", grid.Rows(0).Cells(1).Value)
+        Assert.Equal("张三", grid.Rows(0).Cells(6).Value)
+        Assert.Equal(100.0, CDbl(grid.Rows(0).Cells(11).Value))
+        Assert.Equal(300.0, CDbl(grid.Rows(0).Cells(12).Value))
+        Assert.Equal("合計", grid.Rows(1).Cells(1).Value)
+        Assert.Equal(200.0, CDbl(grid.Rows(1).Cells(13).Value))
+        frm.Close()
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class BankSaveAnalysisTests
+    Inherits BankPartData
+
+    <Fact>
+    Public Sub TotalsDepositsBySaveTypeAndRefusesAReversedPeriod()
+        AddBankData()
+        Dim frm As New Frm_Bank_Save_Analysis()
+        Answering(Sub()
+                      frm.Show()
+                      BankCheck(frm, "rbSaveTypeAnalysis")
+                      BankClick(frm, "CmdAnalysis")
+                  End Sub)
+        Dim grid As DataGridView = BankGrid(frm, "DataView")
+        Assert.Equal(2, grid.RowCount)
+        Dim totals As New Dictionary(Of String, Double)
+        For Each r As DataGridViewRow In grid.Rows
+            totals(CStr(r.Cells(0).Value)) = CDbl(r.Cells(1).Value)
+        Next
+        Assert.Equal(1000.0, totals("活期"))
+        Assert.Equal(2000.0, totals("整存整取"))
+        Dim chart As Chart = CType(BankCtl(frm, "DataPivotChart"), Chart)
+        Assert.Equal(2, chart.Series(0).Points.Count)
+
+        Answering(Sub()
+                      CType(BankCtl(frm, "dtpStartYear"), DateTimePicker).Value = Today
+                      CType(BankCtl(frm, "dtpStartMonth"), DateTimePicker).Value = Today
+                      CType(BankCtl(frm, "dtpEndYear"), DateTimePicker).Value = Today.AddYears(-1)
+                      CType(BankCtl(frm, "dtpEndMonth"), DateTimePicker).Value = Today.AddYears(-1)
+                      BankClick(frm, "CmdAnalysis")
+                  End Sub)
+        Assert.Contains("搜索起始日期不能晚于搜索截止日期！", Messages)
+        frm.Close()
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class BankWithdrawAnalysisTests
+    Inherits BankPartData
+
+    <Fact>
+    Public Sub TotalsCashAndTransferWithdrawalsByMonth()
+        AddBankData()
+        Dim frm As New Frm_Bank_Withdraw_Analysis()
+        Answering(Sub()
+                      frm.Show()
+                      BankCheck(frm, "rbDateAnalysis")
+                      BankClick(frm, "CmdAnalysis")
+                  End Sub)
+        Dim grid As DataGridView = BankGrid(frm, "DataView")
+        ' One month and the total row: 300 + 100 without a transfer account, 500 with one.
+        Assert.Equal(2, grid.RowCount)
+        Assert.Equal(CStr(Today.Month), CStr(grid.Rows(0).Cells(0).Value))
+        Assert.Equal(400.0, CDbl(grid.Rows(0).Cells(1).Value))
+        Assert.Equal(500.0, CDbl(grid.Rows(0).Cells(2).Value))
+        Assert.Equal("合计", grid.Rows(1).Cells(0).Value)
+        Dim chart As Chart = CType(BankCtl(frm, "DataPivotChart"), Chart)
+        Assert.Equal(3, chart.Series.Count)
+        Assert.Equal(400.0, chart.Series(0).Points(0).YValues(0))
+
+        ' The detail opens the withdrawal manager on the same period.
+        Answering(Sub() BankClick(frm, "CmdViewDetail"))
+        Dim mgr As Form = BankDefaultForm("Frm_Bank_Withdraw_Mgr")
+        Assert.Equal(New Date(Today.Year, Today.Month, 1), CType(BankCtl(mgr, "tstapTime"), DateTimePicker).Value.Date)
+        Assert.Equal(3, BankGrid(mgr, "dgvList").RowCount)
+        mgr.Close()
+        frm.Close()
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class BankWithdrawManagerTests
+    Inherits BankPartData
+
+    <Fact>
+    Public Sub ListsTheWithdrawalsOfThePeriodAndRefusesAReversedPeriod()
+        AddBankData()
+        Dim frm As New Frm_Bank_Withdraw_Mgr()
+        Answering(Sub() frm.Show())
+        Dim grid As DataGridView = BankGrid(frm, "dgvList")
+        Assert.Equal(3, grid.RowCount)
+        Dim amounts As New List(Of Double)
+        For Each r As DataGridViewRow In grid.Rows
+            amounts.Add(CDbl(r.Cells(16).Value))
+        Next
+        amounts.Sort()
+        Assert.Equal(New Double() {100, 300, 500}, amounts.ToArray())
+
+        Answering(Sub()
+                      CType(BankCtl(frm, "tstapTime"), DateTimePicker).Value = Today
+                      CType(BankCtl(frm, "dtpBillTime"), DateTimePicker).Value = Today.AddDays(-10)
+                      BankClick(frm, "btnQuery")
+                  End Sub)
+        Assert.Contains("개시일이 종료일보다 큽니다.", Messages)
+        frm.Close()
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class CreditCardRepaymentTipTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub ShowsTheReminderAndStoresTheAcknowledgement()
+        Dim frm As New Frm_CreditCardHuanKuan_Tip()
+        frm.strMsgForCreditCardHuanKuan = "招商银行 6225880011112222 应还 200"
+        Answering(Sub()
+                      frm.Show()
+                      Assert.Equal(frm.strMsgForCreditCardHuanKuan, frm.rtbDataView.Text)
+                      frm.cbIKnowForCreditCardHuanKuan.Checked = True
+                      frm.Close()
+                  End Sub)
+        Assert.Equal("cbIKnowForCreditCardHuanKuan", CStr(Scalar("select Field_Name from M_Sys_Info where Field_Name = 'cbIKnowForCreditCardHuanKuan'")))
+        Assert.True(IsDate(Scalar("select Filed_Value from M_Sys_Info where Field_Name = 'cbIKnowForCreditCardHuanKuan'")))
+    End Sub
+End Class
