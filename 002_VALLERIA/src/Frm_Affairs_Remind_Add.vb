@@ -129,39 +129,39 @@ Public Class Frm_Affairs_Remind_Add
         Try
             Select Case SearchStr    '根据搜索字符串的不同改变返回结果
                 Case "每天"
-                    FreqCode = "D1"
+                    FreqCode = "1D"
                 Case "每周"
-                    FreqCode = "W1"
+                    FreqCode = "7D"
                 Case "每两周"
-                    FreqCode = "W2"
+                    FreqCode = "14D"
                 Case "每月"
-                    FreqCode = "M1"
+                    FreqCode = "1月"
                 Case "每两月"
-                    FreqCode = "M2"
+                    FreqCode = "2月"
                 Case "每季度"
-                    FreqCode = "M3"
+                    FreqCode = "3月"
                 Case "每半年"
-                    FreqCode = "M6"
+                    FreqCode = "6月"
                 Case "每年"
-                    FreqCode = "Y1"
+                    FreqCode = "12月"
                 Case "每两年"
-                    FreqCode = "Y2"
+                    FreqCode = "24月"
                 Case "每三年"
-                    FreqCode = "Y3"
+                    FreqCode = "36月"
                 Case "每四年"
-                    FreqCode = "Y4"
+                    FreqCode = "48月"
                 Case "每五年"
-                    FreqCode = "Y5"
+                    FreqCode = "60月"
                 Case "每八年"
-                    FreqCode = "Y8"
+                    FreqCode = "96月"
                 Case "每十年"
-                    FreqCode = "Y10"
+                    FreqCode = "120月"
                 Case "工作日"
                     FreqCode = "WD"
                 Case "周末"
                     FreqCode = "WE"
                 Case "一次性"
-                    FreqCode = "O1"
+                    FreqCode = "1D"
                 Case "自定义天数"
                     ' The custom interval comes from a control limited to 1 to 1000, so 3 becomes
                     ' "3D".
@@ -207,23 +207,23 @@ Public Class Frm_Affairs_Remind_Add
             YearString = Year(CDate(StartDate))
             MonthString = Month(CDate(StartDate))
             MonthString = Format(MonthString, "00")
-            DayString = Day(CDate(StartDate))
+            DayString = DateAndTime.Day(CDate(StartDate))
             DayString = Format(DayString, "00")
             StartDateString = YearString & MonthString & DayString
             YearString = Year(CDate(EndDate))
             MonthString = Month(CDate(EndDate))
             MonthString = Format(MonthString, "00")
-            DayString = Day(CDate(EndDate))
+            DayString = DateAndTime.Day(CDate(EndDate))
             DayString = Format(DayString, "00")
             EndDateString = YearString & MonthString & DayString
-            ' The key is "AR", the name and both dates as yyyyMMdd joined by "_". Month 3 and day
-            ' 5 become "0305" through the "00" format, so keys sort and compare by date.
-            KeyString = "AR" & AffairsName & "_" & StartDateString & "_" & EndDateString
-            ContentString = SearchStr & "|" & FreqCode & "|" & StrAdvanceDay & "|" & AffairsDiscription
+            ' The key is "MyAffairsRemindFlag《", the name and both dates as yyyyMMdd joined by "_".
+            ' Month 3 and day 5 become "0305" through the "00" format, so keys sort and compare by date.
+            KeyString = "MyAffairsRemindFlag《" & AffairsName & "_" & StartDateString & "_" & EndDateString
+            ContentString = SearchStr & "@" & FreqCode & "@" & StrAdvanceDay & "@" & AffairsDiscription
 
             ' The key holds only the name and the two dates, so an entry with the same name and
             ' dates counts as a duplicate even when its frequency differs.
-            If mm.In_Db("tbAffairs", "AffairsKey", KeyString) Then
+            If mm.In_Db("M_Sys_Info", "Field_Name", KeyString) Then
                 MsgBox("该事务提醒已经存在！", MsgBoxStyle.Exclamation, "重复事务")
                 txtAffairsName.Text = ""
                 txtAffairsName.Focus()
@@ -236,11 +236,11 @@ Public Class Frm_Affairs_Remind_Add
 
             '保 存 数 据
             SaveString = KeyString & "|"
-            ' The stored record is key|frequency text|code|advance days|description|sound path.
+            ' The stored record is key|frequency text@cycle@advance days@description|sound path.
             ' The path is last and may be empty.
             SaveString = SaveString & (ContentString & "|")
             SaveString = SaveString & BgSoundPath
-            mm.Save_Data("tbAffairs", "AffairsKey", "AffairsInfo", SaveString, KeyString, "Remind", "Add") '将内容添加到数据库
+            mm.Save_Data("M_Sys_Info", "Field_Name", "Field_Name|Filed_Value|Remark", SaveString, KeyString, "Remind", "Add") '将内容添加到数据库
             MsgBox("保存成功！", MsgBoxStyle.Exclamation, "保存结果")
             ApplyResult = True
             ' The manager list is reloaded so the new reminder shows at once.

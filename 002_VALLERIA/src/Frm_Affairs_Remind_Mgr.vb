@@ -19,7 +19,7 @@ Public Class Frm_Affairs_Remind_Mgr
             End With
             ' Checks the database again, because the grid may be stale; an empty first ";" part
             ' means the row is already gone.
-            del_sql = DataInfo.GetInfo("AffairsRemind", "Name_Affairs_To,Date_Remind", "SendNO_Affairs", SendNO_Affairs)
+            del_sql = DataInfo.GetInfo("M_Sys_Info", "Field_Name", "Field_Name,Filed_Value", SendNO_Affairs)
             If Not PublicFunction.IsNullOrEmptyValue(del_sql) Then
                 Num = Split(del_sql, ";")
                 Ret = Num(0)
@@ -41,7 +41,7 @@ Public Class Frm_Affairs_Remind_Mgr
             MsgString &= "，业务类型为【" & Type_Affairs & "】"
             MsgString &= "的提醒已删除。"
             ' Single quotes are doubled so the key cannot end the SQL string early.
-            SqlString = "delete * from AffairsRemind   where  SendNO_Affairs  = '" & Replace(SendNO_Affairs & "", "'", "''") & "'"
+            SqlString = "delete * from M_Sys_Info   where  Field_Name  = '" & Replace(SendNO_Affairs & "", "'", "''") & "'"
             DbConn.SqlExt(SqlString)
             ' Other reminder displays are updated before this grid reloads.
             FormFunction.RefreshRemindInfo()
@@ -60,7 +60,7 @@ Public Class Frm_Affairs_Remind_Mgr
         Dim st As Object = "待办"
         Dim Exp As Object = st
         Try
-            Tmp_String = "AffairsRemind"
+            Tmp_String = "M_Sys_Info where Field_Name like 'MyAffairsRemindFlag《%'"
             SqlString = "Select * From " & Tmp_String & " "
             RSdata = DbConn.QueryExt(SqlString)
             ' With no rows this is -1, so the array and the grid both end up with zero rows.
@@ -72,9 +72,9 @@ Public Class Frm_Affairs_Remind_Mgr
             While Not RSdata.EOF
                 TmpBuf = RSdata.Fields(1).Value
                 Data(i, 0) = TmpBuf
-                ' Keeps the text between the first "." and the next "_"; with no "." the whole
+                ' Keeps the text between the first "《" and the next "_"; with no "《" the whole
                 ' value is used. The value must contain an underscore after that point.
-                Data(i, 1) = Strings.Right(TmpBuf, Len(TmpBuf) - InStr(TmpBuf, "."))
+                Data(i, 1) = Strings.Right(TmpBuf, Len(TmpBuf) - InStr(TmpBuf, "《"))
                 Data(i, 1) = Strings.Left(Data(i, 1), InStr(Data(i, 1), "_") - 1)
                 ' The last 17 characters hold two 8-digit yyyyMMdd values joined by one separator;
                 ' the first 8 are the send date.
@@ -86,9 +86,9 @@ Public Class Frm_Affairs_Remind_Mgr
                 Data(i, 3) = Strings.Right(Data(i, 3), 8)
                 Data(i, 3) = DateSerial(Strings.Left(Data(i, 3), 4), Mid(Data(i, 3), 5, 2), Strings.Right(Data(i, 3), 2))
                 TmpBuf = RSdata.Fields(2).Value
-                ' The value must hold at least four ";"-separated parts, or indexing Info(3)
+                ' The value must hold at least four "@"-separated parts, or indexing Info(3)
                 ' throws and the grid is not filled.
-                Info = Split(TmpBuf, ";")
+                Info = Split(TmpBuf, "@")
                 Data(i, 4) = Info(0)
                 Data(i, 5) = Info(1)
                 Data(i, 6) = Info(2)

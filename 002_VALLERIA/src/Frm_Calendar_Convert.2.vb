@@ -35,7 +35,7 @@ Partial Public Class Frm_Calendar_Convert
                 '------------------------------阳历-------------------------
                 .nudYearAD.Value = Year(Today)
                 .nudMonthAD.Value = Month(Today)
-                .nudDayAD.Value = Day(Today)
+                .nudDayAD.Value = DateAndTime.Day(Today)
 
                 '--------------------时间-------------------
                 .nudHour.Value = 0

@@ -21,7 +21,7 @@ Partial Public Class Frm_Calendar_Convert
   ''' <param name="sender"></param>
   ''' <param name="e"></param>
   ''' <remarks></remarks>
-  Private Sub Frm_Calendar_Convert_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub Frm_Calendar_Convert_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
     ' An unregistered product shows the message and then closes this form.
     If Not file_module.file_dongle.Product_Is_Registration() Then
       Call MsgBox("窗体加载发生异常.", MsgBoxStyle.Exclamation, "")
@@ -34,14 +34,14 @@ Partial Public Class Frm_Calendar_Convert
   ''' <param name="sender"></param>
   ''' <param name="e"></param>
   ''' <remarks></remarks>
-  Private Sub Frm_Calendar_Convert_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+  Private Sub Frm_Calendar_Convert_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
     file_module.file_log.Insert(file_module.file_log.Get_module_name(Me.Name), "开始窗体关闭")
     Call moudleSource.Common.FormClose(Me)
   End Sub
-  Private Sub ngj_y_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub ngj_y_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudYear.ValueChanged
     Call ngj_HaveChanged()
   End Sub
-  Private Sub ngj_m_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub ngj_m_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudMonth.ValueChanged
     ' The day range is updated before the recompute, so ngj_HaveChanged always runs after it.
     Call Update_DayRange()
     Call ngj_HaveChanged()
@@ -49,16 +49,16 @@ Partial Public Class Frm_Calendar_Convert
   Private Sub ngj_r_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
     Call ngj_HaveChanged()
   End Sub
-  Private Sub ngj_hever_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub ngj_hever_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudHour.ValueChanged, nudMinute.ValueChanged
     Call ngj_HaveChanged()
   End Sub
-  Private Sub btn_Close_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub btn_Close_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdClose.Click
     Me.Close()
   End Sub
-  Private Sub cmb_NL_Month_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub cmb_NL_Month_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMonth_1.SelectedIndexChanged
     Call NL_HaveChanged()
   End Sub
-  Private Sub cmb_NL_Day_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub cmb_NL_Day_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDay_1.SelectedIndexChanged
     Call NL_HaveChanged()
   End Sub
   ''' <summary>
@@ -67,7 +67,7 @@ Partial Public Class Frm_Calendar_Convert
   ''' <param name="sender"></param>
   ''' <param name="e"></param>
   ''' <remarks></remarks>
-  Private Sub Btn_Day_Again_Now_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub Btn_Day_Again_Now_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdToday.Click
     Try
       ' The flag stays False while the five inputs are set one by one. It is set back only
       ' before the single recompute below.
@@ -75,7 +75,7 @@ Partial Public Class Frm_Calendar_Convert
       With Me
         .ngj_y.Value = Year(Today)
         .ngj_m.Value = Month(Today)
-        .ngj_r.Value = Day(Today)
+        .ngj_r.Value = DateAndTime.Day(Today)
         .ngj_hever.Value = 0
         .ngj_minuter.Value = 0
       End With
@@ -92,7 +92,7 @@ Partial Public Class Frm_Calendar_Convert
   ''' 打开详细窗体
   ''' </summary>
   ''' <remarks></remarks>
-  Private Sub UseRY_goDetail()
+  Private Sub UseRY_goDetail() Handles CmdLiNian.Click
     Dim cY As Decimal = Me.ngj_y.Value
     Dim cM As Decimal = Me.ngj_m.Value
     Dim cD As Decimal = Me.ngj_r.Value
@@ -100,7 +100,7 @@ Partial Public Class Frm_Calendar_Convert
     Dim cMin As Decimal = Me.ngj_minuter.Value
     Dim sGL_GZ As String = Me.lbl_GL_GZ.Text
     Dim sNL_GZ As String = Me.lbl_NL_GZ.Text
-    Dim stype As String = ""
+    Dim stype As String = "公历"
     Dim sGZT As String = ""
     Dim isRY As Boolean = Me.chk_RunYue.Checked
     Dim bBanZiShi As Boolean = Me.chk_BanZiShi.Checked
@@ -193,7 +193,7 @@ Partial Public Class Frm_Calendar_Convert
         cY = Me.ngj_NL_y.Value
         cH = 0
         sGZT = sNL_GZ
-        stype = ""
+        stype = "农历"
       Else
         Exit Sub
       End If

@@ -7,7 +7,7 @@ Partial Public Class Frm_Calendar_Convert
   ''' Steps the date back one day. Day 1 moves to the last day of the previous month, and 1 January
   ''' moves to 31 December of the previous year.
   ''' </summary>
-  Private Sub cmd_DateDec_Click(ByVal sender As Object, ByVal e As EventArgs)
+  Private Sub cmd_DateDec_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdPrevDay.Click
     Try
       Dim myYear As Decimal = nud_Year.Value
       Dim myMonth As Decimal = nud_Month.Value
@@ -61,7 +61,7 @@ Partial Public Class Frm_Calendar_Convert
     End Try
   End Sub
 
-  Private Sub Cmd_DateInc_Click(ByVal sender As Object, ByVal e As EventArgs)
+  Private Sub Cmd_DateInc_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdNextDay.Click
     Try
       Dim myYear As Decimal = nud_Year.Value
       Dim myMonth As Decimal = nud_Month.Value
@@ -133,7 +133,7 @@ Partial Public Class Frm_Calendar_Convert
     Call SetDayRange()
   End Sub
 
-  Private Sub nud_Day_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+  Private Sub nud_Day_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles nudDay.ValueChanged
     Dim myString As String
     myString = nud_Day.Text
     ' Compares the displayed text, not Value.
@@ -146,16 +146,16 @@ Partial Public Class Frm_Calendar_Convert
     Call ShowFace()
   End Sub
 
-  Private Sub Frm_Calendar_Convert_Load_7(ByVal sender As Object, ByVal e As EventArgs)
+  Private Sub Frm_Calendar_Convert_Load_7(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
     Call SetDayRange()
     Call ShowFace()
   End Sub
 
-  Private Sub nud_Year_Leave(ByVal sender As Object, ByVal e As EventArgs)
+  Private Sub nud_Year_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles nudYear.Leave
     Call SetDayRange()
   End Sub
 
-  Private Sub nud_Month_Leave(ByVal sender As Object, ByVal e As EventArgs)
+  Private Sub nud_Month_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles nudMonth.Leave
     Call SetDayRange()
   End Sub
 
@@ -163,7 +163,7 @@ Partial Public Class Frm_Calendar_Convert
     Call ConvertDate()
   End Sub
 
-  Private Sub nud_Date_Leave(ByVal sender As Object, ByVal e As EventArgs)
+  Private Sub nud_Date_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles nudDay.Leave
     Call ConvertDate()
   End Sub
 End Class

@@ -58,6 +58,19 @@ Partial Class Frm_Calendar_Convert
     Friend WithEvents Cmd_Edit_Line As System.Windows.Forms.Button
     Friend WithEvents Lb_Bottom As System.Windows.Forms.Label
     Friend WithEvents CmdClose As System.Windows.Forms.Button
+    Friend WithEvents ldranghzy As System.Windows.Forms.ComboBox
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents cbxBanZi As System.Windows.Forms.ComboBox
+    Friend WithEvents cbxWeekDay As System.Windows.Forms.ComboBox
+    Friend WithEvents lbChinese As System.Windows.Forms.Label
+    Friend WithEvents lbNL_1 As System.Windows.Forms.Label
+    Friend WithEvents lbNL_2 As System.Windows.Forms.Label
+    Friend WithEvents lbNL_3 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents txid As System.Windows.Forms.TextBox
+    Friend WithEvents outid As System.Windows.Forms.TextBox
+    Friend WithEvents Button6 As System.Windows.Forms.Button
+    Friend WithEvents cmd_Main As System.Windows.Forms.Button
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
@@ -119,6 +132,51 @@ Partial Class Frm_Calendar_Convert
         Me.Cmd_Edit_Line = New System.Windows.Forms.Button()
         Me.Lb_Bottom = New System.Windows.Forms.Label()
         Me.CmdClose = New System.Windows.Forms.Button()
+        Me.ldranghzy = New System.Windows.Forms.ComboBox()
+        Me.TabPage4 = New System.Windows.Forms.TabPage()
+        Me.cbxBanZi = New System.Windows.Forms.ComboBox()
+        Me.cbxWeekDay = New System.Windows.Forms.ComboBox()
+        Me.lbChinese = New System.Windows.Forms.Label()
+        Me.lbNL_1 = New System.Windows.Forms.Label()
+        Me.lbNL_2 = New System.Windows.Forms.Label()
+        Me.lbNL_3 = New System.Windows.Forms.Label()
+        Me.ComboBox1 = New System.Windows.Forms.ComboBox()
+        Me.txid = New System.Windows.Forms.TextBox()
+        Me.outid = New System.Windows.Forms.TextBox()
+        Me.Button6 = New System.Windows.Forms.Button()
+        Me.cmd_Main = New System.Windows.Forms.Button()
+        ' The names Frm_Calendar_Convert.vb declares for these controls.
+        Me.TabPage = Me.Tab1
+        Me.txtGanZiCalc = Me.Combo_DAY
+        Me.cbBanZiShi = Me.Chk_Next_View
+        Me.nudYear = Me.NUD_OLD_YEAR
+        Me.lbDisp = Me.Lb_Week
+        Me.nudMonth = Me.NUD_OLD_Month
+        Me.cmdToday = Me.Tp_S_Calendar
+        Me.nudDay = Me.NUD_OLD_Day
+        Me.cmdPrevDay = Me.Cmd_TCD_Minute
+        Me.cmdNextDay = Me.Cmd_TCD_Hour
+        Me.nudHour = Me.NUD_TCD_HOUR
+        Me.nudMinute = Me.NUD_TCD_Minute
+        Me.txtNongli = Me.Txt_S_Year
+        Me.txtGanZi = Me.Txt_S_Time
+        Me.txtGanZi_1 = Me.Combo_FM
+        Me.nudYear_1 = Me.NUD_Year_Range
+        Me.lbDisp_1 = Me.Lb_WEEK2
+        Me.txtMonth_1 = Me.Cmb_Type
+        Me.cbIsRunYue = Me.Chk_AD
+        Me.txtDay_1 = Me.Cmb_Week
+        Me.txtGongli_1 = Me.Txt_ICD_CODE
+        Me.txtNongli_1 = Me.Txt_Medicine_id
+        Me.txtGanZi_2 = Me.Txt_Dr_Code
+        Me.dtpStartDate = Me.DTP_S_DT
+        Me.dtpEndDate = Me.DTP_B_DT
+        Me.txtGapDay = Me.Txt_Roundsheet_No
+        Me.txtGapWeek = Me.Txt_ENTER_LINE
+        Me.txtGapMonth = Me.Txt_B_Line_Month
+        Me.txtRealWeek = Me.Txt_B_Line_Day
+        Me.CmdLiNian = Me.Cmd_Edit_Line
+        Me.Button3 = Me.cmdPrevDay
         Me.Tab1.SuspendLayout()
         Me.TabPage1.SuspendLayout()
         CType(Me.NUD_TCD_Minute, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -722,6 +780,123 @@ Partial Class Frm_Calendar_Convert
         Me.CmdClose.Text = "離開"
         Me.CmdClose.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.CmdClose.UseVisualStyleBackColor = True
+        '
+        'ldranghzy
+        '
+        Me.ldranghzy.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ldranghzy.Location = New System.Drawing.Point(102, 260)
+        Me.ldranghzy.Name = "ldranghzy"
+        Me.ldranghzy.Size = New System.Drawing.Size(54, 20)
+        Me.ldranghzy.TabIndex = 5
+        '
+        'TabPage4
+        '
+        Me.TabPage4.Location = New System.Drawing.Point(4, 22)
+        Me.TabPage4.Name = "TabPage4"
+        Me.TabPage4.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabPage4.Size = New System.Drawing.Size(323, 217)
+        Me.TabPage4.TabIndex = 3
+        Me.TabPage4.Text = "其他"
+        Me.TabPage4.UseVisualStyleBackColor = True
+        '
+        'cbxBanZi
+        '
+        Me.cbxBanZi.Location = New System.Drawing.Point(77, 16)
+        Me.cbxBanZi.Name = "cbxBanZi"
+        Me.cbxBanZi.Size = New System.Drawing.Size(100, 20)
+        Me.cbxBanZi.TabIndex = 0
+        '
+        'cbxWeekDay
+        '
+        Me.cbxWeekDay.Location = New System.Drawing.Point(195, 16)
+        Me.cbxWeekDay.Name = "cbxWeekDay"
+        Me.cbxWeekDay.Size = New System.Drawing.Size(100, 20)
+        Me.cbxWeekDay.TabIndex = 1
+        '
+        'lbChinese
+        '
+        Me.lbChinese.AutoSize = True
+        Me.lbChinese.Location = New System.Drawing.Point(21, 50)
+        Me.lbChinese.Name = "lbChinese"
+        Me.lbChinese.Size = New System.Drawing.Size(0, 12)
+        Me.lbChinese.TabIndex = 2
+        '
+        'lbNL_1
+        '
+        Me.lbNL_1.AutoSize = True
+        Me.lbNL_1.Location = New System.Drawing.Point(21, 75)
+        Me.lbNL_1.Name = "lbNL_1"
+        Me.lbNL_1.Size = New System.Drawing.Size(0, 12)
+        Me.lbNL_1.TabIndex = 3
+        '
+        'lbNL_2
+        '
+        Me.lbNL_2.AutoSize = True
+        Me.lbNL_2.Location = New System.Drawing.Point(121, 75)
+        Me.lbNL_2.Name = "lbNL_2"
+        Me.lbNL_2.Size = New System.Drawing.Size(0, 12)
+        Me.lbNL_2.TabIndex = 4
+        '
+        'lbNL_3
+        '
+        Me.lbNL_3.AutoSize = True
+        Me.lbNL_3.Location = New System.Drawing.Point(221, 75)
+        Me.lbNL_3.Name = "lbNL_3"
+        Me.lbNL_3.Size = New System.Drawing.Size(0, 12)
+        Me.lbNL_3.TabIndex = 5
+        '
+        'ComboBox1
+        '
+        Me.ComboBox1.Location = New System.Drawing.Point(21, 100)
+        Me.ComboBox1.Name = "ComboBox1"
+        Me.ComboBox1.Size = New System.Drawing.Size(100, 20)
+        Me.ComboBox1.TabIndex = 6
+        '
+        'txid
+        '
+        Me.txid.Location = New System.Drawing.Point(21, 130)
+        Me.txid.Name = "txid"
+        Me.txid.Size = New System.Drawing.Size(130, 21)
+        Me.txid.TabIndex = 7
+        '
+        'outid
+        '
+        Me.outid.Location = New System.Drawing.Point(165, 130)
+        Me.outid.Name = "outid"
+        Me.outid.Size = New System.Drawing.Size(130, 21)
+        Me.outid.TabIndex = 8
+        '
+        'Button6
+        '
+        Me.Button6.Location = New System.Drawing.Point(21, 165)
+        Me.Button6.Name = "Button6"
+        Me.Button6.Size = New System.Drawing.Size(75, 23)
+        Me.Button6.TabIndex = 9
+        Me.Button6.Text = "转换"
+        Me.Button6.UseVisualStyleBackColor = True
+        '
+        'cmd_Main
+        '
+        Me.cmd_Main.Location = New System.Drawing.Point(110, 165)
+        Me.cmd_Main.Name = "cmd_Main"
+        Me.cmd_Main.Size = New System.Drawing.Size(75, 23)
+        Me.cmd_Main.TabIndex = 10
+        Me.cmd_Main.UseVisualStyleBackColor = True
+        Me.cmd_Main.Visible = False
+        Me.ldranghzy.Items.AddRange(New Object() {"公历", "农历"})
+        Me.Controls.Add(Me.ldranghzy)
+        Me.Tab1.Controls.Add(Me.TabPage4)
+        Me.TabPage4.Controls.Add(Me.cbxBanZi)
+        Me.TabPage4.Controls.Add(Me.cbxWeekDay)
+        Me.TabPage4.Controls.Add(Me.lbChinese)
+        Me.TabPage4.Controls.Add(Me.lbNL_1)
+        Me.TabPage4.Controls.Add(Me.lbNL_2)
+        Me.TabPage4.Controls.Add(Me.lbNL_3)
+        Me.TabPage4.Controls.Add(Me.ComboBox1)
+        Me.TabPage4.Controls.Add(Me.txid)
+        Me.TabPage4.Controls.Add(Me.outid)
+        Me.TabPage4.Controls.Add(Me.Button6)
+        Me.TabPage4.Controls.Add(Me.cmd_Main)
         '
         'Frm_Calendar_Convert
         '

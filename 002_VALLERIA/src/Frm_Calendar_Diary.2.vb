@@ -3,7 +3,7 @@ Partial Public Class Frm_Calendar_Diary
 
     Dim flag_change_data As Boolean
 
-    Private Sub Frm_Calendar_Diary_Load()
+    Private Sub Frm_Calendar_Diary_Load() Handles Me.Load
         With Me
             .nudSelectYear.Maximum = 10000
             .nudSelectYear.Minimum = -3999

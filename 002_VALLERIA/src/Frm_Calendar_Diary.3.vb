@@ -568,8 +568,8 @@ Partial Public Class Frm_Calendar_Diary
                 cycleDays = 0
                 ' A reminder is considered only when the shown date lies between its start and
                 ' end dates inclusive, compared by year, then month, then day.
-                If (dateParts(0) < Year(remindArr(i, 2)) Or (dateParts(0) = Year(remindArr(i, 2)) And dateParts(1) < Month(remindArr(i, 2))) Or (dateParts(0) = Year(remindArr(i, 2)) And dateParts(1) = Month(remindArr(i, 2)) And dateParts(2) <= Day(remindArr(i, 2)))) And _
-                   (dateParts(0) > Year(remindArr(i, 1)) Or (dateParts(0) = Year(remindArr(i, 1)) And dateParts(1) > Month(remindArr(i, 1))) Or (dateParts(0) = Year(remindArr(i, 1)) And dateParts(1) = Month(remindArr(i, 1)) And dateParts(2) >= Day(remindArr(i, 1)))) Then
+                If (dateParts(0) < Year(remindArr(i, 2)) Or (dateParts(0) = Year(remindArr(i, 2)) And dateParts(1) < Month(remindArr(i, 2))) Or (dateParts(0) = Year(remindArr(i, 2)) And dateParts(1) = Month(remindArr(i, 2)) And dateParts(2) <= DateAndTime.Day(remindArr(i, 2)))) And _
+                   (dateParts(0) > Year(remindArr(i, 1)) Or (dateParts(0) = Year(remindArr(i, 1)) And dateParts(1) > Month(remindArr(i, 1))) Or (dateParts(0) = Year(remindArr(i, 1)) And dateParts(1) = Month(remindArr(i, 1)) And dateParts(2) >= DateAndTime.Day(remindArr(i, 1)))) Then
                     ' Month-style cycles fire on the same day of the month as the start. If
                     ' the start day is past the month's last day, they fire on the last day
                     ' instead: a start on the 31st fires on the 30th of a 30-day month. Any
@@ -577,8 +577,8 @@ Partial Public Class Frm_Calendar_Diary
                     If InStr(cycleText, "") > 0 Then
                         cycleDays = Mid(cycleText, 1, Len(cycleText) - 1)
                         remindDiff = objNongLi.copyDatedif(remindArr(i, 1), DateToStr(curDate, ""), "")
-                        startDay = Day(remindArr(i, 1))
-                        curDay = Day(curDate)
+                        startDay = DateAndTime.Day(remindArr(i, 1))
+                        curDay = DateAndTime.Day(curDate)
                         monthLastDay = objNongLi.getCurrMonthLastDay(DateToStr(curDate, ""))
                         If startDay = curDay Or (curDay = monthLastDay And startDay >= curDay) Then
                             remindDiff = remindDiff Mod cycleDays

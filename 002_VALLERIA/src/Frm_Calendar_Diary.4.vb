@@ -6,7 +6,7 @@ Partial Public Class Frm_Calendar_Diary
     Private YYY As Object
     Private MMM As Object
 
-    Private Sub JYOpenDiary()
+    Private Sub JYOpenDiary() Handles cmDiaryInput.Click
         Try
             Dim JYNian, JYYue, JYRow, JYCol, JYBegin, JYRi, JYDate
 

@@ -3,7 +3,7 @@ Partial Public Class Frm_Calendar_Diary
 
     Private FlagControl As Boolean
 
-    Private Sub CmdPrevMonth_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub CmdPrevMonth_Click(sender As System.Object, e As System.EventArgs) Handles cmdPrevMonth.Click
         Dim Cal_Month, Cal_Year As Object
 
         Cal_Year = Cal_Year_Cbo.Value
@@ -36,7 +36,7 @@ Partial Public Class Frm_Calendar_Diary
         Update_Diary_View()
     End Sub
 
-    Private Sub CmdNextMonth_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub CmdNextMonth_Click(sender As System.Object, e As System.EventArgs) Handles cmdNextMonth.Click
         Dim Cal_Month, Cal_Year As Object
 
         Cal_Year = Cal_Year_Cbo.Value
@@ -67,11 +67,11 @@ Partial Public Class Frm_Calendar_Diary
         Update_Diary_View()
     End Sub
 
-    Private Sub cmd_close_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cmd_close_Click(sender As System.Object, e As System.EventArgs) Handles CmdClose.Click
         Me.Close()
     End Sub
 
-    Private Sub Frm_Calendar_Diary_FormClosed(sender As Object, e As FormClosedEventArgs)
+    Private Sub Frm_Calendar_Diary_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
 
         ' Every close, including one forced by the registration check, records the module
         ' name.
@@ -97,24 +97,24 @@ Partial Public Class Frm_Calendar_Diary
 
     End Sub
 
-    Private Sub dgvList_CellEnter(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgvList_CellEnter(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataView.CellEnter
         Show_Diary_Status()
     End Sub
 
-    Private Sub dgvList_CellLeave(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgvList_CellLeave(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataView.CellLeave
         ' Only the tooltip of the cell being left is cleared.
         dgvList.Rows(e.RowIndex).Cells(e.ColumnIndex).ToolTipText = ""
     End Sub
 
-    Private Sub dgvList_CellValueChanged(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgvList_CellValueChanged(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataView.CellValueChanged
         dgvList_Cell_Value_Changed(e.RowIndex, e.ColumnIndex)
     End Sub
 
-    Private Sub Frm_Calendar_Diary_Leave(sender As Object, e As System.EventArgs)
+    Private Sub Frm_Calendar_Diary_Leave(sender As Object, e As System.EventArgs) Handles Me.Leave
         Show_Diary_Status()
     End Sub
 
-    Private Sub Cmd_ADD_Data_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Cmd_ADD_Data_Click(sender As System.Object, e As System.EventArgs) Handles CmdDiaryOutput.Click
 
         ' The date must be free before permission is checked. Either failure exits without
         ' opening the entry dialog.
@@ -138,17 +138,17 @@ Partial Public Class Frm_Calendar_Diary
         Show_Data()
     End Sub
 
-    Private Sub Cal_Month_Cbo_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub Cal_Month_Cbo_ValueChanged(sender As Object, e As EventArgs) Handles nudSelectMonth.ValueChanged
         Update_Diary_View()
         Show_Data()
     End Sub
 
-    Private Sub Cal_Year_Cbo_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub Cal_Year_Cbo_ValueChanged(sender As Object, e As EventArgs) Handles nudSelectYear.ValueChanged
         Update_Diary_View()
         Show_Data()
     End Sub
 
-    Private Sub Frm_Calendar_Diary_Shown(sender As Object, e As EventArgs)
+    Private Sub Frm_Calendar_Diary_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         ' An unregistered product closes the form here, which also runs the FormClosed
         ' recording.
         If Not FormVariableDs.DbDatasetsd.Product_Register.Product_Is_Registration() Then
@@ -159,7 +159,7 @@ Partial Public Class Frm_Calendar_Diary
         End If
     End Sub
 
-    Private Sub Cmd_Back_Today_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Cmd_Back_Today_Click(sender As System.Object, e As System.EventArgs) Handles cmdCurrMonth.Click
         Run_Diary_Command("")
     End Sub
 

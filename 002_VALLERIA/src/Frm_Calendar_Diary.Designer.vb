@@ -116,7 +116,7 @@ Partial Class Frm_Calendar_Diary
         Me.btn_Preview.Name = "btn_Preview"
         Me.btn_Preview.Size = New System.Drawing.Size(70, 24)
         Me.btn_Preview.TabIndex = 8
-        Me.btn_Preview.Text = "预览"
+        Me.btn_Preview.Text = "关闭"
         Me.btn_Preview.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.btn_Preview.UseVisualStyleBackColor = True
         '
@@ -126,7 +126,7 @@ Partial Class Frm_Calendar_Diary
         Me.btn_Print.Name = "btn_Print"
         Me.btn_Print.Size = New System.Drawing.Size(62, 24)
         Me.btn_Print.TabIndex = 7
-        Me.btn_Print.Text = "打印"
+        Me.btn_Print.Text = "本月"
         Me.btn_Print.UseVisualStyleBackColor = True
         '
         'lab_Tip
@@ -173,7 +173,7 @@ Partial Class Frm_Calendar_Diary
         Me.btn_Refresh.Name = "btn_Refresh"
         Me.btn_Refresh.Size = New System.Drawing.Size(52, 24)
         Me.btn_Refresh.TabIndex = 4
-        Me.btn_Refresh.Text = "刷新"
+        Me.btn_Refresh.Text = "下月"
         Me.btn_Refresh.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.btn_Refresh.UseVisualStyleBackColor = True
         '
@@ -185,7 +185,7 @@ Partial Class Frm_Calendar_Diary
         Me.btn_Month.Name = "btn_Month"
         Me.btn_Month.Size = New System.Drawing.Size(51, 24)
         Me.btn_Month.TabIndex = 1
-        Me.btn_Month.Text = "月份："
+        Me.btn_Month.Text = "上月"
         Me.btn_Month.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.btn_Month.UseVisualStyleBackColor = True
         '
@@ -255,7 +255,7 @@ Partial Class Frm_Calendar_Diary
         '
         Me.MenuItem2.Name = "MenuItem2"
         Me.MenuItem2.Size = New System.Drawing.Size(196, 22)
-        Me.MenuItem2.Text = "添加"
+        Me.MenuItem2.Text = "日记"
         '
         'ToolStripSeparator1
         '
@@ -267,14 +267,14 @@ Partial Class Frm_Calendar_Diary
         Me.MenuItem1.Name = "MenuItem1"
         Me.MenuItem1.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.P), System.Windows.Forms.Keys)
         Me.MenuItem1.Size = New System.Drawing.Size(196, 22)
-        Me.MenuItem1.Text = "改动值"
+        Me.MenuItem1.Text = "当日支出"
         '
         'MenuItem4
         '
         Me.MenuItem4.Name = "MenuItem4"
         Me.MenuItem4.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.I), System.Windows.Forms.Keys)
         Me.MenuItem4.Size = New System.Drawing.Size(196, 22)
-        Me.MenuItem4.Text = "所列出的项目"
+        Me.MenuItem4.Text = "当日收入"
         '
         'dgv_Calendar
         '

@@ -177,7 +177,7 @@ Public Class Frm_Calendar_More_Detail
                 strYearEnd = "" & nYearEnd & ""
             End If
 
-            If Cstype = "" Then
+            If Cstype = "农历" Then
                 strCompletePercent = ""
                 strGZ = currGZT
                 bRunYue = CBool(currRY)
@@ -424,7 +424,7 @@ Public Class Frm_Calendar_More_Detail
     ''' Has event-handler shape. Relaxed delegate conversion lets the parameterless ComputeYearList
     ''' bind to WaitCallback, and the state argument is dropped.
     ''' </summary>
-    Private Sub StartComputeYearList(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub StartComputeYearList(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         Try
             Dim workPoolOverload As New WaitCallback(AddressOf ComputeYearList)
             ThreadPool.QueueUserWorkItem(workPoolOverload)

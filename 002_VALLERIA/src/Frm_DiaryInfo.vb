@@ -51,8 +51,8 @@ Public Class Frm_DiaryInfo
             End If
 
             tmp = ""
-            Diary_rq = "日期='" & Diary_year & month_str & day_str
-            Diary_info = GetInfo("记事信息表", "记事信息", "记事信息,注释", CStr(Diary_rq))
+            Diary_rq = "Diary_Date='" & Diary_year & month_str & day_str
+            Diary_info = GetInfo("User_Diary", "Diary_Date", "Diary_Info", Diary_year & month_str & day_str)
             If Not Is_Empty(Diary_info) Then
                 avInfo = Split(CStr(Diary_info), "|")
                 tmp = avInfo(0)
@@ -65,7 +65,7 @@ Public Class Frm_DiaryInfo
                 Exit Sub
             End If
 
-            sql = "Delete from 记事信息表 where " & Diary_rq & "'"
+            sql = "Delete from User_Diary where " & Diary_rq & "'"
             SqlExt(sql)
             MsgBox("删除记事信息成功！", MsgBoxStyle.Exclamation, "提示")
 
@@ -151,14 +151,14 @@ Public Class Frm_DiaryInfo
                 End If
             End If
 
-            Solar_Date = Diary_year & "年" & month_str & "月" & day_str & "日"
+            Solar_Date = Diary_year & "-" & month_str & "-" & day_str
             Solar_Term = lSolarTerm(Solar_Date)
             Holiday_Flag = ifGr(Diary_year, Diary_month, Diary_day, 1)
             Holiday_str = ""
             If Holiday_Flag = 1 Then
-                Holiday_str = "（节假日）"
+                Holiday_str = "（格里历）"
             ElseIf Holiday_Flag = 0 Then
-                Holiday_str = "（工作日）"
+                Holiday_str = "（儒略历）"
             End If
             If Not Is_Empty(Holiday_str) Then
                 Date_info = Date_info & Holiday_str
@@ -245,10 +245,10 @@ Public Class Frm_DiaryInfo
                 day_str = Diary_day
             End If
 
-            Diary_rq = "日期='" & Diary_year & month_str & day_str
-            Diary_data = Diary_rq & "'|"
+            Diary_rq = Diary_year & month_str & day_str
+            Diary_data = Diary_rq & "|"
             Diary_data = Diary_data & Diary_info
-            Save_Data("记事信息表", "日期", "日期,记事信息", CStr(Diary_data), CStr(Diary_rq), "记事信息", "保存")
+            Save_Data("User_Diary", "Diary_Date", "Diary_Date,Diary_Info", CStr(Diary_data), CStr(Diary_rq), "记事信息", "保存")
             MsgBox("保存记事信息成功！", MsgBoxStyle.Exclamation, "提示")
 
             Diary_Manage = Frm_Calendar_Diary

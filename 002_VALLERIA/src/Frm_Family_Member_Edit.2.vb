@@ -63,7 +63,7 @@ Partial Class Frm_Family_Member_Edit
             ' Pairs with EndUpdate to hold off redrawing while the data source is swapped; keep
             ' both calls together.
             .BeginUpdate()
-            items = Split("", "")
+            items = Split(SexListWithBlank, "|")
             .DataSource = items
             .EndUpdate()
         End With

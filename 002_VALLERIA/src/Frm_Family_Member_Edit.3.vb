@@ -116,15 +116,15 @@ Partial Public Class Frm_Family_Member_Edit
         Dim strInfo As String
         Dim strImagePath As String
         Try
-            If Not DbModule.In_Db("", "", Member_Id) Then
+            If Not DbModule.In_Db(TableFamily, KeyFamily, Member_Id) Then
                 MsgBox("", MsgBoxStyle.Exclamation, "")
                 Close()
                 Exit Sub
             End If
-            strInfo = DbModule.GetInfo("", "", "", Member_Id)
+            strInfo = DbModule.GetInfo(TableFamily, KeyFamily, FieldsFamily, Member_Id)
             ' Fields are read by position 1 to 14 and position 0 is not used. A shorter result
             ' throws, which the Catch reports, leaving the fields already set in place.
-            arrInfo = Split(strInfo, "")
+            arrInfo = Split(strInfo, "|")
             txtName.Text = CStr(arrInfo(1))
             ini12 = CStr(arrInfo(1))
             txtInfo2.Text = CStr(arrInfo(2))

@@ -41,7 +41,7 @@ Partial Public Class Frm_Family_Member_Edit
 
             yearNum = Year(birthday)
             monthNum = Month(birthday)
-            dayNum = Day(birthday)
+            dayNum = DateAndTime.Day(birthday)
             hourNum = Hour(birthday)
             Lunars = NongLi.NongCalendarInfo(yearNum, monthNum, dayNum, hourNum, 60, CalendarOption, False)
             If Not IsEmptyValue(Lunars) Then
@@ -69,7 +69,7 @@ Partial Public Class Frm_Family_Member_Edit
                     yearText = "" & (-yearValue + 1) & ""
                 End If
                 monthText = Month(birthday) & ""
-                dayText = Day(birthday) & ""
+                dayText = DateAndTime.Day(birthday) & ""
                 birthText = yearText & monthText & dayText
             End If
 
@@ -123,7 +123,7 @@ Partial Public Class Frm_Family_Member_Edit
             End If
 
             If d = True Then
-                n = NongLi.ConvertToGongli(Year(h), Month(h), Day(h), e, CalendarOption, True)
+                n = NongLi.ConvertToGongli(Year(h), Month(h), DateAndTime.Day(h), e, CalendarOption, True)
 
                 If Not IsDate(n) Then
 

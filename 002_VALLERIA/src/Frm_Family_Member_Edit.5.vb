@@ -97,7 +97,7 @@ Partial Public Class Frm_Family_Member_Edit
 
             If Is_Lunar Then
                 Birth_Hour = Hour(Birth_Date)
-                Birth_Date = Lunar_Converter.ConvertToGongli(Year(Birth_Date), Month(Birth_Date), Day(Birth_Date), Is_Leap_Month, Lunar_Option, True)
+                Birth_Date = Lunar_Converter.ConvertToGongli(Year(Birth_Date), Month(Birth_Date), DateAndTime.Day(Birth_Date), Is_Leap_Month, Lunar_Option, True)
                 ' The converter's result is checked with IsDate before any date arithmetic is done
                 ' on it.
                 If Not IsDate(Birth_Date) Then

@@ -7,7 +7,7 @@ Partial Public Class Frm_Family_Member_Edit
     ''' Resets the entry fields for the next member. The voucher name, picture and path stay when
     ''' "keep voucher" is checked, so one voucher can be reused across several members.
     ''' </summary>
-    Private Sub clearInputs()
+    Private Sub clearInputs() Handles btnAction2.Click
 
         txtMemberName.Text = ""
         txtBirthDate.Text = ""
@@ -86,7 +86,7 @@ Partial Public Class Frm_Family_Member_Edit
             If isLunar = True Then
                 ' When lunar is checked, the picker's year, month and day are read as a lunar date
                 ' and converted to a solar date.
-                birthDate = calendarConverter.ConvertToGongli(Year(birthDate), Month(birthDate), Day(birthDate), isLeap, calendarOption, True)
+                birthDate = calendarConverter.ConvertToGongli(Year(birthDate), Month(birthDate), DateAndTime.Day(birthDate), isLeap, calendarOption, True)
                 If Not IsDate(birthDate) Then Exit Sub
             End If
 
@@ -195,20 +195,20 @@ Partial Public Class Frm_Family_Member_Edit
         Return isOK
     End Function
 
-    Private Sub Frm_Family_Member_Edit_Shown(sender As Object, e As EventArgs)
+    Private Sub Frm_Family_Member_Edit_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
         txtMemberName.Focus()
     End Sub
 
-    Private Sub Frm_Family_Member_Edit_Load(sender As Object, e As EventArgs)
+    Private Sub Frm_Family_Member_Edit_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         operationLog.Insert(operationLog.Get_module_name(Me.Name), "打开")
         initializeForm()
     End Sub
 
-    Private Sub btnClose_Click(sender As Object, e As EventArgs)
+    Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnAction3.Click
         Close()
     End Sub
 
-    Private Sub Frm_Family_Member_Edit_FormClosed(sender As Object, e As FormClosedEventArgs)
+    Private Sub Frm_Family_Member_Edit_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
         Dim parentForm As Object
 
         Try
@@ -231,7 +231,7 @@ Partial Public Class Frm_Family_Member_Edit
         End Try
     End Sub
 
-    Private Sub btnSave_Click(sender As Object, e As EventArgs)
+    Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnOK.Click
         ' On failure, focus stays where validation left it. On success it returns to the name
         ' field for the next entry.
         If Not saveMemberData() Then Return
@@ -239,11 +239,11 @@ Partial Public Class Frm_Family_Member_Edit
         txtMemberName.Focus()
     End Sub
 
-    Private Sub btnVoucher_Click(sender As Object, e As EventArgs)
+    Private Sub btnVoucher_Click(sender As Object, e As EventArgs) Handles btnPhoto1.Click
         selectVoucherFile()
     End Sub
 
-    Private Sub btnSaveClose_Click(sender As Object, e As EventArgs)
+    Private Sub btnSaveClose_Click(sender As Object, e As EventArgs) Handles btnAction1.Click
         If Not saveMemberData() Then Return
 
         Close()
@@ -253,12 +253,12 @@ Partial Public Class Frm_Family_Member_Edit
         applyBirthDateText()
     End Sub
 
-    Private Sub chkLunar_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub chkLunar_CheckedChanged(sender As Object, e As EventArgs) Handles chkOption1.CheckedChanged
         setLeapMonthState()
         refreshBirthInfo()
     End Sub
 
-    Private Sub chkLeapMonth_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub chkLeapMonth_CheckedChanged(sender As Object, e As EventArgs) Handles chkOption2.CheckedChanged
         refreshBirthInfo()
     End Sub
 

@@ -8,11 +8,11 @@ Partial Public Class Frm_Family_Member_Edit
     Private isUnlocked As Boolean
 
     '改变ComboBox宽度 
-    Private Sub Frm_Adjust_ComboBox(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Adjust_ComboBox(ByVal d As Object, ByVal e As System.EventArgs) Handles cboField4.DropDown
         Call Adjust_ComboBox_Width()
     End Sub
 
-    Private Sub btnUnlock_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub btnUnlock_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles btnPassword.Click
         Dim h, n, o
         Try
             Dim m = Get_TextBox_Value(txtPassword)
@@ -70,14 +70,14 @@ Partial Public Class Frm_Family_Member_Edit
         End Try
     End Sub
 
-    Private Sub mnuCopy_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub mnuCopy_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles mnuCopy.Click
 
 
         txtNotes.Copy()
 
     End Sub
 
-    Private Sub mnuSelectAll_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub mnuSelectAll_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles mnuSelectAll.Click
         txtNotes.SelectAll()
     End Sub
 
@@ -95,16 +95,16 @@ Partial Public Class Frm_Family_Member_Edit
         Call Global_Style_PPT(txtNotes)
     End Sub
 
-    Private Sub txtNotes_LinkClicked(ByVal d As Object, ByVal e As System.Windows.Forms.LinkClickedEventArgs)
+    Private Sub txtNotes_LinkClicked(ByVal d As Object, ByVal e As System.Windows.Forms.LinkClickedEventArgs) Handles rtbNote.LinkClicked
         Open_Link(e.LinkText)
     End Sub
 
     '取消窗口缺省Accept按扭
-    Private Sub Frm_Clear_AcceptButton(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Clear_AcceptButton(ByVal d As Object, ByVal e As System.EventArgs) Handles rtbNote.Enter
         AcceptButton = Nothing
     End Sub
     '动态改变窗口缺省的Accept按扭
-    Private Sub Frm_Set_AcceptButton(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Set_AcceptButton(ByVal d As Object, ByVal e As System.EventArgs) Handles rtbNote.Leave
         Dim isEditMode As Boolean
         isEditMode = Not Is_Empty_Value(Member_Id)
         If isEditMode Then
@@ -114,7 +114,7 @@ Partial Public Class Frm_Family_Member_Edit
         End If
     End Sub
 
-    Private Sub Frm_Set_Focus(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Set_Focus(ByVal d As Object, ByVal e As System.EventArgs) Handles TabMain.SelectedIndexChanged
         Dim isActive As Boolean
         Try
             With txtPassword
@@ -149,7 +149,7 @@ Partial Public Class Frm_Family_Member_Edit
     End Sub
 
 
-    Private Sub btnAddHoliday_Click(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub btnAddHoliday_Click(ByVal d As Object, ByVal e As EventArgs) Handles btnField4.Click
         Dim isHoliday, isWorkday As Boolean
         Dim holidayName As String
         Try
@@ -185,7 +185,7 @@ Partial Public Class Frm_Family_Member_Edit
     End Sub
 
     '照片显示 
-    Private Sub picMemberPhoto_DoubleClick(ByVal d As Object, ByVal e As EventArgs)
+    Private Sub picMemberPhoto_DoubleClick(ByVal d As Object, ByVal e As EventArgs) Handles picVoucher.DoubleClick
         Call PreViewImage(Me.voucherRelativePath, "", "", "", "", Member_Id, picMemberPhoto, lblPhotoPath, Me)
     End Sub
 

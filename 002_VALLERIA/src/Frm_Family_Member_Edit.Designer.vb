@@ -18,7 +18,7 @@ Partial Class Frm_Family_Member_Edit
         Me.lblField4 = New System.Windows.Forms.Label
         Me.chkOption3 = New System.Windows.Forms.CheckBox
         Me.lblField8 = New System.Windows.Forms.Label
-        Me.txtField8 = New System.Windows.Forms.TextBox
+        Me.txtRemark = New System.Windows.Forms.TextBox
         Me.lblRequired3 = New System.Windows.Forms.Label
         Me.lblField7 = New System.Windows.Forms.Label
         Me.txtField7 = New System.Windows.Forms.TextBox
@@ -26,7 +26,7 @@ Partial Class Frm_Family_Member_Edit
         Me.txtField3 = New System.Windows.Forms.TextBox
         Me.lblRequired2 = New System.Windows.Forms.Label
         Me.lblField2 = New System.Windows.Forms.Label
-        Me.txtField2 = New System.Windows.Forms.TextBox
+        Me.txtMemberName = New System.Windows.Forms.TextBox
         Me.lblRequired1 = New System.Windows.Forms.Label
         Me.lblField1 = New System.Windows.Forms.Label
         Me.txtField1 = New System.Windows.Forms.TextBox
@@ -48,7 +48,7 @@ Partial Class Frm_Family_Member_Edit
         Me.chkPhoto = New System.Windows.Forms.CheckBox
         Me.btnPhoto1 = New System.Windows.Forms.Button
         Me.txtPhotoPath = New System.Windows.Forms.TextBox
-        Me.picPhoto = New System.Windows.Forms.PictureBox
+        Me.picVoucher = New System.Windows.Forms.PictureBox
         Me.tabNote = New System.Windows.Forms.TabPage
         Me.btnPassword = New System.Windows.Forms.Button
         Me.lblPassword1 = New System.Windows.Forms.Label
@@ -84,7 +84,7 @@ Partial Class Frm_Family_Member_Edit
         Me.tabBasic.SuspendLayout()
         Me.tabInfo.SuspendLayout()
         Me.tabPhoto.SuspendLayout()
-        CType(Me.picPhoto, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picVoucher, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.tabNote.SuspendLayout()
         Me.cmsNote.SuspendLayout()
         Me.tabRecord.SuspendLayout()
@@ -116,7 +116,7 @@ Partial Class Frm_Family_Member_Edit
         Me.tabBasic.Controls.Add(Me.lblField4)
         Me.tabBasic.Controls.Add(Me.chkOption3)
         Me.tabBasic.Controls.Add(Me.lblField8)
-        Me.tabBasic.Controls.Add(Me.txtField8)
+        Me.tabBasic.Controls.Add(Me.txtRemark)
         Me.tabBasic.Controls.Add(Me.lblRequired3)
         Me.tabBasic.Controls.Add(Me.lblField7)
         Me.tabBasic.Controls.Add(Me.txtField7)
@@ -124,7 +124,7 @@ Partial Class Frm_Family_Member_Edit
         Me.tabBasic.Controls.Add(Me.txtField3)
         Me.tabBasic.Controls.Add(Me.lblRequired2)
         Me.tabBasic.Controls.Add(Me.lblField2)
-        Me.tabBasic.Controls.Add(Me.txtField2)
+        Me.tabBasic.Controls.Add(Me.txtMemberName)
         Me.tabBasic.Controls.Add(Me.lblRequired1)
         Me.tabBasic.Controls.Add(Me.lblField1)
         Me.tabBasic.Controls.Add(Me.txtField1)
@@ -240,15 +240,15 @@ Partial Class Frm_Family_Member_Edit
         Me.lblField8.Text = ""
         Me.lblField8.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'txtField8
+        'txtRemark
         '
-        Me.txtField8.AcceptsReturn = True
-        Me.txtField8.Location = New System.Drawing.Point(92, 207)
-        Me.txtField8.Multiline = True
-        Me.txtField8.Name = "txtField8"
-        Me.txtField8.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-        Me.txtField8.Size = New System.Drawing.Size(220, 55)
-        Me.txtField8.TabIndex = 11
+        Me.txtRemark.AcceptsReturn = True
+        Me.txtRemark.Location = New System.Drawing.Point(92, 207)
+        Me.txtRemark.Multiline = True
+        Me.txtRemark.Name = "txtRemark"
+        Me.txtRemark.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.txtRemark.Size = New System.Drawing.Size(220, 55)
+        Me.txtRemark.TabIndex = 11
         '
         'lblRequired3
         '
@@ -315,12 +315,12 @@ Partial Class Frm_Family_Member_Edit
         Me.lblField2.Text = ""
         Me.lblField2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'txtField2
+        'txtMemberName
         '
-        Me.txtField2.Location = New System.Drawing.Point(92, 46)
-        Me.txtField2.Name = "txtField2"
-        Me.txtField2.Size = New System.Drawing.Size(82, 21)
-        Me.txtField2.TabIndex = 2
+        Me.txtMemberName.Location = New System.Drawing.Point(92, 46)
+        Me.txtMemberName.Name = "txtMemberName"
+        Me.txtMemberName.Size = New System.Drawing.Size(82, 21)
+        Me.txtMemberName.TabIndex = 2
         '
         'lblRequired1
         '
@@ -480,7 +480,7 @@ Partial Class Frm_Family_Member_Edit
         Me.tabPhoto.Controls.Add(Me.chkPhoto)
         Me.tabPhoto.Controls.Add(Me.btnPhoto1)
         Me.tabPhoto.Controls.Add(Me.txtPhotoPath)
-        Me.tabPhoto.Controls.Add(Me.picPhoto)
+        Me.tabPhoto.Controls.Add(Me.picVoucher)
         Me.tabPhoto.Location = New System.Drawing.Point(4, 22)
         Me.tabPhoto.Name = "tabPhoto"
         Me.tabPhoto.Padding = New System.Windows.Forms.Padding(3)
@@ -531,14 +531,14 @@ Partial Class Frm_Family_Member_Edit
         Me.txtPhotoPath.Size = New System.Drawing.Size(161, 21)
         Me.txtPhotoPath.TabIndex = 2
         '
-        'picPhoto
+        'picVoucher
         '
-        Me.picPhoto.Location = New System.Drawing.Point(14, 20)
-        Me.picPhoto.Name = "picPhoto"
-        Me.picPhoto.Size = New System.Drawing.Size(320, 226)
-        Me.picPhoto.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
-        Me.picPhoto.TabIndex = 4
-        Me.picPhoto.TabStop = False
+        Me.picVoucher.Location = New System.Drawing.Point(14, 20)
+        Me.picVoucher.Name = "picVoucher"
+        Me.picVoucher.Size = New System.Drawing.Size(320, 226)
+        Me.picVoucher.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+        Me.picVoucher.TabIndex = 4
+        Me.picVoucher.TabStop = False
         '
         'tabNote
         '
@@ -832,7 +832,7 @@ Partial Class Frm_Family_Member_Edit
         Me.tabInfo.PerformLayout()
         Me.tabPhoto.ResumeLayout(False)
         Me.tabPhoto.PerformLayout()
-        CType(Me.picPhoto, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.picVoucher, System.ComponentModel.ISupportInitialize).EndInit()
         Me.tabNote.ResumeLayout(False)
         Me.tabNote.PerformLayout()
         Me.cmsNote.ResumeLayout(False)
@@ -841,4 +841,75 @@ Partial Class Frm_Family_Member_Edit
         Me.ResumeLayout(False)
 
     End Sub
+    Friend WithEvents tabBasic As System.Windows.Forms.TabPage
+    Friend WithEvents btnField4 As System.Windows.Forms.Button
+    Friend WithEvents chkOption2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOption1 As System.Windows.Forms.CheckBox
+    Friend WithEvents lblField6 As System.Windows.Forms.Label
+    Friend WithEvents txtField6 As System.Windows.Forms.TextBox
+    Friend WithEvents lblField5 As System.Windows.Forms.Label
+    Friend WithEvents dtpField5 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents cboField4 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblField4 As System.Windows.Forms.Label
+    Friend WithEvents chkOption3 As System.Windows.Forms.CheckBox
+    Friend WithEvents lblField8 As System.Windows.Forms.Label
+    Friend WithEvents lblRequired3 As System.Windows.Forms.Label
+    Friend WithEvents lblField7 As System.Windows.Forms.Label
+    Friend WithEvents txtField7 As System.Windows.Forms.TextBox
+    Friend WithEvents lblField3 As System.Windows.Forms.Label
+    Friend WithEvents txtField3 As System.Windows.Forms.TextBox
+    Friend WithEvents lblRequired2 As System.Windows.Forms.Label
+    Friend WithEvents lblField2 As System.Windows.Forms.Label
+    Friend WithEvents lblRequired1 As System.Windows.Forms.Label
+    Friend WithEvents lblField1 As System.Windows.Forms.Label
+    Friend WithEvents txtField1 As System.Windows.Forms.TextBox
+    Friend WithEvents tabInfo As System.Windows.Forms.TabPage
+    Friend WithEvents lblInfo6 As System.Windows.Forms.Label
+    Friend WithEvents txtInfo6 As System.Windows.Forms.TextBox
+    Friend WithEvents lblInfo5 As System.Windows.Forms.Label
+    Friend WithEvents txtInfo5 As System.Windows.Forms.TextBox
+    Friend WithEvents lblInfo4 As System.Windows.Forms.Label
+    Friend WithEvents txtInfo4 As System.Windows.Forms.TextBox
+    Friend WithEvents lblInfo3 As System.Windows.Forms.Label
+    Friend WithEvents txtInfo3 As System.Windows.Forms.TextBox
+    Friend WithEvents lblInfo2 As System.Windows.Forms.Label
+    Friend WithEvents txtInfo2 As System.Windows.Forms.TextBox
+    Friend WithEvents lblInfo1 As System.Windows.Forms.Label
+    Friend WithEvents txtInfo1 As System.Windows.Forms.TextBox
+    Friend WithEvents tabPhoto As System.Windows.Forms.TabPage
+    Friend WithEvents btnPhoto2 As System.Windows.Forms.Button
+    Friend WithEvents chkPhoto As System.Windows.Forms.CheckBox
+    Friend WithEvents btnPhoto1 As System.Windows.Forms.Button
+    Friend WithEvents txtPhotoPath As System.Windows.Forms.TextBox
+    Friend WithEvents tabNote As System.Windows.Forms.TabPage
+    Friend WithEvents btnPassword As System.Windows.Forms.Button
+    Friend WithEvents lblPassword1 As System.Windows.Forms.Label
+    Friend WithEvents txtPassword1 As System.Windows.Forms.TextBox
+    Friend WithEvents rtbNote As System.Windows.Forms.RichTextBox
+    Friend WithEvents cmsNote As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuSelectAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCopy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblPassword2 As System.Windows.Forms.Label
+    Friend WithEvents txtPassword2 As System.Windows.Forms.TextBox
+    Friend WithEvents lblPassword3 As System.Windows.Forms.Label
+    Friend WithEvents txtPassword3 As System.Windows.Forms.TextBox
+    Friend WithEvents lblNoteHint As System.Windows.Forms.Label
+    Friend WithEvents tabRecord As System.Windows.Forms.TabPage
+    Friend WithEvents lblRecord4 As System.Windows.Forms.Label
+    Friend WithEvents txtRecord4 As System.Windows.Forms.TextBox
+    Friend WithEvents lblRecord3 As System.Windows.Forms.Label
+    Friend WithEvents txtRecord3 As System.Windows.Forms.TextBox
+    Friend WithEvents lblRecord2 As System.Windows.Forms.Label
+    Friend WithEvents txtRecord2 As System.Windows.Forms.TextBox
+    Friend WithEvents lblRecord1 As System.Windows.Forms.Label
+    Friend WithEvents txtRecord1 As System.Windows.Forms.TextBox
+    Friend WithEvents btnAction3 As System.Windows.Forms.Button
+    Friend WithEvents btnAction2 As System.Windows.Forms.Button
+    Friend WithEvents btnAction1 As System.Windows.Forms.Button
+    Friend WithEvents btnOK As System.Windows.Forms.Button
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
 End Class

@@ -77,7 +77,7 @@ Partial Public Class Frm_Family_Member_Mgr
 #End Region
 
 
-	Private Sub Clear_Sub_SearchTxt()
+	Private Sub Clear_Sub_SearchTxt() Handles CmdClear.Click
 		With Me
 			.ComboBox_Member_Flag.Text = ""
 			.TB_Member_Zip.Text = ""

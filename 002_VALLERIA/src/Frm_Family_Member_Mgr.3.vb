@@ -60,7 +60,7 @@ Partial Public Class Frm_Family_Member_Mgr
                 ' The log entry is written before Delete runs, so a delete that throws still
                 ' leaves a logged deletion.
                 g_UserSession.WriteLog("家庭成员管理", "删除", "删除记录", 删除记录名, 14)
-                member.Delete("空", "空", 删除记录名)
+                member.Delete(TableFamily, KeyFamily, 删除记录名)
                 info = New String(4) {}
                 info(0) = ChrW(&H201C)
                 info(1) = 删除记录名
@@ -280,7 +280,7 @@ Partial Public Class Frm_Family_Member_Mgr
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub FrmClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub FrmClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         '窗体关闭时，自动保存语言信息
         g_existing_select_info.ModuleLang.Insert(g_existing_select_info.ModuleLang.Get_module_name(Me.Name), "窗体关闭时，自动更新语言")
         ' The session is restored only when the shared flag is set.
@@ -296,7 +296,7 @@ Partial Public Class Frm_Family_Member_Mgr
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub tsbUpdateDataViewTable_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsbUpdateDataViewTable_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataToolViewWay_Table.Click, ContextTableView.Click
         DataViewTable()
     End Sub
     ''' <summary>
@@ -305,7 +305,7 @@ Partial Public Class Frm_Family_Member_Mgr
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub tsUpdateText_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsUpdateText_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataToolViewWay_Text.Click, ContextTextView.Click
         DataViewText()
     End Sub
 #End Region
@@ -316,7 +316,7 @@ Partial Public Class Frm_Family_Member_Mgr
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub tsbAdd_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsbAdd_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataToolAdd_Add.Click
         Open_Add_Form(Me, True)
     End Sub
     ''' <summary>
@@ -325,13 +325,13 @@ Partial Public Class Frm_Family_Member_Mgr
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub tsbUpDate_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsbUpDate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataToolMidify.Click
         UpdateForm()
     End Sub
 #End Region
 #Region "删除按钮"
 
-    Private Sub tsbDelete_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsbDelete_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataToolDelete.Click
         Dim hasPopedom As Boolean
         hasPopedom = Not g_UserSession.IsLoggedIn()
         '没有登录
@@ -354,7 +354,7 @@ Partial Public Class Frm_Family_Member_Mgr
 #End Region
 #Region "更新datagrid表时，更新datagridview"
 
-    Private Sub tsbUpdateData_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsbUpdateData_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataToolRefresh.Click
         Me.DataViewTable()
         GetDataFromDb() '更新datagridview
     End Sub
@@ -390,7 +390,7 @@ Partial Public Class Frm_Family_Member_Mgr
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolFirst.Click
         FirstRow()
     End Sub
 #End Region
@@ -401,7 +401,7 @@ Partial Public Class Frm_Family_Member_Mgr
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolPreview.Click
         Dim RowIndex As Integer
         Dim mydatagrid = Me.DataGridViewMaster
         Dim YesOrNo As Boolean = mydatagrid.SelectedRows.Count < 1

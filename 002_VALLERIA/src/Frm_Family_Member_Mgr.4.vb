@@ -4,7 +4,7 @@ Imports VALLERIA.DialogForm
 Partial Public Class Frm_Family_Member_Mgr
     Inherits System.Windows.Forms.Form
 
-    Private Sub 下移ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 下移ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolNext.Click
         Dim I As Integer
         With dgvMembers
             ' No selected row means there is no index to step from, so the handler does nothing.
@@ -17,7 +17,7 @@ Partial Public Class Frm_Family_Member_Mgr
         End With
     End Sub
 
-    Private Sub 末行ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 末行ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolLast.Click
         With dgvMembers
             ' An empty grid would make the index -1, which Rows cannot take.
             If .RowCount < 1 Then Exit Sub
@@ -38,7 +38,7 @@ Partial Public Class Frm_Family_Member_Mgr
         Rtb_Delete(rtbRemark)
     End Sub
 
-    Private Sub 导出ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 导出ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolOutData.Click
         ' Registration is checked before permission, so an unregistered user goes to the register
         ' form and never reaches the permission check.
         If Not Is_Registered() Then
@@ -58,25 +58,25 @@ Partial Public Class Frm_Family_Member_Mgr
         End With
     End Sub
 
-    Private Sub 关闭ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 关闭ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolCloseForm.Click
         Close()
     End Sub
 
-    Private Sub dgvMembers_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub dgvMembers_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataView.Click
         Show_Selected_Record()
     End Sub
 
-    Private Sub Frm_Family_Member_Mgr_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Frm_Family_Member_Mgr_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' This runs on every close, including the one from the close menu item.
         Save_Form_Settings()
     End Sub
 
-    Private Sub 刷新ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 刷新ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdQuery.Click
         DataViewTable()
         GetDataFromDb()
     End Sub
 
-    Private Sub Frm_Family_Member_Mgr_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Family_Member_Mgr_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' If any step fails, the steps after it are skipped, a message is shown, and the form
         ' still opens.
         Try
@@ -103,11 +103,11 @@ Partial Public Class Frm_Family_Member_Mgr
         Load_Members()
     End Sub
 
-    Private Sub ToolStripMenuItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuCopy.Click
         rtbRemark.Copy()
     End Sub
 
-    Private Sub ToolStripMenuItem11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuSelectAll.Click
         rtbRemark.SelectAll()
     End Sub
 

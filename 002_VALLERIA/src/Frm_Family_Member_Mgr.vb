@@ -10,20 +10,20 @@ Partial Public Class Frm_Family_Member_Mgr
 
         With CmbQuery2
             .BeginUpdate()
-            ItemList1 = Split("", "")
+            ItemList1 = Split("|是|否", "|")
             .DataSource = ItemList1
             .EndUpdate()
         End With
 
         With CmbQuery1
             .BeginUpdate()
-            ItemList2 = Split("", "")
+            ItemList2 = Split(SexListWithBlank, "|")
             .DataSource = ItemList2
             .EndUpdate()
         End With
     End Sub
 
-    Private Sub ResetQuery()
+    Private Sub ResetQuery() Handles CmdReset.Click
         With Me
             .DataTimeStart.Value = DateAdd(DateInterval.Month, -6, Today)
             .DataTimeEnd.Value = Today

@@ -95,7 +95,7 @@ Partial Public Class Frm_Finance_Budget_Analysis
             ' Column 2 is the display text looked up from column 1. The chart uses it as the X
             ' label.
             For i = 1 To Rec_Count
-                Data_Arr(i, 2) = Modules.RecordsetID.Subject.GetSubjectViewText_S(Data_Arr(i, 1))
+                Data_Arr(i, 2) = ItemTable.Get_Item_Name(Data_Arr(i, 1))
             Next
 
             ' The second query replaces rsDAT. It is filtered once per budget line rather than
@@ -288,14 +288,14 @@ Partial Public Class Frm_Finance_Budget_Analysis
                 End If
                 .ChartAreas.Add(Area1)
 
-                .BackColor = Color.FromName("")
+                .BackColor = Color.FromName("WhiteSmoke")
                 .BackSecondaryColor = Color.White
                 .BackImageTransparentColor = Color.White
                 .BorderlineColor = Color.ForestGreen
                 .BorderlineDashStyle = ChartDashStyle.Solid
                 .BorderlineWidth = 2
 
-                Area_Color = Color.FromName("")
+                Area_Color = Color.FromName("White")
                 Area_Gradient = GradientStyle.HorizontalCenter
                 ' Pie areas have no plot background, so the fill and gradient are switched off.
                 If RadioButton_Pie.Checked Then

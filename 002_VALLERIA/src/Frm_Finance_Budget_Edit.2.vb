@@ -101,7 +101,7 @@ Partial Public Class Frm_Finance_Budget_Edit
                     .Txt_BgMoney.Text = AppTools.StrFunc.FormatNum(Data(3), 4)
                     m_Money = Data(3)
                     .Txt_Code.Text = Data(2)
-                    .Txt_Subject.Text = AppData.Globals.Subjects.GetSubjectViewText(Data(2))
+                    .Txt_Subject.Text = ItemTable.Get_Item_Name(Data(2))
                     m_AuditStatusID = AppData.Globals.Members.Get_Member_Name(Data(7))
                     .Txt_Bzr.Text = m_AuditStatusID
                     .Txt_BgYear.Text = Data(8)

@@ -55,37 +55,37 @@ Partial Public Class Frm_Holiday_Edit
         Dim strArr() As String
         With cmbHolType
             .BeginUpdate()
-            strArr = Split("", "")
+            strArr = Split(HolidayTypeList, "|")
             .DataSource = strArr
             .EndUpdate()
         End With
         With cmbAdjust
             .BeginUpdate()
-            strArr = Split("", "")
+            strArr = Split(HolidayImportanceList, "|")
             .DataSource = strArr
             .EndUpdate()
         End With
         With cmbHolCategory
             .BeginUpdate()
-            strArr = Split("", "")
+            strArr = Split("法定节假日|个人纪念日", "|")
             .DataSource = strArr
             .EndUpdate()
         End With
         With cmbWeekMonth
             .BeginUpdate()
-            strArr = Split("", "")
+            strArr = Split("1月|2月|3月|4月|5月|6月|7月|8月|9月|10月|11月|12月", "|")
             .DataSource = strArr
             .EndUpdate()
         End With
         With cmbWeekIndex
             .BeginUpdate()
-            strArr = Split("", "")
+            strArr = Split("第1个|第2个|第3个|第4个|第5个", "|")
             .DataSource = strArr
             .EndUpdate()
         End With
         With cmbWeekDay
             .BeginUpdate()
-            strArr = Split("", "")
+            strArr = Split("星期日|星期一|星期二|星期三|星期四|星期五|星期六", "|")
             .DataSource = strArr
             .EndUpdate()
         End With

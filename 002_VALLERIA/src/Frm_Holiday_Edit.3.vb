@@ -26,35 +26,35 @@ Partial Public Class Frm_Holiday_Edit
 
             ' Close does not end this method, so Exit Sub is needed to skip loading a missing
             ' entry.
-            If Not Db_Fun.In_Db("", "", Holiday_Id) Then
+            If Not Db_Fun.In_Db(TableHoliday, KeyHoliday, Holiday_Id) Then
                 MsgBox("", MsgBoxStyle.Exclamation, "")
                 Close()
                 Exit Sub
             End If
 
-            Info_Str = Db_Fun.GetInfo("", "", "", Holiday_Id)
+            Info_Str = Db_Fun.GetInfo(TableHoliday, KeyHoliday, FieldsHoliday, Holiday_Id)
             ' Fields are read by position from 1 to 15, and index 0 is unused. A shorter result
             ' raises an index error, which the Catch reports.
-            info_Table = Split(Info_Str, "")
+            info_Table = Split(Info_Str, "|")
             Holiday_Name = info_Table(1)
             Me.lp6Mp85Pp5J.Text = info_Table(2)
             Pinyin_next_1_str = info_Table(2)
             PinYin_Next = info_Table(1)
             Dept_Name_Str = info_Table(3)
 
-            If InStr(Holiday_Name, "") > 0 Then
+            If InStr(Holiday_Name, "闰") > 0 Then
                 Me.DJXM2itJxG6.Checked = True
             Else
                 Me.DJXM2itJxG6.Checked = False
             End If
 
-            If InStr(Holiday_Name, "") > 0 Then
-                Left_Str = Strings.Left(Holiday_Name, InStr(Holiday_Name, ""))
-                Mid_Str = Mid(Holiday_Name, InStr(Holiday_Name, "") + 1, InStr(Holiday_Name, "") - InStr(Holiday_Name, "") - 1)
+            If InStr(Holiday_Name, "星期") > 0 Then
+                Left_Str = Strings.Left(Holiday_Name, InStr(Holiday_Name, "月"))
+                Mid_Str = Mid(Holiday_Name, InStr(Holiday_Name, "月") + 1, InStr(Holiday_Name, "星") - InStr(Holiday_Name, "月") - 1)
                 ' The right part is always the last three characters of the name.
                 Right_Str = Strings.Right(Holiday_Name, 3)
                 Date_Txt = Left_Str & Mid_Str & Right_Str
-                Me.wp6MpgRW7A8.Text = ""
+                Me.wp6MpgRW7A8.Text = "某月第n个星期几(公历)"
                 Me.xFtMpeIfrfi.Value = Month(Today)
                 Me.XgCMpcaLNdQ.Value = Microsoft.VisualBasic.DateAndTime.Day(Today)
                 Me.yfBM2MCJJp5.Text = Left_Str
@@ -63,11 +63,11 @@ Partial Public Class Frm_Holiday_Edit
             Else
                 Date_Txt = Db_Fun.Get_Standard_Holiday_Date_Txt(Holiday_Name, info_Table(3))
                 Me.wp6MpgRW7A8.Text = info_Table(3)
-                Name_Date_Str = Replace(Holiday_Name, "", "")
+                Name_Date_Str = Replace(Holiday_Name, "日", "")
                 ' Month and day come from the text before and after the separator. Non-numeric
                 ' parts make CDec throw.
-                Me.xFtMpeIfrfi.Value = CDec(Strings.Left(Name_Date_Str, InStr(Name_Date_Str, "") - 1))
-                Me.XgCMpcaLNdQ.Value = CDec(Strings.Right(Name_Date_Str, Len(Name_Date_Str) - InStr(Name_Date_Str, "")))
+                Me.xFtMpeIfrfi.Value = CDec(Strings.Left(Name_Date_Str, InStr(Name_Date_Str, "月") - 1))
+                Me.XgCMpcaLNdQ.Value = CDec(Strings.Right(Name_Date_Str, Len(Name_Date_Str) - InStr(Name_Date_Str, "月")))
             End If
             Me.mSoMpRm06Df.Text = Date_Txt
 
@@ -107,7 +107,7 @@ Partial Public Class Frm_Holiday_Edit
                 Me.FsRMptNmUMN.Checked = True
             End If
 
-            Me.NW2Mp21gEj4.Text = IIf(CBool(info_Table(7)), "", "")
+            Me.NW2Mp21gEj4.Text = IIf(CBool(info_Table(7)), "重要", "一般")
             Me.kwhMj36VU87.Text = info_Table(8)
             Me.PUoMLVd2QUV.Text = info_Table(9)
 

@@ -21,7 +21,7 @@ Partial Public Class Frm_Holiday_Edit
                 Exit Sub
             End If
 
-            If Calendar_Kind = "" Then
+            If Calendar_Kind = "农历" Then
                 Max_Date = 30
             ElseIf Month_Value = 4 Or Month_Value = 6 Or Month_Value = 9 Or Month_Value = 11 Then
                 Max_Date = 30
@@ -62,10 +62,10 @@ Partial Public Class Frm_Holiday_Edit
 
             Dim Holiday_Date As Object
             If Is_Leap_Month Then
-                Holiday_Date = "" & Month_Value & "" & Date_Value
+                Holiday_Date = "闰" & Month_Value & "月" & Date_Value
             Else
                 ' Month and day are joined with no separator, e.g. month 3 and day 5 give "35".
-                Holiday_Date = Month_Value & "" & Date_Value
+                Holiday_Date = Month_Value & "月" & Date_Value
             End If
 
             Dim Calendar_Kind As Object = CMB_Calendar_Kind.Text
@@ -73,7 +73,7 @@ Partial Public Class Frm_Holiday_Edit
 
             ' This kind is entered by week month, week number and weekday, so the month and day
             ' spinners are hidden.
-            If Calendar_Kind = "" Then
+            If Calendar_Kind = "某月第n个星期几(公历)" Then
                 Standard_Date = Week_Month & Week_Number & Week_Day
                 CMB_Week_Month.Visible = True
                 CMB_Week_Number.Visible = True
@@ -91,7 +91,7 @@ Partial Public Class Frm_Holiday_Edit
 
             ' The leap-month controls follow the same calendar-kind test as the week controls
             ' above.
-            If Calendar_Kind = "" Then
+            If Calendar_Kind = "农历" Then
                 CHK_Leap_Month.Visible = True
                 LBL_Leap_Month.Visible = True
             Else
@@ -159,7 +159,7 @@ Partial Public Class Frm_Holiday_Edit
                 .Ctlcontrols.play()
             End With
 
-            Play_Button.Text = ""
+            Play_Button.Text = "停止"
 
         Catch ex As Exception
 
@@ -200,7 +200,7 @@ Partial Public Class Frm_Holiday_Edit
 #Region "按钮,LABEL..."
 
     '保存
-    Private Sub Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdSaveContinue.Click
 
         Try
             ' When saving fails the parent list is not refreshed.
@@ -226,11 +226,11 @@ Partial Public Class Frm_Holiday_Edit
 
     End Sub
 
-    Private Sub Frm_Holiday_Edit_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Holiday_Edit_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
         TXT_Holiday_Name.Focus()
     End Sub
 
-    Private Sub Frm_Holiday_Edit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Holiday_Edit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Operate_Log.Insert(Operate_Log.Get_module_name(Me.Name), "")
 
@@ -248,7 +248,7 @@ Partial Public Class Frm_Holiday_Edit
     End Sub
 
     '关闭窗体
-    Private Sub Form_Close(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form_Close(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdClose.Click
         Close()
     End Sub
 

@@ -60,6 +60,22 @@ Partial Class Frm_Holiday_Edit
         Me.Btn_Edit = New System.Windows.Forms.Button()
         Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
         Me.AxWindowsMediaPlayer1 = New AxWMPLib.AxWindowsMediaPlayer()
+        Me.LBL_Leap_Month = New System.Windows.Forms.Label()
+        Me.chkAdvance = New System.Windows.Forms.CheckBox()
+        Me.chkAdjust = New System.Windows.Forms.CheckBox()
+        Me.txtShift1 = New System.Windows.Forms.TextBox()
+        Me.txtShift2 = New System.Windows.Forms.TextBox()
+        Me.txtShift3 = New System.Windows.Forms.TextBox()
+        Me.txtShift4 = New System.Windows.Forms.TextBox()
+        Me.txtShift5 = New System.Windows.Forms.TextBox()
+        Me.txtShift6 = New System.Windows.Forms.TextBox()
+        Me.CHK_Is_Holiday_Ring_Music = New System.Windows.Forms.CheckBox()
+        Me.GRP_Holiday_Music = New System.Windows.Forms.GroupBox()
+        Me.CHK_Is_Holiday_Do_Program = New System.Windows.Forms.CheckBox()
+        Me.GRP_Holiday_Program = New System.Windows.Forms.GroupBox()
+        Me.btnAdd = New System.Windows.Forms.Button()
+        Me.btnModify = New System.Windows.Forms.Button()
+        Me.btnDelete = New System.Windows.Forms.Button()
         Me.TabControl1.SuspendLayout()
         Me.TabPage1.SuspendLayout()
         CType(Me.Num_DayCount, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -171,7 +187,7 @@ Partial Class Frm_Holiday_Edit
         Me.Btn_RemoveAttachment.Name = "Btn_RemoveAttachment"
         Me.Btn_RemoveAttachment.Size = New System.Drawing.Size(37, 24)
         Me.Btn_RemoveAttachment.TabIndex = 16
-        Me.Btn_RemoveAttachment.Text = "-"
+        Me.Btn_RemoveAttachment.Text = "试听"
         Me.Btn_RemoveAttachment.UseVisualStyleBackColor = True
         '
         'Btn_AddAttachment
@@ -609,6 +625,158 @@ Partial Class Frm_Holiday_Edit
         Me.AxWindowsMediaPlayer1.TabIndex = 25
         Me.AxWindowsMediaPlayer1.Visible = False
         '
+        'LBL_Leap_Month
+        '
+        Me.LBL_Leap_Month.AutoSize = True
+        Me.LBL_Leap_Month.Location = New System.Drawing.Point(355, 100)
+        Me.LBL_Leap_Month.Name = "LBL_Leap_Month"
+        Me.LBL_Leap_Month.Size = New System.Drawing.Size(29, 12)
+        Me.LBL_Leap_Month.TabIndex = 40
+        Me.LBL_Leap_Month.Text = "闰月"
+        '
+        'chkAdvance
+        '
+        Me.chkAdvance.AutoSize = True
+        Me.chkAdvance.Location = New System.Drawing.Point(18, 90)
+        Me.chkAdvance.Name = "chkAdvance"
+        Me.chkAdvance.Size = New System.Drawing.Size(72, 16)
+        Me.chkAdvance.TabIndex = 10
+        Me.chkAdvance.Text = "提前提醒"
+        Me.chkAdvance.UseVisualStyleBackColor = True
+        '
+        'chkAdjust
+        '
+        Me.chkAdjust.AutoSize = True
+        Me.chkAdjust.Location = New System.Drawing.Point(18, 117)
+        Me.chkAdjust.Name = "chkAdjust"
+        Me.chkAdjust.Size = New System.Drawing.Size(48, 16)
+        Me.chkAdjust.TabIndex = 11
+        Me.chkAdjust.Text = "调班"
+        Me.chkAdjust.UseVisualStyleBackColor = True
+        '
+        'txtShift1
+        '
+        Me.txtShift1.Location = New System.Drawing.Point(71, 114)
+        Me.txtShift1.Name = "txtShift1"
+        Me.txtShift1.Size = New System.Drawing.Size(50, 21)
+        Me.txtShift1.TabIndex = 12
+        '
+        'txtShift2
+        '
+        Me.txtShift2.Location = New System.Drawing.Point(126, 114)
+        Me.txtShift2.Name = "txtShift2"
+        Me.txtShift2.Size = New System.Drawing.Size(50, 21)
+        Me.txtShift2.TabIndex = 13
+        '
+        'txtShift3
+        '
+        Me.txtShift3.Location = New System.Drawing.Point(181, 114)
+        Me.txtShift3.Name = "txtShift3"
+        Me.txtShift3.Size = New System.Drawing.Size(50, 21)
+        Me.txtShift3.TabIndex = 14
+        '
+        'txtShift4
+        '
+        Me.txtShift4.Location = New System.Drawing.Point(236, 114)
+        Me.txtShift4.Name = "txtShift4"
+        Me.txtShift4.Size = New System.Drawing.Size(50, 21)
+        Me.txtShift4.TabIndex = 15
+        '
+        'txtShift5
+        '
+        Me.txtShift5.Location = New System.Drawing.Point(291, 114)
+        Me.txtShift5.Name = "txtShift5"
+        Me.txtShift5.Size = New System.Drawing.Size(50, 21)
+        Me.txtShift5.TabIndex = 16
+        '
+        'txtShift6
+        '
+        Me.txtShift6.Location = New System.Drawing.Point(346, 114)
+        Me.txtShift6.Name = "txtShift6"
+        Me.txtShift6.Size = New System.Drawing.Size(50, 21)
+        Me.txtShift6.TabIndex = 17
+        '
+        'CHK_Is_Holiday_Ring_Music
+        '
+        Me.CHK_Is_Holiday_Ring_Music.AutoSize = True
+        Me.CHK_Is_Holiday_Ring_Music.Location = New System.Drawing.Point(18, 147)
+        Me.CHK_Is_Holiday_Ring_Music.Name = "CHK_Is_Holiday_Ring_Music"
+        Me.CHK_Is_Holiday_Ring_Music.Size = New System.Drawing.Size(108, 16)
+        Me.CHK_Is_Holiday_Ring_Music.TabIndex = 18
+        Me.CHK_Is_Holiday_Ring_Music.Text = "节日时播放铃声"
+        Me.CHK_Is_Holiday_Ring_Music.UseVisualStyleBackColor = True
+        '
+        'GRP_Holiday_Music
+        '
+        Me.GRP_Holiday_Music.Location = New System.Drawing.Point(18, 167)
+        Me.GRP_Holiday_Music.Name = "GRP_Holiday_Music"
+        Me.GRP_Holiday_Music.Size = New System.Drawing.Size(375, 45)
+        Me.GRP_Holiday_Music.TabIndex = 19
+        Me.GRP_Holiday_Music.TabStop = False
+        Me.GRP_Holiday_Music.Text = "节日铃声"
+        '
+        'CHK_Is_Holiday_Do_Program
+        '
+        Me.CHK_Is_Holiday_Do_Program.AutoSize = True
+        Me.CHK_Is_Holiday_Do_Program.Location = New System.Drawing.Point(18, 220)
+        Me.CHK_Is_Holiday_Do_Program.Name = "CHK_Is_Holiday_Do_Program"
+        Me.CHK_Is_Holiday_Do_Program.Size = New System.Drawing.Size(108, 16)
+        Me.CHK_Is_Holiday_Do_Program.TabIndex = 20
+        Me.CHK_Is_Holiday_Do_Program.Text = "节日时运行程序"
+        Me.CHK_Is_Holiday_Do_Program.UseVisualStyleBackColor = True
+        '
+        'GRP_Holiday_Program
+        '
+        Me.GRP_Holiday_Program.Location = New System.Drawing.Point(18, 240)
+        Me.GRP_Holiday_Program.Name = "GRP_Holiday_Program"
+        Me.GRP_Holiday_Program.Size = New System.Drawing.Size(375, 45)
+        Me.GRP_Holiday_Program.TabIndex = 21
+        Me.GRP_Holiday_Program.TabStop = False
+        Me.GRP_Holiday_Program.Text = "节日运行程序"
+        '
+        'btnAdd
+        '
+        Me.btnAdd.Location = New System.Drawing.Point(71, 300)
+        Me.btnAdd.Name = "btnAdd"
+        Me.btnAdd.Size = New System.Drawing.Size(64, 24)
+        Me.btnAdd.TabIndex = 22
+        Me.btnAdd.Text = "添加"
+        Me.btnAdd.UseVisualStyleBackColor = True
+        '
+        'btnModify
+        '
+        Me.btnModify.Location = New System.Drawing.Point(151, 300)
+        Me.btnModify.Name = "btnModify"
+        Me.btnModify.Size = New System.Drawing.Size(64, 24)
+        Me.btnModify.TabIndex = 23
+        Me.btnModify.Text = "修改"
+        Me.btnModify.UseVisualStyleBackColor = True
+        '
+        'btnDelete
+        '
+        Me.btnDelete.Location = New System.Drawing.Point(231, 300)
+        Me.btnDelete.Name = "btnDelete"
+        Me.btnDelete.Size = New System.Drawing.Size(64, 24)
+        Me.btnDelete.TabIndex = 24
+        Me.btnDelete.Text = "删除"
+        Me.btnDelete.UseVisualStyleBackColor = True
+        Me.TabPage1.Controls.Add(Me.LBL_Leap_Month)
+        Me.TabPage2.Controls.Add(Me.chkAdvance)
+        Me.TabPage2.Controls.Add(Me.chkAdjust)
+        Me.TabPage2.Controls.Add(Me.txtShift1)
+        Me.TabPage2.Controls.Add(Me.txtShift2)
+        Me.TabPage2.Controls.Add(Me.txtShift3)
+        Me.TabPage2.Controls.Add(Me.txtShift4)
+        Me.TabPage2.Controls.Add(Me.txtShift5)
+        Me.TabPage2.Controls.Add(Me.txtShift6)
+        Me.TabPage2.Controls.Add(Me.CHK_Is_Holiday_Ring_Music)
+        Me.TabPage2.Controls.Add(Me.GRP_Holiday_Music)
+        Me.TabPage2.Controls.Add(Me.CHK_Is_Holiday_Do_Program)
+        Me.TabPage2.Controls.Add(Me.GRP_Holiday_Program)
+        Me.TabPage2.Controls.Add(Me.btnAdd)
+        Me.TabPage2.Controls.Add(Me.btnModify)
+        Me.TabPage2.Controls.Add(Me.btnDelete)
+        '
         'Frm_Holiday_Edit
         '
         Me.AcceptButton = Me.Btn_New
@@ -642,4 +810,314 @@ Partial Class Frm_Holiday_Edit
         Me.ResumeLayout(False)
 
     End Sub
+
+    Friend WithEvents Lbl_Days As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Attachment As System.Windows.Forms.Label
+    Friend WithEvents Lbl_ScoreNote As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Time As System.Windows.Forms.Label
+    Friend WithEvents Lbl_User As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Date As System.Windows.Forms.Label
+    Friend WithEvents Lbl_EndDate As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Project As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Employee As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Department As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Tilde2 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Tilde1 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Required As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Remark As System.Windows.Forms.Label
+    Friend WithEvents Lbl_BillNo As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Amount As System.Windows.Forms.Label
+    Friend WithEvents Lbl_AttendanceDays As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Content As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Holiday As System.Windows.Forms.Label
+    Friend WithEvents LBL_Leap_Month As System.Windows.Forms.Label
+    Friend WithEvents chkAdvance As System.Windows.Forms.CheckBox
+    Friend WithEvents chkAdjust As System.Windows.Forms.CheckBox
+    Friend WithEvents txtShift1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtShift2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtShift3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtShift4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtShift5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtShift6 As System.Windows.Forms.TextBox
+    Friend WithEvents CHK_Is_Holiday_Ring_Music As System.Windows.Forms.CheckBox
+    Friend WithEvents GRP_Holiday_Music As System.Windows.Forms.GroupBox
+    Friend WithEvents CHK_Is_Holiday_Do_Program As System.Windows.Forms.CheckBox
+    Friend WithEvents GRP_Holiday_Program As System.Windows.Forms.GroupBox
+    Friend WithEvents btnAdd As System.Windows.Forms.Button
+    Friend WithEvents btnModify As System.Windows.Forms.Button
+    Friend WithEvents btnDelete As System.Windows.Forms.Button
+
+    ' The names this layout gives the controls that Frm_Holiday_Edit.vb declares.
+    Friend Property TabControl1() As System.Windows.Forms.TabControl
+        Get
+            Return TabMain
+        End Get
+        Set(ByVal value As System.Windows.Forms.TabControl)
+            TabMain = value
+        End Set
+    End Property
+    Friend Property TabPage1() As System.Windows.Forms.TabPage
+        Get
+            Return TabPageEdit
+        End Get
+        Set(ByVal value As System.Windows.Forms.TabPage)
+            TabPageEdit = value
+        End Set
+    End Property
+    Friend Property TabPage2() As System.Windows.Forms.TabPage
+        Get
+            Return TabPageSystem
+        End Get
+        Set(ByVal value As System.Windows.Forms.TabPage)
+            TabPageSystem = value
+        End Set
+    End Property
+    Friend Property Txt_BillNo() As System.Windows.Forms.TextBox
+        Get
+            Return txtHolidayName
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtHolidayName = value
+        End Set
+    End Property
+    Friend Property Cmb_User() As System.Windows.Forms.ComboBox
+        Get
+            Return txtHolidayType
+        End Get
+        Set(ByVal value As System.Windows.Forms.ComboBox)
+            txtHolidayType = value
+        End Set
+    End Property
+    Friend Property Cmb_Department() As System.Windows.Forms.ComboBox
+        Get
+            Return txtHolidayCategory
+        End Get
+        Set(ByVal value As System.Windows.Forms.ComboBox)
+            txtHolidayCategory = value
+        End Set
+    End Property
+    Friend Property Num_Month() As System.Windows.Forms.NumericUpDown
+        Get
+            Return NumericUpDownMonth
+        End Get
+        Set(ByVal value As System.Windows.Forms.NumericUpDown)
+            NumericUpDownMonth = value
+        End Set
+    End Property
+    Friend Property Num_Day() As System.Windows.Forms.NumericUpDown
+        Get
+            Return NumericUpDownDay
+        End Get
+        Set(ByVal value As System.Windows.Forms.NumericUpDown)
+            NumericUpDownDay = value
+        End Set
+    End Property
+    Friend Property Cmb_Range1() As System.Windows.Forms.ComboBox
+        Get
+            Return txtOtherMonth
+        End Get
+        Set(ByVal value As System.Windows.Forms.ComboBox)
+            txtOtherMonth = value
+        End Set
+    End Property
+    Friend Property Cmb_Range2() As System.Windows.Forms.ComboBox
+        Get
+            Return txtOtherNo
+        End Get
+        Set(ByVal value As System.Windows.Forms.ComboBox)
+            txtOtherNo = value
+        End Set
+    End Property
+    Friend Property Cmb_Range3() As System.Windows.Forms.ComboBox
+        Get
+            Return txtOtherWeekday
+        End Get
+        Set(ByVal value As System.Windows.Forms.ComboBox)
+            txtOtherWeekday = value
+        End Set
+    End Property
+    Friend Property Chk_Enabled() As System.Windows.Forms.CheckBox
+        Get
+            Return cbRunMonth
+        End Get
+        Set(ByVal value As System.Windows.Forms.CheckBox)
+            cbRunMonth = value
+        End Set
+    End Property
+    Friend Property Txt_Employee() As System.Windows.Forms.TextBox
+        Get
+            Return txtHolidayDate
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtHolidayDate = value
+        End Set
+    End Property
+    Friend Property Chk_Time() As System.Windows.Forms.CheckBox
+        Get
+            Return cbIncludeSYear
+        End Get
+        Set(ByVal value As System.Windows.Forms.CheckBox)
+            cbIncludeSYear = value
+        End Set
+    End Property
+    Friend Property Num_Hours() As System.Windows.Forms.NumericUpDown
+        Get
+            Return nudStartYear
+        End Get
+        Set(ByVal value As System.Windows.Forms.NumericUpDown)
+            nudStartYear = value
+        End Set
+    End Property
+    Friend Property Chk_EndDate() As System.Windows.Forms.CheckBox
+        Get
+            Return cbIncludeEDate
+        End Get
+        Set(ByVal value As System.Windows.Forms.CheckBox)
+            cbIncludeEDate = value
+        End Set
+    End Property
+    Friend Property Dtp_EndDate() As System.Windows.Forms.DateTimePicker
+        Get
+            Return dtpEndDate
+        End Get
+        Set(ByVal value As System.Windows.Forms.DateTimePicker)
+            dtpEndDate = value
+        End Set
+    End Property
+    Friend Property Num_DayCount() As System.Windows.Forms.NumericUpDown
+        Get
+            Return nudAdvanceDay
+        End Get
+        Set(ByVal value As System.Windows.Forms.NumericUpDown)
+            nudAdvanceDay = value
+        End Set
+    End Property
+    Friend Property Cmb_Project() As System.Windows.Forms.ComboBox
+        Get
+            Return txtImportant
+        End Get
+        Set(ByVal value As System.Windows.Forms.ComboBox)
+            txtImportant = value
+        End Set
+    End Property
+    Friend Property Txt_Attachment() As System.Windows.Forms.TextBox
+        Get
+            Return txtBgSoundPath
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtBgSoundPath = value
+        End Set
+    End Property
+    Friend Property Btn_AddAttachment() As System.Windows.Forms.Button
+        Get
+            Return CmdBrowser1
+        End Get
+        Set(ByVal value As System.Windows.Forms.Button)
+            CmdBrowser1 = value
+        End Set
+    End Property
+    Friend Property Btn_RemoveAttachment() As System.Windows.Forms.Button
+        Get
+            Return CmdListen1
+        End Get
+        Set(ByVal value As System.Windows.Forms.Button)
+            CmdListen1 = value
+        End Set
+    End Property
+    Friend Property Txt_Remark() As System.Windows.Forms.TextBox
+        Get
+            Return txtRemark
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtRemark = value
+        End Set
+    End Property
+    Friend Property Chk_Option() As System.Windows.Forms.CheckBox
+        Get
+            Return cbIsEnabled
+        End Get
+        Set(ByVal value As System.Windows.Forms.CheckBox)
+            cbIsEnabled = value
+        End Set
+    End Property
+    Friend Property Txt_Holiday() As System.Windows.Forms.TextBox
+        Get
+            Return txtCreator
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtCreator = value
+        End Set
+    End Property
+    Friend Property Txt_Content() As System.Windows.Forms.TextBox
+        Get
+            Return txtCreateDate
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtCreateDate = value
+        End Set
+    End Property
+    Friend Property Txt_AttendanceDays() As System.Windows.Forms.TextBox
+        Get
+            Return txtModifier
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtModifier = value
+        End Set
+    End Property
+    Friend Property Txt_Amount() As System.Windows.Forms.TextBox
+        Get
+            Return txtModifyDate
+        End Get
+        Set(ByVal value As System.Windows.Forms.TextBox)
+            txtModifyDate = value
+        End Set
+    End Property
+    Friend Property Btn_New() As System.Windows.Forms.Button
+        Get
+            Return CmdSaveContinue
+        End Get
+        Set(ByVal value As System.Windows.Forms.Button)
+            CmdSaveContinue = value
+        End Set
+    End Property
+    Friend Property Btn_Save() As System.Windows.Forms.Button
+        Get
+            Return CmdSaveClose
+        End Get
+        Set(ByVal value As System.Windows.Forms.Button)
+            CmdSaveClose = value
+        End Set
+    End Property
+    Friend Property Btn_Close() As System.Windows.Forms.Button
+        Get
+            Return CmdClose
+        End Get
+        Set(ByVal value As System.Windows.Forms.Button)
+            CmdClose = value
+        End Set
+    End Property
+    Friend Property Btn_Edit() As System.Windows.Forms.Button
+        Get
+            Return CmdReset
+        End Get
+        Set(ByVal value As System.Windows.Forms.Button)
+            CmdReset = value
+        End Set
+    End Property
+    Friend Property OpenFileDialog1() As System.Windows.Forms.OpenFileDialog
+        Get
+            Return ofdBackup
+        End Get
+        Set(ByVal value As System.Windows.Forms.OpenFileDialog)
+            ofdBackup = value
+        End Set
+    End Property
+    Friend Property AxWindowsMediaPlayer1() As AxWMPLib.AxWindowsMediaPlayer
+        Get
+            Return BackgroundSound
+        End Get
+        Set(ByVal value As AxWMPLib.AxWindowsMediaPlayer)
+            BackgroundSound = value
+        End Set
+    End Property
 End Class

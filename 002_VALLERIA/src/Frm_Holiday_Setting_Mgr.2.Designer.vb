@@ -82,6 +82,18 @@ Partial Class Frm_Holiday_Setting_Mgr
         Me.dgv_main = New System.Windows.Forms.DataGridView()
         Me.RichTextBox1 = New System.Windows.Forms.RichTextBox()
         Me.FolderBrowserDialog1 = New System.Windows.Forms.FolderBrowserDialog()
+        Me.Btn_Holiday_Setting_Apply_Add = New System.Windows.Forms.ToolStripButton()
+        Me.Btn_Modify = New System.Windows.Forms.ToolStripButton()
+        Me.Btn_First = New System.Windows.Forms.ToolStripButton()
+        Me.Btn_Previous = New System.Windows.Forms.ToolStripButton()
+        Me.Btn_Next = New System.Windows.Forms.ToolStripButton()
+        Me.Btn_Last = New System.Windows.Forms.ToolStripButton()
+        Me.Btn_Print = New System.Windows.Forms.ToolStripButton()
+        Me.Btn_Print_Preview = New System.Windows.Forms.ToolStripButton()
+        Me.Btn_Page_Setup = New System.Windows.Forms.ToolStripButton()
+        Me.Tsmi_Table_View = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Tsmi_Text_View = New System.Windows.Forms.ToolStripMenuItem()
+        Me.GroupBox2 = New System.Windows.Forms.GroupBox()
         Me.ContextMenuStrip2.SuspendLayout()
         Me.ContextMenuStrip1.SuspendLayout()
         Me.splitMain.Panel1.SuspendLayout()
@@ -687,6 +699,95 @@ Partial Class Frm_Holiday_Setting_Mgr
         Me.RichTextBox1.TabIndex = 14
         Me.RichTextBox1.Text = ""
         '
+        'Btn_Holiday_Setting_Apply_Add
+        '
+        Me.Btn_Holiday_Setting_Apply_Add.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.Btn_Holiday_Setting_Apply_Add.Name = "Btn_Holiday_Setting_Apply_Add"
+        Me.Btn_Holiday_Setting_Apply_Add.Size = New System.Drawing.Size(80, 22)
+        Me.Btn_Holiday_Setting_Apply_Add.Text = "增加(&A)"
+        '
+        'Btn_Modify
+        '
+        Me.Btn_Modify.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.Btn_Modify.Name = "Btn_Modify"
+        Me.Btn_Modify.Size = New System.Drawing.Size(80, 22)
+        Me.Btn_Modify.Text = "修改(&M)"
+        '
+        'Btn_First
+        '
+        Me.Btn_First.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.Btn_First.Name = "Btn_First"
+        Me.Btn_First.Size = New System.Drawing.Size(32, 22)
+        Me.Btn_First.Text = "首条"
+        '
+        'Btn_Previous
+        '
+        Me.Btn_Previous.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.Btn_Previous.Name = "Btn_Previous"
+        Me.Btn_Previous.Size = New System.Drawing.Size(44, 22)
+        Me.Btn_Previous.Text = "上一条"
+        '
+        'Btn_Next
+        '
+        Me.Btn_Next.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.Btn_Next.Name = "Btn_Next"
+        Me.Btn_Next.Size = New System.Drawing.Size(44, 22)
+        Me.Btn_Next.Text = "下一条"
+        '
+        'Btn_Last
+        '
+        Me.Btn_Last.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.Btn_Last.Name = "Btn_Last"
+        Me.Btn_Last.Size = New System.Drawing.Size(32, 22)
+        Me.Btn_Last.Text = "末条"
+        '
+        'Btn_Print
+        '
+        Me.Btn_Print.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.Btn_Print.Name = "Btn_Print"
+        Me.Btn_Print.Size = New System.Drawing.Size(80, 22)
+        Me.Btn_Print.Text = "打印(&P)"
+        '
+        'Btn_Print_Preview
+        '
+        Me.Btn_Print_Preview.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.Btn_Print_Preview.Name = "Btn_Print_Preview"
+        Me.Btn_Print_Preview.Size = New System.Drawing.Size(56, 22)
+        Me.Btn_Print_Preview.Text = "打印预览"
+        '
+        'Btn_Page_Setup
+        '
+        Me.Btn_Page_Setup.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.Btn_Page_Setup.Name = "Btn_Page_Setup"
+        Me.Btn_Page_Setup.Size = New System.Drawing.Size(56, 22)
+        Me.Btn_Page_Setup.Text = "页面设置"
+        '
+        'Tsmi_Table_View
+        '
+        Me.Tsmi_Table_View.Name = "Tsmi_Table_View"
+        Me.Tsmi_Table_View.Size = New System.Drawing.Size(152, 22)
+        Me.Tsmi_Table_View.Text = "表格视图"
+        '
+        'Tsmi_Text_View
+        '
+        Me.Tsmi_Text_View.Name = "Tsmi_Text_View"
+        Me.Tsmi_Text_View.Size = New System.Drawing.Size(152, 22)
+        Me.Tsmi_Text_View.Text = "文本视图"
+        '
+        'GroupBox2
+        '
+        Me.GroupBox2.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GroupBox2.Location = New System.Drawing.Point(3, 0)
+        Me.GroupBox2.Name = "GroupBox2"
+        Me.GroupBox2.Size = New System.Drawing.Size(985, 226)
+        Me.GroupBox2.TabIndex = 19
+        Me.GroupBox2.TabStop = False
+        Me.GroupBox2.Text = "编辑"
+        Me.GroupBox2.Visible = False
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Btn_Holiday_Setting_Apply_Add, Me.Btn_Modify, Me.Btn_First, Me.Btn_Previous, Me.Btn_Next, Me.Btn_Last, Me.Btn_Print, Me.Btn_Print_Preview, Me.Btn_Page_Setup})
+        Me.ToolStripDropDownButton1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Tsmi_Table_View, Me.Tsmi_Text_View})
+        Me.splitMain.Panel2.Controls.Add(Me.GroupBox2)
+        '
         'Frm_Holiday_Setting_Mgr
         '
         Me.AcceptButton = Me.btnSave
@@ -720,4 +821,68 @@ Partial Class Frm_Holiday_Setting_Mgr
         Me.ResumeLayout(False)
 
     End Sub
+
+    Friend WithEvents BtnHelp As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BtnStatistic As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Column11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ContextMenuStrip2 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents Lab_Psn As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents NumericUpDown1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton7 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton8 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripDropDownButton1 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TxtPsnNum As System.Windows.Forms.TextBox
+    Friend WithEvents btnDemarcation As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents btn_delAll As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btn_refresh As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cboWorkRole As System.Windows.Forms.ComboBox
+    Friend WithEvents cbo_Dep As System.Windows.Forms.ComboBox
+    Friend WithEvents cbo_ZYLX As System.Windows.Forms.ComboBox
+    Friend WithEvents dgv_main As System.Windows.Forms.DataGridView
+    Friend WithEvents lab_Dep As System.Windows.Forms.Label
+    Friend WithEvents lab_GHHM As System.Windows.Forms.Label
+    Friend WithEvents lab_month As System.Windows.Forms.Label
+    Friend WithEvents lab_year As System.Windows.Forms.Label
+    Friend WithEvents splitHead As System.Windows.Forms.Splitter
+    Friend WithEvents splitHead2 As System.Windows.Forms.SplitContainer
+    Friend WithEvents splitMain As System.Windows.Forms.SplitContainer
+    Friend WithEvents tsmi_Copy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmi_DelYear As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmi_SelectAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmi_collRefresh As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmi_delRecord As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmi_delRecord_now As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmi_from_YiHui As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmi_select_all_cloums As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents txt_FromTip As System.Windows.Forms.TextBox
+    Friend WithEvents txt_year As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Btn_Holiday_Setting_Apply_Add As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Btn_Modify As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Btn_First As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Btn_Previous As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Btn_Next As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Btn_Last As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Btn_Print As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Btn_Print_Preview As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Btn_Page_Setup As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tsmi_Table_View As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Tsmi_Text_View As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
 End Class

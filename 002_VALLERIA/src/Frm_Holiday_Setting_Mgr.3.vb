@@ -24,7 +24,7 @@ Partial Public Class Frm_Holiday_Setting_Mgr
                         Exit Sub
                     End If
 
-                    Call .Delete("holiday_name", "记录", myNo)
+                    Call .Delete(TableHoliday, KeyHoliday, myNo)
                     MsgBox("已删除日期:[" & myNo & "," & myChineseName & "]的记录！", MsgBoxStyle.Exclamation, "提示")
                     ' The grid is reloaded before the sync question, so it no longer shows the
                     ' deleted date.
@@ -156,7 +156,7 @@ Partial Public Class Frm_Holiday_Setting_Mgr
         End With
     End Sub
 
-    Private Sub Frm_Holiday_Setting_Mgr_Load_3(sender As Object, e As EventArgs)
+    Private Sub Frm_Holiday_Setting_Mgr_Load_3(sender As Object, e As EventArgs) Handles MyBase.Load
         Call InitializeForm()
     End Sub
 
@@ -164,7 +164,7 @@ Partial Public Class Frm_Holiday_Setting_Mgr
         DataViewTable()
     End Sub
 
-    Private Sub Frm_Holiday_Setting_FormClosed(sender As Object, e As FormClosedEventArgs)
+    Private Sub Frm_Holiday_Setting_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         g_clsOperationLog.Insert(g_clsOperationLog.Get_module_name(Me.Name), "无效信息标记")
         ' The temporary connection is closed only when the flag says it is open.
         If g_blnTemporaryDbConnected Then
@@ -176,15 +176,15 @@ Partial Public Class Frm_Holiday_Setting_Mgr
         DataViewText()
     End Sub
 
-    Private Sub Btn_Holiday_Setting_Apply_Add_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_Holiday_Setting_Apply_Add_Click(sender As Object, e As EventArgs) Handles Btn_Holiday_Setting_Apply_Add.Click
         Call Open_Add_Form(Me, True, Date.MinValue, False, False, "")
     End Sub
 
-    Private Sub Btn_Modify_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_Modify_Click(sender As Object, e As EventArgs) Handles Btn_Modify.Click
         Call ModifyRecord()
     End Sub
 
-    Private Sub Btn_Delete_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_Delete_Click(sender As Object, e As EventArgs) Handles btn_delAll.Click, tsmi_delRecord_now.Click
         If Not IsUserLoggedIn() Then
             MsgBox("请先登录系统！", MsgBoxStyle.Exclamation, "提示")
             Call ShowLoginForm()
@@ -204,24 +204,24 @@ Partial Public Class Frm_Holiday_Setting_Mgr
         Call DeleteRecord()
     End Sub
 
-    Private Sub Btn_Refresh_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_Refresh_Click(sender As Object, e As EventArgs) Handles btn_refresh.Click
         DataViewTable()
         Call GetDataFromDb()
     End Sub
 
-    Private Sub Tsmi_Table_View_Click(sender As Object, e As EventArgs)
+    Private Sub Tsmi_Table_View_Click(sender As Object, e As EventArgs) Handles Tsmi_Table_View.Click
         DataViewTable()
     End Sub
 
-    Private Sub Tsmi_Text_View_Click(sender As Object, e As EventArgs)
+    Private Sub Tsmi_Text_View_Click(sender As Object, e As EventArgs) Handles Tsmi_Text_View.Click
         DataViewText()
     End Sub
 
-    Private Sub Btn_First_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_First_Click(sender As Object, e As EventArgs) Handles Btn_First.Click
         Call MoveFirst()
     End Sub
 
-    Private Sub Btn_Previous_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_Previous_Click(sender As Object, e As EventArgs) Handles Btn_Previous.Click
         Dim index As Integer
         With Dgv_Holiday_Setting
             If .SelectedRows.Count < 1 Then
@@ -235,7 +235,7 @@ Partial Public Class Frm_Holiday_Setting_Mgr
         End With
     End Sub
 
-    Private Sub Btn_Next_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_Next_Click(sender As Object, e As EventArgs) Handles Btn_Next.Click
         Dim index As Integer
         With Dgv_Holiday_Setting
             If .SelectedRows.Count < 1 Then
@@ -249,7 +249,7 @@ Partial Public Class Frm_Holiday_Setting_Mgr
         End With
     End Sub
 
-    Private Sub Btn_Last_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_Last_Click(sender As Object, e As EventArgs) Handles Btn_Last.Click
         With Dgv_Holiday_Setting
             If .RowCount < 1 Then
                 Exit Sub
@@ -259,15 +259,15 @@ Partial Public Class Frm_Holiday_Setting_Mgr
         End With
     End Sub
 
-    Private Sub Btn_Print_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_Print_Click(sender As Object, e As EventArgs) Handles Btn_Print.Click
         Call RichTextBox_Print(Rtb_Holiday_Setting)
     End Sub
 
-    Private Sub Btn_Print_Preview_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_Print_Preview_Click(sender As Object, e As EventArgs) Handles Btn_Print_Preview.Click
         Call RichTextBox_PrintPreview(Rtb_Holiday_Setting)
     End Sub
 
-    Private Sub Btn_Page_Setup_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_Page_Setup_Click(sender As Object, e As EventArgs) Handles Btn_Page_Setup.Click
         Call RichTextBox_PageSetup(Rtb_Holiday_Setting)
     End Sub
 

@@ -35,11 +35,11 @@ Partial Public Class Frm_Holiday_Setting_Mgr
         RefreshData()
     End Sub
 
-    Private Sub Frm_Holiday_Setting_Mgr_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Frm_Holiday_Setting_Mgr_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Close_Global_Data_Class()
     End Sub
 
-    Private Sub Frm_Holiday_Setting_Mgr_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Holiday_Setting_Mgr_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call DataViewTable()
         Call GetDataFromDb()
     End Sub
@@ -75,11 +75,11 @@ Partial Public Class Frm_Holiday_Setting_Mgr
         OutData()
     End Sub
 
-    Private Sub btnCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmi_Copy.Click
         GetMsgg().Copy()
     End Sub
 
-    Private Sub btnSelectAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSelectAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmi_SelectAll.Click
         GetMsgg().SelectAll()
     End Sub
 

@@ -152,7 +152,7 @@ Partial Public Class Frm_Holiday_Setting_Mgr
                 .DataGridViewFormatSetting(ActiveObjectDataGridView, "", False, -1, "")
                 ' Column indices follow the SELECT order: 0 假日编号, 2 假日年份, 3 假日名称, 4 假日天数, 8 删除人,
                 ' 10 删除标记. Reordering the SELECT shifts all of these.
-                .Set_Data_YesOrNo_Display(ActiveObjectDataGridView, 10, 11)
+                .Set_Data_YesOrNo_Display(ActiveObjectDataGridView, 10, 10)
             End With
 
             HolidayHelper.GetHolidayDateView(ActiveObjectDataGridView, 2, 4)

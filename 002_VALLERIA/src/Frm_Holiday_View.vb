@@ -183,7 +183,7 @@ Public Class Frm_Holiday_View
                 If isShow Then
                     ' Rows for which isOutHolidayDate returns True are left out even when every
                     ' filter matches.
-                    isOut = ClsHoliday.isOutHolidayDate(arrAll(i, 2), arrAll(i, 8), arrAll(i, 7))
+                    isOut = Holiday.isOutHolidayDate(arrAll(i, 2), arrAll(i, 8), arrAll(i, 7))
                     If isOut = False Then
                         ' Copies source columns 0 to 10. j is reset per row by the loop head.
                         Do While j <= 10
@@ -378,7 +378,7 @@ Public Class Frm_Holiday_View
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Frm_Holiday_View_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_Holiday_View_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         ModuleName_ini.Insert(ModuleName_ini.Get_module_name(Me.Name), "节假日_选择完成_")
         PublicFormSet.ResetSubFormSize(Me)
     End Sub
@@ -401,7 +401,7 @@ Public Class Frm_Holiday_View
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Cmd_Reset_Record_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cmd_Reset_Record_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_Reset.Click
 
         ModuleName_ini.Insert(ModuleName_ini.Get_module_name(Me.Name), "节假日_重置")
 
@@ -416,7 +416,7 @@ Public Class Frm_Holiday_View
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Cmd_Reset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_Reset.Click
+    Private Sub Cmd_Reset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         init()
 

@@ -42,7 +42,7 @@ Public Class Frm_Holiday_Warning
     ''' <summary>
     ''' 定义：窗体的大小和位置发生变化时的事件
     ''' </summary>
-    Private Sub Me_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Me_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
         Call SmallOrBig(Me, Left_ScreenWidth, 4, "定义：窗体恢复按钮的事件函数 " & vbCrLf & _
                      vbCrLf & "其中，g_FormHeight=" & CStr("527"))
     End Sub
@@ -113,7 +113,7 @@ Public Class Frm_Holiday_Warning
             sStatePrefix = "状态："
             iNowYear = Year(Now)
             iNowMonth = Month(Now)
-            iNowDay = Day(Now)
+            iNowDay = DateAndTime.Day(Now)
             iNowHour = Hour(Now)
             iNowMinute = Minute(Now)
             ' Month, day and hour are not zero-padded, and the minute goes as a separate argument.
@@ -257,9 +257,9 @@ Public Class Frm_Holiday_Warning
             Else
                 strDate = strDate & bInclude_today & "|"
             End If
-            objSystemInfo.Save_Data("系统信息表", _
-                                "信息类别", _
-                                "信息名称", _
+            objSystemInfo.Save_Data("M_Sys_Info", _
+                                "Field_Name", _
+                                "Field_Name|Filed_Value|Remark", _
                                 strDate, _
                                 strClassName, _
                                 "默认值", _

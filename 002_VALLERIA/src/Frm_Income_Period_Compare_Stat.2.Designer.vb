@@ -327,6 +327,7 @@ Partial Class Frm_Income_Period_Compare_Stat
         Me.rdoMonth.Size = New System.Drawing.Size(48, 16)
         Me.rdoMonth.TabIndex = 1
         Me.rdoMonth.TabStop = True
+        Me.rdoMonth.Checked = True
         Me.rdoMonth.Text = "月"
         Me.rdoMonth.UseVisualStyleBackColor = True
         '

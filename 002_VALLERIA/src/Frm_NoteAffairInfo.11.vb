@@ -119,7 +119,7 @@ Partial Public Class Frm_NoteAffairInfo
         End Try
     End Sub
 
-    Private Sub Frm_NoteAffairInfo_Load(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub Frm_NoteAffairInfo_Load(ByVal d As Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             Me.Icon = Frm_Main.Icon
             gobjCls.Insert(gobjCls.Get_module_name(Me.Name), "开始加载文件内容处理窗体")
@@ -146,11 +146,11 @@ Partial Public Class Frm_NoteAffairInfo
         End Try
     End Sub
 
-    Private Sub btnClose_Click(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub btnClose_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles CmdClose.Click
         Close()
     End Sub
 
-    Private Sub Frm_NoteAffairInfo_FormClosed(ByVal d As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_NoteAffairInfo_FormClosed(ByVal d As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         gobjCls.Insert(gobjCls.Get_module_name(Me.Name), "开始关闭文件内容处理窗体")
         ' The main data is refreshed on close only when something flagged a change.
         If gblnDataChanged Then

@@ -25,7 +25,7 @@ Partial Public Class Frm_NoteAffairInfo
     ''' </summary>
     Private originalRtf
 
-    Private Sub tsbSwitch1_Click(sender As Object, e As EventArgs)
+    Private Sub tsbSwitch1_Click(sender As Object, e As EventArgs) Handles mBold.Click
         ' The tooltip text serves as this toggle's state. The check mark and tooltip are updated
         ' before ApplySwitch1 runs.
         If tsbSwitch1.ToolTipText = "" Then
@@ -38,7 +38,7 @@ Partial Public Class Frm_NoteAffairInfo
         ApplySwitch1()
     End Sub
 
-    Private Sub tsbSwitch2_Click(sender As Object, e As EventArgs)
+    Private Sub tsbSwitch2_Click(sender As Object, e As EventArgs) Handles mXie.Click
         If tsbSwitch2.ToolTipText = "" Then
             tsbSwitch2.CheckState = CheckState.Checked
             tsbSwitch2.ToolTipText = ""
@@ -49,13 +49,13 @@ Partial Public Class Frm_NoteAffairInfo
         ApplySwitch2()
     End Sub
 
-    Private Sub tsbAlignLeft_Click(sender As Object, e As EventArgs)
+    Private Sub tsbAlignLeft_Click(sender As Object, e As EventArgs) Handles mLeft.Click
         AlignLeft()
         tsbAlignCenter.CheckState = CheckState.Unchecked
         tsbAlignRight.CheckState = CheckState.Unchecked
     End Sub
 
-    Private Sub tsbAlignCenter_Click(sender As Object, e As EventArgs)
+    Private Sub tsbAlignCenter_Click(sender As Object, e As EventArgs) Handles mMiddle.Click
         ' Clicking a checked button unchecks it, and the paragraph falls back to left alignment
         ' instead of staying centered.
         If tsbAlignCenter.CheckState = CheckState.Unchecked Then
@@ -68,7 +68,7 @@ Partial Public Class Frm_NoteAffairInfo
         tsbAlignRight.CheckState = CheckState.Unchecked
     End Sub
 
-    Private Sub tsbAlignRight_Click(sender As Object, e As EventArgs)
+    Private Sub tsbAlignRight_Click(sender As Object, e As EventArgs) Handles mRight.Click
         If tsbAlignRight.CheckState = CheckState.Unchecked Then
             AlignLeft()
         Else
@@ -78,7 +78,7 @@ Partial Public Class Frm_NoteAffairInfo
         tsbAlignCenter.CheckState = CheckState.Unchecked
     End Sub
 
-    Private Sub tsbSwitch3_Click(sender As Object, e As EventArgs)
+    Private Sub tsbSwitch3_Click(sender As Object, e As EventArgs) Handles mXiangMu.Click
         If tsbSwitch3.ToolTipText = "" Then
             SetSwitch3(True)
             tsbSwitch3.CheckState = CheckState.Checked
@@ -134,7 +134,7 @@ Partial Public Class Frm_NoteAffairInfo
         ExecuteCommand11()
     End Sub
 
-    Private Sub btnFind_Click(sender As Object, e As EventArgs)
+    Private Sub btnFind_Click(sender As Object, e As EventArgs) Handles CmdQuery.Click
         Dim strFind As String = ""
         Dim strTemp1 As String = ""
         Dim strTemp2 As String = ""
@@ -226,15 +226,15 @@ Partial Public Class Frm_NoteAffairInfo
         GetDataFromDb()
     End Sub
 
-    Private Sub btnExpandAll_Click(sender As Object, e As EventArgs)
+    Private Sub btnExpandAll_Click(sender As Object, e As EventArgs) Handles mAllExpand.Click
         tvAffairs.ExpandAll()
     End Sub
 
-    Private Sub btnCollapseAll_Click(sender As Object, e As EventArgs)
+    Private Sub btnCollapseAll_Click(sender As Object, e As EventArgs) Handles mAllShouSuo.Click
         tvAffairs.CollapseAll()
     End Sub
 
-    Private Sub tsbSwitch4_Click(sender As Object, e As EventArgs)
+    Private Sub tsbSwitch4_Click(sender As Object, e As EventArgs) Handles mXiaHua.Click
         If tsbSwitch4.ToolTipText = "" Then
             tsbSwitch4.CheckState = CheckState.Checked
             tsbSwitch4.ToolTipText = ""
@@ -245,11 +245,11 @@ Partial Public Class Frm_NoteAffairInfo
         ApplySwitch4()
     End Sub
 
-    Private Sub printDocNote_BeginPrint(sender As Object, e As PrintEventArgs)
+    Private Sub printDocNote_BeginPrint(sender As Object, e As PrintEventArgs) Handles myPrintDoc.BeginPrint
         ' Resetting here makes each print job start at the first character, even after an earlier
         ' job.
-        printCharIndex = 0
-        isPrintStart = True
+        m_iPrintStart = 0
+        m_bFirstPage = True
         printDocNote.DocumentName = ""
     End Sub
 

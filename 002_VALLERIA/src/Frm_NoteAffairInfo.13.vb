@@ -12,7 +12,7 @@ Partial Public Class Frm_NoteAffairInfo
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles myPrintDoc.PrintPage
         Try
             Dim StringToPrint As Integer = rtb_MainShow1.TextLength
             ' The returned index becomes the start of the next page, so m_iPrintStart has to be 0
@@ -52,7 +52,7 @@ Partial Public Class Frm_NoteAffairInfo
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub TV_List1_NodeMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeNodeMouseClickEventArgs)
+    Private Sub TV_List1_NodeMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeNodeMouseClickEventArgs) Handles TreeView1.NodeMouseClick
         Dim strDate As String = ""
         Try
             Dim p As TreeNode = TV_List1.SelectedNode
@@ -93,7 +93,7 @@ Partial Public Class Frm_NoteAffairInfo
             MsgBox(My.Resources.tP2EFTTpDdevTJcmwC.zQUwbFwE0Mpw1TGQWR & exc.Message, MsgBoxStyle.Exclamation, My.Resources.tP2EFTTpDdevTJcmwC.FlbOeonaQpZV7b1caz)
         End Try
     End Sub
-    Private Sub dgvAffairList_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgvAffairList_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataView.CellClick
         Try
             Dim iCol As Object, intRow As Integer, strFile As String
             Dim strCellValue As Object
@@ -145,7 +145,7 @@ Partial Public Class Frm_NoteAffairInfo
         End Try
     End Sub
 
-    Private Sub btnNew_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnNew_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdNewNote.Click
         ' New notes are only allowed once the product registration check passes.
         If Not g_Register.Product_Is_Registration() Then
             MsgBox("", MsgBoxStyle.Exclamation, "")
@@ -172,15 +172,15 @@ Partial Public Class Frm_NoteAffairInfo
         OpenSelectedAffair()
     End Sub
 
-    Private Sub mnuEdit_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mnuEdit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmtEdit.Click
         EditSelectedAffair()
     End Sub
 
-    Private Sub dgvAffairList_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgvAffairList_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataView.CellDoubleClick
         OpenSelectedAffair()
     End Sub
 
-    Private Sub mnuNew_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mnuNew_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmtNewNote.Click
         With Me
             .dgvAffairList.Visible = False
             .dtpNoteDate.Enabled = True
@@ -190,31 +190,31 @@ Partial Public Class Frm_NoteAffairInfo
         End With
     End Sub
 
-    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdSave.Click, cmSave.Click, mSave.Click
         SaveNote()
     End Sub
 
-    Private Sub btnDelete_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnDelete_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdDelete.Click, tmtDelete.Click
         DeleteNote()
     End Sub
 
-    Private Sub btnPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mPrintDo.Click, cmPint.Click
         PrintNote()
     End Sub
 
-    Private Sub btnPreview_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnPreview_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mPrintView.Click, cmPrintView.Click
         PreviewNote()
     End Sub
 
-    Private Sub btnFind_Click_13(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnFind_Click_13(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmFind.Click, mFind.Click
         ShowFindForm()
     End Sub
 
-    Private Sub btnRefresh_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnRefresh_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdRefresh.Click
         RefreshList()
     End Sub
 
-    Private Sub btnExport_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnExport_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdOutFile.Click
         ExportList()
     End Sub
 
@@ -226,7 +226,7 @@ Partial Public Class Frm_NoteAffairInfo
         CopyNote()
     End Sub
 
-    Private Sub Frm_NoteAffairInfo_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Frm_NoteAffairInfo_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Any pending note is checked for saving before the companion find window is closed along
         ' with this form.
         CheckSaveNote()
@@ -237,7 +237,7 @@ Partial Public Class Frm_NoteAffairInfo
         End With
     End Sub
 
-    Private Sub Frm_NoteAffairInfo_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Frm_NoteAffairInfo_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Deactivate
         With My.Forms.Frm_NoteAffairFind
             If Not .Visible Then Exit Sub
             ' The find window is hidden when this form loses activation, unless the find window
@@ -248,7 +248,7 @@ Partial Public Class Frm_NoteAffairInfo
         End With
     End Sub
 
-    Private Sub Frm_NoteAffairInfo_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Frm_NoteAffairInfo_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         With My.Forms.Frm_NoteAffairFind
             If .Visible Then Exit Sub
             ' The find window comes back on activation only while the affair list grid is hidden.

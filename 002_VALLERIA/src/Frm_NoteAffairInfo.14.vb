@@ -104,11 +104,11 @@ Partial Public Class Frm_NoteAffairInfo
         End If
     End Sub
 
-    Private Sub rtbNote_LinkClicked(sender As Object, e As System.Windows.Forms.LinkClickedEventArgs)
+    Private Sub rtbNote_LinkClicked(sender As Object, e As System.Windows.Forms.LinkClickedEventArgs) Handles txtNoteInfo.LinkClicked
         PublicTool.OpenLink(e.LinkText)
     End Sub
 
-    Private Sub txtSearch_Enter(sender As Object, e As EventArgs)
+    Private Sub txtSearch_Enter(sender As Object, e As EventArgs) Handles txtContent.Enter
         Try
             With txtSearch
                 If Not PublicTool.IsEmptyString(.Text) Then
@@ -126,7 +126,7 @@ Partial Public Class Frm_NoteAffairInfo
         End Try
     End Sub
 
-    Private Sub txtSearch_Leave(sender As Object, e As EventArgs)
+    Private Sub txtSearch_Leave(sender As Object, e As EventArgs) Handles txtContent.Leave
         Try
             With txtSearch
                 ' A grey fore colour marks the box as showing the hint rather than typed text.
@@ -178,7 +178,7 @@ Partial Public Class Frm_NoteAffairInfo
     End Sub
 
     Private Sub 删除ToolStripMenuItem_Click(sender As Object, e As EventArgs)
-        DeleteNoteAffair()
+        DeleteNote()
     End Sub
 
     Private Sub 导出ToolStripMenuItem_Click(sender As Object, e As EventArgs)

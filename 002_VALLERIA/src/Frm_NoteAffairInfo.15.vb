@@ -5,7 +5,7 @@ Partial Public Class Frm_NoteAffairInfo
     ''' Brings the toolbar check states in line with the active editor's selection. Any failure,
     ''' including having no active editor, ends in a message box instead of leaving the handler.
     ''' </summary>
-    Private Sub UpdateEditMenuStrip(sender As System.Object, e As System.EventArgs)
+    Private Sub UpdateEditMenuStrip(sender As System.Object, e As System.EventArgs) Handles txtNoteInfo.SelectionChanged
         Dim onetime As Boolean
         Try
             Dim rtb As rtbPrint.rtbPrintCtrl.rtbPrintCtrl = Me.Active_rtbPrintCtrl

@@ -98,14 +98,14 @@ Partial Public Class Frm_NoteAffairInfo
             End If
 
             Dim strSql As Object = ClsCommon.FormatText(CStr(strDate), "")
-            strSql &= "" & strRecoder
-            strSql &= "" & strInfo
-            strSql &= "" & iBackColor
-            strSql &= "" & False
-            strSql &= ""
-            strSql &= ClsGlobal.strCurrentUserName & ""
-            strSql &= ClsCommon.GetDateTimeString(Now) & ""
-            strSql &= ClsGlobal.strCurrentUserName & ""
+            strSql &= "|" & strRecoder
+            strSql &= "|" & strInfo
+            strSql &= "|" & iBackColor
+            strSql &= "|" & False
+            strSql &= "||"
+            strSql &= ClsGlobal.strCurrentUserName & "|"
+            strSql &= ClsCommon.GetDateTimeString(Now) & "|"
+            strSql &= ClsGlobal.strCurrentUserName & "|"
             strSql &= ClsCommon.GetDateTimeString(Now)
             Dim time As Object = ""
 
@@ -116,7 +116,7 @@ Partial Public Class Frm_NoteAffairInfo
             End If
 
             m_isSaving = True
-            Call ClsGlobal.Business.Save_Data("", "", "", CStr(strSql), CStr(strDate), CStr(time), "")
+            Call ClsGlobal.Business.Save_Data("M_NoteAffair", "naDate", "naDate|naContent|naTxtContent|naBackColor|IsTip|Remark|Creator|Create_Date|Modifier|Modify_Date", CStr(strSql), ClsCommon.FormatText(CStr(strDate), ""), CStr(time), "")
             Dim strTitle As Object = h_Title
             ClearNoteInfo()
             txtTitle.Text = CStr(strTitle)
@@ -131,12 +131,12 @@ Partial Public Class Frm_NoteAffairInfo
 
 #End Region
 
-    Private Sub Save_Record()
+    Private Sub Save_Record() Handles cmSaveAs.Click
         Dim result As Boolean
         Dim filename As String = ""
         Dim pgTime As Date
         Try
-            pgTime = dtpDate.Value
+            pgTime = DateTimePicker1.Value
             filename = "Ward" & Format(pgTime, "yyyy_MM_dd")
             With SaveFileDialog1
                 .InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)

@@ -2,7 +2,7 @@ Imports System.Drawing.Printing
 Partial Public Class Frm_NoteAffairInfo
     Inherits System.Windows.Forms.Form
 
-    Private Sub cboFont_SelectedIndexChanged()
+    Private Sub cboFont_SelectedIndexChanged() Handles cmFont.Click, mFont.Click
         Try
 
             '保存现有字体
@@ -36,7 +36,7 @@ Partial Public Class Frm_NoteAffairInfo
         End Try
     End Sub
 
-    Private Sub BtnColor_Click()
+    Private Sub BtnColor_Click() Handles mBackColor.Click
         Try
 
             ' This changes the background of the whole box, not only the selected text.
@@ -54,7 +54,7 @@ Partial Public Class Frm_NoteAffairInfo
         End Try
     End Sub
 
-    Private Sub btnForeColor_Click()
+    Private Sub btnForeColor_Click() Handles cmFontColor.Click, mFontColor.Click
         Try
             ' Unlike the background, the text colour applies only to the selection or the caret
             ' position.
@@ -167,7 +167,7 @@ Partial Public Class Frm_NoteAffairInfo
         End Try
     End Sub
 
-    Private Sub btnzhongchuxian_Click()
+    Private Sub btnzhongchuxian_Click() Handles mDeleteLine.Click
         Try
             Dim oldFont As Font = rtbContent.SelectionFont
 
@@ -222,7 +222,7 @@ Partial Public Class Frm_NoteAffairInfo
 
     End Sub
 
-    Private Sub btnUndo_Click()
+    Private Sub btnUndo_Click() Handles mUndo.Click
         ' Undo and Redo are only called when the box reports there is something to undo or redo.
         If rtbContent.CanUndo Then
             rtbContent.Undo()
@@ -230,14 +230,14 @@ Partial Public Class Frm_NoteAffairInfo
         End If
     End Sub
 
-    Private Sub btnRedo_Click()
+    Private Sub btnRedo_Click() Handles mRedo.Click
         If rtbContent.CanRedo Then
             rtbContent.Redo()
         End If
 
     End Sub
 
-    Private Sub btnDate_Click()
+    Private Sub btnDate_Click() Handles mDate.Click, cmDate.Click
         With rtbContent
             ' Now is converted to text with the current culture's date format and replaces any
             ' selected text.
@@ -264,6 +264,7 @@ Partial Public Class Frm_NoteAffairInfo
             End If
 
             Dim printDoc As New PrintPreviewDialog
+            printDoc.Document = PrintDocument1
             ' The preview window takes the editor's icon.
             printDoc.Icon = Me.Icon
 

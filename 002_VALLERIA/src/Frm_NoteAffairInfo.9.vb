@@ -21,7 +21,7 @@ Partial Public Class Frm_NoteAffairInfo
     ''' 打印页面设置
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub but_Print_setup_Click()
+    Private Sub but_Print_setup_Click() Handles mPageSet.Click, cmPageSet.Click
         Try
 
             '没有安装打印机
@@ -82,7 +82,7 @@ Partial Public Class Frm_NoteAffairInfo
     ''' </summary>
     ''' <remarks>
     ''' CTRL+C</remarks>
-    Private Sub Copy_Click()
+    Private Sub Copy_Click() Handles cmCopy.Click
         CType(RtbPrintCtrl1, TextBoxBase).Copy()
     End Sub
 
@@ -91,7 +91,7 @@ Partial Public Class Frm_NoteAffairInfo
     ''' </summary>
     ''' <remarks>
     ''' CTRL+A</remarks>
-    Private Sub SelectAll_Click()
+    Private Sub SelectAll_Click() Handles cmSelAll.Click
         CType(RtbPrintCtrl1, TextBoxBase).SelectAll()
     End Sub
 
@@ -100,7 +100,7 @@ Partial Public Class Frm_NoteAffairInfo
     ''' </summary>
     ''' <remarks>
     ''' DELETE</remarks>
-    Private Sub SelectClear_Click()
+    Private Sub SelectClear_Click() Handles cmClear.Click, CmdClear.Click
         ' This clears the whole text, not only the selection, and does not ask first.
         CType(RtbPrintCtrl1, TextBoxBase).Clear()
     End Sub
@@ -111,7 +111,7 @@ Partial Public Class Frm_NoteAffairInfo
     ''' </summary>
     ''' <remarks>
     ''' CTRL+V</remarks>
-    Private Sub Paste_Click()
+    Private Sub Paste_Click() Handles cmPaste.Click
         Try
             Dim isCancel As Boolean
             '如果已经选择文本
@@ -132,7 +132,7 @@ Partial Public Class Frm_NoteAffairInfo
     ''' </summary>
     ''' <remarks>
     ''' CTRL+X</remarks>
-    Private Sub Cut_Click()
+    Private Sub Cut_Click() Handles cmCut.Click
         CType(RtbPrintCtrl1, TextBoxBase).Cut()
     End Sub
 
@@ -165,7 +165,7 @@ Partial Public Class Frm_NoteAffairInfo
             n = gNoteAffairInfo
 
             '日志事项是否在数据库中
-            isCancel = Not n.na_In_Db("na_Info", "na_UID", d)
+            isCancel = Not n.na_In_Db("M_NoteAffair", "naDate", d)
             If isCancel Then
                 MsgBox("'" & d & "'不在数据库中,无法删除", MsgBoxStyle.Exclamation, "提示")
                 Exit Sub
@@ -178,7 +178,7 @@ Partial Public Class Frm_NoteAffairInfo
             If isCancel = True Then Exit Sub
 
             '删除
-            n.na_Delete("na_Info", "na_UID", d)
+            n.na_Delete("M_NoteAffair", "naDate", d)
             n = Nothing
 
             '取消加载

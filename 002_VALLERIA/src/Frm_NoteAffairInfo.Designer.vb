@@ -131,7 +131,7 @@ Partial Class Frm_NoteAffairInfo
         Me.EditorMenuItem1.Name = "EditorMenuItem1"
         Me.EditorMenuItem1.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.F), System.Windows.Forms.Keys)
         Me.EditorMenuItem1.Size = New System.Drawing.Size(199, 22)
-        Me.EditorMenuItem1.Text = ""
+        Me.EditorMenuItem1.Text = "字体(&F)"
         '
         'EditorMenuItem2
         '
@@ -139,7 +139,7 @@ Partial Class Frm_NoteAffairInfo
         Me.EditorMenuItem2.Name = "EditorMenuItem2"
         Me.EditorMenuItem2.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
         Me.EditorMenuItem2.Size = New System.Drawing.Size(199, 22)
-        Me.EditorMenuItem2.Text = ""
+        Me.EditorMenuItem2.Text = "字体颜色(&C)"
         '
         'EditorSeparator1
         '
@@ -153,7 +153,7 @@ Partial Class Frm_NoteAffairInfo
         Me.CopyMenuItem.Name = "CopyMenuItem"
         Me.CopyMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
         Me.CopyMenuItem.Size = New System.Drawing.Size(199, 22)
-        Me.CopyMenuItem.Text = ""
+        Me.CopyMenuItem.Text = "复制(&C)"
         '
         'CutMenuItem
         '
@@ -162,7 +162,7 @@ Partial Class Frm_NoteAffairInfo
         Me.CutMenuItem.Name = "CutMenuItem"
         Me.CutMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.X), System.Windows.Forms.Keys)
         Me.CutMenuItem.Size = New System.Drawing.Size(199, 22)
-        Me.CutMenuItem.Text = ""
+        Me.CutMenuItem.Text = "剪切(&X)"
         '
         'PasteMenuItem
         '
@@ -178,13 +178,13 @@ Partial Class Frm_NoteAffairInfo
         Me.CancelAllDiagnosisMenuItem.Name = "CancelAllDiagnosisMenuItem"
         Me.CancelAllDiagnosisMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.A), System.Windows.Forms.Keys)
         Me.CancelAllDiagnosisMenuItem.Size = New System.Drawing.Size(199, 22)
-        Me.CancelAllDiagnosisMenuItem.Text = "取消所有诊断(&U)"
+        Me.CancelAllDiagnosisMenuItem.Text = "全选(&A)"
         '
         'EditorMenuItem3
         '
         Me.EditorMenuItem3.Name = "EditorMenuItem3"
         Me.EditorMenuItem3.Size = New System.Drawing.Size(199, 22)
-        Me.EditorMenuItem3.Text = ""
+        Me.EditorMenuItem3.Text = "清除"
         '
         'OpenFileMenuItem
         '
@@ -192,7 +192,7 @@ Partial Class Frm_NoteAffairInfo
         Me.OpenFileMenuItem.Name = "OpenFileMenuItem"
         Me.OpenFileMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.D), System.Windows.Forms.Keys)
         Me.OpenFileMenuItem.Size = New System.Drawing.Size(199, 22)
-        Me.OpenFileMenuItem.Text = "打开文件(&O)"
+        Me.OpenFileMenuItem.Text = "插入日期(&D)"
         '
         'EditorSeparator2
         '
@@ -203,19 +203,19 @@ Partial Class Frm_NoteAffairInfo
         '
         Me.EditorMenuItem4.Name = "EditorMenuItem4"
         Me.EditorMenuItem4.Size = New System.Drawing.Size(199, 22)
-        Me.EditorMenuItem4.Text = ""
+        Me.EditorMenuItem4.Text = "放大"
         '
         'EditorMenuItem5
         '
         Me.EditorMenuItem5.Name = "EditorMenuItem5"
         Me.EditorMenuItem5.Size = New System.Drawing.Size(199, 22)
-        Me.EditorMenuItem5.Text = ""
+        Me.EditorMenuItem5.Text = "缩小"
         '
         'EditorMenuItem6
         '
         Me.EditorMenuItem6.Name = "EditorMenuItem6"
         Me.EditorMenuItem6.Size = New System.Drawing.Size(199, 22)
-        Me.EditorMenuItem6.Text = ""
+        Me.EditorMenuItem6.Text = "还原"
         '
         'EditorSeparator3
         '
@@ -229,14 +229,14 @@ Partial Class Frm_NoteAffairInfo
         Me.NewWindowMenuItem.Name = "NewWindowMenuItem"
         Me.NewWindowMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.W), System.Windows.Forms.Keys)
         Me.NewWindowMenuItem.Size = New System.Drawing.Size(199, 22)
-        Me.NewWindowMenuItem.Text = "新建窗体(&W)"
+        Me.NewWindowMenuItem.Text = "打印预览(&W)"
         '
         'EditorMenuItem7
         '
         Me.EditorMenuItem7.Name = "EditorMenuItem7"
         Me.EditorMenuItem7.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.T), System.Windows.Forms.Keys)
         Me.EditorMenuItem7.Size = New System.Drawing.Size(199, 22)
-        Me.EditorMenuItem7.Text = ""
+        Me.EditorMenuItem7.Text = "页面设置(&T)"
         '
         'PrintMenuItem
         '
@@ -245,7 +245,7 @@ Partial Class Frm_NoteAffairInfo
         Me.PrintMenuItem.Name = "PrintMenuItem"
         Me.PrintMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.P), System.Windows.Forms.Keys)
         Me.PrintMenuItem.Size = New System.Drawing.Size(199, 22)
-        Me.PrintMenuItem.Text = ""
+        Me.PrintMenuItem.Text = "打印(&P)"
         '
         'EditorSeparator4
         '
@@ -258,14 +258,14 @@ Partial Class Frm_NoteAffairInfo
         Me.FindMenuItem.Name = "FindMenuItem"
         Me.FindMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.F), System.Windows.Forms.Keys)
         Me.FindMenuItem.Size = New System.Drawing.Size(199, 22)
-        Me.FindMenuItem.Text = ""
+        Me.FindMenuItem.Text = "查找(&F)"
         '
         'EditorMenuItem8
         '
         Me.EditorMenuItem8.Name = "EditorMenuItem8"
         Me.EditorMenuItem8.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.H), System.Windows.Forms.Keys)
         Me.EditorMenuItem8.Size = New System.Drawing.Size(199, 22)
-        Me.EditorMenuItem8.Text = ""
+        Me.EditorMenuItem8.Text = "替换(&H)"
         '
         'EditorSeparator5
         '
@@ -277,14 +277,14 @@ Partial Class Frm_NoteAffairInfo
         Me.ExitMenuItem.Name = "ExitMenuItem"
         Me.ExitMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.E), System.Windows.Forms.Keys)
         Me.ExitMenuItem.Size = New System.Drawing.Size(199, 22)
-        Me.ExitMenuItem.Text = "退出程序(&X)"
+        Me.ExitMenuItem.Text = "另存为(&E)"
         '
         'SaveAsDefaultMenuItem
         '
         Me.SaveAsDefaultMenuItem.Name = "SaveAsDefaultMenuItem"
         Me.SaveAsDefaultMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
         Me.SaveAsDefaultMenuItem.Size = New System.Drawing.Size(199, 22)
-        Me.SaveAsDefaultMenuItem.Text = "保存为默认样板(&S)"
+        Me.SaveAsDefaultMenuItem.Text = "保存(&S)"
         '
         'PrintDialog1
         '
@@ -365,7 +365,7 @@ Partial Class Frm_NoteAffairInfo
         Me.SettingsButton.Name = "SettingsButton"
         Me.SettingsButton.Size = New System.Drawing.Size(93, 24)
         Me.SettingsButton.TabIndex = 6
-        Me.SettingsButton.Text = "参数设置"
+        Me.SettingsButton.Text = "导出"
         Me.SettingsButton.UseVisualStyleBackColor = True
         '
         'DeleteButton
@@ -385,7 +385,7 @@ Partial Class Frm_NoteAffairInfo
         Me.ResetButton.Name = "ResetButton"
         Me.ResetButton.Size = New System.Drawing.Size(74, 24)
         Me.ResetButton.TabIndex = 40
-        Me.ResetButton.Text = "重置(&C)"
+        Me.ResetButton.Text = "新建(&N)"
         Me.ResetButton.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.ResetButton.UseVisualStyleBackColor = True
         '
@@ -397,7 +397,7 @@ Partial Class Frm_NoteAffairInfo
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(77, 24)
         Me.Button1.TabIndex = 5
-        Me.Button1.Text = ""
+        Me.Button1.Text = "查找"
         Me.Button1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Button1.UseVisualStyleBackColor = True
         '
@@ -421,7 +421,7 @@ Partial Class Frm_NoteAffairInfo
         Me.SummaryButton.Name = "SummaryButton"
         Me.SummaryButton.Size = New System.Drawing.Size(77, 24)
         Me.SummaryButton.TabIndex = 7
-        Me.SummaryButton.Text = "记录小结"
+        Me.SummaryButton.Text = "关闭"
         Me.SummaryButton.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.SummaryButton.UseVisualStyleBackColor = True
         '
@@ -433,7 +433,7 @@ Partial Class Frm_NoteAffairInfo
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(74, 24)
         Me.Button2.TabIndex = 2
-        Me.Button2.Text = ""
+        Me.Button2.Text = "清空"
         Me.Button2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Button2.UseVisualStyleBackColor = True
         '
@@ -445,7 +445,7 @@ Partial Class Frm_NoteAffairInfo
         Me.PrintButton.Name = "PrintButton"
         Me.PrintButton.Size = New System.Drawing.Size(74, 24)
         Me.PrintButton.TabIndex = 1
-        Me.PrintButton.Text = "打印"
+        Me.PrintButton.Text = "保存(&S)"
         Me.PrintButton.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.PrintButton.UseVisualStyleBackColor = True
         '
@@ -502,19 +502,19 @@ Partial Class Frm_NoteAffairInfo
         '
         Me.GridOpenFileMenuItem.Name = "GridOpenFileMenuItem"
         Me.GridOpenFileMenuItem.Size = New System.Drawing.Size(148, 22)
-        Me.GridOpenFileMenuItem.Text = "打开文件(&O)"
+        Me.GridOpenFileMenuItem.Text = "编辑"
         '
         'GridMenuItem2
         '
         Me.GridMenuItem2.Name = "GridMenuItem2"
         Me.GridMenuItem2.Size = New System.Drawing.Size(148, 22)
-        Me.GridMenuItem2.Text = ""
+        Me.GridMenuItem2.Text = "删除"
         '
         'GridMenuItem3
         '
         Me.GridMenuItem3.Name = "GridMenuItem3"
         Me.GridMenuItem3.Size = New System.Drawing.Size(148, 22)
-        Me.GridMenuItem3.Text = "把  柄"
+        Me.GridMenuItem3.Text = "新建"
         '
         'SplitContainerEditor
         '
@@ -581,7 +581,7 @@ Partial Class Frm_NoteAffairInfo
         Me.ToolStripButton1.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton1.Name = "ToolStripButton1"
         Me.ToolStripButton1.Size = New System.Drawing.Size(23, 22)
-        Me.ToolStripButton1.Text = ""
+        Me.ToolStripButton1.Text = "保存"
         '
         'ToolStripButton2
         '
@@ -590,7 +590,7 @@ Partial Class Frm_NoteAffairInfo
         Me.ToolStripButton2.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton2.Name = "ToolStripButton2"
         Me.ToolStripButton2.Size = New System.Drawing.Size(23, 22)
-        Me.ToolStripButton2.Text = ""
+        Me.ToolStripButton2.Text = "背景颜色"
         '
         'ToolStripButton3
         '
@@ -599,7 +599,7 @@ Partial Class Frm_NoteAffairInfo
         Me.ToolStripButton3.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton3.Name = "ToolStripButton3"
         Me.ToolStripButton3.Size = New System.Drawing.Size(23, 22)
-        Me.ToolStripButton3.Text = ""
+        Me.ToolStripButton3.Text = "字体"
         '
         'ToolStripButton4
         '
@@ -608,7 +608,7 @@ Partial Class Frm_NoteAffairInfo
         Me.ToolStripButton4.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton4.Name = "ToolStripButton4"
         Me.ToolStripButton4.Size = New System.Drawing.Size(23, 22)
-        Me.ToolStripButton4.Text = ""
+        Me.ToolStripButton4.Text = "字体颜色"
         '
         'ToolStripButton5
         '
@@ -618,7 +618,7 @@ Partial Class Frm_NoteAffairInfo
         Me.ToolStripButton5.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton5.Name = "ToolStripButton5"
         Me.ToolStripButton5.Size = New System.Drawing.Size(23, 22)
-        Me.ToolStripButton5.Text = "测试"
+        Me.ToolStripButton5.Text = "粗体"
         '
         'ToolStripButton6
         '
@@ -628,7 +628,7 @@ Partial Class Frm_NoteAffairInfo
         Me.ToolStripButton6.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton6.Name = "ToolStripButton6"
         Me.ToolStripButton6.Size = New System.Drawing.Size(23, 22)
-        Me.ToolStripButton6.Text = ""
+        Me.ToolStripButton6.Text = "斜体"
         '
         'ToolStripButton7
         '
@@ -638,7 +638,7 @@ Partial Class Frm_NoteAffairInfo
         Me.ToolStripButton7.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton7.Name = "ToolStripButton7"
         Me.ToolStripButton7.Size = New System.Drawing.Size(23, 22)
-        Me.ToolStripButton7.Text = "放大镜"
+        Me.ToolStripButton7.Text = "下划线"
         '
         'ToolStripButton8
         '
@@ -648,7 +648,7 @@ Partial Class Frm_NoteAffairInfo
         Me.ToolStripButton8.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton8.Name = "ToolStripButton8"
         Me.ToolStripButton8.Size = New System.Drawing.Size(23, 22)
-        Me.ToolStripButton8.Text = ""
+        Me.ToolStripButton8.Text = "删除线"
         '
         'ToolStripButton9
         '
@@ -658,7 +658,7 @@ Partial Class Frm_NoteAffairInfo
         Me.ToolStripButton9.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton9.Name = "ToolStripButton9"
         Me.ToolStripButton9.Size = New System.Drawing.Size(23, 22)
-        Me.ToolStripButton9.Text = ""
+        Me.ToolStripButton9.Text = "左对齐"
         '
         'ToolStripButton10
         '
@@ -668,7 +668,7 @@ Partial Class Frm_NoteAffairInfo
         Me.ToolStripButton10.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton10.Name = "ToolStripButton10"
         Me.ToolStripButton10.Size = New System.Drawing.Size(23, 22)
-        Me.ToolStripButton10.Text = "编辑"
+        Me.ToolStripButton10.Text = "居中"
         '
         'ToolStripButton11
         '
@@ -678,7 +678,7 @@ Partial Class Frm_NoteAffairInfo
         Me.ToolStripButton11.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton11.Name = "ToolStripButton11"
         Me.ToolStripButton11.Size = New System.Drawing.Size(23, 22)
-        Me.ToolStripButton11.Text = ""
+        Me.ToolStripButton11.Text = "右对齐"
         '
         'ToolStripButton12
         '
@@ -688,7 +688,7 @@ Partial Class Frm_NoteAffairInfo
         Me.ToolStripButton12.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton12.Name = "ToolStripButton12"
         Me.ToolStripButton12.Size = New System.Drawing.Size(23, 22)
-        Me.ToolStripButton12.Text = ""
+        Me.ToolStripButton12.Text = "项目符号"
         '
         'ToolStripButton13
         '
@@ -697,7 +697,7 @@ Partial Class Frm_NoteAffairInfo
         Me.ToolStripButton13.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton13.Name = "ToolStripButton13"
         Me.ToolStripButton13.Size = New System.Drawing.Size(23, 22)
-        Me.ToolStripButton13.Text = ""
+        Me.ToolStripButton13.Text = "撤销"
         '
         'ToolStripButton14
         '
@@ -706,7 +706,7 @@ Partial Class Frm_NoteAffairInfo
         Me.ToolStripButton14.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton14.Name = "ToolStripButton14"
         Me.ToolStripButton14.Size = New System.Drawing.Size(23, 22)
-        Me.ToolStripButton14.Text = ""
+        Me.ToolStripButton14.Text = "重做"
         '
         'ToolStripButton15
         '
@@ -715,7 +715,7 @@ Partial Class Frm_NoteAffairInfo
         Me.ToolStripButton15.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton15.Name = "ToolStripButton15"
         Me.ToolStripButton15.Size = New System.Drawing.Size(23, 22)
-        Me.ToolStripButton15.Text = ""
+        Me.ToolStripButton15.Text = "放大"
         '
         'ToolStripButton16
         '
@@ -724,7 +724,7 @@ Partial Class Frm_NoteAffairInfo
         Me.ToolStripButton16.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton16.Name = "ToolStripButton16"
         Me.ToolStripButton16.Size = New System.Drawing.Size(23, 22)
-        Me.ToolStripButton16.Text = "帮助系统"
+        Me.ToolStripButton16.Text = "缩小"
         '
         'ToolStripButton17
         '
@@ -733,7 +733,7 @@ Partial Class Frm_NoteAffairInfo
         Me.ToolStripButton17.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton17.Name = "ToolStripButton17"
         Me.ToolStripButton17.Size = New System.Drawing.Size(23, 22)
-        Me.ToolStripButton17.Text = ""
+        Me.ToolStripButton17.Text = "还原"
         '
         'ToolStripButton18
         '
@@ -742,7 +742,7 @@ Partial Class Frm_NoteAffairInfo
         Me.ToolStripButton18.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton18.Name = "ToolStripButton18"
         Me.ToolStripButton18.Size = New System.Drawing.Size(23, 22)
-        Me.ToolStripButton18.Text = ""
+        Me.ToolStripButton18.Text = "插入日期"
         '
         'ToolStripButton19
         '
@@ -751,7 +751,7 @@ Partial Class Frm_NoteAffairInfo
         Me.ToolStripButton19.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton19.Name = "ToolStripButton19"
         Me.ToolStripButton19.Size = New System.Drawing.Size(23, 22)
-        Me.ToolStripButton19.Text = ""
+        Me.ToolStripButton19.Text = "查找"
         '
         'ToolStripDropDownButton1
         '
@@ -761,28 +761,28 @@ Partial Class Frm_NoteAffairInfo
         Me.ToolStripDropDownButton1.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripDropDownButton1.Name = "ToolStripDropDownButton1"
         Me.ToolStripDropDownButton1.Size = New System.Drawing.Size(29, 22)
-        Me.ToolStripDropDownButton1.Text = ""
+        Me.ToolStripDropDownButton1.Text = "打印"
         '
         'DropDownMenuItem1
         '
         Me.DropDownMenuItem1.Image = My.Resources.Resources.AppIcon_119
         Me.DropDownMenuItem1.Name = "DropDownMenuItem1"
         Me.DropDownMenuItem1.Size = New System.Drawing.Size(124, 22)
-        Me.DropDownMenuItem1.Text = ""
+        Me.DropDownMenuItem1.Text = "打印预览"
         '
         'DropDownMenuItem2
         '
         Me.DropDownMenuItem2.Image = My.Resources.Resources.AppIcon_118
         Me.DropDownMenuItem2.Name = "DropDownMenuItem2"
         Me.DropDownMenuItem2.Size = New System.Drawing.Size(124, 22)
-        Me.DropDownMenuItem2.Text = ""
+        Me.DropDownMenuItem2.Text = "页面设置"
         '
         'DropDownMenuItem3
         '
         Me.DropDownMenuItem3.Image = My.Resources.Resources.AppIcon_120
         Me.DropDownMenuItem3.Name = "DropDownMenuItem3"
         Me.DropDownMenuItem3.Size = New System.Drawing.Size(124, 22)
-        Me.DropDownMenuItem3.Text = ""
+        Me.DropDownMenuItem3.Text = "打印"
         '
         'RichTextBoxNote
         '
@@ -817,13 +817,13 @@ Partial Class Frm_NoteAffairInfo
         '
         Me.ShowSelectedMenuItem.Name = "ShowSelectedMenuItem"
         Me.ShowSelectedMenuItem.Size = New System.Drawing.Size(124, 22)
-        Me.ShowSelectedMenuItem.Text = "显示选择项"
+        Me.ShowSelectedMenuItem.Text = "全部展开"
         '
         'TreeMenuItem2
         '
         Me.TreeMenuItem2.Name = "TreeMenuItem2"
         Me.TreeMenuItem2.Size = New System.Drawing.Size(124, 22)
-        Me.TreeMenuItem2.Text = ""
+        Me.TreeMenuItem2.Text = "全部收缩"
         '
         'SplitContainerMain
         '
@@ -874,7 +874,7 @@ Partial Class Frm_NoteAffairInfo
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(17, 12)
         Me.Label4.TabIndex = 35
-        Me.Label4.Text = ""
+        Me.Label4.Text = "年"
         Me.Label4.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'ComboBox1
@@ -895,7 +895,7 @@ Partial Class Frm_NoteAffairInfo
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(29, 12)
         Me.Label3.TabIndex = 33
-        Me.Label3.Text = ""
+        Me.Label3.Text = "年份"
         Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'PageSetupDialog1
@@ -952,7 +952,7 @@ Partial Class Frm_NoteAffairInfo
         Me.Name = "Frm_NoteAffairInfo"
         Me.ShowInTaskbar = False
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
-        Me.Text = "选择诊断明细"
+        Me.Text = "我的记事本"
         Me.ContextMenuStripEditor.ResumeLayout(False)
         Me.SplitContainerRight.Panel1.ResumeLayout(False)
         Me.SplitContainerRight.Panel1.PerformLayout()

@@ -10,7 +10,7 @@ Public Class Frm_NoteAffairInfo_MsgBox
         Me.Close()
     End Sub
 
-    Private Sub Frm_NoteAffairInfo_MsgBox_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Frm_NoteAffairInfo_MsgBox_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Try
             rtbDataView.Text = strMsgBox
         Catch ex As Exception

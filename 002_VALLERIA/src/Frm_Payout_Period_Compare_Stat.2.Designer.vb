@@ -315,6 +315,7 @@ Partial Class Frm_Payout_Period_Compare_Stat
         Me.rad_Earn_CaclPath_YYMM.Size = New System.Drawing.Size(48, 16)
         Me.rad_Earn_CaclPath_YYMM.TabIndex = 1
         Me.rad_Earn_CaclPath_YYMM.TabStop = True
+        Me.rad_Earn_CaclPath_YYMM.Checked = True
         Me.rad_Earn_CaclPath_YYMM.Text = "月"
         Me.rad_Earn_CaclPath_YYMM.UseVisualStyleBackColor = True
         '

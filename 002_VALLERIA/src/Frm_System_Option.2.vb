@@ -94,28 +94,28 @@ Partial Public Class Frm_System_Option
         Text_Setting_Listen = True
     End Function
 
-    Private Sub Frm_System_Option_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_System_Option_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         ob_Access.Module_Call.Insert(ob_Access.Module_Call.Get_module_name(Me.Name), "")
         Frm_System_Option_Child_Call(Me)
     End Sub
 
-    Private Sub BackColor_Color_Name_Click(sender As System.Object, e As System.EventArgs) '問題表單1
+    Private Sub BackColor_Color_Name_Click(sender As System.Object, e As System.EventArgs) Handles CmdCustomColor1.Click '問題表單1
         Call ColorDialogBackColor(ColorDialog1, Lbl_Backcolor_color)
     End Sub
 
-    Private Sub ALL_Question_Color_Change_Click(sender As System.Object, e As System.EventArgs) '問題表單2
+    Private Sub ALL_Question_Color_Change_Click(sender As System.Object, e As System.EventArgs) Handles CmdCustomColor2.Click '問題表單2
         Call ColorDialogBackColor(ColorDialog1, Lbl_All_Backcolor_color)
     End Sub
 
-    Private Sub ReportBackColor_Click(sender As System.Object, e As System.EventArgs) '報表顏色
+    Private Sub ReportBackColor_Click(sender As System.Object, e As System.EventArgs) Handles CmdCustomColor3.Click '報表顏色
         Call ColorDialogBackColor(ColorDialog1, Lbl_Report_Backcolor_color)
     End Sub
 
-    Private Sub Btn_Exit_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Btn_Exit_Click(sender As System.Object, e As System.EventArgs) Handles CmdCancel.Click
         Me.Close()
     End Sub
 
-    Private Sub Btn_FilePath_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Btn_FilePath_Click(sender As System.Object, e As System.EventArgs) Handles CmdBrowser.Click
         Dim dir As String
         With FolderBrowserDialog1
             If .ShowDialog() = DialogResult.OK Then
@@ -128,7 +128,7 @@ Partial Public Class Frm_System_Option
         End With
     End Sub
 
-    Private Sub Setting_List_Info_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub Setting_List_Info_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' Opening logs this label; closing logs the same module with empty text.
         ob_Access.Module_Call.Insert(ob_Access.Module_Call.Get_module_name(Me.Name), "[系統規則設定]")
         Init_Setting_Values()

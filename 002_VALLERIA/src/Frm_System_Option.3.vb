@@ -9,7 +9,7 @@ Partial Public Class Frm_System_Option
     ''' close. Any exception ends the sequence with a message, and stages already finished stay
     ''' done.
     ''' </summary>
-    Private Sub BtnSave_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BtnSave_Click(sender As System.Object, e As System.EventArgs) Handles CmdConfirm.Click
         Dim mainSet As String = ""
         Try
             Dim option1, option2, option3, option4, option5, option6, option7, option8, option9 As String

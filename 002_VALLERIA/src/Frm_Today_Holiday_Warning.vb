@@ -90,7 +90,7 @@ Public Class Frm_Today_Holiday_Warning
             arrHoliday = VALLERIA.GlobalVar.arrHolidayData
             intYear = Year(Now)
             intMonth = Month(Now)
-            intDay = Day(Now)
+            intDay = DateAndTime.Day(Now)
             intHour = Hour(Now)
             intMinute = Minute(Now)
 
@@ -213,18 +213,18 @@ Public Class Frm_Today_Holiday_Warning
             blnChecked = cbIKnowTodayHoliday.Checked
             objSystemInfo = VALLERIA.GlobalVar.SystemInfo
             strName = cbIKnowTodayHoliday.Name
-            strValue = strValue & strName & ""
+            strValue = strValue & strName & "|"
 
             ' A checked box stores today's date, so the acknowledgement applies only to that day.
             ' An unchecked box stores False.
             If blnChecked Then
-                strValue = strValue & VALLERIA.Common.FormatDateString(CStr(Today), "") & ""
+                strValue = strValue & VALLERIA.Common.FormatDateString(CStr(Today), "") & "|"
             Else
-                strValue = strValue & CStr(blnChecked) & ""
+                strValue = strValue & CStr(blnChecked) & "|"
             End If
 
             ' The value is saved under the checkbox name.
-            objSystemInfo.Save_Data("", "", "", strValue, strName, "", "")
+            objSystemInfo.Save_Data("M_Sys_Info", "Field_Name", "Field_Name|Filed_Value|Remark", strValue, strName, "", "")
             objSystemInfo = Nothing
         Catch ex As Exception
             MsgBox("" & ex.Message, MsgBoxStyle.Exclamation, "")
@@ -287,9 +287,9 @@ Public Class Frm_Today_Holiday_Warning
             End If
 
             objKeyName = ""
-            strVoiceOfBackgroup = VALLERIA.GlobalVar.SystemInfo.GetInfo("", "", "", CStr(objKeyName))
+            strVoiceOfBackgroup = VALLERIA.GlobalVar.SystemInfo.GetInfo("M_Sys_Info", "Field_Name", "Field_Name|Filed_Value|Remark", CStr(objKeyName))
             If Not VALLERIA.Common.IsEmptyValue(strVoiceOfBackgroup) Then
-                arrStr = Split(CStr(strVoiceOfBackgroup), "")
+                arrStr = Split(CStr(strVoiceOfBackgroup), "|")
                 ' The path is the second field of the stored value. If the value has fewer parts,
                 ' the index throws and the empty Catch ends the method without sound.
                 VoiceFilePath = CStr(arrStr(1))

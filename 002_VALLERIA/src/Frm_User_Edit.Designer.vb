@@ -197,7 +197,7 @@ Partial Class Frm_User_Edit
         Me.cbIsEnabled.Name = "cbIsEnabled"
         Me.cbIsEnabled.Size = New System.Drawing.Size(96, 16)
         Me.cbIsEnabled.TabIndex = 7
-        Me.cbIsEnabled.Text = "启用"
+        Me.cbIsEnabled.Text = "停用"
         Me.cbIsEnabled.UseVisualStyleBackColor = True
         '
         'LabelRemark

@@ -48,8 +48,8 @@ Public Class Frm_User_Edit
             whereStr = ""
         End If
 
-        UIHelper.InitComboBoxItems(txtUserName, "", whereStr)
-        UIHelper.InitComboBoxItems(txtUserGroup, "", "")
+        UIHelper.InitComboBoxItems(txtUserName, "FamilyMember", whereStr)
+        UIHelper.InitComboBoxItems(txtUserGroup, "User_Group", "")
     End Sub
 
     '重新初始化下拉列表
@@ -60,7 +60,7 @@ Public Class Frm_User_Edit
             whereStr = ""
         End If
 
-        UIHelper.InitComboBoxItems(txtUserName, "", whereStr)
+        UIHelper.InitComboBoxItems(txtUserName, "FamilyMember", whereStr)
     End Sub
 
     Private Sub CloseForm(sender As Object, e As EventArgs) Handles CmdClose.Click
@@ -71,7 +71,7 @@ Public Class Frm_User_Edit
         ResetFormFields()
     End Sub
 
-    Private Sub FocusAccount(sender As Object, e As EventArgs)
+    Private Sub FocusAccount(sender As Object, e As EventArgs) Handles MyBase.Shown
         txtUserAccount.Focus()
     End Sub
 
@@ -91,12 +91,12 @@ Public Class Frm_User_Edit
         Me.Close()
     End Sub
 
-    Private Sub Frm_User_Edit_FormClosed(sender As Object, e As FormClosedEventArgs)
+    Private Sub Frm_User_Edit_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
         GlobalData.OperLog.Insert(GlobalData.OperLog.Get_module_name(Me.Name), "")
         FormManager.UnregisterForm(Me)
     End Sub
 
-    Private Sub Frm_User_Edit_Load(sender As Object, e As EventArgs)
+    Private Sub Frm_User_Edit_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         GlobalData.OperLog.Insert(GlobalData.OperLog.Get_module_name(Me.Name), "")
         LoadData()
     End Sub
@@ -169,14 +169,14 @@ Public Class Frm_User_Edit
         Dim result As String
 
         Try
-            If Not GlobalData.UserDb.In_Db("", "", _uid) Then
+            If Not GlobalData.UserDb.In_Db(TableUser, KeyUser, _uid) Then
                 MsgBox("信息不存在或已删除，修改默认信息!", MsgBoxStyle.Exclamation, "提示")
                 Me.Close()
                 Exit Sub
             End If
 
-            result = GlobalData.UserDb.GetInfo("", "", "", _uid)
-            params = Split(result, "", -1, vbBinaryCompare)
+            result = GlobalData.UserDb.GetInfo(TableUser, KeyUser, FieldsUser, _uid)
+            params = Split(result, "|", -1, vbBinaryCompare)
 
             txtUserAccount.Text = params(1)
 
@@ -243,7 +243,7 @@ Public Class Frm_User_Edit
         If (Len(account) > 100) Then MsgBox("人员账号，最大长度不超过100个字符，请重新输入！", MsgBoxStyle.Exclamation, "提示") : txtUserAccount.Text = "" : txtUserAccount.Focus() : Exit Function
 
         If UIHelper.isStringEmpty(_uid) Then
-            If Not GlobalData.UserDb.Check_Field_Value_Is_Unique("", "", CStr(account), "", "") Then
+            If Not GlobalData.UserDb.Check_Field_Value_Is_Unique(TableUser, "User_Account", CStr(account), "", "") Then
                 txtUserAccount.Text = "" : txtUserAccount.Focus() : Exit Function
             End If
         End If
@@ -311,20 +311,20 @@ Public Class Frm_User_Edit
                 upwd = GlobalData.Crypto.md5(upwd, 32)
             End If
 
-            values = newId & ""
-            values &= account & ""
-            values &= upwd & ""
-            values &= GlobalData.FamilyMgr.Get_Member_Id(uname) & ""
-            values &= ""
-            values &= ugroup & ""
-            values &= unotice & ""
-            values &= IIf(isEnabled, False, True) & ""
-            values &= GlobalData.CurrentUserName & ""
-            values &= UIHelper.DateToString(Now) & ""
-            values &= GlobalData.CurrentUserName & ""
+            values = newId & "|"
+            values &= account & "|"
+            values &= upwd & "|"
+            values &= GlobalData.FamilyMgr.Get_Member_Id(uname) & "|"
+            values &= "|"
+            values &= ugroup & "|"
+            values &= unotice & "|"
+            values &= IIf(isEnabled, False, True) & "|"
+            values &= GlobalData.CurrentUserName & "|"
+            values &= UIHelper.DateToString(Now) & "|"
+            values &= GlobalData.CurrentUserName & "|"
             values &= UIHelper.DateToString(Now)
 
-            userDb.Save_Data("", "", "", values, CStr(newId), "", "", True)
+            userDb.Save_Data(TableUser, KeyUser, FieldsUser, values, CStr(newId), "", "", True)
 
             userDb = Nothing
 
@@ -349,7 +349,7 @@ Public Class Frm_User_Edit
             If _parentForm IsNot Nothing Then
                 With _parentForm
                     .qhy4DOUDTjO()
-                    .Open_Add_Form()
+                    .Open_Add_Form(_parentForm)
                 End With
             End If
 
@@ -369,7 +369,7 @@ Public Class Frm_User_Edit
         If _parentForm IsNot Nothing Then
             With _parentForm
                 .qhy4DOUDTjO()
-                .Open_Add_Form()
+                .Open_Add_Form(_parentForm)
             End With
         End If
 

@@ -6,7 +6,7 @@ Imports ADODB
 Partial Public Class Frm_User_Mgr
     Inherits System.Windows.Forms.Form
 
-    Private Sub ToolStripMenuItem4_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataToolDelete.Click
         ' A user who is not logged in as admin gets the login prompt and the command stops, so the
         ' action must be started again after logging in.
         If (gbln.blnAdmin() = False) Then
@@ -26,17 +26,17 @@ Partial Public Class Frm_User_Mgr
         Call DeleteRecord()
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataToolRefresh.Click
         ' The table view is set before the reload, so fresh data appears in the grid.
         Call DataViewTable()
         Call GetDataFromDb()
     End Sub
 
-    Private Sub ToolStripMenuItem2_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataToolViewWay_Table.Click, ContextTableView.Click
         Call DataViewTable()
     End Sub
 
-    Private Sub ToolStripMenuItem3_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataToolViewWay_Text.Click, ContextTextView.Click
         Call DataViewText()
     End Sub
 
@@ -45,7 +45,7 @@ Partial Public Class Frm_User_Mgr
     End Sub
 
 
-    Private Sub ToolStripButton5_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataToolPreview.Click
         Dim intSel As Integer
         Dim D As System.Windows.Forms.DataGridView
         Dim blnNoDataRows As Boolean
@@ -66,7 +66,7 @@ Partial Public Class Frm_User_Mgr
         D = Nothing
     End Sub
 
-    Private Sub ToolStripButton6_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataToolNext.Click
         Dim intSel As Integer
         Dim D As System.Windows.Forms.DataGridView
         Dim blnNoDataRows As Boolean
@@ -86,7 +86,7 @@ Partial Public Class Frm_User_Mgr
     End Sub
 
 
-    Private Sub ToolStripButton7_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton7_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataToolLast.Click
         Dim blnNoDataRows As Boolean
         Dim D As System.Windows.Forms.DataGridView
         D = GetDataSelected()
@@ -112,7 +112,7 @@ Partial Public Class Frm_User_Mgr
         gclrmain.MoveRight(GetTextBox())
     End Sub
 
-    Private Sub tsbprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolOutData.Click
         Dim cur_ctrl_list_Frm_ProcessBar As Frm_ProcessBar
 
         If (gbln.blnAdmin() = False) Then
@@ -134,7 +134,7 @@ Partial Public Class Frm_User_Mgr
         cur_ctrl_list_Frm_ProcessBar = Nothing
     End Sub
 
-    Private Sub tsbreturn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbreturn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataToolCloseForm.Click
         Me.Close()
     End Sub
 
@@ -142,17 +142,17 @@ Partial Public Class Frm_User_Mgr
         ClearCaption()
     End Sub
 
-    Private Sub Frm_Main_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Frm_Main_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Call DestroyObjs()
 
     End Sub
 
-    Private Sub FrmChart_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmChart_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call DataViewTable()
         Call GetDataFromDb()
     End Sub
 
-    Private Sub Frm_User_Mgr_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_User_Mgr_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Me.Icon = My.Forms.Frm_Main.Icon
             Dim MySplitContainer As SplitContainer
@@ -184,11 +184,11 @@ Partial Public Class Frm_User_Mgr
         SetTextGridState()
     End Sub
 
-    Private Sub 复制CToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 复制CToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuCopy.Click
         GetTextBox().Copy()
     End Sub
 
-    Private Sub 全选ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 全选ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuSelectAll.Click
         GetTextBox.SelectAll()
     End Sub
 

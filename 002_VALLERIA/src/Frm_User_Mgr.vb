@@ -8,7 +8,7 @@ Partial Public Class Frm_User_Mgr
     ''' 增加用户
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub Add_User()
+    Private Sub Add_User() Handles DataToolMidify.Click
         Try
             If Check_Db_Available() Then
                 If PubFunUser.User_Cmd_Operation_Allowed(MenuUserMgr.Name, Me.Name) Then
@@ -39,7 +39,7 @@ Partial Public Class Frm_User_Mgr
 
         With Valid_ComboBox
             .BeginUpdate()
-            arr_valid = Split("", "")
+            arr_valid = Split(EnableListWithBlank, "|")
             .DataSource = arr_valid
             .EndUpdate()
         End With
@@ -51,7 +51,7 @@ Partial Public Class Frm_User_Mgr
             .EndUpdate()
         End With
 
-        Call Bind_AutoComplete(Part_ComboBox, "", False, False, "", True)
+        Call Bind_AutoComplete(Part_ComboBox, "FamilyMember", False, False, "", True)
     End Sub
 
 
@@ -59,7 +59,7 @@ Partial Public Class Frm_User_Mgr
     ''' 清空界面上内容
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub Clear_Form_Content()
+    Private Sub Clear_Form_Content() Handles CmdClear.Click
         With Me
             .Usernamebox.Text = ""
             .Usercodebox.Text = ""
@@ -202,12 +202,12 @@ Partial Public Class Frm_User_Mgr
         End If
 
         If Not Is_Empty_Value(c_valid) Then
-            If c_valid = "" Then
+            If c_valid = "可用" Then
                 bValid = True
             Else
                 bValid = False
             End If
-            criteria &= "" & bValid & ""
+            criteria &= "(valid=" & bValid & ") and "
         End If
 
         If Not Is_Empty_Value(c_desc) Then

@@ -93,7 +93,7 @@ Partial Public Class clsConvertAndCalcDate
             '当前月份
             myMoOE = Month(CDate(myDate))
             myYear = Year(CDate(myDate))
-            myDOE = Day(CDate(myDate))
+            myDOE = DateAndTime.Day(CDate(myDate))
 
             If myYear > 5000 Then
                 Return mSolarTerm
@@ -137,7 +137,7 @@ Partial Public Class clsConvertAndCalcDate
             ' Math.Round rounds an exact .5 to the even minute.
             d = Hour(D1) & ":" & Math.Round(Minute(D1) + Second(D1) / 60, 0) '秒小于60 四舍五入
             ' The time is dropped so the comparison below counts whole days only.
-            D1 = DateSerial(Year(D1), Month(D1), Day(D1))
+            D1 = DateSerial(Year(D1), Month(D1), DateAndTime.Day(D1))
 
             '节气序号
             ju = CDbl(Left(mFile, 2)) * 1 + 2
@@ -182,7 +182,7 @@ Partial Public Class clsConvertAndCalcDate
             ' from the base time.
             k = 525948.76 * (newYear - 1900) + SolarTermsDate(I - 1)
             d = DateAdd(DateInterval.Minute, k, myUtc)
-            d = DateSerial(Year(d), Month(d), Day(d))
+            d = DateSerial(Year(d), Month(d), DateAndTime.Day(d))
             '当日与节气日比较
             error_Boolean = Math.Abs(DateDiff(DateInterval.Day, d, CDate(myDate))) = 0
             If error_Boolean Then

@@ -278,7 +278,7 @@ Partial Public Class clsConvertAndCalcDate
 
         EMonth = Month(curTime)
 
-        EDay = Day(curTime)
+        EDay = DateAndTime.Day(curTime)
 
         SolarStr = EYear & ""
 

@@ -20,7 +20,7 @@ Partial Public Class clsDataGridViewSetting
 		
 		For j = 0 To lngRow.RowCount - 1 Step 1
 			
-			c_txt_str = lngRow.Item(j).Cells(c_column).Value
+			c_txt_str = lngRow.Rows(j).Cells(c_column).Value
 			
 			If Not IsNothing(c_txt_str) Then
 				' Convert to text so numeric or date cell values compare as text against
@@ -29,25 +29,25 @@ Partial Public Class clsDataGridViewSetting
 			End If
 			
 			If c_txt_str = c_txt_value Then
-				lngRow.Item(j).Cells(c_column).Style.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
-				lngRow.Item(j).Cells(c_column).Style.Font = fnt_Orgnl_Red_B
-				lngRow.Item(j).Cells(c_column).Style.ForeColor = Color.Red
+				lngRow.Rows(j).Cells(c_column).Style.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
+				lngRow.Rows(j).Cells(c_column).Style.Font = fnt_Orgnl_Red_B
+				lngRow.Rows(j).Cells(c_column).Style.ForeColor = Color.Red
 				
 				'上行也设置
 				If UpRowSetted AndAlso j > 0 Then
 					' Row j-1 was already styled on the previous pass, so this overrides its black
 					' reset; a red mark on the row above is never undone later in the loop.
-					lngRow.Item(j - 1).Cells(c_column).Style.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
-					lngRow.Item(j - 1).Cells(c_column).Style.Font = fnt_Orgnl_Red_B
-					lngRow.Item(j - 1).Cells(c_column).Style.ForeColor = Color.Red
+					lngRow.Rows(j - 1).Cells(c_column).Style.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
+					lngRow.Rows(j - 1).Cells(c_column).Style.Font = fnt_Orgnl_Red_B
+					lngRow.Rows(j - 1).Cells(c_column).Style.ForeColor = Color.Red
 				End If
 			Else
 				'原始
-				lngRow.Item(j).Cells(c_column).Style.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+				lngRow.Rows(j).Cells(c_column).Style.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
 				' Every non-matching cell is reset, so calling again with a new value clears
 				' earlier red marks.
-				lngRow.Item(j).Cells(c_column).Style.Font = fnt_Orgnl_Blk_N_B
-				lngRow.Item(j).Cells(c_column).Style.ForeColor = Color.Black
+				lngRow.Rows(j).Cells(c_column).Style.Font = fnt_Orgnl_Blk_N_B
+				lngRow.Rows(j).Cells(c_column).Style.ForeColor = Color.Black
 			End If
 			
 		Next 

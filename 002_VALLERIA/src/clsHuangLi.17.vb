@@ -27,7 +27,7 @@ Partial Public Class clsHuangLi
         flwex7GUrK = v
     End Function
     Public Function szodStr(ByVal v)
-        szodStr = "子丑寅卯辰巳午未申酉戌亥子".Substring(2 * v, 2) & "时"
+        szodStr = "摩羯水瓶双鱼白羊金牛双子巨蟹狮子处女天秤天蝎射手".Substring(2 * v, 2) & "座"
     End Function
     Public Function gzStr(ByVal v)
         ' v = 13 gives 丁丑 (13 Mod 10 = 3, 13 Mod 12 = 1); v from 0 to 59 covers the full

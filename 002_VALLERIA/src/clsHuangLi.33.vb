@@ -32,7 +32,7 @@ Partial Public Class clsHuangLi
         i = Year(toDate) - Year(fromDate)
         ' Whole years drop by one when the anniversary in toDate's year is still ahead, e.g.
         ' 2020-05-10 to 2023-05-09 gives 2.
-        If DateSerial(Year(fromDate) + i, Month(fromDate), Day(fromDate)) > toDate Then
+        If DateSerial(Year(fromDate) + i, Month(fromDate), DateAndTime.Day(fromDate)) > toDate Then
             i -= 1
         End If
         addYear = i
@@ -42,8 +42,8 @@ Partial Public Class clsHuangLi
             ' DateSerial carries month overflow into the year (month 14 becomes February of the
             ' next year), so the loop can step past December. It exits by i = 12, since one more
             ' year already passes toDate.
-            tmpDate = DateSerial(Year(fromDate) + addYear, Month(fromDate) + i, Day(fromDate))
-            cmpDate = DateSerial(Year(toDate), Month(toDate), Day(toDate))
+            tmpDate = DateSerial(Year(fromDate) + addYear, Month(fromDate) + i, DateAndTime.Day(fromDate))
+            cmpDate = DateSerial(Year(toDate), Month(toDate), DateAndTime.Day(toDate))
             If tmpDate > cmpDate Then
                 i -= 1
                 Exit For
@@ -55,8 +55,8 @@ Partial Public Class clsHuangLi
         For i = 0 To 31
             ' Day overflow also rolls into the next month, so counting by days stays correct
             ' across month ends.
-            tmpDate = DateSerial(Year(fromDate) + addYear, Month(fromDate) + addMonth, Day(fromDate) + i)
-            cmpDate = DateSerial(Year(toDate), Month(toDate), Day(toDate))
+            tmpDate = DateSerial(Year(fromDate) + addYear, Month(fromDate) + addMonth, DateAndTime.Day(fromDate) + i)
+            cmpDate = DateSerial(Year(toDate), Month(toDate), DateAndTime.Day(toDate))
             If tmpDate > cmpDate Then
                 i -= 1
                 Exit For
@@ -108,15 +108,15 @@ Partial Public Class clsHuangLi
 
         '计算相差年份
         i = Year(toDate) - Year(fromDate)
-        If DateSerial(Year(fromDate) + i, Month(fromDate), Day(fromDate)) > toDate Then
+        If DateSerial(Year(fromDate) + i, Month(fromDate), DateAndTime.Day(fromDate)) > toDate Then
             i -= 1
         End If
         ageYear = i
 
         '计算相差月份
         For i = 0 To 12
-            tmpDate = DateSerial(Year(fromDate) + ageYear, Month(fromDate) + i, Day(fromDate))
-            cmpDate = DateSerial(Year(toDate), Month(toDate), Day(toDate))
+            tmpDate = DateSerial(Year(fromDate) + ageYear, Month(fromDate) + i, DateAndTime.Day(fromDate))
+            cmpDate = DateSerial(Year(toDate), Month(toDate), DateAndTime.Day(toDate))
             If tmpDate > cmpDate Then
                 i -= 1
                 Exit For
@@ -126,8 +126,8 @@ Partial Public Class clsHuangLi
 
         '计算相差天数
         For i = 0 To 31
-            tmpDate = DateSerial(Year(fromDate) + ageYear, Month(fromDate) + ageMonth, Day(fromDate) + i)
-            cmpDate = DateSerial(Year(toDate), Month(toDate), Day(toDate))
+            tmpDate = DateSerial(Year(fromDate) + ageYear, Month(fromDate) + ageMonth, DateAndTime.Day(fromDate) + i)
+            cmpDate = DateSerial(Year(toDate), Month(toDate), DateAndTime.Day(toDate))
             If tmpDate > cmpDate Then
                 i -= 1
                 Exit For

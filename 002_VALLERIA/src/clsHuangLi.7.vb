@@ -86,15 +86,15 @@ Partial Public Class clsHuangLi
     '该年以前的天数
     Private Function DaysBeforeYear(ByVal yr)
         Dim days
-        days = (yr - 1) * 365 + Math.Sign((yr - 1) / 4)
-        If yr > 1582 Then days = days + (-Math.Sign((yr - 1) / 100) + Math.Sign((yr - 1) / 400))
+        days = (yr - 1) * 365 + Math.Floor((yr - 1) / 4)
+        If yr > 1582 Then days = days + (-Math.Floor((yr - 1) / 100) + Math.Floor((yr - 1) / 400))
         DaysBeforeYear = days
     End Function
     '计算指定年月日的儒略日数
     Private Function JulianDayNumber(ByVal yr, ByVal mo, ByVal dy)
         Dim days, jd
-        days = (yr - 1) * 365 + Math.Sign((yr - 1) / 4) + D0(yr, mo, dy) - 2
-        If yr > 1582 Then days = days + (-Math.Sign((yr - 1) / 100) + Math.Sign((yr - 1) / 400) + 2)
+        days = (yr - 1) * 365 + Math.Floor((yr - 1) / 4) + D0(yr, mo, dy) - 2
+        If yr > 1582 Then days = days + (-Math.Floor((yr - 1) / 100) + Math.Floor((yr - 1) / 400) + 2)
         jd = days + 1721425
         JulianDayNumber = jd
     End Function

@@ -196,7 +196,7 @@ Namespace ADODB
                     Dim rows As New List(Of DataRowItem)
                     While r.Read()
                         Dim row As New DataRowItem(n)
-                        If withRowId Then row.RowId = r.GetInt64(0)
+                        If withRowId AndAlso Not r.IsDBNull(0) Then row.RowId = r.GetInt64(0)
                         For i As Integer = 0 To n - 1
                             row.Values(i) = JetSql.ReadValue(r, i + first, kinds(i))
                         Next

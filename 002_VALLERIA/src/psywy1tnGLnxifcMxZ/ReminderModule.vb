@@ -76,7 +76,7 @@ Namespace Global.psywy1tnGLnxifcMxZ
                 todayValue = CommonFunctions.ConvertDate(CStr(Today), StringTable.GetString(802074))
                 jieQi = GlobalModule.Calendar.twoMonthJieQi(todayValue)
                 jieQiParts = Split(CStr(jieQi), StringTable.GetString(802098))
-                todayDayNumber = Day(CDate(todayValue))
+                todayDayNumber = DateAndTime.Day(CDate(todayValue))
                 dayNumber = todayDayNumber
                 ' jieQi yields three name/day pairs, with names in 0, 2 and 4 and days in 1, 3 and
                 ' 5. The first day still ahead of today picks the term.
@@ -112,7 +112,7 @@ Namespace Global.psywy1tnGLnxifcMxZ
                 todayText = Format(currentTime, StringTable.GetString(802176))
                 yearPart = Year(CDate(currentTime))
                 monthPart = Month(CDate(currentTime))
-                dayPart = Day(CDate(currentTime))
+                dayPart = DateAndTime.Day(CDate(currentTime))
                 hourPart = Hour(CDate(currentTime))
                 minutePart = Minute(CDate(currentTime))
                 dateText = yearPart & StringTable.GetString(802196) & monthPart & StringTable.GetString(802202) & dayPart & StringTable.GetString(802208) & hourPart
@@ -321,8 +321,8 @@ Namespace Global.psywy1tnGLnxifcMxZ
                         If InStr(CStr(cycleText), StringTable.GetString(803052)) > 0 Then
                             cycle = Mid(CStr(cycleText), 1, Len(cycleText) - 1)
                             remainder = GlobalModule.Calendar.copyDatedif(CDate(records(v, 1)), CDate(todayText), StringTable.GetString(803058))
-                            startDay = Day(CDate(records(v, 1)))
-                            currentDay = Day(CDate(todayText))
+                            startDay = DateAndTime.Day(CDate(records(v, 1)))
+                            currentDay = DateAndTime.Day(CDate(todayText))
                             lastDay = GlobalModule.Calendar.getCurrMonthLastDay(todayText)
                             If startDay = currentDay Or (currentDay = lastDay And startDay >= currentDay) Then
                                 remainder = remainder Mod cycle

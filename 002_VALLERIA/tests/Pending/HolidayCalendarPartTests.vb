@@ -1,0 +1,178 @@
+Imports System.Reflection
+Imports VALLERIA
+
+' Part "holidays, calendar conversion and the almanac": one test per job the code can run, through
+' the forms' own handlers and methods on a database made from the schema (FreshDatabase). Message
+' boxes are answered with Yes/OK and their texts recorded (Answering). The holiday manager lists
+' the view 公共假日类型维护 over M_Sys_Holiday (see lead/schema-requests.md, issue 13).
+
+Friend Module HolidayPartForms
+    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
+
+    ' A control or field of a form, by the name its code uses.
+    Public Function Member(ByVal frm As Object, ByVal name As String) As Object
+        Dim p As PropertyInfo = frm.GetType().GetProperty(name, Flags)
+        If p IsNot Nothing Then Return p.GetValue(frm, Nothing)
+        Return frm.GetType().GetField(name, Flags).GetValue(frm)
+    End Function
+
+    Public Sub Press(ByVal frm As Object, ByVal name As String)
+        Dim c As Object = Member(frm, name)
+        If TypeOf c Is ToolStripItem Then CType(c, ToolStripItem).PerformClick() Else CType(c, Button).PerformClick()
+    End Sub
+
+    ' Runs a handler of the form with an empty event, as its control would.
+    Public Sub Handler(ByVal frm As Object, ByVal name As String)
+        frm.GetType().GetMethod(name, Flags).Invoke(frm, New Object() {frm, EventArgs.Empty})
+    End Sub
+End Module
+
+<Collection("Database")>
+Public Class HolidayTests
+    Inherits FreshDatabase
+
+    Private Shared Sub AddHoliday(ByVal id As String, ByVal dateText As String, ByVal name As String)
+        Execute("insert into M_Sys_Holiday (Holiday_Id, Holiday_Date_Txt, Holiday_Name, Holiday_Type, Holiday_Category, Start_Year, Important_Flag, Pesonality_Music_Path, Remark, Enable_Flag, AdvanceDayForHoliday) values ('" & id & "', '" & dateText & "', '" & name & "', '公历', '法定节假日', 2000, 'True', '', '', 1, 3)")
+    End Sub
+
+    <Fact>
+    Public Sub ManagerListsTheStoredHolidays()
+        AddHoliday("H1", "5月1日", "劳动节")
+        AddHoliday("H2", "10月1日", "国庆节")
+        Dim frm As New Frm_Holiday_Setting_Mgr()
+        Dim grid As DataGridView = Nothing
+        Answering(Sub()
+                      frm.Show()
+                      Application.DoEvents()
+                      grid = CType(Member(frm, "dgv_main"), DataGridView)
+                  End Sub)
+        Assert.Equal(2, grid.RowCount)
+        Assert.Equal("劳动节", CStr(grid.Rows(0).Cells(3).Value))
+        Assert.Equal("10月1日", CStr(grid.Rows(1).Cells(2).Value))
+        Assert.Equal("是", CStr(grid.Rows(1).Cells(10).Value))
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ManagerDeletesTheSelectedHoliday()
+        AddHoliday("H1", "5月1日", "劳动节")
+        AddHoliday("H2", "10月1日", "国庆节")
+        Dim frm As New Frm_Holiday_Setting_Mgr()
+        Answering(Sub()
+                      frm.Show()
+                      Application.DoEvents()
+                      CType(Member(frm, "dgv_main"), DataGridView).Rows(0).Selected = True
+                      frm.DeleteRecord()
+                  End Sub)
+        Assert.Equal(1, CInt(Scalar("select count(*) from M_Sys_Holiday")))
+        Assert.Equal("国庆节", Scalar("select Holiday_Name from M_Sys_Holiday"))
+        Assert.Equal(1, CType(Member(frm, "dgv_main"), DataGridView).RowCount)
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub EditorShowsAStoredHoliday()
+        AddHoliday("H1", "5月1日", "劳动节")
+        Dim frm As New Frm_Holiday_Edit()
+        frm.Holiday_Id = "H1"
+        Answering(Sub() frm.Show())
+        Assert.Equal("劳动节", CType(Member(frm, "txtHolidayName"), TextBox).Text)
+        Assert.Equal(5D, CType(Member(frm, "NumericUpDownMonth"), NumericUpDown).Value)
+        Assert.Equal(1D, CType(Member(frm, "NumericUpDownDay"), NumericUpDown).Value)
+        Assert.Equal("公历", CType(Member(frm, "txtHolidayType"), ComboBox).Text)
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub EditorRefusesAHolidayWithoutAName()
+        Dim frm As New Frm_Holiday_Edit()
+        frm.Holiday_Id = ""
+        Answering(Sub()
+                      frm.Show()
+                      CType(Member(frm, "txtHolidayName"), TextBox).Text = ""
+                      Press(frm, "CmdSaveContinue")
+                  End Sub)
+        Assert.Single(Messages)
+        Assert.Equal(0, CInt(Scalar("select count(*) from M_Sys_Holiday")))
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub EditorPlaysAndStopsTheReminderSound()
+        Dim sound As String = IO.Path.Combine(DbFolder, "remind.wav")
+        IO.File.WriteAllBytes(sound, New Byte() {0})
+        Dim frm As New Frm_Holiday_Edit()
+        frm.Holiday_Id = ""
+        Answering(Sub() frm.Show())
+        Dim player As AxWMPLib.AxWindowsMediaPlayer = CType(Member(frm, "BackgroundSound"), AxWMPLib.AxWindowsMediaPlayer)
+        CType(Member(frm, "txtBgSoundPath"), TextBox).Text = sound
+        Press(frm, "CmdListen1")
+        Assert.Equal(sound, player.URL)
+        Assert.Equal(WMPLib.WMPPlayState.wmppsPlaying, player.playState)
+        Assert.Equal("停止", CType(Member(frm, "CmdListen1"), Button).Text)
+        Press(frm, "CmdListen1")
+        Assert.Equal(WMPLib.WMPPlayState.wmppsStopped, player.playState)
+        Assert.Equal("试听", CType(Member(frm, "CmdListen1"), Button).Text)
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub WarningRemembersThatTheHolidaysAreKnown()
+        Dim frm As New Frm_Holiday_Warning()
+        Answering(Sub()
+                      frm.Show()
+                      CType(Member(frm, "cbIKnowHoliday"), CheckBox).Checked = True
+                      frm.Close()
+                  End Sub)
+        Assert.Equal(Format(Today, "yyyy-MM-dd"), CStr(Scalar("select Filed_Value from M_Sys_Info where Field_Name = 'cbIKnowHoliday'")))
+    End Sub
+
+    <Fact>
+    Public Sub TodaysWarningRemembersThatTheHolidayIsKnown()
+        Dim frm As New Frm_Today_Holiday_Warning()
+        Answering(Sub()
+                      frm.Show()
+                      CType(Member(frm, "cbIKnowTodayHoliday"), CheckBox).Checked = True
+                      frm.Close()
+                  End Sub)
+        Assert.Equal(Format(Today, "yyyy-MM-dd"), CStr(Scalar("select Filed_Value from M_Sys_Info where Field_Name = 'cbIKnowTodayHoliday'")))
+    End Sub
+End Class
+
+Public Class CalendarTests
+    ' The converter opens only for a registered product (its Load closes it otherwise), so the
+    ' date steps are run on the window's own handlers without showing it.
+    <Fact>
+    Public Sub ConverterStepsTheDateOverMonthEnds()
+        Dim frm As New Frm_Calendar_Convert()
+        Dim y As NumericUpDown = CType(Member(frm, "nudYear"), NumericUpDown)
+        Dim m As NumericUpDown = CType(Member(frm, "nudMonth"), NumericUpDown)
+        Dim d As NumericUpDown = CType(Member(frm, "nudDay"), NumericUpDown)
+        y.Value = 2024 : m.Value = 2 : d.Value = 28
+        Handler(frm, "Cmd_DateInc_Click")
+        Assert.Equal("2024-2-29", y.Value & "-" & m.Value & "-" & d.Value)
+        Handler(frm, "Cmd_DateInc_Click")
+        Assert.Equal("2024-3-1", y.Value & "-" & m.Value & "-" & d.Value)
+        y.Value = 2023 : m.Value = 3 : d.Value = 1
+        Handler(frm, "cmd_DateDec_Click")
+        Assert.Equal("2023-2-28", y.Value & "-" & m.Value & "-" & d.Value)
+        y.Value = 2023 : m.Value = 1 : d.Value = 1
+        Handler(frm, "cmd_DateDec_Click")
+        Assert.Equal("2022-12-31", y.Value & "-" & m.Value & "-" & d.Value)
+        frm.Dispose()
+    End Sub
+
+    ' The almanac's day of the lunar month and weekday for known dates: 2024-02-10 and
+    ' 2023-01-22 are 正月初一 (a Saturday and a Sunday), 2024-02-24 正月十五.
+    <Fact>
+    Public Sub AlmanacGivesTheLunarDayAndWeekdayOfKnownDates()
+        Dim hl As New clsHuangLi()
+        Assert.Equal(1, CInt(hl.lunDate(2024, 2, 10)))
+        Assert.Equal(1, CInt(hl.lunDate(2023, 1, 22)))
+        Assert.Equal(15, CInt(hl.lunDate(2024, 2, 24)))
+        Assert.Equal(6, CInt(hl.gWeek(2024, 2, 10)))
+        Assert.Equal(0, CInt(hl.gWeek(2023, 1, 22)))
+        Assert.Equal("白羊座", hl.szodStr(hl.sZod(3, 25)))
+        Assert.Equal("摩羯座", hl.szodStr(hl.sZod(1, 5)))
+    End Sub
+End Class

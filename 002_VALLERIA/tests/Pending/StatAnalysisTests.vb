@@ -1,0 +1,280 @@
+Imports System.Reflection
+
+' Part "payout and income analyses and statistics": one test per job through the forms' own
+' handlers, on a database made from the schema (FreshDatabase) holding payouts and incomes of two
+' subjects. Message boxes are answered and their texts recorded (Answering).
+Public MustInherit Class StatFormTest
+    Inherits FreshDatabase
+
+    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
+
+    Protected Shared ReadOnly ThisMonth As Date = DateSerial(Year(Today), Month(Today), 1)
+    Protected Shared ReadOnly LastMonth As Date = ThisMonth.AddMonths(-1)
+
+    Protected Sub New()
+        Execute("insert into M_Sys_Item (Item_Id, Item_Name, Parent_Item_Id, Item_Type_Id, Sort_Height, Enable_Flag) values ('ZC_01', '餐饮', 'ZC', 'ZC', 1, 1)")
+        Execute("insert into M_Sys_Item (Item_Id, Item_Name, Parent_Item_Id, Item_Type_Id, Sort_Height, Enable_Flag) values ('ZC_0101', '早餐', 'ZC_01', 'ZC', 1, 1)")
+        Execute("insert into M_Sys_Item (Item_Id, Item_Name, Parent_Item_Id, Item_Type_Id, Sort_Height, Enable_Flag) values ('ZC_02', '交通', 'ZC', 'ZC', 2, 1)")
+        Execute("insert into M_Sys_Item (Item_Id, Item_Name, Parent_Item_Id, Item_Type_Id, Sort_Height, Enable_Flag) values ('SR_01', '工资', 'SR', 'SR', 1, 1)")
+        Execute("insert into M_Sys_Item (Item_Id, Item_Name, Parent_Item_Id, Item_Type_Id, Sort_Height, Enable_Flag) values ('SR_02', '利息', 'SR', 'SR', 2, 1)")
+    End Sub
+
+    Protected Shared Sub AddPayout(ByVal id As String, ByVal day As Date, ByVal item As String, ByVal amt As Double, ByVal amount As Double, ByVal project As String, ByVal source As String)
+        Execute("insert into M_Payout (Payout_Id, Payout_Date, Item_Id, Amt, Amount, Project, Occur_Source, Member_Id, Is_Auto) values ('" & id & "', '" & Format(day, "yyyy-MM-dd") & "', '" & item & "', " & amt & ", " & amount & ", '" & project & "', '" & source & "', '1', 0)")
+    End Sub
+
+    Protected Shared Sub AddIncome(ByVal id As String, ByVal day As Date, ByVal item As String, ByVal amt As Double, ByVal source As String)
+        Execute("insert into M_Income (Income_Id, Income_Date, Item_Id, Amt, Amount, Project, Occur_Source, Member_Id, Is_Auto) values ('" & id & "', '" & Format(day, "yyyy-MM-dd") & "', '" & item & "', " & amt & ", 1, '', '" & source & "', '1', 0)")
+    End Sub
+
+    ' A control or member of a form by the name its code uses.
+    Protected Shared Function Part(ByVal frm As Object, ByVal name As String) As Object
+        Dim p As PropertyInfo = frm.GetType().GetProperty(name, Flags)
+        If p IsNot Nothing Then Return p.GetValue(frm, Nothing)
+        Return frm.GetType().GetField(name, Flags).GetValue(frm)
+    End Function
+
+    Protected Shared Sub Press(ByVal frm As Object, ByVal name As String)
+        Dim c As Object = Part(frm, name)
+        If TypeOf c Is ToolStripItem Then CType(c, ToolStripItem).PerformClick() Else CType(c, Button).PerformClick()
+    End Sub
+
+    ' The grid as rows of cell texts, the header row first.
+    Protected Shared Function Cells(ByVal frm As Object, ByVal name As String) As List(Of String())
+        Dim grid As DataGridView = CType(Part(frm, name), DataGridView)
+        Dim rows As New List(Of String())
+        rows.Add(grid.Columns.Cast(Of DataGridViewColumn)().Select(Function(c) CStr(c.HeaderCell.Value & "")).ToArray())
+        For Each r As DataGridViewRow In grid.Rows
+            rows.Add(r.Cells.Cast(Of DataGridViewCell)().Select(Function(c) CStr(c.Value & "")).ToArray())
+        Next
+        Return rows
+    End Function
+
+    Protected Shared Function Number(ByVal text As String) As Double
+        Return CDbl(text.Replace(",", ""))
+    End Function
+End Class
+
+<Collection("Database")>
+Public Class SubjectStatTests
+    Inherits StatFormTest
+
+    <Fact>
+    Public Sub PayoutSubjectStatTotalsEachMonthBySubject()
+        AddPayout("P1", LastMonth.AddDays(2), "ZC_0101", 10, 2, "午饭", "现金")
+        AddPayout("P2", ThisMonth, "ZC_02", 5, 1, "", "现金")
+        AddPayout("P3", ThisMonth, "ZC_01", 7, 1, "晚饭", "银行卡")
+        Dim frm As New Frm_Payout_Subject_Stat()
+        Answering(Sub() frm.Show())
+        Dim t As List(Of String()) = Cells(frm, "DataView")
+        Assert.Equal({"", "", "餐饮", "交通"}, t(0))
+        Assert.Equal({Format(LastMonth, "yyyy-MM"), "20", "20", "0"}, t(1).Select(Function(x) x.Replace(",", "").Replace(".00", "")).ToArray())
+        Assert.Equal(12.0, Number(t(2)(1)))
+        Assert.Equal(32.0, Number(t(t.Count - 1)(1)))
+        ' The source condition keeps the cash payouts only.
+        Answering(Sub()
+                      CType(Part(frm, "txtOccurSource"), ComboBox).Text = "银行卡"
+                      Press(frm, "CmdQuery")
+                  End Sub)
+        t = Cells(frm, "DataView")
+        Assert.Equal(7.0, Number(t(t.Count - 1)(1)))
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PayoutSubjectStatRefusesAStartAfterTheEnd()
+        Dim frm As New Frm_Payout_Subject_Stat()
+        Answering(Sub()
+                      frm.Show()
+                      Messages.Clear()
+                      CType(Part(frm, "dtpStartDate"), DateTimePicker).Value = Today
+                      CType(Part(frm, "dtpEndDate"), DateTimePicker).Value = Today.AddDays(-40)
+                      Press(frm, "CmdQuery")
+                  End Sub)
+        Assert.Equal(1, Messages.Count)
+        Assert.Equal(Today.AddMonths(-12), CType(Part(frm, "dtpStartDate"), DateTimePicker).Value.Date)
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub IncomeSubjectStatTotalsEachMonthBySubject()
+        AddIncome("I1", ThisMonth, "SR_01", 5000, "公司")
+        AddIncome("I2", ThisMonth, "SR_02", 12.5, "银行")
+        Dim frm As New Frm_Income_Subject_Stat()
+        Answering(Sub() frm.Show())
+        Dim t As List(Of String()) = Cells(frm, "DataView")
+        Assert.Equal({"", "", "工资", "利息"}, t(0))
+        Assert.Equal(Format(ThisMonth, "yyyy-MM"), t(1)(0))
+        Assert.Equal(5012.5, Number(t(1)(1)))
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PayoutUseTypeStatTotalsEachMonthByProject()
+        AddPayout("P1", ThisMonth, "ZC_0101", 10, 2, "午饭", "现金")
+        AddPayout("P2", ThisMonth, "ZC_02", 5, 1, "上班", "现金")
+        AddPayout("P3", ThisMonth, "ZC_01", 7, 1, "午饭", "现金")
+        Dim frm As New Frm_Payout_UseType_Stat()
+        Answering(Sub() frm.Show())
+        Dim t As List(Of String()) = Cells(frm, "DataView")
+        Assert.Equal({"", "", "上班", "午饭"}, t(0))
+        Assert.Equal({"32", "5", "27"}, t(1).Skip(1).Select(Function(x) x.Replace(",", "").Replace(".00", "")).ToArray())
+        ' The subject condition with the subjects under it.
+        Answering(Sub()
+                      CType(Part(frm, "txtSubjectId"), TextBox).Text = "ZC_01"
+                      CType(Part(frm, "cbUnderInclude"), CheckBox).Checked = True
+                      Press(frm, "CmdQuery")
+                  End Sub)
+        t = Cells(frm, "DataView")
+        Assert.Equal(27.0, Number(t(1)(1)))
+        frm.Close()
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class PeriodStatTests
+    Inherits StatFormTest
+
+    <Fact>
+    Public Sub YearStatReportsIncomesPayoutsAndTheBalance()
+        AddPayout("P1", ThisMonth, "ZC_0101", 10, 2, "", "现金")
+        AddIncome("I1", ThisMonth, "SR_01", 5000, "公司")
+        Dim frm As New Frm_PI_Year_Stat()
+        Answering(Sub() frm.Show())
+        Dim text As String = CType(Part(frm, "rtbDataView"), RichTextBox).Text
+        Assert.Contains("工资", text)
+        Assert.Contains("餐饮", text)
+        Assert.Contains("4980", text.Replace(",", ""))
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub DayStatReportsTheChosenRange()
+        AddPayout("P1", ThisMonth, "ZC_02", 5, 1, "", "现金")
+        AddPayout("P2", ThisMonth.AddDays(1), "ZC_02", 5, 1, "", "现金")
+        AddIncome("I1", ThisMonth, "SR_02", 30, "银行")
+        Dim frm As New Frm_PI_Day_Stat()
+        Answering(Sub() frm.Show())
+        Dim text As String = CType(Part(frm, "rtbDataView"), RichTextBox).Text
+        Assert.Contains("交通", text)
+        Assert.Contains("利息", text)
+        Assert.Contains("20", text)
+        ' A start after the end is refused with a message and the range is reset.
+        Answering(Sub()
+                      Messages.Clear()
+                      CType(Part(frm, "dtpStartDate"), DateTimePicker).Value = Today
+                      CType(Part(frm, "dtpEndDate"), DateTimePicker).Value = Today.AddDays(-3)
+                      Press(frm, "CmdQuery")
+                  End Sub)
+        Assert.Equal(1, Messages.Count)
+        Assert.Equal(Today, CType(Part(frm, "dtpEndDate"), DateTimePicker).Value.Date)
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PayoutPeriodCompareSetsEachMonthAgainstTheMonthBefore()
+        AddPayout("P1", LastMonth, "ZC_02", 50, 1, "", "现金")
+        AddPayout("P2", ThisMonth, "ZC_02", 60, 1, "", "现金")
+        Dim frm As New Frm_Payout_Period_Compare_Stat()
+        Answering(Sub() frm.Show())
+        Dim t As List(Of String()) = Cells(frm, "DataView")
+        Dim row As String() = t.First(Function(r) r(0) = Format(ThisMonth, "yyyyMM"))
+        Assert.Equal(60.0, Number(row(1)))
+        Assert.Equal(50.0, Number(row(2)))
+        Assert.Equal(0.2, Math.Round(Number(row(3).Replace("%", "")) / If(row(3).Contains("%"), 100, 1), 4))
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub IncomePeriodCompareSetsEachYearAgainstTheYearBefore()
+        AddIncome("I1", ThisMonth.AddYears(-1), "SR_01", 100, "公司")
+        AddIncome("I2", ThisMonth, "SR_01", 150, "公司")
+        Dim frm As New Frm_Income_Period_Compare_Stat()
+        Answering(Sub()
+                      frm.Show()
+                      CType(Part(frm, "dtpStartDate"), DateTimePicker).Value = ThisMonth.AddYears(-1)
+                      CType(Part(frm, "rbYearReport"), RadioButton).Checked = True
+                      Press(frm, "CmdQuery")
+                  End Sub)
+        Dim t As List(Of String()) = Cells(frm, "DataView")
+        Dim row As String() = t.First(Function(r) r(0) = CStr(Year(ThisMonth)))
+        Assert.Equal(150.0, Number(row(1)))
+        Assert.Equal(100.0, Number(row(2)))
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub IncomeAgainstPayoutCompareRefusesAStartAfterTheEnd()
+        ' The menu opens this window only for a registered product; the test starts behind that gate.
+        Dim frm As New Frm_PI_Compare_Stat()
+        Answering(Sub()
+                      frm.Show()
+                      Messages.Clear()
+                      CType(Part(frm, "dtpStartDate"), DateTimePicker).Value = Today
+                      CType(Part(frm, "dtpEndDate"), DateTimePicker).Value = Today.AddDays(-3)
+                      Press(frm, "CmdQuery")
+                  End Sub)
+        Assert.Equal(1, Messages.Count)
+        Assert.Equal(Today.AddMonths(-12), CType(Part(frm, "dtpStartDate"), DateTimePicker).Value.Date)
+        frm.Close()
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class AnalysisTests
+    Inherits StatFormTest
+
+    <Fact>
+    Public Sub BalanceAnalysisTotalsIncomesAndPayoutsOfEachYear()
+        AddPayout("P1", ThisMonth, "ZC_02", 40, 1, "", "现金")
+        AddIncome("I1", ThisMonth, "SR_01", 100, "公司")
+        AddIncome("I2", ThisMonth.AddYears(-1), "SR_01", 80, "公司")
+        Dim frm As New Frm_I_P_Balance_Analysis()
+        Answering(Sub()
+                      frm.Show()
+                      Press(frm, "CmdAnalysis")
+                  End Sub)
+        Dim t As List(Of String()) = Cells(frm, "DataView")
+        Dim row As String() = t.First(Function(r) r(0).StartsWith(CStr(Year(ThisMonth))))
+        Assert.Equal({100.0, 40.0, 60.0}, row.Skip(1).Take(3).Select(Function(x) Number(x)).ToArray())
+        Dim chart As DataVisualization.Charting.Chart = CType(Part(frm, "DataPivotChart"), DataVisualization.Charting.Chart)
+        Assert.Equal(3, chart.Series.Count)
+        Assert.Equal(100.0, chart.Series(0).Points(0).YValues(0))
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub IncomeAnalysisTotalsBySubject()
+        AddIncome("I1", ThisMonth, "SR_01", 5000, "公司")
+        AddIncome("I2", ThisMonth, "SR_02", 20, "银行")
+        AddIncome("I3", ThisMonth, "SR_02", 10, "银行")
+        Dim frm As New Frm_Income_Analysis()
+        Answering(Sub()
+                      frm.Show()
+                      Press(frm, "CmdAnalysis")
+                  End Sub)
+        Dim t As List(Of String()) = Cells(frm, "DataView")
+        Assert.Equal(3, t.Count)
+        Assert.Equal("利息", t(1)(0))
+        Assert.Equal(30.0, Number(t(1)(1)))
+        Dim chart As DataVisualization.Charting.Chart = CType(Part(frm, "DataPivotChart"), DataVisualization.Charting.Chart)
+        Assert.Equal(5000.0, chart.Series(0).Points(1).YValues(0))
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PayoutAnalysisRefusesAStartMonthAfterTheEndMonth()
+        Dim frm As New Frm_Payout_Analysis()
+        Answering(Sub()
+                      frm.Show()
+                      Messages.Clear()
+                      CType(Part(frm, "dtpStartYear"), DateTimePicker).Value = Today
+                      CType(Part(frm, "dtpStartMonth"), DateTimePicker).Value = Today
+                      CType(Part(frm, "dtpEndYear"), DateTimePicker).Value = Today.AddYears(-1)
+                      CType(Part(frm, "dtpEndMonth"), DateTimePicker).Value = Today.AddYears(-1)
+                      Press(frm, "CmdAnalysis")
+                  End Sub)
+        Assert.Equal(1, Messages.Count)
+        frm.Close()
+    End Sub
+End Class
