@@ -106,10 +106,10 @@ Public Class Frm_Bank_Save_Warning
         Open_Link(e.LinkText)
     End Sub
     ''' <summary>
-    ''' This runs on every activation, so the text, position and topmost state are reset each time,
-    ''' and closing is allowed to save.
+    ''' This runs on every activation (and once when shown: the form is shown without activation),
+    ''' so the text, position and topmost state are reset each time, and closing is allowed to save.
     ''' </summary>
-    Private Sub Frm_Bank_Save_Warning_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub Frm_Bank_Save_Warning_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated, MyBase.Shown
         Me.isCurrFormLoadAndOpened = True
         initForm()
     End Sub

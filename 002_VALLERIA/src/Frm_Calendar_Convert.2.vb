@@ -5,7 +5,7 @@ Partial Public Class Frm_Calendar_Convert
 
     Private boolInit As Boolean
 
-    Private Sub InitFormData()
+    Private Sub InitFormData() Handles MyBase.Load
         Try
             boolTime = False   '关闭时间更新
             boolInit = False

@@ -59,7 +59,7 @@ Public Class Frm_CertificateNo_Query
             ' A 15-digit number holds a two-digit year at 7-8, month at 9-10, day at 11-12 and the
             ' gender digit at 15.
             If intTmp5 = 15 Then
-                intTmp6 = "" & Mid(intTmp1, 7, 2)
+                intTmp6 = "19" & Mid(intTmp1, 7, 2)
                 intTmp2 = Mid(intTmp1, 9, 2)
                 intTmp3 = Mid(intTmp1, 11, 2)
                 objSex = Mid(intTmp1, 15, 1)
@@ -76,9 +76,9 @@ Public Class Frm_CertificateNo_Query
 
             ' An even gender digit picks one label and an odd digit the other.
             If objSex Mod 2 = 0 Then
-                objSexName = ""
+                objSexName = "女"
             Else
-                objSexName = ""
+                objSexName = "男"
             End If
 
             ' The query runs while DbFileName points at the area database; it is set back to the
@@ -86,12 +86,12 @@ Public Class Frm_CertificateNo_Query
             ModulePublic.DbFileName = ModulePublic.AreaDbFileName
             ' The first six digits are the region code; single quotes are doubled before it goes
             ' into the SQL text.
-            objSql = "" & Replace(Strings.Left(intTmp1, 6), "'", "''")
+            objSql = "Select Area_Name From M_Sys_Area Where Area_Code=" & Replace(Strings.Left(intTmp1, 6), "'", "''")
             ModulePublic.rsTmp = ModulePublic.DbConn.QueryExt(CStr(objSql))
             ModulePublic.DbFileName = ModulePublic.MainDbFileName
 
             If Not ModulePublic.rsTmp.EOF Then
-                objAddress = ModulePublic.rsTmp.Fields("").Value
+                objAddress = ModulePublic.rsTmp.Fields("Area_Name").Value
             End If
 
             ' Closed before the date check, so the early exit below does not leave the record set
@@ -100,7 +100,7 @@ Public Class Frm_CertificateNo_Query
             ModulePublic.rsTmp = Nothing
             ModulePublic.DbConn.DbDisconnect()
 
-            strTmp6 = intTmp6 & "" & intTmp2 & "" & intTmp3
+            strTmp6 = intTmp6 & "-" & intTmp2 & "-" & intTmp3
             ' An impossible date exits here, before gender and address are shown.
             If Not IsDate(strTmp6) Then Exit Sub
 
@@ -117,7 +117,7 @@ Public Class Frm_CertificateNo_Query
                 ' NongCalendarInfo returns.
                 arrTmp = Split(CStr(intTmp4), "")
                 strTmp5 = arrTmp(3)
-                strBirthday.Text = arrTmp(0) + Format(dTmp, "yyyy-mm-dd")
+                strBirthday.Text = arrTmp(0) + Format(dTmp, "yyyy-MM-dd")
                 strBirthNong.Text = strTmp5
                 strTmp7 = arrTmp(7)
                 ' Drops the last four characters; a 12-character value keeps its first 8.
@@ -138,7 +138,7 @@ Public Class Frm_CertificateNo_Query
         End Try
     End Sub
 
-    Private Sub Frm_CertificateNo_Query_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_CertificateNo_Query_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         ModulePublic.SysLog.Insert(ModulePublic.SysLog.Get_module_name(Me.Name), "")
         Call Module_SkinChange.UnSkin(Me)
     End Sub
@@ -156,7 +156,7 @@ Public Class Frm_CertificateNo_Query
         QueryData()
     End Sub
 
-    Private Sub Frm_CertificateNo_Query_Load(sender As Object, e As EventArgs)
+    Private Sub Frm_CertificateNo_Query_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         strCertificateNo.Focus()
     End Sub
 

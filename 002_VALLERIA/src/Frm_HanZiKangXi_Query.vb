@@ -9,7 +9,7 @@ Public Class Frm_HanZiKangXi_Query
         Me.Close()
     End Sub
 
-    Private Sub Frm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         myModule.dCollection.Insert(myModule.dCollection.Get_module_name(Me.Name), "Opened")
         Call Me.ClearAll()
 
@@ -77,7 +77,7 @@ Public Class Frm_HanZiKangXi_Query
         End With
     End Sub
 
-    Private Sub Frm_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         Call Me.txtHanZi.Focus()
     End Sub
 

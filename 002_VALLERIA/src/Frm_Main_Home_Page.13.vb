@@ -27,8 +27,8 @@ Partial Class Frm_Main_Home_Page
         PIFunc.Show_Form_Central(Frm_FixedAssets_Mgr)
         With Frm_FixedAssets_Mgr
             .ClearContentSelected()
-            .LabelMOduleName.Text = "固定资产入库管理"
-            .LabelTitle.Text = ""
+            .Text = "固定资产入库管理"
+            .LabelReturnInfo.Text = ""
             .GetDataFromDb()
         End With
     End Sub
@@ -68,7 +68,7 @@ Partial Class Frm_Main_Home_Page
         ' The current-year box and today's date are set before Show_Data, so the first query
         ' covers the current year as of today, not whatever the reused form last held.
         With Frm_PI_Year_Stat
-            .chkCurrentYear.Checked = True
+            .rbYearGroup.Checked = True
             .dtpYear.Value = Today
             .Show_Data()
         End With

@@ -263,7 +263,7 @@ Public Class Frm_Number_Keyboard
         ReComponent(Me)
     End Sub
 
-    Private Sub cmdKey_sCE(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdKey_sCE(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Left = xPos
         Me.Top = yPos
 

@@ -182,7 +182,7 @@ Partial Public Class Frm_PI_Day_Stat
                 shOutArray(shRows2 + shRow, 3) = shValueArray(shRow, 2)
             Next shRow
 
-            shOutArray(shAllRows, 0) = ""
+            shOutArray(shAllRows, 0) = "差额"
             ' Second block total minus first block total, for example 200 - 150 = 50. It is
             ' taken from raw numbers before the loop below turns cells into formatted strings.
             shOutArray(shAllRows, 3) = shOutArray(shRows2, 3) - shOutArray(shAllRows - 1, 3)
@@ -210,14 +210,14 @@ Partial Public Class Frm_PI_Day_Stat
             tmpEncoding = System.Text.Encoding.Default
             shLeft = ""
             shSplit = ""
-            shCrLf = ""
+            shCrLf = vbCrLf
             shLine = ""
             shColWidth = 20
             shFirstWidth = 30
             ' 30 + 20 * 3 = 90 characters per line.
             shTotalWidth = shFirstWidth + shColWidth * UBound(shOutArray, 2)
 
-            shTitle = ""
+            shTitle = "收支日报统计表"
             ' Centres the title by its StrLenB width, shifted 3 left.
             shTitleSpace = Int((shTotalWidth - PubModule.StrLenB(shTitle)) / 2) - 3
             shTitle = Space(shTitleSpace) & shTitle
@@ -233,7 +233,7 @@ Partial Public Class Frm_PI_Day_Stat
             shSubTitle = shPrintDate & Space(shSpace) & shDateRange
 
             For shCol = 1 To shTotalWidth
-                shLine = shLine & ""
+                shLine = shLine & "-"
             Next shCol
 
             shOutString = ""
@@ -282,7 +282,7 @@ Partial Public Class Frm_PI_Day_Stat
             shOutString &= shLine
             shOutString &= shCrLf
             shOutString &= shLeft
-            shOutString &= ""
+            shOutString &= "本期间收入"
             shOutString &= shCrLf
 
             '第二次查询的数据行
@@ -328,7 +328,7 @@ Partial Public Class Frm_PI_Day_Stat
             shOutString &= shLine
             shOutString &= shCrLf
             shOutString &= shLeft
-            shOutString &= ""
+            shOutString &= "本期间支出"
             shOutString &= shCrLf
 
             '第一次查询的数据行
@@ -403,24 +403,24 @@ Partial Public Class Frm_PI_Day_Stat
                 ' Each Find searches the whole text and styles the first match. If the text is
                 ' missing, Find returns -1, and the negative SelectionStart throws into the
                 ' Catch. The selection lengths must match the searched text.
-                TempVal = .Find("")
+                TempVal = .Find("收支日报统计表")
                 .SelectionStart = TempVal
                 .SelectionLength = 7
                 .SelectionFont = New Font("", 18, FontStyle.Bold)
 
-                TempVal = .Find("")
+                TempVal = .Find("本期间收入")
                 .SelectionStart = TempVal
                 .SelectionLength = 5
                 .SelectionFont = New Font("", 9, FontStyle.Bold)
                 .SelectionColor = Color.Blue
 
-                TempVal = .Find("")
+                TempVal = .Find("本期间支出")
                 .SelectionStart = TempVal
                 .SelectionLength = 5
                 .SelectionFont = New Font("", 9, FontStyle.Bold)
                 .SelectionColor = Color.Blue
 
-                TempVal = .Find("")
+                TempVal = .Find("差额")
                 .SelectionStart = TempVal
                 .SelectionLength = 2
                 .SelectionFont = New Font("", 9, FontStyle.Bold)

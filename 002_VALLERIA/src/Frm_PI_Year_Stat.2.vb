@@ -60,7 +60,7 @@ Partial Public Class Frm_PI_Year_Stat
                 Next
                 Rs.MoveNext()
             Next
-            Data1(RowCnt, 0) = ""
+            Data1(RowCnt, 0) = "合计"
 
             '计算行合计
             For I = 0 To RowCnt - 1
@@ -110,7 +110,7 @@ Partial Public Class Frm_PI_Year_Stat
                 Next
                 Rs.MoveNext()
             Next
-            Data2(RowCnt, 0) = ""
+            Data2(RowCnt, 0) = "合计"
 
             '计算行合计
             For I = 1 To RowCnt - 1
@@ -207,7 +207,7 @@ Partial Public Class Frm_PI_Year_Stat
                         Rpt(Rows2 + J, ColIdx) = Data1(J, C)
                     Next
                 Next
-                Rpt(TotRow, 0) = ""
+                Rpt(TotRow, 0) = "差额"
                 For I = 1 To ColMax
                     ' The difference is the second set's totals row minus the first set's totals
                     ' row, column by column.
@@ -215,7 +215,7 @@ Partial Public Class Frm_PI_Year_Stat
                 Next
             End If
             If Chk_Ratio.Checked Then
-                Rpt(TotRow, 0) = ""
+                Rpt(TotRow, 0) = "差额"
                 ' In ratio mode only the amount column gets a difference; shares are not
                 ' subtracted.
                 Rpt(TotRow, 3) = Rpt(Rows2, 3) - Rpt(TotRow - 1, 3)
@@ -248,7 +248,7 @@ Partial Public Class Frm_PI_Year_Stat
             Enc = Encoding.Default
             VLine = ""
             Sep = ""
-            Lf = ""
+            Lf = vbCrLf
             HLine = ""
             If Opt_Month.Checked Then
                 ColW = 15
@@ -260,7 +260,7 @@ Partial Public Class Frm_PI_Year_Stat
             ' Month gives 30 + 15 * 13 = 225 characters, quarter 35 + 22 * 5 = 145, and ratio 35 +
             ' 22 * 3 = 101.
             TotW = Col1W + ColW * UBound(Rpt, 2)
-            Title = ""
+            Title = "年度收支统计表"
             ' Centres the title, shifted 3 to the left. For example, TotW 225 and a title width of
             ' 20 give Int(205 / 2) - 3 = 99.
             TitlePad = Int((TotW - StrWidth(Title)) / 2) - 3
@@ -272,7 +272,7 @@ Partial Public Class Frm_PI_Year_Stat
             If Gap < 0 Then Gap = 0
             HeadLine = DateText & Space(Gap) & YearText
             For I = 1 To TotW
-                HLine = HLine & ""
+                HLine = HLine & "-"
             Next
 
             Txt = ""
@@ -325,7 +325,7 @@ Partial Public Class Frm_PI_Year_Stat
             Txt &= HLine
             Txt &= Lf
             Txt &= VLine
-            Txt &= ""
+            Txt &= "本年度收入"
             Txt &= Lf
 
             '本年数据行
@@ -359,7 +359,7 @@ Partial Public Class Frm_PI_Year_Stat
             Txt &= HLine
             Txt &= Lf
             Txt &= VLine
-            Txt &= ""
+            Txt &= "本年度支出"
             Txt &= Lf
 
             '对比数据行
@@ -410,21 +410,21 @@ Partial Public Class Frm_PI_Year_Stat
             RtbData.Text = Txt
 
             '设置显示格式
-            Cell = RtbData.Find("")
+            Cell = RtbData.Find("年度收支统计表")
             RtbData.SelectionStart = Cell
             RtbData.SelectionLength = 7
             RtbData.SelectionFont = New Font("", 18, FontStyle.Bold)
-            Cell = RtbData.Find("")
+            Cell = RtbData.Find("本年度收入")
             RtbData.SelectionStart = Cell
             RtbData.SelectionLength = 5
             RtbData.SelectionFont = New Font("仿宋体", 9, FontStyle.Bold)
             RtbData.SelectionColor = Color.Blue
-            Cell = RtbData.Find("")
+            Cell = RtbData.Find("本年度支出")
             RtbData.SelectionStart = Cell
             RtbData.SelectionLength = 5
             RtbData.SelectionFont = New Font("仿宋体", 9, FontStyle.Bold)
             RtbData.SelectionColor = Color.Blue
-            Cell = RtbData.Find("")
+            Cell = RtbData.Find("差额")
             RtbData.SelectionStart = Cell
             RtbData.SelectionLength = 2
             RtbData.SelectionFont = New Font("仿宋体", 9, FontStyle.Bold)

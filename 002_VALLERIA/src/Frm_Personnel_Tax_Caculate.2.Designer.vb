@@ -1,8 +1,10 @@
 Partial Class Frm_Personnel_Tax_Caculate
     Inherits System.Windows.Forms.Form
 
+    ' The layout of another window of this name (network accounts and categories); this window's
+    ' own layout is InitializeComponent in Frm_Personnel_Tax_Caculate.Designer.vb.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponent()
+    Private Sub InitializeComponent_Other()
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Frm_Personnel_Tax_Caculate))
         Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()

@@ -15,20 +15,20 @@ Partial Public Class Frm_Personnel_Tax_Caculate
             ' 96500 with the Button4 defaults.
             h = CDbl(h - m)
             t = h - s
-            d = Split(n, "")
+            d = Split(n, "|")
             n = d(1)
             CursorState = CursorWait
             ' Single quotes are doubled so the category text cannot end the quoted SQL literal
             ' early.
-            o = "" & Replace(n, "'", "''") & "" & t & ""
+            o = "Select Tax_Rate, Quick_Deduct From M_Tax_Rate Where Tax_Code='" & Replace(n, "'", "''") & "' And Low_Limit<" & t & " And High_Limit>=" & t & ""
             rs = Qf.QueryExt(o)
             CursorState = CursorDefault
             ' If no row matches, the result fields keep their earlier values.
             If rs.EOF = False Then
                 rs.MoveFirst()
                 With Me
-                    v = rs.Fields("").Value
-                    e = rs.Fields("").Value
+                    v = rs.Fields("Tax_Rate").Value
+                    e = rs.Fields("Quick_Deduct").Value
                     If n = "" Then
                         ' This adds 6% of the taxable base, e.g. 96500 * 0.2 * 0.3 = 5790.
                         e = e * 1 + t * 0.2 * 0.3
@@ -51,14 +51,14 @@ Partial Public Class Frm_Personnel_Tax_Caculate
         End Try
     End Sub
 
-    Private Sub Switch_Size()
+    Private Sub Switch_Size() Handles cmdFoldPanel.Click
         Try
             With Button3
-                If .Text = "" Then
-                    .Text = ""
+                If .Text = "展开>>" Then
+                    .Text = "收起<<"
                     Me.Height = 523
                 Else
-                    .Text = ""
+                    .Text = "展开>>"
                     Me.Height = 305
                 End If
             End With
@@ -68,16 +68,16 @@ Partial Public Class Frm_Personnel_Tax_Caculate
         End Try
     End Sub
 
-    Private Sub Frm_Personnel_Tax_Caculate_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_Personnel_Tax_Caculate_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         Call Gm.Insert(Gm.Get_module_name(Me.Name), "關閉核定設定視窗")
         cls.clewind(Me)
     End Sub
 
-    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdClose.Click
         Me.Close()
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdClear.Click
         With Me
             .ComboBox1.Text = "其他給付"
             .TextBox4.Text = ""
@@ -104,21 +104,21 @@ Partial Public Class Frm_Personnel_Tax_Caculate
         clsctl.fin0(TextBox12)
     End Sub
 
-    Private Sub TextBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtIncomeAfterTax.TextChanged
         ' This runs on every change to the net field, including when it is cleared, and sends
         ' focus back to the amount box.
         TextBox4.Focus()
     End Sub
 
-    Private Sub TextBox13_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox13_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtInsuranceAmt.TextChanged
         Call show_person()
     End Sub
 
-    Private Sub TextBox4_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox4_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtIncomeAmt.GotFocus
         cls.SetFocusStyle(TextBox4, FocusStyle())
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdConfirm.Click
         Dim h, m As Object
         Dim n, o, s, t As String
         Dim v As Double
@@ -175,12 +175,12 @@ Partial Public Class Frm_Personnel_Tax_Caculate
         End With
     End Sub
 
-    Private Sub Frm_Personnel_Tax_Caculate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Personnel_Tax_Caculate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call Gm.Insert(Gm.Get_module_name(Me.Name), "資遣費給付總額")
         init()
     End Sub
 
-    Private Sub Frm_Personnel_Tax_Caculate_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Personnel_Tax_Caculate_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         clsctl.fromposition(Me, TextBox4, 0, 0)
     End Sub
 End Class

@@ -12,7 +12,7 @@ Partial Class Frm_Personnel_Tax_Caculate
         CalculateTax()
     End Sub
 
-    Private Sub Amount_Validated(ByVal d As Object, ByVal e As System.EventArgs)
+    Private Sub Amount_Validated(ByVal d As Object, ByVal e As System.EventArgs) Handles txtIncomeAmt.Validated
         ' The upper bound exceeds the Integer range, so Visual Basic types this literal as Long.
         Common.FormHelper.ClampValue(txtAmount, 0, 100000000000)
         ' Only numeric text reaches FormatAmount; any other text stays as typed.

@@ -31,6 +31,10 @@ Partial Public Class Frm_ScreenAlbumManagement
         InitializeComponent()
 
         ' 在 InitializeComponent() 调用之后添加任何初始化。
+        ReDim imgBianData(53)
+        tmpImgExtData = New Object() {"jpg", "jpeg", "bmp", "gif", "png", "JPG", "JPEG", "BMP", "GIF", "PNG"}
+        photoWidth = 160
+        photoHeight = 200
 
     End Sub
 
@@ -758,7 +762,7 @@ CONTINUE_GET_BIG_IMG_NAME:
         Me.Close()
     End Sub
 
-    Private Sub Frm_ScreenAlbumManagement_Load(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Frm_ScreenAlbumManagement_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Try
             SysLog.Insert(SysLog.Get_module_name(Me.Name), "设置窗体显示方式")
             '将窗体置为透明
@@ -796,7 +800,7 @@ CONTINUE_GET_BIG_IMG_NAME:
         restoreAllHidePanel()
     End Sub
 
-    Private Sub Frm_ScreenAlbumManagement_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
+    Private Sub Frm_ScreenAlbumManagement_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles MyBase.FormClosed
         SysLog.Insert(SysLog.Get_module_name _
                        (Me.Name), _
                        "关闭个人信息管理模块")
@@ -903,7 +907,7 @@ CONTINUE_GET_BIG_IMG_NAME:
         End Try
     End Sub
 
-    Private Sub Frm_ScreenAlbumManagement_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+    Private Sub Frm_ScreenAlbumManagement_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles MyBase.FormClosing
         '关闭所有大图窗体
         Dim bigImageForm As Frm_ScreenPhotoShowBigImage, isVisible As Boolean
         ' The large-image form is a separate shared window. It is closed here so it does not

@@ -209,7 +209,7 @@ continue_1:
                     AddHandler ctl.MouseUp, AddressOf movePanel_MouseUp
                     AddHandler ctl.MouseDoubleClick, AddressOf Me.movePanel_MouseDoubleClick
                     For Each c As Control In ctl.Controls
-                        If TypeOf c Is PictureBox And InStr(c.Name, "_idiprkjyjd") > 0 Then
+                        If TypeOf c Is PictureBox And InStr(c.Name, "mPhotoshow") > 0 Then
                             AddHandler c.MouseDown, AddressOf movePanel_MouseDown
                             AddHandler c.MouseMove, AddressOf movePanel_MouseMove
                             AddHandler c.MouseUp, AddressOf movePanel_MouseUp

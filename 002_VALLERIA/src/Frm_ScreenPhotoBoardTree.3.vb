@@ -285,7 +285,7 @@ Partial Public Class Frm_ScreenPhotoBoardTree
     ''' 睡眠或解除睡眠
     ''' </summary>
     ''' <remarks>isSleepForever 在 True 与 False 之间切换</remarks>
-    Private Sub 切换睡眠状态(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub 切换睡眠状态(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDoubleClick, myPanelPhoto.MouseDoubleClick
         Try
             If isSleepForever Then
                 isSleepForever = False

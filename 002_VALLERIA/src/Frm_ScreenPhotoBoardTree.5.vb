@@ -118,7 +118,7 @@ Partial Public Class Frm_ScreenPhotoBoardTree
             userTempFormIndex += 1
 
             With tmp_pic
-                .Dock = DockStyle.Fill
+                .Dock = System.Windows.Forms.DockStyle.Fill
                 .BackColor = Color.Transparent
                 .Image = tmpImage
                 .Name = "userTempPic" & userTempFormIndex

@@ -235,7 +235,7 @@ Partial Public Class Frm_ScreenPhotoBoardTree
     End Sub
 
 
-    Private Sub Frm_ScreenPhotoBoardTree_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Frm_ScreenPhotoBoardTree_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
 
@@ -273,7 +273,7 @@ Partial Public Class Frm_ScreenPhotoBoardTree
     End Sub
 
 
-    Private Sub TimerOrnament_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TimerOrnament_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles myTimer.Tick
 
         Try
 

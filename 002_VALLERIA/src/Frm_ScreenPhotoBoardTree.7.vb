@@ -16,7 +16,7 @@ Partial Public Class Frm_ScreenPhotoBoardTree
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Frm_ScreenPhotoBoard_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+    Private Sub Frm_ScreenPhotoBoard_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles MyBase.FormClosing
         ' Stopping the timer first keeps Tick from running while the window closes.
         TmrDisplayNote.Stop()
         ' These flags end in the same state the menu handlers give when their items are unchecked.
@@ -48,7 +48,7 @@ Partial Public Class Frm_ScreenPhotoBoardTree
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Pb_PhotoImg_MouseClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Pb_PhotoImg_MouseClick(ByVal sender As Object, ByVal e As EventArgs) Handles myPhoto_1.MouseClick, myPhoto_2.MouseClick, myPhoto_3.MouseClick, myPhoto_4.MouseClick, myPhoto_5.MouseClick, myPhoto_6.MouseClick, myPhoto_7.MouseClick, myPhoto_8.MouseClick, myPhoto_9.MouseClick, myPhoto_10.MouseClick, myPhoto_11.MouseClick
         Try
             ' The form name used as a value is the default instance, which is created on access if
             ' none exists. Setting the local to Nothing later does not release that instance.
@@ -107,7 +107,7 @@ Partial Public Class Frm_ScreenPhotoBoardTree
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Frm_ScreenPhotoBoard_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
+    Private Sub Frm_ScreenPhotoBoard_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles MyBase.FormClosed
         Try
             ' All steps share one Try, so if logging or disposing throws, setParams is skipped and
             ' the settings are not saved.
@@ -126,7 +126,7 @@ Partial Public Class Frm_ScreenPhotoBoardTree
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub RightClickMenuItemClose_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub RightClickMenuItemClose_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmClose.Click
         Close()
     End Sub
     ''' <summary>
@@ -135,7 +135,7 @@ Partial Public Class Frm_ScreenPhotoBoardTree
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub RightClickMenuItemSetCurrFrmTopMost_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub RightClickMenuItemSetCurrFrmTopMost_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmShowTopMost.Click
         Try
             Dim myScreenPhotoShowBigImage As Frm_ScreenPhotoShowBigImage = Frm_ScreenPhotoShowBigImage
 
@@ -179,7 +179,7 @@ Partial Public Class Frm_ScreenPhotoBoardTree
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub RightClickMenuItemFullScreenCurrFrm_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub RightClickMenuItemFullScreenCurrFrm_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmStartAnimalMove.Click
         Try
             Dim RightClickMenuItemIsChecked As ToolStripMenuItem = RightClickMenuItemFullScreenCurrFrm
             ' The flag is the inverse of the check mark: it is True when the item ends unchecked.
@@ -204,7 +204,7 @@ Partial Public Class Frm_ScreenPhotoBoardTree
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub RightClickMenuItemPlaySwitch_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub RightClickMenuItemPlaySwitch_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmStartFloatXiaoShiJianImage.Click
         Try
             Dim RightClickMenuItemIsChecked As ToolStripMenuItem = RightClickMenuItemPlaySwitch
             ' As above, isScreenPhotoPlay is True when the item ends unchecked.
@@ -228,7 +228,7 @@ Partial Public Class Frm_ScreenPhotoBoardTree
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub RightClickMenuItemDisplayNotePlaySwitch_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub RightClickMenuItemDisplayNotePlaySwitch_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmStartFloatHeart.Click
         Try
             Dim RightClickMenuItemIsChecked As ToolStripMenuItem = RightClickMenuItemDisplayNotePlaySwitch
             ' isPhotoBoardPlayOver is True when the item ends unchecked.

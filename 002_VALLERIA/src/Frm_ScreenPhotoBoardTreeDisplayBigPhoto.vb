@@ -77,7 +77,7 @@ Public Class Frm_ScreenPhotoBoardTreeDisplayBigPhoto
         Moving.setFormTransparent(Me, False)
     End Sub
 
-    Private Sub ApplyTopMostSetting(sender As Object, e As System.EventArgs)
+    Private Sub ApplyTopMostSetting(sender As Object, e As System.EventArgs) Handles MyBase.Shown
         Try
             ' Without a photo the window closes instead of following the tree form's top-most
             ' flag.

@@ -16,6 +16,8 @@ Partial Public Class Frm_ScreenPhotoShowBigImage
         ' Both the panel and the picture box report MouseDown, so a drag can start on either.
         AddHandler myPanel.MouseDown, AddressOf pic_MouseDown
         AddHandler myPictureBox.MouseDown, AddressOf pic_MouseDown
+        myKeepBiLiText = 1
+        myKeepAdd = 0.1
     End Sub
 
     Private Sub Frm_ScreenPhotoShowBigImage_Disposed(ByVal d As Object, ByVal e As System.EventArgs) Handles Me.Disposed

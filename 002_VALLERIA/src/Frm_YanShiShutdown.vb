@@ -26,7 +26,7 @@ Partial Public Class Frm_YanShiShutdown
             strShutdownType = ""
 
             strKey = ""
-            strFalg = g_SysInfo.GetInfo("YanShi", "AfterMinute", "", strKey)
+            strFalg = g_SysInfo.GetInfo("YanShi", "AfterMinute", "AfterMinute|Set_Value", strKey)
 
             If Not g_IsNullValue(strFalg) Then
                 strFilterList = Split(strFalg, "|")
@@ -37,7 +37,7 @@ Partial Public Class Frm_YanShiShutdown
             End If
 
             strKey = ""
-            strFalg = g_SysInfo.GetInfo("YanShi", "AheadSecond", "", strKey)
+            strFalg = g_SysInfo.GetInfo("YanShi", "AheadSecond", "AheadSecond|Set_Value", strKey)
 
             If Not g_IsNullValue(strFalg) Then
                 strFilterList = Split(strFalg, "|")
@@ -45,7 +45,7 @@ Partial Public Class Frm_YanShiShutdown
             End If
 
             strKey = ""
-            strFalg = g_SysInfo.GetInfo("YanShi", "ShutDownType", "", strKey)
+            strFalg = g_SysInfo.GetInfo("YanShi", "ShutDownType", "ShutDownType|Set_Value", strKey)
 
             If Not g_IsNullValue(strFalg) Then
                 strFilterList = Split(strFalg, "|")
@@ -72,7 +72,7 @@ Partial Public Class Frm_YanShiShutdown
 
         With txtShutdownType
             .BeginUpdate()
-            strFilterIncludeList = Split("", "")
+            strFilterIncludeList = Split("關閉顯示器|锁定|關閉顯示屏|注销|待机|休眠|重启|关机|重啟|關機", "|")
             .DataSource = strFilterIncludeList
             .EndUpdate()
         End With
@@ -96,19 +96,19 @@ Partial Public Class Frm_YanShiShutdown
                 strString = strKey & "|"
                 strString = strString & nShutAfterThis & ""
 
-                .Save_Data("YanShi", "AfterMinute", "", strString, strKey, "", "")
+                .Save_Data("YanShi", "AfterMinute", "AfterMinute|Set_Value", strString, strKey, "", "")
 
                 strKey = ""
                 strString = strKey & "|"
                 strString = strString & nShutAheadSecond & ""
 
-                .Save_Data("YanShi", "AheadSecond", "", strString, strKey, "", "")
+                .Save_Data("YanShi", "AheadSecond", "AheadSecond|Set_Value", strString, strKey, "", "")
 
                 strKey = ""
                 strString = strKey & "|"
                 strString = strString & strShutdownType & ""
 
-                .Save_Data("YanShi", "ShutDownType", "", strString, strKey, "", "")
+                .Save_Data("YanShi", "ShutDownType", "ShutDownType|Set_Value", strString, strKey, "", "")
 
             End With
 
@@ -120,7 +120,7 @@ Partial Public Class Frm_YanShiShutdown
     End Sub
 
 
-    Private Sub Frm_Setting_Load(sender As Object, e As EventArgs)
+    Private Sub Frm_Setting_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
 
             g_World_Sys_Info.Insert(g_World_Sys_Info.Get_module_name(Me.Name), "")
@@ -135,7 +135,7 @@ Partial Public Class Frm_YanShiShutdown
     End Sub
 
 
-    Private Sub Check_ShutdownTip_Visible(sender As Object, e As EventArgs)
+    Private Sub Check_ShutdownTip_Visible(sender As Object, e As EventArgs) Handles MyBase.Shown
         Try
 
             ' Reading My.Forms creates the default instance if none exists yet.
@@ -210,7 +210,7 @@ Partial Public Class Frm_YanShiShutdown
 
     End Sub
 
-    Private Sub Frm_YanShiShutdown_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_YanShiShutdown_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
 
         g_World_Sys_Info.Insert(g_World_Sys_Info.Get_module_name(Me.Name), "")
 

@@ -1,7 +1,7 @@
 Public Class clsHouseInfo
     Inherits clsDatabaseLink
     ''' <summary>
-    ''' Returns INSERT text, not the bare id; the id is max + 1, so max 41 gives 42.
+    ''' The new id is max + 1, so max 41 gives 42.
     ''' </summary>
     Public Function Get_New_Id() As String
 
@@ -21,7 +21,7 @@ Public Class clsHouseInfo
             max_id = 1
         End If
 
-        Get_New_Id = "INSERT INTO CRIM_HOUSE (id " & ")" & s_values & CStr(max_id)
+        Get_New_Id = CStr(max_id)
         rs.Close()
         rs = Nothing
         DbDisconnect()

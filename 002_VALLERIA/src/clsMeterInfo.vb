@@ -202,7 +202,7 @@ Partial Public Class clsMeterInfo
         '遍历数组，对于时间进行处理
         For row = 0 To tmp
             j = 1
-            tmp_str2 = obj_meter_info.GetInfo("meter_info", "remark", "meter_id", CStr(theArray(row, 0)))
+            tmp_str2 = obj_meter_info.GetInfo("meter_info", "meter_id", "remark", CStr(theArray(row, 0)))
             tmp_arr = Split(tmp_str2, ",")
             While j <= 15
                 Select Case j

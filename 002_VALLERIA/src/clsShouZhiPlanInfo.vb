@@ -42,9 +42,9 @@ Public Class clsShouZhiPlanInfo
         Tmp_SqlStr(1) = Tmp_Table_Name
         Tmp_SqlStr(2) = " Where  "
         Tmp_SqlStr(3) = Tmp_FieldId_Name
-        Tmp_SqlStr(4) = " = "
-        Tmp_SqlStr(5) = Tmp_Id
-        Tmp_SqlStr(6) = ""
+        Tmp_SqlStr(4) = " = '"
+        Tmp_SqlStr(5) = Replace(Tmp_Id, "'", "''")
+        Tmp_SqlStr(6) = "'"
 
         Sql = String.Concat(Tmp_SqlStr)
         DBRec = QueryExt(Sql)
@@ -78,7 +78,7 @@ Public Class clsShouZhiPlanInfo
             DBRec = QueryExt(SQL)
 
             DBRec.AddNew()
-            Tmp_Field_Name_List = Split(Tmp_Field_Name, ",")
+            Tmp_Field_Name_List = Split(Tmp_Field_Name, "|")
             Tmp_Field_Value_List = Split(Tmp_Field_Value, "|")
             For i = 1 To Tmp_Field_Name_List.Length
                 'Donot update to field: CurrentDate and CurrentTime
@@ -113,9 +113,9 @@ Public Class clsShouZhiPlanInfo
             Tmp_SqlStr(1) = Tmp_Table_Name
             Tmp_SqlStr(2) = " Where  "
             Tmp_SqlStr(3) = Tmp_FieldId_Name
-            Tmp_SqlStr(4) = " = "
-            Tmp_SqlStr(5) = Tmp_Id
-            Tmp_SqlStr(6) = ""
+            Tmp_SqlStr(4) = " = '"
+            Tmp_SqlStr(5) = Replace(Tmp_Id, "'", "''")
+            Tmp_SqlStr(6) = "'"
 
             SQL = String.Concat(Tmp_SqlStr)
 
@@ -125,7 +125,7 @@ Public Class clsShouZhiPlanInfo
                 Exit Sub
             End If
 
-            Tmp_Field_Name_List = Split(Tmp_Field_Name, ",")
+            Tmp_Field_Name_List = Split(Tmp_Field_Name, "|")
 
             Tmp_Field_Value_List = Split(Tmp_Field_Value, "|")
             For i = 1 To Tmp_Field_Name_List.Length
@@ -153,9 +153,9 @@ Public Class clsShouZhiPlanInfo
         Tmp_SqlStr(1) = Tmp_Table_Name
         Tmp_SqlStr(2) = " Where  "
         Tmp_SqlStr(3) = Tmp_FieldId_Name
-        Tmp_SqlStr(4) = " = "
-        Tmp_SqlStr(5) = Tmp_Id
-        Tmp_SqlStr(6) = ""
+        Tmp_SqlStr(4) = " = '"
+        Tmp_SqlStr(5) = Replace(Tmp_Id, "'", "''")
+        Tmp_SqlStr(6) = "'"
 
         SQL = String.Concat(Tmp_SqlStr)
         SqlExt(SQL)

@@ -11,6 +11,14 @@ Namespace rtbPrint.rtbPrintCtrl
     Public Class rtbPrintCtrl
         Inherits RichTextBox
 
+        ''' <summary>Finds text as RichTextBox.Find does and selects the match unless NoHighlight is given
+        ''' (Mono's RichTextBox returns the index but selects nothing).</summary>
+        Public Shadows Function Find(ByVal str As String, ByVal start As Integer, ByVal options As RichTextBoxFinds) As Integer
+            Dim i As Integer = MyBase.Find(str, start, options)
+            If i >= 0 AndAlso (options And RichTextBoxFinds.NoHighlight) = 0 Then [Select](i, str.Length)
+            Return i
+        End Function
+
         ''' <summary>Draws the text from charFrom up to charTo that fits in e.MarginBounds; returns the index after the last character drawn.</summary>
         Public Function Print(ByVal charFrom As Integer, ByVal charTo As Integer, ByVal e As PrintPageEventArgs) As Integer
             Dim last As Integer = Math.Min(charTo, TextLength)

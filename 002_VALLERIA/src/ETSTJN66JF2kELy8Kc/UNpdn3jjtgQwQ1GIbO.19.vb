@@ -38,8 +38,8 @@ Partial Module UNpdn3jjtgQwQ1GIbO
             IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = Nothing
             IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
 
-            sDate = IvMVFjmINM6r8NkuBh.Mq3x3g2Ph6P.GetInfo("SystemSetting", "DataGridSetting", "CusColon", CStr(1))
-            arrDate = Split(sDate, "")
+            sDate = IvMVFjmINM6r8NkuBh.Mq3x3g2Ph6P.GetInfo(GlobalDefinitions.TableOption, GlobalDefinitions.KeyOption, GlobalDefinitions.FieldsOption, CStr(GlobalDefinitions.OptionRowId))
+            arrDate = Split(sDate, "|")
             sColor = ColorTranslator.FromWin32(CInt(arrDate(10)))
             Color1 = ColorTranslator.FromWin32(CInt(arrDate(8)))
 

@@ -30,7 +30,7 @@ Partial Module kpIQrfgo5pplo2IeCt
             HJgrRSiWP9C.SaveAs(ds)
             HJgrRSiWP9C.Close()
             cHIrRvbkEYC.Quit() '//退出Excel
-            System.Runtime.InteropServices.Marshal.ReleaseComObject(cHIrRvbkEYC)  '//释放EXCEL对象
+            If System.Runtime.InteropServices.Marshal.IsComObject(cHIrRvbkEYC) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(cHIrRvbkEYC)  '//释放EXCEL对象
             HJgrRSiWP9C = Nothing
             cHIrRvbkEYC = Nothing
             ' The completion message needs -1 from the export step, yet the function returns -1

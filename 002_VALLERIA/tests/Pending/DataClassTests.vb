@@ -86,7 +86,7 @@ Public Class SystemSettingTests
 End Class
 
 <Collection("Database")>
-Public Class BankCardTests
+Public Class BankCardInfoTests
     Inherits FreshDatabase
 
     <Fact>
@@ -102,6 +102,7 @@ Public Class BankCardTests
         Assert.True(overlap)
         Assert.Single(Messages)
         Assert.False(card.Check_Record_Is_Overlap("6222020200112233", ""))
+        Assert.True(card.Operate_Allowed("2"))
         card.Delete("bank_card_info", "id", "2")
         Assert.Equal("", card.Get_Bank_Card_No(2))
     End Sub
@@ -114,6 +115,7 @@ Public Class BankSaveInfoTests
     <Fact>
     Public Sub SavesADepositAndReadsItBackByAccountCardAndSerial()
         Dim save As New clsBankSaveInfo
+        Execute("insert into M_Sys_Bank (Card_Id, Card_No, Bank_Name, Bank_Address) values ('BC2', '6222', '工商银行', '一路1号')")
         save.Save_Data("M_Bank_Save_Info", "Account_Id", "Account_Id|Account_Serial|Account_No|Card_Id|Coin_Type|Save_Type|Principal_Amt|PMT_Amt|Year_Rate|Valid_Date|Save_Period|CreditUseStartDate|CreditExpireDate",
                        "M_Bank_Save_Info1|0000000001|6222-01|BC2|人民币|整存整取|10000||0.0275|2024-01-05|12|2024-01-01|2099-12-31", "M_Bank_Save_Info1", "", "", False)
         Assert.Equal("M_Bank_Save_Info2", save.Get_New_Id())
@@ -122,7 +124,8 @@ Public Class BankSaveInfoTests
         Assert.Equal("BC2", save.Get_Card_Id("M_Bank_Save_Info1"))
         Assert.Equal("0000000002", save.Get_New_Account_Serial("BC2"))
         Assert.Equal("0000000001", save.Get_New_Account_Serial("BC9"))
-        Assert.Equal("M_Bank_Save_Info1|0000000001|6222-01|BC2|人民币|整存整取|10000||0.0275", save.Get_Bank_Account_No_Info("M_Bank_Save_Info1"))
+        ' number, bank, address, principal, payment, rate, period, start date, type (Get_Current_FV takes 5, 7, 6, 3, 4, 8)
+        Assert.Equal("6222-01|工商银行|一路1号|10000||0.0275|12|" & CStr(#1/5/2024#) & "|整存整取", save.Get_Bank_Account_No_Info("M_Bank_Save_Info1"))
         save.Update_Custom("M_Bank_Save_Info", "Account_Id", "'M_Bank_Save_Info1'", "Principal_Amt", "12000")
         Assert.Equal(12000.0, CDbl(Scalar("select Principal_Amt from M_Bank_Save_Info")))
         Assert.True(save.isValidCreditCard("BC2"))
@@ -152,7 +155,7 @@ Public Class BudgetInfoTests
     <Fact>
     Public Sub SumsThePayoutsOfTheBudgetPeriodUpToTheDateAndRefusesADuplicateName()
         Dim budget As New clsBudgetInfo
-        Execute("insert into Table_BudgetInfo (AutoId, Field_Name, item_id, budget_amt, period, start_dt, end_dt, is_warning_flag) values (1, '一月伙食', 'ZC_01', 1000, '月', '2024-01-01', '2024-01-31', '0')")
+        Execute("insert into M_Budget_Info (Budget_Id, Budget_Name, Item_Id, Amt, Period, Start_Date, End_Date, Warned_Flag) values ('BG2', '一月伙食', 'ZC_01', 1000, '月', '2024-01-01', '2024-01-31', 0)")
         Execute("insert into M_Payout (Payout_Id, Payout_Date, Item_Id, Amt, Amount) values ('P1', '2024-01-05', 'ZC_01', 300, 1)")
         Execute("insert into M_Payout (Payout_Id, Payout_Date, Item_Id, Amt, Amount) values ('P2', '2024-01-15', 'ZC_01', 500, 1)")
         Execute("insert into M_Payout (Payout_Id, Payout_Date, Item_Id, Amt, Amount) values ('P3', '2024-01-25', 'ZC_01', 400, 1)")
@@ -214,8 +217,8 @@ Public Class FamilyMemberTests
     Public Sub NumbersMembersFindsThemAndRefusesADisabledOrReferencedOne()
         Dim member As New clsFamilyMember
         Assert.Equal("1", member.Get_New_Id())
-        member.Save_Data("Family_Member", "Member_Id", "Member_Id|Member_Name|IsEnabled", "1|张三|True", "1", "", "", False)
-        member.Save_Data("Family_Member", "Member_Id", "Member_Id|Member_Name|IsEnabled", "2|李四|False", "2", "", "", False)
+        member.Save_Data("M_Sys_Family", "Member_Id", "Member_Id|Member_Name|Enable_Flag", "1|张三|True", "1", "", "", False)
+        member.Save_Data("M_Sys_Family", "Member_Id", "Member_Id|Member_Name|Enable_Flag", "2|李四|False", "2", "", "", False)
         Assert.Equal("3", member.Get_New_Id())
         Assert.Equal(1, CInt(member.Get_Member_Id("张三")))
         Assert.Equal("李四", member.Get_Member_Name("2"))
@@ -273,18 +276,17 @@ Public Class HouseInfoTests
     Inherits FreshDatabase
 
     <Fact>
-    Public Sub AddsAHouseNamesItAndRefusesTheSameName()
+    Public Sub NumbersHousesNamesThemAndRefusesTheSameName()
         Dim house As New clsHouseInfo
-        Dim insert As String = house.Get_New_Id()
-        Assert.Equal("INSERT INTO CRIM_HOUSE (id )VALUES(1", insert)
-        house.SqlExt(insert & ")")
-        Execute("update CRIM_HOUSE set type = 1, name = '东城小区3号' where id = 1")
+        Assert.Equal("1", house.Get_New_Id())
+        Execute("insert into M_Sys_House (House_Id, House_Name, House_Type) values (1, '东城小区3号', '自有房')")
+        Assert.Equal("2", house.Get_New_Id())
         Assert.Equal("东城小区3号", house.Get_House_Name(1))
         Dim overlap As Boolean
-        Answering(Sub() overlap = house.Check_Record_Is_Overlap(2, "东城小区3号"))
+        Answering(Sub() overlap = house.Check_Record_Is_Overlap("租赁房", "东城小区3号"))
         Assert.True(overlap)
-        Assert.False(house.Check_Record_Is_Overlap(2, "西城小区5号"))
-        Assert.False(house.Check_Record_Is_Overlap(2, ""))
+        Assert.False(house.Check_Record_Is_Overlap("租赁房", "西城小区5号"))
+        Assert.False(house.Check_Record_Is_Overlap("租赁房", ""))
     End Sub
 End Class
 
@@ -296,7 +298,7 @@ Public Class MeterInfoTests
     Public Sub FindsTheReadingsBeforeAndAfterAMeterReading()
         Dim meter As New clsMeterInfo
         Assert.Equal("M1", meter.Get_New_Id())
-        Execute("insert into meter_info (meter_id, house_no, meter_type, meter_no) values (7, 'H1', '电表', 'E1')")
+        Execute("insert into M_Meter (Meter_Id, Meter_Type, House_Id) values ('M7', '电表', '1')")
         Assert.Equal("M8", meter.Get_New_Id())
         Execute("insert into meter_data (meter_data_id, house_no, meter_type, meter_no, read_date, read_value) values (1, 'H1', '电表', 'E1', '2024-01-01', 100)")
         Execute("insert into meter_data (meter_data_id, house_no, meter_type, meter_no, read_date, read_value) values (2, 'H1', '电表', 'E1', '2024-02-01', 180)")
@@ -306,6 +308,27 @@ Public Class MeterInfoTests
         Assert.Equal(2, CInt(meter.Get_Previous_Record("H1", "电表", "E1")))
         Assert.Equal(#2/1/2024#, CDate(meter.Get_Next_Date("H1", "电表", "E1")))
         Assert.Equal("", meter.Get_Next_Date("H1", "", "E1"))
+    End Sub
+
+    ' The meter list (Frm_Meter_Record_Mgr, Frm_Meter_Record_Analysis): the readings the editor saves
+    ' in M_Meter, with the days, the use and the cost worked out.
+    <Fact>
+    Public Sub ListsTheReadingsWithDaysUseAndCost()
+        Dim meter As New clsMeterInfo
+        Execute("insert into M_Sys_House (House_Id, House_Name) values (1, '老房')")
+        Execute("insert into M_Meter (Meter_Id, Meter_Type, Meter_Start_Date, Meter_End_Date, Meter_UnitPrice, Meter_Previous_Record, Meter_Current_Record, House_Id) values ('M1', '电表', '2024-01-01', '2024-02-01', 0.5, 100, 180, '1')")
+        Execute("insert into M_Meter (Meter_Id, Meter_Type, Meter_Start_Date, Meter_End_Date, Meter_UnitPrice, Meter_Previous_Record, Meter_Current_Record, House_Id) values ('M2', '水表', '2024-01-01', '2024-01-11', 3, 10, 14, '1')")
+        Dim table As Object() = CType(meter.getOilTableArray(""), Object())
+        Dim data As Object(,) = CType(table(1), Object(,))
+        Assert.Equal("meter_id", CType(table(0), Object())(0))
+        Assert.Equal(2, data.GetLength(0))
+        Assert.Equal("M2", data(0, 0))
+        Assert.Equal("老房", data(0, 2))
+        Assert.Equal(10, CInt(data(0, 8)))
+        Assert.Equal(4.0, CDbl(data(0, 12)))
+        Assert.Equal(12.0, CDbl(data(0, 13)))
+        Assert.Equal(31, CInt(data(1, 8)))
+        Assert.Equal(40.0, CDbl(data(1, 13)))
     End Sub
 End Class
 
@@ -341,8 +364,9 @@ Public Class ShouZhiPlanInfoTests
         Dim plan As New clsShouZhiPlanInfo
         Assert.Equal("SZ1", plan.Get_New_Id())
         Dim start As Date = Today.AddMonths(-2)
-        Execute("insert into ShouZhiPlan (PlanId, StartDate, EndDate, Remark, Cycle, Subject, Item, Amount, Quantity, Payer, Payee, Purpose, BankAccountNo, FinanceTitle) values ('SZ1', '" &
-                start.ToString("yyyy-MM-dd") & "', '" & Today.AddMonths(1).ToString("yyyy-MM-dd") & "', '房租', '1M', 'SR_02', '收入房租', 1500, 1, '租客', '', '', '', '出租收入')")
+        Execute("insert into 计划申请 (PlanId, StartDate, EndDate, PlanNo, Term, ItemName, ZhiChuType, Amount, Price, Source, MemberId, Category, AccountId) values ('SZ1', '" &
+                start.ToString("yyyy-MM-dd") & "', '" & Today.AddMonths(1).ToString("yyyy-MM-dd") & "', '出租收入', '1月', 'SR_02', '收入房租', 1500, 1, '租客', '', '', '')")
+        Assert.Equal("SZ2", plan.Get_New_Id())
         Assert.True(plan.IsExist_In_Db("出租收入"))
         Assert.False(plan.IsExist_In_Db("工资"))
         Answering(Sub() plan.executePlan())
@@ -351,10 +375,22 @@ Public Class ShouZhiPlanInfoTests
         Assert.Equal(3, CInt(Scalar("select count(*) from ShouRu where Subject='SR_02'")))
         Assert.Equal(start, CDate(Scalar("select min(ReceiveDate) from ShouRu")))
     End Sub
+
+    ' The plan editor's save (Frm_ShouZhiPlan_Add): the fields joined by "|", keyed by 申请添加.
+    <Fact>
+    Public Sub SavesAPlanAsThePlanEditorDoes()
+        Dim plan As New clsShouZhiPlanInfo
+        Answering(Sub() plan.Save_Data("计划申请", "申请添加", "PlanId|StartDate|EndDate|PlanNo|Term|ZhiChuType|ItemName|Amount|Price|Category|Source|MemberId|AccountId|Inputer|InputDate|Modifier|ModifyDate",
+                                       "SZ1|2024-01-01|2024-12-31|房租|1月|支出|ZC_01|1500|1|||1||admin|2024-01-01|admin|2024-01-01", "SZ1", "", ""))
+        Assert.Equal({"Data saved successfully."}, Messages)
+        Assert.Equal("房租", Scalar("select PlanNo from 计划申请 where PlanId = 'SZ1'"))
+        Assert.Equal("1M", Scalar("select Cycle from ShouZhiPlan"))
+        Assert.Equal("SZ2", plan.Get_New_Id())
+    End Sub
 End Class
 
 <Collection("Database")>
-Public Class HolidayTests
+Public Class HolidayInfoTests
     Inherits FreshDatabase
 
     <Fact>
@@ -453,5 +489,33 @@ Public Class FilePathMgrTests
         Assert.Equal(0, CInt(Scalar("select count(*) from MSysObjects where Name='FilePathMgr'")))
         files.BuiltFilePathMgrTable()
         Assert.Equal(1, CInt(Scalar("select count(*) from MSysObjects where Name='FilePathMgr'")))
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class SubjectTreeTests
+    Inherits FreshDatabase
+
+    ' The subject picker of the payout and income editors: the subjects of one type as a tree; the
+    ' chosen one's code and name path go into the editor's two boxes.
+    <Fact>
+    Public Sub ListsTheSubjectsOfATypeAndFillsBothBoxes()
+        Execute("insert into M_Sys_Item (Item_Id, Item_Name, Parent_Item_Id, Item_Type_Id, Sort_Height) values ('ZC_01', '餐饮', 'ZC', 'ZC', 1)")
+        Execute("insert into M_Sys_Item (Item_Id, Item_Name, Parent_Item_Id, Item_Type_Id, Sort_Height) values ('ZC_0101', '早餐', 'ZC_01', 'ZC', 1)")
+        Execute("insert into M_Sys_Item (Item_Id, Item_Name, Parent_Item_Id, Item_Type_Id, Sort_Height) values ('SR_01', '工资', 'SR', 'SR', 1)")
+        Using editor As New Form, idBox As New TextBox, nameBox As New TextBox
+            editor.Controls.Add(idBox)
+            editor.Controls.Add(nameBox)
+            editor.Show()
+            Dim picker As New Frm_Subject_Tree With {.InParentForm = editor, .IdTextControl = idBox, .ValueTextControl = nameBox, .strFilterItemType = "ZC"}
+            Answering(Sub() picker.Show())
+            Assert.Empty(Messages)
+            Assert.Equal(1, picker.TreeViewSubject.Nodes.Count)
+            Assert.Equal("支出", picker.TreeViewSubject.Nodes(0).Text)
+            picker.TreeViewSubject.SelectedNode = picker.TreeViewSubject.Nodes.Find("ZC_0101", True)(0)
+            picker.CmdConfirm.PerformClick()
+            Assert.Equal("ZC_0101", idBox.Text)
+            Assert.Equal("支出\餐饮\早餐", nameBox.Text)
+        End Using
     End Sub
 End Class

@@ -144,9 +144,9 @@ Public Class CalendarDiaryTests
         SaveDiary("2024-3-20", "看牙医")
         Assert.Equal("去公园", Scalar("select Diary_Info from User_Diary where Diary_Date = '20240305'"))
 
-        ' 2024-03-01 is a Friday: the 5th sits in row 0, column 2 (Tuesday).
+        ' 2024-03-01 is a Friday (row 0, column 5): the 5th sits in row 1, column 2 (Tuesday).
         Dim grid As DataGridView = CType(Ctl(calendar, "DataView"), DataGridView)
-        Assert.Equal("5" & vbCrLf & "去公园", grid.Rows(0).Cells(2).Value)
+        Assert.Equal("5" & vbCrLf & "去公园", grid.Rows(1).Cells(2).Value)
         Assert.Equal("20" & vbCrLf & "看牙医", grid.Rows(3).Cells(3).Value)
         Assert.Equal("", grid.Rows(0).Cells(0).Value)
 
@@ -224,18 +224,28 @@ Public Class NoteBookTests
         Dim rtb As RichTextBox = CType(Ctl(frm, "txtNoteInfo"), RichTextBox)
         rtb.Text = "早上买菜，晚上买书"
         Dim find As Frm_NoteAffairFind = DefaultForm(Of Frm_NoteAffairFind)()
+        Dim notFound As Label = CType(Ctl(find, "lblMsg"), Label)
         Answering(Sub()
                       Run(frm, "btnFind_Click_13", frm, EventArgs.Empty)
                       CType(Ctl(find, "txtFind"), TextBox).Text = "买"
                       Click(find, "cmdFind")
                   End Sub)
-        Assert.Equal(2, rtb.SelectionStart)
+        Assert.False(notFound.Visible)
+        ' Replacing all relies on the editor selecting what it finds (else textAllReplace loops).
+        CType(rtb, rtbPrint.rtbPrintCtrl.rtbPrintCtrl).Find("买", 0, RichTextBoxFinds.MatchCase)
+        Assert.Equal("买", rtb.SelectedText)
         Answering(Sub()
                       find.displayReplaceInterface()
                       CType(Ctl(find, "txtReplace"), TextBox).Text = "卖"
                       Click(find, "CmdAllReplace")
                   End Sub)
         Assert.Equal("早上卖菜，晚上卖书", rtb.Text)
+        Answering(Sub()
+                      CType(Ctl(find, "txtFind"), TextBox).Text = "买"
+                      Click(find, "cmdFind")
+                  End Sub)
+        Assert.True(notFound.Visible)
+        Assert.Equal("记录未找到", notFound.Text)
         Answering(Sub()
                       CType(Ctl(find, "txtFind"), TextBox).Text = ""
                       Click(find, "cmdFind")

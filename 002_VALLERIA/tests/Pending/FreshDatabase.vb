@@ -4,7 +4,9 @@ Imports System.Reflection
 ' afresh from the schema the build ships beside it (DB\HKSDB.sql), and the program's database path
 ' (clsDatabaseLink.MainDbPath, the file every link opens) is pointed at it, as the program points it
 ' at AppPath & DbFolder & DbName & DbExtension (under the test host, Application.StartupPath is the
-' host's folder, not the test folder). Message boxes the code shows are answered and recorded.
+' host's folder, not the test folder). Each data object of the program (GlobalDefinitions) keeps a
+' connection of its own; all are closed first, so that each opens the fresh file. Message boxes the
+' code shows are answered and recorded.
 Public MustInherit Class FreshDatabase
     Protected Shared ReadOnly DbFolder As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DB")
     Protected Shared ReadOnly DbFile As String = IO.Path.Combine(DbFolder, "HKSDB.jaltazo")
@@ -12,7 +14,10 @@ Public MustInherit Class FreshDatabase
     Protected ReadOnly Messages As New List(Of String)
 
     Protected Sub New()
-        cV0f4diHATHKN6iuuF.GlobalDefinitions.DatabaseLink.DbApiDisconnect()
+        For Each f As FieldInfo In GetType(cV0f4diHATHKN6iuuF.GlobalDefinitions).GetFields(BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic)
+            Dim link As clsDatabaseLink = TryCast(f.GetValue(Nothing), clsDatabaseLink)
+            If link IsNot Nothing Then link.DbApiDisconnect()
+        Next
         If IO.File.Exists(DbFile) Then IO.File.Delete(DbFile)
         Dim sqlite As Assembly = Assembly.Load("Mono.Data.Sqlite, Version=4.0.0.0, Culture=neutral, PublicKeyToken=0738eb9f132ed756")
         Dim conn As Object = Activator.CreateInstance(sqlite.GetType("Mono.Data.Sqlite.SqliteConnection"), "Data Source=" & DbFile)

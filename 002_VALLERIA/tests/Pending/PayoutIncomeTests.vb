@@ -98,16 +98,33 @@ Public Class IncomeManagerTests
         Execute("insert into M_Income (Income_Id, Income_Date, Project, Item_Id, Amt, Amount, Member_Id, Is_Auto) values ('IN2', '" & Format(Today, "yyyy-MM-dd") & "', '奖金', 'SR_02', 50, 2, '', 0)")
         Dim frm As New Frm_Income_Mgr()
         Dim grid As DataGridView = Nothing
-        Answering(Sub()
-                      frm.Show()
-                      grid = CType(Ctl(frm, "dgData"), DataGridView)
-                      Assert.Equal(2, grid.RowCount)
-                      grid.Rows(1).Selected = True
-                      Click(frm, "ToolStripButton1")
-                  End Sub)
-        Assert.Equal(1, grid.RowCount)
-        Assert.Equal(1, CInt(Scalar("select count(*) from M_Income")))
-        frm.Close()
+        Try
+            ' A user without the delete right (Frm_Income_Mgr.ToolStripButton1) is refused.
+            cV0f4diHATHKN6iuuF.LoginName = "guest"
+            Answering(Sub()
+                          frm.Show()
+                          grid = CType(Ctl(frm, "dgData"), DataGridView)
+                          Assert.Equal(2, grid.RowCount)
+                          grid.ClearSelection()
+                          grid.Rows(1).Selected = True
+                          Click(frm, "ToolStripButton1")
+                      End Sub)
+            Assert.Contains("没有权限操作", Messages)
+            Assert.Equal(2, CInt(Scalar("select count(*) from M_Income")))
+            cV0f4diHATHKN6iuuF.LoginName = cV0f4diHATHKN6iuuF.AdminAccount
+            Answering(Sub()
+                          Dim id As String = CStr(grid.Rows(1).Cells(0).Value)
+                          grid.ClearSelection()
+                          grid.Rows(1).Selected = True
+                          Click(frm, "ToolStripButton1")
+                          Assert.Equal(1, grid.RowCount)
+                          Assert.Equal(0, CInt(Scalar("select count(*) from M_Income where Income_Id='" & id & "'")))
+                      End Sub)
+            Assert.Equal(1, CInt(Scalar("select count(*) from M_Income")))
+        Finally
+            cV0f4diHATHKN6iuuF.LoginName = ""
+            frm.Close()
+        End Try
     End Sub
 End Class
 

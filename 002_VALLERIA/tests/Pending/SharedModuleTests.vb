@@ -47,3 +47,55 @@ Public Class SharedModuleTests
         Assert.Equal("", afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.GetIdCardCheckCode(""))
     End Sub
 End Class
+
+' The shared routines that read the database: the list colouring of the payout, income and
+' withdrawal managers, the database check and the busy flag, and the export to Excel.
+<Collection("Database")>
+Public Class SharedDataRoutineTests
+    Inherits FreshDatabase
+
+    ' A list's rows take the options' table colour; those the query names take the selection colour,
+    ' today's the input colour (M_Sys_Option Sel_Color, Curr_Input_Color, Table_Back_Color).
+    <Fact>
+    Public Sub ListRowsTakeTheColoursOfTheOptions()
+        Using grid As New DataGridView With {.AllowUserToAddRows = False, .ColumnCount = 2}
+            grid.Rows.Add("ZC1", "2024-01-05")
+            grid.Rows.Add("ZC2", Today.ToString("yyyy-MM-dd"))
+            grid.Rows.Add("ZC3", "2024-01-07")
+            Answering(Sub() ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.XZQxHtoQ082(grid, "select 'ZC3'"))
+            Assert.Empty(Messages)
+            Assert.Equal(Drawing.ColorTranslator.FromWin32(16777215).ToArgb(), grid.Rows(0).Cells(0).Style.BackColor.ToArgb())
+            Assert.Equal(Drawing.ColorTranslator.FromWin32(9639167).ToArgb(), grid.Rows(1).Cells(0).Style.BackColor.ToArgb())
+            Assert.Equal(Drawing.ColorTranslator.FromWin32(16711680).ToArgb(), grid.Rows(2).Cells(0).Style.BackColor.ToArgb())
+        End Using
+    End Sub
+
+    ' The deposit analysis waits only while another query holds the database.
+    <Fact>
+    Public Sub TheDatabaseIsReadyAndBusyOnlyWhileAQueryRuns()
+        Assert.True(VALLERIA.Public_Main.Db_Is_Ready())
+        Assert.False(VALLERIA.Common.FormHelper.IsNetRunning(Nothing))
+        VALLERIA.PublicVar.gDbState = VALLERIA.PublicVar.gDbBusy
+        Assert.True(VALLERIA.Common.FormHelper.IsNetRunning(Nothing))
+        VALLERIA.PublicVar.gDbState = VALLERIA.PublicVar.gDbIdle
+    End Sub
+
+    ' The export of a list (the managers' 导出): the rows go to the file and the end is reported.
+    <Fact>
+    Public Sub ExportWritesTheListToTheFileAndReportsTheEnd()
+        Dim file As String = IO.Path.Combine(DbFolder, "export-test.xls")
+        If IO.File.Exists(file) Then IO.File.Delete(file)
+        Using view As New Form, grid As New DataGridView With {.AllowUserToAddRows = False, .ColumnCount = 2}, bar As New ProgressBar, info As New Label
+            view.Controls.Add(grid)
+            grid.Columns(0).HeaderText = "编号"
+            grid.Columns(1).HeaderText = "名称"
+            grid.Rows.Add("1", "张三")
+            grid.Rows.Add("2", "李四")
+            Dim result As Integer
+            Answering(Sub() result = afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.trGrV4TpAL6(file, grid, bar, info, view))
+            Assert.Equal(-1, result)
+            Assert.Equal({"数据导出完成！"}, Messages)
+        End Using
+        Assert.Contains("李四", IO.File.ReadAllText(file))
+    End Sub
+End Class

@@ -1,0 +1,260 @@
+Imports System.Reflection
+Imports VALLERIA
+
+' Part "tools" (issue 15): RMB amount in capitals with the number keyboard, income tax (from
+' just behind the licence gate), certificate numbers, the speech clock through the media
+' stand-in, and the delayed shutdown through WindowsController, whose Windows calls the
+' Win32Api stand-in only records. Each test drives the forms' own handlers on a database made
+' from the schema (FreshDatabase); message boxes are answered with Yes/OK and recorded.
+
+Friend Module ToolPartForms
+    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
+
+    ' A control or field of a form, by the name its code uses.
+    Public Function Ctl15(ByVal frm As Object, ByVal name As String) As Object
+        Dim p As PropertyInfo = frm.GetType().GetProperty(name, Flags)
+        If p IsNot Nothing Then Return p.GetValue(frm, Nothing)
+        Return frm.GetType().GetField(name, Flags).GetValue(frm)
+    End Function
+
+    Public Function Text15(ByVal frm As Object, ByVal name As String) As String
+        Return CType(Ctl15(frm, name), Control).Text
+    End Function
+
+    Public Sub Set15(ByVal frm As Object, ByVal name As String, ByVal text As String)
+        CType(Ctl15(frm, name), Control).Text = text
+    End Sub
+
+    Public Sub Click15(ByVal frm As Object, ByVal name As String)
+        Dim c As Object = Ctl15(frm, name)
+        If TypeOf c Is ToolStripItem Then CType(c, ToolStripItem).PerformClick() Else CType(c, Button).PerformClick()
+    End Sub
+
+    ' A handler or routine of a form, by its name.
+    Public Function Run15(ByVal frm As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
+        Return frm.GetType().GetMethod(name, Flags).Invoke(frm, args)
+    End Function
+
+    ' The form's default instance (My.Forms of the program), which its own code opens and calls.
+    Public Function Default15(Of T As Form)() As T
+        Dim myProject As Type = GetType(Frm_Main).Assembly.GetType("VALLERIA.My.MyProject")
+        Dim forms As Object = myProject.GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing, Nothing)
+        Return CType(forms.GetType().GetProperty(GetType(T).Name).GetValue(forms, Nothing), T)
+    End Function
+
+    ' Lets the forms' timers and the media stand-in run until the condition holds (at most seconds).
+    Public Function WaitFor15(ByVal condition As Func(Of Boolean), ByVal seconds As Integer) As Boolean
+        Dim until As Date = Now.AddSeconds(seconds)
+        Do While Not condition() AndAlso Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        Return condition()
+    End Function
+End Module
+
+<Collection("Database")>
+Public Class RmbAndNumberKeyboardTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub WritesAmountsInCapitalsAndRefusesText()
+        Dim frm As New Frm_RMB_Convert_To_Upper()
+        Answering(Sub()
+                      frm.Show()
+                      Set15(frm, "txtAmt", "1234.56")
+                      Assert.Equal("壹仟贰佰叁拾肆圆伍角陆分", Text15(frm, "txtAmtConverted"))
+                      Set15(frm, "txtAmt", "100")
+                      Assert.Equal("壹佰圆整", Text15(frm, "txtAmtConverted"))
+                      Set15(frm, "txtAmt", "100200.05")
+                      Assert.Equal("壹拾万零贰佰圆零伍分", Text15(frm, "txtAmtConverted"))
+                      Set15(frm, "txtAmt", "abc")
+                      Assert.Equal("", Text15(frm, "txtAmtConverted"))
+                      Run15(frm, "txtAmt_Leave", frm, EventArgs.Empty)
+                  End Sub)
+        Assert.Contains("请输入数字，且长度不能大于27位！", Messages)
+        Assert.Equal("", Text15(frm, "txtAmt"))
+        ' The number keyboard the picture button opens writes into the amount box.
+        Answering(Sub()
+                      Run15(frm, "btnNumber_Click", frm, EventArgs.Empty)
+                      Dim pad As Frm_Number_Keyboard = Default15(Of Frm_Number_Keyboard)()
+                      Assert.True(pad.Visible)
+                      Click15(pad, "Cmd_2")
+                      Click15(pad, "Cmd_0")
+                      Click15(pad, "CmdPoint")
+                      Click15(pad, "Cmd_5")
+                      pad.Close()
+                  End Sub)
+        Assert.Equal("20.5", Text15(frm, "txtAmt"))
+        Assert.Equal("贰拾圆伍角", Text15(frm, "txtAmtConverted"))
+        frm.Close()
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class PersonnelTaxTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub CalculatesWageTaxAndRefusesAnIncomeBelowTheThreshold()
+        ' The menu opens this window only for a registered product; the test starts behind that check.
+        Assert.False(cV0f4diHATHKN6iuuF.GlobalDefinitions.ProductRegInfo.Product_Is_Registration())
+        Dim frm As New Frm_Personnel_Tax_Caculate()
+        Answering(Sub()
+                      frm.Show()
+                      Dim item As ComboBox = Ctl15(frm, "txtPersonTaxType")
+                      Assert.Contains("工资、薪金所得|税目1", item.Items.Cast(Of Object)().Select(Function(o) CStr(o)))
+                      item.Text = "工资、薪金所得|税目1"
+                      Set15(frm, "txtIncomeAmt", "8000")
+                      Click15(frm, "CmdConfirm")
+                      Assert.Equal("4,500.0000", Text15(frm, "txtRatepayingAmt"))
+                      Assert.Equal("10.0000%", Text15(frm, "txtAdaptiveTaxRate"))
+                      Assert.Equal("105.0000", Text15(frm, "txtFastCalcAmt"))
+                      Assert.Equal("345.0000", Text15(frm, "txtTaxAmt"))
+                      Assert.Equal("7,655.0000", Text15(frm, "txtIncomeAfterTax"))
+                      Set15(frm, "txtIncomeAmt", "20000")
+                      Set15(frm, "txtInsuranceAmt", "2000")
+                      Click15(frm, "CmdConfirm")
+                      Assert.Equal("2,620.0000", Text15(frm, "txtTaxAmt"))
+                      Assert.Equal("15,380.0000", Text15(frm, "txtIncomeAfterTax"))
+                      Set15(frm, "txtInsuranceAmt", "0")
+                      Set15(frm, "txtIncomeAmt", "3000")
+                      Click15(frm, "CmdConfirm")
+                  End Sub)
+        Assert.Contains("超過應給付之資遣費總額,請重新輸入", Messages)
+        Assert.Equal("", Text15(frm, "txtIncomeAmt"))
+        frm.Close()
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class CertificateNoTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub ReadsRegionBirthSexAndRefusesAWrongCheckDigit()
+        Dim frm As New Frm_CertificateNo_Query()
+        Answering(Sub()
+                      frm.Show()
+                      Set15(frm, "strCertificateNo", "11010519491231002X")
+                      Click15(frm, "CmdQuery")
+                      Assert.Equal("北京市朝阳区", Text15(frm, "strAddress"))
+                      Assert.Equal("女", Text15(frm, "strGender"))
+                      Assert.Equal("查询结果：", Text15(frm, "LblResult"))
+                      Set15(frm, "strCertificateNo", "440106198001010019")
+                      Click15(frm, "CmdQuery")
+                      Assert.Equal("广东省广州市天河区", Text15(frm, "strAddress"))
+                      Assert.Equal("男", Text15(frm, "strGender"))
+                      Set15(frm, "strCertificateNo", "110105194912310021")
+                      Click15(frm, "CmdQuery")
+                  End Sub)
+        Assert.Contains("身份证号码校验错误，请检查！", Messages)
+        Assert.Equal("", Text15(frm, "strAddress"))
+        Assert.Equal("", Text15(frm, "LblResult"))
+        frm.Close()
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class SpeechClockTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub SpeaksTheTimeClipByClipAndCloses()
+        ' The sound folder with an empty file for each clip (no sound ships; the stand-in plays nothing).
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "speech-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(IO.Path.Combine(folder, "Number"))
+        For Each clip As String In {"现在是", "chimes", "notify", "凌晨", "上午", "下午", "晚上", "两", "点", "零", "分"}
+            IO.File.WriteAllText(IO.Path.Combine(folder, clip & ".wav"), "")
+        Next
+        For n As Integer = 0 To 60
+            IO.File.WriteAllText(IO.Path.Combine(folder, "Number\" & n & ".wav"), "")
+            IO.File.WriteAllText(IO.Path.Combine(folder, "Number", n & ".wav"), "")
+        Next
+        Dim oldFolder As String = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.NPYx36mBp3W
+        cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.NPYx36mBp3W = folder & IO.Path.DirectorySeparatorChar
+        Try
+            Dim frm As New Frm_Speech_Clock_OnTime()
+            Dim player As AxWMPLib.AxWindowsMediaPlayer = Ctl15(frm, "BackgroundSound")
+            Dim played As New List(Of String)
+            Dim closing As Boolean = False
+            AddHandler frm.FormClosing, Sub(s, e) closing = True
+            AddHandler player.PlayStateChange, Sub(s, e)
+                                                   If e.newState = WMPLib.WMPPlayState.wmppsPlaying AndAlso Not closing Then played.Add(IO.Path.GetFileName(player.URL.Replace(folder, "")))
+                                               End Sub
+            frm.MyCurrTime = #10:05:00 AM#
+            Answering(Sub()
+                          frm.Show()
+                          Assert.True(WaitFor15(Function() frm.IsDisposed, 15))
+                      End Sub)
+            Assert.Equal({"现在是.wav", "notify.wav", "上午.wav", "Number\10.wav", "点.wav", "零.wav", "Number\5.wav", "分.wav"}, played.ToArray())
+            Assert.Empty(Messages)
+            ' A time whose clip is missing is refused with the form's message.
+            IO.File.Delete(IO.Path.Combine(folder, "现在是.wav"))
+            Dim frm2 As New Frm_Speech_Clock_OnTime()
+            frm2.MyCurrTime = #3:00:00 PM#
+            Answering(Sub() frm2.Show())
+            Assert.Contains("准备播放的语音文件不存在,请确认文件是否在可读写分区。语音文件位置", Messages)
+            Assert.True(frm2.IsDisposed)
+        Finally
+            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.NPYx36mBp3W = oldFolder
+        End Try
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class DelayedShutdownTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub SavesTheSettingsRunsTheChosenCommandAndCancels()
+        Dim setting As New Frm_YanShiShutdown()
+        Answering(Sub()
+                      setting.Show()
+                      Dim kind As ComboBox = Ctl15(setting, "txtShutdownType")
+                      Assert.Equal(10, kind.Items.Count)
+                      kind.SelectedItem = "关机"
+                      CType(Ctl15(setting, "nudAfterMinute"), NumericUpDown).Value = 5
+                      CType(Ctl15(setting, "nudAheadSecond"), NumericUpDown).Value = 1
+                      Click15(setting, "btnConfirm")
+                  End Sub)
+        Assert.True(setting.IsDisposed)
+        Assert.Equal("5", Scalar("select Set_Value from YanShi where AfterMinute = ''"))
+        Assert.Equal("关机", Scalar("select Set_Value from YanShi where ShutDownType = ''"))
+        ' The stored settings come back when the window opens again.
+        Dim again As New Frm_YanShiShutdown()
+        Answering(Sub() again.Show())
+        Assert.Equal(5D, CType(Ctl15(again, "nudAfterMinute"), NumericUpDown).Value)
+        Assert.Equal("关机", Text15(again, "txtShutdownType"))
+        again.Close()
+
+        ' The main window's timer shows the tip once the minutes have passed; it counts down and
+        ' then asks WindowsController to shut down (the stand-in records the request).
+        Dim tip As Frm_YanShiShutdownTip = Default15(Of Frm_YanShiShutdownTip)()
+        Assert.Equal(5, tip.ShutAfterMinute)
+        Assert.Equal(1, tip.ShutAheadSecond)
+        Win32Api.Requests.Asked.Clear()
+        Answering(Sub()
+                      tip.Show()
+                      Assert.True(WaitFor15(Function() tip.IsDisposed, 10))
+                  End Sub)
+        Assert.Contains(Win32Api.Requests.Asked, Function(a) a.StartsWith("ExitWindowsEx(9"))
+
+        ' Cancelling the tip before the count ends asks for nothing and clears the plan.
+        Dim tip2 As Frm_YanShiShutdownTip = Default15(Of Frm_YanShiShutdownTip)()
+        tip2.currSetShutdownTime = Now
+        tip2.ShutAfterMinute = 5
+        tip2.ShutAheadSecond = 30
+        tip2.strShutdownType = "重启"
+        Win32Api.Requests.Asked.Clear()
+        Answering(Sub()
+                      tip2.Show()
+                      Click15(tip2, "btnClose")
+                  End Sub)
+        Assert.Empty(Win32Api.Requests.Asked)
+        ' The main window's timer shows the tip only for a positive delay and a chosen command.
+        Assert.Equal(0, tip2.ShutAfterMinute)
+        Assert.Equal(-1, tip2.ShutAheadSecond)
+        Assert.Equal("", tip2.strShutdownType)
+    End Sub
+End Class
