@@ -101,50 +101,10 @@ Partial Public Class Frm_Calendar_Diary
             Select Case JYCmd
                 Case "JYTZiLiao4"
                     Form_Show(Frm_Payout_Mgr)
-                    With Frm_Payout_Mgr
-                        ' Both pickers take the same date, and the other filters are cleared
-                        ' before GetDataFromDb runs.
-                        .DateTimePicker1.Value = CDate(JYDateStr)
-                        .DateTimePicker2.Value = CDate(JYDateStr)
-                        .CheckBox1.Checked = True
-                        .TextBox1.Text = ""
-                        .TextBox2.Text = ""
-                        .TextBox3.Text = ""
-                        .TextBox4.Text = ""
-                        .TextBox5.Text = ""
-                        .TextBox6.Text = ""
-                        .CheckBox2.Checked = False
-                        .TextBox7.Text = ""
-                        .TextBox8.Text = ""
-                        .Chart1.Visible = False
-                        .DataGridView1.Visible = True
-                        .Button1.Enabled = False
-                        .Button2.Enabled = False
-                        .Button3.Enabled = False
-                        .GetDataFromDb()
-                    End With
+                    Frm_Payout_Mgr.Show_Period(CDate(JYDateStr), CDate(JYDateStr))
                 Case Else
                     Form_Show(Frm_Income_Mgr)
-                    With Frm_Income_Mgr
-                        .DateTimePicker1.Value = CDate(JYDateStr)
-                        .DateTimePicker2.Value = CDate(JYDateStr)
-                        .CheckBox1.Checked = True
-                        .TextBox1.Text = ""
-                        .TextBox2.Text = ""
-                        .TextBox3.Text = ""
-                        .TextBox4.Text = ""
-                        .TextBox5.Text = ""
-                        .TextBox6.Text = ""
-                        .CheckBox2.Checked = False
-                        .TextBox7.Text = ""
-                        .TextBox8.Text = ""
-                        .Chart1.Visible = False
-                        .DataGridView1.Visible = True
-                        .Button1.Enabled = False
-                        .Button2.Enabled = False
-                        .Button3.Enabled = False
-                        .GetDataFromDb()
-                    End With
+                    Frm_Income_Mgr.Show_Period(CDate(JYDateStr), CDate(JYDateStr))
             End Select
 
         Catch ex As Exception

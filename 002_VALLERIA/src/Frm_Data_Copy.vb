@@ -17,7 +17,7 @@ Public Class Frm_Data_Copy
 
 #Region "窗体事件区"
     Private Sub Form_Closed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        dbhelp.Insert(dbhelp.Get_module_name(Me.Name), "update _set set is_open=0")
+        dbhelp.Insert(dbhelp.Get_module_name(Me.Name), "关闭")
         Unload_Private_Settings(Me)
     End Sub
 #End Region
@@ -121,7 +121,7 @@ Public Class Frm_Data_Copy
 #End Region
 
     Private Sub Frm_Data_Copy_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        dbhelp.Insert(dbhelp.Get_module_name(Me.Name), "update _window_set set is_open=0")
+        dbhelp.Insert(dbhelp.Get_module_name(Me.Name), "打开")
         rbYesterday.Checked = True
         MenuCheckC()
     End Sub

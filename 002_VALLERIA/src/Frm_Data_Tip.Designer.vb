@@ -164,7 +164,7 @@ Partial Class Frm_Data_Tip
         Me.Name = "Frm_Data_Tip"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "指数退档"
+        Me.Text = "数据提示"
         Me.CopyContextMenu.ResumeLayout(False)
         Me.ResumeLayout(False)
 

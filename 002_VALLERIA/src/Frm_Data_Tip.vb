@@ -132,7 +132,7 @@ Public Class Frm_Data_Tip
 
     Private Sub Frm_Data_Tip_Closed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
-        du_pmx.Insert(du_pmx.Get_module_name(Me.Name), "")
+        du_pmx.Insert(du_pmx.Get_module_name(Me.Name), "关闭")
         Module_Controler.Dispose_Form_Controls(Me)
 
     End Sub
@@ -156,7 +156,7 @@ Public Class Frm_Data_Tip
     ''' </summary>
     Private Sub getSQL(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
 
-        du_pmx.Insert(du_pmx.Get_module_name(Me.Name), "")
+        du_pmx.Insert(du_pmx.Get_module_name(Me.Name), "打开")
         Call setFormLocation()
         Call fillData()
 

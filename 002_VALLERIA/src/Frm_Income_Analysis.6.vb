@@ -89,35 +89,7 @@ Partial Public Class Frm_Income_Analysis
 
             OpenForm(Frm_Income_Mgr)
 
-            With Frm_Income_Mgr
-                '调入参数
-                .UpTime.Value = dtStart
-                .EndTime.Value = dtEnd
-                .chkAllRef.Checked = ChkAll
-                .cmbDoctor.Text = strDoc
-                .txtOpCmnt.Text = ""
-                .chkSubItem.Checked = ChkSub
-                .cmbAllYear.Text = strType
-
-                ' 设置查询条件
-                .cboYear.Text = strYear
-                .cboMonth.Text = strMon
-
-                .txtOpCmnt.Text = gSubject.GetSubjectViewText(strDoc)
-                .txtInCmnt.Text = ""
-                .txtAmount.Text = ""
-                .txtRemark.Text = ""
-                ' The records window opens for viewing only, with editing hidden and the save,
-                ' delete and add buttons disabled.
-                .pnlEdit.Visible = False
-                .vsgrid.Visible = True
-                .cmdSave.Enabled = False
-                .cmdDelete.Enabled = False
-                .cmdAdd.Enabled = False
-
-                ' This runs last so the query reads the dates and filters set above.
-                .GetDataFromDb()
-            End With
+            Frm_Income_Mgr.Show_Period(dtStart, dtEnd, strDoc)
 
             CntrlDone()
 

@@ -27,7 +27,7 @@ Partial Public Class Frm_Income_Edit
         SetupComboBox(txtNumber, "Unit", False, False, "", True)
         SetupComboBox(txtCheckAccount, "IncomeSource", False, False, "", True)
         ReadComboBoxItems(txtMemberName, "FamilyMember", strMemberDefault)
-        SetupComboBox(BankAccountComboBoxEdit, "BankAccount", True, False, strAccountDefault, True)
+        SetupComboBox(BankAccountComboBoxEdit, "BankLiveAccountList", True, False, strAccountDefault, True)
     End Sub
 
     Public Sub UpdateComboItem()
@@ -106,8 +106,9 @@ Partial Public Class Frm_Income_Edit
 
                     mHaveNewImage = False
 
-                    strAccountId = Ac_Bank.Get_Account_Id("交通銀行")
-                    .BankAccountComboBoxEdit.Text = BankWithdrawInfo.Get_BankSave_Account_No_Disp("", strAccountId)
+                    ' No default account is set up, so a new entry starts without one.
+                    strAccountId = ""
+                    .BankAccountComboBoxEdit.Text = ""
                     .BankAccountComboBoxEdit.Visible = True
                     .lblBankAccount.Visible = True
                     .txtCheckStatus.Visible = True
@@ -148,7 +149,7 @@ Partial Public Class Frm_Income_Edit
             ' A missing record closes the form, and Return stops any field from being read from
             ' it.
             If bolNotFound Then
-                MsgBox("", MsgBoxStyle.Exclamation, "")
+                MsgBox("要修改的收入记录已不存在!", MsgBoxStyle.Exclamation, "系统信息")
                 Close()
                 Return
             End If
@@ -225,20 +226,20 @@ Partial Public Class Frm_Income_Edit
                     Return dblBalance
                 End If
 
-                arrAccountText = Split(accountText, "")
+                arrAccountText = Split(accountText, "-")
                 ' The account text must split into at least three parts. Otherwise the index
                 ' throws and the Catch returns 0.
                 accountPart = arrAccountText(2)
                 accountId = Ac_Bank.Get_Account_Id(accountPart)
 
-                arrAccountInfo = Split(Ac_Bank.Get_Bank_Account_No_Info(accountId), "")
+                arrAccountInfo = Split(Ac_Bank.Get_Bank_Account_No_Info(accountId), "|")
                 ' The balance is the fourth part of the account info and is converted from Object
                 ' to Double on assignment.
                 dblBalance = arrAccountInfo(3)
             End With
 
         Catch ex As Exception
-            MsgBox("" & ex.Message, MsgBoxStyle.Exclamation, "")
+            MsgBox("读取账户余额时出错: " & ex.Message, MsgBoxStyle.Exclamation, "系统信息")
 
         End Try
 

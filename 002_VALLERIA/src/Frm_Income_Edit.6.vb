@@ -60,7 +60,7 @@ Partial Public Class Frm_Income_Edit
         TabMain.SelectTab(0)
 
         If IsNullOrEmptyValue(varIncomeType) Then
-            MsgBox("", MsgBoxStyle.Exclamation, "")
+            MsgBox("请输入收入项目!", MsgBoxStyle.Exclamation, "系统信息")
             Cmb_Income_Type.Text = ""
             Cmb_Income_Type.Focus()
             Cmb_Income_Type.DroppedDown = True
@@ -68,14 +68,14 @@ Partial Public Class Frm_Income_Edit
         End If
 
         If IsNullOrEmptyValue(varUnit) Then
-            MsgBox("", MsgBoxStyle.Exclamation, "")
+            MsgBox("请选择收入科目!", MsgBoxStyle.Exclamation, "系统信息")
             txt_ID.Text = ""
             txt_SID.Focus()
             Exit Function
         End If
 
         If IsNullOrEmptyValue(varQuantity) Then
-            MsgBox("", MsgBoxStyle.Exclamation, "")
+            MsgBox("请输入单价!", MsgBoxStyle.Exclamation, "系统信息")
             Txt_Quantity.Text = ""
             Txt_Quantity.Focus()
             Exit Function
@@ -93,7 +93,7 @@ Partial Public Class Frm_Income_Edit
         End If
 
         If IsNullOrEmptyValue(varPrice) Then
-            MsgBox("", MsgBoxStyle.Exclamation, "")
+            MsgBox("请输入数量!", MsgBoxStyle.Exclamation, "系统信息")
             Txt_Price.Text = ""
             Txt_Price.Focus()
             Exit Function
@@ -107,7 +107,7 @@ Partial Public Class Frm_Income_Edit
         Calc_Amount()
 
         If IsNullOrEmptyValue(varAccount) Then
-            MsgBox("", MsgBoxStyle.Exclamation, "")
+            MsgBox("请输入单位!", MsgBoxStyle.Exclamation, "系统信息")
             Cmb_Account.Text = ""
             Cmb_Account.Focus()
             Cmb_Account.DroppedDown = True
@@ -115,7 +115,7 @@ Partial Public Class Frm_Income_Edit
         End If
 
         If IsNullOrEmptyValue(varPayMode) Then
-            MsgBox("", MsgBoxStyle.Exclamation, "")
+            MsgBox("请输入收入来源!", MsgBoxStyle.Exclamation, "系统信息")
             Cmb_Pay_Mode.Text = ""
             Cmb_Pay_Mode.Focus()
             Cmb_Pay_Mode.DroppedDown = True
@@ -123,7 +123,7 @@ Partial Public Class Frm_Income_Edit
         End If
 
         If IsNullOrEmptyValue(varMember) Then
-            MsgBox("", MsgBoxStyle.Exclamation, "")
+            MsgBox("请选择家庭成员!", MsgBoxStyle.Exclamation, "系统信息")
             Cmb_Member.Text = ""
             Cmb_Member.Focus()
             Cmb_Member.DroppedDown = True
@@ -140,19 +140,19 @@ Partial Public Class Frm_Income_Edit
 
         strAccountText = cmb_ReceiveWay.Text
         If Not IsNullOrEmptyValue(strAccountText) Then
-            arrAccountText = Split(strAccountText, "")
-            ' The third field of the pay account text is taken as the account name, and the same
-            ' field is read again below.
+            ' The account text is "bank-type-number" (M_Sql_Table BankLiveAccountList): the third
+            ' field is the account number, and the same field is read again below.
+            arrAccountText = Split(strAccountText, "-")
             strAccountName = arrAccountText(2)
             varAccountId = MainFrm.AccountInfo.Get_Account_Id(strAccountName)
-            arrBankInfo = Split(CStr(MainFrm.AccountInfo.Get_Bank_Account_No_Info(varAccountId)), "")
-            arrBankFields = Split(arrBankInfo(0), "")
-            strAccountType = arrBankFields(1)
-            ' The budget check applies only when the type field of the first bank record is blank;
-            ' other account types skip it.
+            arrBankInfo = Split(CStr(MainFrm.AccountInfo.Get_Bank_Account_No_Info(varAccountId)), "|")
+            ' Field 8 of the account info (Bank_Account_No_Info) is the saving type.
+            strAccountType = If(UBound(arrBankInfo) >= 8, arrBankInfo(8), "")
+            ' The budget check applies only when the account has no saving type; the listed
+            ' accounts are all current accounts, so it is skipped for them.
             If strAccountType = "" Then
                 strAccountLine = strAccountText
-                arrAccountLine = Split(strAccountLine, "")
+                arrAccountLine = Split(strAccountLine, "-")
                 strLineAccountName = arrAccountLine(2)
                 varLineAccountId = MainFrm.AccountInfo.Get_Account_Id(strLineAccountName)
                 varSql = "" & varLineAccountId & ""
@@ -176,19 +176,19 @@ Partial Public Class Frm_Income_Edit
         ' A voucher is optional, but a given path must point to an existing file.
         If Not IsNullOrEmptyValue(varVoucherFile) Then
             If Not System.IO.File.Exists(CStr(varVoucherFile)) Then
-                MsgBox("", MsgBoxStyle.Exclamation, "")
+                MsgBox("凭证文件不存在,请重新选择!", MsgBoxStyle.Exclamation, "系统信息")
                 Exit Function
             End If
         End If
 
         If Not IsNullOrEmptyValue(EditId) Then
-            strPrompt = ""
+            strPrompt = "确定要保存对这条收入记录的修改吗?"
         Else
-            strPrompt = ""
+            strPrompt = "确定要保存这条收入记录吗?"
         End If
 
         ' Answering No stores nothing.
-        If MsgBox(strPrompt, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "") = MsgBoxResult.No Then
+        If MsgBox(strPrompt, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "确认保存") = MsgBoxResult.No Then
             Exit Function
         End If
 
@@ -226,13 +226,13 @@ Partial Public Class Frm_Income_Edit
             strLog = strLog & GetDateTimeString(Now) & "|"
             strLog &= voucherRelativePath
 
-            clsInfo.Save_Data(TableIncome, KeyIncome, FieldsIncome, strLog, CStr(varId), "", "", True)
+            clsInfo.Save_Data(TableIncome, KeyIncome, FieldsIncome, strLog, CStr(varId), "收入记录已保存!", "系统信息", True)
             clsInfo = Nothing
             Check_Data_Vaild = True
             ' The form is reset only after a successful save.
             After_Save()
         Catch ex As Exception
-            MsgBox("" & ex.Message, MsgBoxStyle.Exclamation, "")
+            MsgBox("保存收入记录时出错: " & ex.Message, MsgBoxStyle.Exclamation, "系统信息")
         End Try
     End Function
 

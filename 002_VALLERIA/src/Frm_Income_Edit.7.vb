@@ -403,7 +403,7 @@ Partial Public Class Frm_Income_Edit
 
     ''' <summary>Opens the subject picker for the subject boxes (after the subject window, Frm_Subject_Edit, closes).</summary>
     Public Sub ShowSubjectMgr()
-        Modules.CommonFunctions.SetSubjectTreePosition(Me, txt_ID, txt_SID, "")
+        Modules.CommonFunctions.SetSubjectTreePosition(Me, txt_ID, txt_SID, "SR")
     End Sub
 
 End Class

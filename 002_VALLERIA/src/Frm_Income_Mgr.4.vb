@@ -231,7 +231,7 @@ Partial Public Class Frm_Income_Mgr
             '3 选择日期查询
             condition1 = DateDiff(DateInterval.Day, selected_date2, selected_date1) > 0
             If condition1 Then
-                MsgBox("", MsgBoxStyle.Exclamation, "")
+                MsgBox("开始日期不能晚于结束日期!", MsgBoxStyle.Exclamation, "系统信息")
 
                 dtRecDateFrom.Value = DateAdd(DateInterval.Month, -3, Today)
                 dtRecDateTo.Value = Today

@@ -110,7 +110,7 @@ Partial Public Class Frm_Income_Mgr
             Dim dt As DataGridView = Me.dgData
 
             If dt.SelectedRows.Count < 1 Then
-                MsgBox("", MsgBoxStyle.Exclamation, "")
+                MsgBox("请先选择要修改的收入记录!", MsgBoxStyle.Exclamation, "系统信息")
                 Exit Sub
             End If
             ' The first cell of the first selected row is taken as the slip id.

@@ -24,13 +24,13 @@ Partial Public Class Frm_Income_Mgr
                 Exit Sub
             End If
 
-            ' Fixed grid column positions are used: 0 is the record id, 3 the member name, 4 the
-            ' date, 8 the amount and 10 the member code. Reordering the grid columns changes which
-            ' values are deleted and shown.
+            ' Fixed grid column positions (JYH_Income_View) are used: 0 is the record id, 3 the
+            ' project, 1 the date, 5 the total amount and 10 the member name. Reordering the grid
+            ' columns changes which values are deleted and shown.
             fee_id = CStr(dgv.SelectedRows(0).Cells(0).Value)
             member_name = CStr(dgv.SelectedRows(0).Cells(3).Value)
-            jh_date = CStr(dgv.SelectedRows(0).Cells(4).Value)
-            jh_sum = dgv.SelectedRows(0).Cells(8).Value
+            jh_date = CStr(dgv.SelectedRows(0).Cells(1).Value)
+            jh_sum = dgv.SelectedRows(0).Cells(5).Value
             ' The amount is formatted once, so the confirmation and the result message show the
             ' same text.
             jh_sum = modCommon.FormatDecimal(jh_sum, 4)
@@ -46,13 +46,13 @@ Partial Public Class Frm_Income_Mgr
             ReDim arrText(4)
             arrText(0) = "确实要删除下面的记录吗?" & vbCrLf & vbCrLf & "记录编号 : "
             arrText(1) = fee_id
-            arrText(2) = vbCrLf & "认缴人员 : "
+            arrText(2) = vbCrLf & "项目 : "
             arrText(3) = member_name
             arrText(4) = vbCrLf
 
             msg = String.Concat(arrText)
-            msg &= "捐赠日期 : " & jh_date & vbCrLf & "金额 : " & jh_sum & vbCrLf
-            msg = msg & "会员编号 : " & member_code & vbCrLf
+            msg &= "日期 : " & jh_date & vbCrLf & "金额 : " & jh_sum & vbCrLf
+            msg = msg & "家庭成员 : " & member_code & vbCrLf
             msg &= vbCrLf & "删除后不能恢复!"
 
             ' Only a No answer cancels the delete.
@@ -70,13 +70,13 @@ Partial Public Class Frm_Income_Mgr
             ReDim arrText(4)
             arrText(0) = "记录编号 : "
             arrText(1) = fee_id
-            arrText(2) = vbCrLf & "认缴人员 : "
+            arrText(2) = vbCrLf & "项目 : "
             arrText(3) = member_name
             arrText(4) = vbCrLf
 
             s = String.Concat(arrText)
-            s &= "捐赠日期 : " & jh_date & vbCrLf & "金额 : " & jh_sum & vbCrLf
-            s = s & "会员编号 : " & member_code & vbCrLf & "记录已删除!"
+            s &= "日期 : " & jh_date & vbCrLf & "金额 : " & jh_sum & vbCrLf
+            s = s & "家庭成员 : " & member_code & vbCrLf & "记录已删除!"
 
             MsgBox(s, MsgBoxStyle.Exclamation, "系统信息")
 

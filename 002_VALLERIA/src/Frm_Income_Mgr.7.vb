@@ -64,13 +64,13 @@ Partial Public Class Frm_Income_Mgr
         ' The lock check comes before the permission check. A locked table shows its lock details
         ' and never reaches the permission check.
         If Not Is_Data_Available() Then
-            MsgBox("", MsgBoxStyle.Exclamation, "")
+            MsgBox("数据正在被使用,暂时不能导出!", MsgBoxStyle.Exclamation, "系统信息")
             Show_Data_Lock_Info()
             Exit Sub
         End If
 
         If Not glUserRight.User_Cmd_Operation_Allowed(btn_auditting_rec.Name, Me.Name) Then
-            MsgBox("", MsgBoxStyle.Exclamation, "")
+            MsgBox("没有权限操作", MsgBoxStyle.Exclamation, "系统信息")
             Exit Sub
         End If
 
@@ -114,7 +114,7 @@ Partial Public Class Frm_Income_Mgr
         Try
 
             Me.Icon = glFrmData.Frm_Main.Icon
-            glOperLog.Insert(glOperLog.Get_module_name(Me.Name), "")
+            glOperLog.Insert(glOperLog.Get_module_name(Me.Name), "打开")
 
             initForm()
             LoadFormSettings()
@@ -139,7 +139,7 @@ Partial Public Class Frm_Income_Mgr
 
         Catch ex As Exception
 
-            MsgBox("" & ex.Message, MsgBoxStyle.Exclamation, "")
+            MsgBox("设置窗口布局时出错: " & ex.Message, MsgBoxStyle.Exclamation, "系统信息")
 
         End Try
 
@@ -179,7 +179,7 @@ Partial Public Class Frm_Income_Mgr
         Try
 
             If Not Is_Data_Available() Then
-                MsgBox("", MsgBoxStyle.Exclamation, "")
+                MsgBox("数据正在被使用,暂时不能复制!", MsgBoxStyle.Exclamation, "系统信息")
                 Show_Data_Lock_Info()
                 Exit Sub
             End If
@@ -197,7 +197,7 @@ Partial Public Class Frm_Income_Mgr
 
         Catch ex As Exception
 
-            MsgBox("Form Frm_Income_Mgr Copy_Data Error: " & ex.Message, MsgBoxStyle.Exclamation, "Title")
+            MsgBox("复制收入记录时出错: " & ex.Message, MsgBoxStyle.Exclamation, "系统信息")
 
         End Try
 
@@ -216,7 +216,7 @@ Partial Public Class Frm_Income_Mgr
 
             Exit Sub
         Catch ex As Exception
-            MsgBox("Open_Tip_Parent_From_Name:" & ex.Message, MsgBoxStyle.Exclamation, "")
+            MsgBox("打开数据提示窗口时出错: " & ex.Message, MsgBoxStyle.Exclamation, "系统信息")
         End Try
 
     End Sub
@@ -342,6 +342,28 @@ Partial Public Class Frm_Income_Mgr
 
     Public Sub Calc_Total()
         DataViewTable()
+    End Sub
+
+    ''' <summary>
+    ''' Lists one period (and one subject when subjectId is given) with the other filters cleared, the
+    ''' same way the home page presets it. The analyses and the calendar open the list through this.
+    ''' </summary>
+    Public Sub Show_Period(ByVal fromDate As Date, ByVal toDate As Date, Optional ByVal subjectId As String = "")
+        fromCalFrm.Value = fromDate
+        toCalFrm.Value = toDate
+        chkPicking.Checked = True
+        txtFilter1.Text = ""
+        txtFilter2.Text = ""
+        txtFilter3.Text = ""
+        txtFilter4.Text = ""
+        txtFilter5.Text = ""
+        txtFilter6.Text = ""
+        txtStatusValue.Text = subjectId
+        txtSearchText.Text = If(IsEmptyValue(subjectId), "", TreeHelper.GetSubjectViewText(subjectId))
+        chkSearchList.Checked = Not IsEmptyValue(subjectId)
+        Panel4.Visible = False
+        pnlResults.Visible = True
+        GetDataFromDb()
     End Sub
 
     ''' <summary>The period and filter fields as the home page (Frm_Main_Home_Page) presets them.</summary>

@@ -819,7 +819,6 @@ Partial Public Class Frm_Main_Home_Page
         'rb2D
         '
         Me.rb2D.AutoSize = True
-        Me.rb2D.Checked = True
         Me.rb2D.Location = New System.Drawing.Point(10, 15)
         Me.rb2D.Size = New System.Drawing.Size(50, 16)
         Me.rb2D.Text = "平面"
@@ -882,7 +881,6 @@ Partial Public Class Frm_Main_Home_Page
         'rb2D_1
         '
         Me.rb2D_1.AutoSize = True
-        Me.rb2D_1.Checked = True
         Me.rb2D_1.Location = New System.Drawing.Point(10, 15)
         Me.rb2D_1.Size = New System.Drawing.Size(50, 16)
         Me.rb2D_1.Text = "平面"

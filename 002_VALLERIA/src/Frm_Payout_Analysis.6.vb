@@ -82,29 +82,7 @@ Partial Public Class Frm_Payout_Analysis
 
             ShowMdiChild(Frm_Payout_Mgr)
 
-            With Frm_Payout_Mgr
-                .dtpFrom.Value = StartDate
-                .dtpTo.Value = EndDate
-                .chkDetail.Checked = DetailChecked
-                .txtSubjectCode.Text = SubjectCode
-                .txtSubjectName.Text = ""
-                .chkRetired.Checked = Retired
-                .txtSubject.Text = SubjectText
-                .txtFilterCode.Text = FilterCode
-                .txtFilterName.Text = FilterName
-                .txtSubjectName.Text = SubjectInfo.GetSubjectViewText(SubjectCode)
-                .txtEditCode.Text = ""
-                .txtEditName.Text = ""
-                .txtEditMemo.Text = ""
-                .pnlDetail.Visible = False
-                .grdList.Visible = True
-                .btnSave.Enabled = False
-                .btnDelete.Enabled = False
-                .btnAdd.Enabled = False
-                ' Keep this call last, after every filter field on the management screen has been
-                ' filled in.
-                .GetDataFromDb()
-            End With
+            Frm_Payout_Mgr.Show_Period(StartDate, EndDate, SubjectCode)
 
             ClearBusyState()
         Catch ex As Exception

@@ -72,7 +72,7 @@ Partial Public Class Frm_Payout_Edit
         CommonFunctions.BindComboItems(Me.txtUnit, "Unit", False, False, "", True)
         CommonFunctions.BindComboItems(Me.ComboBox2, "PayoutSource", False, False, "", True)
         CommonFunctions.BindDepartmentCombo(Me.ComboBox4, "FamilyMember", seniorDptName)
-        CommonFunctions.BindComboItems(Me.ComboBox1, "BankAccount", True, False, payModeDefault, True)
+        CommonFunctions.BindComboItems(Me.ComboBox1, "BankLiveAccountList", True, False, payModeDefault, True)
     End Sub
     ''' <summary>
     ''' Public so the department list can be rebound on its own without touching the other lists.

@@ -12,13 +12,13 @@ Partial Public Class Frm_Payout_Edit
         Dim accountId As String
         Try
             isInitialized = True
-            lblBalance.Text = StringTable.GetText(647380)
+            lblBalance.Text = "余额"
             editState = 0
             InitializeLists()
             ' A non-empty payoutId means an existing record is being edited, so the date, add and
             ' reset controls are locked and the bank account controls are hidden.
             If Not CommonFunctions.IsEmptyValue(payoutId) Then
-                Text = StringTable.GetText(647392)
+                Text = "修改支出记录"
                 dtpPayoutDate.Enabled = False
                 btnAdd.Enabled = False
                 btnReset.Enabled = False
@@ -35,7 +35,7 @@ Partial Public Class Frm_Payout_Edit
                 LoadPayoutRecord()
             Else
                 With Me
-                    .Text = StringTable.GetText(647400)
+                    .Text = "新增支出记录"
                     .dtpPayoutDate.Value = Today
                     .txtBillCount.Text = CStr(1)
                     .txtSubjectCode.Text = ""
@@ -55,8 +55,9 @@ Partial Public Class Frm_Payout_Edit
                     isConfirmed = False
                     ' A new entry starts on the default account, looked up by key and then turned
                     ' into the combo's display text.
-                    accountId = CStr(APPDbManager.AccountInfo.Get_Account_Id(StringTable.GetText(647408)))
-                    .cboBankAccount.Text = CStr(APPDbManager.BankWithdraw.Get_BankSave_Account_No_Disp(StringTable.GetText(647456), accountId))
+                    ' No default account is set up, so a new entry starts without one.
+                    accountId = ""
+                    .cboBankAccount.Text = ""
                     .cboBankAccount.Visible = True
                     .lblBankAccount.Visible = True
                     .lblBalance.Visible = True
@@ -73,7 +74,7 @@ Partial Public Class Frm_Payout_Edit
             End If
             tabMain.SelectTab(0)
         Catch ex As Exception
-            MsgBox(StringTable.GetText(647552) & ex.Message, MsgBoxStyle.Exclamation, StringTable.GetText(647588))
+            MsgBox("载入支出编辑窗口时出错: " & ex.Message, MsgBoxStyle.Exclamation, "系统信息")
             Exit Sub
         End Try
     End Sub
@@ -84,7 +85,7 @@ Partial Public Class Frm_Payout_Edit
         Dim imagePath As String
         Try
             If Not APPDbManager.DbHelper.In_Db(StringTable.GetText(647604), StringTable.GetText(647624), payoutId) Then
-                MsgBox(StringTable.GetText(647646), MsgBoxStyle.Exclamation, StringTable.GetText(647668))
+                MsgBox("要修改的支出记录已不存在!", MsgBoxStyle.Exclamation, "系统信息")
                 Close()
                 Return
             End If
@@ -118,7 +119,7 @@ Partial Public Class Frm_Payout_Edit
             imagePath = CStr(CommonFunctions.GetVoucherFullPath(CStr(fields(15))))
             picVoucher.ImageLocation = imagePath
         Catch ex As Exception
-            MsgBox(StringTable.GetText(648048) & ex.Message, MsgBoxStyle.Exclamation, StringTable.GetText(648084))
+            MsgBox("读取支出记录时出错: " & ex.Message, MsgBoxStyle.Exclamation, "系统信息")
         End Try
     End Sub
 
@@ -150,7 +151,7 @@ Partial Public Class Frm_Payout_Edit
                 GetBankBalance = CDbl(balanceInfo(3))
             End With
         Catch ex As Exception
-            MsgBox(StringTable.GetText(648112) & ex.Message, MsgBoxStyle.Exclamation, StringTable.GetText(648148))
+            MsgBox("读取账户余额时出错: " & ex.Message, MsgBoxStyle.Exclamation, "系统信息")
         End Try
     End Function
 

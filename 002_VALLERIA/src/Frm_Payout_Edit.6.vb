@@ -124,7 +124,7 @@ Dim BudgetInfo As clsBudgetInfo
 					.txtBudgetPeriod.Text = BudgetPeriod
 					.txtBudgetStartDate.Text = StartDate
 					.txtBudgetEndDate.Text = EndDate
-					.LabelWarningInfo.Text = "" & WarningText & ""
+					.LabelWarningInfo.Text = "该科目的支出已超出预算!" & WarningText
 					
 					.LabelWarningInfo.Visible = True
 				End With
@@ -133,7 +133,7 @@ Dim BudgetInfo As clsBudgetInfo
 				FrmWarning = Nothing
 				
 			Catch ex As Exception
-				MsgBox("BtnSumCalAmt" & ex.Message,MsgBoxStyle.Exclamation,"īŋ―ïŋ―ïŋ―")
+				MsgBox("检查预算时出错: " & ex.Message,MsgBoxStyle.Exclamation,"系统信息")
 			End Try
 
 				
@@ -208,7 +208,7 @@ Dim PayoutInfo As clsPayoutInfo
 				End If
 				
 			Catch ex As Exception
-				MsgBox("BtnWarning" & ex.Message,MsgBoxStyle.Exclamation,"īŋ―ïŋ―īđĶ")
+				MsgBox("检查科目预警时出错: " & ex.Message,MsgBoxStyle.Exclamation,"系统信息")
 			End Try
 
 				

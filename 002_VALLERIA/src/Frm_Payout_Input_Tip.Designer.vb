@@ -98,7 +98,7 @@ Partial Class Frm_Payout_Input_Tip
         Me.Name = "Frm_Payout_Input_Tip"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "超过10000元应向科室报备!"
+        Me.Text = "支出录入提示"
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         Me.ResumeLayout(False)

@@ -15,7 +15,7 @@ Public Class Frm_Payout_Input_Tip
                 s_Data &= CStr(Get_Remember_Info_Tip_Verify) & ";"
             End If
 
-            myHlp.Save_Data("M_Sys_Info", "Field_Name", "Field_Name|Filed_Value", Remember_Info_Tip_Verify & "|" & s_Data, Remember_Info_Tip_Verify, "消耗品切片领用", "消耗品切片领用_直接输入")
+            myHlp.Save_Data("M_Sys_Info", "Field_Name", "Field_Name|Filed_Value", Remember_Info_Tip_Verify & "|" & s_Data, Remember_Info_Tip_Verify, "", "")
             myHlp = Nothing
 
         Catch ex As Exception
@@ -32,12 +32,9 @@ Public Class Frm_Payout_Input_Tip
 
     Private Sub Get_Remember_Info_Tip_Val_InHlp()            '介入hlp 是否 我已知不再提示
         Try
-            Dim input_Info As String = "已完成填写"
             Dim message As String
-            message = "消耗品切片领用" & input_Info
-            message = message & "，" & input_Info
-            message = message & "消耗品切片领用" & input_Info
-            message &= "不能再领取"
+            message = "今天的支出还没有录入。" & vbCrLf
+            message &= "点击「立刻填写」打开支出管理录入今天的支出。"
 
             Me.txtDisplayInfo.Text = message
             Me.txtDisplayInfo.ForeColor = Color.Red

@@ -190,7 +190,7 @@ Partial Public Class Frm_Payout_Mgr
     End Function
 
     Private Sub Log_Permission_Denied()
-        SystemLogRecord.Insert(SystemLogRecord.Get_module_name(Me.Name), "")
+        SystemLogRecord.Insert(SystemLogRecord.Get_module_name(Me.Name), "没有权限")
     End Sub
 
     Private Sub Show_Singleton(ByVal frm As Form)

@@ -11,14 +11,15 @@ Partial Public Class Frm_Payout_Mgr
                 MsgBox(JHCPSYP.Str.ClientDataViewDeleteWarning, MsgBoxStyle.Exclamation, JHCPSYP.Str.ErrorInfo)
                 Return
             End If
-            ' The columns are read by position (0 id, 3 pno, 4 item, 8 amount, 10 per_id), so
+            ' The columns are read by position (0 id, 3 project, 4 subject, 5 total amount,
+            ' 10 member name; JYH_Payout_View), so
             ' reordering the grid columns changes what is deleted and shown. They are copied
             ' before the delete because GetDataFromDb reloads the grid and the success message
             ' still needs them.
             Dim rec_id As String = rowData.SelectedRows(0).Cells(0).Value
             Dim pno As String = rowData.SelectedRows(0).Cells(3).Value
             Dim itemName As String = rowData.SelectedRows(0).Cells(4).Value
-            Dim amount As Object = rowData.SelectedRows(0).Cells(8).Value
+            Dim amount As Object = rowData.SelectedRows(0).Cells(5).Value
             ' Formatted once so the confirmation and the success message show the same amount
             ' text.
             amount = ModFunctions.FormatAmount(amount, 4)
@@ -288,30 +289,30 @@ Partial Public Class Frm_Payout_Mgr
     ''' <summary>Message texts of this window; the texts themselves are not in the code.</summary>
     Private NotInheritable Class JHCPSYP
         Public NotInheritable Class Str
-            Public Shared ReadOnly ClientDataViewDeleteWarning As String = ""
-            Public Shared ReadOnly ConfirmDelete As String = ""
-            Public Shared ReadOnly ConfirmDeletePart2 As String = ""
-            Public Shared ReadOnly ConfirmDeletePart3 As String = ""
-            Public Shared ReadOnly ConfirmDeletePart4 As String = ""
-            Public Shared ReadOnly ConfirmDeletePart5 As String = ""
-            Public Shared ReadOnly ConfirmDeletePart6 As String = ""
-            Public Shared ReadOnly ConfirmDeletePart7 As String = ""
-            Public Shared ReadOnly ConfirmDeletePart8 As String = ""
-            Public Shared ReadOnly ConfirmDeletePart9 As String = ""
-            Public Shared ReadOnly DeleteDataException As String = ""
-            Public Shared ReadOnly DeleteSuccessPart2 As String = ""
-            Public Shared ReadOnly DeleteSuccessPart3 As String = ""
-            Public Shared ReadOnly DeleteSuccessPart4 As String = ""
-            Public Shared ReadOnly DeleteSuccessPart5 As String = ""
-            Public Shared ReadOnly DeleteSuccessPart6 As String = ""
-            Public Shared ReadOnly DeleteSuccessPart7 As String = ""
-            Public Shared ReadOnly DeleteSuccessPart8 As String = ""
-            Public Shared ReadOnly DisplayDataException As String = ""
-            Public Shared ReadOnly ErrorInfo As String = ""
-            Public Shared ReadOnly Information As String = ""
-            Public Shared ReadOnly LogCloseWindowSuccess As String = ""
-            Public Shared ReadOnly LogDeleteRecordSuccess As String = ""
-            Public Shared ReadOnly Notice As String = ""
+            Public Shared ReadOnly ClientDataViewDeleteWarning As String = "请先选择要删除的支出记录!"
+            Public Shared ReadOnly ConfirmDelete As String = "确实要删除下面的记录吗?" & vbCrLf & vbCrLf & "记录编号 : "
+            Public Shared ReadOnly ConfirmDeletePart2 As String = vbCrLf & "项目 : "
+            Public Shared ReadOnly ConfirmDeletePart3 As String = vbCrLf
+            Public Shared ReadOnly ConfirmDeletePart4 As String = "科目 : "
+            Public Shared ReadOnly ConfirmDeletePart5 As String = vbCrLf & "金额 : "
+            Public Shared ReadOnly ConfirmDeletePart6 As String = vbCrLf
+            Public Shared ReadOnly ConfirmDeletePart7 As String = "家庭成员 : "
+            Public Shared ReadOnly ConfirmDeletePart8 As String = vbCrLf
+            Public Shared ReadOnly ConfirmDeletePart9 As String = vbCrLf & "删除后不能恢复!"
+            Public Shared ReadOnly DeleteDataException As String = "删除支出记录时出错: "
+            Public Shared ReadOnly DeleteSuccessPart2 As String = vbCrLf & "项目 : "
+            Public Shared ReadOnly DeleteSuccessPart3 As String = vbCrLf
+            Public Shared ReadOnly DeleteSuccessPart4 As String = "科目 : "
+            Public Shared ReadOnly DeleteSuccessPart5 As String = vbCrLf & "金额 : "
+            Public Shared ReadOnly DeleteSuccessPart6 As String = vbCrLf
+            Public Shared ReadOnly DeleteSuccessPart7 As String = "家庭成员 : "
+            Public Shared ReadOnly DeleteSuccessPart8 As String = vbCrLf & "记录已删除!"
+            Public Shared ReadOnly DisplayDataException As String = "显示数据时出错: "
+            Public Shared ReadOnly ErrorInfo As String = "系统信息"
+            Public Shared ReadOnly Information As String = "系统信息"
+            Public Shared ReadOnly LogCloseWindowSuccess As String = "关闭"
+            Public Shared ReadOnly LogDeleteRecordSuccess As String = "记录编号 : "
+            Public Shared ReadOnly Notice As String = "确认删除"
         End Class
     End Class
 

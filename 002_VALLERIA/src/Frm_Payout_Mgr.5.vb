@@ -66,7 +66,7 @@ Partial Class Frm_Payout_Mgr
 
             ' The audit entry is written before initForm, so the load is logged even if later
             ' setup fails.
-            SystemLogRecord.Insert(SystemLogRecord.Get_module_name(Me.Name), "Form Loaded.")
+            SystemLogRecord.Insert(SystemLogRecord.Get_module_name(Me.Name), "打开")
 
             Me.initForm()
 
@@ -428,6 +428,28 @@ Partial Class Frm_Payout_Mgr
 
     Public Sub Refresh_View()
         DataViewTable()
+    End Sub
+
+    ''' <summary>
+    ''' Lists one period (and one subject when subjectId is given) with the other filters cleared, the
+    ''' same way the home page presets it. The analyses and the calendar open the list through this.
+    ''' </summary>
+    Public Sub Show_Period(ByVal fromDate As Date, ByVal toDate As Date, Optional ByVal subjectId As String = "")
+        fromCalFrm.Value = fromDate
+        toCalFrm.Value = toDate
+        chkPicking.Checked = True
+        txtFilter1.Text = ""
+        txtFilter2.Text = ""
+        txtFilter3.Text = ""
+        txtFilter4.Text = ""
+        txtFilter5.Text = ""
+        txtFilter6.Text = ""
+        txtStatusValue.Text = subjectId
+        txtSearchText.Text = If(IsEmptyValue(subjectId), "", TreeHelper.GetSubjectViewText(subjectId))
+        chkSearchList.Checked = Not IsEmptyValue(subjectId)
+        Panel4.Visible = False
+        pnlResults.Visible = True
+        GetDataFromDb()
     End Sub
 
     ''' <summary>The period and filter fields as the home page (Frm_Main_Home_Page) presets them.</summary>

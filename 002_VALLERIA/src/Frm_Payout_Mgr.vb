@@ -20,19 +20,19 @@ Partial Public Class Frm_Payout_Mgr
 
         Try
             If Not Is_Session_Valid() Then
-                MsgBox("", MsgBoxStyle.Exclamation, "")
+                MsgBox("登录已失效,请重新登录!", MsgBoxStyle.Exclamation, "系统信息")
                 End_Session()
                 Exit Sub
             End If
 
             If Not UserInfo.User_Cmd_Operation_Allowed(tsbFile.Name, Me.Name) Then
-                MsgBox("", MsgBoxStyle.Exclamation, "")
+                MsgBox("没有权限操作", MsgBoxStyle.Exclamation, "系统信息")
                 Exit Sub
             End If
 
             dgv = dgvPayout
             If dgv.SelectedRows.Count < 1 Then
-                MsgBox("", MsgBoxStyle.Exclamation, "")
+                MsgBox("请先选择要修改的支出记录!", MsgBoxStyle.Exclamation, "系统信息")
                 Exit Sub
             End If
             ' Only the first selected row is used. Column 0 holds the id and column 1 the pay
@@ -42,18 +42,18 @@ Partial Public Class Frm_Payout_Mgr
             dgv = Nothing
 
             If Is_Empty_Str(id) Then
-                MsgBox("", MsgBoxStyle.Exclamation, "")
+                MsgBox("选定的记录没有编号!", MsgBoxStyle.Exclamation, "系统信息")
                 Exit Sub
             End If
 
             If Not IsDate(payDate) Then
-                MsgBox("", MsgBoxStyle.Exclamation, "")
+                MsgBox("选定的记录日期不正确!", MsgBoxStyle.Exclamation, "系统信息")
                 Exit Sub
             End If
 
             payout = PayoutInfo
             If Not payout.In_Db(TablePayout, KeyPayout, id) Then
-                MsgBox("", MsgBoxStyle.Exclamation, "")
+                MsgBox("要修改的支出记录已不存在!", MsgBoxStyle.Exclamation, "系统信息")
                 Exit Sub
             End If
 
@@ -78,7 +78,7 @@ Partial Public Class Frm_Payout_Mgr
                 days = CInt(DateDiff(DateInterval.Day, CDate(payDate), lastDate))
                 If days > 0 Then
                     ' Only No cancels; Yes goes on to open the edit form.
-                    cancel = MsgBox("", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "") = MsgBoxResult.No
+                    cancel = MsgBox("这条支出记录在已结账的期间内,确定要修改吗?", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "确认修改") = MsgBoxResult.No
                     If cancel Then
                         Exit Sub
                     End If
@@ -89,7 +89,7 @@ Partial Public Class Frm_Payout_Mgr
             Open_Modify_Form()
         Catch ex As Exception
             ' Any failure ends in a message box and is not rethrown.
-            MsgBox("" & ex.Message, MsgBoxStyle.Exclamation, "")
+            MsgBox("修改支出记录时出错: " & ex.Message, MsgBoxStyle.Exclamation, "系统信息")
         End Try
     End Sub
 

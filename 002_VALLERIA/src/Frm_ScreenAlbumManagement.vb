@@ -261,7 +261,7 @@ CHECK_TMPPHOTO_DIR:
             ' once a folder has been accepted.
             WindowState = FormWindowState.Maximized
 
-            ' Slot j-1 holds the image of entry j, and only the first photoCount entries are read.
+            ' Every entry is read; the photos fill the slots in their order.
             ReDim tmpImgData(photoCount - 1)
             Dim screenWidth As Integer, screenHeight As Integer
             Dim spaceWidth As Integer
@@ -329,7 +329,7 @@ CHECK_TMPPHOTO_DIR:
             Dim k As Integer
             Dim colIndex As Integer, maxTop As Integer, maxLeft As Integer
             Dim extIndex As Integer
-            For j = 1 To photoCount
+            For j = 1 To fileCount
                 imgExt = fileList(j)(9)
                 imgExt = Replace(imgExt, "", "", 1, -1, CompareMethod.Binary)
                 '获取后缀名
@@ -340,8 +340,9 @@ CHECK_TMPPHOTO_DIR:
                 End If
 
                 '读取大图片
-                tmpImgData(j - 1) = _
+                tmpImgData(k) = _
                     Image.FromFile(fileList(j)(8))
+                k = k + 1
 
 CONTINUE_GET_BIG_IMG_NAME:
             Next j

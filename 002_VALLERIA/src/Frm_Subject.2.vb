@@ -316,6 +316,8 @@ Partial Public Class Frm_Subject
             Call gModule_Class.Insert(gModule_Class.Get_module_name(Me.Name), _
                                       gMySvar("Form_Load"))
 
+            LoadComboItems()
+
             Init_Query()
 
             Init_Tool_Bar()
@@ -524,8 +526,28 @@ Partial Public Class Frm_Subject
     Private gFMdiPntframe_Load As Boolean = False
 
     ''' <summary>Message texts of this window by key; the texts themselves are not in the code.</summary>
+    ' The texts of the subject manager, by key.
     Private Function gMySvar(ByVal key As String) As String
-        Return ""
+        Select Case key
+            Case "Get_Null_Record" : Return "无法新增科目!"
+            Case "Add_A_Record" : Return "新增科目"
+            Case "Operation_Not_Allowed" : Return "没有权限操作"
+            Case "Add_A_Record_failure" : Return "新增科目时出错: "
+            Case "Select_A_Record" : Return "请先选择要删除的科目!"
+            Case "Delete_A_Record" : Return "删除科目"
+            Case "Delete_1" : Return "确实要删除下面的科目吗?" & vbCrLf & vbCrLf & "科目编号 : "
+            Case "Delete_2" : Return vbCrLf & "科目名称 : "
+            Case "Record_Will_Be_Deleted" : Return vbCrLf & vbCrLf & "它的下级科目也将被删除,删除后不能恢复!"
+            Case "Delete" : Return "已删除科目" & vbCrLf & vbCrLf & "科目编号 : "
+            Case "Delete_A_Record_failure" : Return "删除科目时出错: "
+            Case "Display_As_Text_failure" : Return "显示为文本时出错: "
+            Case "Display_As_Text" : Return "系统信息"
+            Case "Form_Load" : Return "打开"
+            Case "Form_Closed" : Return "关闭"
+            Case "Load_failure" : Return "载入收支科目窗口时出错: "
+            Case "Load" : Return "系统信息"
+            Case Else : Return ""
+        End Select
     End Function
 
     Private Function Get_Null_Record() As Boolean

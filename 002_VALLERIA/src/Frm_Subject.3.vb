@@ -20,6 +20,13 @@ Partial Class Frm_Subject
         DeleteRecord()
     End Sub
 
+    ' Clears the search conditions and lists every subject again.
+    Private Sub txtBtn_Clear_Click(d As Object, e As System.EventArgs) Handles Button1.Click
+        ClearEditControls()
+        DataViewTable()
+        GetDataFromDb()
+    End Sub
+
     Private Sub txtBtn_Save_Click(d As Object, e As System.EventArgs) Handles Button2.Click
         DataViewTable()
         GetDataFromDb()
@@ -179,7 +186,7 @@ Partial Class Frm_Subject
         End Function
 
         Public Shared Sub ShowAuthorization()
-            SystemLogRecord.Insert(SystemLogRecord.Get_module_name("Frm_Subject"), "")
+            SystemLogRecord.Insert(SystemLogRecord.Get_module_name("Frm_Subject"), "没有权限")
         End Sub
 
         Public Shared Sub OpenUrl(ByVal link As String)

@@ -9,7 +9,7 @@ Partial Public Class Frm_Subject
 
             ' The item list is one text entry split on a separator held in another entry.
             Dim aryTmp1() As String = _
-                Split(TextData.TextTable.GetText(733296), TextData.TextTable.GetText(733314))
+                Split(",收入,支出", ",")
 
             .DataSource = aryTmp1
 
@@ -22,7 +22,7 @@ Partial Public Class Frm_Subject
             .BeginUpdate()
 
             Dim aryTmp2() As String = _
-                Split(TextData.TextTable.GetText(733320), TextData.TextTable.GetText(733336))
+                Split("", ",")
 
             .DataSource = aryTmp2
 
@@ -80,11 +80,11 @@ Partial Public Class Frm_Subject
 
             If bAccess_Forbidden Then
 
-                MsgBox(TextData.TextTable.GetText(733342), _
+                MsgBox("没有权限操作", _
                         MsgBoxStyle.Exclamation, _
-                        TextData.TextTable.GetText(733398))
+                        "系统信息")
 
-                SystemLogRecord.Insert(SystemLogRecord.Get_module_name(Me.Name), "")
+                SystemLogRecord.Insert(SystemLogRecord.Get_module_name(Me.Name), "没有权限")
 
                 Exit Sub
 
@@ -95,9 +95,9 @@ Partial Public Class Frm_Subject
 
             If bAccess_Forbidden Then
 
-                MsgBox(TextData.TextTable.GetText(733414), _
+                MsgBox("没有权限操作", _
                        MsgBoxStyle.Exclamation, _
-                       TextData.TextTable.GetText(733444))
+                       "系统信息")
 
                 Exit Sub
 
@@ -109,14 +109,18 @@ Partial Public Class Frm_Subject
 
         Catch ex As Exception
 
-            MsgBox(TextData.TextTable.GetText(733460) & ex.Message, _
+            MsgBox("修改科目时出错: " & ex.Message, _
                    MsgBoxStyle.Exclamation, _
-                   TextData.TextTable.GetText(733496))
+                   "系统信息")
 
         End Try
 
     End Sub
 
+
+    ' The subject list: the 13 fields of M_Sys_Item in table order (5 and 6 are shown as numbers,
+    ' 7 as yes/no; cell 0 is the id the edit form opens).
+    Private Const SubjectListSql As String = "select Item_Id as 科目编号, Item_Name as 科目名称, Parent_Item_Id as 上级科目编号, Item_Remark as 备注, Item_Type_Id as 科目类型, Max_Value as 最大金额, Sort_Height as 排序号, Warned_Flag as 已预警, Enable_Flag as 可用, Creator as 创建人, Create_Date as 创建日期, Modifier as 修改人, Modify_Date as 修改日期 from M_Sys_Item"
 
     Public Sub GetDataFromDb()
 
@@ -130,12 +134,12 @@ Partial Public Class Frm_Subject
 
         Try
 
-            SQLString = GetSqlText(TextData.TextTable.GetText(733512)) & _
+            SQLString = SubjectListSql & _
                         SQLStatement()
 
             Rs = DbConn.QueryExt(SQLString)
 
-            Rs.Sort = TextData.TextTable.GetText(733568)
+            Rs.Sort = "科目编号"
 
             ' The grid is sized from RecordCount before the loop, and each row advances the
             ' recordset once. RecordCount must be the real row count here.
@@ -188,10 +192,10 @@ Partial Public Class Frm_Subject
 
                 .DataGridViewFormatSetting( _
                                         dgvSubject, _
-                                        TextData.TextTable.GetText(733594), _
+                                        "Frm_Subject", _
                                         True, _
                                         -1, _
-                                        TextData.TextTable.GetText(733650))
+                                        "宋体")
 
                 ' Column indexes here follow the field order of the query, so reordering its
                 ' fields shifts these formats.
@@ -213,9 +217,9 @@ Partial Public Class Frm_Subject
 
         Catch ex As Exception
 
-            MsgBox(TextData.TextTable.GetText(733658) & ex.Message, _
+            MsgBox("读取科目列表时出错: " & ex.Message, _
                    MsgBoxStyle.Exclamation, _
-                   TextData.TextTable.GetText(733694))
+                   "系统信息")
 
             Return
 
@@ -253,23 +257,23 @@ Partial Public Class Frm_Subject
             If IsDisableFlag_Checked Then
 
                 SQLString = SQLString & _
-                            TextData.TextTable.GetText(733710) & _
+                            "Item_Id like '" & _
                             tmpStr1 & _
-                            TextData.TextTable.GetText(733764)
+                            "%' and Enable_Flag = 0 and "
 
             ElseIf IsEnableFlag_Checked Then
 
                 SQLString = SQLString & _
-                            TextData.TextTable.GetText(733782) & _
+                            "Item_Id like '" & _
                             tmpStr1 & _
-                            TextData.TextTable.GetText(733844)
+                            "%' and Enable_Flag = 1 and "
 
             Else
 
                 SQLString = SQLString & _
-                            TextData.TextTable.GetText(733860) & _
+                            "Item_Id like '" & _
                             tmpStr1 & _
-                            TextData.TextTable.GetText(733908)
+                            "%' and "
 
             End If
 
@@ -278,9 +282,9 @@ Partial Public Class Frm_Subject
         If Not IsNullOrEmptyValue(tmpStr2) Then
 
             SQLString = SQLString & _
-                        TextData.TextTable.GetText(733924) & _
+                        "Item_Name like '%" & _
                         tmpStr2 & _
-                        TextData.TextTable.GetText(733960)
+                        "%' and "
 
         End If
 
@@ -288,7 +292,7 @@ Partial Public Class Frm_Subject
 
             ' Any type text other than this one entry, including free-typed text, filters as
             ' False.
-            If tmpStr3 = TextData.TextTable.GetText(733976) Then
+            If tmpStr3 = "收入" Then
 
                 tmpFlag = True
 
@@ -299,16 +303,16 @@ Partial Public Class Frm_Subject
             End If
 
             SQLString = SQLString & _
-                        TextData.TextTable.GetText(733984) & _
+                        "(Item_Type_Id = 'SR') = " & _
                         CStr(tmpFlag) & _
-                        TextData.TextTable.GetText(734034)
+                        " and "
 
         End If
 
         If Not IsNullOrEmptyValue(tmpStr4) Then
 
-            SQLString &= ModFunction.BuildCondition(TextData.TextTable.GetText(734048), tmpStr4) & _
-                         TextData.TextTable.GetText(734096)
+            SQLString &= ModFunction.BuildCondition("Item_Name || ifnull(Item_Remark, '') like '%' || ", tmpStr4) & _
+                         " || '%' and "
 
         End If
 
@@ -321,7 +325,7 @@ Partial Public Class Frm_Subject
 
             ' The leading text is added only when at least one filter produced a condition. With
             ' no filters this returns "", and the base query runs unfiltered.
-            SQLString = TextData.TextTable.GetText(734110) & SQLString
+            SQLString = " where " & SQLString
 
         End If
 
@@ -359,9 +363,9 @@ Partial Public Class Frm_Subject
 
                 If .SelectedRows.Count < 1 Then
 
-                    MsgBox(TextData.TextTable.GetText(734124), _
+                    MsgBox("请先选择要修改的科目!", _
                            MsgBoxStyle.Exclamation, _
-                           TextData.TextTable.GetText(734148))
+                           "系统信息")
 
                     Exit Sub
 
@@ -379,9 +383,9 @@ Partial Public Class Frm_Subject
 
         Catch ex As Exception
 
-            MsgBox(TextData.TextTable.GetText(734164) & ex.Message, _
+            MsgBox("打开科目编辑窗口时出错: " & ex.Message, _
                    MsgBoxStyle.Exclamation, _
-                   TextData.TextTable.GetText(734200))
+                   "系统信息")
 
         End Try
 

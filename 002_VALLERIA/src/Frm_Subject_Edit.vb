@@ -146,7 +146,7 @@ Public Class Frm_Subject_Edit
 
             ' A missing record closes the form from inside loading.
             If Not SubjectTable.In_Db(TableItem, KeyItem, Me.m_ItemId) Then
-                MsgBox("", MsgBoxStyle.Exclamation, "")
+                MsgBox("要修改的科目已不存在!", MsgBoxStyle.Exclamation, "系统信息")
                 Close()
                 Exit Sub
             End If
@@ -176,7 +176,7 @@ Public Class Frm_Subject_Edit
             Me.txtModifyDate.Text = m_data(12)
 
         Catch ex As Exception
-            MsgBox("" & ex.Message, MsgBoxStyle.Exclamation, "")
+            MsgBox("读取科目资料时出错: " & ex.Message, MsgBoxStyle.Exclamation, "系统信息")
         End Try
 
     End Sub
@@ -253,7 +253,7 @@ Public Class Frm_Subject_Edit
             End If
 
             If IsNullOrBlank(m_sortHeight) Then
-                MsgBox("", MsgBoxStyle.Exclamation, "")
+                MsgBox("请输入排序号!", MsgBoxStyle.Exclamation, "系统信息")
                 Me.txtSortHeight.Text = ""
                 Me.txtSortHeight.Focus()
                 Exit Function
@@ -264,7 +264,7 @@ Public Class Frm_Subject_Edit
             End If
 
             If IsNullOrBlank(m_maxValue) Then
-                MsgBox("", MsgBoxStyle.Exclamation, "")
+                MsgBox("请输入最大金额!", MsgBoxStyle.Exclamation, "系统信息")
                 Me.txtMaxValue.Text = ""
                 Me.txtMaxValue.Focus()
                 Exit Function
@@ -333,7 +333,7 @@ Public Class Frm_Subject_Edit
                 objSubject.Update_EnableFlag_Under(CBool(IIf(m_enabled, False, True)), Me.m_ItemId)
             End If
 
-            objSubject.Save_Data(TableItem, KeyItem, FieldsItem, m_strSQL, m_new_id, "", "", True)
+            objSubject.Save_Data(TableItem, KeyItem, FieldsItem, m_strSQL, m_new_id, "科目已保存!", "系统信息", True)
 
             objSubject = Nothing
 
@@ -399,8 +399,8 @@ Public Class Frm_Subject_Edit
         Dim objMain As Object = Nothing
 
         ' Without the main manager the parent must expose ShowSubjectMgr. The flag is then set so
-        ' a repeat pass does not call it again.
-        If Me.isOpenedFromMainMgr = False Then
+        ' a repeat pass does not call it again. Opened without a parent, there is nothing to tell.
+        If Me.isOpenedFromMainMgr = False AndAlso Me.m_ParentForm IsNot Nothing Then
             objMain = Me.m_ParentForm
             objMain.ShowSubjectMgr()
             objMain = Nothing
@@ -408,7 +408,7 @@ Public Class Frm_Subject_Edit
             Me.isOpenedFromMainMgr = True
         End If
 
-        OperationLog.Insert(OperationLog.Get_module_name(Me.Name), "")
+        OperationLog.Insert(OperationLog.Get_module_name(Me.Name), "关闭")
         Frm_Mdichild_Tool_Close(Me)
 
     End Sub
@@ -436,7 +436,7 @@ Public Class Frm_Subject_Edit
     End Sub
 
     Private Sub Frm_Subject_Edit_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
-        OperationLog.Insert(OperationLog.Get_module_name(Me.Name), "")
+        OperationLog.Insert(OperationLog.Get_module_name(Me.Name), "打开")
         Show_Data()
     End Sub
 

@@ -85,7 +85,7 @@ Partial Class Frm_Subject_Warning
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(173, 20)
         Me.Label3.TabIndex = 25
-        Me.Label3.Text = "超标比例:"
+        Me.Label3.Text = "超出比例:"
         Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtOverProportion
@@ -104,7 +104,7 @@ Partial Class Frm_Subject_Warning
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(173, 20)
         Me.Label2.TabIndex = 23
-        Me.Label2.Text = "科目 (及其化验子项):"
+        Me.Label2.Text = "超出金额:"
         Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtOverAmt
@@ -123,7 +123,7 @@ Partial Class Frm_Subject_Warning
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(173, 20)
         Me.Label1.TabIndex = 21
-        Me.Label1.Text = "该月开票金额:"
+        Me.Label1.Text = "本期支出金额:"
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtPerMonthSumAmt
@@ -142,7 +142,7 @@ Partial Class Frm_Subject_Warning
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(173, 20)
         Me.Label5.TabIndex = 19
-        Me.Label5.Text = "截至本月累计金额:"
+        Me.Label5.Text = "上期支出金额:"
         Me.Label5.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtAcumulateAmt
@@ -171,7 +171,7 @@ Partial Class Frm_Subject_Warning
         Me.cbIKnow.Name = "cbIKnow"
         Me.cbIKnow.Size = New System.Drawing.Size(204, 16)
         Me.cbIKnow.TabIndex = 28
-        Me.cbIKnow.Text = "我确认开票人已达到开票上限金额"
+        Me.cbIKnow.Text = "我知道了, 不再提示该科目"
         Me.cbIKnow.UseVisualStyleBackColor = True
         '
         'Frm_Subject_Warning
@@ -192,7 +192,7 @@ Partial Class Frm_Subject_Warning
         Me.Name = "Frm_Subject_Warning"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "科目超限金额提醒"
+        Me.Text = "科目支出预警"
         Me.GroupBoxInfo.ResumeLayout(False)
         Me.GroupBoxInfo.PerformLayout()
         Me.ResumeLayout(False)

@@ -58,13 +58,13 @@ Public Class Frm_Subject_Warning
 
     Private Sub user_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
-        SystemLogRecord.Insert(SystemLogRecord.Get_module_name(Me.Name), "7")
+        SystemLogRecord.Insert(SystemLogRecord.Get_module_name(Me.Name), "打开")
         Call Set_Controls()
     End Sub
 
     Private Sub Frm_ReportAndAdviceEdit_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Logs the close under this form's module name, then drops the form's registration.
-        SystemLogRecord.Insert(SystemLogRecord.Get_module_name(Me.Name), "8")
+        SystemLogRecord.Insert(SystemLogRecord.Get_module_name(Me.Name), "关闭")
         Dispose_Form_Controls(Me)
 
     End Sub

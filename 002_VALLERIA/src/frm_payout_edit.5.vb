@@ -29,7 +29,7 @@ Partial Public Class Frm_Payout_Edit
             TabMain.SelectTab(0)
 
             If Common_Module.Is_Empty(pay_head_id) Then
-                MsgBox("", MsgBoxStyle.Exclamation, "")
+                MsgBox("请输入支出项目!", MsgBoxStyle.Exclamation, "系统信息")
                 pay_head_list.Text = ""
                 pay_head_list.Focus()
                 pay_head_list.DroppedDown = True
@@ -37,14 +37,14 @@ Partial Public Class Frm_Payout_Edit
             End If
 
             If Common_Module.Is_Empty(item) Then
-                MsgBox("", MsgBoxStyle.Exclamation, "")
+                MsgBox("请选择支出科目!", MsgBoxStyle.Exclamation, "系统信息")
                 TextBox11.Text = ""
                 TextBox5.Focus()
                 Exit Function
             End If
 
             If Common_Module.Is_Empty(qty) Then
-                MsgBox("", MsgBoxStyle.Exclamation, "")
+                MsgBox("请输入单价!", MsgBoxStyle.Exclamation, "系统信息")
                 qty_txt.Text = ""
                 qty_txt.Focus()
                 Exit Function
@@ -60,7 +60,7 @@ Partial Public Class Frm_Payout_Edit
             End If
 
             If Common_Module.Is_Empty(rate) Then
-                MsgBox("", MsgBoxStyle.Exclamation, "")
+                MsgBox("请输入数量!", MsgBoxStyle.Exclamation, "系统信息")
                 rate_txt.Text = ""
                 rate_txt.Focus()
                 Exit Function
@@ -73,7 +73,7 @@ Partial Public Class Frm_Payout_Edit
             Calc_Amount()
 
             If Common_Module.Is_Empty(unit_id) Then
-                MsgBox("", MsgBoxStyle.Exclamation, "")
+                MsgBox("请输入单位!", MsgBoxStyle.Exclamation, "系统信息")
                 unit_list.Text = ""
                 unit_list.Focus()
                 unit_list.DroppedDown = True
@@ -81,7 +81,7 @@ Partial Public Class Frm_Payout_Edit
             End If
 
             If Common_Module.Is_Empty(ac_name) Then
-                MsgBox("", MsgBoxStyle.Exclamation, "")
+                MsgBox("请输入支出方式!", MsgBoxStyle.Exclamation, "系统信息")
                 ac_name_list.Text = ""
                 ac_name_list.Focus()
                 ac_name_list.DroppedDown = True
@@ -89,7 +89,7 @@ Partial Public Class Frm_Payout_Edit
             End If
 
             If Common_Module.Is_Empty(member_name) Then
-                MsgBox("", MsgBoxStyle.Exclamation, "")
+                MsgBox("请选择家庭成员!", MsgBoxStyle.Exclamation, "系统信息")
                 member_list.Text = ""
                 member_list.Focus()
                 member_list.DroppedDown = True
@@ -104,7 +104,7 @@ Partial Public Class Frm_Payout_Edit
             If Not Common_Module.Is_Empty(pay_from) Then
                 Dim balance As Double = Get_Balance()
                 If balance < qty * rate Then
-                    MsgBox("", MsgBoxStyle.Exclamation, "")
+                    MsgBox("账户余额不足!", MsgBoxStyle.Exclamation, "系统信息")
                     pay_from_list.Text = ""
                     pay_from_list.Focus()
                     pay_from_list.DroppedDown = True
@@ -114,19 +114,19 @@ Partial Public Class Frm_Payout_Edit
 
             If Not Common_Module.Is_Empty(file_path) Then
                 If Not IO.File.Exists(CStr(file_path)) Then
-                    MsgBox("", MsgBoxStyle.Exclamation, "")
+                    MsgBox("凭证文件不存在,请重新选择!", MsgBoxStyle.Exclamation, "系统信息")
                     Exit Function
                 End If
             End If
 
             Dim msg As String
             If Not Common_Module.Is_Empty(filter) Then
-                msg = ""
+                msg = "确定要保存对这条支出记录的修改吗?"
             Else
-                msg = ""
+                msg = "确定要保存这条支出记录吗?"
             End If
 
-            If MsgBox(msg, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "") = MsgBoxResult.No Then
+            If MsgBox(msg, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "确认保存") = MsgBoxResult.No Then
                 Exit Function
             End If
 
@@ -162,7 +162,7 @@ Partial Public Class Frm_Payout_Edit
             sql = sql & Common_Module.Get_Time_Stamp(Now) & "|"
             sql &= voucherRelativePath
 
-            cls_pay.Save_Data(TablePayout, KeyPayout, FieldsPayout, sql, CStr(new_id), "", "", True)
+            cls_pay.Save_Data(TablePayout, KeyPayout, FieldsPayout, sql, CStr(new_id), "支出记录已保存!", "系统信息", True)
 
             cls_pay = Nothing
 
@@ -171,7 +171,7 @@ Partial Public Class Frm_Payout_Edit
             Refresh_List()
 
         Catch ex As Exception
-            MsgBox("Error - Official Payment" & ex.Message, MsgBoxStyle.Exclamation, "")
+            MsgBox("保存支出记录时出错: " & ex.Message, MsgBoxStyle.Exclamation, "系统信息")
         End Try
 
     End Function

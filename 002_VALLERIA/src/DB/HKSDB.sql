@@ -975,9 +975,9 @@ INSERT INTO M_Sql_Table (Sql_Name, Sql_Str) VALUES ('User_Right', 'select User_A
 -- from 6 to 7), 12 (11 - 10, the use) and 13 (9 * 12, the cost).
 INSERT INTO M_Sql_Table (Sql_Name, Sql_Str) VALUES ('meter_info', 'select * from (select m.Meter_Id as meter_id, m.House_Id, h.House_Name, m.Meter_Type, m.Creator, m.Create_Date, m.Meter_Start_Date, m.Meter_End_Date, m.Meter_UnitPrice, m.Meter_Previous_Record, m.Meter_Current_Record, m.Remark from M_Meter m left join M_Sys_House h on h.House_Id = m.House_Id) as V');
 -- A deposit account by position (clsBankSaveInfo.Get_Bank_Account_No_Info appends " where Account_Id='...'"):
--- 0 the account number, 1 the bank, 2 its address, 3 the principal, 4 the payment per period,
+-- 0 the account number, 1 the bank, 2 the card holder, 3 the principal, 4 the payment per period,
 -- 5 the year rate, 6 the period, 7 the start date, 8 the deposit type (Get_Current_FV takes 5, 7, 6, 3, 4, 8).
-INSERT INTO M_Sql_Table (Sql_Name, Sql_Str) VALUES ('Bank_Account_No_Info', 'select b.Account_No, c.Bank_Name, c.Bank_Address, b.Principal_Amt, b.PMT_Amt, b.Year_Rate, b.Save_Period, b.Valid_Date, b.Save_Type from M_Bank_Save_Info b left join M_Sys_Bank c on c.Card_Id = b.Card_Id');
+INSERT INTO M_Sql_Table (Sql_Name, Sql_Str) VALUES ('Bank_Account_No_Info', 'select b.Account_No, c.Bank_Name, f.Member_Name, b.Principal_Amt, b.PMT_Amt, b.Year_Rate, b.Save_Period, b.Valid_Date, b.Save_Type from M_Bank_Save_Info b left join M_Sys_Bank c on c.Card_Id = b.Card_Id left join M_Sys_Family f on f.Member_Id = c.Member_Id');
 INSERT INTO M_Sql_Table (Sql_Name, Sql_Str) VALUES ('IncomeCount', 'Select 序号 from JYH_Income_View ');
 INSERT INTO M_Sql_Table (Sql_Name, Sql_Str) VALUES ('IncomeSum', 'Select Sum(合计金额) as 合计金额 from JYH_Income_View ');
 INSERT INTO M_Sql_Table (Sql_Name, Sql_Str) VALUES ('IncomeDetail', 'Select 序号,日期,科目编号,项目,科目名称,合计金额,单价,单位,数量,收入来源,家庭成员,自动录入 from JYH_Income_View ');

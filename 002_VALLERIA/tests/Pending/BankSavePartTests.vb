@@ -61,7 +61,6 @@ Public MustInherit Class BankSavePartData
 
     Protected Sub AddMember()
         Execute("insert into M_Sys_Family (Member_Id, Member_Name, Enable_Flag) values ('1', '张三', 1)")
-        Execute("insert into Family_Member (Member_Id, Member_Name, IsEnabled) values (1, '张三', 1)")
     End Sub
 
     ' The program's folder (Db_Is_Ready looks for DB\HKSDB.jaltazo there) and the user admin, who holds
@@ -120,6 +119,8 @@ Public Class BankCardTests
         Messages.Clear()
         Dim bad As New Frm_Bank_Card_Edit()
         bad.CardId = ""
+        bad.MyParentForm = mgr
+        bad.isOpenedFromMainMgr = True
         Answering(Sub()
                       bad.Show()
                       bad.txtCardNo.Text = ""
@@ -205,6 +206,8 @@ Public Class BankDepositTests
         Messages.Clear()
         Dim bad As New Frm_Bank_Save_Edit()
         bad.AccountId = ""
+        bad.MyParentForm = mgr
+        bad.isOpenedFromMainMgr = True
         Answering(Sub()
                       bad.Show()
                       bad.txtCardNo.Text = "工商银行-借记卡-6222020200112233"
@@ -286,6 +289,7 @@ Public Class BankTransferLiveTests
         Assert.True(CDbl(Scalar("select Principal_Amt from M_Bank_Save_Info where Account_Id = 'M_Bank_Save_Info1'")) > 10500.0)
         Assert.False(CBool(Scalar("select Enable_Flag from M_Bank_Save_Info where Account_Id = 'M_Bank_Save_Info2'")))
         Assert.Equal(1L, CLng(Scalar("select count(*) from M_Income")))
+        Answering(Sub() ed.Close())
     End Sub
 End Class
 

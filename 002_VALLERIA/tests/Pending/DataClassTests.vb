@@ -115,7 +115,8 @@ Public Class BankSaveInfoTests
     <Fact>
     Public Sub SavesADepositAndReadsItBackByAccountCardAndSerial()
         Dim save As New clsBankSaveInfo
-        Execute("insert into M_Sys_Bank (Card_Id, Card_No, Bank_Name, Bank_Address) values ('BC2', '6222', '工商银行', '一路1号')")
+        Execute("insert into M_Sys_Family (Member_Id, Member_Name) values (1, '张三')")
+        Execute("insert into M_Sys_Bank (Card_Id, Card_No, Bank_Name, Member_Id) values ('BC2', '6222', '工商银行', '1')")
         save.Save_Data("M_Bank_Save_Info", "Account_Id", "Account_Id|Account_Serial|Account_No|Card_Id|Coin_Type|Save_Type|Principal_Amt|PMT_Amt|Year_Rate|Valid_Date|Save_Period|CreditUseStartDate|CreditExpireDate",
                        "M_Bank_Save_Info1|0000000001|6222-01|BC2|人民币|整存整取|10000||0.0275|2024-01-05|12|2024-01-01|2099-12-31", "M_Bank_Save_Info1", "", "", False)
         Assert.Equal("M_Bank_Save_Info2", save.Get_New_Id())
@@ -124,8 +125,8 @@ Public Class BankSaveInfoTests
         Assert.Equal("BC2", save.Get_Card_Id("M_Bank_Save_Info1"))
         Assert.Equal("0000000002", save.Get_New_Account_Serial("BC2"))
         Assert.Equal("0000000001", save.Get_New_Account_Serial("BC9"))
-        ' number, bank, address, principal, payment, rate, period, start date, type (Get_Current_FV takes 5, 7, 6, 3, 4, 8)
-        Assert.Equal("6222-01|工商银行|一路1号|10000||0.0275|12|" & CStr(#1/5/2024#) & "|整存整取", save.Get_Bank_Account_No_Info("M_Bank_Save_Info1"))
+        ' number, bank, holder, principal, payment, rate, period, start date, type (Get_Current_FV takes 5, 7, 6, 3, 4, 8)
+        Assert.Equal("6222-01|工商银行|张三|10000||0.0275|12|" & CStr(#1/5/2024#) & "|整存整取", save.Get_Bank_Account_No_Info("M_Bank_Save_Info1"))
         save.Update_Custom("M_Bank_Save_Info", "Account_Id", "'M_Bank_Save_Info1'", "Principal_Amt", "12000")
         Assert.Equal(12000.0, CDbl(Scalar("select Principal_Amt from M_Bank_Save_Info")))
         Assert.True(save.isValidCreditCard("BC2"))

@@ -169,14 +169,55 @@ Public Class SubjectTests
 
     <Fact>
     Public Sub BudgetWarningAcknowledgedTurnsTheBudgetWarningOff()
-        Execute("insert into Table_BudgetInfo (ID, item_id, budget_amt, period, start_dt, end_dt, is_warning_flag) values ('B1', 'ZC_99', 100, '月', '2024-03-01', '2024-03-31', 'True')")
+        Execute("insert into M_Budget_Info (Budget_Id, Budget_Name, Item_Id, Amt, Period, Start_Date, End_Date, Warned_Flag, Enable_Flag) values ('B1', '伙食', 'ZC_99', 100, '月', '2024-03-01', '2024-03-31', 1, 1)")
         Dim frm As New Frm_Budget_Warning()
         frm.Show()
         SetText(frm, "txtSubjectId", "ZC_99")
         frm.gConn = DateSerial(2024, 3, 5)
         CType(Ctl(frm, "cbIKnow"), CheckBox).Checked = True
         Click(frm, "CmdConfirm")
-        Assert.Equal("False", CStr(Scalar("select is_warning_flag from Table_BudgetInfo where ID='B1'")))
+        Assert.False(CBool(Scalar("select Warned_Flag from M_Budget_Info where Budget_Id='B1'")))
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class SubjectManagerTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub ListsFiltersAndDeletesSubjects()
+        Execute("insert into M_Sys_Item (Item_Id, Item_Name, Parent_Item_Id, Item_Remark, Item_Type_Id, Max_Value, Sort_Height, Warned_Flag, Enable_Flag) values ('SR_01', '工资', 'SR', '', 'SR', 0, 1, 0, 1)")
+        Execute("insert into M_Sys_Item (Item_Id, Item_Name, Parent_Item_Id, Item_Remark, Item_Type_Id, Max_Value, Sort_Height, Warned_Flag, Enable_Flag) values ('ZC_01', '伙食费', 'ZC', '', 'ZC', 500, 1, 0, 1)")
+        Dim frm As New Frm_Subject()
+        Try
+            cV0f4diHATHKN6iuuF.LoginName = cV0f4diHATHKN6iuuF.AdminAccount
+            Answering(Sub()
+                          frm.Show()
+                          Dim grid As DataGridView = CType(Ctl(frm, "ResultGrid"), DataGridView)
+                          Assert.Equal(4, grid.RowCount)
+                          Assert.Equal("科目编号", CStr(grid.Columns(0).HeaderCell.Value))
+                          Assert.Equal("新增", CType(Ctl(frm, "ToolButton1"), ToolStripItem).Text)
+                          ' The type filter: only the payout subjects.
+                          CType(Ctl(frm, "ComboBox1"), ComboBox).Text = "支出"
+                          Click(frm, "Button3")
+                          Assert.Equal(2, grid.RowCount)
+                          ' Clearing the conditions lists all again; the search finds a name.
+                          Click(frm, "Button1")
+                          Assert.Equal(4, grid.RowCount)
+                          SetText(frm, "TextBox2", "伙食")
+                          Click(frm, "Button3")
+                          Assert.Equal(1, grid.RowCount)
+                          Assert.Equal("ZC_01", CStr(grid.Rows(0).Cells(0).Value))
+                          grid.ClearSelection()
+                          grid.Rows(0).Selected = True
+                          Click(frm, "ToolButton3")
+                      End Sub)
+            Assert.Equal(0, CInt(Scalar("select count(*) from M_Sys_Item where Item_Id='ZC_01'")))
+            Assert.Equal(1, CInt(Scalar("select count(*) from M_Sys_Item where Item_Id='SR_01'")))
+        Finally
+            cV0f4diHATHKN6iuuF.LoginName = ""
+            frm.Close()
+        End Try
     End Sub
 End Class
 
@@ -212,6 +253,9 @@ Public Class PayoutEntryTests
         frm.PayoutId = "ZC1"
         Answering(Sub()
                       frm.Show()
+                      ' The stored record is loaded into the fields.
+                      Assert.Equal("午饭", CType(Ctl(frm, "ComboBox5"), Control).Text)
+                      Assert.Equal("ZC_01", CType(Ctl(frm, "TextBox11"), Control).Text)
                       CType(Ctl(frm, "dtpPayoutDate"), DateTimePicker).Value = DateSerial(2024, 3, 5)
                       SetText(frm, "ComboBox5", "")
                       Click(frm, "Button6")
@@ -234,5 +278,100 @@ Public Class PayoutEntryTests
         Assert.Equal("晚饭", Scalar("select Project from M_Payout where Payout_Id='ZC1'"))
         Assert.Equal(70.0, CDbl(Scalar("select Amt*Amount from M_Payout where Payout_Id='ZC1'")))
         Assert.Equal(1, CInt(Scalar("select count(*) from M_Payout")))
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class PayoutAddAndListTests
+    Inherits FreshDatabase
+
+    Private Sub FillPayout(ByVal frm As Frm_Payout_Edit, ByVal project As String, ByVal amount As String)
+        CType(Ctl(frm, "dtpPayoutDate"), DateTimePicker).Value = Today
+        SetText(frm, "ComboBox5", project)
+        SetText(frm, "TextBox11", "ZC_01")
+        SetText(frm, "TextBox5", "伙食费")
+        SetText(frm, "txtAmount", amount)
+        SetText(frm, "TextBox1", "1")
+        SetText(frm, "txtUnit", "元")
+        SetText(frm, "ComboBox2", "现金")
+        Dim member As ComboBox = CType(Ctl(frm, "ComboBox4"), ComboBox)
+        member.DataSource = Nothing
+        member.Items.Clear()
+        member.Items.Add("张三")
+        member.SelectedIndex = 0
+    End Sub
+
+    <Fact>
+    Public Sub AddsTwoPayoutsListsThemAndDeletesOne()
+        Execute("insert into M_Sys_Family (Member_Id, Member_Name, Enable_Flag) values (1, '张三', 1)")
+        Dim edit As New Frm_Payout_Edit()
+        edit.PayoutId = ""
+        Answering(Sub()
+                      edit.Show()
+                      FillPayout(edit, "午饭", "20")
+                      Click(edit, "Button5")
+                      FillPayout(edit, "晚饭", "30")
+                      Click(edit, "Button5")
+                  End Sub)
+        edit.Close()
+        Assert.Equal(2, CInt(Scalar("select count(*) from M_Payout where Item_Id='ZC_01' and Member_Id=1")))
+        Assert.Equal(50.0, CDbl(Scalar("select sum(Amt*Amount) from M_Payout")))
+        Dim frm As New Frm_Payout_Mgr()
+        Try
+            cV0f4diHATHKN6iuuF.LoginName = cV0f4diHATHKN6iuuF.AdminAccount
+            Answering(Sub()
+                          frm.Show()
+                          Dim grid As DataGridView = CType(Ctl(frm, "dgvPayout"), DataGridView)
+                          Assert.Equal(2, grid.RowCount)
+                          grid.ClearSelection()
+                          grid.Rows(0).Selected = True
+                          Click(frm, "tsbList")
+                          Assert.Equal(1, grid.RowCount)
+                      End Sub)
+            Assert.Equal(1, CInt(Scalar("select count(*) from M_Payout")))
+        Finally
+            cV0f4diHATHKN6iuuF.LoginName = ""
+            frm.Close()
+        End Try
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class DataCopyTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub CopiesYesterdaysIncomesToToday()
+        Dim yesterday As String = Format(DateAdd(DateInterval.Day, -1, Today), "yyyy-MM-dd")
+        Execute("insert into M_Income (Income_Id, Income_Date, Project, Item_Id, Amt, Amount, Unit, Occur_Source, Member_Id, Remark, Is_Auto) values ('IN1', '" & yesterday & "', '工资', 'SR_01', 100, 1, '元', '公司', 1, '', 0)")
+        Dim mgr As New Frm_Income_Mgr()
+        Dim frm As New Frm_Data_Copy()
+        Try
+            Answering(Sub()
+                          mgr.Show()
+                          frm.MyParentForm = mgr
+                          frm.TableObject = cV0f4diHATHKN6iuuF.GlobalDefinitions.IncomeInfo
+                          frm.Show()
+                          Click(frm, "CmdCopy")
+                      End Sub)
+            Assert.Equal(2, CInt(Scalar("select count(*) from M_Income where Project='工资'")))
+            Assert.Equal(1, CInt(Scalar("select count(*) from M_Income where Income_Date='" & Format(Today, "yyyy-MM-dd") & "'")))
+        Finally
+            mgr.Close()
+        End Try
+    End Sub
+End Class
+
+<Collection("Database")>
+Public Class PayoutInputTipTests
+    Inherits FreshDatabase
+
+    <Fact>
+    Public Sub RemembersThatTheUserKnows()
+        Dim frm As New Frm_Payout_Input_Tip()
+        frm.Show()
+        CType(Ctl(frm, "cbIKnow"), CheckBox).Checked = True
+        Click(frm, "CmdConfirm")
+        Assert.Equal("cbIKnow=" & CStr(Today) & ";", CStr(Scalar("select Filed_Value from M_Sys_Info where Field_Name='cbIKnow'")))
     End Sub
 End Class

@@ -176,11 +176,12 @@ Public Class SpeechClockTests
         Try
             Dim frm As New Frm_Speech_Clock_OnTime()
             Dim player As AxWMPLib.AxWindowsMediaPlayer = Ctl15(frm, "BackgroundSound")
+            ' Each clip the clock sets goes from Transitioning to Playing.
             Dim played As New List(Of String)
-            Dim closing As Boolean = False
-            AddHandler frm.FormClosing, Sub(s, e) closing = True
+            Dim lastState As Integer = WMPLib.WMPPlayState.wmppsUndefined
             AddHandler player.PlayStateChange, Sub(s, e)
-                                                   If e.newState = WMPLib.WMPPlayState.wmppsPlaying AndAlso Not closing Then played.Add(IO.Path.GetFileName(player.URL.Replace(folder, "")))
+                                                   If e.newState = WMPLib.WMPPlayState.wmppsPlaying AndAlso lastState = WMPLib.WMPPlayState.wmppsTransitioning Then played.Add(IO.Path.GetFileName(player.URL.Replace(folder, "")))
+                                                   lastState = e.newState
                                                End Sub
             frm.MyCurrTime = #10:05:00 AM#
             Answering(Sub()
@@ -193,7 +194,13 @@ Public Class SpeechClockTests
             IO.File.Delete(IO.Path.Combine(folder, "现在是.wav"))
             Dim frm2 As New Frm_Speech_Clock_OnTime()
             frm2.MyCurrTime = #3:00:00 PM#
-            Answering(Sub() frm2.Show())
+            Answering(Sub()
+                          Try
+                              frm2.Show()
+                          Catch ex As ObjectDisposedException When frm2.IsDisposed
+                              ' Mono throws from Show for a form that closed itself while loading.
+                          End Try
+                      End Sub)
             Assert.Contains("准备播放的语音文件不存在,请确认文件是否在可读写分区。语音文件位置", Messages)
             Assert.True(frm2.IsDisposed)
         Finally
