@@ -248,7 +248,7 @@ Public Class Frm_DiaryInfo
             Diary_rq = Diary_year & month_str & day_str
             Diary_data = Diary_rq & "|"
             Diary_data = Diary_data & Diary_info
-            Save_Data("User_Diary", "Diary_Date", "Diary_Date,Diary_Info", CStr(Diary_data), CStr(Diary_rq), "记事信息", "保存")
+            DatabaseLink.Save_Data("User_Diary", "Diary_Date", "Diary_Date,Diary_Info", CStr(Diary_data), CStr(Diary_rq), "记事信息", "保存")
             MsgBox("保存记事信息成功！", MsgBoxStyle.Exclamation, "提示")
 
             Diary_Manage = Frm_Calendar_Diary

@@ -52,7 +52,7 @@ Partial Class Frm_Finance_Budget_Analysis
         Me.DataGridView3 = New System.Windows.Forms.DataVisualization.Charting.Chart()
         Me.SplitContainer4 = New System.Windows.Forms.SplitContainer()
         Me.dgv = New System.Windows.Forms.DataGridView()
-        Me.DataGridView5 = New System.Windows.Forms.RichTextBox()
+        Me.DataGridView5 = New Global.rtbPrint.rtbPrintCtrl.rtbPrintCtrl()
         Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.ZTPFToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.XHToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -61,6 +61,9 @@ Partial Class Frm_Finance_Budget_Analysis
         Me.ToolStripMenuItem5 = New System.Windows.Forms.ToolStripMenuItem()
         Me.FolderBrowserDialog1 = New System.Windows.Forms.FolderBrowserDialog()
         Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog()
+        Me.PrintDocument1 = New System.Drawing.Printing.PrintDocument()
+        Me.Chart_Left_Pic_1 = New System.Windows.Forms.PictureBox()
+        Me.Chart_Left_Pic_2 = New System.Windows.Forms.PictureBox()
         Me.SplitContainer1.Panel1.SuspendLayout()
         Me.SplitContainer1.Panel2.SuspendLayout()
         Me.SplitContainer1.SuspendLayout()
@@ -129,6 +132,8 @@ Partial Class Frm_Finance_Budget_Analysis
         Me.SplitContainer2.Panel1.Controls.Add(Me.ComboBox2)
         Me.SplitContainer2.Panel1.Controls.Add(Me.Label20)
         Me.SplitContainer2.Panel1.Controls.Add(Me.GroupBox4)
+        Me.SplitContainer2.Panel1.Controls.Add(Me.Chart_Left_Pic_1)
+        Me.SplitContainer2.Panel1.Controls.Add(Me.Chart_Left_Pic_2)
         '
         'SplitContainer2.Panel2
         '
@@ -553,6 +558,23 @@ Partial Class Frm_Finance_Budget_Analysis
         Me.ToolStripMenuItem5.Size = New System.Drawing.Size(145, 22)
         Me.ToolStripMenuItem5.Text = "ToolStripMenuItem5"
         '
+        'Chart_Left_Pic_1
+        '
+        Me.Chart_Left_Pic_1.Location = New System.Drawing.Point(23, 12)
+        Me.Chart_Left_Pic_1.Name = "Chart_Left_Pic_1"
+        Me.Chart_Left_Pic_1.Size = New System.Drawing.Size(24, 24)
+        Me.Chart_Left_Pic_1.TabIndex = 30
+        Me.Chart_Left_Pic_1.TabStop = False
+        '
+        'Chart_Left_Pic_2
+        '
+        Me.Chart_Left_Pic_2.Location = New System.Drawing.Point(53, 12)
+        Me.Chart_Left_Pic_2.Name = "Chart_Left_Pic_2"
+        Me.Chart_Left_Pic_2.Size = New System.Drawing.Size(24, 24)
+        Me.Chart_Left_Pic_2.TabIndex = 31
+        Me.Chart_Left_Pic_2.TabStop = False
+        Me.Chart_Left_Pic_2.Visible = False
+        '
         'Frm_Finance_Budget_Analysis
         '
         Me.AcceptButton = Me.lcj
@@ -567,6 +589,7 @@ Partial Class Frm_Finance_Budget_Analysis
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "预算执行情况分析"
+        Me.DataPivotChart = Me.DataGridView3
         Me.SplitContainer1.Panel1.ResumeLayout(False)
         Me.SplitContainer1.Panel2.ResumeLayout(False)
         Me.SplitContainer1.ResumeLayout(False)
@@ -620,7 +643,7 @@ Partial Class Frm_Finance_Budget_Analysis
     Friend WithEvents DataGridView3 As System.Windows.Forms.DataVisualization.Charting.Chart
     Friend WithEvents SplitContainer4 As System.Windows.Forms.SplitContainer
     Friend WithEvents dgv As System.Windows.Forms.DataGridView
-    Friend WithEvents DataGridView5 As System.Windows.Forms.RichTextBox
+    Friend WithEvents DataGridView5 As Global.rtbPrint.rtbPrintCtrl.rtbPrintCtrl
     Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents ZTPFToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents XHToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -629,5 +652,8 @@ Partial Class Frm_Finance_Budget_Analysis
     Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
     Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents Chart_Left_Pic_1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Chart_Left_Pic_2 As System.Windows.Forms.PictureBox
 
 End Class

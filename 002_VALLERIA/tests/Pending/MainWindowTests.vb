@@ -1,13 +1,16 @@
 Imports System.Reflection
 
-' The main window as the program joins it. A timer stands in for the user: at the login window it
-' types a wrong password first and the right one next, and it answers every message box with Yes or
-' OK (Mono's MessageBoxForm; the texts are recorded).
+' The main window as the program joins it, on a fresh database made from the schema (FreshDatabase).
+' A timer stands in for the user: at the login window it types a wrong password first and the right
+' one next, and it answers every message box with Yes or OK (Mono's MessageBoxForm; the texts are
+' recorded). Frm_Main_Load refuses to start while another process of the same name runs (its
+' single-instance check), so these tests need the only test host on the machine.
 Public Class MainWindowTests
+    Inherits FreshDatabase
+
     Private Const AdminAccount As String = "admin"
     Private Const AdminPassword As String = "admin"
 
-    Private ReadOnly messages As New List(Of String)
     Private loginTries As Integer
 
     Private Shared Function Member(ByVal o As Object, ByVal name As String) As Object
@@ -35,7 +38,7 @@ Public Class MainWindowTests
     Private Sub UserTick(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If f.GetType().Name = "MessageBoxForm" Then
-                messages.Add(CStr(Member(f, "msgbox_text")))
+                Messages.Add(CStr(Member(f, "msgbox_text")))
                 Dim buttons As MessageBoxButtons = CType(Member(f, "msgbox_buttons"), MessageBoxButtons)
                 Dim yesNo As Boolean = buttons = MessageBoxButtons.YesNo OrElse buttons = MessageBoxButtons.YesNoCancel
                 f.DialogResult = If(yesNo, DialogResult.Yes, DialogResult.OK)
@@ -47,7 +50,8 @@ Public Class MainWindowTests
         loginTries += 1
         CType(Member(login, "txtUserName"), TextBox).Text = AdminAccount
         CType(Member(login, "txtPassword"), TextBox).Text = If(loginTries = 1, "wrong-" & AdminPassword, AdminPassword)
-        CallHandler(login, "CmdConfirm_Click")
+        ' Confirmed after this tick returns: the login's own message box then gets its answer.
+        login.BeginInvoke(New MethodInvoker(Sub() CallHandler(login, "CmdConfirm_Click")))
     End Sub
 
     Private Function WaitFor(ByVal done As Func(Of Boolean), ByVal seconds As Integer) As Boolean
@@ -75,19 +79,21 @@ Public Class MainWindowTests
         WithUser(Function()
                      Dim main As VALLERIA.Frm_Main = CType(DefaultForm("Frm_Main"), VALLERIA.Frm_Main)
                      main.Show()
-                     Assert.True(WaitFor(Function() OpenForm("Frm_Main_Home_Page") IsNot Nothing, 120), "no home page; messages: " & String.Join(" / ", messages))
+                     Assert.True(WaitFor(Function() OpenForm("Frm_Main_Home_Page") IsNot Nothing, 120), "no home page; messages: " & String.Join(" / ", Messages))
 
                      ' 错误的密码被拒绝，第二次用正确的密码登录
                      Assert.Equal(2, loginTries)
-                     Dim globals As Type = GetType(VALLERIA.Frm_Main).Assembly.GetType("cV0f4diHATHKN6iuuF.GlobalDefinitions")
-                     Assert.Equal(AdminAccount, globals.GetField("LoginName").GetValue(Nothing))
+                     Assert.Equal(AdminAccount, cV0f4diHATHKN6iuuF.GlobalDefinitions.LoginName)
                      Assert.True(main.Visible)
                      Assert.Same(main, OpenForm("Frm_Main_Home_Page").MdiParent)
-                     Assert.Equal(10, CType(Member(main, "JALTAZO_Menu"), MenuStrip).Items.Count)
+                     Dim menus As ToolStripItemCollection = CType(Member(main, "JALTAZO_Menu"), MenuStrip).Items
+                     For Each name As String In {"MenuFile", "MenuFinanceManage", "MenuDataChartAnalysis", "MenuStatisticReport", "MenuPlanManage", "MenuParameterSetting", "MenuSystemSetting", "MenuAnalysisTool", "MenuWindows", "MenuHelp"}
+                         Assert.True(menus.ContainsKey(name), name)
+                     Next
 
                      ' 菜单项打开其窗体：财务管理›支出管理
                      CType(Member(main, "MenuPayout"), ToolStripMenuItem).PerformClick()
-                     Assert.True(WaitFor(Function() main.MdiChildren.Any(Function(f) f.Name = "Frm_Payout_Mgr" AndAlso f.Visible), 30), "no payout manager; messages: " & String.Join(" / ", messages))
+                     Assert.True(WaitFor(Function() main.MdiChildren.Any(Function(f) f.Name = "Frm_Payout_Mgr" AndAlso f.Visible), 30), "no payout manager; messages: " & String.Join(" / ", Messages))
 
                      ' 窗口›层叠
                      CType(Member(main, "MenuCascade"), ToolStripMenuItem).PerformClick()
@@ -145,6 +151,6 @@ Public Class MainWindowTests
                                             watch.Stop()
                                             Return seen
                                         End Function)
-        Assert.True(shown, "no lock window; messages: " & String.Join(" / ", messages))
+        Assert.True(shown, "no lock window; messages: " & String.Join(" / ", Messages))
     End Sub
 End Class

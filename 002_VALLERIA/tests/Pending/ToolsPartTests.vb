@@ -176,12 +176,11 @@ Public Class SpeechClockTests
         Try
             Dim frm As New Frm_Speech_Clock_OnTime()
             Dim player As AxWMPLib.AxWindowsMediaPlayer = Ctl15(frm, "BackgroundSound")
-            ' Each clip the clock sets goes from Transitioning to Playing.
+            ' The clips in the order the clock sets them on the player.
             Dim played As New List(Of String)
-            Dim lastState As Integer = WMPLib.WMPPlayState.wmppsUndefined
             AddHandler player.PlayStateChange, Sub(s, e)
-                                                   If e.newState = WMPLib.WMPPlayState.wmppsPlaying AndAlso lastState = WMPLib.WMPPlayState.wmppsTransitioning Then played.Add(IO.Path.GetFileName(player.URL.Replace(folder, "")))
-                                                   lastState = e.newState
+                                                   Dim clip As String = IO.Path.GetFileName(player.URL.Replace(folder, ""))
+                                                   If e.newState = WMPLib.WMPPlayState.wmppsPlaying AndAlso (played.Count = 0 OrElse played.Last() <> clip) Then played.Add(clip)
                                                End Sub
             frm.MyCurrTime = #10:05:00 AM#
             Answering(Sub()

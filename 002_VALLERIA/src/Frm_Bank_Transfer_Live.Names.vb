@@ -1,0 +1,271 @@
+Partial Public Class Frm_Bank_Transfer_Live
+    Inherits System.Windows.Forms.Form
+
+    ' The names the pieces of this window (and Frm_Bank_Save_Edit, which fills it) use for its
+    ' controls (declared in Frm_Bank_Transfer_Live.vb) and for the program's objects and routines.
+
+#Region "由存款窗口填写"
+    ' 转存的定期存款编号
+    Public Property AccountId() As String
+        Get
+            Return CvB9zPNYbG
+        End Get
+        Set(ByVal value As String)
+            CvB9zPNYbG = value
+        End Set
+    End Property
+
+    Friend ReadOnly Property XqdMLt4CGeP As System.Windows.Forms.DateTimePicker
+        Get
+            Return dtpValidDate
+        End Get
+    End Property
+    Friend ReadOnly Property KyKMx38o1ir As System.Windows.Forms.TextBox
+        Get
+            Return txtAccountNo
+        End Get
+    End Property
+    Friend ReadOnly Property j5bML5MfI1P As System.Windows.Forms.TextBox
+        Get
+            Return txtCardNo
+        End Get
+    End Property
+    Friend ReadOnly Property PqLMxLFDcfI As System.Windows.Forms.TextBox
+        Get
+            Return txtCoinType
+        End Get
+    End Property
+    Friend ReadOnly Property m2QMLn5EyBx As System.Windows.Forms.TextBox
+        Get
+            Return txtCardType
+        End Get
+    End Property
+    Friend ReadOnly Property QX5MI2gP0IL As System.Windows.Forms.TextBox
+        Get
+            Return txtPerson
+        End Get
+    End Property
+    Friend ReadOnly Property aySMLLxQeHD As System.Windows.Forms.TextBox
+        Get
+            Return txtBankName
+        End Get
+    End Property
+    Friend ReadOnly Property SRTMLWreNt0 As System.Windows.Forms.TextBox
+        Get
+            Return txtBankAddress
+        End Get
+    End Property
+    Friend ReadOnly Property wCBMxDnAf1o As System.Windows.Forms.TextBox
+        Get
+            Return txtSaveType
+        End Get
+    End Property
+    Friend ReadOnly Property sjvMxEdBMNe As System.Windows.Forms.TextBox
+        Get
+            Return txtSavePeriod
+        End Get
+    End Property
+    Friend ReadOnly Property ue1MIodpAf4 As System.Windows.Forms.TextBox
+        Get
+            Return txtEndDate
+        End Get
+    End Property
+    Friend ReadOnly Property DN5MIt8FteD As System.Windows.Forms.TextBox
+        Get
+            Return txtCountDown
+        End Get
+    End Property
+    Friend ReadOnly Property r9MMI0A6KmP As System.Windows.Forms.TextBox
+        Get
+            Return txtPrincipalAmt
+        End Get
+    End Property
+    Friend ReadOnly Property cBbMfci0IGy As System.Windows.Forms.TextBox
+        Get
+            Return txtYearRate
+        End Get
+    End Property
+    Friend ReadOnly Property dpTMIV4HrQk As System.Windows.Forms.TextBox
+        Get
+            Return txtCurrentInterest
+        End Get
+    End Property
+    Friend ReadOnly Property amgMI5ahMPL As System.Windows.Forms.TextBox
+        Get
+            Return txtCurrentFV
+        End Get
+    End Property
+    Friend ReadOnly Property jtYMIhONqYb As System.Windows.Forms.TextBox
+        Get
+            Return txtInterestTax
+        End Get
+    End Property
+    Friend ReadOnly Property EaMMIEdYeQu As System.Windows.Forms.TextBox
+        Get
+            Return txtCurrRealInterest
+        End Get
+    End Property
+    Friend ReadOnly Property QgZMIBD7fhw As System.Windows.Forms.TextBox
+        Get
+            Return txtTaxRate
+        End Get
+    End Property
+    Friend ReadOnly Property h7TMIiNRQ7C As System.Windows.Forms.TextBox
+        Get
+            Return txtCurrRealFV
+        End Get
+    End Property
+    Friend ReadOnly Property AU7MIO8dEds As System.Windows.Forms.TextBox
+        Get
+            Return txtCurrProfitRateInFV
+        End Get
+    End Property
+    Friend ReadOnly Property McHMIXiTZ2r As System.Windows.Forms.TextBox
+        Get
+            Return txtCurrProfitRateInPrincipal
+        End Get
+    End Property
+    Friend ReadOnly Property Xf6MI3Fnb5f As System.Windows.Forms.TextBox
+        Get
+            Return txtPmtAmt
+        End Get
+    End Property
+#End Region
+
+#Region "Frm_Bank_Transfer_Live.2.vb"
+    Private ReadOnly Property YjSMlVba92D As System.Windows.Forms.ComboBox
+        Get
+            Return txtCardNoLive
+        End Get
+    End Property
+    Private ReadOnly Property TNWMlImvAyu As System.Windows.Forms.TextBox
+        Get
+            Return txtCurrRealFVLive
+        End Get
+    End Property
+    Private ReadOnly Property J7wMlRwEPKi As System.Windows.Forms.TextBox
+        Get
+            Return txtLossOfInterest
+        End Get
+    End Property
+    Private ReadOnly Property likMllkujaO As System.Windows.Forms.TextBox
+        Get
+            Return txtCurrRealInterestLive
+        End Get
+    End Property
+    Private ReadOnly Property QdHMxmBPkue As System.Windows.Forms.Label
+        Get
+            Return Label1
+        End Get
+    End Property
+
+    ' 确定：转入所选的活期账户
+    Private Sub CmdConfirm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdConfirm.Click
+        Save_Transfer_Data()
+    End Sub
+#End Region
+
+#Region "Frm_Bank_Transfer_Live.3.vb"
+    Private ReadOnly Property CmbAccount As System.Windows.Forms.ComboBox
+        Get
+            Return txtCardNoLive
+        End Get
+    End Property
+    Private ReadOnly Property DtpStartDate As System.Windows.Forms.DateTimePicker
+        Get
+            Return dtpValidDate
+        End Get
+    End Property
+    Private ReadOnly Property CmbPeriod As System.Windows.Forms.TextBox
+        Get
+            Return txtSavePeriod
+        End Get
+    End Property
+    Private ReadOnly Property TxtPrincipal As System.Windows.Forms.TextBox
+        Get
+            Return txtPrincipalAmt
+        End Get
+    End Property
+    Private ReadOnly Property TxtFinishDate As System.Windows.Forms.TextBox
+        Get
+            Return txtEndDate
+        End Get
+    End Property
+    Private ReadOnly Property TxtPaidInterest As System.Windows.Forms.TextBox
+        Get
+            Return txtCurrRealInterest
+        End Get
+    End Property
+    Private ReadOnly Property TxtInterest As System.Windows.Forms.TextBox
+        Get
+            Return txtCurrentInterestLive
+        End Get
+    End Property
+    Private ReadOnly Property TxtTotal As System.Windows.Forms.TextBox
+        Get
+            Return txtCurrentFVLive
+        End Get
+    End Property
+    Private ReadOnly Property TxtNetInterest As System.Windows.Forms.TextBox
+        Get
+            Return txtCurrRealInterestLive
+        End Get
+    End Property
+    Private ReadOnly Property TxtNetTotal As System.Windows.Forms.TextBox
+        Get
+            Return txtCurrRealFVLive
+        End Get
+    End Property
+    Private ReadOnly Property TxtDifference As System.Windows.Forms.TextBox
+        Get
+            Return txtLossOfInterest
+        End Get
+    End Property
+    Private ReadOnly Property TxtSavedValue As System.Windows.Forms.LinkLabel
+        Get
+            Return LinkLabel_Amt
+        End Get
+    End Property
+
+    ' 定期存款的存款类型
+    Private ReadOnly Property Save_Mode As String
+        Get
+            Return txtSaveType.Text
+        End Get
+    End Property
+
+    Private ReadOnly Property Interest_Tax_Rate As Double
+        Get
+            Return afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.currentBankTaxRate
+        End Get
+    End Property
+
+    Private ReadOnly Property BankSaveInfo As clsBankSaveInfo
+        Get
+            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.BankSaveInfo
+        End Get
+    End Property
+
+    Private Function Round_Num(ByVal Value As Object, ByVal Digits As Integer) As Double
+        Return RoundValue(Value, Digits)
+    End Function
+
+    Private Function Str_Is_Number(ByVal Value As Object) As Boolean
+        Return IsNumeric(Value)
+    End Function
+
+    ' 活期账户列表
+    Private Sub Init_Form()
+        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.MYexgg416mu(txtCardNoLive, "BankLiveAccountList", True)
+    End Sub
+
+    Private Sub Main_Compute()
+        Main()
+    End Sub
+
+    Private Sub DestroyObject(ByVal frm As Form)
+        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.DVwxIrWlgtT(frm)
+    End Sub
+#End Region
+
+End Class

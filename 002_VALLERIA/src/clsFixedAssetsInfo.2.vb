@@ -1,0 +1,16 @@
+''' <summary>
+''' The names clsFixedAssetsInfo uses: the date helper and its record check.
+''' </summary>
+Partial Public Class clsFixedAssetsInfo
+
+    Private ReadOnly Property DateTools As clsHuangLi
+        Get
+            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.HuangLi
+        End Get
+    End Property
+
+    Private Function Check_Record(ByVal Tmp_Table_Name As String, ByVal Tmp_Field_Name As String, ByVal Tmp_FieldId_Name As String, ByVal Tmp_Id As Object) As Boolean
+        Return GetFieldBoolean(Tmp_Table_Name, Tmp_Field_Name, Tmp_FieldId_Name, Tmp_Id)
+    End Function
+
+End Class
