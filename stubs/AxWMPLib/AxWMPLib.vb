@@ -50,6 +50,7 @@ Namespace AxWMPLib
 
         Public Sub close()
             _endTimer.Stop()
+            _url = ""
             SetState(WMPLib.WMPPlayState.wmppsUndefined)
         End Sub
 
