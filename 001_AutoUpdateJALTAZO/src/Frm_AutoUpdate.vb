@@ -485,7 +485,7 @@ ExitDownload:
             Dim strExeName As String = "VALLERIA.exe"
             If IsStringNull(strStartupAppName) = False Then strExeName = strStartupAppName
 
-            Dim strExeFullAddress As String = Application.StartupPath & "\" & strExeName
+            Dim strExeFullAddress As String = Path.Combine(Application.StartupPath, strExeName)
             If isPathInFolder(Application.StartupPath, strExeFullAddress) = False Then
                 Throw New IOException("应用程序路径无效：" & strExeName)
             End If

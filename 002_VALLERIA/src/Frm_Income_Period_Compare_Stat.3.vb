@@ -315,7 +315,7 @@ Partial Public Class Frm_Income_Period_Compare_Stat
             End If
             DataGridView_Set.Data_Table_Set_Format_CRB_For_Cell(DGV, "电量增减", 0, False)
             DataGridView_Set.Set_Number_Right_Display(DGV, 1, DGV.ColumnCount - 1)
-            DataGridView_Set.setFuValueCellColorDataTable(DGV, 3, 5, "")
+            DataGridView_Set.setFuValueCellColorDataTable(DGV, 3, DGV.ColumnCount - 1, "")
             DataGridView_Set = Nothing
 
         Catch ex As Exception

@@ -5,7 +5,7 @@
 ''' </summary>
 Public Class Frm_Login
     Public IsCloseThisFormInQuitApp As Boolean '是否关闭此窗体的标记，用于退出系统
-    Private IsLogined As Boolean '是否已登录成功
+    Friend IsLogined As Boolean '是否已登录成功
 
     '显示当前日期时间
     Public Sub DisplayDateTime()

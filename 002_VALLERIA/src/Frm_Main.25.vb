@@ -523,6 +523,19 @@ Partial Public Class Frm_Main
     End Sub
 #End Region
 
+#Region "帮助菜单"
+    '在线升级：检查更新，再显示更新提示窗口
+    Private Sub Upgrade_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuUpgrade.Click, cmUpgrade.Click
+        afPP5F3PPY0qOlwCnf.UpdateModule.CheckUpdate()
+        afPP5F3PPY0qOlwCnf.UpdateModule.ShowUpdateMsgBox()
+    End Sub
+
+    '帮助
+    Private Sub Help_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuJALTAZOHelp.Click, ToolJALTAZOHelp.Click, cmJALTAZOHelp.Click
+        afPP5F3PPY0qOlwCnf.UpdateModule.ShowHelp()
+    End Sub
+#End Region
+
 #Region "其他文件使用的名称"
     Friend ReadOnly Property ProgressBar1 As ToolStripProgressBar
         Get

@@ -26,7 +26,7 @@ Partial Class Frm_MainStartupBackground
 
     Private Sub LoginAndOpenStartForms()
         ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.ShowLoginForm()
-        If Not afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.IsUserAuthorized() Then Exit Sub
+        If Not My.Forms.Frm_Login.IsLogined Then Exit Sub
         My.Forms.Frm_Main.InformationAndTipFormSet()
         afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.KGBrV3XRrjY()
     End Sub

@@ -339,12 +339,12 @@ Partial Public Class Frm_Payout_Period_Compare_Stat
             Check_Data_Table_Setting.DataGridViewColFormat(Datagrid_Media_Table, "", 3, -1)
             ' Columns 4 and 5 exist only in month and quarter modes.
             If Not Rdo_Year.Checked Then
-                Check_Data_Table_Setting.DataGridViewColFormat(Datagrid_Media_Table, "累計值 : 終止月份 - 1 年", 4, -1)
+                Check_Data_Table_Setting.DataGridViewColFormat(Datagrid_Media_Table, "", 4, -1)
                 Check_Data_Table_Setting.DataGridViewColFormat(Datagrid_Media_Table, "", 5, -1)
             End If
             Check_Data_Table_Setting.Data_Table_Set_Format_CRB_For_Cell(Datagrid_Media_Table, "累計值 : 終止月以前, 起算月份當年度", 0, False)
             Check_Data_Table_Setting.Set_Number_Right_Display(Datagrid_Media_Table, 1, Datagrid_Media_Table.ColumnCount - 1)
-            Check_Data_Table_Setting.setFuValueCellColorDataTable(Datagrid_Media_Table, 3, 5, "")
+            Check_Data_Table_Setting.setFuValueCellColorDataTable(Datagrid_Media_Table, 3, Datagrid_Media_Table.ColumnCount - 1, "")
             Check_Data_Table_Setting = Nothing
         Catch ex As Exception
             MsgBox("顯示資料錯誤:" & ex.Message, MsgBoxStyle.Exclamation, "資料顯示表錯誤")

@@ -126,7 +126,7 @@ Partial Public Class Frm_ScreenAlbumManagement
         Try
             tmpPhotoDir = ""
             iniDefaultName = "临时照片位置"
-            iniValue = INIFile.GetInfo("PersonExamount", "LinShiZhaoPianPath", "", iniDefaultName)
+            iniValue = INIFile.GetInfo("PersonExamount", "LinShiZhaoPianPath", "LinShiZhaoPianPath|请放入存放业务员照片的临时目录", iniDefaultName)
             If Not MyClass1.CheckNull(iniValue) Then
                 ' The stored value has the layout "name|folder|", the same layout written when the
                 ' folder is saved, so element 1 is the folder.
@@ -250,7 +250,7 @@ CHECK_TMPPHOTO_DIR:
             ' The folder is saved only after the user accepts the import, in the same
             ' "name|folder|" layout that is read back at the top of this method.
             INIFile.Save_Data("PersonExamount", "LinShiZhaoPianPath",
-                              "请放入存放业务员照片的临时目录", saveValue, iniItemName,
+                              "LinShiZhaoPianPath|请放入存放业务员照片的临时目录", saveValue, iniItemName,
                               "0", "50", False)
 
             isRandomLayout = False

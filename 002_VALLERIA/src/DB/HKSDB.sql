@@ -766,6 +766,66 @@ CREATE TABLE Water (
     Real_Human TEXT(50)
 );
 
+-- Frm_Personnel_Tax_Caculate: the tax brackets by tax item (Get_Rate reads the bracket with
+-- Low_Limit < taxable amount <= High_Limit; Tax_Rate a fraction, Quick_Deduct the quick deduction),
+-- and the staff table its grid lists on load (Load_Data; kept empty).
+CREATE TABLE M_Tax_Rate (
+    Tax_Code TEXT(10),
+    Tax_Name TEXT(100),
+    Low_Limit DOUBLE,
+    High_Limit DOUBLE,
+    Tax_Rate DOUBLE,
+    Quick_Deduct DOUBLE
+);
+
+CREATE TABLE doctor (
+    ID INTEGER,
+    Caption TEXT(50),
+    IDCard TEXT(50),
+    Dej INTEGER,
+    name TEXT(50),
+    available BOOLEAN
+);
+
+-- Frm_CertificateNo_Query: the name of the region of an identity card's first six digits (no rows
+-- are shipped: the address then stays empty).
+CREATE TABLE M_Sys_Area (
+    Area_Code INTEGER,
+    Area_Name TEXT(100)
+);
+
+-- Settings kept by name under the tables and columns their windows' GetInfo/Save_Data calls name:
+-- the delayed shutdown (Frm_YanShiShutdown: each setting keyed by its own column), the suspension
+-- window (Frm_Main_SuspensionWindow), the photo album folders (Frm_ScreenPhotoBoardTree,
+-- Frm_ScreenFillPhotos).
+CREATE TABLE YanShi (
+    AfterMinute TEXT(50),
+    AheadSecond TEXT(50),
+    ShutDownType TEXT(50),
+    Set_Value TEXT(255)
+);
+
+CREATE TABLE 用户信息 (
+    用户名 TEXT(50),
+    悬浮窗启动方向 TEXT(255)
+);
+
+CREATE TABLE AlbumInfo (
+    FileName TEXT(255),
+    Value TEXT(255),
+    FileFullPath TEXT(255)
+);
+
+CREATE TABLE RecordAlbumDBName (
+    VarValue TEXT(255),
+    VarName TEXT(255)
+);
+
+CREATE TABLE RecordAlbumDB (
+    VarValue TEXT(255),
+    VarName TEXT(255)
+);
+
 -------------------------------------------------------------------------------------------------
 -- Views the payout and income managers list (given SQL in Frm_Payout_Mgr.2.vb; M_Sql_Table rows
 -- IncomeCount, IncomeSum, IncomeDetail), the first twelve columns as the grids show them and the
@@ -946,6 +1006,12 @@ INSERT INTO M_Sys_Info (Field_Name, Filed_Value, Remark) VALUES ('nudComputerLei
 INSERT INTO M_Sys_Info (Field_Name, Filed_Value, Remark) VALUES ('isAddedCashAccountInCardTable', 'yes', '');
 INSERT INTO M_Sys_Info (Field_Name, Filed_Value, Remark) VALUES ('isAddedLiveSaveInCashAccount', 'yes', '');
 
+-- The "I know" ticks of the warnings (kpIQrfgo5pplo2IeCt.5/.7 return without a warning when the row
+-- is missing): False, not yet ticked; the warning forms save a date or False here.
+INSERT INTO M_Sys_Info (Field_Name, Filed_Value, Remark) VALUES ('cbIKnow', 'False', '');
+INSERT INTO M_Sys_Info (Field_Name, Filed_Value, Remark) VALUES ('cbIKnowHoliday', 'False', '');
+INSERT INTO M_Sys_Info (Field_Name, Filed_Value, Remark) VALUES ('cbIKnowTodayHoliday', 'False', '');
+
 -- The deposit rates clsSystemSetting.saveBankRateOnSysNo seeds once (its values).
 INSERT INTO tbSysSet (SetName, SetValue) VALUES ('BankRate01', '0.0135');
 INSERT INTO tbSysSet (SetName, SetValue) VALUES ('BankRate02', '0.0155');
@@ -992,11 +1058,13 @@ INSERT INTO M_Sql_Table (Sql_Name, Sql_Str) VALUES ('删除', 'select distinct O
 INSERT INTO M_Sql_Table (Sql_Name, Sql_Str) VALUES ('注销', 'select Member_Name from M_Sys_Family order by Member_Id');
 
 -- The lists of the fixed asset, category and house managers (a condition " where ..." is appended,
--- so none ends in WHERE or ORDER BY; the grids read them by position), the fixed asset analysis
+-- so none ends in WHERE or ORDER BY; the grids read them by position; the asset list's last
+-- columns are the names its filter asks for, removed = scrapped, the others with nothing to hold),
+-- the fixed asset analysis
 -- (14 fields; its totals by category, user, acquire and scrap way take the condition before
 -- " Group By") and the lists of the fixed asset editor (a category as "id-name").
 INSERT INTO M_Sql_Table (Sql_Name, Sql_Str) VALUES ('FixedCategoryQuery', 'select Category_Id, Category_Name, Salvage_Rate, Use_Period, Remark, Enable_Flag, Creator, Create_Date, Modifier, Modify_Date from M_Sys_Fixed_Category');
-INSERT INTO M_Sql_Table (Sql_Name, Sql_Str) VALUES ('FixedAssetsQuery', 'select * from (select A.Fixed_Id as ID, A.Fixed_Acquire_Date, A.Fixed_Name, C.Category_Name, A.Fixed_Type_Model, A.Fixed_Place, A.Fixed_Acquire_Way, A.Fixed_Scrap_Way, F.Member_Name, C.Use_Period, A.Amt, C.Salvage_Rate, A.Fixed_Scrap_Date, A.Category_Id, A.Remark, A.Fixed_Id as NO, A.Fixed_Name as FixedName, A.Fixed_Type_Model as XingHao, A.Fixed_Acquire_Date as BoughtDate from M_Fixed_Assets A left join M_Sys_Fixed_Category C on A.Category_Id = C.Category_Id left join M_Sys_Family F on A.Member_Id = F.Member_Id) as DataDict_FixedAssets');
+INSERT INTO M_Sql_Table (Sql_Name, Sql_Str) VALUES ('FixedAssetsQuery', 'select * from (select A.Fixed_Id as ID, A.Fixed_Acquire_Date, A.Fixed_Name, C.Category_Name, A.Fixed_Type_Model, A.Fixed_Place, A.Fixed_Acquire_Way, A.Fixed_Scrap_Way, F.Member_Name, C.Use_Period, A.Amt, C.Salvage_Rate, A.Fixed_Scrap_Date, A.Category_Id, A.Remark, A.Fixed_Id as NO, A.Fixed_Name as FixedName, A.Fixed_Type_Model as XingHao, A.Fixed_Acquire_Date as BoughtDate, A.Fixed_Id, A.Fixed_Scrap_Date is not null as removed, null as printed, null as DepartmentID, null as InoutTypeID, null as BoughtCode, null as Provider, null as Brand from M_Fixed_Assets A left join M_Sys_Fixed_Category C on A.Category_Id = C.Category_Id left join M_Sys_Family F on A.Member_Id = F.Member_Id) as DataDict_FixedAssets');
 INSERT INTO M_Sql_Table (Sql_Name, Sql_Str) VALUES ('FixedAssetsAnalysis', 'select A.Fixed_Id, A.Fixed_Acquire_Date, A.Fixed_Name, C.Category_Name, F.Member_Name, A.Fixed_Type_Model, A.Fixed_Place, A.Remark, A.Fixed_Acquire_Way, C.Use_Period, A.Amt, C.Salvage_Rate, A.Fixed_Scrap_Date, A.Fixed_Scrap_Way from M_Fixed_Assets A left join M_Sys_Fixed_Category C on A.Category_Id = C.Category_Id left join M_Sys_Family F on A.Member_Id = F.Member_Id');
 INSERT INTO M_Sql_Table (Sql_Name, Sql_Str) VALUES ('FixedAssetsGroup1', 'select C.Category_Name, Sum(A.Amt) from M_Fixed_Assets A left join M_Sys_Fixed_Category C on A.Category_Id = C.Category_Id left join M_Sys_Family F on A.Member_Id = F.Member_Id Group By C.Category_Name');
 INSERT INTO M_Sql_Table (Sql_Name, Sql_Str) VALUES ('FixedAssetsGroup2', 'select F.Member_Name, Sum(A.Amt) from M_Fixed_Assets A left join M_Sys_Fixed_Category C on A.Category_Id = C.Category_Id left join M_Sys_Family F on A.Member_Id = F.Member_Id Group By F.Member_Name');
@@ -1070,6 +1138,21 @@ INSERT INTO M_Field_Info (Module_Name, Field_Name, Sino_Name, Col_Width) VALUES
 -- space; its conditions name the inner select's other names) and the user groups of Frm_User_Edit.
 INSERT INTO M_Sql_Table (Sql_Name, Sql_Str) VALUES ('Select * From Tbdata ', 'select Member_Id, Member_Name, Member_Relation, Sex_Name, Centifate_No, Birthday_Date, Remark, Enable_Flag, Creator, Create_Date, Modifier, Modify_Date from (select *, Birthday_Date as Birth_DateTime, Centifate_No as Family_No_Of_Member, Member_Relation as Current_Home_Address, Enable_Flag as Member_Flag, Sex_Name as Current_Telephone, Remark as Current_Zip from M_Sys_Family) as Tbdata');
 INSERT INTO M_Sql_Table (Sql_Name, Sql_Str) VALUES ('User_Group', 'select distinct User_Group from M_Sys_User where User_Group <> '''' order by User_Group');
+
+-- The tax items of Frm_Personnel_Tax_Caculate (its list asks for them under the name doctor), as
+-- "name|code": Get_Rate takes the part after "|" as the Tax_Code. The brackets are those of the
+-- threshold of 3500 the form starts with.
+INSERT INTO M_Sql_Table (Sql_Name, Sql_Str) VALUES ('doctor', 'select Tax_Name || ''|'' || Tax_Code from M_Tax_Rate group by Tax_Code, Tax_Name order by Tax_Code');
+INSERT INTO M_Tax_Rate (Tax_Code, Tax_Name, Low_Limit, High_Limit, Tax_Rate, Quick_Deduct) VALUES
+ ('01', '工资、薪金所得', -9999999999, 1500, 0.03, 0), ('01', '工资、薪金所得', 1500, 4500, 0.1, 105),
+ ('01', '工资、薪金所得', 4500, 9000, 0.2, 555), ('01', '工资、薪金所得', 9000, 35000, 0.25, 1005),
+ ('01', '工资、薪金所得', 35000, 55000, 0.3, 2755), ('01', '工资、薪金所得', 55000, 80000, 0.35, 5505),
+ ('01', '工资、薪金所得', 80000, 9999999999, 0.45, 13505),
+ ('02', '个体工商户生产、经营所得', -9999999999, 15000, 0.05, 0), ('02', '个体工商户生产、经营所得', 15000, 30000, 0.1, 750),
+ ('02', '个体工商户生产、经营所得', 30000, 60000, 0.2, 3750), ('02', '个体工商户生产、经营所得', 60000, 100000, 0.3, 9750),
+ ('02', '个体工商户生产、经营所得', 100000, 9999999999, 0.35, 14750),
+ ('03', '劳务报酬所得', -9999999999, 20000, 0.2, 0), ('03', '劳务报酬所得', 20000, 50000, 0.3, 2000),
+ ('03', '劳务报酬所得', 50000, 9999999999, 0.4, 7000);
 
 -- The plan manager hands this text to clsBankWithdrawInfo.Get_BankSave_Account_No_Disp as a name.
 INSERT INTO M_Sql_Table (Sql_Name, Sql_Str) VALUES ('SELECT ACCOUNT_NO FROM TRUST_BANK_DEPOSIT_Register WHERE ACCOUNT_NAME = ', 'select Account_No from M_Bank_Save_Info where Account_Id = ');

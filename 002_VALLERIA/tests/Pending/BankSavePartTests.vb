@@ -4,56 +4,9 @@ Imports VALLERIA
 ' Part "bank cards, deposits, transfers, interest and currency": one test per job, through the forms'
 ' own handlers and methods on a database made from the schema (FreshDatabase). Message boxes are
 ' answered with Yes/OK and their texts recorded (Answering); a modal window the code opens is filled
-' while it is shown (WhileShown). The lists read the M_Sql_Table rows BankCardQuery, BankSaveQuery,
+' while it is shown (WhenShown). The lists read the M_Sql_Table rows BankCardQuery, BankSaveQuery,
 ' BankCardNoList, BankLiveAccountList and Bank_Account_No_Info (lead/schema-requests.md, issue 7).
 
-Friend Module BankSavePartForms
-    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
-
-    ' A control or field of a form, by the name its code uses.
-    Public Function Ctl7(ByVal frm As Object, ByVal name As String) As Object
-        Dim p As PropertyInfo = frm.GetType().GetProperty(name, Flags)
-        If p IsNot Nothing Then Return p.GetValue(frm, Nothing)
-        Return frm.GetType().GetField(name, Flags).GetValue(frm)
-    End Function
-
-    Public Sub Set7(ByVal frm As Object, ByVal name As String, ByVal text As String)
-        CType(Ctl7(frm, name), Control).Text = text
-    End Sub
-
-    Public Sub Click7(ByVal frm As Object, ByVal name As String)
-        Dim c As Object = Ctl7(frm, name)
-        If TypeOf c Is ToolStripItem Then CType(c, ToolStripItem).PerformClick() Else CType(c, Button).PerformClick()
-    End Sub
-
-    Public Sub Call7(ByVal frm As Object, ByVal name As String, ByVal ParamArray args() As Object)
-        frm.GetType().GetMethod(name, Flags, Nothing, Array.ConvertAll(args, Function(a) a.GetType()), Nothing).Invoke(frm, args)
-    End Sub
-
-    ' Runs trigger; when a form of type T is shown by it (modal), action runs on it once.
-    Public Sub WhileShown(Of T As Form)(ByVal action As Action(Of T), ByVal trigger As Action)
-        Dim done As Boolean = False
-        Dim watch As New System.Windows.Forms.Timer With {.Interval = 150}
-        AddHandler watch.Tick, Sub()
-                                   If done Then Return
-                                   For Each f As Form In Application.OpenForms
-                                       If TypeOf f Is T AndAlso f.Visible Then
-                                           done = True
-                                           watch.Stop()
-                                           action(CType(f, T))
-                                           Return
-                                       End If
-                                   Next
-                               End Sub
-        watch.Start()
-        Try
-            trigger()
-        Finally
-            watch.Stop()
-            watch.Dispose()
-        End Try
-    End Sub
-End Module
 
 ' A family member, and two cards entered through the card editor.
 Public MustInherit Class BankSavePartData
@@ -227,13 +180,11 @@ Public Class BankDepositTests
         Dim id As String = CStr(fixedRow.Cells(0).Value)
         Dim row As DataGridViewRow = mgr.DataView.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(0).Value) = id)
         row.Selected = True
-        Answering(Sub()
-                      WhileShown(Of Frm_Bank_Save_Edit)(Sub(ed)
-                                                            ed.txtRemark.Text = "到期转存"
-                                                            ed.CmdSaveClose.PerformClick()
-                                                        End Sub,
-                                                        Sub() mgr.DataToolMidify.PerformClick())
-                  End Sub)
+        WhenShown("Frm_Bank_Save_Edit") = Sub(f)
+                                              SetText(f, "txtRemark", "到期转存")
+                                              Click(f, "CmdSaveClose")
+                                          End Sub
+        Answering(Sub() mgr.DataToolMidify.PerformClick())
         Assert.Equal("到期转存", CStr(Scalar("select Remark from M_Bank_Save_Info where Account_Id = '" & id & "'")))
 
         ' Delete it.
@@ -275,15 +226,14 @@ Public Class BankTransferLiveTests
                 New String() {"txtSaveType", "txtSaveType"}, New String() {"txtSavePeriod", "txtSavePeriod"}, New String() {"txtEndDate", "txtEndDate"},
                 New String() {"txtPrincipalAmt", "txtPrincipalAmt"}, New String() {"txtYearRate", "txtYearRate"}, New String() {"txtCurrentFV", "txtCurrentFV"},
                 New String() {"txtCurrentInterest", "txtCurrentInterest"}, New String() {"txtCurrRealInterest", "txtCurrRealInterest"}}
-            Set7(tr, pair(1), CType(Ctl7(ed, pair(0)), Control).Text)
+            SetText(tr, pair(1), CType(Ctl(ed, pair(0)), Control).Text)
         Next
-        Answering(Sub()
-                      WhileShown(Of Frm_Bank_Transfer_Live)(Sub(f)
-                                                                f.txtCardNoLive.SelectedIndex = f.txtCardNoLive.Items.Count - 1
-                                                                f.CmdConfirm.PerformClick()
-                                                            End Sub,
-                                                            Sub() tr.ShowDialog())
-                  End Sub)
+        WhenShown("Frm_Bank_Transfer_Live") = Sub(f)
+                                                  tr.txtCardNoLive.SelectedIndex = tr.txtCardNoLive.Items.Count - 1
+                                                  tr.CmdConfirm.PerformClick()
+                                                  If tr.Visible Then tr.Close()
+                                              End Sub
+        Answering(Sub() tr.ShowDialog())
         ' Before maturity the fixed deposit earns the live rate: the live account grows by more than
         ' the principal, the fixed deposit is closed and the interest is booked as an income.
         Assert.True(CDbl(Scalar("select Principal_Amt from M_Bank_Save_Info where Account_Id = 'M_Bank_Save_Info1'")) > 10500.0)

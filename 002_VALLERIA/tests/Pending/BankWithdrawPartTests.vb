@@ -8,41 +8,6 @@ Imports VALLERIA
 ' vIEW계좌통합_계좌정보통합 and 其他應付款暨應收款 and the M_Sql_Table rows BankSaveAnalysis*,
 ' BankWithdrawAnalysis*, FamilyMemberCode (see lead/schema-requests.md, issue 8).
 
-Friend Module BankPartForms
-    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
-
-    ' A control or field of a form, by the name its code uses.
-    Public Function BankCtl(ByVal frm As Object, ByVal name As String) As Object
-        Dim p As PropertyInfo = frm.GetType().GetProperty(name, Flags)
-        If p IsNot Nothing Then Return p.GetValue(frm, Nothing)
-        Return frm.GetType().GetField(name, Flags).GetValue(frm)
-    End Function
-
-    Public Sub BankText(ByVal frm As Object, ByVal name As String, ByVal text As String)
-        CType(BankCtl(frm, name), Control).Text = text
-    End Sub
-
-    Public Sub BankCheck(ByVal frm As Object, ByVal name As String)
-        Dim c As Object = BankCtl(frm, name)
-        If TypeOf c Is RadioButton Then CType(c, RadioButton).Checked = True Else CType(c, CheckBox).Checked = True
-    End Sub
-
-    Public Sub BankClick(ByVal frm As Object, ByVal name As String)
-        Dim c As Object = BankCtl(frm, name)
-        If TypeOf c Is ToolStripItem Then CType(c, ToolStripItem).PerformClick() Else CType(c, Button).PerformClick()
-    End Sub
-
-    ' The form's default instance (My.Forms), which the program's own handlers open.
-    Public Function BankDefaultForm(ByVal name As String) As Form
-        Dim myProject As Type = GetType(Frm_Bank_Withdraw_Mgr).Assembly.GetType("VALLERIA.My.MyProject")
-        Dim forms As Object = myProject.GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing, Nothing)
-        Return CType(forms.GetType().GetProperty(name).GetValue(forms, Nothing), Form)
-    End Function
-
-    Public Function BankGrid(ByVal frm As Object, ByVal name As String) As DataGridView
-        Return CType(BankCtl(frm, name), DataGridView)
-    End Function
-End Module
 
 ' Two deposit accounts on one credit card and one savings card, and withdrawals from them, as the
 ' bank card and deposit forms and the withdrawal editor store them.
@@ -79,21 +44,21 @@ Public Class BankDebtCalculatorTests
         Dim frm As New Frm_Bank_Debt_Analysis()
         Answering(Sub()
                       frm.Show()
-                      BankCheck(frm, "rbDebtAmtCalc")
-                      BankCheck(frm, "rbDengBenXi")
-                      BankText(frm, "txtDebtTotalAmt", "50")
-                      BankText(frm, "txtDebtRate", "0.049")
-                      BankText(frm, "txtMortgageYear", "20年")
-                      BankClick(frm, "CmdCalculate")
+                      Check(frm, "rbDebtAmtCalc")
+                      Check(frm, "rbDengBenXi")
+                      SetText(frm, "txtDebtTotalAmt", "50")
+                      SetText(frm, "txtDebtRate", "0.049")
+                      SetText(frm, "txtMortgageYear", "20年")
+                      Click(frm, "CmdCalculate")
                   End Sub)
         Assert.Empty(Messages)
-        Assert.Equal(500000.0, CDbl(BankCtl(frm, "txtFactDebtAmt").Text))
-        Assert.Equal(3272.22, Math.Round(CDbl(BankCtl(frm, "txtPerMonthPayment").Text), 2))
-        Assert.Equal("240月", BankCtl(frm, "txtDebtPeriod").Text)
+        Assert.Equal(500000.0, CDbl(Ctl(frm, "txtFactDebtAmt").Text))
+        Assert.Equal(3272.22, Math.Round(CDbl(Ctl(frm, "txtPerMonthPayment").Text), 2))
+        Assert.Equal("240月", Ctl(frm, "txtDebtPeriod").Text)
 
         Answering(Sub()
-                      BankText(frm, "txtDebtRate", "")
-                      BankClick(frm, "CmdCalculate")
+                      SetText(frm, "txtDebtRate", "")
+                      Click(frm, "CmdCalculate")
                   End Sub)
         Assert.Contains("请输入利率", Messages)
         frm.Close()
@@ -109,14 +74,14 @@ Public Class BankCreditCardUseTests
         AddBankData()
         Dim frm As New Frm_Bank_CreditCardUseInfo()
         Answering(Sub() frm.Show())
-        Dim grid As DataGridView = BankGrid(frm, "DataView")
-        Assert.Equal(2, grid.RowCount)
-        Assert.Equal("6225880011112222", grid.Rows(0).Cells(1).Value)
-        Assert.Equal("张三", grid.Rows(0).Cells(6).Value)
-        Assert.Equal(100.0, CDbl(grid.Rows(0).Cells(11).Value))
-        Assert.Equal(300.0, CDbl(grid.Rows(0).Cells(12).Value))
-        Assert.Equal("合計", grid.Rows(1).Cells(1).Value)
-        Assert.Equal(200.0, CDbl(grid.Rows(1).Cells(13).Value))
+        Dim dv As DataGridView = Grid(frm, "DataView")
+        Assert.Equal(2, dv.RowCount)
+        Assert.Equal("6225880011112222", dv.Rows(0).Cells(1).Value)
+        Assert.Equal("张三", dv.Rows(0).Cells(6).Value)
+        Assert.Equal(100.0, CDbl(dv.Rows(0).Cells(11).Value))
+        Assert.Equal(300.0, CDbl(dv.Rows(0).Cells(12).Value))
+        Assert.Equal("合計", dv.Rows(1).Cells(1).Value)
+        Assert.Equal(200.0, CDbl(dv.Rows(1).Cells(13).Value))
         frm.Close()
     End Sub
 End Class
@@ -131,26 +96,26 @@ Public Class BankSaveAnalysisTests
         Dim frm As New Frm_Bank_Save_Analysis()
         Answering(Sub()
                       frm.Show()
-                      BankCheck(frm, "rbSaveTypeAnalysis")
-                      BankClick(frm, "CmdAnalysis")
+                      Check(frm, "rbSaveTypeAnalysis")
+                      Click(frm, "CmdAnalysis")
                   End Sub)
-        Dim grid As DataGridView = BankGrid(frm, "DataView")
-        Assert.Equal(2, grid.RowCount)
+        Dim dv As DataGridView = Grid(frm, "DataView")
+        Assert.Equal(2, dv.RowCount)
         Dim totals As New Dictionary(Of String, Double)
-        For Each r As DataGridViewRow In grid.Rows
+        For Each r As DataGridViewRow In dv.Rows
             totals(CStr(r.Cells(0).Value)) = CDbl(r.Cells(1).Value)
         Next
         Assert.Equal(1000.0, totals("活期"))
         Assert.Equal(2000.0, totals("整存整取"))
-        Dim chart As Chart = CType(BankCtl(frm, "DataPivotChart"), Chart)
+        Dim chart As Chart = CType(Ctl(frm, "DataPivotChart"), Chart)
         Assert.Equal(2, chart.Series(0).Points.Count)
 
         Answering(Sub()
-                      CType(BankCtl(frm, "dtpStartYear"), DateTimePicker).Value = Today
-                      CType(BankCtl(frm, "dtpStartMonth"), DateTimePicker).Value = Today
-                      CType(BankCtl(frm, "dtpEndYear"), DateTimePicker).Value = Today.AddYears(-1)
-                      CType(BankCtl(frm, "dtpEndMonth"), DateTimePicker).Value = Today.AddYears(-1)
-                      BankClick(frm, "CmdAnalysis")
+                      CType(Ctl(frm, "dtpStartYear"), DateTimePicker).Value = Today
+                      CType(Ctl(frm, "dtpStartMonth"), DateTimePicker).Value = Today
+                      CType(Ctl(frm, "dtpEndYear"), DateTimePicker).Value = Today.AddYears(-1)
+                      CType(Ctl(frm, "dtpEndMonth"), DateTimePicker).Value = Today.AddYears(-1)
+                      Click(frm, "CmdAnalysis")
                   End Sub)
         Assert.Contains("搜索起始日期不能晚于搜索截止日期！", Messages)
         frm.Close()
@@ -167,25 +132,25 @@ Public Class BankWithdrawAnalysisTests
         Dim frm As New Frm_Bank_Withdraw_Analysis()
         Answering(Sub()
                       frm.Show()
-                      BankCheck(frm, "rbDateAnalysis")
-                      BankClick(frm, "CmdAnalysis")
+                      Check(frm, "rbDateAnalysis")
+                      Click(frm, "CmdAnalysis")
                   End Sub)
-        Dim grid As DataGridView = BankGrid(frm, "DataView")
+        Dim dv As DataGridView = Grid(frm, "DataView")
         ' One month and the total row: 300 + 100 without a transfer account, 500 with one.
-        Assert.Equal(2, grid.RowCount)
-        Assert.Equal(CStr(Today.Month), CStr(grid.Rows(0).Cells(0).Value))
-        Assert.Equal(400.0, CDbl(grid.Rows(0).Cells(1).Value))
-        Assert.Equal(500.0, CDbl(grid.Rows(0).Cells(2).Value))
-        Assert.Equal("合计", grid.Rows(1).Cells(0).Value)
-        Dim chart As Chart = CType(BankCtl(frm, "DataPivotChart"), Chart)
+        Assert.Equal(2, dv.RowCount)
+        Assert.Equal(CStr(Today.Month), CStr(dv.Rows(0).Cells(0).Value))
+        Assert.Equal(400.0, CDbl(dv.Rows(0).Cells(1).Value))
+        Assert.Equal(500.0, CDbl(dv.Rows(0).Cells(2).Value))
+        Assert.Equal("合计", dv.Rows(1).Cells(0).Value)
+        Dim chart As Chart = CType(Ctl(frm, "DataPivotChart"), Chart)
         Assert.Equal(3, chart.Series.Count)
         Assert.Equal(400.0, chart.Series(0).Points(0).YValues(0))
 
         ' The detail opens the withdrawal manager on the same period.
-        Answering(Sub() BankClick(frm, "CmdViewDetail"))
-        Dim mgr As Form = BankDefaultForm("Frm_Bank_Withdraw_Mgr")
-        Assert.Equal(New Date(Today.Year, Today.Month, 1), CType(BankCtl(mgr, "tstapTime"), DateTimePicker).Value.Date)
-        Assert.Equal(3, BankGrid(mgr, "dgvList").RowCount)
+        Answering(Sub() Click(frm, "CmdViewDetail"))
+        Dim mgr As Form = DefaultForm(Of Frm_Bank_Withdraw_Mgr)()
+        Assert.Equal(New Date(Today.Year, Today.Month, 1), CType(Ctl(mgr, "tstapTime"), DateTimePicker).Value.Date)
+        Assert.Equal(3, Grid(mgr, "dgvList").RowCount)
         mgr.Close()
         frm.Close()
     End Sub
@@ -200,19 +165,19 @@ Public Class BankWithdrawManagerTests
         AddBankData()
         Dim frm As New Frm_Bank_Withdraw_Mgr()
         Answering(Sub() frm.Show())
-        Dim grid As DataGridView = BankGrid(frm, "dgvList")
-        Assert.Equal(3, grid.RowCount)
+        Dim dv As DataGridView = Grid(frm, "dgvList")
+        Assert.Equal(3, dv.RowCount)
         Dim amounts As New List(Of Double)
-        For Each r As DataGridViewRow In grid.Rows
+        For Each r As DataGridViewRow In dv.Rows
             amounts.Add(CDbl(r.Cells(16).Value))
         Next
         amounts.Sort()
         Assert.Equal(New Double() {100, 300, 500}, amounts.ToArray())
 
         Answering(Sub()
-                      CType(BankCtl(frm, "tstapTime"), DateTimePicker).Value = Today
-                      CType(BankCtl(frm, "dtpBillTime"), DateTimePicker).Value = Today.AddDays(-10)
-                      BankClick(frm, "btnQuery")
+                      CType(Ctl(frm, "tstapTime"), DateTimePicker).Value = Today
+                      CType(Ctl(frm, "dtpBillTime"), DateTimePicker).Value = Today.AddDays(-10)
+                      Click(frm, "btnQuery")
                   End Sub)
         Assert.Contains("개시일이 종료일보다 큽니다.", Messages)
         frm.Close()

@@ -8,29 +8,6 @@ Imports VALLERIA
 ' (TRUST_FUND_PLAN, ShouZhiPlan, SCH_ID over 计划申请) are the views of lead/schema-requests.md
 ' (issue 11).
 
-Friend Module BudgetPlanPartForms
-    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
-
-    ' A control or field of a form, by the name its code uses.
-    Public Function Ctl11(ByVal frm As Object, ByVal name As String) As Object
-        Dim p As PropertyInfo = frm.GetType().GetProperty(name, Flags)
-        If p IsNot Nothing Then Return p.GetValue(frm, Nothing)
-        Return frm.GetType().GetField(name, Flags).GetValue(frm)
-    End Function
-
-    Public Sub Set11(ByVal frm As Object, ByVal name As String, ByVal text As String)
-        CType(Ctl11(frm, name), Control).Text = text
-    End Sub
-
-    Public Sub Click11(ByVal frm As Object, ByVal name As String)
-        Dim c As Object = Ctl11(frm, name)
-        If TypeOf c Is ToolStripItem Then CType(c, ToolStripItem).PerformClick() Else CType(c, Button).PerformClick()
-    End Sub
-
-    Public Function Cell11(ByVal frm As Object, ByVal grid As String, ByVal row As Integer, ByVal col As Integer) As Object
-        Return CType(Ctl11(frm, grid), DataGridView).Rows(row).Cells(col).Value
-    End Function
-End Module
 
 ' A family member and a payout and an income subject under the two subject types.
 Public MustInherit Class BudgetPlanPartData
@@ -52,12 +29,12 @@ Public MustInherit Class BudgetPlanPartData
 
     ' Fills the budget editor and saves: subject code and name, start date, amount and member.
     Protected Sub SaveBudget(ByVal frm As Frm_Finance_Budget_Edit, ByVal code As String, ByVal name As String, ByVal amount As String)
-        Set11(frm, "txt_Hidden", code)
-        Set11(frm, "txt_Field1", name)
-        CType(Ctl11(frm, "dtp_时间"), DateTimePicker).Value = #1/1/2024#
-        Set11(frm, "txt_预算编号", amount)
-        CType(Ctl11(frm, "cbo_科室名称"), ComboBox).Text = "张三"
-        Click11(frm, "btn_保存")
+        SetText(frm, "txt_Hidden", code)
+        SetText(frm, "txt_Field1", name)
+        CType(Ctl(frm, "dtp_时间"), DateTimePicker).Value = #1/1/2024#
+        SetText(frm, "txt_预算编号", amount)
+        CType(Ctl(frm, "cbo_科室名称"), ComboBox).Text = "张三"
+        Click(frm, "btn_保存")
     End Sub
 End Class
 
@@ -103,10 +80,10 @@ Public Class BudgetTests
         frm.BudgetId = id
         Answering(Sub()
                       frm.Show()
-                      Assert.Equal("支出", CType(Ctl11(frm, "txt_Field1"), TextBox).Text)
-                      Assert.Equal("张三", CType(Ctl11(frm, "cbo_科室名称"), ComboBox).Text)
-                      Set11(frm, "txt_预算编号", "15000")
-                      Click11(frm, "btn_保存")
+                      Assert.Equal("支出", CType(Ctl(frm, "txt_Field1"), TextBox).Text)
+                      Assert.Equal("张三", CType(Ctl(frm, "cbo_科室名称"), ComboBox).Text)
+                      SetText(frm, "txt_预算编号", "15000")
+                      Click(frm, "btn_保存")
                   End Sub)
         frm.Close()
         Assert.Equal(1, CInt(Scalar("select count(*) from M_Budget_Info")))
@@ -128,7 +105,7 @@ Public Class BudgetTests
         Dim mgr As New Frm_Finance_Budget_Mgr()
         Answering(Sub()
                       mgr.Show()
-                      Dim grid As DataGridView = CType(Ctl11(mgr, "DataGridView_Main"), DataGridView)
+                      Dim grid As DataGridView = CType(Ctl(mgr, "DataGridView_Main"), DataGridView)
                       grid.ColumnCount = 9
                       grid.Rows.Add(id, "", "ZC", "", "支出", "", "12000", "", "张三")
                       grid.Rows(0).Selected = True
@@ -149,14 +126,14 @@ Public Class BudgetTests
         Dim frm As New Frm_Finance_Budget_Analysis()
         Answering(Sub()
                       frm.Show()
-                      Click11(frm, "lcj")
+                      Click(frm, "lcj")
                   End Sub)
-        Assert.Equal(1, CType(Ctl11(frm, "dgv"), DataGridView).RowCount)
-        Assert.Equal("伙食", Cell11(frm, "dgv", 0, 1))
-        Assert.Equal(1000.0, CDbl(Cell11(frm, "dgv", 0, 5)))
-        Assert.Equal(600.0, CDbl(Cell11(frm, "dgv", 0, 6)))
-        Assert.Equal(-400.0, CDbl(Cell11(frm, "dgv", 0, 7)))
-        Dim chart As System.Windows.Forms.DataVisualization.Charting.Chart = CType(Ctl11(frm, "DataGridView3"), System.Windows.Forms.DataVisualization.Charting.Chart)
+        Assert.Equal(1, CType(Ctl(frm, "dgv"), DataGridView).RowCount)
+        Assert.Equal("伙食", Cell(frm, "dgv", 0, 1))
+        Assert.Equal(1000.0, CDbl(Cell(frm, "dgv", 0, 5)))
+        Assert.Equal(600.0, CDbl(Cell(frm, "dgv", 0, 6)))
+        Assert.Equal(-400.0, CDbl(Cell(frm, "dgv", 0, 7)))
+        Dim chart As System.Windows.Forms.DataVisualization.Charting.Chart = CType(Ctl(frm, "DataGridView3"), System.Windows.Forms.DataVisualization.Charting.Chart)
         Assert.Equal(3, chart.Series.Count)
         Assert.Equal(600.0, chart.Series(1).Points(0).YValues(0))
         frm.Close()
@@ -179,16 +156,16 @@ Public Class ForecastTests
         Dim frm As New Frm_Finance_Forecast()
         Answering(Sub()
                       frm.Show()
-                      CType(Ctl11(frm, "RadioButton1"), RadioButton).Checked = True
-                      Click11(frm, "Button_Query")
+                      CType(Ctl(frm, "RadioButton1"), RadioButton).Checked = True
+                      Click(frm, "Button_Query")
                   End Sub)
-        Assert.Equal(2, CType(Ctl11(frm, "dgvData"), DataGridView).RowCount)
-        Assert.Equal("SR01", Cell11(frm, "dgvData", 0, 0))
-        Assert.Equal(1000.0, CDbl(Cell11(frm, "dgvData", 0, 4)))
-        Assert.Equal(800.0, CDbl(Cell11(frm, "dgvData", 0, 5)))
-        Assert.Equal("ZC01", Cell11(frm, "dgvData", 1, 0))
-        Assert.Equal(100.0, CDbl(Cell11(frm, "dgvData", 1, 4)))
-        Assert.Equal(60.0, CDbl(Cell11(frm, "dgvData", 1, 6)))
+        Assert.Equal(2, CType(Ctl(frm, "dgvData"), DataGridView).RowCount)
+        Assert.Equal("SR01", Cell(frm, "dgvData", 0, 0))
+        Assert.Equal(1000.0, CDbl(Cell(frm, "dgvData", 0, 4)))
+        Assert.Equal(800.0, CDbl(Cell(frm, "dgvData", 0, 5)))
+        Assert.Equal("ZC01", Cell(frm, "dgvData", 1, 0))
+        Assert.Equal(100.0, CDbl(Cell(frm, "dgvData", 1, 4)))
+        Assert.Equal(60.0, CDbl(Cell(frm, "dgvData", 1, 6)))
         frm.Close()
     End Sub
 End Class
@@ -210,13 +187,13 @@ Public Class ShouZhiPlanTests
         Dim frm As New Frm_ShouZhiPlan_Mgr()
         Answering(Sub()
                       frm.Show()
-                      Dim grid As DataGridView = CType(Ctl11(frm, "DataView"), DataGridView)
+                      Dim grid As DataGridView = CType(Ctl(frm, "DataView"), DataGridView)
                       Assert.Equal(2, grid.RowCount)
                       Assert.Equal("房租", grid.Rows(0).Cells(3).Value)
                       Assert.Equal("伙食", grid.Rows(0).Cells(6).Value)
                       Assert.Equal("张三", grid.Rows(0).Cells(12).Value)
                       grid.Rows(1).Selected = True
-                      Click11(frm, "CmdDelete")
+                      Click(frm, "CmdDelete")
                       Assert.Equal(1, grid.RowCount)
                   End Sub)
         frm.Close()
@@ -229,10 +206,10 @@ Public Class ShouZhiPlanTests
         Dim frm As New Frm_ShouZhiPlan_Add()
         Answering(Sub()
                       frm.Show()
-                      Set11(frm, "txtPlanName", "房租")
-                      CType(Ctl11(frm, "dtpEndDate"), DateTimePicker).Value = DateAdd(DateInterval.Month, 6, Today)
-                      Set11(frm, "txtSubjectId", "")
-                      Click11(frm, "CmdSaveContinue")
+                      SetText(frm, "txtPlanName", "房租")
+                      CType(Ctl(frm, "dtpEndDate"), DateTimePicker).Value = DateAdd(DateInterval.Month, 6, Today)
+                      SetText(frm, "txtSubjectId", "")
+                      Click(frm, "CmdSaveContinue")
                   End Sub)
         frm.Close()
         Assert.Contains("请填写支出项目。", Messages)

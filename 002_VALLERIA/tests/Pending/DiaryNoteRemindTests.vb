@@ -8,34 +8,6 @@ Imports VALLERIA
 ' answered with Yes/OK and their texts recorded (Answering). Jobs behind the licence gate start just
 ' behind it, in the routine the gated handler calls.
 
-Friend Module DiaryPartForms
-    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
-
-    ' A control or field of a form, by the name its code uses.
-    Public Function Ctl(ByVal frm As Object, ByVal name As String) As Object
-        Dim p As PropertyInfo = frm.GetType().GetProperty(name, Flags)
-        If p IsNot Nothing Then Return p.GetValue(frm, Nothing)
-        Return frm.GetType().GetField(name, Flags).GetValue(frm)
-    End Function
-
-    Public Sub Click(ByVal frm As Object, ByVal name As String)
-        Dim c As Object = Ctl(frm, name)
-        If TypeOf c Is ToolStripItem Then CType(c, ToolStripItem).PerformClick() Else CType(c, Button).PerformClick()
-    End Sub
-
-    ' The form's default instance (My.Forms), which the program's own code opens and calls.
-    Public Function DefaultForm(Of T As Form)() As T
-        Dim myProject As Type = GetType(Frm_NoteAffairInfo).Assembly.GetType("VALLERIA.My.MyProject")
-        Dim forms As Object = myProject.GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing, Nothing)
-        Return CType(forms.GetType().GetProperty(GetType(T).Name).GetValue(forms, Nothing), T)
-    End Function
-
-    ' A routine of the form (private ones included), by its name.
-    Public Function Run(ByVal frm As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
-        Dim m As MethodInfo = frm.GetType().GetMethods(Flags).First(Function(x) x.Name = name AndAlso x.GetParameters().Length = args.Length)
-        Return m.Invoke(frm, args)
-    End Function
-End Module
 
 <Collection("Database")>
 Public Class AffairsRemindTests

@@ -7,25 +7,6 @@ Imports VALLERIA
 ' The lists read their SQL from M_Sql_Table (FixedCategoryQuery, FixedAssetsQuery,
 ' FixedAssetsAnalysis, FixedAssetsGroup1, HouseQuery; see lead/schema-requests.md).
 
-Friend Module AssetsPartForms
-    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
-
-    ' A control or field of a form, by the name its code uses.
-    Public Function Ctl(ByVal frm As Object, ByVal name As String) As Object
-        Dim p As PropertyInfo = frm.GetType().GetProperty(name, Flags)
-        If p IsNot Nothing Then Return p.GetValue(frm, Nothing)
-        Return frm.GetType().GetField(name, Flags).GetValue(frm)
-    End Function
-
-    Public Sub SetText(ByVal frm As Object, ByVal name As String, ByVal text As String)
-        CType(Ctl(frm, name), Control).Text = text
-    End Sub
-
-    Public Sub Click(ByVal frm As Object, ByVal name As String)
-        Dim c As Object = Ctl(frm, name)
-        If TypeOf c Is ToolStripItem Then CType(c, ToolStripItem).PerformClick() Else CType(c, Button).PerformClick()
-    End Sub
-End Module
 
 <Collection("Database")>
 Public Class FixedAssetCategoryTests

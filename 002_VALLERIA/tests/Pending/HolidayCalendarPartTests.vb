@@ -6,26 +6,6 @@ Imports VALLERIA
 ' boxes are answered with Yes/OK and their texts recorded (Answering). The holiday manager lists
 ' the view 公共假日类型维护 over M_Sys_Holiday (see lead/schema-requests.md, issue 13).
 
-Friend Module HolidayPartForms
-    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
-
-    ' A control or field of a form, by the name its code uses.
-    Public Function Member(ByVal frm As Object, ByVal name As String) As Object
-        Dim p As PropertyInfo = frm.GetType().GetProperty(name, Flags)
-        If p IsNot Nothing Then Return p.GetValue(frm, Nothing)
-        Return frm.GetType().GetField(name, Flags).GetValue(frm)
-    End Function
-
-    Public Sub Press(ByVal frm As Object, ByVal name As String)
-        Dim c As Object = Member(frm, name)
-        If TypeOf c Is ToolStripItem Then CType(c, ToolStripItem).PerformClick() Else CType(c, Button).PerformClick()
-    End Sub
-
-    ' Runs a handler of the form with an empty event, as its control would.
-    Public Sub Handler(ByVal frm As Object, ByVal name As String)
-        frm.GetType().GetMethod(name, Flags).Invoke(frm, New Object() {frm, EventArgs.Empty})
-    End Sub
-End Module
 
 <Collection("Database")>
 Public Class HolidayTests
@@ -44,7 +24,7 @@ Public Class HolidayTests
         Answering(Sub()
                       frm.Show()
                       Application.DoEvents()
-                      grid = CType(Member(frm, "dgv_main"), DataGridView)
+                      grid = CType(Ctl(frm, "dgv_main"), DataGridView)
                   End Sub)
         Assert.Equal(2, grid.RowCount)
         Assert.Equal("劳动节", CStr(grid.Rows(0).Cells(3).Value))
@@ -61,12 +41,12 @@ Public Class HolidayTests
         Answering(Sub()
                       frm.Show()
                       Application.DoEvents()
-                      CType(Member(frm, "dgv_main"), DataGridView).Rows(0).Selected = True
+                      CType(Ctl(frm, "dgv_main"), DataGridView).Rows(0).Selected = True
                       frm.DeleteRecord()
                   End Sub)
         Assert.Equal(1, CInt(Scalar("select count(*) from M_Sys_Holiday")))
         Assert.Equal("国庆节", Scalar("select Holiday_Name from M_Sys_Holiday"))
-        Assert.Equal(1, CType(Member(frm, "dgv_main"), DataGridView).RowCount)
+        Assert.Equal(1, CType(Ctl(frm, "dgv_main"), DataGridView).RowCount)
         frm.Close()
     End Sub
 
@@ -76,10 +56,10 @@ Public Class HolidayTests
         Dim frm As New Frm_Holiday_Edit()
         frm.Holiday_Id = "H1"
         Answering(Sub() frm.Show())
-        Assert.Equal("劳动节", CType(Member(frm, "txtHolidayName"), TextBox).Text)
-        Assert.Equal(5D, CType(Member(frm, "NumericUpDownMonth"), NumericUpDown).Value)
-        Assert.Equal(1D, CType(Member(frm, "NumericUpDownDay"), NumericUpDown).Value)
-        Assert.Equal("公历", CType(Member(frm, "txtHolidayType"), ComboBox).Text)
+        Assert.Equal("劳动节", CType(Ctl(frm, "txtHolidayName"), TextBox).Text)
+        Assert.Equal(5D, CType(Ctl(frm, "NumericUpDownMonth"), NumericUpDown).Value)
+        Assert.Equal(1D, CType(Ctl(frm, "NumericUpDownDay"), NumericUpDown).Value)
+        Assert.Equal("公历", CType(Ctl(frm, "txtHolidayType"), ComboBox).Text)
         frm.Close()
     End Sub
 
@@ -89,8 +69,8 @@ Public Class HolidayTests
         frm.Holiday_Id = ""
         Answering(Sub()
                       frm.Show()
-                      CType(Member(frm, "txtHolidayName"), TextBox).Text = ""
-                      Press(frm, "CmdSaveContinue")
+                      CType(Ctl(frm, "txtHolidayName"), TextBox).Text = ""
+                      Click(frm, "CmdSaveContinue")
                   End Sub)
         Assert.Single(Messages)
         Assert.Equal(0, CInt(Scalar("select count(*) from M_Sys_Holiday")))
@@ -104,15 +84,15 @@ Public Class HolidayTests
         Dim frm As New Frm_Holiday_Edit()
         frm.Holiday_Id = ""
         Answering(Sub() frm.Show())
-        Dim player As AxWMPLib.AxWindowsMediaPlayer = CType(Member(frm, "BackgroundSound"), AxWMPLib.AxWindowsMediaPlayer)
-        CType(Member(frm, "txtBgSoundPath"), TextBox).Text = sound
-        Press(frm, "CmdListen1")
+        Dim player As AxWMPLib.AxWindowsMediaPlayer = CType(Ctl(frm, "BackgroundSound"), AxWMPLib.AxWindowsMediaPlayer)
+        CType(Ctl(frm, "txtBgSoundPath"), TextBox).Text = sound
+        Click(frm, "CmdListen1")
         Assert.Equal(sound, player.URL)
         Assert.Equal(WMPLib.WMPPlayState.wmppsPlaying, player.playState)
-        Assert.Equal("停止", CType(Member(frm, "CmdListen1"), Button).Text)
-        Press(frm, "CmdListen1")
+        Assert.Equal("停止", CType(Ctl(frm, "CmdListen1"), Button).Text)
+        Click(frm, "CmdListen1")
         Assert.Equal(WMPLib.WMPPlayState.wmppsStopped, player.playState)
-        Assert.Equal("试听", CType(Member(frm, "CmdListen1"), Button).Text)
+        Assert.Equal("试听", CType(Ctl(frm, "CmdListen1"), Button).Text)
         frm.Close()
     End Sub
 
@@ -121,7 +101,7 @@ Public Class HolidayTests
         Dim frm As New Frm_Holiday_Warning()
         Answering(Sub()
                       frm.Show()
-                      CType(Member(frm, "cbIKnowHoliday"), CheckBox).Checked = True
+                      CType(Ctl(frm, "cbIKnowHoliday"), CheckBox).Checked = True
                       frm.Close()
                   End Sub)
         Assert.Equal(Format(Today, "yyyy-MM-dd"), CStr(Scalar("select Filed_Value from M_Sys_Info where Field_Name = 'cbIKnowHoliday'")))
@@ -132,7 +112,7 @@ Public Class HolidayTests
         Dim frm As New Frm_Today_Holiday_Warning()
         Answering(Sub()
                       frm.Show()
-                      CType(Member(frm, "cbIKnowTodayHoliday"), CheckBox).Checked = True
+                      CType(Ctl(frm, "cbIKnowTodayHoliday"), CheckBox).Checked = True
                       frm.Close()
                   End Sub)
         Assert.Equal(Format(Today, "yyyy-MM-dd"), CStr(Scalar("select Filed_Value from M_Sys_Info where Field_Name = 'cbIKnowTodayHoliday'")))
@@ -145,19 +125,19 @@ Public Class CalendarTests
     <Fact>
     Public Sub ConverterStepsTheDateOverMonthEnds()
         Dim frm As New Frm_Calendar_Convert()
-        Dim y As NumericUpDown = CType(Member(frm, "nudYear"), NumericUpDown)
-        Dim m As NumericUpDown = CType(Member(frm, "nudMonth"), NumericUpDown)
-        Dim d As NumericUpDown = CType(Member(frm, "nudDay"), NumericUpDown)
+        Dim y As NumericUpDown = CType(Ctl(frm, "nudYear"), NumericUpDown)
+        Dim m As NumericUpDown = CType(Ctl(frm, "nudMonth"), NumericUpDown)
+        Dim d As NumericUpDown = CType(Ctl(frm, "nudDay"), NumericUpDown)
         y.Value = 2024 : m.Value = 2 : d.Value = 28
-        Handler(frm, "Cmd_DateInc_Click")
+        Run(frm, "Cmd_DateInc_Click", frm, EventArgs.Empty)
         Assert.Equal("2024-2-29", y.Value & "-" & m.Value & "-" & d.Value)
-        Handler(frm, "Cmd_DateInc_Click")
+        Run(frm, "Cmd_DateInc_Click", frm, EventArgs.Empty)
         Assert.Equal("2024-3-1", y.Value & "-" & m.Value & "-" & d.Value)
         y.Value = 2023 : m.Value = 3 : d.Value = 1
-        Handler(frm, "cmd_DateDec_Click")
+        Run(frm, "cmd_DateDec_Click", frm, EventArgs.Empty)
         Assert.Equal("2023-2-28", y.Value & "-" & m.Value & "-" & d.Value)
         y.Value = 2023 : m.Value = 1 : d.Value = 1
-        Handler(frm, "cmd_DateDec_Click")
+        Run(frm, "cmd_DateDec_Click", frm, EventArgs.Empty)
         Assert.Equal("2022-12-31", y.Value & "-" & m.Value & "-" & d.Value)
         frm.Dispose()
     End Sub

@@ -13,24 +13,6 @@ Public Class MainWindowTests
 
     Private loginTries As Integer
 
-    Private Shared Function Member(ByVal o As Object, ByVal name As String) As Object
-        Dim flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
-        Dim p As PropertyInfo = o.GetType().GetProperty(name, flags)
-        If p IsNot Nothing Then Return p.GetValue(o, Nothing)
-        Return o.GetType().GetField(name, flags).GetValue(o)
-    End Function
-
-    Private Shared Sub CallHandler(ByVal o As Object, ByVal name As String)
-        Dim m As MethodInfo = o.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
-        m.Invoke(o, If(m.GetParameters().Length = 0, New Object() {}, New Object() {o, EventArgs.Empty}))
-    End Sub
-
-    Private Shared Function DefaultForm(ByVal name As String) As Form
-        Dim myProject As Type = GetType(VALLERIA.Frm_Main).Assembly.GetType("VALLERIA.My.MyProject")
-        Dim forms As Object = myProject.GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing, Nothing)
-        Return CType(forms.GetType().GetProperty(name).GetValue(forms, Nothing), Form)
-    End Function
-
     Private Shared Function OpenForm(ByVal name As String) As Form
         Return Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Name = name AndAlso f.Visible)
     End Function
@@ -38,8 +20,8 @@ Public Class MainWindowTests
     Private Sub UserTick(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If f.GetType().Name = "MessageBoxForm" Then
-                Messages.Add(CStr(Member(f, "msgbox_text")))
-                Dim buttons As MessageBoxButtons = CType(Member(f, "msgbox_buttons"), MessageBoxButtons)
+                Messages.Add(CStr(Ctl(f, "msgbox_text")))
+                Dim buttons As MessageBoxButtons = CType(Ctl(f, "msgbox_buttons"), MessageBoxButtons)
                 Dim yesNo As Boolean = buttons = MessageBoxButtons.YesNo OrElse buttons = MessageBoxButtons.YesNoCancel
                 f.DialogResult = If(yesNo, DialogResult.Yes, DialogResult.OK)
                 Return
@@ -48,20 +30,11 @@ Public Class MainWindowTests
         Dim login As Form = OpenForm("Frm_Login")
         If login Is Nothing Then Return
         loginTries += 1
-        CType(Member(login, "txtUserName"), TextBox).Text = AdminAccount
-        CType(Member(login, "txtPassword"), TextBox).Text = If(loginTries = 1, "wrong-" & AdminPassword, AdminPassword)
+        CType(Ctl(login, "txtUserName"), TextBox).Text = AdminAccount
+        CType(Ctl(login, "txtPassword"), TextBox).Text = If(loginTries = 1, "wrong-" & AdminPassword, AdminPassword)
         ' Confirmed after this tick returns: the login's own message box then gets its answer.
-        login.BeginInvoke(New MethodInvoker(Sub() CallHandler(login, "CmdConfirm_Click")))
+        login.BeginInvoke(New MethodInvoker(Sub() Run(login, "CmdConfirm_Click", login, EventArgs.Empty)))
     End Sub
-
-    Private Function WaitFor(ByVal done As Func(Of Boolean), ByVal seconds As Integer) As Boolean
-        Dim until As Date = Now.AddSeconds(seconds)
-        Do Until done() OrElse Now > until
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
-        Return done()
-    End Function
 
     Private Function WithUser(Of T)(ByVal act As Func(Of T)) As T
         Dim user As New Timer With {.Interval = 200}
@@ -77,7 +50,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub StartLogsInShowsMenusAndHomePageAndExitCloses()
         WithUser(Function()
-                     Dim main As VALLERIA.Frm_Main = CType(DefaultForm("Frm_Main"), VALLERIA.Frm_Main)
+                     Dim main As VALLERIA.Frm_Main = DefaultForm(Of VALLERIA.Frm_Main)()
                      main.Show()
                      Assert.True(WaitFor(Function() OpenForm("Frm_Main_Home_Page") IsNot Nothing, 120), "no home page; messages: " & String.Join(" / ", Messages))
 
@@ -86,21 +59,21 @@ Public Class MainWindowTests
                      Assert.Equal(AdminAccount, cV0f4diHATHKN6iuuF.GlobalDefinitions.LoginName)
                      Assert.True(main.Visible)
                      Assert.Same(main, OpenForm("Frm_Main_Home_Page").MdiParent)
-                     Dim menus As ToolStripItemCollection = CType(Member(main, "JALTAZO_Menu"), MenuStrip).Items
+                     Dim menus As ToolStripItemCollection = CType(Ctl(main, "JALTAZO_Menu"), MenuStrip).Items
                      For Each name As String In {"MenuFile", "MenuFinanceManage", "MenuDataChartAnalysis", "MenuStatisticReport", "MenuPlanManage", "MenuParameterSetting", "MenuSystemSetting", "MenuAnalysisTool", "MenuWindows", "MenuHelp"}
                          Assert.True(menus.ContainsKey(name), name)
                      Next
 
                      ' 菜单项打开其窗体：财务管理›支出管理
-                     CType(Member(main, "MenuPayout"), ToolStripMenuItem).PerformClick()
+                     CType(Ctl(main, "MenuPayout"), ToolStripMenuItem).PerformClick()
                      Assert.True(WaitFor(Function() main.MdiChildren.Any(Function(f) f.Name = "Frm_Payout_Mgr" AndAlso f.Visible), 30), "no payout manager; messages: " & String.Join(" / ", Messages))
 
                      ' 窗口›层叠
-                     CType(Member(main, "MenuCascade"), ToolStripMenuItem).PerformClick()
+                     CType(Ctl(main, "MenuCascade"), ToolStripMenuItem).PerformClick()
                      Assert.True(main.MdiChildren.All(Function(f) f.WindowState = FormWindowState.Normal))
 
                      ' 退出：确认 (是) 后主窗体关闭
-                     CType(Member(main, "MenuExit"), ToolStripMenuItem).PerformClick()
+                     CType(Ctl(main, "MenuExit"), ToolStripMenuItem).PerformClick()
                      Assert.True(WaitFor(Function() main.IsDisposed OrElse Not main.Visible, 60))
                      Return True
                  End Function)
@@ -109,10 +82,10 @@ Public Class MainWindowTests
     <Fact>
     Public Sub KeepOnTopTogglesTheWindowAndItsMenuCheck()
         Using main As New VALLERIA.Frm_Main()
-            CType(Member(main, "MenuKeepOnTop"), ToolStripMenuItem).PerformClick()
+            CType(Ctl(main, "MenuKeepOnTop"), ToolStripMenuItem).PerformClick()
             Assert.True(main.TopMost)
-            Assert.Equal(CheckState.Checked, CType(Member(main, "MenuKeepOnTop"), ToolStripMenuItem).CheckState)
-            CType(Member(main, "MenuKeepOnTop"), ToolStripMenuItem).PerformClick()
+            Assert.Equal(CheckState.Checked, CType(Ctl(main, "MenuKeepOnTop"), ToolStripMenuItem).CheckState)
+            CType(Ctl(main, "MenuKeepOnTop"), ToolStripMenuItem).PerformClick()
             Assert.False(main.TopMost)
         End Using
     End Sub
@@ -121,13 +94,13 @@ Public Class MainWindowTests
     Public Sub BackgroundMusicPlaysPausesAndStopsThroughThePlayer()
         Dim song As String = IO.Path.GetTempFileName()
         Using main As New VALLERIA.Frm_Main()
-            Dim player As AxWMPLib.AxWindowsMediaPlayer = CType(Member(main, "BackgroundSound"), AxWMPLib.AxWindowsMediaPlayer)
+            Dim player As AxWMPLib.AxWindowsMediaPlayer = CType(Ctl(main, "BackgroundSound"), AxWMPLib.AxWindowsMediaPlayer)
             main.PlayBackgroundSound(song, False, False)
             Assert.Equal(song, player.URL)
             Assert.Equal(WMPLib.WMPPlayState.wmppsPlaying, player.playState)
-            CType(Member(main, "MenuPauseBS"), ToolStripMenuItem).PerformClick()
+            CType(Ctl(main, "MenuPauseBS"), ToolStripMenuItem).PerformClick()
             Assert.Equal(WMPLib.WMPPlayState.wmppsPaused, player.playState)
-            CType(Member(main, "MenuStopBS"), ToolStripMenuItem).PerformClick()
+            CType(Ctl(main, "MenuStopBS"), ToolStripMenuItem).PerformClick()
             Assert.Equal(WMPLib.WMPPlayState.wmppsStopped, player.playState)
         End Using
         IO.File.Delete(song)
@@ -142,11 +115,11 @@ Public Class MainWindowTests
                                                                        Dim lock As Form = OpenForm("Frm_Lock_System")
                                                                        If lock Is Nothing Then Return
                                                                        seen = True
-                                                                       CallHandler(lock, "CmdCancel_Click")
+                                                                       Run(lock, "CmdCancel_Click", lock, EventArgs.Empty)
                                                                    End Sub
                                             watch.Start()
                                             Using main As New VALLERIA.Frm_Main()
-                                                CType(Member(main, "MenuLockSystem"), ToolStripMenuItem).PerformClick()
+                                                CType(Ctl(main, "MenuLockSystem"), ToolStripMenuItem).PerformClick()
                                             End Using
                                             watch.Stop()
                                             Return seen

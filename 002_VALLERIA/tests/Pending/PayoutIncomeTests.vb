@@ -5,29 +5,6 @@ Imports VALLERIA
 ' forms' own handlers on a database made from the schema (FreshDatabase). Message boxes are
 ' answered with Yes/OK and their texts recorded (Answering).
 
-Friend Module PartForms
-    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
-
-    ' A control or field of a form, by the name its code uses.
-    Public Function Ctl(ByVal frm As Object, ByVal name As String) As Object
-        Dim p As PropertyInfo = frm.GetType().GetProperty(name, Flags)
-        If p IsNot Nothing Then Return p.GetValue(frm, Nothing)
-        Return frm.GetType().GetField(name, Flags).GetValue(frm)
-    End Function
-
-    Public Sub SetText(ByVal frm As Object, ByVal name As String, ByVal text As String)
-        CType(Ctl(frm, name), Control).Text = text
-    End Sub
-
-    Public Sub Click(ByVal frm As Object, ByVal name As String)
-        Dim c As Object = Ctl(frm, name)
-        If TypeOf c Is ToolStripItem Then CType(c, ToolStripItem).PerformClick() Else CType(c, Button).PerformClick()
-    End Sub
-
-    Public Function Run(ByVal frm As Object, ByVal method As String, ParamArray args() As Object) As Object
-        Return frm.GetType().GetMethod(method, Flags).Invoke(frm, args)
-    End Function
-End Module
 
 <Collection("Database")>
 Public Class IncomeEntryTests

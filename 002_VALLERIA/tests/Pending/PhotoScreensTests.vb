@@ -86,7 +86,7 @@ Public MustInherit Class PhotoScreenTest
     End Function
 
     Protected Shared Sub ChooseFolder(ByVal frm As Form, ByVal folder As String)
-        CType(Ctl15(frm, "fbdBackup"), FolderBrowserDialog).SelectedPath = folder
+        CType(Ctl(frm, "fbdBackup"), FolderBrowserDialog).SelectedPath = folder
     End Sub
 End Class
 
@@ -107,16 +107,16 @@ Public Class ScreenAlbumTests
             Assert.Equal("第" & i & "张照片", frm.Controls.Find("img_photo_label_" & i, True)(0).Text)
             Assert.Equal(200, frm.Controls.Find("img_photo_panel_" & i, True)(0).BackgroundImage.Width)
         Next
-        Assert.Equal("第1页/共1页", Text15(frm, "lbl_CurrPhotoNum"))
+        Assert.Equal("第1页/共1页", TextOf(frm, "lbl_CurrPhotoNum"))
         ' Hiding all photos keeps the window (its page buttons still show); the restore hotkey's
         ' routine shows them again.
         Answering(Sub()
-                      Click15(frm, "cmCloseAllPhoto")
+                      Click(frm, "cmCloseAllPhoto")
                       Assert.False(frm.Controls.Find("img_photo_parent_2", True)(0).Visible)
                       Assert.True(frm.Visible)
                       frm.restoreAllHidePanel()
                       Assert.True(frm.Controls.Find("img_photo_parent_2", True)(0).Visible)
-                      Click15(frm, "cmClose")
+                      Click(frm, "cmClose")
                   End Sub)
         Assert.True(frm.IsDisposed)
     End Sub
@@ -147,22 +147,22 @@ Public Class ScreenFillPhotosTests
         Assert.All(panels, Sub(p) Assert.Equal(200, p.BackgroundImage.Width))
         ' A photo touched with the mouse is the one the menu shows big and closes.
         Dim picture As Control = panels(0).Controls(0)
-        Run15(frm, "movePanel_MouseUp", picture, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
-        Answering(Sub() Click15(frm, "cmDisplayBigImage"))
-        Dim big As Frm_ScreenPhotoShowBigImage = Default15(Of Frm_ScreenPhotoShowBigImage)()
+        Run(frm, "movePanel_MouseUp", picture, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        Answering(Sub() Click(frm, "cmDisplayBigImage"))
+        Dim big As Frm_ScreenPhotoShowBigImage = DefaultForm(Of Frm_ScreenPhotoShowBigImage)()
         Assert.True(big.Visible)
-        Assert.Same(panels(0).BackgroundImage, CType(Ctl15(big, "myPictureBox"), PictureBox).Image)
-        Assert.Equal("100%", Text15(big, "lblBiLiText"))
+        Assert.Same(panels(0).BackgroundImage, CType(Ctl(big, "myPictureBox"), PictureBox).Image)
+        Assert.Equal("100%", TextOf(big, "lblBiLiText"))
         Answering(Sub()
-                      Click15(big, "cmSuoFang_5")
-                      Assert.Equal("200%", Text15(big, "lblBiLiText"))
-                      Assert.Equal(400, CType(Ctl15(big, "myPanel"), Panel).Width)
-                      Click15(big, "cmClose")
-                      Click15(frm, "cmCloseCurrPhoto")
+                      Click(big, "cmSuoFang_5")
+                      Assert.Equal("200%", TextOf(big, "lblBiLiText"))
+                      Assert.Equal(400, CType(Ctl(big, "myPanel"), Panel).Width)
+                      Click(big, "cmClose")
+                      Click(frm, "cmCloseCurrPhoto")
                       Assert.False(panels(0).Visible)
                       frm.restoreAllHidePanel()
                       Assert.True(panels(0).Visible)
-                      Click15(frm, "cmClose")
+                      Click(frm, "cmClose")
                   End Sub)
         Assert.True(frm.IsDisposed)
     End Sub
@@ -177,13 +177,13 @@ Public Class ScreenRoseTests
         Dim frm As New Frm_ScreenRoseFlowerNumSelected()
         Answering(Sub()
                       frm.Show()
-                      CType(Ctl15(frm, "nudRoseNum"), NumericUpDown).Value = 5
-                      Click15(frm, "CmdConfirm")
+                      CType(Ctl(frm, "nudRoseNum"), NumericUpDown).Value = 5
+                      Click(frm, "CmdConfirm")
                   End Sub)
         Assert.True(frm.IsDisposed)
         Dim roses As List(Of Form) = OpenNamed16("Frm_ScreenAllRose")
         Assert.Equal(5, roses.Count)
-        Assert.True(Default15(Of Frm_Main)().isOpenScreenAllRoseForm)
+        Assert.True(DefaultForm(Of Frm_Main)().isOpenScreenAllRoseForm)
         For Each rose As Form In roses
             rose.Close()
         Next
@@ -205,20 +205,20 @@ Public Class ScreenPhotoBoardTests
         Dim photo As New Bitmap(200, 150)
         Dim owner As New Form With {.StartPosition = FormStartPosition.Manual, .Location = New Point(300, 200)}
         owner.Show()
-        Dim view As Frm_ScreenPhotoBoardTreeDisplayBigPhoto = Default15(Of Frm_ScreenPhotoBoardTreeDisplayBigPhoto)()
+        Dim view As Frm_ScreenPhotoBoardTreeDisplayBigPhoto = DefaultForm(Of Frm_ScreenPhotoBoardTreeDisplayBigPhoto)()
         view.myPhotoImg = photo
         view.posX = 50
         view.posY = 40
         view.myParentForm = owner
         Answering(Sub() view.Show())
-        Assert.Same(photo, CType(Ctl15(view, "myPanel"), Panel).BackgroundImage)
+        Assert.Same(photo, CType(Ctl(view, "myPanel"), Panel).BackgroundImage)
         Assert.Equal(New Point(50 + 300 - view.Width - 10, 40 + 200), view.Location)
-        Answering(Sub() Click15(view, "cmDisplayBigImage"))
-        Dim big As Frm_ScreenPhotoShowBigImage = Default15(Of Frm_ScreenPhotoShowBigImage)()
+        Answering(Sub() Click(view, "cmDisplayBigImage"))
+        Dim big As Frm_ScreenPhotoShowBigImage = DefaultForm(Of Frm_ScreenPhotoShowBigImage)()
         Assert.True(big.Visible)
-        Assert.Same(photo, CType(Ctl15(big, "myPictureBox"), PictureBox).Image)
-        Click15(big, "cmClose")
-        Click15(view, "cmClose")
+        Assert.Same(photo, CType(Ctl(big, "myPictureBox"), PictureBox).Image)
+        Click(big, "cmClose")
+        Click(view, "cmClose")
         owner.Close()
         Assert.Empty(Messages.Skip(1))
     End Sub

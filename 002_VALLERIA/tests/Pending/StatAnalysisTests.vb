@@ -6,8 +6,6 @@ Imports System.Reflection
 Public MustInherit Class StatFormTest
     Inherits FreshDatabase
 
-    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
-
     Protected Shared ReadOnly ThisMonth As Date = DateSerial(Year(Today), Month(Today), 1)
     Protected Shared ReadOnly LastMonth As Date = ThisMonth.AddMonths(-1)
 
@@ -26,29 +24,6 @@ Public MustInherit Class StatFormTest
     Protected Shared Sub AddIncome(ByVal id As String, ByVal day As Date, ByVal item As String, ByVal amt As Double, ByVal source As String)
         Execute("insert into M_Income (Income_Id, Income_Date, Item_Id, Amt, Amount, Project, Occur_Source, Member_Id, Is_Auto) values ('" & id & "', '" & Format(day, "yyyy-MM-dd") & "', '" & item & "', " & amt & ", 1, '', '" & source & "', '1', 0)")
     End Sub
-
-    ' A control or member of a form by the name its code uses.
-    Protected Shared Function Part(ByVal frm As Object, ByVal name As String) As Object
-        Dim p As PropertyInfo = frm.GetType().GetProperty(name, Flags)
-        If p IsNot Nothing Then Return p.GetValue(frm, Nothing)
-        Return frm.GetType().GetField(name, Flags).GetValue(frm)
-    End Function
-
-    Protected Shared Sub Press(ByVal frm As Object, ByVal name As String)
-        Dim c As Object = Part(frm, name)
-        If TypeOf c Is ToolStripItem Then CType(c, ToolStripItem).PerformClick() Else CType(c, Button).PerformClick()
-    End Sub
-
-    ' The grid as rows of cell texts, the header row first.
-    Protected Shared Function Cells(ByVal frm As Object, ByVal name As String) As List(Of String())
-        Dim grid As DataGridView = CType(Part(frm, name), DataGridView)
-        Dim rows As New List(Of String())
-        rows.Add(grid.Columns.Cast(Of DataGridViewColumn)().Select(Function(c) CStr(c.HeaderCell.Value & "")).ToArray())
-        For Each r As DataGridViewRow In grid.Rows
-            rows.Add(r.Cells.Cast(Of DataGridViewCell)().Select(Function(c) CStr(c.Value & "")).ToArray())
-        Next
-        Return rows
-    End Function
 
     Protected Shared Function Number(ByVal text As String) As Double
         Return CDbl(text.Replace(",", ""))
@@ -73,8 +48,8 @@ Public Class SubjectStatTests
         Assert.Equal(32.0, Number(t(t.Count - 1)(1)))
         ' The source condition keeps the cash payouts only.
         Answering(Sub()
-                      CType(Part(frm, "txtOccurSource"), ComboBox).Text = "银行卡"
-                      Press(frm, "CmdQuery")
+                      CType(Ctl(frm, "txtOccurSource"), ComboBox).Text = "银行卡"
+                      Click(frm, "CmdQuery")
                   End Sub)
         t = Cells(frm, "DataView")
         Assert.Equal(7.0, Number(t(t.Count - 1)(1)))
@@ -87,12 +62,12 @@ Public Class SubjectStatTests
         Answering(Sub()
                       frm.Show()
                       Messages.Clear()
-                      CType(Part(frm, "dtpStartDate"), DateTimePicker).Value = Today
-                      CType(Part(frm, "dtpEndDate"), DateTimePicker).Value = Today.AddDays(-40)
-                      Press(frm, "CmdQuery")
+                      CType(Ctl(frm, "dtpStartDate"), DateTimePicker).Value = Today
+                      CType(Ctl(frm, "dtpEndDate"), DateTimePicker).Value = Today.AddDays(-40)
+                      Click(frm, "CmdQuery")
                   End Sub)
         Assert.Equal(1, Messages.Count)
-        Assert.Equal(Today.AddMonths(-12), CType(Part(frm, "dtpStartDate"), DateTimePicker).Value.Date)
+        Assert.Equal(Today.AddMonths(-12), CType(Ctl(frm, "dtpStartDate"), DateTimePicker).Value.Date)
         frm.Close()
     End Sub
 
@@ -121,9 +96,9 @@ Public Class SubjectStatTests
         Assert.Equal({"32", "5", "27"}, t(1).Skip(1).Select(Function(x) x.Replace(",", "").Replace(".00", "")).ToArray())
         ' The subject condition with the subjects under it.
         Answering(Sub()
-                      CType(Part(frm, "txtSubjectId"), TextBox).Text = "ZC_01"
-                      CType(Part(frm, "cbUnderInclude"), CheckBox).Checked = True
-                      Press(frm, "CmdQuery")
+                      CType(Ctl(frm, "txtSubjectId"), TextBox).Text = "ZC_01"
+                      CType(Ctl(frm, "cbUnderInclude"), CheckBox).Checked = True
+                      Click(frm, "CmdQuery")
                   End Sub)
         t = Cells(frm, "DataView")
         Assert.Equal(27.0, Number(t(1)(1)))
@@ -141,7 +116,7 @@ Public Class PeriodStatTests
         AddIncome("I1", ThisMonth, "SR_01", 5000, "公司")
         Dim frm As New Frm_PI_Year_Stat()
         Answering(Sub() frm.Show())
-        Dim text As String = CType(Part(frm, "rtbDataView"), RichTextBox).Text
+        Dim text As String = CType(Ctl(frm, "rtbDataView"), RichTextBox).Text
         Assert.Contains("工资", text)
         Assert.Contains("餐饮", text)
         Assert.Contains("4980", text.Replace(",", ""))
@@ -155,19 +130,19 @@ Public Class PeriodStatTests
         AddIncome("I1", ThisMonth, "SR_02", 30, "银行")
         Dim frm As New Frm_PI_Day_Stat()
         Answering(Sub() frm.Show())
-        Dim text As String = CType(Part(frm, "rtbDataView"), RichTextBox).Text
+        Dim text As String = CType(Ctl(frm, "rtbDataView"), RichTextBox).Text
         Assert.Contains("交通", text)
         Assert.Contains("利息", text)
         Assert.Contains("20", text)
         ' A start after the end is refused with a message and the range is reset.
         Answering(Sub()
                       Messages.Clear()
-                      CType(Part(frm, "dtpStartDate"), DateTimePicker).Value = Today
-                      CType(Part(frm, "dtpEndDate"), DateTimePicker).Value = Today.AddDays(-3)
-                      Press(frm, "CmdQuery")
+                      CType(Ctl(frm, "dtpStartDate"), DateTimePicker).Value = Today
+                      CType(Ctl(frm, "dtpEndDate"), DateTimePicker).Value = Today.AddDays(-3)
+                      Click(frm, "CmdQuery")
                   End Sub)
         Assert.Equal(1, Messages.Count)
-        Assert.Equal(Today, CType(Part(frm, "dtpEndDate"), DateTimePicker).Value.Date)
+        Assert.Equal(Today, CType(Ctl(frm, "dtpEndDate"), DateTimePicker).Value.Date)
         frm.Close()
     End Sub
 
@@ -192,9 +167,9 @@ Public Class PeriodStatTests
         Dim frm As New Frm_Income_Period_Compare_Stat()
         Answering(Sub()
                       frm.Show()
-                      CType(Part(frm, "dtpStartDate"), DateTimePicker).Value = ThisMonth.AddYears(-1)
-                      CType(Part(frm, "rbYearReport"), RadioButton).Checked = True
-                      Press(frm, "CmdQuery")
+                      CType(Ctl(frm, "dtpStartDate"), DateTimePicker).Value = ThisMonth.AddYears(-1)
+                      CType(Ctl(frm, "rbYearReport"), RadioButton).Checked = True
+                      Click(frm, "CmdQuery")
                   End Sub)
         Dim t As List(Of String()) = Cells(frm, "DataView")
         Dim row As String() = t.First(Function(r) r(0) = CStr(Year(ThisMonth)))
@@ -210,12 +185,12 @@ Public Class PeriodStatTests
         Answering(Sub()
                       frm.Show()
                       Messages.Clear()
-                      CType(Part(frm, "dtpStartDate"), DateTimePicker).Value = Today
-                      CType(Part(frm, "dtpEndDate"), DateTimePicker).Value = Today.AddDays(-3)
-                      Press(frm, "CmdQuery")
+                      CType(Ctl(frm, "dtpStartDate"), DateTimePicker).Value = Today
+                      CType(Ctl(frm, "dtpEndDate"), DateTimePicker).Value = Today.AddDays(-3)
+                      Click(frm, "CmdQuery")
                   End Sub)
         Assert.Equal(1, Messages.Count)
-        Assert.Equal(Today.AddMonths(-12), CType(Part(frm, "dtpStartDate"), DateTimePicker).Value.Date)
+        Assert.Equal(Today.AddMonths(-12), CType(Ctl(frm, "dtpStartDate"), DateTimePicker).Value.Date)
         frm.Close()
     End Sub
 End Class
@@ -232,12 +207,12 @@ Public Class AnalysisTests
         Dim frm As New Frm_I_P_Balance_Analysis()
         Answering(Sub()
                       frm.Show()
-                      Press(frm, "CmdAnalysis")
+                      Click(frm, "CmdAnalysis")
                   End Sub)
         Dim t As List(Of String()) = Cells(frm, "DataView")
         Dim row As String() = t.First(Function(r) r(0).StartsWith(CStr(Year(ThisMonth))))
         Assert.Equal({100.0, 40.0, 60.0}, row.Skip(1).Take(3).Select(Function(x) Number(x)).ToArray())
-        Dim chart As DataVisualization.Charting.Chart = CType(Part(frm, "DataPivotChart"), DataVisualization.Charting.Chart)
+        Dim chart As DataVisualization.Charting.Chart = CType(Ctl(frm, "DataPivotChart"), DataVisualization.Charting.Chart)
         Assert.Equal(3, chart.Series.Count)
         Assert.Equal(100.0, chart.Series(0).Points(0).YValues(0))
         frm.Close()
@@ -251,13 +226,13 @@ Public Class AnalysisTests
         Dim frm As New Frm_Income_Analysis()
         Answering(Sub()
                       frm.Show()
-                      Press(frm, "CmdAnalysis")
+                      Click(frm, "CmdAnalysis")
                   End Sub)
         Dim t As List(Of String()) = Cells(frm, "DataView")
         Assert.Equal(3, t.Count)
         Assert.Equal("利息", t(1)(0))
         Assert.Equal(30.0, Number(t(1)(1)))
-        Dim chart As DataVisualization.Charting.Chart = CType(Part(frm, "DataPivotChart"), DataVisualization.Charting.Chart)
+        Dim chart As DataVisualization.Charting.Chart = CType(Ctl(frm, "DataPivotChart"), DataVisualization.Charting.Chart)
         Assert.Equal(5000.0, chart.Series(0).Points(1).YValues(0))
         frm.Close()
     End Sub
@@ -268,11 +243,11 @@ Public Class AnalysisTests
         Answering(Sub()
                       frm.Show()
                       Messages.Clear()
-                      CType(Part(frm, "dtpStartYear"), DateTimePicker).Value = Today
-                      CType(Part(frm, "dtpStartMonth"), DateTimePicker).Value = Today
-                      CType(Part(frm, "dtpEndYear"), DateTimePicker).Value = Today.AddYears(-1)
-                      CType(Part(frm, "dtpEndMonth"), DateTimePicker).Value = Today.AddYears(-1)
-                      Press(frm, "CmdAnalysis")
+                      CType(Ctl(frm, "dtpStartYear"), DateTimePicker).Value = Today
+                      CType(Ctl(frm, "dtpStartMonth"), DateTimePicker).Value = Today
+                      CType(Ctl(frm, "dtpEndYear"), DateTimePicker).Value = Today.AddYears(-1)
+                      CType(Ctl(frm, "dtpEndMonth"), DateTimePicker).Value = Today.AddYears(-1)
+                      Click(frm, "CmdAnalysis")
                   End Sub)
         Assert.Equal(1, Messages.Count)
         frm.Close()

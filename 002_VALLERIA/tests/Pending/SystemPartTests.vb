@@ -15,60 +15,10 @@ Imports VALLERIA
 Public MustInherit Class SystemPartTest
     Inherits FreshDatabase
 
-    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
-
-    ' A control or field of a form, by the name its code uses.
-    Protected Shared Function Part(ByVal frm As Object, ByVal name As String) As Object
-        Dim p As PropertyInfo = frm.GetType().GetProperty(name, Flags)
-        If p IsNot Nothing Then Return p.GetValue(frm, Nothing)
-        Return frm.GetType().GetField(name, Flags).GetValue(frm)
-    End Function
-
-    Protected Shared Sub TypeIn(ByVal frm As Object, ByVal name As String, ByVal text As String)
-        CType(Part(frm, name), Control).Text = text
-    End Sub
-
-    Protected Shared Sub Press(ByVal frm As Object, ByVal name As String)
-        Dim c As Object = Part(frm, name)
-        If TypeOf c Is ToolStripItem Then CType(c, ToolStripItem).PerformClick() Else CType(c, Button).PerformClick()
-    End Sub
-
-    Protected ReadOnly NoTo As New List(Of String)
-    Protected ReadOnly WhenShown As New Dictionary(Of String, Action(Of Form))
-
     Protected Sub New()
         MyBase.New()
         LoginName = AdminAccount
         AppPath = IO.Path.GetDirectoryName(DbFolder)
-    End Sub
-
-    Protected Sub Driving(ByVal action As Action)
-        Dim done As New HashSet(Of Form)
-        Dim answer As New System.Windows.Forms.Timer With {.Interval = 100}
-        AddHandler answer.Tick, Sub()
-                                    For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                        If f.GetType().Name = "MessageBoxForm" Then
-                                            Dim field As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
-                                            Dim text As String = If(field Is Nothing, f.Text, CStr(field.GetValue(f)))
-                                            Messages.Add(text)
-                                            Dim no As Boolean = NoTo.Any(Function(q) text.Contains(q))
-                                            Dim b As Button = f.Controls.OfType(Of Button)().FirstOrDefault(Function(x) If(no, x.DialogResult = DialogResult.No, x.DialogResult = DialogResult.OK OrElse x.DialogResult = DialogResult.Yes))
-                                            If b IsNot Nothing Then b.PerformClick() Else f.Close()
-                                        ElseIf WhenShown.ContainsKey(f.Name) AndAlso f.Visible AndAlso Not done.Contains(f) Then
-                                            done.Add(f)
-                                            Dim act As Action(Of Form) = WhenShown(f.Name)
-                                            Dim shown As Form = f
-                                            f.BeginInvoke(New MethodInvoker(Sub() act(shown)))
-                                        End If
-                                    Next
-                                End Sub
-        answer.Start()
-        Try
-            action()
-        Finally
-            answer.Stop()
-            answer.Dispose()
-        End Try
     End Sub
 End Class
 
@@ -82,15 +32,15 @@ Public Class UserPartTests
     End Sub
 
     Private Shared Sub FillUser(ByVal f As Form, ByVal account As String, ByVal member As String)
-        TypeIn(f, "txtUserAccount", account)
-        TypeIn(f, "txtUserName", member)
-        TypeIn(f, "txtPwd", "1234")
-        TypeIn(f, "txtConfirmPwd", "1234")
-        TypeIn(f, "txtUserGroup", "parents")
+        SetText(f, "txtUserAccount", account)
+        SetText(f, "txtUserName", member)
+        SetText(f, "txtPwd", "1234")
+        SetText(f, "txtConfirmPwd", "1234")
+        SetText(f, "txtUserGroup", "parents")
     End Sub
 
     Private Shared Sub SelectRow(ByVal frm As Form, ByVal account As String)
-        Dim grid As DataGridView = Part(frm, "DataView")
+        Dim grid As DataGridView = Ctl(frm, "DataView")
         For Each row As DataGridViewRow In grid.Rows
             row.Selected = (CStr(row.Cells(1).Value) = account)
         Next
@@ -101,37 +51,37 @@ Public Class UserPartTests
         AddMembers()
         Dim mgr As New Frm_User_Mgr()
         WhenShown("Frm_User_Edit") = Sub(f)
-                                         Press(f, "CmdSaveContinue")
+                                         Click(f, "CmdSaveContinue")
                                          FillUser(f, "baba", "爸爸")
-                                         Press(f, "CmdSaveContinue")
+                                         Click(f, "CmdSaveContinue")
                                          FillUser(f, "mama", "妈妈")
-                                         Press(f, "CmdSaveClose")
+                                         Click(f, "CmdSaveClose")
                                      End Sub
-        Driving(Sub()
+        Answering(Sub()
                     mgr.Show()
-                    Press(mgr, "DataToolAdd_Add")
+                    Click(mgr, "DataToolAdd_Add")
                 End Sub)
         Assert.Contains("请输入用户账号!", Messages)
-        Dim grid As DataGridView = Part(mgr, "DataView")
+        Dim grid As DataGridView = Ctl(mgr, "DataView")
         Assert.Equal(3, grid.RowCount)
         Assert.Equal("parents", Scalar("select User_Group from M_Sys_User where User_Account='mama'"))
         Assert.Equal("2", Scalar("select Member_Id from M_Sys_User where User_Account='mama'"))
         Assert.True(UserInfo.Check_Pwd_Flag("baba", "1234"))
 
         WhenShown("Frm_User_Edit") = Sub(f)
-                                         Assert.Equal("baba", CType(Part(f, "txtUserAccount"), Control).Text)
-                                         TypeIn(f, "txtRemark", "家里的爸爸")
-                                         Press(f, "CmdSaveClose")
+                                         Assert.Equal("baba", CType(Ctl(f, "txtUserAccount"), Control).Text)
+                                         SetText(f, "txtRemark", "家里的爸爸")
+                                         Click(f, "CmdSaveClose")
                                      End Sub
-        Driving(Sub()
+        Answering(Sub()
                     SelectRow(mgr, "baba")
-                    Press(mgr, "DataToolMidify")
+                    Click(mgr, "DataToolMidify")
                 End Sub)
         Assert.Equal("家里的爸爸", Scalar("select Remark from M_Sys_User where User_Account='baba'"))
 
-        Driving(Sub()
+        Answering(Sub()
                     SelectRow(mgr, "mama")
-                    Press(mgr, "DataToolDelete")
+                    Click(mgr, "DataToolDelete")
                 End Sub)
         Assert.Equal(0, CInt(Scalar("select count(*) from M_Sys_User where User_Account='mama'")))
         Assert.Equal(2, grid.RowCount)
@@ -147,15 +97,15 @@ Public Class UserRightPartTests
     Public Sub GrantsARightThatThenAllowsOrRefusesTheUsersCommands()
         Execute("insert into M_Sys_User (User_Id, User_Account, User_Password, Member_Id, User_Type, User_Group, Remark, Enable_Flag) values (2, 'baba', '" & EncryptCodeFunc.md5("1234", 32) & "', '', '', 'parents', '', 1)")
         Dim frm As New Frm_User_Right_Setting()
-        Driving(Sub()
+        Answering(Sub()
                     frm.Show()
-                    CType(Part(frm, "TabMain"), TabControl).SelectTab(1)
-                    TypeIn(frm, "txtUserName", "baba")
-                    Dim tree As TreeView = Part(frm, "TreeViewUserRight1")
+                    CType(Ctl(frm, "TabMain"), TabControl).SelectTab(1)
+                    SetText(frm, "txtUserName", "baba")
+                    Dim tree As TreeView = Ctl(frm, "TreeViewUserRight1")
                     Dim command As TreeNode = tree.Nodes.Find("Frm_User_Mgr.DataToolAdd_Add", True)(0)
                     Assert.Equal("Frm_User_Mgr", command.Parent.Name)
                     command.Checked = True
-                    Press(frm, "CmdSaveContinue1")
+                    Click(frm, "CmdSaveContinue1")
                 End Sub)
         frm.Close()
         Assert.Equal(1, CInt(Scalar("select count(*) from M_Sys_User_Right where User_Value='baba' and Item_Id='Frm_User_Mgr.DataToolAdd_Add'")))
@@ -166,12 +116,12 @@ Public Class UserRightPartTests
         Dim opened As Boolean
         WhenShown("Frm_User_Edit") = Sub(f)
                                          opened = True
-                                         Press(f, "CmdClose")
+                                         Click(f, "CmdClose")
                                      End Sub
-        Driving(Sub()
+        Answering(Sub()
                     mgr.Show()
-                    Press(mgr, "DataToolMidify")
-                    Press(mgr, "DataToolAdd_Add")
+                    Click(mgr, "DataToolMidify")
+                    Click(mgr, "DataToolAdd_Add")
                 End Sub)
         mgr.Close()
         Assert.Contains("您没有执行此操作的权限。", Messages)
@@ -186,17 +136,17 @@ Public Class PasswordAndLockPartTests
     <Fact>
     Public Sub ChangesThePasswordAfterCheckingTheOldOne()
         Dim frm As New Frm_Password_Change()
-        Driving(Sub()
+        Answering(Sub()
                     frm.Show()
-                    Assert.Equal("admin", CType(Part(frm, "txtUserName"), Control).Text)
-                    TypeIn(frm, "txtOldPassword", "wrong")
-                    TypeIn(frm, "txtNewPassword", "abcd")
-                    TypeIn(frm, "txtConfirmPassword", "abcd")
-                    Press(frm, "CmdConfirm")
-                    TypeIn(frm, "txtOldPassword", "admin")
-                    TypeIn(frm, "txtNewPassword", "abcd")
-                    TypeIn(frm, "txtConfirmPassword", "abcd")
-                    Press(frm, "CmdConfirm")
+                    Assert.Equal("admin", CType(Ctl(frm, "txtUserName"), Control).Text)
+                    SetText(frm, "txtOldPassword", "wrong")
+                    SetText(frm, "txtNewPassword", "abcd")
+                    SetText(frm, "txtConfirmPassword", "abcd")
+                    Click(frm, "CmdConfirm")
+                    SetText(frm, "txtOldPassword", "admin")
+                    SetText(frm, "txtNewPassword", "abcd")
+                    SetText(frm, "txtConfirmPassword", "abcd")
+                    Click(frm, "CmdConfirm")
                 End Sub)
         Assert.Contains("输入的原密码错误，请检查。", Messages)
         Assert.True(UserInfo.Check_Pwd_Flag("admin", "abcd"))
@@ -210,19 +160,19 @@ Public Class PasswordAndLockPartTests
         Execute("insert into M_Sys_User (User_Id, User_Account, User_Password, Member_Id, User_Type, User_Group, Remark, Enable_Flag) values (2, 'mama', '" & EncryptCodeFunc.md5("1234", 32) & "', '', '', '', '', 1)")
         LoginName = "mama"
         Dim frm As New Frm_Lock_System()
-        Driving(Sub()
+        Answering(Sub()
                     frm.Show()
-                    Assert.Equal("mama", CType(Part(frm, "txtUserName"), Control).Text)
-                    TypeIn(frm, "txtPassword", "wrong")
-                    Press(frm, "CmdConfirm")
+                    Assert.Equal("mama", CType(Ctl(frm, "txtUserName"), Control).Text)
+                    SetText(frm, "txtPassword", "wrong")
+                    Click(frm, "CmdConfirm")
                     Threading.Thread.Sleep(600)
-                    TypeIn(frm, "txtUserName", "admin")
-                    TypeIn(frm, "txtPassword", "admin")
-                    Press(frm, "CmdConfirm")
+                    SetText(frm, "txtUserName", "admin")
+                    SetText(frm, "txtPassword", "admin")
+                    Click(frm, "CmdConfirm")
                 End Sub)
         Assert.Contains("不能解锁系统，原因：密码错误或无权解锁用户【mama】锁定的系统.", Messages)
         Assert.Contains("确定要以用户【admin】的身份解锁系统吗？", Messages)
-        Assert.True(CBool(Part(frm, "SystemLocked")))
+        Assert.True(CBool(Ctl(frm, "SystemLocked")))
         ' clsEncryptCodeFunc.My_Encode cannot run (its key constants are encoded), so the other
         ' user's unlock ends in the code's own error message, the window still locked.
         Assert.Contains(Messages, Function(m) m.StartsWith("解锁系统时错误："))
@@ -240,12 +190,12 @@ Public Class BackupPartTests
         Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "vall17_backup_" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(folder)
         Dim frm As New Frm_Backup()
-        Driving(Sub()
+        Answering(Sub()
                     frm.Show()
-                    TypeIn(frm, "txtFolderPath", "")
-                    Press(frm, "CmdConfirmBackup")
-                    TypeIn(frm, "txtFolderPath", folder)
-                    Press(frm, "CmdConfirmBackup")
+                    SetText(frm, "txtFolderPath", "")
+                    Click(frm, "CmdConfirmBackup")
+                    SetText(frm, "txtFolderPath", folder)
+                    Click(frm, "CmdConfirmBackup")
                 End Sub)
         Assert.Contains("请先选择备份目录", Messages)
         Dim copies() As String = IO.Directory.GetFiles(folder, "HKSDB_*.jaltazo")
@@ -254,21 +204,21 @@ Public Class BackupPartTests
 
         NoTo.Add("是否立即退出软件")
         Dim frm2 As New Frm_Backup()
-        Driving(Sub()
+        Answering(Sub()
                     frm2.Show()
-                    CType(Part(frm2, "TabControlBackupRecovery"), TabControl).SelectTab(1)
-                    TypeIn(frm2, "txtFilePath", copies(0))
-                    CType(Part(frm2, "cbIamConfirm"), CheckBox).Checked = True
-                    Press(frm2, "CmdConfirmRecovery")
+                    CType(Ctl(frm2, "TabControlBackupRecovery"), TabControl).SelectTab(1)
+                    SetText(frm2, "txtFilePath", copies(0))
+                    CType(Ctl(frm2, "cbIamConfirm"), CheckBox).Checked = True
+                    Click(frm2, "CmdConfirmRecovery")
                 End Sub)
         Assert.True(IO.File.Exists(IO.Path.Combine(DbFolder, "HKSDB_recovery.jaltazo")))
 
         NoTo.Add("是否删除压缩前的副本")
         Dim frm3 As New Frm_Backup()
-        Driving(Sub()
+        Answering(Sub()
                     frm3.Show()
-                    TypeIn(frm3, "txtFolderPath", folder)
-                    Press(frm3, "btnCompactDB")
+                    SetText(frm3, "txtFolderPath", folder)
+                    Click(frm3, "btnCompactDB")
                 End Sub)
         Assert.Equal(2, IO.Directory.GetFiles(folder).Length)
         Assert.True(IO.File.Exists(DbFile))
@@ -283,18 +233,18 @@ Public Class OptionsLogWelcomePartTests
     <Fact>
     Public Sub ShowsTheStoredOptions()
         Dim frm As New Frm_System_Option()
-        Driving(Sub() frm.Show())
-        Assert.Equal("家庭账务首页", CType(Part(frm, "txtDefaultOpenWindow"), Control).Text)
-        Assert.Equal(3D, CType(Part(frm, "NumericUpDownPayout"), NumericUpDown).Value)
-        Assert.True(CType(Part(frm, "cbPlayBackgroundSoundOnStartup"), CheckBox).Checked)
-        Assert.Equal("\DB\", CType(Part(frm, "txtBackupPath"), Control).Text)
-        Assert.Equal("0.0135", CType(Part(frm, "txtCurrRateThreeMon"), Control).Text)
+        Answering(Sub() frm.Show())
+        Assert.Equal("家庭账务首页", CType(Ctl(frm, "txtDefaultOpenWindow"), Control).Text)
+        Assert.Equal(3D, CType(Ctl(frm, "NumericUpDownPayout"), NumericUpDown).Value)
+        Assert.True(CType(Ctl(frm, "cbPlayBackgroundSoundOnStartup"), CheckBox).Checked)
+        Assert.Equal("\DB\", CType(Ctl(frm, "txtBackupPath"), Control).Text)
+        Assert.Equal("0.0135", CType(Ctl(frm, "txtCurrRateThreeMon"), Control).Text)
         ' Saving names its tables, fields and separators by hidden strings (StringTable.GetText), so
         ' it fails in the code's own way and the stored options stay as they were.
-        Driving(Sub()
-                    CType(Part(frm, "NumericUpDownPayout"), NumericUpDown).Value = 6
-                    TypeIn(frm, "txtBackupPath", DbFolder)
-                    Press(frm, "CmdConfirm")
+        Answering(Sub()
+                    CType(Ctl(frm, "NumericUpDownPayout"), NumericUpDown).Value = 6
+                    SetText(frm, "txtBackupPath", DbFolder)
+                    Click(frm, "CmdConfirm")
                 End Sub)
         Assert.Equal(1, CInt(Scalar("select count(*) from M_Sys_Option")))
         Assert.Equal(3, CInt(Scalar("select Payout_Display_Period from M_Sys_Option where Id=1")))
@@ -306,8 +256,8 @@ Public Class OptionsLogWelcomePartTests
         SystemLogRecord.Insert("用户管理", "打开")
         SystemLogRecord.Insert("家庭成员设置", "删除记录")
         Dim frm As New Frm_SystemLog_Mgr()
-        Driving(Sub() frm.Show())
-        Dim grid As DataGridView = Part(frm, "DataView")
+        Answering(Sub() frm.Show())
+        Dim grid As DataGridView = Ctl(frm, "DataView")
         Assert.Equal(CInt(Scalar("select count(*) from SystemLog")), grid.RowCount)
         Assert.True(grid.Rows.Cast(Of DataGridViewRow)().Any(Function(r) CStr(r.Cells(3).Value) = "删除记录"))
         frm.Close()
@@ -316,17 +266,17 @@ Public Class OptionsLogWelcomePartTests
     <Fact>
     Public Sub KeepsTheWelcomeFlag()
         Dim frm As New Frm_Welcome()
-        Driving(Sub()
+        Answering(Sub()
                     frm.Show()
-                    CType(Part(frm, "cbAlwaysDisplay"), CheckBox).Checked = True
+                    CType(Ctl(frm, "cbAlwaysDisplay"), CheckBox).Checked = True
                     frm.Close()
                 End Sub)
         Assert.Equal("True", Scalar("select Set_Value from Set_Info where Set_Name='Always_Display'"))
         Dim frm2 As New Frm_Welcome()
-        Driving(Sub()
+        Answering(Sub()
                     frm2.Show()
-                    Assert.True(CType(Part(frm2, "cbAlwaysDisplay"), CheckBox).Checked)
-                    CType(Part(frm2, "cbAlwaysDisplay"), CheckBox).Checked = False
+                    Assert.True(CType(Ctl(frm2, "cbAlwaysDisplay"), CheckBox).Checked)
+                    CType(Ctl(frm2, "cbAlwaysDisplay"), CheckBox).Checked = False
                     frm2.Close()
                 End Sub)
         Assert.Equal("False", Scalar("select Set_Value from Set_Info where Set_Name='Always_Display'"))
@@ -341,13 +291,13 @@ Public Class RegisterPartTests
     Public Sub ShowsTheProductNumberAndRefusesAWrongCode()
         Execute("update ProductReg_Setting set m_DeviceID='文本,family,', m_ProductNO='文本,family@example.com,' where ProductReg_='文本'")
         Dim frm As New Frm_ProductRegister()
-        Driving(Sub()
+        Answering(Sub()
                     frm.Show()
-                    Assert.Equal(ProductRegInfo.Product_No, CType(Part(frm, "txtProductNo"), Control).Text)
-                    TypeIn(frm, "txtAuthorizationNo", "")
-                    Press(frm, "CmdRegister")
-                    TypeIn(frm, "txtAuthorizationNo", "ABCD-1234")
-                    Press(frm, "CmdRegister")
+                    Assert.Equal(ProductRegInfo.Product_No, CType(Ctl(frm, "txtProductNo"), Control).Text)
+                    SetText(frm, "txtAuthorizationNo", "")
+                    Click(frm, "CmdRegister")
+                    SetText(frm, "txtAuthorizationNo", "ABCD-1234")
+                    Click(frm, "CmdRegister")
                 End Sub)
         ' The check code (Load_Info) goes through clsEncryptCodeFunc.My_Encode, which cannot run:
         ' the load reports it and a code then is refused as missing the check code.
@@ -375,18 +325,18 @@ Public Class FamilyMemberPartTests
         Dim mgr As New Frm_Family_Member_Mgr()
         Dim shownName As String = Nothing
         WhenShown("Frm_Family_Member_Edit") = Sub(f)
-                                                  shownName = CType(Part(f, "txtName"), Control).Text
-                                                  TypeIn(f, "txtRemark", "改过")
-                                                  Press(f, "btnOK")
-                                                  Press(f, "btnAction3")
+                                                  shownName = CType(Ctl(f, "txtName"), Control).Text
+                                                  SetText(f, "txtRemark", "改过")
+                                                  Click(f, "btnOK")
+                                                  Click(f, "btnAction3")
                                               End Sub
-        Driving(Sub()
+        Answering(Sub()
                     mgr.Show()
-                    Press(mgr, "DataToolAdd_Add")
-                    CType(Part(mgr, "DataView"), DataGridView).Rows(1).Selected = True
-                    Press(mgr, "DataToolMidify")
+                    Click(mgr, "DataToolAdd_Add")
+                    CType(Ctl(mgr, "DataView"), DataGridView).Rows(1).Selected = True
+                    Click(mgr, "DataToolMidify")
                 End Sub)
-        Dim grid As DataGridView = Part(mgr, "DataView")
+        Dim grid As DataGridView = Ctl(mgr, "DataView")
         Assert.Equal(2, grid.RowCount)
         Assert.Equal("妈妈", CStr(grid.Rows(1).Cells(1).Value))
         Assert.Contains("软件尚未注册，不能添加新用户。", Messages)
@@ -395,9 +345,9 @@ Public Class FamilyMemberPartTests
         Assert.Contains(Messages, Function(m) m.StartsWith("调整页面到第一个标签页的过程中，出错："))
         Assert.Equal("", Scalar("select Remark from M_Sys_Family where Member_Id='2'"))
 
-        Driving(Sub()
+        Answering(Sub()
                     grid.Rows(1).Selected = True
-                    Press(mgr, "DataToolDelete")
+                    Click(mgr, "DataToolDelete")
                 End Sub)
         Assert.Equal(1, CInt(Scalar("select count(*) from M_Sys_Family")))
         Assert.Equal(1, grid.RowCount)
@@ -452,15 +402,15 @@ Public Class FeedbackMailPartTests
         Dim received As New Text.StringBuilder()
         Dim sink As Threading.Thread = StartSink(listener, received)
         Dim frm As New Frm_Send_Email()
-        Driving(Sub()
+        Answering(Sub()
                     frm.Show()
-                    TypeIn(frm, "txtSendName", "family@example.com")
-                    TypeIn(frm, "txtPwd", "secret")
-                    TypeIn(frm, "txtSubject", "意见")
-                    TypeIn(frm, "txtBody", "home page")
-                    Press(frm, "CmdSend")
-                    TypeIn(frm, "txtReceiveName", "feedback@example.com")
-                    Press(frm, "CmdSend")
+                    SetText(frm, "txtSendName", "family@example.com")
+                    SetText(frm, "txtPwd", "secret")
+                    SetText(frm, "txtSubject", "意见")
+                    SetText(frm, "txtBody", "home page")
+                    Click(frm, "CmdSend")
+                    SetText(frm, "txtReceiveName", "feedback@example.com")
+                    Click(frm, "CmdSend")
                 End Sub)
         sink.Join(5000)
         listener.Stop()

@@ -7,51 +7,6 @@ Imports VALLERIA
 ' Win32Api stand-in only records. Each test drives the forms' own handlers on a database made
 ' from the schema (FreshDatabase); message boxes are answered with Yes/OK and recorded.
 
-Friend Module ToolPartForms
-    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
-
-    ' A control or field of a form, by the name its code uses.
-    Public Function Ctl15(ByVal frm As Object, ByVal name As String) As Object
-        Dim p As PropertyInfo = frm.GetType().GetProperty(name, Flags)
-        If p IsNot Nothing Then Return p.GetValue(frm, Nothing)
-        Return frm.GetType().GetField(name, Flags).GetValue(frm)
-    End Function
-
-    Public Function Text15(ByVal frm As Object, ByVal name As String) As String
-        Return CType(Ctl15(frm, name), Control).Text
-    End Function
-
-    Public Sub Set15(ByVal frm As Object, ByVal name As String, ByVal text As String)
-        CType(Ctl15(frm, name), Control).Text = text
-    End Sub
-
-    Public Sub Click15(ByVal frm As Object, ByVal name As String)
-        Dim c As Object = Ctl15(frm, name)
-        If TypeOf c Is ToolStripItem Then CType(c, ToolStripItem).PerformClick() Else CType(c, Button).PerformClick()
-    End Sub
-
-    ' A handler or routine of a form, by its name.
-    Public Function Run15(ByVal frm As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
-        Return frm.GetType().GetMethod(name, Flags).Invoke(frm, args)
-    End Function
-
-    ' The form's default instance (My.Forms of the program), which its own code opens and calls.
-    Public Function Default15(Of T As Form)() As T
-        Dim myProject As Type = GetType(Frm_Main).Assembly.GetType("VALLERIA.My.MyProject")
-        Dim forms As Object = myProject.GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing, Nothing)
-        Return CType(forms.GetType().GetProperty(GetType(T).Name).GetValue(forms, Nothing), T)
-    End Function
-
-    ' Lets the forms' timers and the media stand-in run until the condition holds (at most seconds).
-    Public Function WaitFor15(ByVal condition As Func(Of Boolean), ByVal seconds As Integer) As Boolean
-        Dim until As Date = Now.AddSeconds(seconds)
-        Do While Not condition() AndAlso Now < until
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
-        Return condition()
-    End Function
-End Module
 
 <Collection("Database")>
 Public Class RmbAndNumberKeyboardTests
@@ -62,31 +17,31 @@ Public Class RmbAndNumberKeyboardTests
         Dim frm As New Frm_RMB_Convert_To_Upper()
         Answering(Sub()
                       frm.Show()
-                      Set15(frm, "txtAmt", "1234.56")
-                      Assert.Equal("壹仟贰佰叁拾肆圆伍角陆分", Text15(frm, "txtAmtConverted"))
-                      Set15(frm, "txtAmt", "100")
-                      Assert.Equal("壹佰圆整", Text15(frm, "txtAmtConverted"))
-                      Set15(frm, "txtAmt", "100200.05")
-                      Assert.Equal("壹拾万零贰佰圆零伍分", Text15(frm, "txtAmtConverted"))
-                      Set15(frm, "txtAmt", "abc")
-                      Assert.Equal("", Text15(frm, "txtAmtConverted"))
-                      Run15(frm, "txtAmt_Leave", frm, EventArgs.Empty)
+                      SetText(frm, "txtAmt", "1234.56")
+                      Assert.Equal("壹仟贰佰叁拾肆圆伍角陆分", TextOf(frm, "txtAmtConverted"))
+                      SetText(frm, "txtAmt", "100")
+                      Assert.Equal("壹佰圆整", TextOf(frm, "txtAmtConverted"))
+                      SetText(frm, "txtAmt", "100200.05")
+                      Assert.Equal("壹拾万零贰佰圆零伍分", TextOf(frm, "txtAmtConverted"))
+                      SetText(frm, "txtAmt", "abc")
+                      Assert.Equal("", TextOf(frm, "txtAmtConverted"))
+                      Run(frm, "txtAmt_Leave", frm, EventArgs.Empty)
                   End Sub)
         Assert.Contains("请输入数字，且长度不能大于27位！", Messages)
-        Assert.Equal("", Text15(frm, "txtAmt"))
+        Assert.Equal("", TextOf(frm, "txtAmt"))
         ' The number keyboard the picture button opens writes into the amount box.
         Answering(Sub()
-                      Run15(frm, "btnNumber_Click", frm, EventArgs.Empty)
-                      Dim pad As Frm_Number_Keyboard = Default15(Of Frm_Number_Keyboard)()
+                      Run(frm, "btnNumber_Click", frm, EventArgs.Empty)
+                      Dim pad As Frm_Number_Keyboard = DefaultForm(Of Frm_Number_Keyboard)()
                       Assert.True(pad.Visible)
-                      Click15(pad, "Cmd_2")
-                      Click15(pad, "Cmd_0")
-                      Click15(pad, "CmdPoint")
-                      Click15(pad, "Cmd_5")
+                      Click(pad, "Cmd_2")
+                      Click(pad, "Cmd_0")
+                      Click(pad, "CmdPoint")
+                      Click(pad, "Cmd_5")
                       pad.Close()
                   End Sub)
-        Assert.Equal("20.5", Text15(frm, "txtAmt"))
-        Assert.Equal("贰拾圆伍角", Text15(frm, "txtAmtConverted"))
+        Assert.Equal("20.5", TextOf(frm, "txtAmt"))
+        Assert.Equal("贰拾圆伍角", TextOf(frm, "txtAmtConverted"))
         frm.Close()
     End Sub
 End Class
@@ -102,27 +57,27 @@ Public Class PersonnelTaxTests
         Dim frm As New Frm_Personnel_Tax_Caculate()
         Answering(Sub()
                       frm.Show()
-                      Dim item As ComboBox = Ctl15(frm, "txtPersonTaxType")
+                      Dim item As ComboBox = Ctl(frm, "txtPersonTaxType")
                       Assert.Contains("工资、薪金所得|税目1", item.Items.Cast(Of Object)().Select(Function(o) CStr(o)))
                       item.Text = "工资、薪金所得|税目1"
-                      Set15(frm, "txtIncomeAmt", "8000")
-                      Click15(frm, "CmdConfirm")
-                      Assert.Equal("4,500.0000", Text15(frm, "txtRatepayingAmt"))
-                      Assert.Equal("10.0000%", Text15(frm, "txtAdaptiveTaxRate"))
-                      Assert.Equal("105.0000", Text15(frm, "txtFastCalcAmt"))
-                      Assert.Equal("345.0000", Text15(frm, "txtTaxAmt"))
-                      Assert.Equal("7,655.0000", Text15(frm, "txtIncomeAfterTax"))
-                      Set15(frm, "txtIncomeAmt", "20000")
-                      Set15(frm, "txtInsuranceAmt", "2000")
-                      Click15(frm, "CmdConfirm")
-                      Assert.Equal("2,620.0000", Text15(frm, "txtTaxAmt"))
-                      Assert.Equal("15,380.0000", Text15(frm, "txtIncomeAfterTax"))
-                      Set15(frm, "txtInsuranceAmt", "0")
-                      Set15(frm, "txtIncomeAmt", "3000")
-                      Click15(frm, "CmdConfirm")
+                      SetText(frm, "txtIncomeAmt", "8000")
+                      Click(frm, "CmdConfirm")
+                      Assert.Equal("4,500.0000", TextOf(frm, "txtRatepayingAmt"))
+                      Assert.Equal("10.0000%", TextOf(frm, "txtAdaptiveTaxRate"))
+                      Assert.Equal("105.0000", TextOf(frm, "txtFastCalcAmt"))
+                      Assert.Equal("345.0000", TextOf(frm, "txtTaxAmt"))
+                      Assert.Equal("7,655.0000", TextOf(frm, "txtIncomeAfterTax"))
+                      SetText(frm, "txtIncomeAmt", "20000")
+                      SetText(frm, "txtInsuranceAmt", "2000")
+                      Click(frm, "CmdConfirm")
+                      Assert.Equal("2,620.0000", TextOf(frm, "txtTaxAmt"))
+                      Assert.Equal("15,380.0000", TextOf(frm, "txtIncomeAfterTax"))
+                      SetText(frm, "txtInsuranceAmt", "0")
+                      SetText(frm, "txtIncomeAmt", "3000")
+                      Click(frm, "CmdConfirm")
                   End Sub)
         Assert.Contains("超過應給付之資遣費總額,請重新輸入", Messages)
-        Assert.Equal("", Text15(frm, "txtIncomeAmt"))
+        Assert.Equal("", TextOf(frm, "txtIncomeAmt"))
         frm.Close()
     End Sub
 End Class
@@ -136,21 +91,21 @@ Public Class CertificateNoTests
         Dim frm As New Frm_CertificateNo_Query()
         Answering(Sub()
                       frm.Show()
-                      Set15(frm, "strCertificateNo", "11010519491231002X")
-                      Click15(frm, "CmdQuery")
-                      Assert.Equal("北京市朝阳区", Text15(frm, "strAddress"))
-                      Assert.Equal("女", Text15(frm, "strGender"))
-                      Assert.Equal("查询结果：", Text15(frm, "LblResult"))
-                      Set15(frm, "strCertificateNo", "440106198001010019")
-                      Click15(frm, "CmdQuery")
-                      Assert.Equal("广东省广州市天河区", Text15(frm, "strAddress"))
-                      Assert.Equal("男", Text15(frm, "strGender"))
-                      Set15(frm, "strCertificateNo", "110105194912310021")
-                      Click15(frm, "CmdQuery")
+                      SetText(frm, "strCertificateNo", "11010519491231002X")
+                      Click(frm, "CmdQuery")
+                      Assert.Equal("北京市朝阳区", TextOf(frm, "strAddress"))
+                      Assert.Equal("女", TextOf(frm, "strGender"))
+                      Assert.Equal("查询结果：", TextOf(frm, "LblResult"))
+                      SetText(frm, "strCertificateNo", "440106198001010019")
+                      Click(frm, "CmdQuery")
+                      Assert.Equal("广东省广州市天河区", TextOf(frm, "strAddress"))
+                      Assert.Equal("男", TextOf(frm, "strGender"))
+                      SetText(frm, "strCertificateNo", "110105194912310021")
+                      Click(frm, "CmdQuery")
                   End Sub)
         Assert.Contains("身份证号码校验错误，请检查！", Messages)
-        Assert.Equal("", Text15(frm, "strAddress"))
-        Assert.Equal("", Text15(frm, "LblResult"))
+        Assert.Equal("", TextOf(frm, "strAddress"))
+        Assert.Equal("", TextOf(frm, "LblResult"))
         frm.Close()
     End Sub
 End Class
@@ -175,7 +130,7 @@ Public Class SpeechClockTests
         cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.NPYx36mBp3W = folder & IO.Path.DirectorySeparatorChar
         Try
             Dim frm As New Frm_Speech_Clock_OnTime()
-            Dim player As AxWMPLib.AxWindowsMediaPlayer = Ctl15(frm, "BackgroundSound")
+            Dim player As AxWMPLib.AxWindowsMediaPlayer = Ctl(frm, "BackgroundSound")
             ' The clips in the order the clock sets them on the player.
             Dim played As New List(Of String)
             AddHandler player.PlayStateChange, Sub(s, e)
@@ -185,7 +140,7 @@ Public Class SpeechClockTests
             frm.MyCurrTime = #10:05:00 AM#
             Answering(Sub()
                           frm.Show()
-                          Assert.True(WaitFor15(Function() frm.IsDisposed, 15))
+                          Assert.True(WaitFor(Function() frm.IsDisposed, 15))
                       End Sub)
             Assert.Equal({"现在是.wav", "notify.wav", "上午.wav", "Number\10.wav", "点.wav", "零.wav", "Number\5.wav", "分.wav"}, played.ToArray())
             Assert.Empty(Messages)
@@ -217,12 +172,12 @@ Public Class DelayedShutdownTests
         Dim setting As New Frm_YanShiShutdown()
         Answering(Sub()
                       setting.Show()
-                      Dim kind As ComboBox = Ctl15(setting, "txtShutdownType")
+                      Dim kind As ComboBox = Ctl(setting, "txtShutdownType")
                       Assert.Equal(10, kind.Items.Count)
                       kind.SelectedItem = "关机"
-                      CType(Ctl15(setting, "nudAfterMinute"), NumericUpDown).Value = 5
-                      CType(Ctl15(setting, "nudAheadSecond"), NumericUpDown).Value = 1
-                      Click15(setting, "btnConfirm")
+                      CType(Ctl(setting, "nudAfterMinute"), NumericUpDown).Value = 5
+                      CType(Ctl(setting, "nudAheadSecond"), NumericUpDown).Value = 1
+                      Click(setting, "btnConfirm")
                   End Sub)
         Assert.True(setting.IsDisposed)
         Assert.Equal("5", Scalar("select Set_Value from YanShi where AfterMinute = ''"))
@@ -230,24 +185,24 @@ Public Class DelayedShutdownTests
         ' The stored settings come back when the window opens again.
         Dim again As New Frm_YanShiShutdown()
         Answering(Sub() again.Show())
-        Assert.Equal(5D, CType(Ctl15(again, "nudAfterMinute"), NumericUpDown).Value)
-        Assert.Equal("关机", Text15(again, "txtShutdownType"))
+        Assert.Equal(5D, CType(Ctl(again, "nudAfterMinute"), NumericUpDown).Value)
+        Assert.Equal("关机", TextOf(again, "txtShutdownType"))
         again.Close()
 
         ' The main window's timer shows the tip once the minutes have passed; it counts down and
         ' then asks WindowsController to shut down (the stand-in records the request).
-        Dim tip As Frm_YanShiShutdownTip = Default15(Of Frm_YanShiShutdownTip)()
+        Dim tip As Frm_YanShiShutdownTip = DefaultForm(Of Frm_YanShiShutdownTip)()
         Assert.Equal(5, tip.ShutAfterMinute)
         Assert.Equal(1, tip.ShutAheadSecond)
         Win32Api.Requests.Asked.Clear()
         Answering(Sub()
                       tip.Show()
-                      Assert.True(WaitFor15(Function() tip.IsDisposed, 10))
+                      Assert.True(WaitFor(Function() tip.IsDisposed, 10))
                   End Sub)
         Assert.Contains(Win32Api.Requests.Asked, Function(a) a.StartsWith("ExitWindowsEx(9"))
 
         ' Cancelling the tip before the count ends asks for nothing and clears the plan.
-        Dim tip2 As Frm_YanShiShutdownTip = Default15(Of Frm_YanShiShutdownTip)()
+        Dim tip2 As Frm_YanShiShutdownTip = DefaultForm(Of Frm_YanShiShutdownTip)()
         tip2.currSetShutdownTime = Now
         tip2.ShutAfterMinute = 5
         tip2.ShutAheadSecond = 30
@@ -255,7 +210,7 @@ Public Class DelayedShutdownTests
         Win32Api.Requests.Asked.Clear()
         Answering(Sub()
                       tip2.Show()
-                      Click15(tip2, "btnClose")
+                      Click(tip2, "btnClose")
                   End Sub)
         Assert.Empty(Win32Api.Requests.Asked)
         ' The main window's timer shows the tip only for a positive delay and a chosen command.
