@@ -293,9 +293,9 @@ Public Class Frm_Backup
 
             db_name = DbName
             db_ext = DbExtension
-            ' Restore does not overwrite HKSDB.jaltazo. It writes HKSDB_recovery.jaltazo into the same
-            ' folder, deleting any earlier one first.
-            target_file_name = db_name & "_recovery" & db_ext
+            ' Restore does not overwrite HKSDB.jaltazo. It writes HKSDB_DaiTiHuan.jaltazo into the same
+            ' folder, deleting any earlier one first; the next start puts it in place of HKSDB.jaltazo.
+            target_file_name = db_name & "_DaiTiHuan" & db_ext
             target_folder = AccessDiskPath & "\DB\"
             target_file_path = target_folder & target_file_name
 

@@ -160,7 +160,7 @@ Partial Public Class Frm_Finance_Budget_Edit
         My.Forms.Frm_Family_Member_Mgr.Open_Add_Form(Me, False)
     End Sub
 
-    Private Sub btnAddSubject_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnAddSubject_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdSubjectAdd.Click
         My.Forms.Frm_Subject.Open_Add_Form(Me, False)
     End Sub
 

@@ -8,6 +8,7 @@ Partial Class Frm_Finance_Budget_Edit
         Me.TabPage_方案一 = New System.Windows.Forms.TabPage()
         Me.btn_Select1 = New System.Windows.Forms.Button()
         Me.btn_Select2 = New System.Windows.Forms.Button()
+        Me.CmdSubjectAdd = New System.Windows.Forms.Button()
         Me.lbl_Hint = New System.Windows.Forms.Label()
         Me.pic_Hint = New System.Windows.Forms.PictureBox()
         Me.cbx_Option1 = New System.Windows.Forms.CheckBox()
@@ -67,6 +68,7 @@ Partial Class Frm_Finance_Budget_Edit
         '
         Me.TabPage_方案一.Controls.Add(Me.btn_Select1)
         Me.TabPage_方案一.Controls.Add(Me.btn_Select2)
+        Me.TabPage_方案一.Controls.Add(Me.CmdSubjectAdd)
         Me.TabPage_方案一.Controls.Add(Me.lbl_Hint)
         Me.TabPage_方案一.Controls.Add(Me.pic_Hint)
         Me.TabPage_方案一.Controls.Add(Me.cbx_Option1)
@@ -120,6 +122,15 @@ Partial Class Frm_Finance_Budget_Edit
         Me.btn_Select2.Text = ""
         Me.btn_Select2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.btn_Select2.UseVisualStyleBackColor = True
+        '
+        'CmdSubjectAdd
+        '
+        Me.CmdSubjectAdd.Location = New System.Drawing.Point(343, 17)
+        Me.CmdSubjectAdd.Name = "CmdSubjectAdd"
+        Me.CmdSubjectAdd.Size = New System.Drawing.Size(62, 24)
+        Me.CmdSubjectAdd.TabIndex = 18
+        Me.CmdSubjectAdd.Text = "添加科目"
+        Me.CmdSubjectAdd.UseVisualStyleBackColor = True
         '
         'lbl_Hint
         '

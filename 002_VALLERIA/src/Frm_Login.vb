@@ -66,7 +66,9 @@ Public Class Frm_Login
         If IsLogined Or IsCloseThisFormInQuitApp Then Exit Sub
         Dim frmMain As Frm_Main = My.Forms.Frm_Main
         frmMain.IsQuitApplicationNoQuestion = True
-        frmMain.Close()
+        ' Closed after this dialog's own loop ends: while it runs the main window is disabled and
+        ' Mono drops a close request sent to a disabled window.
+        frmMain.BeginInvoke(New MethodInvoker(AddressOf frmMain.Close))
         frmMain = Nothing
     End Sub
 End Class

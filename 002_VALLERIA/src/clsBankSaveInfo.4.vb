@@ -56,9 +56,9 @@ Partial Public Class clsBankSaveInfo
         Query_Strings(1) = Tmp_Table_Name
         Query_Strings(2) = " Where "
         Query_Strings(3) = Tmp_FieldId_Name
-        Query_Strings(4) = "="
-        Query_Strings(5) = Tmp_Id
-        Query_Strings(6) = ""
+        Query_Strings(4) = "='"
+        Query_Strings(5) = Replace(Tmp_Id, "'", "''")
+        Query_Strings(6) = "'"
 
         Tmp_Sql = String.Concat(Query_Strings)
 

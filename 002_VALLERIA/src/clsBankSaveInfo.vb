@@ -98,17 +98,17 @@ Partial Class clsBankSaveInfo
         ' An unlisted term name returns an empty string.
         If Is_Empty_Value(strTmp1) Then Exit Function
         Select Case strTmp1
-            Case "3 Months"
+            Case "3个月存期"
                 strPeriod = 3
-            Case "6 Months"
+            Case "半年存期"
                 strPeriod = 6
-            Case "1 Year"
+            Case "1年存期"
                 strPeriod = 12
-            Case "2 Years"
+            Case "2年存期"
                 strPeriod = 24
-            Case "3 Years"
+            Case "3年存期"
                 strPeriod = 36
-            Case "5 Years"
+            Case "5年存期"
                 strPeriod = 60
         End Select
         Get_Bank_Save_Period = strPeriod
@@ -125,17 +125,17 @@ Partial Class clsBankSaveInfo
         If Is_Empty_Value(strTmp1) Then Exit Function
         Select Case strTmp1
             Case 3
-                strPeriodName = "3 Months"
+                strPeriodName = "3个月存期"
             Case 6
-                strPeriodName = "6 Months"
+                strPeriodName = "半年存期"
             Case 12
-                strPeriodName = "1 Year"
+                strPeriodName = "1年存期"
             Case 24
-                strPeriodName = "2 Years"
+                strPeriodName = "2年存期"
             Case 36
-                strPeriodName = "3 Years"
+                strPeriodName = "3年存期"
             Case 60
-                strPeriodName = "5 Years"
+                strPeriodName = "5年存期"
         End Select
 
         Get_Bank_Save_Period_Name = strPeriodName

@@ -8,6 +8,10 @@ Partial Public Class clsHuangLi
         ' Years below -1187 are computed by rkQfMwNf9w instead of the table.
         If y * 1 < -1187 Then
             monthText = CStr(rkQfMwNf9w(y))
+        ElseIf y * 1 >= 1901 And y * 1 <= 2100 Then
+            ' The leap-month table is blank: for the years it covers, ChineseLunisolarCalendar gives
+            ' the leap month's place in the year (0 for none), one past the month it repeats.
+            monthText = CStr(Math.Max(New Globalization.ChineseLunisolarCalendar().GetLeapMonth(CInt(y)) - 1, 0))
         Else
             monthText = CStr("".Chars(CInt(y - Kl9e2poXZ6)))
             offset = y - Kl9e2poXZ6

@@ -257,6 +257,12 @@ Partial Public Class clsHuangLi
     Public Function lunDate(ByVal y As Object, ByVal m As Object, ByVal d As Object) As Object
         Dim lDate As Object
 
+        ' The new-moon correction tables are blank: for the dates it covers, the lunar day comes
+        ' from ChineseLunisolarCalendar.
+        Dim cal As New Globalization.ChineseLunisolarCalendar()
+        If y * 1 >= 1901 And y * 1 <= 2100 AndAlso DateSerial(y, m, d) >= cal.MinSupportedDateTime Then
+            Return cal.GetDayOfMonth(DateSerial(y, m, d))
+        End If
         lDate = CalcLunarDate(y, m, d, 1)
         ' Keeps the last two digits, which hold the lunar day.
         lDate = lDate - Math.Floor(lDate / 100) * 100

@@ -24,6 +24,23 @@ Partial Public Class clsHuangLi
         ' The inputs are converted to integers so that the comparisons below are numeric.
         y = CInt(y) : m = CInt(m) : d = CInt(d)
 
+        ' The leap-month count table (leapNum) is blank: for the dates it covers,
+        ' ChineseLunisolarCalendar gives the lunar year and month (a leap month as minus the month
+        ' it repeats).
+        Dim cal As New Globalization.ChineseLunisolarCalendar()
+        If y >= 1901 And y <= 2100 AndAlso DateSerial(y, m, d) >= cal.MinSupportedDateTime Then
+            lunY = cal.GetYear(DateSerial(y, m, d))
+            lunM = cal.GetMonth(DateSerial(y, m, d))
+            leapM = cal.GetLeapMonth(lunY)
+            If leapM > 0 And lunM = leapM Then
+                lunM = (lunM - 1) * -1
+            ElseIf leapM > 0 And lunM > leapM Then
+                lunM = lunM - 1
+            End If
+            If returnYear = True Then Return lunY
+            Return lunM
+        End If
+
         ' Years outside -1187 to 2301 take the day offset from the year before, and only the
         ' second branch uses it.
         If y >= 2302 Or y < -1187 Then

@@ -36,13 +36,13 @@ Partial Public Class clsHuangLi
         juqi2Star = addDate(currentLunDate, 29)
         If IsPreMonth = True Then juqi2Star = addDate(currentLunDate, -29)
 
-        arrDate = Split(juqi2Star, Chr(1))
+        arrDate = Split(juqi2Star, "-")
         firstChar = Mid(juqi2Star, 1, 1)
         lunY = arrDate(0)
         lunM = arrDate(1)
         lunD = arrDate(2)
         monDays = 30
-        If firstChar = "x1" Then
+        If firstChar = "-" Then
             lunY = arrDate(1) * -1
             lunM = arrDate(2)
             lunD = arrDate(3)

@@ -168,6 +168,6 @@ Partial Public Class clsHuangLi
 			Loop
 		End If
 
-		Return dateDay & "年" & yyMM & "月" & daY
+		Return dateDay & "-" & yyMM & "-" & daY
 	End Function
 End Class

@@ -38,7 +38,7 @@ Partial Public Class clsHuangLi
 
 		lunYear = tYear
 		tYear = tYear + 1
-		startDate = tYear & ""
+		startDate = tYear & "-1-1"
 		lunDayNum = Int(lunDate(tYear, 1, 1))
 		lunMonNum = lunMon(tYear, 1, 1, False)
 		' 1 - lunDayNum moves back to the first day of the current lunar month; lunar day 12 gives
@@ -50,7 +50,7 @@ Partial Public Class clsHuangLi
 		lunMonLeap = lunMon(tYear, 1, 1, True)
 
 		If tYear * 1 > lunMonLeap * 1 Then
-			startDate = lunYear & ""
+			startDate = lunYear & "-1-1"
 			lunDayNum = Int(lunDate(lunYear, 1, 1))
 			lunMonNum = lunMon(lunYear, 1, 1, False)
 			solarDate = addDate(startDate, 1 - lunDayNum)
@@ -87,7 +87,7 @@ Partial Public Class clsHuangLi
 					monYear = monArr(0)
 					monMonth = monArr(1)
 					monDay = monArr(2)
-					If monFirstChar = "" Then
+					If monFirstChar = "-" Then
 						monYear = monArr(1) * -1
 						monMonth = monArr(2)
 						monDay = monArr(3)
@@ -99,7 +99,7 @@ Partial Public Class clsHuangLi
 				Next
 			End If
 		Else
-			startDate = lunYear & ""
+			startDate = lunYear & "-12-31"
 			lunDayNum = Int(lunDate(lunYear, 12, 31))
 			lunMonNum = lunMon(lunYear, 12, 31, False)
 			solarDate = addDate(startDate, 1 - lunDayNum)
@@ -119,7 +119,7 @@ Partial Public Class clsHuangLi
 					backYear = backArr(0)
 					backMonth = backArr(1)
 					backDay = backArr(2)
-					If backFirstChar = "" Then
+					If backFirstChar = "-" Then
 						backYear = backArr(1) * -1
 						backMonth = backArr(2)
 						backDay = backArr(3)
@@ -135,7 +135,7 @@ Partial Public Class clsHuangLi
 		tmpYear = tmpArr(0)
 		tmpMonth = tmpArr(1)
 		tmpDay = tmpArr(2)
-		If firstChar = "" Then
+		If firstChar = "-" Then
 			tmpYear = tmpArr(1) * -1
 			tmpMonth = tmpArr(2)
 			tmpDay = tmpArr(3)

@@ -116,6 +116,10 @@ Public MustInherit Class FreshDatabase
     ' Runs the action; every message box it shows is recorded (its text) and answered with OK/Yes
     ' (No where NoTo says so), and the windows of WhenShown get their actions.
     Protected Sub Answering(ByVal action As Action)
+        Answer(Messages, NoTo, WhenShown, action)
+    End Sub
+
+    Private Shared Sub Answer(ByVal messages As List(Of String), ByVal noTo As List(Of String), ByVal whenShown As Dictionary(Of String, Action(Of Form)), ByVal action As Action)
         Dim done As New HashSet(Of Form)
         Dim answer As New System.Windows.Forms.Timer With {.Interval = 100}
         AddHandler answer.Tick, Sub()
@@ -123,13 +127,13 @@ Public MustInherit Class FreshDatabase
                                         If f.GetType().Name = "MessageBoxForm" Then
                                             Dim field As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
                                             Dim text As String = If(field Is Nothing, f.Text, CStr(field.GetValue(f)))
-                                            Messages.Add(text)
-                                            Dim no As Boolean = NoTo.Any(Function(q) text.Contains(q))
+                                            messages.Add(text)
+                                            Dim no As Boolean = noTo.Any(Function(q) text.Contains(q))
                                             Dim b As Button = f.Controls.OfType(Of Button)().FirstOrDefault(Function(x) If(no, x.DialogResult = DialogResult.No, x.DialogResult = DialogResult.OK OrElse x.DialogResult = DialogResult.Yes))
                                             If b IsNot Nothing Then b.PerformClick() Else f.Close()
-                                        ElseIf WhenShown.ContainsKey(f.Name) AndAlso f.Visible AndAlso Not done.Contains(f) Then
+                                        ElseIf whenShown.ContainsKey(f.Name) AndAlso f.Visible AndAlso Not done.Contains(f) Then
                                             done.Add(f)
-                                            Dim act As Action(Of Form) = WhenShown(f.Name)
+                                            Dim act As Action(Of Form) = whenShown(f.Name)
                                             Dim shown As Form = f
                                             f.BeginInvoke(New MethodInvoker(Sub() act(shown)))
                                         End If
@@ -145,28 +149,38 @@ Public MustInherit Class FreshDatabase
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            Try
-                f.Close()
-                f.Dispose()
-            Catch ex As Exception
-            End Try
-        Next
+        Answering(Sub()
+                      For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name <> "MessageBoxForm").ToList()
+                          Try
+                              f.Close()
+                              f.Dispose()
+                          Catch ex As Exception
+                          End Try
+                      Next
+                  End Sub)
     End Sub
 
-    ' One value of the first row a query returns, read through the program's database object.
+    ' One value of the first row a query returns, read through the program's database object; a
+    ' query the program refuses (its message box) fails the test.
     Protected Shared Function Scalar(ByVal sql As String) As Object
         Dim link As clsDatabaseLink = cV0f4diHATHKN6iuuF.GlobalDefinitions.DatabaseLink
-        Dim rs As ADODB.Recordset = link.QueryExt(sql)
         Dim value As Object = Nothing
-        If Not rs.EOF Then value = rs.Fields(0).Value
-        rs.Close()
-        link.DbDisconnect()
+        Unattended(sql, Sub()
+                            Dim rs As ADODB.Recordset = link.QueryExt(sql)
+                            If Not rs.EOF Then value = rs.Fields(0).Value
+                            rs.Close()
+                            link.DbDisconnect()
+                        End Sub)
         Return value
     End Function
 
     Protected Shared Sub Execute(ByVal sql As String)
-        Dim link As clsDatabaseLink = cV0f4diHATHKN6iuuF.GlobalDefinitions.DatabaseLink
-        link.SqlExt(sql)
+        Unattended(sql, Sub() cV0f4diHATHKN6iuuF.GlobalDefinitions.DatabaseLink.SqlExt(sql))
+    End Sub
+
+    Private Shared Sub Unattended(ByVal sql As String, ByVal action As Action)
+        Dim errors As New List(Of String)
+        Answer(errors, New List(Of String), New Dictionary(Of String, Action(Of Form)), action)
+        If errors.Count > 0 Then Throw New InvalidOperationException(sql & ": " & String.Join(" / ", errors))
     End Sub
 End Class

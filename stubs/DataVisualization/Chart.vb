@@ -459,12 +459,12 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             End If
             If xMax <= xMin Then xMax = xMin + 1
 
-            ' The Y range from zero, rounded out to a plain interval.
+            ' The Y range from zero, rounded out to a plain interval, with room above the highest value for its label.
             yMin = Math.Min(yMin, 0) : yMax = Math.Max(yMax, 0)
             If yMax <= yMin Then yMax = yMin + 1
             Dim yStep As Double = NiceStep((yMax - yMin) / 5)
             yMin = Math.Floor(yMin / yStep) * yStep
-            yMax = Math.Ceiling(yMax / yStep) * yStep
+            yMax = Math.Ceiling(yMax * 1.05 / yStep) * yStep
             If yMax <= yMin Then yMax = yMin + yStep
             area.AxisY.DrawnMin = yMin : area.AxisY.DrawnMax = yMax
 

@@ -225,8 +225,10 @@ CREATE TABLE M_Income (
     txtVouchersRelativePath TEXT(255)
 );
 
--- Settings by name (Field_Name|Filed_Value|Remark).
+-- Settings by name (Field_Name|Filed_Value|Remark). The readers of "select * from M_Sys_Info" take
+-- Field_Name, Filed_Value and Remark as Fields(1) to Fields(3) (the reminders), after the id.
 CREATE TABLE M_Sys_Info (
+    ID INTEGER PRIMARY KEY AUTOINCREMENT,
     Field_Name TEXT(100),
     Filed_Value TEXT(255),
     Remark TEXT(255)
@@ -826,6 +828,20 @@ CREATE TABLE RecordAlbumDB (
     VarName TEXT(255)
 );
 
+-- The window setting UNpdn3jjtgQwQ1GIbO.dG2xgBYpK97 reads when the fixed asset and category managers
+-- open: row 1, eight "GLARY"-separated fields, the eighth 1 (enable) or 0 (disable); the row below
+-- keeps them all empty, which leaves the window as it is.
+CREATE TABLE ChineseNameP (
+    ChineseName TEXT(50),
+    GLARY TEXT(255)
+);
+
+-- The photo folder of Frm_ScreenAlbumManagement ("临时照片位置|<folder>|").
+CREATE TABLE PersonExamount (
+    LinShiZhaoPianPath TEXT(255),
+    请放入存放业务员照片的临时目录 TEXT(255)
+);
+
 -------------------------------------------------------------------------------------------------
 -- Views the payout and income managers list (given SQL in Frm_Payout_Mgr.2.vb; M_Sql_Table rows
 -- IncomeCount, IncomeSum, IncomeDetail), the first twelve columns as the grids show them and the
@@ -1156,6 +1172,9 @@ INSERT INTO M_Tax_Rate (Tax_Code, Tax_Name, Low_Limit, High_Limit, Tax_Rate, Qui
 
 -- The plan manager hands this text to clsBankWithdrawInfo.Get_BankSave_Account_No_Disp as a name.
 INSERT INTO M_Sql_Table (Sql_Name, Sql_Str) VALUES ('SELECT ACCOUNT_NO FROM TRUST_BANK_DEPOSIT_Register WHERE ACCOUNT_NAME = ', 'select Account_No from M_Bank_Save_Info where Account_Id = ');
+
+-- The window setting of the asset managers (ChineseNameP above): eight empty fields.
+INSERT INTO ChineseNameP (ChineseName, GLARY) VALUES ('1', 'GLARYGLARYGLARYGLARYGLARYGLARYGLARY');
 
 -- The register details, one row keyed 文本.
 INSERT INTO ProductReg_Setting (ProductReg_) VALUES ('文本');

@@ -18,7 +18,6 @@ Public MustInherit Class BankPartData
 
     Protected Sub AddBankData()
         Execute("insert into M_Sys_Family (Member_Id, Member_Name, Enable_Flag) values ('1', '张三', 1)")
-        Execute("insert into Family_Member (Member_Id, Member_Name, IsEnabled) values (1, '张三', 1)")
         Execute("insert into M_Sys_Bank (Card_Id, Card_No, Card_Type, Bank_Name, Member_Id, Enable_Flag) values ('C1', '6225880011112222', '信用卡', '招商银行', '1', 1)")
         Execute("insert into M_Sys_Bank (Card_Id, Card_No, Card_Type, Bank_Name, Member_Id, Enable_Flag) values ('C2', '6222020200112233', '借记卡', '工商银行', '1', 1)")
         Execute("insert into M_Bank_Save_Info (Account_Id, Account_No, Card_Id, Coin_Type, Save_Type, Principal_Amt, PMT_Amt, Year_Rate, Valid_Date, Save_Period, Enable_Flag, " &

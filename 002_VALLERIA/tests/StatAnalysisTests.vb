@@ -150,6 +150,7 @@ Public Class PeriodStatTests
     Public Sub PayoutPeriodCompareSetsEachMonthAgainstTheMonthBefore()
         AddPayout("P1", LastMonth, "ZC_02", 50, 1, "", "现金")
         AddPayout("P2", ThisMonth, "ZC_02", 60, 1, "", "现金")
+        AddPayout("P3", ThisMonth.AddYears(-1), "ZC_02", 100, 1, "", "现金")
         Dim frm As New Frm_Payout_Period_Compare_Stat()
         Answering(Sub() frm.Show())
         Dim t As List(Of String()) = Cells(frm, "DataView")
@@ -157,6 +158,18 @@ Public Class PeriodStatTests
         Assert.Equal(60.0, Number(row(1)))
         Assert.Equal(50.0, Number(row(2)))
         Assert.Equal(0.2, Math.Round(Number(row(3).Replace("%", "")) / If(row(3).Contains("%"), 100, 1), 4))
+        ' The same month of last year, and the change against it.
+        Assert.Equal(100.0, Number(row(4)))
+        Assert.Equal(-0.4, Math.Round(Number(row(5).Replace("%", "")) / If(row(5).Contains("%"), 100, 1), 4))
+        ' The year mode sets this year's total against last year's.
+        Answering(Sub()
+                      Check(frm, "rbYearReport")
+                      Click(frm, "CmdQuery")
+                  End Sub)
+        Assert.Empty(Messages)
+        row = Cells(frm, "DataView").First(Function(r) r(0) = CStr(ThisMonth.Year))
+        Assert.Equal(60.0 + If(LastMonth.Year = ThisMonth.Year, 50, 0), Number(row(1)))
+        Assert.Equal(100.0 + If(LastMonth.Year < ThisMonth.Year, 50, 0), Number(row(2)))
         frm.Close()
     End Sub
 

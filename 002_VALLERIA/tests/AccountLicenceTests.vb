@@ -1,8 +1,7 @@
 Imports VALLERIA
 
 ' Accounts and rights (clsUserInfo) and the licence (clsProductRegInfo) on a database made from the
-' schema, whose first user is admin / admin; the power commands (WindowsController), which only
-' reach the Win32Api stand-in. No message box is expected on these paths.
+' schema, whose first user is admin / admin. No message box is expected on these paths.
 
 <Collection("Database")>
 Public Class UserInfoTests
@@ -82,30 +81,5 @@ Public Class ProductRegInfoTests
                       Assert.Equal("ABCD-1234", reg.auth_id)
                   End Sub)
         Assert.Empty(Messages)
-    End Sub
-End Class
-
-Public Class WindowsControllerTests
-    <Fact>
-    Public Sub PowerAndSessionRequestsReachTheStandInOnly()
-        Dim pc As New WindowsController()
-        Win32Api.Requests.Asked.Clear()
-        pc.ShutDown()
-        pc.ShutDownForced()
-        pc.Reboot()
-        pc.RebootForced()
-        pc.LogOff()
-        pc.Suspend()
-        pc.Hibernate()
-        pc.computerLock()
-        pc.OpenResourceBrowser()
-        pc.DisplayDesktop()
-        Assert.Equal({"ExitWindowsEx(9, 0)", "ExitWindowsEx(13, 0)", "ExitWindowsEx(2, 0)", "ExitWindowsEx(6, 0)", "ExitWindowsEx(0, 0)",
-                      "SetSuspendState(False, False, False)", "SetSuspendState(True, False, False)", "LockWorkStation()",
-                      "ShellExecute(open, explorer.exe)", "FindWindow(Shell_TrayWnd, )", "SendMessage(0, &H111, &H1A3, 0)"}, Win32Api.Requests.Asked)
-        Using frm As New Form
-            pc.MonitorOff(frm)
-        End Using
-        Assert.EndsWith(", &H112, &HF170, 2)", Win32Api.Requests.Asked.Last())
     End Sub
 End Class

@@ -58,8 +58,8 @@ Public Class PersonnelTaxTests
         Answering(Sub()
                       frm.Show()
                       Dim item As ComboBox = Ctl(frm, "txtPersonTaxType")
-                      Assert.Contains("工资、薪金所得|税目1", item.Items.Cast(Of Object)().Select(Function(o) CStr(o)))
-                      item.Text = "工资、薪金所得|税目1"
+                      Assert.Contains("工资、薪金所得|01", item.Items.Cast(Of Object)().Select(Function(o) CStr(o)))
+                      item.Text = "工资、薪金所得|01"
                       SetText(frm, "txtIncomeAmt", "8000")
                       Click(frm, "CmdConfirm")
                       Assert.Equal("4,500.0000", TextOf(frm, "txtRatepayingAmt"))
@@ -88,6 +88,9 @@ Public Class CertificateNoTests
 
     <Fact>
     Public Sub ReadsRegionBirthSexAndRefusesAWrongCheckDigit()
+        ' No region rows ship (HKSDB.sql): the two regions the cards name.
+        Execute("insert into M_Sys_Area (Area_Code, Area_Name) values (110105, '北京市朝阳区')")
+        Execute("insert into M_Sys_Area (Area_Code, Area_Name) values (440106, '广东省广州市天河区')")
         Dim frm As New Frm_CertificateNo_Query()
         Answering(Sub()
                       frm.Show()
@@ -134,7 +137,8 @@ Public Class SpeechClockTests
             ' The clips in the order the clock sets them on the player.
             Dim played As New List(Of String)
             AddHandler player.PlayStateChange, Sub(s, e)
-                                                   Dim clip As String = IO.Path.GetFileName(player.URL.Replace(folder, ""))
+                                                   Dim url As String = player.URL.Replace("\", "/")
+                                                   Dim clip As String = If(url.Contains("/Number/"), "Number/", "") & IO.Path.GetFileName(url)
                                                    If e.newState = WMPLib.WMPPlayState.wmppsPlaying AndAlso (played.Count = 0 OrElse played.Last() <> clip) Then played.Add(clip)
                                                End Sub
             frm.MyCurrTime = #10:05:00 AM#
@@ -142,7 +146,7 @@ Public Class SpeechClockTests
                           frm.Show()
                           Assert.True(WaitFor(Function() frm.IsDisposed, 15))
                       End Sub)
-            Assert.Equal({"现在是.wav", "notify.wav", "上午.wav", "Number\10.wav", "点.wav", "零.wav", "Number\5.wav", "分.wav"}, played.ToArray())
+            Assert.Equal({"现在是.wav", "notify.wav", "上午.wav", "Number/10.wav", "点.wav", "零.wav", "Number/5.wav", "分.wav"}, played.ToArray())
             Assert.Empty(Messages)
             ' A time whose clip is missing is refused with the form's message.
             IO.File.Delete(IO.Path.Combine(folder, "现在是.wav"))

@@ -10,8 +10,7 @@ Imports VALLERIA
 ' tblUser, UserSet, Family_Member as a view, the M_Sql_Table rows "Select * From Tbdata " and
 ' User_Group, ProductReg_Setting and the sys_items rows of the rights tree.
 
-' The database and the answers to the message boxes, as FreshDatabase gives them, with "No" for the
-' questions a test names and actions for the windows the code opens modally.
+' The database (FreshDatabase) with admin logged in and the program's folder beside it.
 Public MustInherit Class SystemPartTest
     Inherits FreshDatabase
 
@@ -211,7 +210,8 @@ Public Class BackupPartTests
                     CType(Ctl(frm2, "cbIamConfirm"), CheckBox).Checked = True
                     Click(frm2, "CmdConfirmRecovery")
                 End Sub)
-        Assert.True(IO.File.Exists(IO.Path.Combine(DbFolder, "HKSDB_recovery.jaltazo")))
+        ' The restore writes the copy that the next start swaps in.
+        Assert.True(IO.File.Exists(IO.Path.Combine(DbFolder, "HKSDB_DaiTiHuan.jaltazo")))
 
         NoTo.Add("是否删除压缩前的副本")
         Dim frm3 As New Frm_Backup()

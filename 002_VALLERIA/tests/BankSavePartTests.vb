@@ -220,13 +220,9 @@ Public Class BankTransferLiveTests
         Dim tr As New Frm_Bank_Transfer_Live()
         tr.AccountId = ed.AccountId
         tr.XqdMLt4CGeP.Value = ed.dtpValidDate.Value
-        For Each pair As String() In New String()() {
-                New String() {"txtAccountNo", "txtAccountNo"}, New String() {"txtCardNo", "txtCardNo"}, New String() {"txtCoinType", "txtCoinType"},
-                New String() {"txtCardType", "txtCardType"}, New String() {"txtPerson", "txtPerson"}, New String() {"txtBankName", "txtBankName"},
-                New String() {"txtSaveType", "txtSaveType"}, New String() {"txtSavePeriod", "txtSavePeriod"}, New String() {"txtEndDate", "txtEndDate"},
-                New String() {"txtPrincipalAmt", "txtPrincipalAmt"}, New String() {"txtYearRate", "txtYearRate"}, New String() {"txtCurrentFV", "txtCurrentFV"},
-                New String() {"txtCurrentInterest", "txtCurrentInterest"}, New String() {"txtCurrRealInterest", "txtCurrRealInterest"}}
-            SetText(tr, pair(1), CType(Ctl(ed, pair(0)), Control).Text)
+        For Each name As String In {"txtAccountNo", "txtCardNo", "txtCoinType", "txtCardType", "txtPerson", "txtBankName", "txtSaveType", "txtSavePeriod",
+                                    "txtEndDate", "txtPrincipalAmt", "txtYearRate", "txtCurrentFV", "txtCurrentInterest", "txtCurrRealInterest"}
+            SetText(tr, name, TextOf(ed, name))
         Next
         WhenShown("Frm_Bank_Transfer_Live") = Sub(f)
                                                   tr.txtCardNoLive.SelectedIndex = tr.txtCardNoLive.Items.Count - 1

@@ -43,9 +43,12 @@ Public Class BudgetTests
     Inherits BudgetPlanPartData
 
     ' Add (the editor as the manager's Open_Add_Form opens it): an empty amount is refused, then a
-    ' yearly budget for the payouts and one for a payout subject under it are saved.
+    ' yearly budget for the payouts and one for a payout subject under it are saved. Modify: the
+    ' editor opened with a budget's id shows it and saves the changed amount over it. Delete: the
+    ' manager's DeleteRecord removes the selected budget (the manager's list query is another
+    ' product's, Frm_Finance_Budget_Mgr.2.vb, so the row is put in the grid here).
     <Fact>
-    Public Sub AddsTwoBudgetsAndRefusesAnEmptyAmount()
+    Public Sub AddsModifiesAndDeletesBudgetsAndRefusesAnEmptyAmount()
         Dim frm As New Frm_Finance_Budget_Edit()
         frm.BudgetId = ""
         Answering(Sub()
@@ -63,56 +66,32 @@ Public Class BudgetTests
         Assert.Equal(3000.0, CDbl(Scalar("select Amt from M_Budget_Info where Item_Id = 'ZC01'")))
         Assert.Equal("未审核", Scalar("select Period from M_Budget_Info where Item_Id = 'ZC01'"))
         Assert.Equal(#12/31/2024#, CDate(Scalar("select End_Date from M_Budget_Info where Item_Id = 'ZC01'")))
-    End Sub
 
-    ' Modify: the editor opened with a budget's id shows it and saves the changed amount over it.
-    <Fact>
-    Public Sub ModifiesAStoredBudget()
-        Dim add As New Frm_Finance_Budget_Edit()
-        add.BudgetId = ""
+        Dim id As String = CStr(Scalar("select Budget_Id from M_Budget_Info where Item_Id = 'ZC'"))
+        Dim edit As New Frm_Finance_Budget_Edit()
+        edit.BudgetId = id
         Answering(Sub()
-                      add.Show()
-                      SaveBudget(add, "ZC", "支出", "12000")
+                      edit.Show()
+                      Assert.Equal("支出", TextOf(edit, "txt_Field1"))
+                      Assert.Equal("张三", TextOf(edit, "cbo_科室名称"))
+                      SetText(edit, "txt_预算编号", "15000")
+                      Click(edit, "btn_保存")
                   End Sub)
-        add.Close()
-        Dim id As String = CStr(Scalar("select Budget_Id from M_Budget_Info"))
-        Dim frm As New Frm_Finance_Budget_Edit()
-        frm.BudgetId = id
-        Answering(Sub()
-                      frm.Show()
-                      Assert.Equal("支出", CType(Ctl(frm, "txt_Field1"), TextBox).Text)
-                      Assert.Equal("张三", CType(Ctl(frm, "cbo_科室名称"), ComboBox).Text)
-                      SetText(frm, "txt_预算编号", "15000")
-                      Click(frm, "btn_保存")
-                  End Sub)
-        frm.Close()
-        Assert.Equal(1, CInt(Scalar("select count(*) from M_Budget_Info")))
+        edit.Close()
+        Assert.Equal(2, CInt(Scalar("select count(*) from M_Budget_Info")))
         Assert.Equal(15000.0, CDbl(Scalar("select Amt from M_Budget_Info where Budget_Id = '" & id & "'")))
-    End Sub
 
-    ' Delete: the manager's DeleteRecord removes the selected budget. The manager's list query is
-    ' another product's (Frm_Finance_Budget_Mgr.2.vb), so the row is put in the grid here.
-    <Fact>
-    Public Sub DeletesTheSelectedBudget()
-        Dim add As New Frm_Finance_Budget_Edit()
-        add.BudgetId = ""
-        Answering(Sub()
-                      add.Show()
-                      SaveBudget(add, "ZC", "支出", "12000")
-                  End Sub)
-        add.Close()
-        Dim id As String = CStr(Scalar("select Budget_Id from M_Budget_Info"))
         Dim mgr As New Frm_Finance_Budget_Mgr()
         Answering(Sub()
                       mgr.Show()
-                      Dim grid As DataGridView = CType(Ctl(mgr, "DataGridView_Main"), DataGridView)
-                      grid.ColumnCount = 9
-                      grid.Rows.Add(id, "", "ZC", "", "支出", "", "12000", "", "张三")
-                      grid.Rows(0).Selected = True
+                      Dim dv As DataGridView = Grid(mgr, "DataGridView_Main")
+                      dv.ColumnCount = 9
+                      dv.Rows.Add(id, "", "ZC", "", "支出", "", "15000", "", "张三")
+                      dv.Rows(0).Selected = True
                       mgr.DeleteRecord()
                   End Sub)
         mgr.Close()
-        Assert.Equal(0, CInt(Scalar("select count(*) from M_Budget_Info")))
+        Assert.Equal(0, CInt(Scalar("select count(*) from M_Budget_Info where Budget_Id = '" & id & "'")))
     End Sub
 
     ' Budget analysis: each budget against the payouts of its subject in its period, in the grid

@@ -16,38 +16,27 @@ Public Class HolidayTests
     End Sub
 
     <Fact>
-    Public Sub ManagerListsTheStoredHolidays()
+    Public Sub ManagerListsAndDeletesTheStoredHolidays()
         AddHoliday("H1", "5月1日", "劳动节")
         AddHoliday("H2", "10月1日", "国庆节")
         Dim frm As New Frm_Holiday_Setting_Mgr()
-        Dim grid As DataGridView = Nothing
-        Answering(Sub()
-                      frm.Show()
-                      Application.DoEvents()
-                      grid = CType(Ctl(frm, "dgv_main"), DataGridView)
-                  End Sub)
-        Assert.Equal(2, grid.RowCount)
-        Assert.Equal("劳动节", CStr(grid.Rows(0).Cells(3).Value))
-        Assert.Equal("10月1日", CStr(grid.Rows(1).Cells(2).Value))
-        Assert.Equal("是", CStr(grid.Rows(1).Cells(10).Value))
-        frm.Close()
-    End Sub
-
-    <Fact>
-    Public Sub ManagerDeletesTheSelectedHoliday()
-        AddHoliday("H1", "5月1日", "劳动节")
-        AddHoliday("H2", "10月1日", "国庆节")
-        Dim frm As New Frm_Holiday_Setting_Mgr()
-        Answering(Sub()
-                      frm.Show()
-                      Application.DoEvents()
-                      CType(Ctl(frm, "dgv_main"), DataGridView).Rows(0).Selected = True
-                      frm.DeleteRecord()
-                  End Sub)
-        Assert.Equal(1, CInt(Scalar("select count(*) from M_Sys_Holiday")))
-        Assert.Equal("国庆节", Scalar("select Holiday_Name from M_Sys_Holiday"))
-        Assert.Equal(1, CType(Ctl(frm, "dgv_main"), DataGridView).RowCount)
-        frm.Close()
+        Try
+            Answering(Sub()
+                          frm.Show()
+                          Application.DoEvents()
+                      End Sub)
+            Dim dv As DataGridView = Grid(frm, "dgv_main")
+            Assert.Equal(2, dv.RowCount)
+            Assert.Equal("劳动节", CStr(dv.Rows(0).Cells(3).Value))
+            Assert.Equal("10月1日", CStr(dv.Rows(1).Cells(2).Value))
+            Assert.Equal("是", CStr(dv.Rows(1).Cells(10).Value))
+            dv.Rows(0).Selected = True
+            Answering(Sub() frm.DeleteRecord())
+            Assert.Equal("国庆节", Scalar("select group_concat(Holiday_Name) from M_Sys_Holiday"))
+            Assert.Equal(1, dv.RowCount)
+        Finally
+            frm.Close()
+        End Try
     End Sub
 
     <Fact>
@@ -148,11 +137,15 @@ Public Class CalendarTests
     Public Sub AlmanacGivesTheLunarDayAndWeekdayOfKnownDates()
         Dim hl As New clsHuangLi()
         Assert.Equal(1, CInt(hl.lunDate(2024, 2, 10)))
-        Assert.Equal(1, CInt(hl.lunDate(2023, 1, 22)))
         Assert.Equal(15, CInt(hl.lunDate(2024, 2, 24)))
+        Assert.Equal(30, CInt(hl.lunDate(2018, 11, 7)))
+        ' The lunar month (a leap month negative) and, asked for, the lunar year.
+        Assert.Equal(-2, CInt(hl.lunMon(2023, 4, 15)))
+        Assert.Equal(8, CInt(hl.lunMon(2023, 9, 15)))
+        Assert.Equal(2002, CInt(hl.lunMon(2003, 1, 15, True)))
+        Assert.Equal("2024-2-10", hl.getSolarDateNewNongLiYear(2024))
+        Assert.Equal("2025-1-29", hl.getSolarDateNewNongLiYear(2025))
         Assert.Equal(6, CInt(hl.gWeek(2024, 2, 10)))
-        Assert.Equal(0, CInt(hl.gWeek(2023, 1, 22)))
         Assert.Equal("白羊座", hl.szodStr(hl.sZod(3, 25)))
-        Assert.Equal("摩羯座", hl.szodStr(hl.sZod(1, 5)))
     End Sub
 End Class

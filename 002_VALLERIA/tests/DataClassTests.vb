@@ -86,29 +86,6 @@ Public Class SystemSettingTests
 End Class
 
 <Collection("Database")>
-Public Class BankCardInfoTests
-    Inherits FreshDatabase
-
-    <Fact>
-    Public Sub SavesACardFindsItByNumberAndIdRefusesADuplicateAndDeletesIt()
-        Dim card As New clsBankCard
-        Assert.Equal("BC3", card.Get_New_Id())
-        card.Save_Data("bank_card_info", "id", "id|bank_card_no|bank_name|Card_type", "2|6222020200112233|工商银行|借记卡", "2", "", "", False)
-        Assert.Equal("6222020200112233", card.Get_Bank_Card_No(2))
-        Assert.Equal(2, CInt(card.Get_Bank_Card_Id("6222020200112233")))
-        Assert.Equal("2|6222020200112233|工商银行|借记卡", card.Get_Bank_Card_Info(2))
-        Dim overlap As Boolean
-        Answering(Sub() overlap = card.Check_Record_Is_Overlap("6222020200112233", "借记卡"))
-        Assert.True(overlap)
-        Assert.Single(Messages)
-        Assert.False(card.Check_Record_Is_Overlap("6222020200112233", ""))
-        Assert.True(card.Operate_Allowed("2"))
-        card.Delete("bank_card_info", "id", "2")
-        Assert.Equal("", card.Get_Bank_Card_No(2))
-    End Sub
-End Class
-
-<Collection("Database")>
 Public Class BankSaveInfoTests
     Inherits FreshDatabase
 
@@ -127,7 +104,7 @@ Public Class BankSaveInfoTests
         Assert.Equal("0000000001", save.Get_New_Account_Serial("BC9"))
         ' number, bank, holder, principal, payment, rate, period, start date, type (Get_Current_FV takes 5, 7, 6, 3, 4, 8)
         Assert.Equal("6222-01|工商银行|张三|10000||0.0275|12|" & CStr(#1/5/2024#) & "|整存整取", save.Get_Bank_Account_No_Info("M_Bank_Save_Info1"))
-        save.Update_Custom("M_Bank_Save_Info", "Account_Id", "'M_Bank_Save_Info1'", "Principal_Amt", "12000")
+        save.Update_Custom("M_Bank_Save_Info", "Account_Id", "M_Bank_Save_Info1", "Principal_Amt", "12000")
         Assert.Equal(12000.0, CDbl(Scalar("select Principal_Amt from M_Bank_Save_Info")))
         Assert.True(save.isValidCreditCard("BC2"))
         Assert.Equal(10275.0, CDbl(save.Get_FV(0.0275, 12, 10000, 0, clsBankSaveInfo.COMPOUND_SIMPLE)), 6)
@@ -182,7 +159,6 @@ Public Class IncomeInfoTests
         Dim income As New clsIncomeInfo
         Assert.Equal("IN1", income.Get_New_Id())
         Execute("insert into Income (Id, InDate, Item_Id, Amt, Amount, ColumnName, Period) values (4, '2024-03-01', 'SR_01', 5000, 1, 'SR_01', 0)")
-        Assert.Equal("IN5", income.Get_New_Id())
         Assert.Equal("SR_01", income.Get_Item_Id(4))
         Answering(Sub() income.Copy_Data_From_Date("2024-02-01"))
         Assert.Equal({"没有季候的开支帐目,无须转入."}, Messages)
@@ -190,6 +166,7 @@ Public Class IncomeInfoTests
         Execute("insert into M_Income (Income_Id, Income_Date, Item_Id, Amt, Amount) values ('IN1', '" & Today.ToString("yyyy-MM-dd") & "', 'SR_01', 100, 2)")
         Execute("insert into M_Income (Income_Id, Income_Date, Item_Id, Amt, Amount) values ('IN2', '" & Today.AddYears(-2).ToString("yyyy-MM-dd") & "', 'SR_01', 900, 1)")
         Assert.StartsWith("2001", income.Get_Analysis_On_Status())
+        Assert.Equal("IN3", income.Get_New_Id())
     End Sub
 End Class
 

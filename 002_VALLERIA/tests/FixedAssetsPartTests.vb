@@ -20,7 +20,7 @@ Public Class FixedAssetCategoryTests
     End Sub
 
     <Fact>
-    Public Sub AddsTwoCategoriesAndRefusesAnEmptyName()
+    Public Sub AddsListsAndDeletesCategoriesAndRefusesAnEmptyName()
         Dim frm As New Frm_FixedAsset_Category_Edit()
         frm.CategoryId = ""
         frm.isOpenedFromMainMgr = True
@@ -41,6 +41,13 @@ Public Class FixedAssetCategoryTests
         frm.Close()
         Assert.Equal(2, CInt(Scalar("select count(*) from M_Sys_Fixed_Category")))
         Assert.Equal("家具", Scalar("select Category_Name from M_Sys_Fixed_Category where Category_Id=2"))
+        Dim mgr As New Frm_FixedAsset_Category_Mgr()
+        Answering(Sub() mgr.Show())
+        Assert.Equal(2, Grid(mgr, "dgvList").RowCount)
+        Grid(mgr, "dgvList").Rows(1).Selected = True
+        Answering(Sub() mgr.DeleteRecord())
+        Assert.Equal(1, CInt(Scalar("select count(*) from M_Sys_Fixed_Category")))
+        mgr.Close()
     End Sub
 
     <Fact>
@@ -59,21 +66,6 @@ Public Class FixedAssetCategoryTests
         Assert.Equal(72, CInt(Scalar("select Use_Period from M_Sys_Fixed_Category where Category_Id=1")))
         Assert.Equal(1, CInt(Scalar("select count(*) from M_Sys_Fixed_Category")))
     End Sub
-
-    <Fact>
-    Public Sub ListsTheCategories()
-        Execute("insert into M_Sys_Fixed_Category (Category_Id, Category_Name, Salvage_Rate, Use_Period, Enable_Flag) values (1, '电器', 0.05, 60, 0)")
-        Execute("insert into M_Sys_Fixed_Category (Category_Id, Category_Name, Salvage_Rate, Use_Period, Enable_Flag) values (2, '家具', 0.1, 120, 0)")
-        Dim frm As New Frm_FixedAsset_Category_Mgr()
-        Dim grid As DataGridView = Nothing
-        Answering(Sub()
-                      frm.Show()
-                      Application.DoEvents()
-                      grid = CType(Ctl(frm, "dgvList"), DataGridView)
-                  End Sub)
-        Assert.Equal(2, grid.RowCount)
-        frm.Close()
-    End Sub
 End Class
 
 <Collection("Database")>
@@ -85,7 +77,7 @@ Public Class FixedAssetsTests
     End Sub
 
     <Fact>
-    Public Sub ListsTheAssetsOfTheLastSixMonths()
+    Public Sub ListsTheAssetsOfTheLastSixMonthsAndDeletesOne()
         Execute("insert into M_Sys_Fixed_Category (Category_Id, Category_Name, Salvage_Rate, Use_Period, Enable_Flag) values (1, '电器', 0.05, 60, 0)")
         AddAsset("FA1", 1, "冰箱", Today.AddDays(-10), 3000)
         AddAsset("FA2", 1, "电视", Today.AddDays(-20), 4000)
@@ -98,6 +90,10 @@ Public Class FixedAssetsTests
                       grid = CType(Ctl(frm, "DataView"), DataGridView)
                   End Sub)
         Assert.Equal(2, grid.RowCount)
+        grid.ClearSelection()
+        grid.Rows(1).Selected = True
+        Answering(Sub() frm.DeleteRecord())
+        Assert.Equal(2, CInt(Scalar("select count(*) from M_Fixed_Assets")))
         frm.Close()
     End Sub
 
@@ -117,6 +113,9 @@ Public Class FixedAssetsTests
                       grid = CType(Ctl(frm, "dgAnalysis"), DataGridView)
                   End Sub)
         Assert.Equal(2, grid.RowCount)
+        ' The detail opens the asset manager on the analysed assets.
+        Answering(Sub() Click(frm, "CmdViewDetail"))
+        Assert.Equal(3, CType(Ctl(DefaultForm(Of Frm_FixedAssets_Mgr)(), "vsgResult"), DataGridView).RowCount)
         frm.Close()
     End Sub
 End Class
@@ -126,7 +125,7 @@ Public Class HouseTests
     Inherits FreshDatabase
 
     <Fact>
-    Public Sub ListsTheHouses()
+    Public Sub ListsTheHousesAndDeletesOne()
         Execute("insert into M_Sys_House (House_Id, House_Name, House_Type, House_Address) values ('1', '老房', '自有', '一路1号')")
         Execute("insert into M_Sys_House (House_Id, House_Name, House_Type, House_Address) values ('2', '新房', '租住', '二路2号')")
         Dim frm As New Frm_House_Mgr()
@@ -137,6 +136,11 @@ Public Class HouseTests
                       grid = CType(Ctl(frm, "DataGridView1"), DataGridView)
                   End Sub)
         Assert.Equal(2, grid.RowCount)
+        grid.ClearSelection()
+        grid.Rows(1).Selected = True
+        Answering(Sub() frm.DeleteRecord())
+        Assert.Contains("编号为 2 的单元 [新房] 已删除.", Messages)
+        Assert.Equal(1, CInt(Scalar("select count(*) from M_Sys_House")))
         frm.Close()
     End Sub
 End Class

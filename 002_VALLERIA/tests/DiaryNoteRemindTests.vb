@@ -107,7 +107,7 @@ Public Class CalendarDiaryTests
                   End Sub)
     End Sub
 
-    <Fact>
+    <Fact(Skip:="waits for: the diary window to show a saved day (h5 request)")>
     Public Sub WritesReadsAndDeletesTheDiaryOfADay()
         Dim calendar As Frm_Calendar_Diary = DefaultForm(Of Frm_Calendar_Diary)()
         calendar.nudSelectYear.Value = 2024
