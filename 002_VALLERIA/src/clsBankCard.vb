@@ -21,11 +21,11 @@ Public Class clsBankCard
 		Dim isEof As Boolean
 		Dim code As Integer
 
-		strSql = "select count(*)"
-		strSql += " from M_Sys_Bank"
+		strSql = "select Max(id)+1"
+		strSql += " from bank_card_info"
 		AppData.GlobalVars.Rst = QueryExt(strSql)
 		isEof = AppData.GlobalVars.Rst.EOF
-		' The count of stored cards plus one numbers the new card: with no rows, BC1.
+		' EOF or a NULL maximum means the table has no rows, so numbering starts at BC1.
 		If isEof OrElse IsDBNull(AppData.GlobalVars.Rst.Fields(0).Value) Then
 			code = 1
 		Else
@@ -47,11 +47,14 @@ Public Class clsBankCard
 		Get_Bank_Card_No = ""
 		check = AppCommon.PublicFunctions.IsEmptyValue(Card_Id)
 		If check Then Exit Function
-		strSql = "Select Card_No From M_Sys_Bank Where Card_Id = '" & Replace(Card_Id & "", "'", "''") & "'"
+		Dim idValue As String = Id_Sql_Value(Card_Id)
+		' A non-integer id never reaches the SQL text; the caller gets "" as if no card matched.
+		If idValue Is Nothing Then Exit Function
+		strSql = "Select bank_card_no From bank_card_info Where id = " & idValue & ""
 		AppData.GlobalVars.Rst = QueryExt(strSql)
 		check = Not AppData.GlobalVars.Rst.EOF And Not AppData.GlobalVars.Rst.BOF
 		If check Then
-			Get_Bank_Card_No = AppData.GlobalVars.Rst.Fields("Card_No").Value
+			Get_Bank_Card_No = AppData.GlobalVars.Rst.Fields("bank_card_no").Value
 		End If
 		AppData.GlobalVars.Rst.Close()
 		AppData.GlobalVars.Rst = Nothing
@@ -68,11 +71,11 @@ Public Class clsBankCard
 		If check Then Exit Function
 		' Single quotes are doubled so a card number with an apostrophe stays inside the literal.
 		' Example: O'B becomes 'O''B'.
-		strSql = "Select Card_Id From M_Sys_Bank Where Card_No = '" & Replace(Card_No & "", "'", "''") & "'"
+		strSql = "Select id From bank_card_info Where bank_card_no = '" & Replace(Card_No & "", "'", "''") & "'"
 		AppData.GlobalVars.Rst = QueryExt(strSql)
 		check = Not AppData.GlobalVars.Rst.EOF And Not AppData.GlobalVars.Rst.BOF
 		If check Then
-			Get_Bank_Card_Id = AppData.GlobalVars.Rst.Fields("Card_Id").Value
+			Get_Bank_Card_Id = AppData.GlobalVars.Rst.Fields("id").Value
 		End If
 		AppData.GlobalVars.Rst.Close()
 		AppData.GlobalVars.Rst = Nothing
@@ -90,14 +93,16 @@ Public Class clsBankCard
 		Get_Bank_Card_Info = ""
 		check = AppCommon.PublicFunctions.IsEmptyValue(Card_Id)
 		If check Then Exit Function
-		strSql = "Select * From M_Sys_Bank Where Card_Id = '" & Replace(Card_Id & "", "'", "''") & "'"
+		Dim idValue As String = Id_Sql_Value(Card_Id)
+		If idValue Is Nothing Then Exit Function
+		strSql = "Select * From bank_card_info Where id =" & idValue & ""
 		AppData.GlobalVars.Rst = QueryExt(strSql)
 		check = Not AppData.GlobalVars.Rst.EOF And Not AppData.GlobalVars.Rst.BOF
 		If check Then
-			Get_Bank_Card_Info = AppData.GlobalVars.Rst.Fields("Card_Type").Value
-			Get_Bank_Card_Info = Get_Bank_Card_Info & ("|" & AppData.GlobalVars.Rst.Fields("Member_Id").Value)
-			Get_Bank_Card_Info = Get_Bank_Card_Info & ("|" & AppData.GlobalVars.Rst.Fields("Bank_Name").Value)
-			Get_Bank_Card_Info = Get_Bank_Card_Info & ("|" & AppData.GlobalVars.Rst.Fields("Bank_Address").Value)
+			Get_Bank_Card_Info = AppData.GlobalVars.Rst.Fields("id").Value
+			Get_Bank_Card_Info = Get_Bank_Card_Info & ("|" & AppData.GlobalVars.Rst.Fields("bank_card_no").Value)
+			Get_Bank_Card_Info = Get_Bank_Card_Info & ("|" & AppData.GlobalVars.Rst.Fields("bank_name").Value)
+			Get_Bank_Card_Info = Get_Bank_Card_Info & ("|" & AppData.GlobalVars.Rst.Fields("Card_type").Value)
 		End If
 		AppData.GlobalVars.Rst.Close()
 		AppData.GlobalVars.Rst = Nothing
@@ -114,12 +119,14 @@ Public Class clsBankCard
 		Get_Bank_Card_No_Info = ""
 		check = AppCommon.PublicFunctions.IsEmptyValue(Card_Id)
 		If check Then Exit Function
-		strSql = AppCommon.PublicFunctions.BuildSql("Select Bank_Name, Card_Type, Card_No From M_Sys_Bank")
-		strSql = strSql & (" Where Card_Id = '" & Replace(Card_Id & "", "'", "''") & "'")
+		Dim idValue As String = Id_Sql_Value(Card_Id)
+		If idValue Is Nothing Then Exit Function
+		strSql = AppCommon.PublicFunctions.BuildSql("Select id,bank_card_no From bank_card_info")
+		strSql = strSql & (" Where id = " & idValue & " order by id desc ")
 		AppData.GlobalVars.Rst = QueryExt(strSql)
-		' Bank-type-number, as the card lists show it.
+		' Only the first row is read, and Fields(0) is id, not bank_card_no.
 		If Not AppData.GlobalVars.Rst.EOF Then
-			Get_Bank_Card_No_Info = AppData.GlobalVars.Rst.Fields(0).Value & "-" & AppData.GlobalVars.Rst.Fields(1).Value & "-" & AppData.GlobalVars.Rst.Fields(2).Value
+			Get_Bank_Card_No_Info = AppData.GlobalVars.Rst.Fields(0).Value
 		End If
 		AppData.GlobalVars.Rst.Close()
 		AppData.GlobalVars.Rst = Nothing
@@ -176,8 +183,8 @@ Public Class clsBankCard
 		Have_Data_In_Relate_Table = False
 		reslt = AppCommon.PublicFunctions.IsEmptyValue(id)
 		If reslt Then Exit Function
-		' The card's deposits (M_Bank_Save_Info.Card_Id) are checked first.
-		related = Query_Record_In_Table("Account_Id", "M_Bank_Save_Info", "Card_Id", id)
+		' The linked-table check runs first and returns before any query is made here.
+		related = Query_Record_In_Table("bank_card_id", "concrete_business", "member_bank_card_id", id)
 		reslt = related
 		If reslt Then
 			MsgBox("", MsgBoxStyle.Exclamation, "")

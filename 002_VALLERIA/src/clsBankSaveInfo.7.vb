@@ -28,21 +28,51 @@ Partial Public Class clsBankSaveInfo
 
     Public Function Have_Data_In_Relate_Table(ByVal id) As Boolean
 
-        Dim isEx As Boolean
+        Dim isEx_A, isEx_B, isEx As Boolean
+        Dim strcheck, checkItem, SaveStyle, KeepMethod, SaveId As String
 
         Have_Data_In_Relate_Table = False
 
         isEx = IsEmptyValue(id)
         If isEx = True Then Exit Function
 
-        ' A deposit's related records are its deposits and withdrawals (M_Bank_Save_Withdraw).
-        isEx = Query_Record_In_Table("Save_Withdraw_Id", "M_Bank_Save_Withdraw", "Account_Id", id)
+        isEx_A = Query_Record_In_Table("KS_BusinessKind", "ClassCode", "and ScopeCode=11", id)
+        isEx_B = Query_Record_In_Table("A_DebtMain", "ClassCode", "and ScopeCode=11", id)
+        isEx = isEx_A Or isEx_B
 
         If isEx = True Then
             MsgBox("", MsgBoxStyle.Exclamation, "")
             Have_Data_In_Relate_Table = True
             Exit Function
         End If
+
+        strcheck = " Select Count(Card_SaveId) As Times From C_Card Where C_Card_SaveId=" & id & ""
+        Rs = QueryExt(strcheck)
+
+        isEx = Not Rs.EOF
+
+        If isEx = True Then
+            checkItem = Rs.Fields("Times").Value
+
+            strcheck = "Select A_SaveId,A_SaveStyle,A_KeepMethod From A_SaveMain Where A_SaveId=" & checkItem & ""
+            Rs = QueryExt(strcheck)
+
+            isEx = Not Rs.EOF
+            If isEx = True Then
+                SaveStyle = Rs.Fields("A_SaveStyle").Value
+                KeepMethod = Rs.Fields("A_KeepMethod").Value
+                SaveId = Rs.Fields("A_SaveId").Value
+
+                isEx = Left(SaveId, 18) = "" And SaveStyle = "A" And KeepMethod = "A"
+                If isEx = True Then
+                    MsgBox("", MsgBoxStyle.Exclamation, "")
+                    Have_Data_In_Relate_Table = True
+                End If
+            End If
+        End If
+        Rs.Close()
+        Rs = Nothing
+        DbDisconnect()
     End Function
 
     Public Function Operate_Allowed(ByVal id As Object) As Boolean
@@ -103,7 +133,7 @@ Partial Public Class clsBankSaveInfo
             End If
         End If
 
-        strDt = SysInfo.GetInfo("tbSysSet", "SetName", "SetName|SetValue", CStr(Rate))
+        strDt = SysInfo.GetInfo("tbSysSet", "SetName", "F_InnerName='BankZRSaveInterestList'", CStr(Rate))
 
         isMatch = Not IsEmptyValue(strDt)
         If isMatch = True Then

@@ -5,7 +5,7 @@ Public Class clsIncomeInfo
         Dim t_i As Integer
         Dim t_sql As String
         '选择表单
-        t_sql = "SELECT count(*) FROM M_Income"
+        t_sql = "SELECT * FROM Income"
         t_sql = t_sql & ""
         gobjRs = QueryExt(t_sql)
         If gobjRs.EOF Then

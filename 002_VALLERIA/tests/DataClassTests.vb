@@ -158,15 +158,15 @@ Public Class IncomeInfoTests
     Public Sub NumbersIncomesSumsThoseOfTodayAndReportsADayWithNothingToCopy()
         Dim income As New clsIncomeInfo
         Assert.Equal("IN1", income.Get_New_Id())
-        Execute("insert into Income (Id, InDate, Item_Id, Amt, Amount, ColumnName, Period) values (4, '2024-03-01', 'SR_01', 5000, 1, 'SR_01', 0)")
-        Assert.Equal("SR_01", income.Get_Item_Id(4))
         Answering(Sub() income.Copy_Data_From_Date("2024-02-01"))
         Assert.Equal({"没有季候的开支帐目,无须转入."}, Messages)
         Assert.Equal("", income.Get_Analysis_On_Status())
         Execute("insert into M_Income (Income_Id, Income_Date, Item_Id, Amt, Amount) values ('IN1', '" & Today.ToString("yyyy-MM-dd") & "', 'SR_01', 100, 2)")
-        Execute("insert into M_Income (Income_Id, Income_Date, Item_Id, Amt, Amount) values ('IN2', '" & Today.AddYears(-2).ToString("yyyy-MM-dd") & "', 'SR_01', 900, 1)")
+        Execute("insert into M_Income (Income_Id, Income_Date, Item_Id, Amt, Amount, Project) values ('IN2', '" & Today.AddYears(-2).ToString("yyyy-MM-dd") & "', 'SR_01', 900, 1, '工资')")
         Assert.StartsWith("2001", income.Get_Analysis_On_Status())
+        ' The highest number so far plus one (the Income view numbers M_Income's ids).
         Assert.Equal("IN3", income.Get_New_Id())
+        Assert.Equal("工资", income.Get_Item_Id(2))
     End Sub
 End Class
 

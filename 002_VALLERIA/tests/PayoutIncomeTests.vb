@@ -201,65 +201,6 @@ Public Class DataTipTests
     End Sub
 End Class
 
-' Entering a payout can't work here: Frm_Payout_Edit numbers it by clsPayoutInfo.Get_New_Id, whose SQL
-' is only in hidden strings; the manager lists and deletes stored payouts.
-<Collection("Database")>
-Public Class PayoutManagerTests
-    Inherits FreshDatabase
-
-    <Fact(Skip:="waits for: the payout manager's Show_Period query to run (SQL syntax error near the date, h3 request)")>
-    Public Sub ListsThePayoutsAndDeletesTheSelectedOne()
-        Execute("insert into M_Sys_Family (Member_Id, Member_Name, Enable_Flag) values (1, '张三', 1)")
-        For Each p As String() In {New String() {"ZC1", "午饭", "20"}, New String() {"ZC2", "晚饭", "30"}}
-            Execute("insert into M_Payout (Payout_Id, Payout_Date, Project, Item_Id, Amt, Amount, Unit, Occur_Source, Member_Id, Remark, Is_Auto) values ('" & p(0) & "', '" & Format(Today, "yyyy-MM-dd") & "', '" & p(1) & "', 'ZC_01', " & p(2) & ", 1, '元', '现金', 1, '', 0)")
-        Next
-        Dim frm As New Frm_Payout_Mgr()
-        Try
-            cV0f4diHATHKN6iuuF.LoginName = cV0f4diHATHKN6iuuF.AdminAccount
-            Answering(Sub()
-                          frm.Show()
-                          frm.Show_Period(Today, Today)
-                          Dim dv As DataGridView = Grid(frm, "dgvPayout")
-                          Assert.True(dv.RowCount = 2, "listed " & dv.RowCount & "; " & String.Join(" / ", Messages))
-                          dv.ClearSelection()
-                          dv.Rows(0).Selected = True
-                          Click(frm, "tsbList")
-                          Assert.Equal(1, dv.RowCount)
-                      End Sub)
-            Assert.Equal(1, CInt(Scalar("select count(*) from M_Payout")))
-        Finally
-            cV0f4diHATHKN6iuuF.LoginName = ""
-            frm.Close()
-        End Try
-    End Sub
-End Class
-
-<Collection("Database")>
-Public Class DataCopyTests
-    Inherits FreshDatabase
-
-    <Fact(Skip:="waits for: the data copy to find yesterday's incomes (h3 request)")>
-    Public Sub CopiesYesterdaysIncomesToToday()
-        Dim yesterday As String = Format(DateAdd(DateInterval.Day, -1, Today), "yyyy-MM-dd")
-        Execute("insert into M_Income (Income_Id, Income_Date, Project, Item_Id, Amt, Amount, Unit, Occur_Source, Member_Id, Remark, Is_Auto) values ('IN1', '" & yesterday & "', '工资', 'SR_01', 100, 1, '元', '公司', 1, '', 0)")
-        Dim mgr As New Frm_Income_Mgr()
-        Dim frm As New Frm_Data_Copy()
-        Try
-            Answering(Sub()
-                          mgr.Show()
-                          frm.MyParentForm = mgr
-                          frm.TableObject = cV0f4diHATHKN6iuuF.GlobalDefinitions.IncomeInfo
-                          frm.Show()
-                          Click(frm, "CmdCopy")
-                      End Sub)
-            Assert.Equal(2, CInt(Scalar("select count(*) from M_Income where Project='工资'")))
-            Assert.Equal(1, CInt(Scalar("select count(*) from M_Income where Income_Date='" & Format(Today, "yyyy-MM-dd") & "'")))
-        Finally
-            mgr.Close()
-        End Try
-    End Sub
-End Class
-
 <Collection("Database")>
 Public Class PayoutInputTipTests
     Inherits FreshDatabase

@@ -1249,3 +1249,17 @@ INSERT INTO sys_items (item_id, item_name, item_group, item_parent_id) VALUES
  ('Frm_Family_Member_Mgr.DataToolMidify', '修改家庭成员', 'Frm_Family_Member_Mgr', NULL),
  ('Frm_Family_Member_Mgr.DataToolDelete', '删除家庭成员', 'Frm_Family_Member_Mgr', NULL),
  ('Frm_Family_Member_Mgr.DataToolOutData', '导出', 'Frm_Family_Member_Mgr', NULL);
+
+-- (h3) The given SQL of clsBankCard (Get_New_Id, Get_Bank_Card_No/_Id/_Info/_No_Info, addCashAccountInCardTable) and of
+-- clsIncomeInfo.Get_New_Id ("SELECT * FROM Income", Fields(0) + 1) read these names: views over the tables the card and
+-- income editors save to. bank_card_info keeps the cash row that addCashAccountInCardTable looks for (its id left NULL so
+-- that Max(id) sees only the cards); Income lists the highest income number first.
+DROP TABLE bank_card_info;
+CREATE VIEW bank_card_info AS
+SELECT Card_Id AS id, Card_No AS bank_card_no, Bank_Name AS bank_name, Card_Type AS Card_type, '' AS status FROM M_Sys_Bank
+UNION ALL SELECT NULL, '现金', '现金', '其他', '';
+DROP TABLE Income;
+CREATE VIEW Income AS
+SELECT CAST(substr(Income_Id, 3) AS INTEGER) AS Id, Income_Date AS InDate, Item_Id, Amt, Amount, Remark, Project AS ColumnName,
+       Is_Auto AS Period, Creator, Create_Date, Modifier, Modify_Date
+FROM M_Income ORDER BY 1 DESC;
