@@ -14,9 +14,10 @@ Partial Class Frm_MainStartupBackground
         End Set
     End Property
 
-    ' 启动工作：在线程池线程上运行
+    ' 启动工作：在线程池线程上运行；工作结束后 (出错的步骤已提示) 启动窗体关闭
     Private Sub OpenMainFrm(ByVal state As Object)
         afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.kf9rVKXEs5f()
+        StartupProgress = 100
     End Sub
 
     ' 启动窗体关闭后 (主窗体的消息循环里)：登录，登录成功后显示提示与欢迎窗体，打开默认的子窗体

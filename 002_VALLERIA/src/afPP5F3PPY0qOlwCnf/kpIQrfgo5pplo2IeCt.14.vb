@@ -137,7 +137,7 @@ Namespace Global.afPP5F3PPY0qOlwCnf
                 End If
                 Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.E7arv0kM0p4 = CStr(item6Text)
                 Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.CN1rvykfZgc = CStr(dateText)
-                Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.gsMrv9gShPY = Mid(CStr(item7Text), 1, Len(item7Text) - 4)
+                Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.gsMrv9gShPY = Mid(CStr(item7Text), 1, Math.Max(Len(item7Text) - 4, 0))
                 Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.NkErvH1mokq = CStr(item10Text)
                 Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.ElcrvkgcBxE = CStr(dtJr5Z5XcWA(prdrRTkI5qI(CStr(Today), "yyyy-MM-dd")))
             Catch ex As Exception
