@@ -95,9 +95,9 @@ Public Class clsSystemInfo
             tmp_info = GetInfo("User_Diary", "Diary_Date", "Diary_Info", Tmp_Record)
             tmp_Flag = Not SystemInfo.PublicFunction.IsNull(tmp_info)
             If tmp_Flag = True Then
-                ' The diary text is element 2 of the '|'-separated row; no row gives "".
+                ' The diary text is element 0 of the '|'-separated row; no row gives "".
                 tmp_Info_Array = Split(tmp_info, "|")
-                tmpInfo = tmp_Info_Array(2)
+                tmpInfo = tmp_Info_Array(0)
             Else
                 tmpInfo = ""
             End If
