@@ -91,7 +91,7 @@ Partial Public Class Frm_Bank_Save_Edit
                 End If
 
                 Dim lCardInfo() As Object
-                lCardInfo = Split(CStr(cls_Bank_Card_Info.Get_Bank_Card_Info(lDealCardId)), "|")
+                lCardInfo = Split(CStr(cls_DB.GetInfo(TableBank, KeyBank, "Card_Type|Member_Id|Bank_Name|Bank_Address", lDealCardId)), "|")
 
                 ' The account number is proposed only while iVoXq5MA9w is empty; otherwise the box
                 ' keeps its text.

@@ -133,7 +133,7 @@ Partial Public Class clsBankSaveInfo
             End If
         End If
 
-        strDt = SysInfo.GetInfo("tbSysSet", "SetName", "F_InnerName='BankZRSaveInterestList'", CStr(Rate))
+        strDt = SysInfo.GetInfo("tbSysSet", "SetName", "SetName|SetValue", CStr(Rate))
 
         isMatch = Not IsEmptyValue(strDt)
         If isMatch = True Then

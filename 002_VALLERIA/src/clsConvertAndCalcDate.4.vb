@@ -4,8 +4,11 @@ Imports System.IO
 
 Partial Public Class clsConvertAndCalcDate
     '节气
-    Dim solarTerm() As Object
-    Dim SolarTermsDate() As Object
+    Dim solarTerm() As Object = {"小寒", "大寒", "立春", "雨水", "惊蛰", "春分", "清明", "谷雨", "立夏", "小满", "芒种", "夏至",
+        "小暑", "大暑", "立秋", "处暑", "白露", "秋分", "寒露", "霜降", "立冬", "小雪", "大雪", "冬至"}
+    Dim SolarTermsDate() As Object = {0, 21208, 42467, 63836, 85337, 107014, 128867, 150921, 173149,
+        195551, 218072, 240693, 263343, 285989, 308563, 331033, 353350, 375494, 397447, 419210, 440795,
+        462224, 483532, 504758}
     '生肖
     Dim Shengxiao() As Object
     '天干

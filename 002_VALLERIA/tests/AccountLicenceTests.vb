@@ -82,4 +82,18 @@ Public Class ProductRegInfoTests
                   End Sub)
         Assert.Empty(Messages)
     End Sub
+
+    ' 帮助 → 产品注册 through Frm_Main's handler: the window loads the stored register details. (Its
+    ' check code, Load_Info, needs the hidden RSA keys and says so in a box of its own.)
+    <Fact>
+    Public Sub RegisterWindowLoadsItsDetailsFromTheMenuAndStaysUnregistered()
+        Answering(Sub()
+                      Using main As New Frm_Main()
+                          Click(main, "MenuResgister")
+                      End Using
+                      Assert.True(DefaultForm(Of Frm_ProductRegister)().Visible)
+                      Assert.False(New clsProductRegInfo().Product_Is_Registration())
+                  End Sub)
+        Assert.DoesNotContain(Messages, Function(m) m.StartsWith("软件注册信息"))
+    End Sub
 End Class

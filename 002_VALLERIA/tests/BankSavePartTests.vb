@@ -5,7 +5,7 @@ Imports VALLERIA
 ' own handlers and methods on a database made from the schema (FreshDatabase). Message boxes are
 ' answered with Yes/OK and their texts recorded (Answering); a modal window the code opens is filled
 ' while it is shown (WhenShown). The lists read the M_Sql_Table rows BankCardQuery, BankSaveQuery,
-' BankCardNoList, BankLiveAccountList and Bank_Account_No_Info (lead/schema-requests.md, issue 7).
+' BankCardNoList, BankLiveAccountList and Bank_Account_No_Info.
 
 
 ' A family member, and two cards entered through the card editor.
@@ -112,21 +112,25 @@ End Class
 Public Class BankDepositTests
     Inherits BankSavePartData
 
-    ' Enters one deposit through the editor (just behind the licence gate of Open_Add_Form).
+    ' Enters one deposit through the editor, opened as Open_Add_Form opens it (just behind its
+    ' licence gate): the type and period fill in the rate, which is checked, not typed.
     Private Sub AddDeposit(ByVal mgr As Frm_Bank_Save_Mgr, ByVal card As String, ByVal saveType As String, ByVal period As String, ByVal amount As String, ByVal rate As String)
-        Dim ed As New Frm_Bank_Save_Edit()
+        Dim ed As Frm_Bank_Save_Edit = DefaultForm(Of Frm_Bank_Save_Edit)()
         ed.AccountId = ""
         ed.MyParentForm = mgr
         ed.isOpenedFromMainMgr = True
-        Answering(Sub()
-                      ed.Show()
-                      ed.txtCardNo.Text = card
-                      ed.txtSaveType.Text = saveType
-                      ed.txtSavePeriod.Text = period
-                      ed.txtPrincipalAmt.Text = amount
-                      ed.txtYearRate.Text = rate
-                      ed.CmdSaveClose.PerformClick()
-                  End Sub)
+        Dim shownRate As String = Nothing
+        WhenShown("Frm_Bank_Save_Edit") = Sub(f)
+                                              ed.txtCardNo.Text = card
+                                              ed.txtSaveType.Text = saveType
+                                              ed.txtSavePeriod.Text = period
+                                              ed.txtPrincipalAmt.Text = amount
+                                              shownRate = ed.txtYearRate.Text
+                                              ed.CmdSaveClose.PerformClick()
+                                              If ed.Visible Then ed.Close()
+                                          End Sub
+        Answering(Sub() psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.J5lxIZSRNlv(ed))
+        Assert.Equal(rate, shownRate)
     End Sub
 
     ' Modifying and deleting a deposit run another product's given code (the card look-up takes
@@ -144,6 +148,8 @@ Public Class BankDepositTests
         mgr.cbDateInclude.Checked = False
         AddDeposit(mgr, "工商银行-借记卡-6222020200112233", "整存整取", "1年存期", "10000", "0.0175")
         AddDeposit(mgr, "招商银行-借记卡-6225880011112222", "活期", "1年存期", "2000", "0.0035")
+        ' The editor's own boxes (confirm, saved) have blank texts here; an error box shows its message.
+        Assert.Empty(Messages.Where(Function(m) m <> ""))
         Answering(Sub() mgr.GetDataFromDb())
         Assert.Equal(2, mgr.DataView.RowCount)
         ' Column 21 holds the value at maturity: 10000 at 1.75% for 12 months gives 10175.

@@ -6,7 +6,7 @@ Imports VALLERIA
 ' run, through the forms' own handlers on a database made from the schema (FreshDatabase). Message
 ' boxes are answered with Yes/OK and their texts recorded (Answering). The lists read the views
 ' vIEW계좌통합_계좌정보통합 and 其他應付款暨應收款 and the M_Sql_Table rows BankSaveAnalysis*,
-' BankWithdrawAnalysis*, FamilyMemberCode (see lead/schema-requests.md, issue 8).
+' BankWithdrawAnalysis*, FamilyMemberCode of the schema.
 
 
 ' Two deposit accounts on one credit card and one savings card, and withdrawals from them, as the

@@ -5,8 +5,7 @@ Imports VALLERIA
 ' code can run, through the forms' own handlers and methods on a database made from the schema
 ' (FreshDatabase). Message boxes are answered with Yes/OK and their texts recorded (Answering).
 ' clsBudgetInfo's tables (Table_BudgetInfo, Table_cat, main_cmn_16, L01) and the plans' tables
-' (TRUST_FUND_PLAN, ShouZhiPlan, SCH_ID over 计划申请) are the views of lead/schema-requests.md
-' (issue 11).
+' (TRUST_FUND_PLAN, ShouZhiPlan, SCH_ID over 计划申请) are views of the schema.
 
 
 ' A family member and a payout and an income subject under the two subject types.

@@ -93,7 +93,7 @@ Public Class CalendarDiaryTests
     Inherits FreshDatabase
 
     Private Function OpenDiary(ByVal day As String) As Frm_DiaryInfo
-        Dim frm As New Frm_DiaryInfo()
+        Dim frm As Frm_DiaryInfo = DefaultForm(Of Frm_DiaryInfo)()
         frm.MyDiaryDate = day
         Answering(Sub() frm.Show())
         Return frm
@@ -122,9 +122,12 @@ Public Class CalendarDiaryTests
         Assert.Equal("20" & vbCrLf & "看牙医", grid.Rows(3).Cells(3).Value)
         Assert.Equal("", grid.Rows(0).Cells(0).Value)
 
-        ' The diary window's date line needs the hidden solar-term names; the text it shows is this day's diary.
-        Assert.Equal("看牙医", New clsSystemInfo().GetDiaryData("2024-3-20"))
+        ' The diary window opens without an error box on this day's diary; its date line names the solar term.
+        Messages.Clear()
         Dim read As Frm_DiaryInfo = OpenDiary("2024-3-20")
+        Assert.Empty(Messages)
+        Assert.Equal("看牙医", CType(Ctl(read, "txtDiaryInfo"), RichTextBox).Text)
+        Assert.EndsWith(" 春分", CType(Ctl(read, "lbTime"), Label).Text)
 
         ' Deleting sits behind the licence gate (CmdDelete_Click): the routine it calls.
         Answering(Sub() read.DeleteRecord())

@@ -5,7 +5,7 @@ Imports VALLERIA
 ' the code can run, through the forms' own handlers on a database made from the schema
 ' (FreshDatabase). Message boxes are answered with Yes/OK and their texts recorded (Answering).
 ' The lists read their SQL from M_Sql_Table (FixedCategoryQuery, FixedAssetsQuery,
-' FixedAssetsAnalysis, FixedAssetsGroup1, HouseQuery; see lead/schema-requests.md).
+' FixedAssetsAnalysis, FixedAssetsGroup1, HouseQuery) in the schema.
 
 
 <Collection("Database")>

@@ -4,7 +4,7 @@ Imports VALLERIA
 ' Part "holidays, calendar conversion and the almanac": one test per job the code can run, through
 ' the forms' own handlers and methods on a database made from the schema (FreshDatabase). Message
 ' boxes are answered with Yes/OK and their texts recorded (Answering). The holiday manager lists
-' the view 公共假日类型维护 over M_Sys_Holiday (see lead/schema-requests.md, issue 13).
+' the schema's view 公共假日类型维护 over M_Sys_Holiday.
 
 
 <Collection("Database")>

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports System.Drawing
 Imports VALLERIA
 
-' Part "photo album and the full-screen photo screens" (issue 16): the album, the full-screen
+' Part "photo album and the full-screen photo screens": the album, the full-screen
 ' photo show, the roses, and the photo board's big-photo views (the board itself is behind the
 ' licence gate), on photos the tests make themselves. The folder dialog is answered by choosing
 ' the folder set as its SelectedPath (or cancelled); message boxes are answered with Yes/OK.

@@ -6,7 +6,7 @@ Imports VALLERIA
 ' feedback mail": one test per job through the forms' own handlers, on a database made from the
 ' schema (FreshDatabase). Message boxes are answered (Yes/OK, or No where a test says so) and their
 ' texts recorded; a window the code opens modally is driven by the action given for it.
-' The schema rows and views these jobs read are asked for in lead/schema-requests.md (issue 17):
+' The schema rows and views these jobs read:
 ' tblUser, UserSet, Family_Member as a view, the M_Sql_Table rows "Select * From Tbdata " and
 ' User_Group, ProductReg_Setting and the sys_items rows of the rights tree.
 

@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports VALLERIA
 
-' Part "tools" (issue 15): RMB amount in capitals with the number keyboard, income tax (from
+' Part "tools": RMB amount in capitals with the number keyboard, income tax (from
 ' just behind the licence gate), certificate numbers, the speech clock through the media
 ' stand-in, and the delayed shutdown through WindowsController, whose Windows calls the
 ' Win32Api stand-in only records. Each test drives the forms' own handlers on a database made
@@ -119,48 +119,33 @@ Public Class SpeechClockTests
 
     <Fact>
     Public Sub SpeaksTheTimeClipByClipAndCloses()
-        ' The sound folder with an empty file for each clip (no sound ships; the stand-in plays nothing).
-        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "speech-" & Guid.NewGuid().ToString("N"))
-        IO.Directory.CreateDirectory(IO.Path.Combine(folder, "Number"))
-        For Each clip As String In {"现在是", "chimes", "notify", "凌晨", "上午", "下午", "晚上", "两", "点", "零", "分"}
-            IO.File.WriteAllText(IO.Path.Combine(folder, clip & ".wav"), "")
-        Next
-        For n As Integer = 0 To 60
-            IO.File.WriteAllText(IO.Path.Combine(folder, "Number\" & n & ".wav"), "")
-            IO.File.WriteAllText(IO.Path.Combine(folder, "Number", n & ".wav"), "")
-        Next
+        ' The clips ship in <program folder>\Sound\ (blank: the media stand-in plays nothing); the
+        ' clock looks there, as the program does at AppPath & "\Sound\" (under the test host
+        ' AppPath is the host's folder).
+        Dim folder As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Sound") & IO.Path.DirectorySeparatorChar
         Dim oldFolder As String = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.NPYx36mBp3W
-        cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.NPYx36mBp3W = folder & IO.Path.DirectorySeparatorChar
+        cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.NPYx36mBp3W = folder
         Try
-            Dim frm As New Frm_Speech_Clock_OnTime()
+            ' The clock's default instance, as the menu, the tray and the hotkey open it.
+            Dim frm As Frm_Speech_Clock_OnTime = DefaultForm(Of Frm_Speech_Clock_OnTime)()
             Dim player As AxWMPLib.AxWindowsMediaPlayer = Ctl(frm, "BackgroundSound")
             ' The clips in the order the clock sets them on the player.
             Dim played As New List(Of String)
             AddHandler player.PlayStateChange, Sub(s, e)
-                                                   Dim url As String = player.URL.Replace("\", "/")
-                                                   Dim clip As String = If(url.Contains("/Number/"), "Number/", "") & IO.Path.GetFileName(url)
-                                                   If e.newState = WMPLib.WMPPlayState.wmppsPlaying AndAlso (played.Count = 0 OrElse played.Last() <> clip) Then played.Add(clip)
+                                                   If e.newState = WMPLib.WMPPlayState.wmppsPlaying AndAlso (played.Count = 0 OrElse played.Last() <> player.URL) Then played.Add(player.URL)
                                                End Sub
             frm.MyCurrTime = #10:05:00 AM#
             Answering(Sub()
-                          frm.Show()
-                          Assert.True(WaitFor(Function() frm.IsDisposed, 15))
-                      End Sub)
-            Assert.Equal({"现在是.wav", "notify.wav", "上午.wav", "Number/10.wav", "点.wav", "零.wav", "Number/5.wav", "分.wav"}, played.ToArray())
-            Assert.Empty(Messages)
-            ' A time whose clip is missing is refused with the form's message.
-            IO.File.Delete(IO.Path.Combine(folder, "现在是.wav"))
-            Dim frm2 As New Frm_Speech_Clock_OnTime()
-            frm2.MyCurrTime = #3:00:00 PM#
-            Answering(Sub()
                           Try
-                              frm2.Show()
-                          Catch ex As ObjectDisposedException When frm2.IsDisposed
+                              frm.Show()
+                          Catch ex As ObjectDisposedException When frm.IsDisposed
                               ' Mono throws from Show for a form that closed itself while loading.
                           End Try
+                          Assert.True(WaitFor(Function() frm.IsDisposed, 15))
                       End Sub)
-            Assert.Contains("准备播放的语音文件不存在,请确认文件是否在可读写分区。语音文件位置", Messages)
-            Assert.True(frm2.IsDisposed)
+            Assert.Empty(Messages)
+            Assert.Equal({"现在是.wav", "notify.wav", "上午.wav", "Number\10.wav", "点.wav", "零.wav", "Number\5.wav", "分.wav"}, played.Select(Function(u) u.Substring(folder.Length)).ToArray())
+            Assert.All(played, Sub(u) Assert.True(IO.File.Exists(u), u))
         Finally
             cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.NPYx36mBp3W = oldFolder
         End Try

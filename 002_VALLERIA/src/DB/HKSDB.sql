@@ -1176,8 +1176,8 @@ INSERT INTO M_Sql_Table (Sql_Name, Sql_Str) VALUES ('SELECT ACCOUNT_NO FROM TRUS
 -- The window setting of the asset managers (ChineseNameP above): eight empty fields.
 INSERT INTO ChineseNameP (ChineseName, GLARY) VALUES ('1', 'GLARYGLARYGLARYGLARYGLARYGLARYGLARY');
 
--- The register details, one row keyed 文本.
-INSERT INTO ProductReg_Setting (ProductReg_) VALUES ('文本');
+-- The register details, one row keyed 文本, each value empty in the layout Save_Reg_Info writes ("文本,value,").
+INSERT INTO ProductReg_Setting (ProductReg_, m_DeviceID, m_ProductNO, m_AuthorizationNo, m_Register) VALUES ('文本', '文本,,', '文本,,', '文本,,', '文本,,');
 
 -- The feedback mail goes to the SMTP sink on this machine (python3 -m smtpd -n -c DebuggingServer 127.0.0.1:2525).
 INSERT INTO M_Sys_Info (Field_Name, Filed_Value, Remark) VALUES ('SMTPMailServer', '127.0.0.1', '');
