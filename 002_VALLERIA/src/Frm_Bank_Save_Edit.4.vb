@@ -29,7 +29,7 @@ Partial Public Class Frm_Bank_Save_Edit
             '向控件实例加载信息
             wCBMxDnAf1o.Text = saveInfo(5)
             XqdMLt4CGeP.Value = saveInfo(9)
-            j5bML5MfI1P.Text = SharedData.PublicObjects.BankCardQuery.Get_Bank_Card_No_Info(saveInfo(3))
+            j5bML5MfI1P.Text = Replace(SharedData.PublicObjects.BankQuery.GetInfo(TableBank, KeyBank, "Bank_Name|Card_Type|Card_No", saveInfo(3)), "|", "-").TrimEnd("-"c)
             HCAXSoK0vQ = saveInfo(1)
             KyKMx38o1ir.Text = saveInfo(2)
             PqLMxLFDcfI.Text = saveInfo(4)

@@ -133,10 +133,10 @@ Public Class BankDepositTests
         Assert.Equal(rate, shownRate)
     End Sub
 
-    ' Modifying and deleting a deposit run another product's given code (the card look-up takes
-    ' integer ids only; the related-record check names tables this program has not): not tested.
+    ' Deleting a deposit runs another product's given code (the related-record check names tables
+    ' this program has not): not tested.
     <Fact>
-    Public Sub AddsListsAndSearchesDepositsAndRefusesAnEmptyAmount()
+    Public Sub AddsListsModifiesAndSearchesDepositsAndRefusesAnEmptyAmount()
         AddMember()
         Dim cards As Frm_Bank_Card_Mgr = CardMgr()
         AddCard(cards, "6222020200112233", "借记卡", "工商银行")
@@ -155,6 +155,27 @@ Public Class BankDepositTests
         ' Column 21 holds the value at maturity: 10000 at 1.75% for 12 months gives 10175.
         Dim fixedRow As DataGridViewRow = mgr.DataView.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(13).Value) = "整存整取")
         Assert.Equal(10175.0, Math.Round(CDbl(fixedRow.Cells(21).Value), 2))
+
+        ' Modify, opened as the manager's Open_Modify_Form opens it: the card and account number show,
+        ' and a changed principal is saved with the stored account number and card.
+        Dim stored As String = CStr(Scalar("select Account_No || ':' || Card_Id from M_Bank_Save_Info where Save_Type = '整存整取'"))
+        Dim shownCard As String = Nothing, shownAccount As String = Nothing
+        mgr.DataView.ClearSelection()
+        fixedRow.Selected = True
+        WhenShown("Frm_Bank_Save_Edit") = Sub(f)
+                                              Dim ed As Frm_Bank_Save_Edit = CType(f, Frm_Bank_Save_Edit)
+                                              shownCard = ed.txtCardNo.Text
+                                              shownAccount = ed.txtAccountNo.Text
+                                              ed.txtPrincipalAmt.Text = "12000"
+                                              ed.CmdSaveClose.PerformClick()
+                                              If ed.Visible Then ed.Close()
+                                          End Sub
+        Answering(Sub() mgr.Open_Modify_Form())
+        WhenShown.Remove("Frm_Bank_Save_Edit")
+        Assert.Equal("工商银行-借记卡-6222020200112233", shownCard)
+        Assert.Equal(stored, shownAccount & ":" & CStr(Scalar("select Card_Id from M_Sys_Bank where Card_No = '6222020200112233'")))
+        Assert.Equal(stored, CStr(Scalar("select Account_No || ':' || Card_Id from M_Bank_Save_Info where Principal_Amt = 12000")))
+        Assert.Empty(Messages.Where(Function(m) m <> ""))
 
         ' Search by deposit type.
         Answering(Sub()
