@@ -25,6 +25,14 @@ Public MustInherit Class StatFormTest
         Execute("insert into M_Income (Income_Id, Income_Date, Item_Id, Amt, Amount, Project, Occur_Source, Member_Id, Is_Auto) values ('" & id & "', '" & Format(day, "yyyy-MM-dd") & "', '" & item & "', " & amt & ", 1, '', '" & source & "', '1', 0)")
     End Sub
 
+    ' Sets a start after the end and runs the query; the refusal box is recorded in Messages.
+    Protected Sub QueryWithTheStartAfterTheEnd(ByVal frm As Form, ByVal daysBefore As Integer)
+        Messages.Clear()
+        CType(Ctl(frm, "dtpStartDate"), DateTimePicker).Value = Today
+        CType(Ctl(frm, "dtpEndDate"), DateTimePicker).Value = Today.AddDays(-daysBefore)
+        Click(frm, "CmdQuery")
+    End Sub
+
     Protected Shared Function Number(ByVal text As String) As Double
         Return CDbl(text.Replace(",", ""))
     End Function
@@ -61,10 +69,7 @@ Public Class SubjectStatTests
         Dim frm As New Frm_Payout_Subject_Stat()
         Answering(Sub()
                       frm.Show()
-                      Messages.Clear()
-                      CType(Ctl(frm, "dtpStartDate"), DateTimePicker).Value = Today
-                      CType(Ctl(frm, "dtpEndDate"), DateTimePicker).Value = Today.AddDays(-40)
-                      Click(frm, "CmdQuery")
+                      QueryWithTheStartAfterTheEnd(frm, 40)
                   End Sub)
         Assert.Equal(1, Messages.Count)
         Assert.Equal(Today.AddMonths(-12), CType(Ctl(frm, "dtpStartDate"), DateTimePicker).Value.Date)
@@ -135,12 +140,7 @@ Public Class PeriodStatTests
         Assert.Contains("利息", text)
         Assert.Contains("20", text)
         ' A start after the end is refused with a message and the range is reset.
-        Answering(Sub()
-                      Messages.Clear()
-                      CType(Ctl(frm, "dtpStartDate"), DateTimePicker).Value = Today
-                      CType(Ctl(frm, "dtpEndDate"), DateTimePicker).Value = Today.AddDays(-3)
-                      Click(frm, "CmdQuery")
-                  End Sub)
+        Answering(Sub() QueryWithTheStartAfterTheEnd(frm, 3))
         Assert.Equal(1, Messages.Count)
         Assert.Equal(Today, CType(Ctl(frm, "dtpEndDate"), DateTimePicker).Value.Date)
         frm.Close()
@@ -197,10 +197,7 @@ Public Class PeriodStatTests
         Dim frm As New Frm_PI_Compare_Stat()
         Answering(Sub()
                       frm.Show()
-                      Messages.Clear()
-                      CType(Ctl(frm, "dtpStartDate"), DateTimePicker).Value = Today
-                      CType(Ctl(frm, "dtpEndDate"), DateTimePicker).Value = Today.AddDays(-3)
-                      Click(frm, "CmdQuery")
+                      QueryWithTheStartAfterTheEnd(frm, 3)
                   End Sub)
         Assert.Equal(1, Messages.Count)
         Assert.Equal(Today.AddMonths(-12), CType(Ctl(frm, "dtpStartDate"), DateTimePicker).Value.Date)
