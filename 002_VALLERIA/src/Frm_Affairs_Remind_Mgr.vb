@@ -137,7 +137,7 @@ Public Class Frm_Affairs_Remind_Mgr
 
             ds = DataGridSetting
             ds.DataGridViewFormatSetting(DataView, "CELLFORMAT", False, -1, "查询信息")
-            ds.DataGridViewColFormat(DataView, "YYLX", 2, 3)
+            ds.DataGridViewColFormat(DataView, "yyyy-MM-dd", 2, 3)
             ds = Nothing
             With DataView
                 .Columns(0).Visible = False

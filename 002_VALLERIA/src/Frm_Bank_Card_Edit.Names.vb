@@ -160,6 +160,11 @@ Partial Public Class Frm_Bank_Card_Edit
         ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.MYexgg416mu(txtCardPerson, "FamilyMember")
     End Sub
 
+    ' 成员编辑窗口关闭后刷新持卡人下拉框
+    Public Sub fun_refresh_all()
+        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.MYexgg416mu(txtCardPerson, "FamilyMember")
+    End Sub
+
     Private Sub Frm_Bank_Card_Edit_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Sy9rs9d9wt()
     End Sub

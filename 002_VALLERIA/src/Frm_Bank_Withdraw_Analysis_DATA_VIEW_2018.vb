@@ -336,14 +336,6 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
                     End If
                 Next
 
-                ' With two or more data rows the column-1 total is replaced by row 0 minus row
-                ' 1 instead of the column sum. For 1000, 400 and 250 it shows 600, not 1650.
-                ' With one row the sum is kept, and for type 7 it stays 0 because the summing
-                ' loop skips that type.
-                If .RowCount > 1 Then
-                    sumColumn1 = .Rows(0).Cells(1).Value - .Rows(1).Cells(1).Value
-                End If
-
                 ' The added total row makes the grid one row longer than tableData. A grid of
                 ' exactly one row after this point therefore means there was no data.
                 .RowCount += 1

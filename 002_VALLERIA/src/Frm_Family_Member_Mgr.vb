@@ -159,7 +159,7 @@ Partial Public Class Frm_Family_Member_Mgr
 
             dataview_DatagridSetting.DataGridViewFormatSetting(DataView, "使用双色", False, -1, "#FFB000")
             dataview_DatagridSetting.Set_Data_YesOrNo_Display(DataView, 10, 10)
-            dataview_DatagridSetting.DataGridViewColFormat(DataView, "设置日期为短日期", 5, -1)
+            dataview_DatagridSetting.DataGridViewColFormat(DataView, "yyyy-MM-dd", 5, -1)
             dataview_DatagridSetting = Nothing
 
             If IsNullOrEmptyValue(WhereStr) Then
@@ -188,6 +188,11 @@ Partial Public Class Frm_Family_Member_Mgr
             MsgBox("获取数据异常 :" & ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "温馨提示")
         End Try
 
+    End Sub
+
+    ' 成员编辑窗口关闭后刷新列表
+    Public Sub fun_refresh_all()
+        GetDataFromDb()
     End Sub
 
 End Class

@@ -573,6 +573,10 @@ Partial Public Class Frm_FixedAssets_Edit
         UpdateComboItem()
     End Sub
 
+    Public Sub fun_refresh_all()
+        LoadData()
+    End Sub
+
     Private Function GetFullPath(ByVal RelativePath As Object) As String
         Return CStr(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.qR9xHMZQWao(RelativePath))
     End Function

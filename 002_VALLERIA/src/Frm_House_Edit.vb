@@ -95,6 +95,11 @@ Partial Public Class Frm_House_Edit
         FillComboBox(cmbLookup, TextData.TextTable.GetText(491668), strFilter)
     End Sub
 
+    ' 成员编辑窗口关闭后刷新下拉菜单
+    Public Sub fun_refresh_all()
+        UpdateComboItem()
+    End Sub
+
     ''' <summary>
     ''' 初始化窗体
     ''' </summary>

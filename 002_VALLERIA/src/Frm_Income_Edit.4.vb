@@ -43,6 +43,11 @@ Partial Public Class Frm_Income_Edit
         ReadComboBoxItems(txtMemberName, "FamilyMember", accountID)
     End Sub
 
+    ' 成员编辑窗口关闭后刷新成员下拉框
+    Public Sub fun_refresh_all()
+        UpdateComboItem()
+    End Sub
+
     Private Sub InitialLable()
         Dim strAccountId As String
         Dim bolIsEdit As Boolean

@@ -299,6 +299,11 @@ Partial Public Class Frm_Payout_Edit
     UpdateComboItem()
   End Sub
 
+  ' 成员编辑窗口关闭后刷新成员下拉框
+  Public Sub fun_refresh_all()
+    Bind_Family_Member()
+  End Sub
+
   Private Sub Calc_Total()
     Calc_Amount()
   End Sub

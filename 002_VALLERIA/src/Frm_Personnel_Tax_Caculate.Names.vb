@@ -267,7 +267,11 @@ Partial Public Class Frm_Personnel_Tax_Caculate
 
     '当前输入框的颜色 (系统选项 Curr_Input_Color)
     Private Function FocusStyle() As Color
-        Dim options() As String = Split(DatabaseLink.GetInfo(TableOption, KeyOption, FieldsOption, "1"), "|")
+        ' Get_Rate's clearing of the net box focuses here while its query is open on DatabaseLink
+        ' and Rs: read through the settings object (a connection of its own) and give Rs back.
+        Dim keep As Object = Rs
+        Dim options() As String = Split(SystemSetting.GetInfo(TableOption, KeyOption, FieldsOption, "1"), "|")
+        Rs = keep
         If options.Length > 9 AndAlso IsNumeric(options(9)) Then
             Return ColorTranslator.FromWin32(CInt(options(9)))
         End If

@@ -65,6 +65,11 @@ Partial Public Class Frm_ShouZhiPlan_Add
         CmbAddstr(Me.cmbMode, StrDecoder.Decode(722080), False, False, "", True)
     End Sub
 
+    ' Refills the member list after the member editor closes.
+    Public Sub fun_refresh_all()
+        CmbAddstr(Me.cmbFamily, StrDecoder.Decode(722032), False, False, "", True)
+    End Sub
+
     Private Sub LoadComboItemsEx()
         CmbAddstr(Me.cmbSubject, StrDecoder.Decode(722144), False, False, "", True)
         CmbAddstr(Me.cmbFamily, StrDecoder.Decode(722198), False, False, "", True)

@@ -84,7 +84,14 @@ Partial Public Class clsHoliday
     ''' </summary>
     Private Class mdlPublic
         Public Shared bNoProgress As Boolean
-        Public Shared aryAllHoliday As Object
+        Public Shared Property aryAllHoliday As Object
+            Get
+                Return afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.m_HolidayInfoArr
+            End Get
+            Set(ByVal value As Object)
+                afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.m_HolidayInfoArr = value
+            End Set
+        End Property
         Public Shared aryStdHoliday As Object
         Public Shared rs As ADODB.Recordset
 

@@ -71,8 +71,13 @@ Public Class BankCreditCardUseTests
     <Fact>
     Public Sub ListsEachCreditCardWithItsUseAndTheTotal()
         AddBankData()
-        Dim frm As New Frm_Bank_CreditCardUseInfo()
-        Answering(Sub() frm.Show())
+        ' The deposit editor stores the credit dates and days of every deposit, those on the 借记卡 too.
+        Execute("update M_Bank_Save_Info set CreditUseStartDate = '2020-01-01', CreditExpireDate = '2099-12-31', CreditBillDay = 5, CreditRepaymentDay = 25")
+        ' Opened as the home page's link opens it (a dialog), closed with its 離開 button.
+        Dim frm As Frm_Bank_CreditCardUseInfo = DefaultForm(Of Frm_Bank_CreditCardUseInfo)()
+        WhenShown(frm.Name) = Sub(f) Click(f, "CmdClose")
+        Answering(Sub() PIFunc.Show_Form_Popup(frm))
+        Assert.Empty(Messages)
         Dim dv As DataGridView = Grid(frm, "DataView")
         Assert.Equal(2, dv.RowCount)
         Assert.Equal("6225880011112222", dv.Rows(0).Cells(1).Value)
@@ -80,8 +85,8 @@ Public Class BankCreditCardUseTests
         Assert.Equal(100.0, CDbl(dv.Rows(0).Cells(11).Value))
         Assert.Equal(300.0, CDbl(dv.Rows(0).Cells(12).Value))
         Assert.Equal("合計", dv.Rows(1).Cells(1).Value)
+        Assert.Equal(300.0, CDbl(dv.Rows(1).Cells(12).Value))
         Assert.Equal(200.0, CDbl(dv.Rows(1).Cells(13).Value))
-        frm.Close()
     End Sub
 End Class
 
@@ -151,6 +156,15 @@ Public Class BankWithdrawAnalysisTests
         Assert.Equal(New Date(Today.Year, Today.Month, 1), CType(Ctl(mgr, "tstapTime"), DateTimePicker).Value.Date)
         Assert.Equal(3, Grid(mgr, "dgvList").RowCount)
         mgr.Close()
+
+        ' By operate type two rows have cash, 300 (取出) and 100 (存入): the 合计 is their sum.
+        Answering(Sub()
+                      Check(frm, "rbOperateTypeAnalysis")
+                      Click(frm, "CmdAnalysis")
+                  End Sub)
+        Assert.Equal(3, dv.RowCount)
+        Assert.Equal("合计", dv.Rows(2).Cells(0).Value)
+        Assert.Equal(400.0, CDbl(dv.Rows(2).Cells(1).Value))
         frm.Close()
     End Sub
 End Class

@@ -42,6 +42,7 @@ Public Class AffairsRemindTests
         Assert.Equal(2, grid.RowCount)
         Assert.Equal({"交电费", "体检"}, {CStr(grid.Rows(0).Cells(1).Value), CStr(grid.Rows(1).Cells(1).Value)})
         Assert.Equal("每月", grid.Rows(0).Cells(4).Value)
+        Assert.Equal({Format(Today, "yyyy-MM-dd"), Format(Today.AddYears(1), "yyyy-MM-dd")}, {CStr(grid.Rows(0).Cells(2).FormattedValue), CStr(grid.Rows(0).Cells(3).FormattedValue)})
 
         ' Deleting sits behind the licence gate (CmdDelete_Click): the routine it calls.
         grid.Rows(1).Selected = True

@@ -339,8 +339,11 @@ Public Class FamilyMemberPartTests
         Dim grid As DataGridView = Ctl(mgr, "DataView")
         Assert.Equal(2, grid.RowCount)
         Assert.Equal("妈妈", CStr(grid.Rows(1).Cells(1).Value))
+        Assert.Equal("1980-05-01", CStr(grid.Rows(0).Cells(5).FormattedValue))
         Assert.Contains("软件尚未注册，不能添加新用户。", Messages)
         Assert.True("妈妈" = shownName, String.Join(" / ", Messages))
+        ' Closing the editor opened for modify refreshes the manager's list, with no error box.
+        Assert.DoesNotContain(Messages, Function(m) m.StartsWith("关闭窗口时出错"))
         ' The save names its table, fields and separators by hidden strings (Str_…), so it fails.
         Assert.Contains(Messages, Function(m) m.StartsWith("调整页面到第一个标签页的过程中，出错："))
         Assert.Equal("", Scalar("select Remark from M_Sys_Family where Member_Id='2'"))

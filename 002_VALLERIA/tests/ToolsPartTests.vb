@@ -72,6 +72,15 @@ Public Class PersonnelTaxTests
                       Click(frm, "CmdConfirm")
                       Assert.Equal("2,620.0000", TextOf(frm, "txtTaxAmt"))
                       Assert.Equal("15,380.0000", TextOf(frm, "txtIncomeAfterTax"))
+                      ' The user clicks into 五险一金 and changes it: the recalculation clears the net
+                      ' box, which puts the focus back on the income box while its query is open.
+                      ' Only boxes from here on count (the window's load shows one of its own).
+                      Dim shown As Integer = Messages.Count
+                      CType(Ctl(frm, "txtInsuranceAmt"), Control).Focus()
+                      SetText(frm, "txtInsuranceAmt", "1000")
+                      Assert.Empty(Messages.Skip(shown))
+                      Assert.Equal("25.0000%", TextOf(frm, "txtAdaptiveTaxRate"))
+                      Assert.Equal(Drawing.ColorTranslator.FromWin32(9639167), CType(Ctl(frm, "txtIncomeAmt"), Control).BackColor)
                       SetText(frm, "txtInsuranceAmt", "0")
                       SetText(frm, "txtIncomeAmt", "3000")
                       Click(frm, "CmdConfirm")

@@ -988,8 +988,9 @@ LEFT JOIN M_Sys_Bank b ON b.Card_Id = s.Card_Id
 LEFT JOIN M_Sys_Family f ON f.Member_Id = w.Member_Id;
 
 -- The credit card use list (given SQL in Frm_Bank_CreditCardUseInfo.vb: SELECT * From
--- 其他應付款暨應收款 Where 還款對象剩餘月數 Is Not Null Order BY 案件編號): one row per account with a
--- repayment day; 已還款金額 is what went into the account (存入), 消費金額 what came out (取出).
+-- 其他應付款暨應收款 Where 還款對象剩餘月數 Is Not Null Order BY 案件編號): one row per account on a
+-- 信用卡 card (the deposit editor stores a repayment day for every deposit);
+-- 已還款金額 is what went into the account (存入), 消費金額 what came out (取出).
 CREATE VIEW 其他應付款暨應收款 AS
 SELECT s.Account_Id AS 案件編號, s.Account_No AS 信用卡號, IFNULL(s.CreditLimitBank, 0.0) AS 信用額度,
        s.Valid_Date AS 開卡日期, s.CreditUseStartDate AS 收付款日期, s.CreditExpireDate AS 到期日期,
@@ -998,7 +999,7 @@ SELECT s.Account_Id AS 案件編號, s.Account_No AS 信用卡號, IFNULL(s.Cred
        IFNULL((SELECT SUM(w.Amt) FROM M_Bank_Save_Withdraw w WHERE w.Account_Id = s.Account_Id AND w.Operate_Type = '存入'), 0.0) AS 已還款金額,
        IFNULL((SELECT SUM(w.Amt) FROM M_Bank_Save_Withdraw w WHERE w.Account_Id = s.Account_Id AND w.Operate_Type = '取出'), 0.0) AS 消費金額
 FROM M_Bank_Save_Info s
-LEFT JOIN M_Sys_Bank b ON b.Card_Id = s.Card_Id;
+JOIN M_Sys_Bank b ON b.Card_Id = s.Card_Id AND b.Card_Type = '信用卡';
 
 -------------------------------------------------------------------------------------------------
 -- Rows the program needs to start and run

@@ -8,7 +8,7 @@ Partial Module kpIQrfgo5pplo2IeCt
     Public currentBankSavingRate As Double = 0.0035           ' 活期存款利率
     Public currentBankTaxRate As Double                       ' 利息税率
     Public nudAllowedComputerLeisureTimes As Integer          ' 允许电脑空闲的时间
-    Public m_HolidayInfoArr(,) As Object                      ' 节日信息
+    Public m_HolidayInfoArr As Object                         ' 节日信息
     Private gstrProductCodeString As String = ""              ' 产品编号
     Public gobjRegInfoText As String = ""                     ' 注册状态的文字
 
