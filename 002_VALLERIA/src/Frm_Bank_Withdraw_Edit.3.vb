@@ -109,6 +109,11 @@ Partial Class Frm_Bank_Withdraw_Edit
 
     End Sub
 
+    ' The member editor opened by the member button calls this when it closes.
+    Public Sub fun_refresh_all()
+        UpdateComboItem()
+    End Sub
+
 
     Private Sub CheckFormControl()
         Dim IsEdit As Boolean

@@ -164,6 +164,16 @@ Partial Public Class Frm_Finance_Budget_Edit
         My.Forms.Frm_Subject.Open_Add_Form(Me, False)
     End Sub
 
+    ' The subject editor opened by 添加科目 calls this when it closes: the subject picker opens.
+    Public Sub ShowSubjectMgr()
+        Show_Select_Form(Me, txtParentCode, txtParentName, "")
+    End Sub
+
+    ' The member editor opened by the member button calls this when it closes.
+    Public Sub fun_refresh_all()
+        LoadLists()
+    End Sub
+
 #End Region
 
 End Class

@@ -304,6 +304,11 @@ Partial Public Class Frm_Payout_Edit
     Bind_Family_Member()
   End Sub
 
+  ' 科目编辑窗口关闭后打开科目选择窗口
+  Public Sub ShowSubjectMgr()
+    CLM.CLM_String.OpenSelectForm(Me, TextBox5, TextBox11, VALLERIA.KSFrameWork.Common.CommonData.Constant.Payout_Type)
+  End Sub
+
   Private Sub Calc_Total()
     Calc_Amount()
   End Sub

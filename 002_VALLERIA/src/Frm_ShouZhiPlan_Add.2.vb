@@ -70,6 +70,11 @@ Partial Public Class Frm_ShouZhiPlan_Add
         CmbAddstr(Me.cmbFamily, StrDecoder.Decode(722032), False, False, "", True)
     End Sub
 
+    ' Refills the subject list after the subject editor closes.
+    Public Sub ShowSubjectMgr()
+        CmbAddstr(Me.cmbSubject, StrDecoder.Decode(721978), False, False, "", True)
+    End Sub
+
     Private Sub LoadComboItemsEx()
         CmbAddstr(Me.cmbSubject, StrDecoder.Decode(722144), False, False, "", True)
         CmbAddstr(Me.cmbFamily, StrDecoder.Decode(722198), False, False, "", True)

@@ -63,6 +63,11 @@ Public Class Frm_User_Edit
         UIHelper.InitComboBoxItems(txtUserName, "FamilyMember", whereStr)
     End Sub
 
+    ' The member editor opened by the member button calls this when it closes.
+    Public Sub fun_refresh_all()
+        UpdateComboItem()
+    End Sub
+
     Private Sub CloseForm(sender As Object, e As EventArgs) Handles CmdClose.Click
         Me.Close()
     End Sub

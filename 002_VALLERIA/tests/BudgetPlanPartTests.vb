@@ -60,6 +60,19 @@ Public Class BudgetTests
                       SaveBudget(frm, "ZC", "支出", "12000")
                       SaveBudget(frm, "ZC01", "伙食", "3000")
                   End Sub)
+        ' 添加科目 opens the subject editor; closing it opens the editor's subject picker.
+        Dim picker As Form = Nothing
+        WhenShown("Frm_Subject_Edit") = Sub(f) Click(f, "CmdClose")
+        WhenShown("Frm_Subject_Tree") = Sub(f)
+                                            picker = f
+                                            f.Close()
+                                        End Sub
+        Answering(Sub()
+                      Click(frm, "CmdSubjectAdd")
+                      WaitFor(Function() picker IsNot Nothing, 5)
+                  End Sub)
+        Assert.True(picker IsNot Nothing, String.Join(" / ", Messages))
+        Assert.Same(frm, CType(picker, Frm_Subject_Tree).InParentForm)
         frm.Close()
         Assert.Equal(2, CInt(Scalar("select count(*) from M_Budget_Info")))
         Assert.Equal(3000.0, CDbl(Scalar("select Amt from M_Budget_Info where Item_Id = 'ZC01'")))

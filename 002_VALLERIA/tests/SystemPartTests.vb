@@ -67,8 +67,21 @@ Public Class UserPartTests
         Assert.Equal("2", Scalar("select Member_Id from M_Sys_User where User_Account='mama'"))
         Assert.True(UserInfo.Check_Pwd_Flag("baba", "1234"))
 
+        Dim listed As List(Of String) = Nothing
         WhenShown("Frm_User_Edit") = Sub(f)
                                          Assert.Equal("baba", CType(Ctl(f, "txtUserAccount"), Control).Text)
+                                         ' A member added in the member editor, opened over this one as its
+                                         ' member button opens it past the licence check, is in the list once
+                                         ' that editor closes; the refilled list is chosen from again.
+                                         Execute("insert into M_Sys_Family (Member_Id, Member_Name, Enable_Flag) values ('3', '小明', 1)")
+                                         Dim member As Frm_Family_Member_Edit = DefaultForm(Of Frm_Family_Member_Edit)()
+                                         member.Member_Id = ""
+                                         member.My_Parent_Form = f
+                                         member.isOpenedFromMainMgr = False
+                                         member.Show()
+                                         member.Close()
+                                         listed = CType(Ctl(f, "txtUserName"), ComboBox).Items.Cast(Of Object)().Select(Function(i) CStr(i)).ToList()
+                                         SetText(f, "txtUserName", "爸爸")
                                          SetText(f, "txtRemark", "家里的爸爸")
                                          Click(f, "CmdSaveClose")
                                      End Sub
@@ -77,6 +90,8 @@ Public Class UserPartTests
                     Click(mgr, "DataToolMidify")
                 End Sub)
         Assert.Equal("家里的爸爸", Scalar("select Remark from M_Sys_User where User_Account='baba'"))
+        Assert.Contains("小明", listed)
+        Assert.DoesNotContain(Messages, Function(m) m.StartsWith("关闭窗口时出错"))
 
         Answering(Sub()
                     SelectRow(mgr, "mama")
