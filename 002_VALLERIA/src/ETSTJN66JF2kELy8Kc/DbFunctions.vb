@@ -20,6 +20,12 @@ Partial Module DbFunctions
             AppCommon.Globals.Db.DbDisconnect()
         Catch ex As Exception
             MsgBox("获取单个值错误：" & ex.Message, MsgBoxStyle.Exclamation, "数据库操作")
+            AppCommon.Globals.CursorMode = AppCommon.Globals.CursorModeDefault
+            If AppCommon.Globals.Rs IsNot Nothing Then
+                AppCommon.Globals.Rs.Close()
+                AppCommon.Globals.Rs = Nothing
+            End If
+            AppCommon.Globals.Db.DbDisconnect()
         End Try
     End Function
 
@@ -60,6 +66,9 @@ Partial Module DbFunctions
             Dim ss() As String
             AppCommon.Globals.Rs = AppCommon.Globals.Db.QueryExt(sql)
             If AppCommon.Globals.Rs.EOF Then
+                AppCommon.Globals.Rs.Close()
+                AppCommon.Globals.Rs = Nothing
+                AppCommon.Globals.Db.DbDisconnect()
                 Exit Sub
             End If
             Do While AppCommon.Globals.Rs.EOF = False
@@ -133,6 +142,9 @@ Partial Module DbFunctions
 
             ' With no rows, Split of an empty string gives one empty element, so the list shows a
             ' single blank entry instead of keeping old items.
+            AppCommon.Globals.Rs.Close()
+            AppCommon.Globals.Rs = Nothing
+            AppCommon.Globals.Db.DbDisconnect()
             ss = Split("", delChar)
             cb2 = combo
             cb2.BeginUpdate()
