@@ -53,7 +53,7 @@ Partial Module ModPublic
 
     Public Function AskConfirm() As Boolean
         ' Any answer other than Yes returns False.
-        If MsgBox("", vbQuestion + vbYesNo + vbCritical, "") = vbYes Then
+        If MsgBox("", vbQuestion + vbYesNo, "") = vbYes Then
             Return True
         Else
             Return False
