@@ -59,11 +59,16 @@ Partial Module UNpdn3jjtgQwQ1GIbO
             cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
             cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = Nothing
 
-            ' The disconnect is reached only when no exception was thrown. The Catch below does
-            ' not disconnect.
+            ' This disconnect is reached only when no exception was thrown. The Catch below closes
+            ' the recordset and disconnects otherwise.
             cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
 
         Catch ex As Exception
+            If cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 IsNot Nothing Then
+                If cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.State = ADODB.ObjectStateEnum.adStateOpen Then cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
+                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = Nothing
+            End If
+            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(786014) + ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(786050))
         End Try
     End Sub
