@@ -120,11 +120,10 @@ Namespace Global.ETSTJN66JF2kELy8Kc
                                 colorValue = 16777215
                             End If
                         End If
-                        ' The colour of grid column col - 1 fills sheet column col.
-                        CallByName(CallByName(CallByName(sheet, zbPxagZoIwl(788158), CallType.Get, row + 2, col), zbPxagZoIwl(788172), CallType.Get), zbPxagZoIwl(788192), CallType.Let, colorValue)
+                        ' The colour of grid column col - 1 fills sheet column col + 1.
+                        CallByName(CallByName(CallByName(sheet, zbPxagZoIwl(788158), CallType.Get, row + 2, col + 1), zbPxagZoIwl(788172), CallType.Get), zbPxagZoIwl(788192), CallType.Let, colorValue)
                         If col = lastCol Then
-                            ' The final colour is repeated in column lastCol + 1, so all lastCol +
-                            ' 1 cells of the row are coloured.
+                            ' The final colour is written again to column lastCol + 1.
                             CallByName(CallByName(CallByName(sheet, zbPxagZoIwl(788206), CallType.Get, row + 2, lastCol + 1), zbPxagZoIwl(788220), CallType.Get), zbPxagZoIwl(788240), CallType.Let, colorValue)
                         End If
                     Next
