@@ -20,7 +20,7 @@ Partial Module UNpdn3jjtgQwQ1GIbO
 				C = NewLateBinding.LateGet(Nothing, GetType(Strings), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(794500), New Object() {C}, Nothing, Nothing, Nothing)
 				i = NewLateBinding.LateGet(Nothing, GetType(Strings), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(794514), New Object() {C}, Nothing, Nothing, Nothing)
 				If Not IsNumeric(C) Then
-					If i < 65 Or i > 91 Then GoTo NoAllEnglish
+					If i < 65 Or i > 90 Then GoTo NoAllEnglish
 				End If
 			Next
 			srOxHqXfoyx = True
