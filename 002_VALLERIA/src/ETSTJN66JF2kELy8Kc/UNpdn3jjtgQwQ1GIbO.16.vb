@@ -114,8 +114,8 @@ Partial Module UNpdn3jjtgQwQ1GIbO
 
             IvMVFjmINM6r8NkuBh.oVLxIJ8t764 = tmpTmpSolar
             IvMVFjmINM6r8NkuBh.aLoxIEsgqoA = tmpToday
-            ' Drops the last four characters. A value shorter than four makes Mid throw.
-            IvMVFjmINM6r8NkuBh.kKVxI88CZGP = Mid(tmpSolarDate, 1, Len(tmpSolarDate) - 4)
+            ' Drops the last four characters. A value shorter than four gives an empty string.
+            IvMVFjmINM6r8NkuBh.kKVxI88CZGP = Mid(tmpSolarDate, 1, Math.Max(0, Len(tmpSolarDate) - 4))
             IvMVFjmINM6r8NkuBh.hT1x3ZAJavZ = tmpSolarName
 
             IvMVFjmINM6r8NkuBh.JNmxI03VYuh = BCMxgSO6VFQ(pwnxHggTBmL(Today, ". 00:00 AM"))
