@@ -15,7 +15,7 @@ Partial Module UNpdn3jjtgQwQ1GIbO
         Dim i
         Dim j
         Dim temp
-        Dim diff As Integer
+        Dim diff As Double
         Dim thisweek As Object
         Dim swp As Boolean
 
@@ -109,9 +109,9 @@ Partial Module UNpdn3jjtgQwQ1GIbO
         iMaxWeek = IvMVFjmINM6r8NkuBh.hTSx3wmMRIk.gWeek(strTmp, 1, 1)
 
         If iMaxWeek = 0 Then
-            iMaxWeek = Math.Abs((iMinWeek + iMaxWeek + 6) / 7)
+            iMaxWeek = Math.Ceiling((iMinWeek + iMaxWeek + 6) / 7)
         Else
-            iMaxWeek = Math.Abs((iMinWeek + iMaxWeek + 6) / 7) - 1
+            iMaxWeek = Math.Ceiling((iMinWeek + iMaxWeek + 6) / 7) - 1
         End If
 
         iMaxWeek = "年" & iMaxWeek & "周"
@@ -187,6 +187,15 @@ Partial Module UNpdn3jjtgQwQ1GIbO
             IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = Nothing
             IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
         Catch ex As Exception
+            Try
+                If IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 IsNot Nothing Then IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
+            Catch
+            End Try
+            IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = Nothing
+            Try
+                IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
+            Catch
+            End Try
             MsgBox("从originaltab获取kmhj错误！" & ex.Message, vbExclamation, "Warning")
         End Try
     End Function
