@@ -133,7 +133,7 @@ Partial Module UNpdn3jjtgQwQ1GIbO
                         CallByName(myObject, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(782986), CallType.Let, CallByName(myObject, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(782996), CallType.Get) - 10)
                         CallByName(myObject, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(783006), CallType.Method)
                     Loop
-                    CallByName(myObject, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(783034), CallType.Let, workAreaHeight - visibleOffset - vntOffset * 2)
+                    CallByName(myObject, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(783034), CallType.Let, workAreaHeight - visibleOffset)
                 Case tP2EFTTpDdevTJcmwC.zbPxagZoIwl(783044)
                     ' The loop stops at or past hiddenTop, and the value is then set back to
                     ' exactly hiddenTop.
