@@ -16,6 +16,7 @@ Namespace Global.ETSTJN66JF2kELy8Kc
             Dim fields() As Object
             Dim info As Object
             Dim cycle As String
+            Dim rsOpen As Boolean
             Dim sysInfo As VALLERIA.clsSystemInfo
             Dim frm As VALLERIA.Frm_Affairs_Remind_Warning
             Try
@@ -53,6 +54,7 @@ Namespace Global.ETSTJN66JF2kELy8Kc
                 sqlPart = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(785598)
                 sql = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(785642) & sqlPart & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(785742)
                 cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(sql)
+                rsOpen = True
                 lastIndex = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.RecordCount - 1
                 ' With no rows, lastIndex is -1, and the loop below never runs.
                 ReDim records(lastIndex, 6)
@@ -87,6 +89,7 @@ Namespace Global.ETSTJN66JF2kELy8Kc
                 ' The rows are already copied into records, so the connection can close before the
                 ' calculation.
                 cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
+                rsOpen = False
 
                 For i = 0 To lastIndex
                     ' The cycle number without its final one-character unit.
@@ -135,6 +138,14 @@ Namespace Global.ETSTJN66JF2kELy8Kc
                 Next
                 sysInfo = Nothing
             Catch ex As Exception
+                If rsOpen Then
+                    rsOpen = False
+                    If cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 IsNot Nothing Then
+                        cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
+                        cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = Nothing
+                    End If
+                    cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
+                End If
                 MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(785810) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(785846))
                 Return
             End Try
