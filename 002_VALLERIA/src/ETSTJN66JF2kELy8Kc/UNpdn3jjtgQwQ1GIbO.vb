@@ -182,8 +182,8 @@ Partial Module UNpdn3jjtgQwQ1GIbO
                         RemoteVersion = UpdateConfigDs.Tables(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777744)).Rows(index).Item(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777756))
                         If Not KntxQzGMOsb(RemoteVersion) Then
                             LocalVersion = fOcxQ0GlEOg(Application.StartupPath & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777774) & UpdateConfigDs.Tables(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777780)).Rows(index).Item(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777792)))
-                            RemoteNumber = CInt(Replace(RemoteVersion, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777808), ""))
-                            LocalNumber = CInt(Replace(LocalVersion, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777814), ""))
+                            RemoteNumber = 0
+                            LocalNumber = CompareVersionParts(Split(LocalVersion, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777814)), Split(RemoteVersion, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777808)))
                             If LocalNumber >= RemoteNumber Then
                                 UpdateConfigDs.Tables(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777820)).Rows(index).Delete()
                                 CheckUpdateFiles()
@@ -208,6 +208,18 @@ Partial Module UNpdn3jjtgQwQ1GIbO
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777922) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777958))
         End Try
     End Sub
+
+    Private Function CompareVersionParts(ByVal LocalParts() As String, ByVal RemoteParts() As String) As Integer
+        Dim PartCount As Integer = Math.Max(LocalParts.Length, RemoteParts.Length)
+        For i As Integer = 0 To PartCount - 1
+            Dim LocalPart As Integer = If(i < LocalParts.Length, CInt(LocalParts(i)), 0)
+            Dim RemotePart As Integer = If(i < RemoteParts.Length, CInt(RemoteParts(i)), 0)
+            If LocalPart <> RemotePart Then
+                Return If(LocalPart > RemotePart, 1, -1)
+            End If
+        Next
+        Return 0
+    End Function
 #End Region
 End Module
 End Namespace
