@@ -36,7 +36,7 @@ Partial Module winApp
         End If
         '对身份证最后一位验证码的识别
         If Len(obj) = 18 Then
-            If Mid(obj, 18, 1) <> CStr(Get_One_SfzYhmCode(obj)) Then
+            If UCase(Mid(obj, 18, 1)) <> CStr(Get_One_SfzYhmCode(obj)) Then
                 MsgBox("不是有效的身份证号，身份证最后一位校验码错误。请检查。", MsgBoxStyle.Exclamation, "提示")
                 JYZDB_jcsfzhm = False
                 Exit Function
@@ -88,9 +88,9 @@ Partial Module winApp
         If jym = 10 Then
             jym = "X"
         ElseIf jym = 12 Then
-            jym = "?"
+            jym = "1"
         ElseIf jym = 11 Then
-            jym = "?"
+            jym = "0"
         End If
         Get_One_SfzYhmCode = jym
     End Function
