@@ -230,7 +230,7 @@ Public Class Frm_Affairs_Remind_Add
                 Return ApplyResult
             End If
             ' The dialog offers only Yes and No, so any answer other than No saves.
-            If MsgBox("确定要保存该事务提醒吗？", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "保存确认") = MsgBoxResult.No Then
+            If MsgBox("确定要保存该事务提醒吗？", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "保存确认") = MsgBoxResult.No Then
                 Return ApplyResult
             End If
 
