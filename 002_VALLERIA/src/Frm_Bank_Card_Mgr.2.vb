@@ -62,7 +62,7 @@ Partial Public Class Frm_Bank_Card_Mgr
             'Ìáʾ
             message(4) = "Ë«»÷×é¼þ²»ÄÜëÆðÆæÅ®ºþ¡£"
             ' Only an explicit No cancels. Yes goes on to log and delete.
-            flag = MsgBox(String.Concat(message), MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "Çëµã»÷Ñ¡Ôñ") = MsgBoxResult.No
+            flag = MsgBox(String.Concat(message), MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Çëµã»÷Ñ¡Ôñ") = MsgBoxResult.No
             If flag Then
                 Exit Sub
             End If
@@ -163,8 +163,8 @@ Partial Public Class Frm_Bank_Card_Mgr
         If flag Then
             Me.btn_Top.Enabled = False
             Me.btn_Up.Enabled = False
-            Me.btn_down.Enabled = True
-            Me.btn_Bottom.Enabled = True
+            Me.btn_down.Enabled = selectedRowIndex < (dgv.RowCount - 1)
+            Me.btn_Bottom.Enabled = selectedRowIndex < (dgv.RowCount - 1)
 
         Else
             flag = selectedRowIndex = (dgv.RowCount - 1)
