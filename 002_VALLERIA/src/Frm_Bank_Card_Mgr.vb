@@ -53,6 +53,9 @@ Partial Public Class Frm_Bank_Card_Mgr
             sql = "select Member_Name from M_Sys_Family order by Member_Id"
             _bs = g_oDb.QueryExt(sql)
             If _bs.EOF Then
+                _bs.Close()
+                _bs = Nothing
+                g_oDb.DbDisconnect()
                 arrBankName = Split("", strSplit)
                 With cboBank
                     .BeginUpdate()
