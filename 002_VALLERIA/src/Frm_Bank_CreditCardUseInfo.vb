@@ -265,6 +265,11 @@ Public Class Frm_Bank_CreditCardUseInfo
                 .Columns(3).Frozen = True
             End With
         Catch ex As Exception
+            If SysCode.SysModule.Rs IsNot Nothing Then
+                If SysCode.SysModule.Rs.State = ADODB.ObjectStateEnum.adStateOpen Then SysCode.SysModule.Rs.Close()
+                SysCode.SysModule.Rs = Nothing
+                SysCode.SysModule.DbConnect.DbDisconnect()
+            End If
             MsgBox("Frm_Bank_CreditCardUseInfo.Show_Data錯誤" & ex.Message,
                    MsgBoxStyle.Exclamation, "DATA VIEW")
         End Try
