@@ -163,9 +163,8 @@ Partial Public Class Frm_Bank_Debt_Analysis
                     ' Straight-line principal per month: a loan of 1200000 over 20 years gives
                     ' 5000.
                     .TXT_MONTHLY_PRINCIPAL.Text = CStr(PubTools.PubFunc.RoundNum(.TXT_TOTAL_LOAN.Text / years / 12, 4))
-                    ' Reads the principal field just written above, so these two lines must stay
-                    ' in this order.
-                    .TXT_FIRST_INTEREST.Text = CStr(PubTools.PubFunc.RoundNum(monthlyPay - .TXT_MONTHLY_PRINCIPAL.Text, 4))
+                    ' First-month interest is the loan total times the monthly rate.
+                    .TXT_FIRST_INTEREST.Text = CStr(PubTools.PubFunc.RoundNum(CDbl(.TXT_TOTAL_LOAN.Text) * CDbl(rate) / 12, 4))
                     .TXT_TOTAL_REPAYMENT.Text = CStr(PubTools.PubFunc.RoundNum(monthlyPay * years * 12, 4))
                     ' Total interest is built from the rounded display values, not from the
                     ' unrounded results.
