@@ -74,7 +74,7 @@ Partial Public Class Frm_Bank_Debt_Analysis
             ' Amounts are entered in units of ten thousand, so 30 becomes 300000. Every computed
             ' amount shown later is in the base unit.
             loanAmount = loanAmount * 10000
-            If Utilities.CommonFunctions.IsBlank(prepayAmount) Then
+            If Not CBool(prepay) OrElse Utilities.CommonFunctions.IsBlank(prepayAmount) Then
                 prepayAmount = 0
             Else
                 prepayAmount = prepayAmount * 10000
@@ -124,7 +124,7 @@ Partial Public Class Frm_Bank_Debt_Analysis
                 Else
                     ' This month's regular payment is made along with the prepayment, and
                     ' prepayTotal is what is paid now.
-                    paidPrincipal = paidPrincipal + monthlyPayment
+                    paidPrincipal = paidPrincipal + monthlyPayment - (loanAmount - paidPrincipal) * rate
                     prepayTotal = monthlyPayment + prepayAmount
                     If shortenTerm Then
                         accumulated = paidPrincipal + prepayAmount
@@ -139,6 +139,7 @@ Partial Public Class Frm_Bank_Debt_Analysis
                         ' Drops the period that overshot, so the new payment below comes out
                         ' slightly above monthlyPayment.
                         remainingPeriods = remainingPeriods - 1
+                        If remainingPeriods < 1 Then remainingPeriods = 1
                         newPayment = (loanAmount - paidPrincipal - prepayAmount) * (rate * Math.Pow(1 + rate, remainingPeriods)) / (Math.Pow(1 + rate, remainingPeriods) - 1)
                         ' The saving is the original schedule's total less everything paid so far,
                         ' now and under the new schedule.
@@ -169,7 +170,7 @@ Partial Public Class Frm_Bank_Debt_Analysis
                 .txtLoanAmount.Text = CStr(Utilities.CommonFunctions.RoundNumber(inputText * 1, 4))
                 .txtInterestRate.Text = CStr(CDbl(.txtInterestRate.Text) * 1)
                 inputText = .txtPrepayAmount.Text
-                If Not Utilities.CommonFunctions.IsBlank(inputText) Then
+                If Not Utilities.CommonFunctions.IsBlank(inputText) AndAlso IsNumeric(inputText) Then
                     .txtPrepayAmount.Text = CStr(Utilities.CommonFunctions.RoundNumber(inputText * 1, 4))
                 End If
                 .txtMonthlyPayment.Text = CStr(Utilities.CommonFunctions.RoundNumber(monthlyPayment, 4))
