@@ -7,7 +7,7 @@ Partial Public Class Frm_Bank_Debt_Analysis
     ''' </summary>
     Private Sub Calc_value()
         Dim aPrice, aTotal As Object
-        Dim aFee, aBrokerage As Integer
+        Dim aFee As Integer, aBrokerage As Double
         Dim aAmount As Object
         Dim aBondAmount As Integer
         Dim aTransactionCost As Object
