@@ -47,6 +47,8 @@ Partial Public Class Frm_Bank_Save_Analysis
             LoadAnalysisData(GetAnalysisQuery())
         Catch ex As Exception
             MsgBox("在分析时发生错误！" & ex.Message, MsgBoxStyle.Exclamation, "出错")
+        Finally
+            Call Common.FormHelper.EndWait()
         End Try
     End Sub
 
@@ -134,9 +136,10 @@ Partial Public Class Frm_Bank_Save_Analysis
                 .DataToolAdd_Add.Enabled = False
                 .GetDataFromDb()
             End With
-            Call Common.FormHelper.EndWait()
         Catch ex As Exception
             MsgBox("在查询时发生错误：" & ex.Message, MsgBoxStyle.Exclamation, "发生错误")
+        Finally
+            Call Common.FormHelper.EndWait()
         End Try
     End Sub
 
