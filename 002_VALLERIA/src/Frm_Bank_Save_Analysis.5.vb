@@ -100,14 +100,14 @@ Partial Public Class Frm_Bank_Save_Analysis
         ' while it is checked, so the two modes never run together.
         If Me.ToolStrip_Check.Checked = True Then Exit Sub
 
-        If Me.Chart1.ChartAreas.IndexOf("区域_成本月均分析") = -1 Then
+        If Me.Chart1.ChartAreas.IndexOf("图表_成本月均分析") = -1 Then
             Exit Sub
         End If
 
         ' Focus is taken so that the arrow, Enter and Backspace keys reach KeyDown.
         Me.Chart1.Focus()
         '设置记住当前光标的X坐标
-        Me.m_Mouse_Down_Pos_X = Me.Chart1.ChartAreas("区域_成本月均分析").CursorX.Position
+        Me.m_Mouse_Down_Pos_X = Me.Chart1.ChartAreas("图表_成本月均分析").CursorX.Position
     End Sub
 
     Private Sub Chart1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
@@ -153,12 +153,12 @@ Partial Public Class Frm_Bank_Save_Analysis
 
         ElseIf e.KeyCode = Keys.Back Then
             '还原缩放
-            Me.Chart1.ChartAreas("ChartArea1").AxisX.ScaleView.ZoomReset(1)
+            Me.Chart1.ChartAreas("图表_成本月均分析").AxisX.ScaleView.ZoomReset(1)
             ' ZoomReset(1) goes back one saved zoom level only, not to the full view.
-            Me.m_Mouse_Down_Pos_X = Me.Chart1.ChartAreas("ChartArea1").CursorX.Position
+            Me.m_Mouse_Down_Pos_X = Me.Chart1.ChartAreas("图表_成本月均分析").CursorX.Position
             '清空选择
-            Me.Chart1.ChartAreas("ChartArea1").CursorX.SelectionStart = Double.NaN
-            Me.Chart1.ChartAreas("ChartArea1").CursorX.SelectionEnd = Double.NaN
+            Me.Chart1.ChartAreas("图表_成本月均分析").CursorX.SelectionStart = Double.NaN
+            Me.Chart1.ChartAreas("图表_成本月均分析").CursorX.SelectionEnd = Double.NaN
         End If
     End Sub
 
