@@ -112,12 +112,10 @@ Partial Public Class Frm_Bank_Save_Analysis
                                     Rec_Array(i, j - 1) = .Get_Count_Down(Rec_Array(i, 4))
                                 Case 18
                                     Rec_Array(i, j - 1) = .Get_Current_FV(Rec_Array(i, 16), Rec_Array(i, 2), Rec_Array(i, 3), Rec_Array(i, 14), Rec_Array(i, 15), Rec_Array(i, 13))
-                                    j = j + 1
                                 Case 19
                                     Rec_Array(i, j - 1) = .Get_Interest(Rec_Array(i, 17), Rec_Array(i, 14))
                                 Case 20
                                     Rec_Array(i, j - 1) = .Get_Profit_Rate(Rec_Array(i, 18), Rec_Array(i, 17))
-                                    j = j + 1
                                 Case 21
                                     Rec_Array(i, j - 1) = .Get_Profit_Rate(Rec_Array(i, 18), Rec_Array(i, 14))
                                 Case 22
