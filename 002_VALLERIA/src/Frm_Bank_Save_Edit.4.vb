@@ -135,6 +135,7 @@ Partial Public Class Frm_Bank_Save_Edit
                 conditionText = accountKey & "' and b.Save_Type = '活期'"
                 queryText = "select count(*) as n from M_Bank_Save_Info b, M_Sys_Bank c where b.Card_Id = c.Card_Id and c.Card_No = '" & conditionText & ""
                 SharedData.PublicObjects.QueryRecordset = SharedData.PublicObjects.Database.QueryExt(CStr(queryText))
+                Try
                 If Not SharedData.PublicObjects.QueryRecordset.EOF Then
                     typeValue = SharedData.PublicObjects.QueryRecordset.Fields("n").Value
                     ' Multiplying by 1 forces a numeric compare. A zero value swaps in the other
@@ -143,10 +144,12 @@ Partial Public Class Frm_Bank_Save_Edit
                         listItems = Split(SaveTypeList, "|")
                     End If
                 End If
+                Finally
                 ' The connection is closed whether or not a row was found.
                 SharedData.PublicObjects.QueryRecordset.Close()
                 SharedData.PublicObjects.QueryRecordset = Nothing
                 SharedData.PublicObjects.Database.DbDisconnect()
+                End Try
             End If
 
             With wCBMxDnAf1o
