@@ -28,7 +28,7 @@ Partial Public Class Frm_Bank_Save_Edit
             Point_Arr = Split(Point_Info, ":")
             Account_No = Point_Arr(2)
             Account_Id = Bank_Save_Info.Get_Account_Id(Account_No)
-            If Not Bank_Save_Info.In_Db("Bank_No", "Name", Account_Id) Then Exit Sub
+            If Not Bank_Save_Info.In_Db("Bank_Account", "Id", Account_Id) Then Exit Sub
 
             Account_Info = Bank_Save_Info.GetInfo("Bank_Account", "Bank_AccountNo", "Id", Account_Id)
             Account_Arr = Split(Account_Info, " ")
