@@ -133,7 +133,7 @@ Partial Public Class Frm_Bank_Save_Mgr
             tmp_Ask_Text &= vbCrLf & "此操作将不可恢复！"
 
             ' Only an explicit No cancels. Yes goes straight on to deletion.
-            tmpResult = (MsgBox(tmp_Ask_Text, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "请确认") = MsgBoxResult.No)
+            tmpResult = (MsgBox(tmp_Ask_Text, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "请确认") = MsgBoxResult.No)
             If tmpResult Then
                 Exit Sub
             End If
@@ -232,13 +232,13 @@ Partial Public Class Frm_Bank_Save_Mgr
         tmpIndex = Cur_DataGridView.SelectedRows(0).Index
 
         ' Index 0 is tested first, so a single-row grid gets the first-row state, with Next and
-        ' Last enabled.
+        ' Last enabled only when further rows exist.
         tmpResult = (tmpIndex = 0)
         If tmpResult Then
             Btn_First.Enabled = False
             Btn_Prev.Enabled = False
-            Btn_Next.Enabled = True
-            Btn_Last.Enabled = True
+            Btn_Next.Enabled = (Cur_DataGridView.RowCount > 1)
+            Btn_Last.Enabled = (Cur_DataGridView.RowCount > 1)
         Else
             tmpResult = (tmpIndex = Cur_DataGridView.RowCount - 1)
             If tmpResult Then
