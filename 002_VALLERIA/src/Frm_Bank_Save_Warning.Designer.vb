@@ -134,6 +134,7 @@ Partial Class Frm_Bank_Save_Warning
         'Frm_Bank_Save_Warning
         '
         Me.AcceptButton = Me.CmdConfirm
+        Me.CancelButton = Me.CmdConfirm
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.Ivory
