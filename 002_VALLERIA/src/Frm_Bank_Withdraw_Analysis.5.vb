@@ -84,7 +84,7 @@ Partial Class Frm_Bank_Withdraw_Analysis
         ' Keyboard and mouse-leave handling run only while CheckBox1 is unchecked, the opposite of
         ' hover highlighting.
         If CheckBox1.Checked Then Exit Sub
-        If Chart1.ChartAreas.IndexOf("ChartArea1") = -1 Then Exit Sub
+        If Chart1.ChartAreas.IndexOf("ChartArea") = -1 Then Exit Sub
         Chart1.Focus()
         cnt = Chart1.ChartAreas("ChartArea").CursorX.Position
     End Sub
