@@ -373,9 +373,9 @@ Partial Public Class Frm_Bank_Withdraw_Edit
                                & TextTable.GetText(352104) & CommonFunctions.RoundNumber(account_info_arr(3), 4) & TextTable.GetText(352132)
             MsgBox(balance_message, MsgBoxStyle.Exclamation, TextTable.GetText(352138))
 
-            ' The second balance update runs whenever a target account text is present, using
-            ' new_z_balance as computed above.
-            If Not CommonFunctions.IsBlank(z_account_text) Then
+            ' The second balance update runs only for a transfer to a target account that is not
+            ' of the type at 351162, using new_z_balance as computed above.
+            If Not CommonFunctions.IsBlank(transfer_account_id) AndAlso withdraw_type <> TextTable.GetText(351162) Then
                 z_account_text_arr = Split(CStr(z_account_text), TextTable.GetText(352154), -1, CompareMethod.Binary)
                 account_id = z_account_text_arr(2)
                 account_id = GlobalData.Bank_Save_Info.Get_Account_Id(account_id)
