@@ -133,6 +133,11 @@ Partial Public Class Frm_Bank_Withdraw_Mgr
 
             End If
         Catch ex As Exception
+            If RsSearch IsNot Nothing AndAlso RsSearch.State = ADODB.ObjectStateEnum.adStateOpen Then
+                RsSearch.Close()
+                RsSearch = Nothing
+                DbConn.DbDisconnect()
+            End If
             MsgBox("조회처리중 오류가 발생하였습니다" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "오류 알림")
         End Try
 
