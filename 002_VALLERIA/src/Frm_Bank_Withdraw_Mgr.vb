@@ -93,7 +93,7 @@ Partial Public Class Frm_Bank_Withdraw_Mgr
             End If
             arrInfo = Split(retInfo, ",")
             fieldName = arrInfo(0)
-            fieldValue = arrInfo(1)
+            fieldValue = If(UBound(arrInfo) >= 1, arrInfo(1), "")
         End With
         ' Only the value goes through GetSqlValue; the field name is joined as it stands.
         Dim outLimit As Object = strHead & fieldName & strPart1 & strPart2 & GetSqlValue(fieldValue, 4) & strTail
