@@ -166,11 +166,14 @@ Partial Public Class Frm_Buy_Or_Rent_House
                 c_detail_load()
                 text_format_load()
             End If
-            DataAccess.PubVar.rs.Close()
-            DataAccess.PubVar.rs = Nothing
-            DataAccess.PubVar.db.DbDisconnect()
         Catch ex As Exception
             MsgBox(StrRes.StrTable.GetStr(372730) & ex.Message, vbExclamation + vbOKOnly, StrRes.StrTable.GetStr(372766))
+        Finally
+            If DataAccess.PubVar.rs IsNot Nothing Then
+                DataAccess.PubVar.rs.Close()
+                DataAccess.PubVar.rs = Nothing
+            End If
+            DataAccess.PubVar.db.DbDisconnect()
         End Try
 
     End Sub
