@@ -83,7 +83,7 @@ Partial Public Class Frm_Buy_Or_Rent_House
         If IsNothing(rate_val) Or IsNothing(nper_val) Or IsNothing(pmt_val) Or IsNothing(pv_val) Then Return fv_val
         If (Not IsNumeric(rate_val)) Or (Not IsNumeric(nper_val)) Or (Not IsNumeric(pmt_val)) Or (Not IsNumeric(pv_val)) Then Return fv_val
 
-        fv_val = PV(rate_val, nper_val - pmt_val, -pv_val, 0, DueDate.EndOfPeriod)
+        fv_val = FV(rate_val, nper_val, -pmt_val, -pv_val, DueDate.EndOfPeriod)
         fv_val = Math.Round(CDbl(fv_val), 4)
 
         Return fv_val
