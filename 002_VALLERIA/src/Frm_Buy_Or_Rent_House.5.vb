@@ -53,6 +53,7 @@ Partial Public Class Frm_Buy_Or_Rent_House
         push_house_nanner = ""
         If IsErrorValue(loan_amount) Or IsErrorValue(push_house_time) Then
         ElseIf Not IsNumeric(loan_amount) Or Not IsNumeric(push_house_time) Then
+        ElseIf push_house_time <= 0 Then
         ElseIf IsErrorValue(rate) Then
             push_house_nanner = loan_amount / push_house_time / 12
             push_house_nanner = RoundValue(push_house_nanner, 4)
