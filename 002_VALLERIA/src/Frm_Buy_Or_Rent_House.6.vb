@@ -157,6 +157,13 @@ Partial Public Class Frm_Buy_Or_Rent_House
             Close()
         Catch exception1 As Exception
             MsgBox(g_code.GroupCode(&H5B2B2) & exception1.Message, MsgBoxStyle.Exclamation, g_code.GroupCode(&H5B2D6))
+            If g_common.conn_db IsNot Nothing Then
+                If g_common.conn_db.State <> ADODB.ObjectStateEnum.adStateClosed Then
+                    g_common.conn_db.Close()
+                End If
+                g_common.conn_db = Nothing
+            End If
+            g_common.Pub_Conn_Switch.DbDisconnect()
         End Try
     End Sub
 
@@ -172,11 +179,14 @@ Partial Public Class Frm_Buy_Or_Rent_House
         ' Set before LoadModuleData so that control events raised while the data loads are already
         ' suppressed.
         isRefreshing = True
-        LoadModuleData()
-        ' The guarded handlers skip InitCommCtr and CreateCFJudgement during the refresh, so they
-        ' are run here once, in this order, before RefreshCommCtr.
-        RefreshAllCtr()
-        isRefreshing = False
+        Try
+            LoadModuleData()
+            ' The guarded handlers skip InitCommCtr and CreateCFJudgement during the refresh, so they
+            ' are run here once, in this order, before RefreshCommCtr.
+            RefreshAllCtr()
+        Finally
+            isRefreshing = False
+        End Try
     End Sub
 
     Private Sub txt_cqtdc_Validating(ByVal d As System.Object, ByVal e As System.EventArgs)
