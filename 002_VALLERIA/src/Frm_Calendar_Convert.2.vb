@@ -46,7 +46,7 @@ Partial Public Class Frm_Calendar_Convert
                 .cbIsRunYue.Checked = False
 
                 '------------------------------星期---------------------------
-                .cbxWeekDay.Text = ModPublic.gSystem.strWorkVer
+                .cbxWeekDay.SelectedIndex = Weekday(Today, FirstDayOfWeek.Monday) - 1
 
                 '------------------------------阴历 -------------------------
                 .nudYearNL.Value = Year(Today)
