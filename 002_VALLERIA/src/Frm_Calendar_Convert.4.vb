@@ -156,13 +156,13 @@ Partial Public Class Frm_Calendar_Convert
                     ' Drops the last four characters. Text shorter than that raises an error in
                     ' Mid.
                     s_dateName = Mid(s_dateName, 1, Len(s_dateName) - 4)
-                End If
 
-                '检查节气
-                s_jiaqiName = d_solarNum & ""
-                o_jieqi = cls_iChing.lSolarTerm(s_jiaqiName)
-                If Not IsEmptyValue(o_jieqi) Then
-                    s_jiaqiresult = s_jiaqiresult & ("" & o_jieqi & "")
+                    '检查节气
+                    s_jiaqiName = d_solarNum & ""
+                    o_jieqi = cls_iChing.lSolarTerm(s_jiaqiName)
+                    If Not IsEmptyValue(o_jieqi) Then
+                        s_jiaqiresult = s_jiaqiresult & ("" & o_jieqi & "")
+                    End If
                 End If
             End If
 
