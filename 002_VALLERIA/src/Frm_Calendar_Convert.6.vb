@@ -109,7 +109,7 @@ Partial Public Class Frm_Calendar_Convert
     ' opened.
     If MsgBox("警告，不推荐用然年，因为起始的生肖可以时时局或然局不同而产生错误的判断结果" + vbCrLf + _
               "您应该使用然时，因为然年中生肖，可以由多种排盘方法来得到，不唯一的. " + vbCrLf + _
-              "还要继续推算么", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "您是否继续推算?") = MsgBoxResult.No Then
+              "还要继续推算么", MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "您是否继续推算?") = MsgBoxResult.No Then
       Exit Sub
     End If
 
