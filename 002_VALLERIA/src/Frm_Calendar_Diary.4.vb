@@ -69,7 +69,7 @@ Partial Public Class Frm_Calendar_Diary
                 Exit Sub
             End If
 
-            If Not User_Operation_Allowed(Frm_DiaryInfo.Name) Then
+            If Not User_Operation_Allowed(If(JYCmd = "JYTZiLiao4", Frm_Payout_Mgr.Name, Frm_Income_Mgr.Name)) Then
                 MsgBox("您没有使用此功能的权限。", MsgBoxStyle.Exclamation, "权限不足")
                 Exit Sub
             End If
