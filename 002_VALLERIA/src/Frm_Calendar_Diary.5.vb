@@ -23,7 +23,7 @@ Partial Public Class Frm_Calendar_Diary
             sJoin = ""
             strSQL = "select  M_Date_value,M_Text from SPTV_Month where  ((((M_date_type)='C' Or (M_date_type)='K')))   and M_Date_value>='"
             strSQL &= sJoin & "" & sYearD
-            strSQL &= sJoin & "' and M_Date_value<='" & eYearD
+            strSQL &= sJoin & "' and M_Date_value<='" & eYearD & "'"
 
             ResultSet = DB.QueryExt(strSQL)
             ' Sorting by date keeps the grid rows in date order.
@@ -39,7 +39,7 @@ Partial Public Class Frm_Calendar_Diary
             OutGrid.Columns(1).HeaderCell.Value = "內容"
 
             For RowNum = 0 To OutGrid.RowCount - 1
-                Temp4 = ResultSet.Fields(1).Value
+                Temp4 = ResultSet.Fields(0).Value
                 Temp4 = Strings.Right(Temp4, Len(Temp4) - InStr(Temp4, "") - 1)
                 ' The last four characters are month and day, and everything before them is the
                 ' year; for "20240315" this gives year "2024", month "03" and day "15".
@@ -60,7 +60,7 @@ Partial Public Class Frm_Calendar_Diary
 
                 OutGrid.Rows(RowNum).Cells(0).Value = TempString & "" & Temp2 & "" & Temp1 & "" & Temp8(Temp5)
 
-                Temp4 = ResultSet.Fields(3).Value
+                Temp4 = ResultSet.Fields(1).Value
                 ' A null entry text becomes an empty cell.
                 Temp1No = IsNullValue(Temp4)
                 If Temp1No Then
@@ -76,16 +76,18 @@ Partial Public Class Frm_Calendar_Diary
             OutGrid.RowsDefaultCellStyle.WrapMode = DataGridViewTriState.True
             OutGrid = Nothing
 
-            ResultSet.Close()
-            ResultSet = Nothing
-            DB.DbDisconnect()
-
             clGrid = GridSetting
             clGrid.DataGridViewFormatSetting(DgvDiary, "", False, -1, "")
             clGrid = Nothing
 
         Catch ex As Exception
             MsgBox("計算資料時遇到了一個錯誤。" & ex.Message, vbExclamation, "提示")
+        Finally
+            If ResultSet IsNot Nothing Then
+                ResultSet.Close()
+                ResultSet = Nothing
+            End If
+            DB.DbDisconnect()
         End Try
 
     End Sub
@@ -171,7 +173,7 @@ Partial Public Class Frm_Calendar_Diary
             Exit Sub
         End If
 
-        MsgResPub = MsgBox("", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "") = MsgBoxResult.No
+        MsgResPub = MsgBox("", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "") = MsgBoxResult.No
         If MsgResPub Then
             Exit Sub
         End If
