@@ -359,6 +359,7 @@ Public Class Frm_Calendar_More_Detail
             End If
 
         Catch ex As Exception
+            isCloseCurrForm = True
             MsgBox("帮助页面初始化错误:" & ex.Message, vbExclamation, "")
             Return
         End Try
