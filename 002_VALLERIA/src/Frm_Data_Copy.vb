@@ -63,7 +63,7 @@ Public Class Frm_Data_Copy
         End Select
 
         ' Answering No leaves the dialog open so the user can pick another date.
-        If MsgBox("确定要复制所选日期的记录吗？", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "复制确认") = MsgBoxResult.No Then
+        If MsgBox("确定要复制所选日期的记录吗？", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "复制确认") = MsgBoxResult.No Then
             Exit Sub
         End If
         If Not IsDate(datecopy) Then
