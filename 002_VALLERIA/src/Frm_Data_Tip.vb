@@ -31,7 +31,7 @@ Public Class Frm_Data_Tip
                 ExportPublic = DateAdd(DateInterval.Day, -15, Today)
                 whereClause = ""
             Case "上周"
-                ExportPublic = DateAdd(DateInterval.Weekday, -1, Today)
+                ExportPublic = DateAdd(DateInterval.WeekOfYear, -1, Today)
                 whereClause = ""
             Case "去年"
                 ExportPublic = DateAdd(DateInterval.Year, -1, Today)
