@@ -122,7 +122,7 @@ Partial Public Class Frm_Family_Member_Edit
             Else
                 Confirm_Message = "Str_404870"
             End If
-            If MsgBox(Confirm_Message, vbYesNo + vbCritical + vbQuestion, "Str_404894") = vbNo Then Exit Function
+            If MsgBox(Confirm_Message, vbYesNo + vbQuestion, "Str_404894") = vbNo Then Exit Function
 
             ' An empty secret also clears its note. The values are encoded only when EwQ67AqpaX is
             ' set; otherwise they are saved as entered.
