@@ -51,7 +51,7 @@ Partial Public Class Frm_Family_Member_Mgr
             info(4) = vbCrLf & vbCrLf & "注意:此操作覆盖撤消!"
 
             ' True means the user answered No, so nothing is logged or deleted.
-            YesOrNo = MsgBox(String.Concat(info), MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "删除审核") = MsgBoxResult.No
+            YesOrNo = MsgBox(String.Concat(info), MsgBoxStyle.YesNo + MsgBoxStyle.Question, "删除审核") = MsgBoxResult.No
 
             If True = YesOrNo Then
                 Exit Sub
