@@ -11,7 +11,7 @@ Partial Public Class Frm_Finance_Budget_Analysis
     ''' <summary>
     ''' Anchor for the start of the chart selection.
     ''' </summary>
-    Private CursorXPosition As Double
+    Private CursorXPosition As Double = Double.NaN
 
     ''' <summary>
     ''' Returning False for Left and Right keeps the form from treating them as focus-moving dialog
@@ -29,7 +29,7 @@ Partial Public Class Frm_Finance_Budget_Analysis
         Dim temp_cursor As System.Windows.Forms.DataVisualization.Charting.Cursor
 
         If e.KeyCode = Keys.Right Then
-            If CursorXPosition = Double.NaN Then
+            If Double.IsNaN(CursorXPosition) Then
                 CursorXPosition = DataPivotChart.ChartAreas("ChartArea1").CursorX.Position
             End If
             temp_cursor = DataPivotChart.ChartAreas("ChartArea1").CursorX
@@ -37,7 +37,7 @@ Partial Public Class Frm_Finance_Budget_Analysis
             ' becomes 6.
             temp_cursor.Position = temp_cursor.Position + DataPivotChart.ChartAreas("ChartArea1").CursorX.Interval
         ElseIf e.KeyCode = Keys.Left Then
-            If CursorXPosition = Double.NaN Then
+            If Double.IsNaN(CursorXPosition) Then
                 CursorXPosition = DataPivotChart.ChartAreas("ChartArea1").CursorX.Position
             End If
             temp_cursor = DataPivotChart.ChartAreas("ChartArea1").CursorX
