@@ -54,6 +54,9 @@ Partial Public Class Frm_Finance_Budget_Analysis
             SqlStr = zbPxagZoIwl(415190)
             s8uxIuTcCe2 = Qfwx3NuOw8n.QueryExt(SqlStr)
             If s8uxIuTcCe2.EOF Then
+                s8uxIuTcCe2.Close()
+                s8uxIuTcCe2 = Nothing
+                Qfwx3NuOw8n.DbDisconnect()
                 ArrList = Split("", Sep)
                 With pCombo
                     .BeginUpdate()
