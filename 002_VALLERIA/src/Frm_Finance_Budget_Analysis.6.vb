@@ -35,7 +35,7 @@ Partial Public Class Frm_Finance_Budget_Analysis
         If Chart1XySeries.ToString = "批   复" Or Chart1XySeries.ToString = "批   复数" Then
             ' The point must be read before the loop clears it, or the check would only ever see
             ' the cleared value.
-            If Chart1.Series(2).Points(result.PointIndex).CustomProperties = Chr(8) Then
+            If Chart1.Series(2).Points(result.PointIndex).CustomProperties = "年度预算批复数" Then
                 IsShowLabel = True
             Else
                 IsShowLabel = False
@@ -58,7 +58,7 @@ Partial Public Class Frm_Finance_Budget_Analysis
             End If
 
         ElseIf Chart1XySeries.ToString = "日均出院费用" Or Chart1XySeries.ToString = "平均住院费用" Then
-            If Chart1.Series(1).Points(result.PointIndex).CustomProperties = Chr(8) Then
+            If Chart1.Series(1).Points(result.PointIndex).CustomProperties = "年度累计预算数" Then
                 IsShowLabel = True
             Else
                 IsShowLabel = False
@@ -80,7 +80,7 @@ Partial Public Class Frm_Finance_Budget_Analysis
 
         Else
             ' Any other name, including that of a hit chart area, falls through to series 0.
-            If Chart1.Series(0).Points(result.PointIndex).CustomProperties = Chr(8) Then
+            If Chart1.Series(0).Points(result.PointIndex).CustomProperties = "年度执行累计数" Then
                 IsShowLabel = True
             Else
                 IsShowLabel = False
