@@ -133,7 +133,7 @@ Partial Public Class Frm_Finance_Budget_Edit
             confirm_msg = ""
         End If
 
-        If MsgBox(confirm_msg, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "") = MsgBoxResult.No Then
+        If MsgBox(confirm_msg, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "") = MsgBoxResult.No Then
             Exit Function
         End If
 
