@@ -147,7 +147,7 @@ Partial Public Class Frm_Finance_Budget_Mgr
                                                                     "From tStock_Head " & _
                                                                     "Inner JOIN tStock_List On tStock_List.cn = tStock_Head.cn Where tStock_List.old_Goods_No Is Null) As tStock_List " & _
                                                     "Right JOIN " & _
-                                                                    "(Select tStock_Head.No_In,tStock_Head.rq_In,(1- tStock_Head.State) as R_State  " & _
+                                                                    "(Select tStock_Head.No_In,tStock_Head.rq_In,(1- tStock_Head.State) as R_State,  " & _
                                                                                     "tStock_List.CL_CN,tStock_List.Goods_No  " & _
                                                                     "From tStock_Head  " & _
                                                                     "INNER JOIN tStock_List On tStock_List.CN = tStock_Head.CN Where tStock_List.Old_Goods_No Is Null) As tStock_List_2 " & _
