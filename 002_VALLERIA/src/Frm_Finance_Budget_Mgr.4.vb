@@ -92,7 +92,7 @@ Partial Public Class Frm_Finance_Budget_Mgr
     End Sub
 
     Private Sub rb_datatable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        DataViewText()
+        DataViewTable()
 
     End Sub
 
