@@ -48,6 +48,12 @@ Partial Public Class Frm_Finance_Budget_Mgr
             ' Any failure in the query or the binding ends up here, and the combo box keeps
             ' whatever list it had.
             MsgBox("查询数据时出错！" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "提示")
+        Finally
+            If PubRs IsNot Nothing Then
+                PubRs.Close()
+                PubRs = Nothing
+                PubDb.DbDisconnect()
+            End If
         End Try
     End Sub
 
@@ -106,7 +112,7 @@ Partial Public Class Frm_Finance_Budget_Mgr
             End If
             SplitObjList = Split(CStr(RetInfo), "")
             strValue0 = SplitObjList(0)
-            strValue1 = SplitObjList(1)
+            strValue1 = If(SplitObjList.Length > 1, SplitObjList(1), "")
         End With
         ' Result order: head, first part, quote, mid, second part through FmtValue, then tail.
         strResult = strHead & strValue0 & strQuote
