@@ -124,9 +124,9 @@ Partial Public Class Frm_Finance_State_Analysis
         cmb_time = cmbTTime
         ' BeginUpdate and EndUpdate stop the list from redrawing while its items are replaced.
         cmb_time.BeginUpdate()
-        ' The trailing "~" makes Split return five items: the four labels and a final empty
-        ' string.
-        arr_title = Split("分析日期:~" + "分期月数:~" + "分期时间起期:~" + "分期时间止期:~", "~")
+        ' The leading "~" makes Split return five items: an empty first item (no quarter) and
+        ' the quarters 1 to 4.
+        arr_title = Split("~1~2~3~4", "~")
         cmb_time.DataSource = arr_title
         cmb_time.EndUpdate()
         cmb_time = Nothing
