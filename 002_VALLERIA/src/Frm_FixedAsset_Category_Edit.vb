@@ -236,6 +236,12 @@ Public Class Frm_FixedAsset_Category_Edit
       Exit Function
     End If
 
+    If InStr(CStr(CategoryName) & CStr(Remark), "|") > 0 Then
+      MsgBox("名称和备注不能包含字符""|""。", MsgBoxStyle.Exclamation, "出错")
+      If InStr(CStr(CategoryName), "|") > 0 Then txtCategoryName.Focus() Else txtRemark.Focus()
+      Exit Function
+    End If
+
     If Not gf_Is_Empty(m_CategoryId) Then
       sMsg = "确定要保存修改吗？"
     Else
@@ -263,8 +269,13 @@ Public Class Frm_FixedAsset_Category_Edit
         ' This stores the inverse of the checkbox, matching how LoadCurCategory reads it back.
         info &= IIf(CBool(isEnabledValue), False, True) & "|"
         '创建人、创建时间
-        info = info & gl_CurUsrID & "|"
-        info = info & gf_Format_DateTime(Now) & "|"
+        If Not gf_Is_Empty(m_CategoryId) Then
+          info = info & txtCreator.Text & "|"
+          info = info & txtCreateDate.Text & "|"
+        Else
+          info = info & gl_CurUsrID & "|"
+          info = info & gf_Format_DateTime(Now) & "|"
+        End If
         '更新人、更新时间
         info = info & gl_CurUsrID & "|"
         info &= gf_Format_DateTime(Now)
