@@ -69,6 +69,11 @@ Partial Public Class Frm_FixedAsset_Category_Mgr
 				.Columns(2).Frozen = True
 			End With
 		Catch ex As Exception
+			If g_Rs IsNot Nothing Then
+				If g_Rs.State = ObjectStateEnum.adStateOpen Then g_Rs.Close()
+				g_Rs = Nothing
+				g_Db.DbDisconnect()
+			End If
 			MsgBox("" & ex.Message, MsgBoxStyle.Exclamation, "")
 		End Try
 	End Sub
