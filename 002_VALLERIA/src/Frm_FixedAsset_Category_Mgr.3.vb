@@ -47,7 +47,7 @@ Step_3:
 
 Step_4:
             Dim No_Select = MsgBox(String.Concat(s_warning), _
-                                  MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.Question, _
+                                  MsgBoxStyle.Critical + MsgBoxStyle.YesNo, _
                                   "警告：关联数据将被删除。是否继续")
 
 Step_5:
