@@ -486,7 +486,7 @@ Partial Public Class Frm_FixedAssets_Analysis
                     End With
                     With Series4
                         .BorderWidth = 4
-                        .Color = Color.Green
+                        .Color = Color.Orange
                     End With
                 ElseIf rbPie.Checked Then
                     Chart_Type = SeriesChartType.Pie
@@ -537,7 +537,7 @@ Partial Public Class Frm_FixedAssets_Analysis
                     End With
                     With Series4
                         .BorderWidth = 1
-                        .Color = Color.Purple
+                        .Color = Color.Orange
                     End With
                 End If
                 ' Cursor, zoom and scroll bar apply only to line and column charts, which have
@@ -702,6 +702,11 @@ Partial Public Class Frm_FixedAssets_Analysis
         Catch ex As Exception
             ' Any failure while reading, grouping or drawing ends up here. Steps already done
             ' stay as they are; for example, the grid may be filled while the chart is not.
+            If Rs IsNot Nothing Then
+                If Rs.State = ADODB.ObjectStateEnum.adStateOpen Then Rs.Close()
+                Rs = Nothing
+                DbCon.DbDisconnect()
+            End If
             MsgBox("" & ex.Message, MsgBoxStyle.Exclamation, "")
         End Try
     End Sub
