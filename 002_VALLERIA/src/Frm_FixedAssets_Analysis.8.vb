@@ -38,7 +38,7 @@ Partial Public Class Frm_FixedAssets_Analysis
 
         If area.Name = "" Or area.Name = "" Then
             ' Records the old state before the loop below wipes it.
-            If BarChart.Series(3).Points(result.PointIndex).CustomProperties = "Selected" Then
+            If BarChart.Series(3).Points(result.PointIndex).CustomProperties = "Selected=True" Then
                 isChange = True
             Else
                 isChange = False
@@ -51,14 +51,14 @@ Partial Public Class Frm_FixedAssets_Analysis
             ' cleared.
             If result.ChartElementType = ChartElementType.DataPoint Then
                 P1 = BarChart.Series(3).Points(result.PointIndex)
-                P1.CustomProperties = "Selected"
+                P1.CustomProperties = "Selected=True"
             End If
             If result.ChartElementType = ChartElementType.LegendItem Then
                 P1 = BarChart.Series(3).Points(result.PointIndex)
-                P1.CustomProperties = "Selected"
+                P1.CustomProperties = "Selected=True"
             End If
         ElseIf area.Name = "" Or area.Name = "" Then
-            If BarChart.Series(2).Points(result.PointIndex).CustomProperties = "Selected" Then
+            If BarChart.Series(2).Points(result.PointIndex).CustomProperties = "Selected=True" Then
                 isChange = True
             Else
                 isChange = False
@@ -67,14 +67,14 @@ Partial Public Class Frm_FixedAssets_Analysis
             If isChange Then Return
             If result.ChartElementType = ChartElementType.DataPoint Then
                 P1 = BarChart.Series(2).Points(result.PointIndex)
-                P1.CustomProperties = "Selected"
+                P1.CustomProperties = "Selected=True"
             End If
             If result.ChartElementType = ChartElementType.LegendItem Then
                 P1 = BarChart.Series(2).Points(result.PointIndex)
-                P1.CustomProperties = "Selected"
+                P1.CustomProperties = "Selected=True"
             End If
         ElseIf area.Name = "" Or area.Name = "" Then
-            If BarChart.Series(1).Points(result.PointIndex).CustomProperties = "Selected" Then
+            If BarChart.Series(1).Points(result.PointIndex).CustomProperties = "Selected=True" Then
                 isChange = True
             Else
                 isChange = False
@@ -83,14 +83,14 @@ Partial Public Class Frm_FixedAssets_Analysis
             If isChange Then Return
             If result.ChartElementType = ChartElementType.DataPoint Then
                 P1 = BarChart.Series(1).Points(result.PointIndex)
-                P1.CustomProperties = "Selected"
+                P1.CustomProperties = "Selected=True"
             End If
             If result.ChartElementType = ChartElementType.LegendItem Then
                 P1 = BarChart.Series(1).Points(result.PointIndex)
-                P1.CustomProperties = "Selected"
+                P1.CustomProperties = "Selected=True"
             End If
         Else
-            If BarChart.Series(0).Points(result.PointIndex).CustomProperties = "Selected" Then
+            If BarChart.Series(0).Points(result.PointIndex).CustomProperties = "Selected=True" Then
                 isChange = True
             Else
                 isChange = False
@@ -99,11 +99,11 @@ Partial Public Class Frm_FixedAssets_Analysis
             If isChange Then Return
             If result.ChartElementType = ChartElementType.DataPoint Then
                 P1 = BarChart.Series(0).Points(result.PointIndex)
-                P1.CustomProperties = "Selected"
+                P1.CustomProperties = "Selected=True"
             End If
             If result.ChartElementType = ChartElementType.LegendItem Then
                 P1 = BarChart.Series(0).Points(result.PointIndex)
-                P1.CustomProperties = "Selected"
+                P1.CustomProperties = "Selected=True"
             End If
         End If
     End Sub
