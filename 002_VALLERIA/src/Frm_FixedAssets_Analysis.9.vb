@@ -33,9 +33,19 @@ Partial Public Class Frm_FixedAssets_Analysis
         If element Is Nothing Then element = hit.Series
         If element Is Nothing Then Exit Sub
 
-        ' Off any point, the handler exits before the reset loops, so the last highlight and
-        ' cursor shape stay until a point is hit again.
-        If hit.PointIndex < 0 Then Exit Sub
+        ' Off any point, the highlighted series are reset and the cursor shape restored before
+        ' the handler exits.
+        If hit.PointIndex < 0 Then
+            For i As Integer = 0 To Math.Min(3, Chart_Analysis.Series.Count - 1)
+                For Each pt In Chart_Analysis.Series(i).Points
+                    pt.BackSecondaryColor = Color.Black
+                    pt.BackHatchStyle = ChartHatchStyle.None
+                    pt.BorderWidth = 1
+                Next
+            Next
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
 
         If element.Name = "" Or element.Name = "" Then
 
