@@ -133,7 +133,7 @@ Partial Public Class Frm_FixedAssets_Edit
             confirmText = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(461172)
         End If
 
-        If MsgBox(confirmText, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(461196)) = MsgBoxResult.No Then
+        If MsgBox(confirmText, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(461196)) = MsgBoxResult.No Then
             Exit Function
         End If
 
