@@ -126,14 +126,14 @@ Partial Public Class Frm_FixedAssets_Mgr
             If bFlag Then Exit Sub
 
             childIndex = .SelectedRows(0).Index
-            ' Index 0 is tested first, so a single-row grid (index 0 is also RowCount - 1) leaves
-            ' Down and Last enabled.
+            ' Index 0 is tested first; Down and Last stay enabled only when a later row exists
+            ' (in a single-row grid index 0 is also RowCount - 1).
             bFlag = childIndex = 0
             If bFlag Then
                 btnFirst.Enabled = False
                 btnUp.Enabled = False
-                btnDown.Enabled = True
-                btnLast.Enabled = True
+                btnDown.Enabled = childIndex < .RowCount - 1
+                btnLast.Enabled = childIndex < .RowCount - 1
             Else
                 bFlag = childIndex = .RowCount - 1
                 If bFlag Then
