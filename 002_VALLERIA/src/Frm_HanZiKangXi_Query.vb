@@ -44,7 +44,7 @@ Public Class Frm_HanZiKangXi_Query
 
         ' Single quotes are doubled so the input stays inside the SQL literal; an input of '
         ' becomes ''.
-        mSQL = "select 笔顺编号 from 康熙字典部首索引 where 字形 = '" & Replace(CStr(xName), "'", "''") & "' "
+        mSQL = "select 笔顺编号, 内容 from 康熙字典部首索引 where 字形 = '" & Replace(CStr(xName), "'", "''") & "' "
 
         rs = myConn.QueryExt(mSQL)
 
