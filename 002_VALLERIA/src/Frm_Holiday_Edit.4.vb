@@ -42,7 +42,9 @@ Partial Public Class Frm_Holiday_Edit
 
         ' Keeps only the text before the first occurrence of the separator, so whatever follows it
         ' in the combo text is not stored.
-        objCategory = Strings.Left(objCategory, InStr(objCategory, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(475846)) - 1)
+        If InStr(objCategory, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(475846)) > 0 Then
+            objCategory = Strings.Left(objCategory, InStr(objCategory, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(475846)) - 1)
+        End If
 
         objLimitChecked = AMAMpoGDgId.Checked
 
