@@ -12,7 +12,7 @@ Partial Public Class Frm_Holiday_Edit
             If Not From_Frm_open Then
                 Return
             End If
-            If MsgBox("", vbYesNo Or vbCritical Or vbQuestion, "") = MsgBoxResult.Yes Then
+            If MsgBox("", vbYesNo Or vbQuestion, "") = MsgBoxResult.Yes Then
                 Global_Variable.this_year_Holiday.getThisYearHoliday()
                 module_function.Main_Window()
                 With Frm_Main_SuspensionWindow
