@@ -166,6 +166,13 @@ Partial Public Class Frm_Holiday_Setting_Mgr
 
             Call SetDataGridViewStyle()
         Catch ex As Exception
+            If PubRs IsNot Nothing Then
+                If (PubRs.State And ObjectStateEnum.adStateOpen) <> 0 Then
+                    PubRs.Close()
+                End If
+                PubRs = Nothing
+                PubDb.DbDisconnect()
+            End If
             MsgBox("查询数据库时发生错误，文件位置：公共假日类型维护01，错误信息：" & ex.Message, MsgBoxStyle.Exclamation, "友情提示")
             Exit Sub
         End Try
