@@ -26,7 +26,7 @@ Partial Public Class Frm_House_Edit
             result = Not DataProvider.In_Db("House", "Unique_Number", MyUniqueNumber)
 
             If result = True Then
-                MsgBox("منبع پولی که انتخاب شده سرجمع پول هارا کم میکند ", MsgBoxStyle.Exclamation, "توجه")
+                MsgBox("رکوردی با این شماره یافت نشد", MsgBoxStyle.Exclamation, "توجه")
                 Close()
                 Exit Sub
             End If
