@@ -137,7 +137,7 @@ Partial Public Class Frm_House_Edit
 
             ' Answering No exits before any id is requested, any file is copied or anything is
             ' saved.
-            If MsgBox(sMessage, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "[493048]") = MsgBoxResult.No Then
+            If MsgBox(sMessage, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "[493048]") = MsgBoxResult.No Then
                 Exit Function
             End If
 
