@@ -37,6 +37,7 @@ Partial Public Class Frm_House_Mgr
     ''' </summary>
     Private Sub Init_ComboBox()
         Dim Se_FwJg As ComboBox
+        Dim Rs_Open As Boolean = False
         Try
             Se_FwJg = Fw_FwJg
 
@@ -59,6 +60,7 @@ Partial Public Class Frm_House_Mgr
 
             Dim SQL_String As String = "select set_value from t_setting where set_item='房产结构'"
             GlobalModule.G_Rs = GlobalModule.G_Db.QueryExt(SQL_String)
+            Rs_Open = True
 
             Dim h_jg As Object()
             ' With no rows, Split of an empty string gives one empty element, so the list shows a
@@ -85,6 +87,7 @@ Partial Public Class Frm_House_Mgr
             ' All rows are read before the shared recordset is closed and the connection is
             ' dropped.
             GlobalModule.G_Db.DbDisconnect()
+            Rs_Open = False
 
             h_jg = Split(SQL_jg, TempStr_Special)
             With Se_FwJg
@@ -94,6 +97,14 @@ Partial Public Class Frm_House_Mgr
             End With
         Catch ex As Exception
             MsgBox(GetResString(498206) + ex.Message, MsgBoxStyle.Exclamation, GetResString(498242))
+        Finally
+            If Rs_Open Then
+                If GlobalModule.G_Rs IsNot Nothing AndAlso GlobalModule.G_Rs.State = ObjectStateEnum.adStateOpen Then
+                    GlobalModule.G_Rs.Close()
+                End If
+                GlobalModule.G_Rs = Nothing
+                GlobalModule.G_Db.DbDisconnect()
+            End If
         End Try
     End Sub
 
