@@ -58,6 +58,11 @@ Partial Public Class Frm_House_Mgr
             End With
             RefreshStatus()
         Catch ex As Exception
+            If CurData IsNot Nothing Then
+                CurData.Close()
+                CurData = Nothing
+                DbConn.DbDisconnect()
+            End If
             MsgBox("Ê∑ªÂä†‰∏öÂä°ÂèóÁêÜÊÄªÊï∞ÊçÆÈõÜÂ§±Ë¥•ÔºÅ" & ex.Message, MsgBoxStyle.Exclamation, "Á≥ªÁªüÊèêÁ§∫")
         End Try
     End Sub
