@@ -143,12 +143,12 @@ Partial Public Class Frm_House_Mgr
         End If
         tmpRowId = tmpDataGrid.SelectedRows(0).Index
         ' The first-row test runs first, so a grid with one row (index 0) takes this branch and
-        ' leaves Next and Last enabled.
+        ' enables Next and Last only when further rows exist.
         If (tmpRowId = 0) Then
             Me.csbFirst.Enabled = False
             Me.csbPrevious.Enabled = False
-            Me.csbNext.Enabled = True
-            Me.csbLast.Enabled = True
+            Me.csbNext.Enabled = (tmpDataGrid.RowCount > 1)
+            Me.csbLast.Enabled = (tmpDataGrid.RowCount > 1)
         ElseIf (tmpRowId = tmpDataGrid.RowCount - 1) Then
             Me.csbFirst.Enabled = True
             Me.csbPrevious.Enabled = True
