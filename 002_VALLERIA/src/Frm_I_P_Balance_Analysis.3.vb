@@ -102,6 +102,9 @@ Partial Public Class Frm_I_P_Balance_Analysis
                 ' MAX over an empty table returns NULL, which is not numeric. If neither table has
                 ' a year, the sub returns before the grid is filled.
                 If Not IsNumeric(Max_Year_2) And Not IsNumeric(Max_Year_1) Then
+                    Module_Main.RS.Close()
+                    Module_Main.RS = Nothing
+                    Module_Main.DB_Operate.DbDisconnect()
                     Exit Sub
                 End If
 
@@ -777,7 +780,7 @@ Partial Public Class Frm_I_P_Balance_Analysis
                     tmpLegend.LegendStyle = LegendStyle.Column
                     tmpLegend.Docking = Docking.Right
                     tmpLegend.Alignment = StringAlignment.Near
-                    tmpLegend.InsideChartArea = ""
+                    tmpLegend.InsideChartArea = "ChartArea1"
                     tmpLegend.BackColor = Color.Transparent
 
                 End If
@@ -833,6 +836,12 @@ Partial Public Class Frm_I_P_Balance_Analysis
             ' Any failure while querying, filling the grid or building the chart ends here with a
             ' message. The chart is left as far as it had been built.
             MsgBox("Error chart: " & ex.Message, MsgBoxStyle.Exclamation, "Error Message")
+
+            If Module_Main.RS IsNot Nothing AndAlso Module_Main.RS.State <> 0 Then
+                Module_Main.RS.Close()
+                Module_Main.RS = Nothing
+            End If
+            Module_Main.DB_Operate.DbDisconnect()
 
             Exit Sub
 
