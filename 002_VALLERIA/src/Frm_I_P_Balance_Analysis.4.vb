@@ -130,8 +130,17 @@ Partial Public Class Frm_I_P_Balance_Analysis
             chartArea = hitInfo.Series
         End If
 
-        If chartArea Is Nothing Then Exit Sub
-        If hitInfo.PointIndex < 0 Then Exit Sub
+        If chartArea Is Nothing Or hitInfo.PointIndex < 0 Then
+            For i As Integer = 0 To Math.Min(2, chart1.Series.Count - 1)
+                For Each dp1 In chart1.Series(i).Points
+                    dp1.BackSecondaryColor = Color.Black
+                    dp1.BackHatchStyle = ChartHatchStyle.None
+                    dp1.BorderWidth = 1
+                Next
+            Next
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
 
         If chartArea.Name = "Raw_Value" Or chartArea.Name = "U_Limit" Then
 
