@@ -223,7 +223,7 @@ Partial Public Class Frm_Income_Analysis
 
             ' A zero-width selection would zoom to a view of size zero, so Return does nothing
             ' until a range is selected.
-            If startPosition = finishPosition Then Exit Sub
+            If startPosition = finishPosition Or Double.IsNaN(startPosition) Or Double.IsNaN(finishPosition) Then Exit Sub
 
             ' The last argument saves the current view before zooming, which lets the
             ' Backspace branch step back one zoom level with ZoomReset(1).
