@@ -487,7 +487,7 @@ Partial Class Frm_Income_Edit
         'chk_Refresh
         '
         Me.chk_Refresh.AutoSize = True
-        Me.chk_Refresh.Location = New System.Drawing.Point(343, 277)
+        Me.chk_Refresh.Location = New System.Drawing.Point(343, 3)
         Me.chk_Refresh.Name = "chk_Refresh"
         Me.chk_Refresh.Size = New System.Drawing.Size(72, 16)
         Me.chk_Refresh.TabIndex = 4
