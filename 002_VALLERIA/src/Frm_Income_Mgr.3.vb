@@ -74,7 +74,7 @@ Partial Public Class Frm_Income_Mgr
                 dt = DateAdd(DateInterval.Month, -1, CDate(v))
                 i = CInt(DateDiff(DateInterval.Day, CDate(ds), dt))
                 If i > 0 Then
-                    If MsgBox(DecodeStr(529306), MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, DecodeStr(529356)) = MsgBoxResult.No Then Exit Sub
+                    If MsgBox(DecodeStr(529306), MsgBoxStyle.YesNo Or MsgBoxStyle.Question, DecodeStr(529356)) = MsgBoxResult.No Then Exit Sub
                 End If
             End If
 
