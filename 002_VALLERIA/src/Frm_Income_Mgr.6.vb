@@ -56,7 +56,7 @@ Partial Public Class Frm_Income_Mgr
             msg &= vbCrLf & "删除后不能恢复!"
 
             ' Only a No answer cancels the delete.
-            cancel = MsgBox(msg, MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "确认删除") = MsgBoxResult.No
+            cancel = MsgBox(msg, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "确认删除") = MsgBoxResult.No
 
             If cancel Then Exit Sub
 
@@ -173,8 +173,8 @@ Partial Public Class Frm_Income_Mgr
         If current_row_index = 0 Then
             btnFirst.Enabled = False
             btnPrevious.Enabled = False
-            btnNext.Enabled = True
-            btnLast.Enabled = True
+            btnNext.Enabled = current_row_index < dgv.RowCount - 1
+            btnLast.Enabled = current_row_index < dgv.RowCount - 1
         ElseIf current_row_index = dgv.RowCount - 1 Then
             btnFirst.Enabled = True
             btnPrevious.Enabled = True
