@@ -412,14 +412,13 @@ Partial Class Frm_Income_Period_Compare_Stat
         'StripMenuCopy
         '
         Me.StripMenuCopy.Name = "zccMjDpAnSx"
-        Me.StripMenuCopy.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.A), System.Windows.Forms.Keys)
+        Me.StripMenuCopy.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
         Me.StripMenuCopy.Size = New System.Drawing.Size(145, 22)
         Me.StripMenuCopy.Text = "复制(&C)"
         '
         'StripMenuCopyAll
         '
         Me.StripMenuCopyAll.Name = "UMuMjLo6bZu"
-        Me.StripMenuCopyAll.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
         Me.StripMenuCopyAll.Size = New System.Drawing.Size(145, 22)
         Me.StripMenuCopyAll.Text = "复制全部(&S)"
         '
@@ -432,6 +431,7 @@ Partial Class Frm_Income_Period_Compare_Stat
         'StripMenuSelectAll
         '
         Me.StripMenuSelectAll.Name = "pG8MjzkAx7o"
+        Me.StripMenuSelectAll.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.A), System.Windows.Forms.Keys)
         Me.StripMenuSelectAll.Size = New System.Drawing.Size(145, 22)
         Me.StripMenuSelectAll.Text = "全选(&A)"
         '
