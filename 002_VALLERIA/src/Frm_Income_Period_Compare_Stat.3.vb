@@ -2,6 +2,7 @@ Partial Public Class Frm_Income_Period_Compare_Stat
     Inherits System.Windows.Forms.Form
 
     Sub Show_Data()
+        Dim DbInUse As Boolean = False
         Try
             Dim DateValue1 As Object = Start_Date.Value
             Dim DateValue2 As Object
@@ -88,6 +89,7 @@ Partial Public Class Frm_Income_Period_Compare_Stat
             End If
 
             '当期数据
+            DbInUse = True
             Public_Rs = Public_Db.QueryExt(SQLstr)
             ' Row 0 holds the headers and rows 1 to RecordCount hold the data. ReDim takes upper
             ' bounds, so index RowsCount is the totals row. RecordCount must be the true count,
@@ -273,6 +275,7 @@ Partial Public Class Frm_Income_Period_Compare_Stat
             Public_Rs.Close()
             Public_Rs = Nothing
             Public_Db.DbDisconnect()
+            DbInUse = False
 
             With DataGridView1
                 ' The header row goes to the header cells, so grid row r shows TMPData row r+1 and
@@ -319,6 +322,13 @@ Partial Public Class Frm_Income_Period_Compare_Stat
             DataGridView_Set = Nothing
 
         Catch ex As Exception
+            If DbInUse Then
+                If Public_Rs IsNot Nothing AndAlso Public_Rs.State <> 0 Then
+                    Public_Rs.Close()
+                End If
+                Public_Rs = Nothing
+                Public_Db.DbDisconnect()
+            End If
             MsgBox("表面数据加载出错：" & ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "")
 
         End Try
