@@ -119,6 +119,7 @@ Public Class Frm_Income_Subject_Stat
         Dim cellValue As Object
         Dim i As Integer
         Dim j As Integer
+        Dim dbInUse As Boolean = False
         Try
             Date_s = dtpStartDate.Value
             Date_e = dtpEndDate.Value
@@ -171,6 +172,7 @@ Public Class Frm_Income_Subject_Stat
                 strTail = " GROUP BY strftime('%Y', Income_Date) ORDER BY 1"
                 strSql = strHead & strWhere & strTail
             End If
+            dbInUse = True
             DB_Access.rs_data = DB_Access.db_conn.QueryExt(strSql)
 
             ' Two rows beyond the records: with 3 records the rows run 0 to 5, where row 0 is the
@@ -251,6 +253,7 @@ Public Class Frm_Income_Subject_Stat
             DB_Access.rs_data.Close()
             DB_Access.rs_data = Nothing
             DB_Access.db_conn.DbDisconnect()
+            dbInUse = False
 
             With Me.DataView
                 ' Array row 0 goes into the column headers, so grid row i shows array row i+1.
@@ -291,6 +294,13 @@ Public Class Frm_Income_Subject_Stat
             End With
         Catch Ex As Exception
             MsgBox("数据检索失败,原因：" + Ex.Message, MsgBoxStyle.Exclamation, "错误")
+            If dbInUse Then
+                If DB_Access.rs_data IsNot Nothing Then
+                    DB_Access.rs_data.Close()
+                    DB_Access.rs_data = Nothing
+                End If
+                DB_Access.db_conn.DbDisconnect()
+            End If
         End Try
     End Sub
 
