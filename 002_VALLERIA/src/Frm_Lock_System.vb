@@ -193,7 +193,10 @@ Public Class Frm_Lock_System
 
     Private Sub Frm_LockSystem_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         Try
-            If (IsCloseThisForm = True) Then Exit Sub
+            If (IsCloseThisForm = True) Then
+                IsCloseThisForm = False
+                Exit Sub
+            End If
 
             SysLog.Insert("锁定系统窗体", "意外关闭")
             DbAccess.DbDisconnect()
@@ -232,7 +235,6 @@ Public Class Frm_Lock_System
                 e.Cancel = True
                 Exit Sub
             End If
-            IsCloseThisForm = False
         Catch ex As Exception
 
         End Try
