@@ -36,6 +36,7 @@ Partial Public Class Frm_Main
             ' This sets the label width in characters. For example, width 1000 with a 360-wide
             ' panel gives (860 - 360) / 10 = 50.
             move_Length = Int((Me.Width * 0.86 - Panel_News_Message.Width) / 10)
+            If move_Length < 0 Then move_Length = 0
             ' Text is cut or space-padded so the memory label always holds move_Length characters.
             If Len(mycount) * 1 >= move_Length * 1 Then
                 mycount = Mid(mycount, 1, move_Length) + ""
@@ -116,10 +117,10 @@ Partial Public Class Frm_Main
             End If
 
             Sec_Cha = DateDiff(DateInterval.Second, TimerTick_Last_IsDate_lbl_tomorrow_Value, now_time)
-            ' The tips are checked only when exactly 14400 seconds (4 hours) have passed since the
-            ' stored time. Showing either tip resets that time to Now, so the next chance comes 4
+            ' The tips are checked once at least 14400 seconds (4 hours) have passed since the
+            ' stored time. Each check resets that time to Now, so the next chance comes 4
             ' hours later.
-            If Sec_Cha = 14400 Then
+            If Sec_Cha >= 14400 Then
                 ' This matches days 7, 14, 21 and 28 of the month.
                 Every_14_Day = (DateAndTime.Day(Today) = 7 Or DateAndTime.Day(Today) = 14 Or DateAndTime.Day(Today) = 21 Or DateAndTime.Day(Today) = 28)
                 If Every_14_Day AndAlso MainTasks.CheckPending() Then
@@ -141,6 +142,8 @@ Partial Public Class Frm_Main
                     Notify_Icon_1.BalloonTipTitle = ""
                     Notify_Icon_1.ShowBalloonTip(20)
                     Notify_Icon_1 = Nothing
+                    TimerTick_Last_IsDate_lbl_tomorrow_Value = Now
+                Else
                     TimerTick_Last_IsDate_lbl_tomorrow_Value = Now
                 End If
             End If
