@@ -176,7 +176,7 @@ Partial Public Class Frm_Main
             currAppRunTimeOnStart = Now()
             ' TickCount is milliseconds since Windows started, so this goes back from now by whole
             ' seconds; 3,725,400 ms gives 3725 s, a boot time 1 h 2 min 5 s ago.
-            computerStartTime = DateAdd(DateInterval.Second, Int(Environment.TickCount / 1000) * -1, Now)
+            computerStartTime = DateAdd(DateInterval.Second, Int((CLng(Environment.TickCount) And &HFFFFFFFFL) / 1000) * -1, Now)
             lastActiveTime = Now
             backtime = 0
             currAppStartTime = Now()
