@@ -129,11 +129,15 @@ Partial Public Class Frm_Main
                 Release_Memory()
             End If
             ' The increment comes last, so the first tick (count 0) runs both the 5-tick and the
-            ' 100-tick work. If an exception is thrown first, the increment is skipped and the
-            ' same count is used again on the next tick.
+            ' 100-tick work. If an exception is thrown first, the handler below advances the
+            ' count instead and pauses the timer while the message is shown.
             Frm_Main_Close_TickCount = Frm_Main_Close_TickCount + 1
         Catch ex As Exception
+            Frm_Main_Close_TickCount = Frm_Main_Close_TickCount + 1
+            Dim tmr As System.Windows.Forms.Timer = TryCast(d, System.Windows.Forms.Timer)
+            If tmr IsNot Nothing Then tmr.Enabled = False
             MsgBox("定时器运行过程中遇到错误，原因：" + ex.Message, MsgBoxStyle.Exclamation, "")
+            If tmr IsNot Nothing Then tmr.Enabled = True
         End Try
     End Sub
 
