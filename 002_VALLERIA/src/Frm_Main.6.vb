@@ -35,10 +35,13 @@ Partial Public Class Frm_Main
             hdcSrc = gSrc.GetHdc()
             hdcDest = gDest.GetHdc()
             BitBlt(hdcDest, 0, 0, frm.ClientRectangle.Width, frm.ClientRectangle.Height, hdcSrc, 0, 0, TernaryRasterOperations.SRCCOPY)
-            gSrc.ReleaseHdc(hdcSrc)
-            gDest.ReleaseHdc(hdcDest)
         Catch ex As Exception
             MsgBox("" & ex.Message, MsgBoxStyle.Exclamation, "")
+        Finally
+            If hdcSrc <> IntPtr.Zero Then gSrc.ReleaseHdc(hdcSrc)
+            If hdcDest <> IntPtr.Zero Then gDest.ReleaseHdc(hdcDest)
+            If gDest IsNot Nothing Then gDest.Dispose()
+            If gSrc IsNot Nothing Then gSrc.Dispose()
         End Try
     End Sub
 
