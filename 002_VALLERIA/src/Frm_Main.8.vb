@@ -121,12 +121,10 @@ Partial Public Class Frm_Main
             Receipt_show()
 
             If ModCls.psClsScr.Always_Display_Welcome_Flag(WELCOME_FLAG_KEY) Then
-                ' A silent start with the welcome option on leaves here, skipping the menu, caller
-                ' and alarm loading, the IsLoading reset and the browser.
-                If ModCls.IsSilentStart Then
-                    Exit Sub
+                ' A silent start with the welcome option on skips only the welcome window.
+                If Not ModCls.IsSilentStart Then
+                    BorderlessFormsMod.ShowForm(My.Forms.Frm_Welcome)
                 End If
-                BorderlessFormsMod.ShowForm(My.Forms.Frm_Welcome)
             End If
 
             Menu_Warning_Show()
