@@ -26,8 +26,8 @@ Partial Public Class Frm_Main_Home_Page
                 Exit Sub
             End If
 
-            ' The rights check always uses the payout form's name, whatever selected_mgr is.
-            If Not module_Utility.userAccess.User_Operation_Allowed(Frm_Payout_Mgr.Name) Then
+            ' The rights check uses the name of the form that selected_mgr picks.
+            If Not module_Utility.userAccess.User_Operation_Allowed(If(selected_mgr = "Frm_Payout_Mgr", Frm_Payout_Mgr.Name, Frm_Income_Mgr.Name)) Then
                 MsgBox("You cannot view this form. This form needs to be activated.", MsgBoxStyle.Exclamation, "Un authorized access on the form")
                 Exit Sub
             End If
