@@ -27,6 +27,7 @@ Partial Public Class Frm_Main_Home_Page
         Dim obj_Day2 As Object
         Dim obj_Day1 As Object
         Dim obj_Finance As clsFinanceStateAnalysis
+        Dim db_Open As Boolean = False
         Try
             ' Value must stay within Minimum..Maximum, so the range is set before Value is
             ' assigned.
@@ -73,6 +74,8 @@ Partial Public Class Frm_Main_Home_Page
             strsql = Decoder.GetString(584054) & Year(Today)
             ' g_Rs is replaced by each query. The close after the last query applies to the
             ' recordset held at that point.
+            g_Rs = Nothing
+            db_Open = True
             g_Rs = g_Db.QueryExt(strsql)
             If Not g_Rs.EOF Then
                 obj_Year1 = g_Rs.Fields(0).Value
@@ -146,6 +149,7 @@ Partial Public Class Frm_Main_Home_Page
             g_Rs.Close()
             g_Rs = Nothing
             g_Db.DbDisconnect()
+            db_Open = False
 
             Call Set_Total_Amount()
 
@@ -196,6 +200,13 @@ Partial Public Class Frm_Main_Home_Page
 
             tabFinanceHome.SelectTab(0)
         Catch ex As Exception
+            If db_Open Then
+                If g_Rs IsNot Nothing Then
+                    g_Rs.Close()
+                    g_Rs = Nothing
+                End If
+                g_Db.DbDisconnect()
+            End If
             MsgBox(Decoder.GetString(585374) & ex.Message, MsgBoxStyle.Exclamation, Decoder.GetString(585410))
         End Try
     End Sub
