@@ -64,6 +64,10 @@ Partial Public Class Frm_Main_Home_Page
                 .Palette = ChartColorPalette.BrightPastel
                 .Titles.Clear()
                 font1 = New Font("SimSun", 16, FontStyle.Bold)
+                font1.Dispose()
+                For Each oldSeries As Series In .Series
+                    If TypeOf oldSeries.Tag Is Font Then DirectCast(oldSeries.Tag, Font).Dispose()
+                Next
                 .Series.Clear()
                 ' The series is named after the first row's Y value. Series.Clear above keeps
                 ' that name from clashing with an earlier series.
@@ -77,6 +81,7 @@ Partial Public Class Frm_Main_Home_Page
                 SeriesNameT.ChartType = ChartTypeValue
                 SeriesNameT.XValueType = ChartValueType.Auto
                 SeriesNameT.Font = Font22
+                SeriesNameT.Tag = Font22
                 SeriesNameT.IsValueShownAsLabel = True
                 SeriesNameT.LabelForeColor = RecolorColor
                 LegendJyzt = New Legend("Legend0")
