@@ -149,8 +149,9 @@ Partial Public Class Frm_Main_SuspensionWindow
                 sz = Me.Size
                 width = sz.Width
                 padding = 20
+                path.FillMode = System.Drawing.Drawing2D.FillMode.Winding
                 path.AddEllipse(0, 0, width, heigth)
-                rect = New System.Drawing.Rectangle(padding, padding, heigth, heigth)
+                rect = New System.Drawing.Rectangle(padding, padding, width - 2 * padding, heigth - 2 * padding)
                 path.AddRectangle(rect)
                 Me.Region = New System.Drawing.Region(path)
             Else
