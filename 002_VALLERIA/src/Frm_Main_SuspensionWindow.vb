@@ -123,6 +123,15 @@ Partial Public Class Frm_Main_SuspensionWindow
         Catch ex As Exception
             MsgBox(GarnoToAndClassCode.StrConst.IniSDTimeOnLine + ex.Message, _
                    MsgBoxStyle.Exclamation, GarnoToAndClassCode.StrConst.ExceptionInfo_ClassName)
+
+            If ModGlobal.m_Recordset IsNot Nothing AndAlso (ModGlobal.m_Recordset.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then
+                ModGlobal.m_Recordset.Close()
+            End If
+
+            ModGlobal.m_Recordset = Nothing
+
+            '关闭数据库
+            ModGlobal.GblCls_Main_DBConnect.DbDisconnect()
         End Try
     End Sub
 End Class
