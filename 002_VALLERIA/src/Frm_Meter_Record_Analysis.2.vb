@@ -17,12 +17,12 @@ Partial Public Class Frm_Meter_Record_Analysis
 
     Private Sub chartCursorSelect(e As System.Windows.Forms.KeyEventArgs)
         If (e.KeyCode = Keys.Right) Then
-            If (last_cursor_position_x = Double.NaN) Then
+            If (Double.IsNaN(last_cursor_position_x)) Then
                 last_cursor_position_x = (chart1.ChartAreas(rInfo(0)).CursorX.Position)
             End If
             chart1.ChartAreas(rInfo(1)).CursorX.Position += chart1.ChartAreas(rInfo(2)).CursorX.Interval
         ElseIf e.KeyCode = Keys.Left Then
-            If (last_cursor_position_x = Double.NaN) Then
+            If (Double.IsNaN(last_cursor_position_x)) Then
                 last_cursor_position_x = (chart1.ChartAreas(rInfo(3)).CursorX.Position)
             End If
             chart1.ChartAreas(rInfo(4)).CursorX.Position -= chart1.ChartAreas(rInfo(5)).CursorX.Interval
