@@ -28,6 +28,7 @@ Partial Public Class Frm_Meter_Record_Edit
         Dim lastReadDate As Object
         Dim lastReading As Object
         Dim usage As Object
+        Dim queried As Boolean = False
 
         price = 0
         ' Details are looked up only when adding a record. Otherwise the fields keep their current
@@ -95,6 +96,7 @@ Partial Public Class Frm_Meter_Record_Edit
             ' Single quotes are doubled so a meter type or number containing an apostrophe stays
             ' inside its SQL string literal.
             sql = "" & Replace(meterType, "'", "''") & "" & Replace(CStr(strNo), "'", "''") & ""
+            queried = True
             Module1.rs = Module1.dbAccess.QueryExt(CStr(sql))
             lastDate = Module1.rs.Fields("").Value
             ' Without a valid last date the reading fields stay blank, and only the price from the
@@ -102,6 +104,7 @@ Partial Public Class Frm_Meter_Record_Edit
             If Not IsDate(lastDate) Then
             Else
                 sql = "" & Replace(meterType, "'", "''") & "" & PublicModule.FormatText(CStr(lastDate), "") & "" & Replace(CStr(strNo), "'", "''") & ""
+                Module1.rs.Close()
                 Module1.rs = Module1.dbAccess.QueryExt(CStr(sql))
                 With Module1.rs
                     If Not .EOF Then
@@ -146,6 +149,13 @@ Partial Public Class Frm_Meter_Record_Edit
             Module1.rs = Nothing
             Module1.dbAccess.DbDisconnect()
         Catch ex As Exception
+            If queried Then
+                If Module1.rs IsNot Nothing AndAlso Module1.rs.State = ObjectStateEnum.adStateOpen Then
+                    Module1.rs.Close()
+                End If
+                Module1.rs = Nothing
+                Module1.dbAccess.DbDisconnect()
+            End If
             MsgBox("" & ex.Message, MsgBoxStyle.Exclamation, "")
         End Try
     End Sub
