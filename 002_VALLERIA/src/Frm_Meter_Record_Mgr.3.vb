@@ -150,8 +150,8 @@ Partial Public Class Frm_Meter_Record_Mgr
 
             tsbFirst.Enabled = False
             tsbPrevious.Enabled = False
-            tsbNext.Enabled = True
-            tsbLast.Enabled = True
+            tsbNext.Enabled = DataGridView1.RowCount > 1
+            tsbLast.Enabled = DataGridView1.RowCount > 1
         Else
             is_lastrow = currentrow = DataGridView1.RowCount - 1
             If is_lastrow Then
