@@ -27,6 +27,8 @@ Partial Public Class Frm_NoteAffairInfo
                     tmpPath += "\"
                 End If
                 wDoc = tmpPath
+            Else
+                Return
             End If
             FdlgSaveFile = Nothing
             If FolderIsLocked(wDoc) Then
