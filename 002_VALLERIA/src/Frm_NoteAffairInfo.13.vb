@@ -55,7 +55,7 @@ Partial Public Class Frm_NoteAffairInfo
     Private Sub TV_List1_NodeMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeNodeMouseClickEventArgs) Handles TreeView1.NodeMouseClick
         Dim strDate As String = ""
         Try
-            Dim p As TreeNode = TV_List1.SelectedNode
+            Dim p As TreeNode = e.Node
             If p Is Nothing Then
                 MsgBox(My.Resources.tP2EFTTpDdevTJcmwC.CoEXfEJuwGT7V3xl9L, MsgBoxStyle.Exclamation, My.Resources.tP2EFTTpDdevTJcmwC.aXkwW1bOLS4BaeSmly)
                 TV_List1.Focus()
