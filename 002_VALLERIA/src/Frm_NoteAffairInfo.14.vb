@@ -24,9 +24,9 @@ Partial Public Class Frm_NoteAffairInfo
                 ' enter.
                 GridCellStyleForeColor = .Rows(e.RowIndex).Cells(e.ColumnIndex).Style.ForeColor
                 ' And binds tighter than Or, so this is three column/text pairs. Neither operator
-                ' short-circuits, so ToString runs on every cell, and a cell whose Value is
-                ' Nothing throws into the Catch below.
-                Dim IsWideStabilitynalue As Boolean = e.ColumnIndex = .ColumnCount - 1 And CurrentCellValue.ToString = "用血肝肾功能分期" Or e.ColumnIndex = .ColumnCount - 2 And CurrentCellValue.ToString = "院感检测" Or e.ColumnIndex = .ColumnCount - 1 And CurrentCellValue.ToString = "手术麻醉信息"
+                ' short-circuits, so the text is read on every cell; Convert.ToString gives an
+                ' empty string for a cell whose Value is Nothing.
+                Dim IsWideStabilitynalue As Boolean = e.ColumnIndex = .ColumnCount - 1 And Convert.ToString(CurrentCellValue) = "用血肝肾功能分期" Or e.ColumnIndex = .ColumnCount - 2 And Convert.ToString(CurrentCellValue) = "院感检测" Or e.ColumnIndex = .ColumnCount - 1 And Convert.ToString(CurrentCellValue) = "手术麻醉信息"
                 If IsWideStabilitynalue = True Then
                     Dim IsLeft As Boolean = (e.ColumnIndex = .ColumnCount - 1) And CurrentCellValue.ToString = "签到打印"
                     Dim RowColor As Color
@@ -57,7 +57,7 @@ Partial Public Class Frm_NoteAffairInfo
                 Dim CurrentCellValue As Object = .Rows(e.RowIndex).Cells(e.ColumnIndex).Value
                 ' Must list the same column/text pairs as CellMouseEnter, or a recoloured cell
                 ' keeps its hover colour.
-                Dim IsWideStability As Boolean = e.ColumnIndex = .ColumnCount - 1 And CurrentCellValue.ToString = "用血肝肾功能分期" Or e.ColumnIndex = .ColumnCount - 2 And CurrentCellValue.ToString = "院感检测" Or e.ColumnIndex = .ColumnCount - 1 And CurrentCellValue.ToString = "手术麻醉信息"
+                Dim IsWideStability As Boolean = e.ColumnIndex = .ColumnCount - 1 And Convert.ToString(CurrentCellValue) = "用血肝肾功能分期" Or e.ColumnIndex = .ColumnCount - 2 And Convert.ToString(CurrentCellValue) = "院感检测" Or e.ColumnIndex = .ColumnCount - 1 And Convert.ToString(CurrentCellValue) = "手术麻醉信息"
                 If IsWideStability = True Then
                     .Rows(e.RowIndex).Cells(e.ColumnIndex).Style.ForeColor = GridCellStyleForeColor
                 Else
