@@ -140,7 +140,7 @@ Partial Public Class Frm_NoteAffairInfo
                 filterStr = ""
             End If
 
-            strYear = Txt_attach.Text
+            strYear = ""
             node = TreeView1.SelectedNode
             If Not node Is Nothing Then
                 ' The node name is used as a prefix of the day field.
