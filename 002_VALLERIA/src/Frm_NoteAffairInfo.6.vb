@@ -108,6 +108,11 @@ Partial Public Class Frm_NoteAffairInfo
             ' After an error the grid may hold part of the rows, and the flag keeps its
             ' earlier value.
             MsgBox("加载入院诊断信息发生错误：" + ex.Message, MsgBoxStyle.Exclamation, "入院诊断")
+            If cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 IsNot Nothing Then
+                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
+                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = Nothing
+                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
+            End If
         End Try
     End Sub
 
@@ -136,6 +141,15 @@ Partial Public Class Frm_NoteAffairInfo
 
                 .Columns(.ColumnCount - 1).HeaderCell.Value = "【其它】："
                 .Columns(.ColumnCount - 2).HeaderCell.Value = "【时间】："
+
+                For m = 0 To .RowCount - 1
+                    For n = 0 To .ColumnCount - 3
+                        .Rows(m).Cells(n).Value = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields(n + 1).Value
+                    Next
+                    .Rows(m).Cells(.ColumnCount - 1).Value = "【其它】："
+                    .Rows(m).Cells(.ColumnCount - 2).Value = "【时间】："
+                    cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.MoveNext()
+                Next
             End With
 
             cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
@@ -178,6 +192,11 @@ Partial Public Class Frm_NoteAffairInfo
 
         Catch ex As Exception
             MsgBox("加载出院诊断信息发生错误：" + ex.Message, MsgBoxStyle.Exclamation, "出院诊断")
+            If cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 IsNot Nothing Then
+                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
+                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = Nothing
+                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
+            End If
         End Try
     End Sub
 
