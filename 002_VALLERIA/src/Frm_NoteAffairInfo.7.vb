@@ -69,6 +69,8 @@ Partial Public Class Frm_NoteAffairInfo
             ClsGlobal.DbApi.DbApiDisconnect()
             MsgBox("", MsgBoxStyle.Exclamation, "")
         Catch ex As Exception
+            Frm_Main.ProgressBar1.Visible = False
+            ClsGlobal.DbApi.DbApiDisconnect()
             MsgBox("导入数据出错，原因：" & ex.Message, MsgBoxStyle.Exclamation, "导入数据出错")
         End Try
     End Sub
