@@ -269,6 +269,7 @@ Partial Public Class Frm_NoteAffairInfo
             printDoc.Icon = Me.Icon
 
             printDoc.ShowDialog()
+            printDoc.Dispose()
             printDoc = Nothing
 
         Catch expt As Exception
