@@ -40,7 +40,7 @@ Public Class Frm_Notify_Date_Tip
             lblDateTip10.Text = notifyTipInfo(9)
 
             '开机运行时间
-            tmpSecond = CInt(Int(Environment.TickCount / 1000))
+            tmpSecond = CInt(DateDiff(DateInterval.Second, My.Forms.Frm_Main.computerStartTime, Now))
             tmpMinute = CInt(Int(tmpSecond / 60))
             tmpHour = CInt(Int(tmpMinute / 60))
             tmpDay = CInt(Int(tmpHour / 24))
