@@ -109,6 +109,15 @@ Public Class Frm_Number_Keyboard
     Private Sub n_Plus_Times_By_Subtrac(ByVal k_New_Title As String)
         Try
             With NumberTextBox1
+                ' An operator key right after another one only replaces the pending operator.
+                If bClick And (k = "÷" Or k = "×" Or k = "-" Or k = "+") _
+                        And (k_New_Title = "÷" Or k_New_Title = "×" Or k_New_Title = "-" Or k_New_Title = "+") Then
+                    k = k_New_Title
+                    s_MainWindowsNO = k_New_Title
+                    iClick = 0
+                    Exit Sub
+                End If
+
                 If Not IsNumeric(.Text) Then
                     Exit Sub
                 End If
