@@ -289,7 +289,7 @@ Partial Public Class Frm_PI_Compare_Stat
                         aTable(iRow, 7) = aTable(iRow, 3) / nCount
                     End If
                 ElseIf rdoQuarter.Checked Then
-                    date_item = DateSerial(Strings.Left(aTable(iRow, 0), 4), Mid(aTable(iRow, 0), 6, 1) * 1, 1)
+                    date_item = DateSerial(Strings.Left(aTable(iRow, 0), 4), (Mid(aTable(iRow, 0), 6, 1) * 1 - 1) * 3 + 1, 1)
                     date_next = DateAdd(DateInterval.Quarter, 1, date_item)
                     nCount = DateDiff(DateInterval.Day, date_item, date_next)
                     If nCount <> 0 Then
