@@ -91,6 +91,7 @@ Partial Public Class Frm_PI_Day_Stat
 
             ' Heading for the row-total column.
             shValueArray(0, tmpCols) = ""
+            AccessDB.PubRs.Close()
 
             '第二次查询
             tmpSqlWhere = "Income_Date >= #" & PubModule.DateToStr(Tempdate1, "") & "# and date(Income_Date) <= #" & PubModule.DateToStr(tmpdate2, "") & "#"
@@ -162,7 +163,7 @@ Partial Public Class Frm_PI_Day_Stat
                 shOutArray(shRow, 0) = shValueArray2(shRow, 0)
                 shOutArray(shRow, 1) = shValueArray2(shRow, 1)
                 If TempVal <> 0 Then
-                    shOutArray(shRow, 2) = FormatPercent(shValueArray2(shRow, 2) / TempVal, 4)
+                    shOutArray(shRow, 2) = FormatPercent(If(PubModule.IsNullValue(shValueArray2(shRow, 2)), 0, shValueArray2(shRow, 2)) / TempVal, 4)
                 Else
                     shOutArray(shRow, 2) = FormatPercent(0, 4)
                 End If
@@ -175,7 +176,7 @@ Partial Public Class Frm_PI_Day_Stat
                 shOutArray(shRows2 + shRow, 0) = shValueArray(shRow, 0)
                 shOutArray(shRows2 + shRow, 1) = shValueArray(shRow, 1)
                 If TempVal <> 0 Then
-                    shOutArray(shRows2 + shRow, 2) = FormatPercent(shValueArray(shRow, 2) / TempVal, 4)
+                    shOutArray(shRows2 + shRow, 2) = FormatPercent(If(PubModule.IsNullValue(shValueArray(shRow, 2)), 0, shValueArray(shRow, 2)) / TempVal, 4)
                 Else
                     shOutArray(shRows2 + shRow, 2) = FormatPercent(0, 4)
                 End If
@@ -432,6 +433,11 @@ Partial Public Class Frm_PI_Day_Stat
             AccessDB.PubRs = Nothing
             AccessDB.Qfwx.DbDisconnect()
         Catch ex As Exception
+            If AccessDB.PubRs IsNot Nothing Then
+                If AccessDB.PubRs.State <> 0 Then AccessDB.PubRs.Close()
+                AccessDB.PubRs = Nothing
+            End If
+            AccessDB.Qfwx.DbDisconnect()
             MsgBox("" & ex.Message, MsgBoxStyle.Exclamation, "")
             Exit Sub
         End Try
