@@ -39,17 +39,23 @@ Partial Public Class Frm_PI_Day_Stat
 
         ' Each query's result is read only from the first field of its first row; the four values
         ' are two begin candidates and two end candidates.
-        PublicRs = PublicDb.QueryExt(sqlBegin1)
-        valBegin1 = PublicRs.Fields(0).Value
-        PublicRs = PublicDb.QueryExt(sqlEnd1)
-        valEnd1 = PublicRs.Fields(0).Value
-        PublicRs = PublicDb.QueryExt(sqlBegin2)
-        valBegin2 = PublicRs.Fields(0).Value
-        PublicRs = PublicDb.QueryExt(sqlEnd2)
-        valEnd2 = PublicRs.Fields(0).Value
-        PublicRs.Close()
-        PublicRs = Nothing
-        PublicDb.DbDisconnect()
+        Try
+            PublicRs = PublicDb.QueryExt(sqlBegin1)
+            valBegin1 = PublicRs.Fields(0).Value
+            PublicRs.Close()
+            PublicRs = PublicDb.QueryExt(sqlEnd1)
+            valEnd1 = PublicRs.Fields(0).Value
+            PublicRs.Close()
+            PublicRs = PublicDb.QueryExt(sqlBegin2)
+            valBegin2 = PublicRs.Fields(0).Value
+            PublicRs.Close()
+            PublicRs = PublicDb.QueryExt(sqlEnd2)
+            valEnd2 = PublicRs.Fields(0).Value
+            PublicRs.Close()
+        Finally
+            PublicRs = Nothing
+            PublicDb.DbDisconnect()
+        End Try
 
         ' A candidate that is not a date is ignored, so with no usable values the stored range
         ' falls back to Today for both ends.
