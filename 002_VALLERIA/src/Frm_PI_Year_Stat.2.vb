@@ -64,7 +64,7 @@ Partial Public Class Frm_PI_Year_Stat
 
             '计算行合计
             For I = 0 To RowCnt - 1
-                For J = 0 To ColCnt - 1
+                For J = 1 To ColCnt - 1
                     Cell = Data1(I, J)
                     ' Nulls and text count as 0 so a missing value does not break the sum.
                     If Not IsNumeric(Cell) Then Cell = 0
@@ -114,7 +114,7 @@ Partial Public Class Frm_PI_Year_Stat
 
             '计算行合计
             For I = 1 To RowCnt - 1
-                For J = 0 To ColCnt - 1
+                For J = 1 To ColCnt - 1
                     Cell = Data2(I, J)
                     If Not IsNumeric(Cell) Then Cell = 0
                     Data2(I, ColCnt) += Cell
@@ -158,7 +158,7 @@ Partial Public Class Frm_PI_Year_Stat
                 For I = 1 To Rows2
                     Rpt(I, 0) = Data2(I, 0)
                     Rpt(I, 1) = Data2(I, 1)
-                    If Cell <> 0 Then
+                    If Cell <> 0 AndAlso IsNumeric(Data2(I, 2)) Then
                         Rpt(I, 2) = FormatPercent(Data2(I, 2) / Cell, 4)
                     Else
                         Rpt(I, 2) = FormatPercent(0, 4)
@@ -169,7 +169,7 @@ Partial Public Class Frm_PI_Year_Stat
                 For J = 1 To Rows1
                     Rpt(Rows2 + J, 0) = Data1(J, 0)
                     Rpt(Rows2 + J, 1) = Data1(J, 1)
-                    If Cell <> 0 Then
+                    If Cell <> 0 AndAlso IsNumeric(Data1(J, 2)) Then
                         Rpt(Rows2 + J, 2) = FormatPercent(Data1(J, 2) / Cell, 4)
                     Else
                         Rpt(Rows2 + J, 2) = FormatPercent(0, 4)
