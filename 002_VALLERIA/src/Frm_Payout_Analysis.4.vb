@@ -284,6 +284,11 @@ Partial Public Class Frm_Payout_Analysis
         Catch ex As Exception
             ' The exception is not rethrown. The chart keeps whatever state it reached before
             ' the failure.
+            If rst IsNot Nothing AndAlso rst.State <> ADODB.ObjectStateEnum.adStateClosed Then
+                rst.Close()
+                rst = Nothing
+                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
+            End If
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643430) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643466))
         End Try
     End Sub
