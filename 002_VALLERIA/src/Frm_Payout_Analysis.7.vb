@@ -35,7 +35,7 @@ Partial Public Class Frm_Payout_Analysis
                 Me.chart1.ChartAreas(_Declare.ChartArea).CursorX.SelectionStart
             End If
             ' An empty selection would give a zoom of size zero, so Enter does nothing then.
-            If SelectionStart = SelectionEnd Then Exit Sub
+            If Double.IsNaN(SelectionStart) OrElse Double.IsNaN(SelectionEnd) OrElse SelectionStart = SelectionEnd Then Exit Sub
             ' Passing True saves the current view, which lets Backspace's ZoomReset(1) step back
             ' one zoom level at a time.
             Me.chart1.ChartAreas(_Declare.ChartArea).AxisX.ScaleView.Zoom(SelectionStart, SelectionEnd - SelectionStart, DateTimeIntervalType.Number, True)
