@@ -113,8 +113,10 @@ Partial Public Class Frm_Payout_Edit
                 Desc &= STDLL.Format_DateTime(Now) & " 수정 되었습니다."
                 Desc &= s_MemoInfo
 
-                ' The history row is written here, before the account is checked below, so an
-                ' exit at the In_Db check leaves this row saved.
+                bExistErr = Not mapp.BankSave.In_Db("", "", s_Account_Id)
+                If bExistErr Then Exit Sub
+
+                ' The history row is written here, after the account is checked.
                 .Save_Data_No_Msg("", "", "", Desc, Id)
             End With
 
@@ -129,9 +131,9 @@ Partial Public Class Frm_Payout_Edit
                 bExistErr = Not STDLL.Is_Empty(mstrStatus)
                 If bExistErr Then
                     ' For example, with a balance of 10000 and an amount of 4500, the
-                    ' difference is 5500 and the new balance is 15500.
+                    ' difference is 5500 and the new balance is 5500.
                     dblDiff = LeftData - strGetData
-                    dblLeft = LeftData * 1 + dblDiff * 1
+                    dblLeft = dblDiff * 1
                     bExistErr = LeftData + dblLeft < 0
                     If bExistErr Then Exit Sub
                 Else
