@@ -142,6 +142,8 @@ Partial Public Class Frm_Payout_Period_Compare_Stat
             ' The date range is left out here, so this lookup set spans all periods and can find
             ' previous and last-year periods that lie before the begin date.
             Sql_Str = TEMP_Str_Head & TEMP_Str & TEMP_Str_Tail
+            rsCHARTSOURCE.Close()
+            rsCHARTSOURCE = Nothing
             rsCHARTSOURCE = Db_Access.QueryExt(Sql_Str)
 
             For Row_i = 1 To For_Count - 1
@@ -347,6 +349,11 @@ Partial Public Class Frm_Payout_Period_Compare_Stat
             Check_Data_Table_Setting.setFuValueCellColorDataTable(Datagrid_Media_Table, 3, Datagrid_Media_Table.ColumnCount - 1, "")
             Check_Data_Table_Setting = Nothing
         Catch ex As Exception
+            If rsCHARTSOURCE IsNot Nothing AndAlso rsCHARTSOURCE.State <> 0 Then
+                rsCHARTSOURCE.Close()
+                rsCHARTSOURCE = Nothing
+            End If
+            Db_Access.DbDisconnect()
             MsgBox("顯示資料錯誤:" & ex.Message, MsgBoxStyle.Exclamation, "資料顯示表錯誤")
         End Try
 
