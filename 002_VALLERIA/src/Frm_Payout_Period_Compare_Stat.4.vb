@@ -54,7 +54,7 @@ Partial Public Class Frm_Payout_Period_Compare_Stat
 
         bian_liang = dtpDate.Value
         ' Steps the date back, then reruns the query so the report always matches the picker.
-        dtpDate.Value = bian_liang - 1
+        dtpDate.Value = CDate(bian_liang).AddDays(-1)
         Show_Data()
     End Sub
 
@@ -64,7 +64,7 @@ Partial Public Class Frm_Payout_Period_Compare_Stat
         bian_liang = dtpDate.Value
         ' Steps the date forward, then reruns the query so the report always matches the
         ' picker.
-        dtpDate.Value = bian_liang + 1
+        dtpDate.Value = CDate(bian_liang).AddDays(1)
         Show_Data()
     End Sub
 
