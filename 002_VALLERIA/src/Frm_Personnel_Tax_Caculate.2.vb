@@ -103,6 +103,7 @@ Partial Public Class Frm_Personnel_Tax_Caculate
                 Lbl_Deduct_Unit.Visible = True
             Else
                 Txt_Deduct.Text = Num_Format(0, 4)
+                Deduct_Amount = 0
                 Txt_Deduct.Visible = False
                 Lbl_Deduct.Visible = False
                 Lbl_Deduct_Unit.Visible = False
