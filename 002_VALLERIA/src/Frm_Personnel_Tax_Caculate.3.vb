@@ -46,6 +46,12 @@ Partial Public Class Frm_Personnel_Tax_Caculate
             rs = Nothing
             Qf.DbDisconnect()
         Catch ex As Exception
+            CursorState = CursorDefault
+            If rs IsNot Nothing Then
+                rs.Close()
+                rs = Nothing
+            End If
+            Qf.DbDisconnect()
             MsgBox("" & ex.Message, vbExclamation, "")
             Exit Sub
         End Try
