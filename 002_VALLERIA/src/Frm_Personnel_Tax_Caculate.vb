@@ -62,14 +62,16 @@ Partial Public Class Frm_Personnel_Tax_Caculate
         Dim i As Integer
         Dim j As Integer
         Dim k As Integer
+        Dim rsOpen As Boolean = False
         Try
             Db_State = Db_State_Busy
             ' Only available staff are listed. The department name is looked up from the same
             ' table by Dej, and ordering by Dej keeps each department's staff together.
-            sql = " Select  ID,Caption,IDCard,Dej,(select name from doctor where id=doctor.Dej) as dep " & _
+            sql = " Select  ID,Caption,IDCard,Dej,(select d2.name from doctor d2 where d2.id=doctor.Dej) as dep " & _
                 " from doctor  where doctor.available=True order by Dej "
             Pub_Rs = SqlDb.QueryExt(sql) '建立连接记录集 
             Db_State = Db_State_Idle
+            rsOpen = True
 
             grd_datas.RowCount = Pub_Rs.RecordCount
             grd_datas.ColumnCount = Pub_Rs.Fields.Count
@@ -117,12 +119,21 @@ Partial Public Class Frm_Personnel_Tax_Caculate
             Pub_Rs.Close() '关闭连接
             Pub_Rs = Nothing
             SqlDb.DbDisconnect()
+            rsOpen = False
 
             Set_Grid_Row(grd_datas, 0)
             Call Data_Table_Set_Format()                   '设定表格格式(大)
         Catch ex As Exception
             MsgBox("加载数据出现异常：" & ex.Message, MsgBoxStyle.Exclamation, "系统提示")
             Exit Sub
+        Finally
+            If rsOpen Then
+                If Pub_Rs IsNot Nothing Then
+                    Pub_Rs.Close()
+                    Pub_Rs = Nothing
+                End If
+                SqlDb.DbDisconnect()
+            End If
         End Try
     End Sub
 End Class
