@@ -114,14 +114,21 @@ CheckPath:
             '读取图片
             tmpBitmaps = New Bitmap(count - 1) {}
             j = 0
-            For k As Integer = 1 To count
-                strExt2 = tmpFileList(k)(9)
-                strExt2 = Replace(strExt2, "", "")
-                idx2 = Array.IndexOf(Frm_ScreenAlbumManagement.tmpImgExtData, LCase(strExt2))
-                If idx2 = -1 Then Continue For
-                tmpBitmaps(j) = Image.FromFile(tmpFileList(k)(8))
-                j += 1
-            Next
+            Try
+                For k As Integer = 1 To count
+                    strExt2 = tmpFileList(k)(9)
+                    strExt2 = Replace(strExt2, "", "")
+                    idx2 = Array.IndexOf(Frm_ScreenAlbumManagement.tmpImgExtData, LCase(strExt2))
+                    If idx2 = -1 Then Continue For
+                    tmpBitmaps(j) = Image.FromFile(tmpFileList(k)(8))
+                    j += 1
+                Next
+            Catch
+                For Each loadedImg As Bitmap In tmpBitmaps
+                    If loadedImg IsNot Nothing Then loadedImg.Dispose()
+                Next
+                Throw
+            End Try
             If j > 0 Then
                 j -= 1
             End If
