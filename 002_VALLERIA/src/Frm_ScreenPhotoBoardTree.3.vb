@@ -356,6 +356,9 @@ Partial Public Class Frm_ScreenPhotoBoardTree
         Catch ex As Exception
             MsgBox(StringProtection.StringTable.GetString(714700) & ex.Message, MsgBoxStyle.Exclamation, StringProtection.StringTable.GetString(714736))
             Return
+        Finally
+            If _pz IsNot Nothing Then _pz.Dispose()
+            If _img IsNot Nothing Then _img.Dispose()
         End Try
     End Sub
 
