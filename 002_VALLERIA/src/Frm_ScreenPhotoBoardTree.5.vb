@@ -12,14 +12,14 @@ Partial Public Class Frm_ScreenPhotoBoardTree
 
     Private Sub MoveOrnamentPic(ByVal d As Form)
         Try
-            ' tmp is the sideways step, 5 to 10 px. move_delta is the downward step per tick, 3 to
+            ' tmp is the sideways step, 5 to 10 px. move_delta is the upward step per tick, 3 to
             ' 6 px.
+            Randomize()
             Dim tmp As Integer = Int(5 + Rnd() * 6)
             Dim move_delta As Integer = Int(3 + Rnd() * 4)
             Dim isMoveAdd As Boolean = True
             Dim screenWidth As Integer = My.Computer.Screen.Bounds.Width
             Dim screenHeight As Integer = My.Computer.Screen.Bounds.Height
-            Randomize()
             Dim startLocationX As Integer = d.Location.X
             Dim movewidth As Integer = screenWidth - startLocationX - d.Width
             ' If the window already hangs past the right edge, the range restarts at 0 so
@@ -39,7 +39,7 @@ Partial Public Class Frm_ScreenPhotoBoardTree
                 locationx = 0
             End If
 
-            Do While (d.Location.Y < screenHeight)
+            Do While (d.Location.Y + d.Height > 0)
                 Dim currentX As Integer = d.Location.X
                 Dim currentY As Integer = d.Location.Y
                 If (isAddValueOrSubValue) Then
@@ -94,7 +94,7 @@ Partial Public Class Frm_ScreenPhotoBoardTree
                 Dim SetFormLocationDelegate As New SetFormLocationDelagate(AddressOf setsetFormLocation)
                 ' Position changes are queued to the window's UI thread with BeginInvoke, because
                 ' this loop runs on a background thread; the thread then waits 35 ms.
-                d.BeginInvoke(SetFormLocationDelegate, d, currentX, currentY + move_delta)
+                d.BeginInvoke(SetFormLocationDelegate, d, currentX, currentY - move_delta)
                 Sleep(35)
             Loop
 
