@@ -270,6 +270,7 @@ Partial Public Class Frm_ScreenPhotoShowBigImage
         gR.TranslateTransform(img.Height() * Math.Sin(fstRadian), 0)
         gR.RotateTransform(degree)
         gR.DrawImage(img, New Rectangle(0, 0, img.Width, img.Height))
+        gR.Dispose()
         imgRotateQ0to89 = bmp
     End Function
 
@@ -288,6 +289,7 @@ Partial Public Class Frm_ScreenPhotoShowBigImage
         gR.TranslateTransform(frameWidth, img.Height() * Math.Sin(fstRadian))
         gR.RotateTransform(degree)
         gR.DrawImage(img, New Rectangle(0, 0, img.Width, img.Height))
+        gR.Dispose()
         imgRotateQ90to179 = bmp
     End Function
 
@@ -303,6 +305,7 @@ Partial Public Class Frm_ScreenPhotoShowBigImage
         gR.TranslateTransform(img.Width() * Math.Cos(fstRadian), frameHeight)
         gR.RotateTransform(degree)
         gR.DrawImage(img, New Rectangle(0, 0, img.Width, img.Height))
+        gR.Dispose()
         imgRotateQ180to269 = bmp
     End Function
 
@@ -318,6 +321,7 @@ Partial Public Class Frm_ScreenPhotoShowBigImage
         gR.TranslateTransform(0, img.Width() * Math.Cos(fstRadian))
         gR.RotateTransform(degree)
         gR.DrawImage(img, New Rectangle(0, 0, img.Width, img.Height))
+        gR.Dispose()
         imgRotateQ270to359 = bmp
     End Function
 
@@ -512,7 +516,9 @@ Partial Public Class Frm_ScreenPhotoShowBigImage
             ' Each click turns the picture by another 90 degrees. The rotated bitmap replaces the
             ' shown image, so later rotations and Save As work on it. It is 24-bit RGB, so any
             ' transparency is lost.
-            myPictureBox.Image = Rotate(currentImage, nowdegree)
+            currentImage = Rotate(currentImage, nowdegree)
+            If (currentImage Is Nothing) Then Exit Sub
+            myPictureBox.Image = currentImage
             currentImage = myPictureBox.Image
             ' The panel takes the rotated width and height at the current scale, which swaps its
             ' sides. The minimum-size rules of SetPicBoxShow are not applied here.
