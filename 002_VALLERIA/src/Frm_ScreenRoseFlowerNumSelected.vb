@@ -2,7 +2,7 @@ Public Class Frm_ScreenRoseFlowerNumSelected
 
     Private Sub CmdConfirm_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdConfirm.Click
         Try
-            If MsgBox("只能支持两台电脑使用本软件和接入手机用户，一台作为总控台及点单区，另一台作为大屏幕示意区。是否继续？", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "提示") = vbNo Then
+            If MsgBox("只能支持两台电脑使用本软件和接入手机用户，一台作为总控台及点单区，另一台作为大屏幕示意区。是否继续？", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "提示") = vbNo Then
                 Exit Sub
             End If
 
