@@ -17,9 +17,9 @@ Partial Public Class Frm_Speech_Clock_OnTime
     End Sub
 
     Private Sub Frm_Speech_Clock_OnTime_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
+        isFrmSpeechClockOpened = True
         initForm()
         Me.Visible = False
-        isFrmSpeechClockOpened = True
 
     End Sub
     '这个封闭类用于在播放器开始播放后，载入播放列表
