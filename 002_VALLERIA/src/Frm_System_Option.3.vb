@@ -97,7 +97,7 @@ Partial Public Class Frm_System_Option
             ' example, with AppPath "C:\App" (6 characters), "C:\App\Pics" becomes "\Pics". Any
             ' other path is stored as typed or resolved.
             pathHead = Mid(picturePath, 1, Len(GlobalVar.AppPath))
-            If pathHead = GlobalVar.AppPath Then
+            If pathHead = GlobalVar.AppPath AndAlso Mid(picturePath, Len(GlobalVar.AppPath) + 1, 1) = StringTable.GetText(750266) Then
                 picturePath = Mid(picturePath, Len(GlobalVar.AppPath) + 1, Len(picturePath))
             End If
 
