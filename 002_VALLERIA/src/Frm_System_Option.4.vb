@@ -5,7 +5,7 @@ Partial Public Class Frm_System_Option
     Private Sub CmdRecoveryDefaultData_Click(ByVal d As System.Object, ByVal e As System.EventArgs) Handles CmdRecoveryDefaultData.Click
         Try
             ' Only No aborts; the dialog offers no other way to cancel.
-            If MsgBox("确定执行恢复默认设置？", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "恢复设置") = MsgBoxResult.No Then Exit Sub
+            If MsgBox("确定执行恢复默认设置？", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "恢复设置") = MsgBoxResult.No Then Exit Sub
 
             Dim Sys_Setting As New clsSystemSetting
             Sys_Setting.RecoveryDefaultData()
