@@ -53,7 +53,16 @@ Public Class Frm_User_Right_Setting
             Module_Public.DbConn.DbDisconnect()
         Catch ex As Exception
             MsgBox("更新用户权限数据时发生异常:" & ex.Message, MsgBoxStyle.Exclamation, "错误")
+            ReleaseRecordset()
         End Try
+    End Sub
+
+    Private Sub ReleaseRecordset()
+        If Module_Public.rs IsNot Nothing Then
+            If Module_Public.rs.State <> ADODB.ObjectStateEnum.adStateClosed Then Module_Public.rs.Close()
+            Module_Public.rs = Nothing
+        End If
+        Module_Public.DbConn.DbDisconnect()
     End Sub
 
     Private Sub Auto_Expand(ByVal my_tree As TreeView)
@@ -103,7 +112,7 @@ Public Class Frm_User_Right_Setting
                     sKey = Module_Public.rs.Fields("item_id").Value
                     sText = Module_Public.rs.Fields("item_name").Value
                     oTreeNode = .Nodes.Find(sparent_id, True).FirstOrDefault()
-                    oTreeNode.Nodes.Add(sKey, sText)
+                    If oTreeNode IsNot Nothing Then oTreeNode.Nodes.Add(sKey, sText)
                     Module_Public.rs.MoveNext()
                 Loop
             End With
@@ -136,8 +145,8 @@ Public Class Frm_User_Right_Setting
             Exit Sub
         End If
 
-        SaveRights(tree_obj, tempText)
         is_saved = True
+        SaveRights(tree_obj, tempText)
     End Sub
 
     Private Sub SaveRecord1()
@@ -157,8 +166,8 @@ Public Class Frm_User_Right_Setting
             Exit Sub
         End If
 
-        SaveRights(tree_obj, tempText)
         is_saved = True
+        SaveRights(tree_obj, tempText)
     End Sub
 
     Private Sub CmdClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdClose.Click
@@ -370,7 +379,9 @@ Public Class Frm_User_Right_Setting
             Show_Data(TreeViewUserRight, txtUserGroup.Text)
             Show_Data(TreeViewUserRight1, txtUserName.Text)
         Catch ex As Exception
+            is_saved = False
             MsgBox("更新数据时发生异常:" & ex.Message, MsgBoxStyle.Exclamation, "错误")
+            ReleaseRecordset()
         End Try
     End Sub
 
@@ -402,6 +413,7 @@ Public Class Frm_User_Right_Setting
         For Each node_tree In parent_obj.Nodes
             node_tree.Checked = is_check
             CheckChildren(node_tree, is_check)
+            check_enabled = False
         Next
         check_enabled = True
     End Sub
