@@ -90,18 +90,21 @@ Partial Module PublicFunctions
             GlobalData.DbModule.Rst = GlobalData.DbModule.DbConn.QueryExt(CStr(s2))
             rst1 = GlobalData.DbModule.Rst
             dateValue1 = rst1.Fields(0).Value
+            rst1.Close()
             rst1 = Nothing
 
             s2 = ""
             GlobalData.DbModule.Rst = GlobalData.DbModule.DbConn.QueryExt(CStr(s2))
             rst2 = GlobalData.DbModule.Rst
             dateValue2 = rst2.Fields(0).Value
+            rst2.Close()
             rst2 = Nothing
 
             s2 = ""
             GlobalData.DbModule.Rst = GlobalData.DbModule.DbConn.QueryExt(CStr(s2))
             rst3 = GlobalData.DbModule.Rst
             dateValue3 = rst3.Fields(0).Value
+            rst3.Close()
             rst3 = Nothing
 
             s2 = ""
@@ -157,9 +160,8 @@ Partial Module PublicFunctions
             intBeginYear = Year(dateBeginTime)
             intEndYear = Year(dateEndTime)
 
-            ' Step -1 means the loop runs only when intBeginYear >= intEndYear, listing years
-            ' newest first.
-            For i = intBeginYear To intEndYear Step -1
+            ' Step -1 from intEndYear down to intBeginYear lists the years newest first.
+            For i = intEndYear To intBeginYear Step -1
                 strGroup = strGroup & strSplit & CStr(i)
             Next
 
