@@ -126,7 +126,12 @@ Partial Module Public_Main
             sqlString = GetSqlStr(sqlStr) & n
             PublicVar.gRs = PublicVar.gObjComm.QueryExt(sqlString)
             ' With no rows the combo box is left unchanged.
-            If PublicVar.gRs.EOF Then Exit Sub
+            If PublicVar.gRs.EOF Then
+                PublicVar.gRs.Close()
+                PublicVar.gRs = Nothing
+                PublicVar.gObjComm.DbDisconnect()
+                Exit Sub
+            End If
             Do While Not PublicVar.gRs.EOF
                 strArray = strArray & "|" & PublicVar.gRs.Fields(0).Value
                 PublicVar.gRs.MoveNext()
