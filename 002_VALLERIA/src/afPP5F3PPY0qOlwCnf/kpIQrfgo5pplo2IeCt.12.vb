@@ -143,7 +143,7 @@ Namespace Global.afPP5F3PPY0qOlwCnf
                         End If
                         ' A higher version or a newer write time alone is enough to replace the
                         ' updater.
-                        If File_From_VerNo > File_To_VerNo Or DateTime.Compare(File_From_Time, File_To_Time) > 0 Then
+                        If CompareVersionParts(File_From_Ver, File_To_Ver_Str) > 0 Or DateTime.Compare(File_From_Time, File_To_Time) > 0 Then
                             IO.File.Delete(autoUpdate_File_To)
                             ' Copy does not overwrite, so the delete above must come first.
                             IO.File.Copy(autoUpdate_File_From, autoUpdate_File_To)
@@ -251,5 +251,16 @@ Namespace Global.afPP5F3PPY0qOlwCnf
                 Return
             End Try
         End Sub
+
+        Private Function CompareVersionParts(ByVal a As String, ByVal b As String) As Integer
+            Dim pa() As String = If(String.IsNullOrEmpty(a), New String() {}, a.Split("."c))
+            Dim pb() As String = If(String.IsNullOrEmpty(b), New String() {}, b.Split("."c))
+            For i As Integer = 0 To Math.Max(pa.Length, pb.Length) - 1
+                Dim x As Long = If(i < pa.Length, CLng(pa(i)), 0L)
+                Dim y As Long = If(i < pb.Length, CLng(pb(i)), 0L)
+                If x <> y Then Return If(x > y, 1, -1)
+            Next
+            Return 0
+        End Function
     End Module
 End Namespace
