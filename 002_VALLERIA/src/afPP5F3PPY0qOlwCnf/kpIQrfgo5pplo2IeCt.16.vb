@@ -216,7 +216,7 @@ Partial Module kpIQrfgo5pplo2IeCt
                 MsgBox("没有任何图像文件或记录不存在，无法完成删除！", MsgBoxStyle.Exclamation, "持家系统提示")
             Else
                 Rels = "您确定真的要删除凭证或照片图像文件么？"
-                B_Str = MsgBox(Rels, MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "持家系统提示") = MsgBoxResult.No
+                B_Str = MsgBox(Rels, MsgBoxStyle.YesNo + MsgBoxStyle.Question, "持家系统提示") = MsgBoxResult.No
                 If B_Str = True Then
                     Exit Sub
                 End If
@@ -225,9 +225,10 @@ Partial Module kpIQrfgo5pplo2IeCt
                 MyVoucherAbsolutelyPathFile = My_File_Path & CStr(o_Dele_Mon_Rels)
                 B_Str = Not File.Exists(MyVoucherAbsolutelyPathFile)
 
-                ' The record Update runs only when the file existed and was deleted. The controls
-                ' below are cleared in both cases.
+                ' The record Update runs whether the file existed and was deleted or was already
+                ' missing. The controls below are cleared in both cases.
                 If B_Str Then
+                    Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.JPerS73ZA0G.Update(o_Numbr, o_GuestAccount, o_FId, o_EType, o_Locus)
                     MsgBox("凭证或照片图像文件可能已经丢失了，删除成功！", MsgBoxStyle.Exclamation, "持家系统提示")
                 Else
                     '直接删除文件
