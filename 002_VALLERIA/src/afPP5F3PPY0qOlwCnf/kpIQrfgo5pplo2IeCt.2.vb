@@ -72,7 +72,7 @@ Partial Module kpIQrfgo5pplo2IeCt
                 If IsDate(DirectCast(txt, Object())(j)) And IsDate(txtA) Then
                     dateDif = CInt(DateDiff(DateInterval.Second, CDate(txtA), CDate(DirectCast(txt, Object())(j))))
                 Else
-                    dateDif = CInt(DirectCast(txt, Object())(j) - txtA)
+                    dateDif = Math.Sign(CDbl(DirectCast(txt, Object())(j) - txtA))
                 End If
                 If dateDif * 1 < 0 Then
                     tmp = DirectCast(txt, Object())(j)
@@ -89,7 +89,7 @@ Partial Module kpIQrfgo5pplo2IeCt
                 If IsDate(DirectCast(txt, Object())(i)) And IsDate(txtA) Then
                     dateDif = CInt(DateDiff(DateInterval.Second, CDate(txtA), CDate(DirectCast(txt, Object())(i))))
                 Else
-                    dateDif = CInt(DirectCast(txt, Object())(i) - txtA)
+                    dateDif = Math.Sign(CDbl(DirectCast(txt, Object())(i) - txtA))
                 End If
                 If dateDif * 1 > 0 Then
                     tmp = DirectCast(txt, Object())(j)
