@@ -31,6 +31,9 @@ Partial Module kpIQrfgo5pplo2IeCt
 
             bFlag = Q1u4259LAcLdGDuoAF.gTbrvPJZMJm.EOF
             If bFlag Then
+                Q1u4259LAcLdGDuoAF.gTbrvPJZMJm.Close()
+                Q1u4259LAcLdGDuoAF.gTbrvPJZMJm = Nothing
+                Q1u4259LAcLdGDuoAF.JPerS73ZA0G.DbDisconnect()
                 ItemList = Split("", SplitChar)
                 kPubTable = d
                 kPubTable.BeginUpdate()
@@ -66,6 +69,11 @@ Partial Module kpIQrfgo5pplo2IeCt
             kPubComb.EndUpdate()
             kPubComb = Nothing
         Catch obj As Exception
+            If Q1u4259LAcLdGDuoAF.gTbrvPJZMJm IsNot Nothing AndAlso (Q1u4259LAcLdGDuoAF.gTbrvPJZMJm.State And ObjectStateEnum.adStateOpen) <> 0 Then
+                Q1u4259LAcLdGDuoAF.gTbrvPJZMJm.Close()
+                Q1u4259LAcLdGDuoAF.gTbrvPJZMJm = Nothing
+                Q1u4259LAcLdGDuoAF.JPerS73ZA0G.DbDisconnect()
+            End If
             MsgBox("系统无法完成该操作，原因是：" & vbCrLf & obj.Message, MsgBoxStyle.Exclamation, "持家系统提示")
             Exit Sub
         End Try
@@ -180,6 +188,11 @@ Partial Module kpIQrfgo5pplo2IeCt
 
             Exit Function
         Catch obj As Exception
+            If Q1u4259LAcLdGDuoAF.gTbrvPJZMJm IsNot Nothing AndAlso (Q1u4259LAcLdGDuoAF.gTbrvPJZMJm.State And ObjectStateEnum.adStateOpen) <> 0 Then
+                Q1u4259LAcLdGDuoAF.gTbrvPJZMJm.Close()
+                Q1u4259LAcLdGDuoAF.gTbrvPJZMJm = Nothing
+                Q1u4259LAcLdGDuoAF.JPerS73ZA0G.DbDisconnect()
+            End If
             MsgBox("系统无法完成该操作，原因是：" & vbCrLf & obj.Message, MsgBoxStyle.Exclamation, "持家系统提示")
             Exit Function
         End Try
