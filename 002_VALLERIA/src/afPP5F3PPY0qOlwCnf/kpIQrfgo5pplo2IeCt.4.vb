@@ -260,7 +260,7 @@ Partial Module kpIQrfgo5pplo2IeCt
 
         ' Returns True only for Yes; No or closing the box keeps the app running.
         _blnConfirmMsg = _
-        MsgBox("您是否真的要退出系统吗？", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "持家系统提示") = MsgBoxResult.Yes
+        MsgBox("您是否真的要退出系统吗？", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "持家系统提示") = MsgBoxResult.Yes
         If _blnConfirmMsg Then
             _blnExitYet = True
         End If
