@@ -85,13 +85,16 @@ Partial Friend Module kpIQrfgo5pplo2IeCt
                 strCycle = Mid(aryEvents(i, 4), 1, Len(aryEvents(i, 4)) - 1)
                 If InStr(aryEvents(i, 4), "月") > 0 Then
                     ' Month DateDiff counts month boundaries, so NextDate can fall earlier in this
-                    ' month than today. The remaining days are then negative.
+                    ' month than today. It is then moved on by one more cycle.
                     DateDiffResult = DateDiff(DateInterval.Month, aryEvents(i, 1), Today, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
                     tmpModResult = DateDiffResult Mod strCycle
                     ' Rounds the elapsed count up to a multiple of the cycle. For example, 7
                     ' months into a 3-month cycle gives ceiling(7/3)*3 = 9 months after the start.
                     tmpMod2Result = Math.Ceiling(DateDiffResult / strCycle) * strCycle
                     NextDate = DateAdd(DateInterval.Month, tmpMod2Result, aryEvents(i, 1))
+                    If NextDate < Today Then
+                        NextDate = DateAdd(DateInterval.Month, tmpMod2Result + CDbl(strCycle), aryEvents(i, 1))
+                    End If
                     '如果现在日期在起止之前，则时间差后面加负号
                     If DateDiffResult * 1 < 0 Then
                         ' Mod keeps the sign of a negative difference, so negating keeps the check
