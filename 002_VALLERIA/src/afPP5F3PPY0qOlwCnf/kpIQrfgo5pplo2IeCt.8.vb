@@ -27,21 +27,20 @@ Partial Module kpIQrfgo5pplo2IeCt
             ' Suppresses Excel prompts so SaveAs does not stop to ask about overwriting.
             cHIrRvbkEYC.DisplayAlerts = False
             exportResult = q9lrVk019Tx(dg, xp, TJ, sjg)
-            HJgrRSiWP9C.SaveAs(ds)
+            If exportResult = -1 Then HJgrRSiWP9C.SaveAs(ds)
             HJgrRSiWP9C.Close()
             cHIrRvbkEYC.Quit() '//退出Excel
             If System.Runtime.InteropServices.Marshal.IsComObject(cHIrRvbkEYC) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(cHIrRvbkEYC)  '//释放EXCEL对象
             HJgrRSiWP9C = Nothing
             cHIrRvbkEYC = Nothing
-            ' The completion message needs -1 from the export step, yet the function returns -1
-            ' either way.
+            ' The completion message and the -1 result both need -1 from the export step.
             If exportResult = -1 Then
                 With xp
                     .Value = .Maximum
                 End With
                 MsgBox("数据导出完成！", MsgBoxStyle.Exclamation, "持家系统提示")
             End If
-            Return -1
+            Return If(exportResult = -1, -1, 0)
         Catch ex As Exception
             MsgBox("系统无法完成该操作，原因是：" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "持家系统提示")
             ' Any error shows its message and returns 0.
