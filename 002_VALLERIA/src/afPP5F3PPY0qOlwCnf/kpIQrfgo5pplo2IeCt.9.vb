@@ -28,7 +28,7 @@ Partial Module kpIQrfgo5pplo2IeCt
                 StepCount = CInt(RowTotal / 100 + 1)
                 SysProsBar.Minimum = 1
                 SysProsBar.Maximum = RowTotal
-                SysProsBar.Value = 1
+                SysProsBar.Value = SysProsBar.Minimum
                 ' Element 0 holds the row-header column, so ColCount 3 gives indices 0..3 and
                 ' sheet columns 1..4.
                 ReDim HeaderArr(ColCount)
@@ -111,9 +111,9 @@ Partial Module kpIQrfgo5pplo2IeCt
                         End If
                         ' Win32 colour values are in BGR order, which is what Excel's
                         ' Interior.Color expects.
-                        WorksheetOb.Cells(RowIdx + 2, ColIdx).Interior.Color = CellColor
-                        ' Colours go to sheet column ColIdx while values go one column further
-                        ' right; repeating the last colour fills the final column as well.
+                        WorksheetOb.Cells(RowIdx + 2, ColIdx + 1).Interior.Color = CellColor
+                        ' Colours go to the same sheet column as their values; the final column
+                        ' is set once more below.
                         If ColIdx = ColCount Then
                             WorksheetOb.Cells(RowIdx + 2, ColCount + 1).Interior.Color = CellColor
                         End If
