@@ -147,7 +147,7 @@ Partial Module UpdateModule
             Dim ttpath As String = TempPath & "\UpdateList.xml"
             wcDownload.DownloadFile(FtpUpLoadUrl, ttpath)
         Catch excp As Exception
-
+            Throw
         End Try
 
     End Sub
@@ -195,10 +195,8 @@ Partial Module UpdateModule
                         Flag2 = Not IsFileExists(FileVerA)
                         If Flag2 Then
                             FileVerB = GetFileVersion(Application.StartupPath & "\" & dsUpdate.Tables("file").Rows(i).Item("target")) '程序目录中的程序版本
-                            AppFileVerB = CInt(Replace(FileVerA, ".", ""))   '升级列表中的版本序列号
-                            AppFileVerA = CInt(Replace(FileVerB, ".", ""))   '程序目录中的版本序列号
-                            '程序目录中的序列号大于等于升级列表中的序列号时，不需要升级则删除
-                            Flag2 = AppFileVerA >= AppFileVerB
+                            '程序目录中的版本大于等于升级列表中的版本时，不需要升级则删除
+                            Flag2 = New System.Version(FileVerB) >= New System.Version(FileVerA)
                             If Flag2 Then
                                 dsUpdate.Tables("file").Rows(i).Delete()
                                 FilterUpdateList()
