@@ -14,6 +14,7 @@ Partial Public Class clsBankSaveInfo
         Account_Info = Get_Sql_Text("Bank_Account_No_Info")
         Account_Info &= " where Account_Id='" & Replace(CStr(Account_Id), "'", "''") & "'"
         Rs = QueryExt(Account_Info)
+        If Not Rs.EOF Then
         RecordData &= Rs.Fields(0).Value & "|"
         RecordData &= Rs.Fields(1).Value & "|"
         RecordData &= Rs.Fields(2).Value & "|"
@@ -23,6 +24,7 @@ Partial Public Class clsBankSaveInfo
         RecordData &= Rs.Fields(6).Value & "|"
         RecordData &= Rs.Fields(7).Value & "|"
         RecordData &= Rs.Fields(8).Value
+        End If
         Rs.Close()
         Rs = Nothing
         Call DbDisconnect()
