@@ -67,6 +67,9 @@ Partial Public Class clsBankSaveInfo
         EofStatus = adoPrimaryRS.EOF
 
         If EofStatus Then
+            adoPrimaryRS.Close()
+            adoPrimaryRS = Nothing
+            Call DbDisconnect()
             Exit Sub
         End If
 
@@ -104,12 +107,15 @@ Partial Public Class clsBankSaveInfo
         Unit_Value = "FV:"
 
         ' Create primary recordset
-        Tmp_Sql = "Select Distinct t.sub_mu From ic_clinic_table  t,ic_pregnant_record m where t.ClinicSech=m.clinic_code and m.Out_Date is null and m.District_Code=0 "
+        Tmp_Sql = "Select Distinct t.sub_mu, t.ClinicName From ic_clinic_table  t,ic_pregnant_record m where t.ClinicSech=m.clinic_code and m.Out_Date is null and m.District_Code=0 "
 
         adoPrimaryRS = QueryExt(Tmp_Sql)
 
         If adoPrimaryRS.EOF Then
             Get_Analysis_On_Status = ""
+            adoPrimaryRS.Close()
+            adoPrimaryRS = Nothing
+            Call DbDisconnect()
             Exit Function
         End If
 
@@ -125,6 +131,8 @@ Partial Public Class clsBankSaveInfo
             ' Move on to next record
             adoPrimaryRS.MoveNext()
         Next
+
+        adoPrimaryRS.Close()
 
         Tmp_Sql = "Select *  From ic_clinic_table  t,ic_pregnant_record m where t.ClinicSech=m.clinic_code and m.Out_Date is null and m.District_Code=0"
 
