@@ -68,6 +68,7 @@ Partial Public Class clsBankSaveInfo
                 End If
                 rstSaves.MoveNext()
             Next
+            rstSaves.Close()
             rstSaves = Nothing
 
             vMessage = "" & vSeparator
@@ -88,12 +89,14 @@ Partial Public Class clsBankSaveInfo
                 End If
                 vCardInfo = gclsBankCardInfo.Get_Bank_Card_Info(arrSaves(k, 3))
                 arrCardInfo = Split(vCardInfo, "")
+                vLiveAccount = ""
                 If Existed_Live_In_Card_No(arrSaves(k, 3)) Then
                     vLiveAccount = gclsBankCardInfo.Get_Bank_Card_No(arrSaves(k, 3))
                     vLiveAccount = vLiveAccount & ""
                     vSql = "" & vLiveAccount & ""
                     gRs = QueryExt(vSql)
                     vLiveAccount = gRs.Fields("").Value
+                    gRs.Close()
                 End If
                 vCardNo = gclsBankCardInfo.Get_Bank_Card_No(arrSaves(k, 3)) & ""
                 If IsNumeric(arrSaves(k, 19)) Then
@@ -146,8 +149,10 @@ Partial Public Class clsBankSaveInfo
                             & RoundValue(nInterest, 4) & "" & RoundValue(vAmount, 4) & "" _
                             & vSeparator & rstNew.Fields("").Value
                         rstNew.Update()
+                        rstNew.Close()
                         rstNew = Nothing
                     Else
+                        gRs.Close()
                         vSql = "" & vLiveAccount & ""
                         gRs = QueryExt(vSql)
                         rstLive = gRs
@@ -161,6 +166,7 @@ Partial Public Class clsBankSaveInfo
                             & RoundValue(nInterest, 4) & "" & RoundValue(vAmount, 4) & "" _
                             & vSeparator & rstLive.Fields("").Value
                         rstLive.Update()
+                        rstLive.Close()
                         rstLive = Nothing
                     End If
                     vSql = "" & arrSaves(k, 0) & ""
