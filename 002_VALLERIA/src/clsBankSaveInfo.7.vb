@@ -54,7 +54,8 @@ Partial Public Class clsBankSaveInfo
         If isEx = True Then
             checkItem = Rs.Fields("Times").Value
 
-            strcheck = "Select A_SaveId,A_SaveStyle,A_KeepMethod From A_SaveMain Where A_SaveId=" & checkItem & ""
+            strcheck = "Select A_SaveId,A_SaveStyle,A_KeepMethod From A_SaveMain Where A_SaveId=" & id & ""
+            Rs.Close()
             Rs = QueryExt(strcheck)
 
             isEx = Not Rs.EOF
