@@ -185,6 +185,11 @@ Partial Public Class clsBankSaveInfo
             objAlarm = Nothing
 
         Catch ex As Exception
+            If rs IsNot Nothing Then
+                If rs.State = ObjectStateEnum.adStateOpen Then rs.Close()
+                rs = Nothing
+                DbDisconnect()
+            End If
             ' Any failure in the check is reported here and is not rethrown.
             MsgBox(StringTable.GetText(21470) & ex.Message, MsgBoxStyle.Exclamation, StringTable.GetText(21506))
         End Try
