@@ -63,9 +63,12 @@ Stop_Validate_CreditCardNo:
             End If
             strCardNo = CStr(rs.Fields(tblBank_CardNo).Value)
             strEachBankAccName = CStr(rs.Fields(tblBank_BankAcc).Value)
+            rs.Close()
+            rs = Nothing
             ' An existing linked entry means the cash account is already recorded, so nothing
             ' is inserted twice.
             If .Existed_Live_In_Card_No(strCardNo) Then
+                DbDisconnect()
                 Exit Sub
             End If
             dblOriAmt = 0.0#
@@ -101,7 +104,7 @@ Stop_Validate_CreditCardNo:
             strInsertSql = strInsertSql & FormatDateTimeStr(Now) & "', '"
             strInsertSql = strInsertSql & FormatDateStr(CStr(Today), "yyyy-MM-dd") & "', '"
             ' End date is 60 months after today, i.e. five years.
-            strInsertSql = strInsertSql & DateAdd(DateInterval.Month, 60, Today) & "', '"
+            strInsertSql = strInsertSql & FormatDateStr(CStr(DateAdd(DateInterval.Month, 60, Today)), "yyyy-MM-dd") & "', '"
             strInsertSql = strInsertSql & 10 & "', '"
             strInsertSql = strInsertSql & 10 & "', '"
             strInsertSql = strInsertSql & 0 & "', '"
@@ -144,7 +147,10 @@ Stop_Validate_CreditCardNo:
             ' Only the first matching log row is used.
             strLiveInCardNo = CStr(rs.Fields(tblLiveAcc_Support).Value)
             strLiveIncNo = CStr(rs.Fields(tblLiveAcc_SaveNo).Value)
+            rs.Close()
+            rs = Nothing
             If Not .Existed_Live_In_Card_No(strLiveInCardNo) Then
+                DbDisconnect()
                 getCurrCashAccLiveSavePM = 0.0#
                 Exit Function
             End If
@@ -153,6 +159,7 @@ Stop_Validate_CreditCardNo:
             strSaveNO = .GetInfo(tblBank, tblBank_CardNo,
                                  tblBank_SaveNo,
                                  strAccId)
+            DbDisconnect()
             ' Index 6 assumes GetInfo returns at least seven semicolon-separated fields; fewer
             ' raises IndexOutOfRangeException, and a non-numeric field makes CDbl throw.
             lstrLiveAcc = Split(strSaveNO, ";")
