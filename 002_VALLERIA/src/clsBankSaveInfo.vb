@@ -171,10 +171,10 @@ Partial Class clsBankSaveInfo
         rsP.Filter = Pub_Bank_Card.Table_Column_Card_Id & "=" & CardId
         If rsP.EOF = False Then
             Get_Bank_Card_No_Disp = rsP.Fields(0).Value
-            rsP.Close()
-            rsP = Nothing
-            DbDisconnect()
         End If
+        rsP.Close()
+        rsP = Nothing
+        DbDisconnect()
     End Function
 
 End Class
