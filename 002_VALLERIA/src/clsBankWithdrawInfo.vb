@@ -33,6 +33,9 @@ Public Class clsBankWithdrawInfo
         Recordset1 = DbLink.QueryExt(sqltext)
         EOrc = Recordset1.EOF
         If EOrc Then
+            Recordset1.Close()
+            Recordset1 = Nothing
+            DbDisconnect()
             Exit Function
         End If
         Get_BankSave_Account_No_Disp = Recordset1.Fields(0).Value
@@ -73,6 +76,9 @@ Public Class clsBankWithdrawInfo
         Dim QueryStr As Object = SqlTranslate(CStr(QueryStr1))
         Recordset1 = QueryExt(CStr(QueryStr))
         If Recordset1.EOF Then
+            Recordset1.Close()
+            Recordset1 = Nothing
+            DbDisconnect()
             Exit Function
         End If
 
@@ -85,9 +91,13 @@ Public Class clsBankWithdrawInfo
             Recordset1.MoveNext()
         Next
 
+        Recordset1.Close()
         QueryStr = msgnew(25354) & FormatDateStr(CStr(DateSerial(Year(Today), 1, 1)), msgnew(25830)) & msgnew(25854)
         Recordset1 = QueryExt(CStr(QueryStr))
         If Recordset1.EOF Then
+            Recordset1.Close()
+            Recordset1 = Nothing
+            DbDisconnect()
             Exit Function
         End If
 
