@@ -5,7 +5,7 @@ Partial Public Class clsContactMe
     Public Sub SendMailInWindowsDefaultMail(my_mail As String, my_subject As String, my_body As String)
         Try
             Dim mailto As Object
-            mailto = "mailto:" & my_mail & "?Subject=" & my_subject & "&Body=" & my_body
+            mailto = "mailto:" & my_mail & "?Subject=" & Uri.EscapeDataString(my_subject) & "&Body=" & Uri.EscapeDataString(my_body)
 
             System.Diagnostics.Process.Start(mailto)
 
