@@ -55,6 +55,11 @@ Namespace ADODB
         adAffectAll = 3
     End Enum
 
+    Public Enum ObjectStateEnum
+        adStateClosed = 0
+        adStateOpen = 1
+    End Enum
+
     Public Class Connection
         Private _db As SqliteConnection
         Friend FilePath As String
@@ -146,6 +151,12 @@ Namespace ADODB
             _rows = New List(Of DataRowItem)
             _view = New List(Of DataRowItem)
         End Sub
+
+        Public ReadOnly Property State As ObjectStateEnum
+            Get
+                Return If(_open, ObjectStateEnum.adStateOpen, ObjectStateEnum.adStateClosed)
+            End Get
+        End Property
 
         Public Sub Requery()
             CheckOpen()

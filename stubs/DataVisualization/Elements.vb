@@ -212,6 +212,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public Property Legend As String = ""
         Public Property XValueType As ChartValueType = ChartValueType.Auto
         Public Property YValueType As ChartValueType = ChartValueType.Auto
+        Public Property Tag As Object
 
         Public Property ChartType As SeriesChartType
             Get
