@@ -54,12 +54,23 @@ Public Class BankDebtCalculatorTests
         Assert.Equal(500000.0, CDbl(Ctl(frm, "txtFactDebtAmt").Text))
         Assert.Equal(3272.22, Math.Round(CDbl(Ctl(frm, "txtPerMonthPayment").Text), 2))
         Assert.Equal("240月", Ctl(frm, "txtDebtPeriod").Text)
+        ' The first month's interest is the loan times the monthly rate: 500000 * 0.049 / 12.
+        Assert.Equal(2041.67, Math.Round(CDbl(Ctl(frm, "txtPerMonthPaymentInterest").Text), 2))
 
         Answering(Sub()
                       SetText(frm, "txtDebtRate", "")
                       Click(frm, "CmdCalculate")
                   End Sub)
         Assert.Contains("请输入利率", Messages)
+
+        ' The purchase costs: a turnover of 100 pays 0.3% brokerage, 0.3.
+        Answering(Sub()
+                      CType(Ctl(frm, "tpDebtCalc"), TabControl).SelectedTab = CType(Ctl(frm, "tpTaxCalc"), TabPage)
+                      SetText(frm, "txtUnit", "1")
+                      SetText(frm, "txtHouseSqare_1", "100")
+                      Click(frm, "CmdCalc_3")
+                  End Sub)
+        Assert.Equal(0.3, CDbl(Ctl(frm, "txtGongZhengFee").Text))
         frm.Close()
     End Sub
 End Class

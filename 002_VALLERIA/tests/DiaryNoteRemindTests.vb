@@ -189,6 +189,12 @@ Public Class NoteBookTests
         Answering(Sub() Click(frm, "CmdDelete"))
         Assert.Equal(1, CInt(Scalar("select count(*) from M_NoteAffair")))
         Assert.Contains(Messages, Function(m) m.EndsWith("'已删除"))
+        ' Clicking a day's node that is not the selected one shows that day.
+        Dim tree As TreeView = CType(Ctl(frm, "TreeView1"), TreeView)
+        Dim dayNode As TreeNode = tree.Nodes.Add("2024-03-06", "2024-03-06")
+        tree.SelectedNode = Nothing
+        Answering(Sub() Run(frm, "TV_List1_NodeMouseClick", tree, New TreeNodeMouseClickEventArgs(dayNode, MouseButtons.Left, 1, 0, 0)))
+        Assert.Equal(#3/6/2024#, CType(Ctl(frm, "DateTimePicker1"), DateTimePicker).Value.Date)
         frm.Close()
     End Sub
 

@@ -53,6 +53,7 @@ Public Class FixedAssetCategoryTests
     <Fact>
     Public Sub ModifiesAStoredCategory()
         Execute("insert into M_Sys_Fixed_Category (Category_Id, Category_Name, Salvage_Rate, Use_Period, Remark, Enable_Flag) values (1, '电器', 0.05, 60, '', 0)")
+        Execute("update M_Sys_Fixed_Category set Creator='张三' where Category_Id=1")
         Dim frm As New Frm_FixedAsset_Category_Edit()
         frm.CategoryId = "1"
         frm.isOpenedFromMainMgr = True
@@ -64,6 +65,8 @@ Public Class FixedAssetCategoryTests
                       Click(frm, "CmdSaveClose")
                   End Sub)
         Assert.Equal(72, CInt(Scalar("select Use_Period from M_Sys_Fixed_Category where Category_Id=1")))
+        ' Saving a change keeps who created the category.
+        Assert.Equal("张三", Scalar("select Creator from M_Sys_Fixed_Category where Category_Id=1"))
         Assert.Equal(1, CInt(Scalar("select count(*) from M_Sys_Fixed_Category")))
     End Sub
 End Class
@@ -90,6 +93,8 @@ Public Class FixedAssetsTests
                       grid = CType(Ctl(frm, "DataView"), DataGridView)
                   End Sub)
         Assert.Equal(2, grid.RowCount)
+        ' Net value (净值, column 15) is the amount less depreciation: the new FA1 has none.
+        Assert.Equal(3000.0, CDbl(grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(0).Value) = "FA1").Cells(15).Value))
         grid.ClearSelection()
         grid.Rows(1).Selected = True
         Answering(Sub() frm.DeleteRecord())
@@ -113,6 +118,9 @@ Public Class FixedAssetsTests
                       grid = CType(Ctl(frm, "dgAnalysis"), DataGridView)
                   End Sub)
         Assert.Equal(2, grid.RowCount)
+        ' Net value (净值) is the original value less depreciation: the new 电器 assets have none.
+        Dim row As DataGridViewRow = grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(0).Value) = "电器")
+        Assert.Equal(7000.0, CDbl(row.Cells(4).Value))
         ' The detail opens the asset manager on the analysed assets.
         Answering(Sub() Click(frm, "CmdViewDetail"))
         Assert.Equal(3, CType(Ctl(DefaultForm(Of Frm_FixedAssets_Mgr)(), "vsgResult"), DataGridView).RowCount)

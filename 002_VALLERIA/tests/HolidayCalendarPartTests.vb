@@ -128,6 +128,9 @@ Public Class CalendarTests
         y.Value = 2023 : m.Value = 1 : d.Value = 1
         Run(frm, "cmd_DateDec_Click", frm, EventArgs.Empty)
         Assert.Equal("2022-12-31", y.Value & "-" & m.Value & "-" & d.Value)
+        ' The form's setup selects today's weekday in the weekday list (一 Monday … 日 Sunday).
+        Run(frm, "InitFormData")
+        Assert.Equal(Mid("一二三四五六日", Weekday(Today, FirstDayOfWeek.Monday), 1), CType(Ctl(frm, "cbxWeekDay"), ComboBox).Text)
         frm.Dispose()
     End Sub
 

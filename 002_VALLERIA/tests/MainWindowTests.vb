@@ -127,5 +127,7 @@ Public Class MainWindowTests
                                             Return seen
                                         End Function)
         Assert.True(shown, "no lock window; messages: " & String.Join(" / ", Messages))
+        ' Cancelling the lock window is a normal close, so no 意外关闭 row is logged.
+        Assert.Equal(0, CInt(Scalar("select count(*) from SystemLog where SystemLog_Operation='意外关闭'")))
     End Sub
 End Class

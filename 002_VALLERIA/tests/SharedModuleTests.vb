@@ -38,6 +38,16 @@ Public Class SharedModuleTests
         Assert.Equal("X", afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.GetIdCardCheckCode("11010519491231002X"))
         Assert.Equal("X", afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.GetIdCardCheckCode("110105491231002"))
         Assert.Equal("", afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.GetIdCardCheckCode(""))
+        ' Weighted sums that leave 0 and 1 (mod 11) give the check characters 1 and 0.
+        Assert.Equal("1", CStr(ETSTJN66JF2kELy8Kc.winApp.Get_One_SfzYhmCode("11010519491231001")))
+        Assert.Equal("0", CStr(ETSTJN66JF2kELy8Kc.winApp.Get_One_SfzYhmCode("11010519491231007")))
+    End Sub
+
+    ' The week of the year on the home page's date line is a whole number.
+    <Fact>
+    Public Sub WeekOfTheYearIsAWholeNumber()
+        Assert.Equal("年1周", CStr(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.BCMxgSO6VFQ("2024-1-1")))
+        Assert.Equal("年10周", CStr(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.BCMxgSO6VFQ("2024-3-5")))
     End Sub
 End Class
 

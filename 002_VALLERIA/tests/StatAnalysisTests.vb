@@ -125,6 +125,24 @@ Public Class PeriodStatTests
         Assert.Contains("工资", text)
         Assert.Contains("餐饮", text)
         Assert.Contains("4980", text.Replace(",", ""))
+        ' A subject named by a number: its name adds nothing to its row's total.
+        Execute("insert into M_Sys_Item (Item_Id, Item_Name, Parent_Item_Id, Item_Type_Id, Sort_Height, Enable_Flag) values ('SR_03', '300', 'SR', 'SR', 3, 1)")
+        AddIncome("I2", ThisMonth, "SR_03", 50, "银行")
+        Answering(Sub()
+                      Check(frm, "rbMonthGroup")
+                      Click(frm, "CmdQuery")
+                  End Sub)
+        text = CType(Ctl(frm, "rtbDataView"), RichTextBox).Text
+        Dim row As String() = text.Split(CChar(vbLf)).First(Function(l) l.Trim().StartsWith("300")).Trim().Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
+        Assert.Equal("50", row.Last().Replace(",", "").Replace(".00", ""))
+        ' An income without an amount has no share of the year.
+        Execute("insert into M_Income (Income_Id, Income_Date, Item_Id, Amt, Amount, Member_Id, Is_Auto) values ('I3', '" & Format(ThisMonth, "yyyy-MM-dd") & "', 'SR_02', null, 1, '1', 0)")
+        Messages.Clear()
+        Answering(Sub()
+                      Check(frm, "rbYearGroup")
+                      Click(frm, "CmdQuery")
+                  End Sub)
+        Assert.Empty(Messages)
         frm.Close()
     End Sub
 
@@ -133,8 +151,12 @@ Public Class PeriodStatTests
         AddPayout("P1", ThisMonth, "ZC_02", 5, 1, "", "现金")
         AddPayout("P2", ThisMonth.AddDays(1), "ZC_02", 5, 1, "", "现金")
         AddIncome("I1", ThisMonth, "SR_02", 30, "银行")
+        ' A payout and an income without an amount have no share.
+        Execute("insert into M_Payout (Payout_Id, Payout_Date, Item_Id, Amt, Amount, Member_Id, Is_Auto) values ('P3', '" & Format(ThisMonth, "yyyy-MM-dd") & "', 'ZC_01', null, 1, '1', 0)")
+        Execute("insert into M_Income (Income_Id, Income_Date, Item_Id, Amt, Amount, Member_Id, Is_Auto) values ('I2', '" & Format(ThisMonth, "yyyy-MM-dd") & "', 'SR_01', null, 1, '1', 0)")
         Dim frm As New Frm_PI_Day_Stat()
         Answering(Sub() frm.Show())
+        Assert.Empty(Messages)
         Dim text As String = CType(Ctl(frm, "rtbDataView"), RichTextBox).Text
         Assert.Contains("交通", text)
         Assert.Contains("利息", text)
