@@ -186,13 +186,9 @@ Public Class Frm_AutoUpdate
                 If File.Exists(currAppFileName) Then ''''检查所需更新的程序是否存在
                     Dim strUpdVersion As String = UPdateDataSet.Tables("File").Rows(i).Item("version") ''''更新版本号
                     If IsStringNull(strUpdVersion) = False Then ''''如果有配置版本号则跟正在更新的目标文件的版本号作比则
-                        Dim updVersionTemp As Integer = Replace(strUpdVersion, ".", "")
                         Dim currVersionTemp As String = getCurrVersion(currAppFileName) ''''当前文件版本号
-                        Dim currVersionCompare As Integer = 0
 
-                        If IsStringNull(currVersionTemp) = False Then currVersionCompare = Replace(currVersionTemp, ".", "")
-
-                        If currVersionCompare >= updVersionTemp Then
+                        If IsStringNull(currVersionTemp) = False AndAlso New Version(currVersionTemp) >= New Version(strUpdVersion) Then
                             UPdateDataSet.Tables("File").Rows(i).Delete()  '''不需要更新
                             isChkUpdateMethod()
                             Exit For

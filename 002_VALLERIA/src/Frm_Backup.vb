@@ -117,7 +117,7 @@ Public Class Frm_Backup
                 Exit Sub
             End If
 
-            If MsgBox("确定要备份数据吗？", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "备份确认") = MsgBoxResult.No Then
+            If MsgBox("确定要备份数据吗？", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "备份确认") = MsgBoxResult.No Then
                 Exit Sub
             End If
 
@@ -137,7 +137,7 @@ Public Class Frm_Backup
 
             ' Answering No returns with the form still open; nothing has been copied.
             If IO.File.Exists(backup_file_path) Then
-                If MsgBox("备份文件" & backup_file_name & "已经存在，是否覆盖？", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "覆盖确认") = MsgBoxResult.No Then
+                If MsgBox("备份文件" & backup_file_name & "已经存在，是否覆盖？", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "覆盖确认") = MsgBoxResult.No Then
                     Exit Sub
                 End If
                 IO.File.Delete(backup_file_path)
@@ -309,7 +309,7 @@ Public Class Frm_Backup
                 Exit Sub
             End If
 
-            If MsgBox("确定要恢复数据吗？", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "恢复确认") = MsgBoxResult.No Then
+            If MsgBox("确定要恢复数据吗？", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "恢复确认") = MsgBoxResult.No Then
                 Exit Sub
             End If
 
@@ -330,7 +330,7 @@ Public Class Frm_Backup
             Me.Close()
 
             ' The prompt appears after the dialog has closed. Yes closes Frm_Main.
-            If MsgBox("数据恢复完成，需要重新启动软件才能生效，是否立即退出软件？", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "恢复完成") = MsgBoxResult.Yes Then
+            If MsgBox("数据恢复完成，需要重新启动软件才能生效，是否立即退出软件？", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "恢复完成") = MsgBoxResult.Yes Then
                 My.Forms.Frm_Main.Close()
             End If
         Catch ex As Exception
@@ -427,7 +427,7 @@ Public Class Frm_Backup
                 Exit Sub
             End If
 
-            If MsgBox("确定要压缩数据库吗？", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "压缩确认") = MsgBoxResult.No Then
+            If MsgBox("确定要压缩数据库吗？", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "压缩确认") = MsgBoxResult.No Then
                 Exit Sub
             End If
 

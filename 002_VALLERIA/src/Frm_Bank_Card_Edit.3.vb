@@ -158,7 +158,7 @@ Partial Public Class Frm_Bank_Card_Edit
                 confirmText = ""
             End If
 
-            If MsgBox(confirmText, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "Information") = MsgBoxResult.No Then
+            If MsgBox(confirmText, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Information") = MsgBoxResult.No Then
 
                 Exit Function
 

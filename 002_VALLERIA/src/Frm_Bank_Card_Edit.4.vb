@@ -58,7 +58,7 @@ Partial Public Class Frm_Bank_Card_Edit
 
         msg = "确定要删除这张银行卡吗？"
         msg &= vbCrLf & vbCrLf & "相关的存款、取款记录及凭证也将一并删除。"
-        If MsgBox(msg, MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "删除确认") = MsgBoxResult.No Then Exit Sub
+        If MsgBox(msg, MsgBoxStyle.YesNo + MsgBoxStyle.Question, "删除确认") = MsgBoxResult.No Then Exit Sub
 
         Try
             ' Deposit records link to a card by id, but this window holds the card number, so

@@ -142,7 +142,7 @@ Partial Public Class Frm_Bank_Save_Analysis
             End If
 
             ' A zero-width selection would ask for a zoom of size 0, so nothing is done.
-            If sastart = saend Then Exit Sub
+            If sastart = saend OrElse Double.IsNaN(sastart) OrElse Double.IsNaN(saend) Then Exit Sub
 
             ' The last argument saves the current view so that Backspace can step back to it.
             Me.Chart1.ChartAreas("图表_成本月均分析").AxisX.ScaleView.Zoom(sastart, saend - sastart, DateTimeIntervalType.Number, True)

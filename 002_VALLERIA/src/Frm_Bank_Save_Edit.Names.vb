@@ -110,7 +110,7 @@ Partial Public Class Frm_Bank_Save_Edit
                 Exit Function
             End If
 
-            If MsgBox("", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "") = MsgBoxResult.No Then Exit Function
+            If MsgBox("", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "") = MsgBoxResult.No Then Exit Function
 
             parts = Split(CStr(cardNo), "-")
             cardId = cls_Bank_Card_Info.Get_Bank_Card_Id(parts(UBound(parts)))

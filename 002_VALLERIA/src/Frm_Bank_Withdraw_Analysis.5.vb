@@ -114,7 +114,7 @@ Partial Class Frm_Bank_Withdraw_Analysis
             End If
 
             ' A zero-width selection would zoom to size 0, so nothing happens.
-            If selectBegin = selectEnd Then Exit Sub
+            If selectBegin = selectEnd OrElse Double.IsNaN(selectBegin) OrElse Double.IsNaN(selectEnd) Then Exit Sub
 
             ' The last argument saves the current view, so the Back key can step back to it.
             Chart1.ChartAreas("ChartArea").AxisX.ScaleView.Zoom(selectBegin, selectEnd - selectBegin, DataVisualization.Charting.DateTimeIntervalType.Number, True)

@@ -293,7 +293,7 @@ Partial Public Class Frm_Bank_Withdraw_Edit
             End If
 
             ' Choosing No leaves nothing written. All writes happen after this point.
-            If MsgBox(confirm_message, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, TextTable.GetText(351140)) = MsgBoxResult.No Then
+            If MsgBox(confirm_message, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, TextTable.GetText(351140)) = MsgBoxResult.No Then
                 Exit Try
             End If
 

@@ -72,7 +72,7 @@ Partial Public Class Frm_Bank_Withdraw_Mgr
 
             ' Only an explicit No cancels. Any other result of this Yes/No dialog goes on to
             ' delete.
-            bFlag = MsgBox(tstr, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, StringStore.StringTable.GetString(362024)) = MsgBoxResult.No
+            bFlag = MsgBox(tstr, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, StringStore.StringTable.GetString(362024)) = MsgBoxResult.No
             If (bFlag) Then
                 Return
             End If

@@ -74,7 +74,7 @@ Partial Public Class Frm_Buy_Or_Rent_House
         ' bound, filling both columns and raising the loop limit to match.
         strArrayDate1 = New Object(27, 2) {}
         ' Answering No leaves before anything is read or written.
-        flag = MsgBox(g_code.GroupCode(&H5B1B0), MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, g_code.GroupCode(&H5B1C2)) = MsgBoxResult.No
+        flag = MsgBox(g_code.GroupCode(&H5B1B0), MsgBoxStyle.YesNo Or MsgBoxStyle.Question, g_code.GroupCode(&H5B1C2)) = MsgBoxResult.No
         If flag Then
             Exit Sub
         End If

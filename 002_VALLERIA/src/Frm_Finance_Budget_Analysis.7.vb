@@ -138,7 +138,7 @@ Partial Public Class Frm_Finance_Budget_Analysis
                     pos2 = Chart1.ChartAreas("ChartArea1").CursorX.SelectionStart
                 End If
                 ' If both ends are equal the zoom size would be zero, so nothing is done.
-                isShift = pos2 = pos
+                isShift = pos2 = pos Or Double.IsNaN(pos) Or Double.IsNaN(pos2)
                 If isShift = True Then Exit Sub
                 'zoom方法，控制图表放缩比例,ZoomReset（）放到原来的比例
                 Chart1.ChartAreas("ChartArea1").AxisX.ScaleView.Zoom(pos2, (pos - pos2), DateTimeIntervalType.Number, True)

@@ -248,7 +248,7 @@ Public Class Frm_FixedAsset_Category_Edit
       sMsg = "确定要新增该分类吗？"
     End If
     ' Answering No returns False, so nothing is saved and the dialog stays open.
-    If MsgBox(sMsg, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "保存确认") = MsgBoxResult.No Then
+    If MsgBox(sMsg, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "保存确认") = MsgBoxResult.No Then
       Exit Function
     End If
 

@@ -174,7 +174,7 @@ Partial Public Class Frm_FixedAssets_Analysis
             End With
 
             ' A zero-width selection would give a zoom size of 0.
-            If selStart = selEnd Then Exit Sub
+            If selStart = selEnd OrElse Double.IsNaN(selStart) OrElse Double.IsNaN(selEnd) Then Exit Sub
 
             ' The last argument saves the current view, so Backspace can step back to it.
             Chart_Analysis.ChartAreas("chart").AxisX.ScaleView.Zoom(selStart, selEnd - selStart, DateTimeIntervalType.Number, True)   'X 軸縮放到選定範圍

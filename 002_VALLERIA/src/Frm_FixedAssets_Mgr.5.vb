@@ -55,7 +55,7 @@ Partial Public Class Frm_FixedAssets_Mgr
                 ConfirmInfo &= ""
                 ConfirmInfo &= ""
                 ' Only an explicit No cancels. Yes carries on to the delete.
-                bol_Flag = MsgBox(ConfirmInfo, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "") = MsgBoxResult.No
+                bol_Flag = MsgBox(ConfirmInfo, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "") = MsgBoxResult.No
                 If bol_Flag Then Exit Sub
 
                 ' Related records are removed before the asset itself. An exception from either

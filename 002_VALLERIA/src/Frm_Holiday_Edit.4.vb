@@ -142,7 +142,7 @@ Partial Public Class Frm_Holiday_Edit
         End If
 
         ' The dialog offers only Yes and No. Anything but No continues to the save.
-        If MsgBox(strQuestion, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476298)) = MsgBoxResult.No Then
+        If MsgBox(strQuestion, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476298)) = MsgBoxResult.No Then
             Return blnSaved
         End If
 

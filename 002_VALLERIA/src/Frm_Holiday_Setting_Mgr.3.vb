@@ -20,7 +20,7 @@ Partial Public Class Frm_Holiday_Setting_Mgr
                 With g_clsHoliday
                     myChineseName = CStr(.Get_Holiday_Name(myNo))
 
-                    If MsgBox("确定要删除日期:[" & myNo & "," & myChineseName & "],此操作不能恢复！是否继续？", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, "确认信息") = MsgBoxResult.No Then
+                    If MsgBox("确定要删除日期:[" & myNo & "," & myChineseName & "],此操作不能恢复！是否继续？", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "确认信息") = MsgBoxResult.No Then
                         Exit Sub
                     End If
 
@@ -34,7 +34,7 @@ Partial Public Class Frm_Holiday_Setting_Mgr
 
             ' This sync is a separate question, so saying No keeps the deletion but leaves the
             ' floating window's holidays as they were.
-            If MsgBox("是否同步更新悬浮窗中的本年节假日信息？", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, "确认信息") = MsgBoxResult.Yes Then
+            If MsgBox("是否同步更新悬浮窗中的本年节假日信息？", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "确认信息") = MsgBoxResult.Yes Then
                 ' This year's holidays are reloaded before the reminder and the floating window
                 ' are refreshed.
                 Call g_clsHoliday.getThisYearHoliday()

@@ -51,7 +51,7 @@ Partial Class Frm_I_P_Balance_Analysis
                 End If
 
                 ' A zero-width selection is skipped, so no zoom of size 0 is made.
-                If Not start1 = end1 Then
+                If Not start1 = end1 AndAlso Not Double.IsNaN(start1) AndAlso Not Double.IsNaN(end1) Then
 
                     ' The last argument saves the view state, so the ZoomReset(1) on Backspace
                     ' undoes one zoom step.

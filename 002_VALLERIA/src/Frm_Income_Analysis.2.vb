@@ -28,13 +28,13 @@ Partial Public Class Frm_Income_Analysis
 
         Dim oCurs As Cursor
         If e.KeyCode = Keys.Right Then
-            If MousePointB = Double.NaN Then
+            If Double.IsNaN(MousePointB) Then
                 MousePointB = DataPivotChart.ChartAreas("ChartArea1").CursorX.Position
             End If
             oCurs = DataPivotChart.ChartAreas("ChartArea1").CursorX
             oCurs.Position = oCurs.Position + DataPivotChart.ChartAreas("ChartArea1").CursorX.Interval
         ElseIf e.KeyCode = Keys.Left Then
-            If MousePointB = Double.NaN Then
+            If Double.IsNaN(MousePointB) Then
                 MousePointB = DataPivotChart.ChartAreas("ChartArea1").CursorX.Position
             End If
             oCurs = DataPivotChart.ChartAreas("ChartArea1").CursorX

@@ -188,7 +188,7 @@ Partial Public Class Frm_Income_Edit
         End If
 
         ' Answering No stores nothing.
-        If MsgBox(strPrompt, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "确认保存") = MsgBoxResult.No Then
+        If MsgBox(strPrompt, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "确认保存") = MsgBoxResult.No Then
             Exit Function
         End If
 

@@ -44,17 +44,17 @@ Partial Public Class Frm_Income_Period_Compare_Stat
     End Sub
 
     Private Sub UltraButton1_Click(sender As Object, e As EventArgs)
-        ' Value is held as Object, so the minus one is resolved at run time from whatever type the
-        ' control returns. Show_Data is then called explicitly to refresh for the new period.
+        ' The picker's date steps back one day. Show_Data is then called explicitly to refresh for
+        ' the new period.
         Dim arg_string As Object = Udt_P_YM.Value
-        Udt_P_YM.Value = arg_string - 1
+        Udt_P_YM.Value = CDate(arg_string).AddDays(-1)
         Show_Data()
     End Sub
 
     Private Sub UltraButton2_Click(sender As Object, e As EventArgs)
-        ' Same late-bound step as the back button, one unit forward.
+        ' Same step as the back button, one day forward.
         Dim arg_string As Object = Udt_P_YM.Value
-        Udt_P_YM.Value = arg_string + 1
+        Udt_P_YM.Value = CDate(arg_string).AddDays(1)
         Show_Data()
     End Sub
 

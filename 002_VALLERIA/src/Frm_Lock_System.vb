@@ -142,7 +142,7 @@ Public Class Frm_Lock_System
             ' user confirms, the global user name, real name and encoded password are replaced
             ' before rights are reloaded.
             If objUserName <> LoginedUserName Then
-                If MsgBox("确定要以用户【" & objUserName & "】的身份解锁系统吗？", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "确认") = MsgBoxResult.No Then
+                If MsgBox("确定要以用户【" & objUserName & "】的身份解锁系统吗？", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "确认") = MsgBoxResult.No Then
                     txtPassword.Text = ""
                     txtPassword.Focus()
                     Exit Sub

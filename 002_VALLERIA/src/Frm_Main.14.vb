@@ -17,7 +17,7 @@ Partial Public Class Frm_Main
     Public Sub XiuMianComputer()
         Try
             '休眠
-            If MsgBox("确定要进入休眠状态吗？", MsgBoxStyle.Question + MsgBoxStyle.Critical + MsgBoxStyle.YesNo, "警告") = MsgBoxResult.No Then
+            If MsgBox("确定要进入休眠状态吗？", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "警告") = MsgBoxResult.No Then
                 Exit Sub
             End If
             Dim pr As New windowscontroller()
@@ -31,7 +31,7 @@ Partial Public Class Frm_Main
     Public Sub RestartComputer()
         Try
             '重新启动
-            If MsgBox("确定要重新启动计算机吗？", MsgBoxStyle.Question + MsgBoxStyle.Critical + MsgBoxStyle.YesNo, "警告") = MsgBoxResult.No Then
+            If MsgBox("确定要重新启动计算机吗？", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "警告") = MsgBoxResult.No Then
                 Exit Sub
             End If
             Dim pr As New windowscontroller()
@@ -47,7 +47,7 @@ Partial Public Class Frm_Main
     Public Sub ShutdownComputer()
         Try
             '关机
-            If MsgBox("确定要关闭计算机吗？", MsgBoxStyle.Question + MsgBoxStyle.Critical + MsgBoxStyle.YesNo, "警告") = MsgBoxResult.No Then
+            If MsgBox("确定要关闭计算机吗？", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "警告") = MsgBoxResult.No Then
                 Exit Sub
             End If
             Dim pr As New windowscontroller()
@@ -62,7 +62,7 @@ Partial Public Class Frm_Main
     Public Sub RestartComputerForcedComputer()
         Try
             '强制重新启动
-            If MsgBox("确定要强制重新启动计算机吗？", MsgBoxStyle.Question + MsgBoxStyle.Critical + MsgBoxStyle.YesNo, "警告") = MsgBoxResult.No Then
+            If MsgBox("确定要强制重新启动计算机吗？", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "警告") = MsgBoxResult.No Then
                 Exit Sub
             End If
             Dim pr As New windowscontroller()
@@ -77,7 +77,7 @@ Partial Public Class Frm_Main
     Public Sub ShutdownEnforcedComputer()
         Try
             '强制关机
-            If MsgBox("确定要强制关闭计算机吗？", MsgBoxStyle.Question + MsgBoxStyle.Critical + MsgBoxStyle.YesNo, "警告") = MsgBoxResult.No Then
+            If MsgBox("确定要强制关闭计算机吗？", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "警告") = MsgBoxResult.No Then
                 Exit Sub
             End If
             Dim pr As New windowscontroller()

@@ -40,7 +40,7 @@ Partial Public Class Frm_Meter_Record_Analysis
                 a = vsyMZ2sWn4d.ChartAreas("ChartArea1").CursorX.SelectionStart
             End If
             ' A zero-width selection gives no range to zoom to.
-            If a = b Then
+            If a = b OrElse Double.IsNaN(a) OrElse Double.IsNaN(b) Then
                 Exit Sub
             End If
             ' Passing True saves the previous view, so the Backspace branch can step back one

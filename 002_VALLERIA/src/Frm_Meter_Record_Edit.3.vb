@@ -108,7 +108,7 @@ Partial Public Class Frm_Meter_Record_Edit
         Else
             Confirm_Text = "确定要录入该加油流水吗？"
         End If
-        If MsgBox(Confirm_Text, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "温馨提示") = MsgBoxResult.No Then
+        If MsgBox(Confirm_Text, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "温馨提示") = MsgBoxResult.No Then
             Exit Function
         End If
 

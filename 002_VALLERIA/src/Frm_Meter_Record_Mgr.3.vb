@@ -61,7 +61,7 @@ Partial Public Class Frm_Meter_Record_Mgr
             strsql &= ""
             ' Only an explicit No cancels. Nothing has been deleted at this point, so cancelling
             ' changes no data.
-            Is_Operator = MsgBox(strsql, vbYesNo + vbCritical + vbQuestion, "删除确认") = vbNo
+            Is_Operator = MsgBox(strsql, vbYesNo + vbQuestion, "删除确认") = vbNo
 
             If (Is_Operator = True) Then Exit Sub
 

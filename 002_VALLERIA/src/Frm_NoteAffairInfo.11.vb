@@ -34,7 +34,7 @@ Partial Public Class Frm_NoteAffairInfo
             If FolderIsLocked(wDoc) Then
                 Return
             End If
-            If MsgBox("确定要列出所选文件夹中的文档记录吗？", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "提示") = MsgBoxResult.No Then
+            If MsgBox("确定要列出所选文件夹中的文档记录吗？", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "提示") = MsgBoxResult.No Then
                 Return
             End If
             ResetFileReport()

@@ -196,7 +196,7 @@ Partial Public Class Frm_NoteAffairInfo
         If originalRtf <> strRtf And Not CommonModule.IsEmptyValue(originalRtf) Then
             dateValue = affairDate
             dateText = Format(CDate(dateValue), "")
-            If MsgBox(dateText & "", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "") = MsgBoxResult.Yes Then
+            If MsgBox(dateText & "", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "") = MsgBoxResult.Yes Then
                 SaveAffair(dateValue, txtTitle.Text, strText, strRtf, rtbNote.BackColor, True)
             End If
             ' The original RTF is restored whether or not the user chose to save. The saved

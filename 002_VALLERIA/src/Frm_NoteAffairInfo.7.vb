@@ -27,7 +27,7 @@ Partial Public Class Frm_NoteAffairInfo
                     Exit Sub
                 End If
             End With
-            If MsgBox("", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "") = MsgBoxResult.No Then
+            If MsgBox("", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "") = MsgBoxResult.No Then
                 Exit Sub
             End If
             strSql = ""
@@ -112,7 +112,7 @@ Partial Public Class Frm_NoteAffairInfo
             Dim time As Object = ""
 
             If _true = False Then
-                If MsgBox("", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "") = MsgBoxResult.No Then
+                If MsgBox("", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "") = MsgBoxResult.No Then
                     Exit Sub
                 End If
             End If

@@ -116,7 +116,7 @@ Partial Public Class Frm_NoteAffairInfo
             Dim isCancel As Boolean
             '如果已经选择文本
             If CType(RtbPrintCtrl1, RichTextBox).SelectionLength > 0 Then
-                isCancel = MsgBox("确认以剪贴板中的文本替换所选文本?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "提示") = MsgBoxResult.No
+                isCancel = MsgBox("确认以剪贴板中的文本替换所选文本?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "提示") = MsgBoxResult.No
                 If isCancel = True Then Exit Sub
 
             End If
@@ -172,7 +172,7 @@ Partial Public Class Frm_NoteAffairInfo
             End If
 
             '询问:是否删除
-            isCancel = MsgBox("确定'删除'" & d & "吗?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "提示") = MsgBoxResult.No
+            isCancel = MsgBox("确定'删除'" & d & "吗?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "提示") = MsgBoxResult.No
 
             '撤消删除,退出
             If isCancel = True Then Exit Sub

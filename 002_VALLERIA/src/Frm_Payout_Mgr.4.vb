@@ -44,7 +44,7 @@ Partial Public Class Frm_Payout_Mgr
             result1 &= JHCPSYP.Str.ConfirmDeletePart9
 
             ' With Yes/No buttons, anything other than No goes on to delete.
-            If (MsgBox(result1, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, JHCPSYP.Str.Notice) = MsgBoxResult.No) Then
+            If (MsgBox(result1, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, JHCPSYP.Str.Notice) = MsgBoxResult.No) Then
                 Return
             End If
 
@@ -138,8 +138,8 @@ Partial Public Class Frm_Payout_Mgr
         If index = 0 Then
             Me.btnFirst.Enabled = False
             Me.btnPrevious.Enabled = False
-            Me.btnNext.Enabled = True
-            Me.btnLast.Enabled = True
+            Me.btnNext.Enabled = index < dataView.RowCount - 1
+            Me.btnLast.Enabled = index < dataView.RowCount - 1
         ElseIf index = dataView.RowCount - 1 Then
             Me.btnFirst.Enabled = True
             Me.btnPrevious.Enabled = True

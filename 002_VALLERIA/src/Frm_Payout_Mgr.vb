@@ -78,7 +78,7 @@ Partial Public Class Frm_Payout_Mgr
                 days = CInt(DateDiff(DateInterval.Day, CDate(payDate), lastDate))
                 If days > 0 Then
                     ' Only No cancels; Yes goes on to open the edit form.
-                    cancel = MsgBox("这条支出记录在已结账的期间内,确定要修改吗?", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "确认修改") = MsgBoxResult.No
+                    cancel = MsgBox("这条支出记录在已结账的期间内,确定要修改吗?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "确认修改") = MsgBoxResult.No
                     If cancel Then
                         Exit Sub
                     End If

@@ -27,7 +27,7 @@ Public Class Frm_ScreenFillPhotos
                 tmpName = tmpArr(1)
             End If
             If Not publicStr.IsEmptyStr(tmpName) Then
-                If MsgBox("图片相册设置不存在，或者没有图片，是否继续?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "提示") = MsgBoxResult.Yes Then
+                If MsgBox("图片相册设置不存在，或者没有图片，是否继续?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "提示") = MsgBoxResult.Yes Then
                     GoTo label_checkFileDir
                 End If
             End If

@@ -34,7 +34,7 @@ Partial Public Class Frm_ScreenPhotoBoardTree
             End If
             If Not String.IsNullOrEmpty(tmpAlbumName) Then
                 ' Yes reuses the stored folder but still runs every check below.
-                If MsgBox("", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "提示！") = MsgBoxResult.Yes Then
+                If MsgBox("", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "提示！") = MsgBoxResult.Yes Then
                     GoTo CheckPath
                 End If
             End If
@@ -98,7 +98,7 @@ CheckPath:
                 MsgBox("图片的数量已达到" & imgCount & "个，不能再继续添加！", MsgBoxStyle.Exclamation, "提示！")
                 GoTo SelectPath
             End If
-            If MsgBox("" & count & "" & imgCount & "", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "提示！") = MsgBoxResult.No Then
+            If MsgBox("" & count & "" & imgCount & "", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "提示！") = MsgBoxResult.No Then
                 Exit Function
             End If
 

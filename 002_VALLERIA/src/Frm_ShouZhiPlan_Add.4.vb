@@ -266,7 +266,7 @@ Partial Public Class Frm_ShouZhiPlan_Add
 
         _message = "确定要保存本支出计划吗？"
         ' Choosing No leaves without saving, and the function returns False.
-        If MsgBox(_message, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "确认") = MsgBoxResult.No Then
+        If MsgBox(_message, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "确认") = MsgBoxResult.No Then
             Exit Function
         End If
 

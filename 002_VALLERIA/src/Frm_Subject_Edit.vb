@@ -289,7 +289,7 @@ Public Class Frm_Subject_Edit
             End If
 
             ' Only an explicit No cancels; any other answer proceeds to save.
-            If MsgBox(m_msg, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "") = MsgBoxResult.No Then
+            If MsgBox(m_msg, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "") = MsgBoxResult.No Then
                 Exit Function
             End If
 

@@ -89,7 +89,7 @@ Partial Public Class Frm_System_Option
 
             ' The confirmation comes after all checks pass. Answering No leaves the store, logs
             ' and globals untouched.
-            If MsgBox(StringTable.GetText(750324), MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, StringTable.GetText(750354)) = MsgBoxResult.No Then
+            If MsgBox(StringTable.GetText(750324), MsgBoxStyle.YesNo Or MsgBoxStyle.Question, StringTable.GetText(750354)) = MsgBoxResult.No Then
                 Exit Sub
             End If
 

@@ -87,7 +87,7 @@ Public Class Frm_User_Edit
             Exit Sub
         End If
 
-        If MsgBox("" & account & "", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "提示") = MsgBoxResult.No Then
+        If MsgBox("" & account & "", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "提示") = MsgBoxResult.No Then
             Exit Sub
         End If
 
@@ -301,7 +301,7 @@ Public Class Frm_User_Edit
             confirmText = ""
         End If
 
-        If MsgBox(confirmText, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "提示") = MsgBoxResult.No Then
+        If MsgBox(confirmText, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "提示") = MsgBoxResult.No Then
             Exit Function
         End If
 

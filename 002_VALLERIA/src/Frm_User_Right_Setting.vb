@@ -141,7 +141,7 @@ Public Class Frm_User_Right_Setting
             Exit Sub
         End If
 
-        If MsgBox("", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "") = MsgBoxResult.No Then
+        If MsgBox("", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "") = MsgBoxResult.No Then
             Exit Sub
         End If
 
@@ -162,7 +162,7 @@ Public Class Frm_User_Right_Setting
             Exit Sub
         End If
 
-        If MsgBox("", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "") = MsgBoxResult.No Then
+        If MsgBox("", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "") = MsgBoxResult.No Then
             Exit Sub
         End If
 

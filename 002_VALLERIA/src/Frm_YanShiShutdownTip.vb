@@ -132,7 +132,7 @@ Public Class Frm_YanShiShutdownTip
             Dim strOption As String = "確定要" + Me.strShutdownType + "嗎？"
 
             ' The timer keeps ticking while this box is open.
-            If MsgBox(strOption, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "再次确认") = MsgBoxResult.No Then
+            If MsgBox(strOption, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "再次确认") = MsgBoxResult.No Then
                 Exit Sub
             End If
 

@@ -720,7 +720,7 @@ Public Class clsDatabaseLink
             ' form.
             tmpForm.Close()
 
-            If (MsgBox("是否删除压缩前的副本?", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, ERRRR) = MsgBoxResult.Yes) Then
+            If (MsgBox("是否删除压缩前的副本?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, ERRRR) = MsgBoxResult.Yes) Then
                 Frm_Main.Close()
             End If
         Catch ex As Exception

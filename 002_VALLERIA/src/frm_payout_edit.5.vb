@@ -126,7 +126,7 @@ Partial Public Class Frm_Payout_Edit
                 msg = "确定要保存这条支出记录吗?"
             End If
 
-            If MsgBox(msg, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "确认保存") = MsgBoxResult.No Then
+            If MsgBox(msg, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "确认保存") = MsgBoxResult.No Then
                 Exit Function
             End If
 

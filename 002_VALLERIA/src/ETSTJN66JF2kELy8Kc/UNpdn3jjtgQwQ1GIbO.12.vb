@@ -60,7 +60,7 @@ Namespace Global.ETSTJN66JF2kELy8Kc
                     ' Yes keeps the existing file and stops. No deletes it and goes on with the
                     ' copy.
                     If MsgBox("档案备份失败" & ags_str_temp & "，是否中断全部处理？", _
-                    MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "处理讯息") = MsgBoxResult.Yes Then
+                    MsgBoxStyle.YesNo + MsgBoxStyle.Question, "处理讯息") = MsgBoxResult.Yes Then
                         Exit Sub
                     End If
                     File.Delete(ags_FilePathName)

@@ -164,8 +164,8 @@ Partial Module CommonFunctions
                 Loop
 
                 ' With AreaHeight 1040, Height 300 and OffsetHeight 20, VisibleHeight is 280, the
-                ' loop stops at 760 or less, and the form settles at 1040 - 280 - 40 = 720.
-                DesControl.Top = AreaHeight - VisibleHeight - OffsetHeight * 2
+                ' loop stops at 760 or less, and the form settles at 1040 - 280 = 760.
+                DesControl.Top = AreaHeight - VisibleHeight
             ElseIf CurrentDesType = "out" Then
                 Do While DesControl.Top < StartTop
                     DesControl.Top += 10

@@ -41,7 +41,7 @@ Partial Module kpIQrfgo5pplo2IeCt
             If fol_ex Then
                 ' Existing backups in the same hour share a name, so the user must confirm before
                 ' it is replaced; answering No leaves the old file and skips the backup.
-                m_key = MsgBox("此路径已包含一个名为 " & tk & " 的文件，是否替换？", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "持家系统提示") = MsgBoxResult.No
+                m_key = MsgBox("此路径已包含一个名为 " & tk & " 的文件，是否替换？", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "持家系统提示") = MsgBoxResult.No
                 If m_key Then
                     Exit Sub
                 End If

@@ -165,7 +165,7 @@ Partial Module kpIQrfgo5pplo2IeCt
 
         bad = Len(d) = 18
         If bad Then
-            SN = Mid(d, 18, 1) <> CStr(CDcr5Di3ldG(d))
+            SN = UCase(Mid(d, 18, 1)) <> CStr(CDcr5Di3ldG(d))
             If SN Then
                 MsgBox("身份证号码校验错误，请检查！", vbExclamation + vbOKOnly, "持家系统提示")
                 CheckIdCard = False
