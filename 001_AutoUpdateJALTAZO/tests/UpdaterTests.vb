@@ -27,6 +27,7 @@ Public Class UpdaterTests
     <Theory>
     <InlineData("1.0.0.1", True)>
     <InlineData("1.0.0.0", False)>
+    <InlineData("0.9.10.0", False)>
     Public Sub OnlyANewerVersionIsKeptForUpdate(ByVal serverVersion As String, ByVal needsUpdate As Boolean)
         Using form As New Frm_AutoUpdate
             Dim table As System.Data.DataTable = UpdateList(form).Tables.Add("File")

@@ -272,6 +272,7 @@ Public Class NotifyDateTipTests
         Assert.EndsWith(GetShiChen(Hour(Now)), CType(Ctl(tip, "lblDateTip2"), Label).Text)
         Assert.StartsWith("软件已运行：5分钟", CType(Ctl(tip, "lblDateTip14"), Label).Text)
         Assert.StartsWith("开机时间：", CType(Ctl(tip, "lblDateTip12"), Label).Text)
+        Assert.StartsWith("开机已运行：2小时0分钟", CType(Ctl(tip, "lblDateTip11"), Label).Text)
         tip.Close()
     End Sub
 End Class

@@ -189,12 +189,19 @@ Public Class DataTipTests
     Public Sub ShowsTheIncomesOfThePeriod()
         Execute("insert into M_Income (Income_Id, Income_Date, Project, Item_Id, Amt, Amount, Is_Auto) values ('IN1', '" & Format(Today, "yyyy-MM-dd") & "', '工资', 'SR_01', 100, 2, 0)")
         Execute("insert into M_Income (Income_Id, Income_Date, Project, Item_Id, Amt, Amount, Is_Auto) values ('IN2', '2001-01-01', '旧账', 'SR_01', 9, 1, 0)")
+        Execute("insert into M_Income (Income_Id, Income_Date, Project, Item_Id, Amt, Amount, Is_Auto) values ('IN3', '" & Format(Today.AddDays(-4), "yyyy-MM-dd") & "', '四天前', 'SR_01', 7, 1, 0)")
         Dim frm As New Frm_Data_Tip()
         frm.Open_Tip_Parent_From_Name = "Frm_Income_Mgr"
         frm.Show()
         Application.DoEvents()
         Dim text As String = CType(Ctl(frm, "rtbDataView"), RichTextBox).Text
+        ' 上周 goes back seven days. (Mono raises no TextChanged for a drop-down list's choice: the
+        ' handler the change runs is called.)
+        CType(Ctl(frm, "txtInputPeriod"), ComboBox).SelectedItem = "上周"
+        Run(frm, "txtfillData", frm, EventArgs.Empty)
+        Dim lastWeek As String = CType(Ctl(frm, "rtbDataView"), RichTextBox).Text
         frm.Close()
+        Assert.Contains("四天前", lastWeek)
         Assert.Contains("工资", text)
         Assert.Contains("200", text)
         Assert.DoesNotContain("旧账", text)

@@ -42,6 +42,16 @@ Public Class RmbAndNumberKeyboardTests
                   End Sub)
         Assert.Equal("20.5", TextOf(frm, "txtAmt"))
         Assert.Equal("贰拾圆伍角", TextOf(frm, "txtAmtConverted"))
+        ' A second operator key only replaces the pending one: 5 + + 3 = gives 8.
+        Answering(Sub()
+                      Run(frm, "btnNumber_Click", frm, EventArgs.Empty)
+                      Dim pad As Frm_Number_Keyboard = DefaultForm(Of Frm_Number_Keyboard)()
+                      For Each key As String In {"CmdClearZero", "Cmd_5", "cmdAdd", "cmdAdd", "Cmd_3", "cmdDengyu"}
+                          Click(pad, key)
+                      Next
+                      pad.Close()
+                  End Sub)
+        Assert.Equal("8", TextOf(frm, "txtAmt"))
         frm.Close()
     End Sub
 End Class
@@ -112,6 +122,11 @@ Public Class CertificateNoTests
                       Click(frm, "CmdQuery")
                       Assert.Equal("广东省广州市天河区", TextOf(frm, "strAddress"))
                       Assert.Equal("男", TextOf(frm, "strGender"))
+                      ' The check character X may be typed in lower case.
+                      SetText(frm, "strCertificateNo", "11010519491231002x")
+                      Click(frm, "CmdQuery")
+                      Assert.DoesNotContain("身份证号码校验错误，请检查！", Messages)
+                      Assert.Equal("北京市朝阳区", TextOf(frm, "strAddress"))
                       SetText(frm, "strCertificateNo", "110105194912310021")
                       Click(frm, "CmdQuery")
                   End Sub)
