@@ -164,8 +164,6 @@ Partial Module UNpdn3jjtgQwQ1GIbO
     Private Sub CheckUpdateFiles()
         Dim RemoteVersion As String
         Dim LocalVersion As String
-        Dim LocalNumber As Integer
-        Dim RemoteNumber As Integer
         Dim FileLastModifiedTime As DateTime
         Dim FilePath As String
         Dim LasttModifiedTime As DateTime
@@ -182,9 +180,7 @@ Partial Module UNpdn3jjtgQwQ1GIbO
                         RemoteVersion = UpdateConfigDs.Tables(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777744)).Rows(index).Item(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777756))
                         If Not KntxQzGMOsb(RemoteVersion) Then
                             LocalVersion = fOcxQ0GlEOg(Application.StartupPath & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777774) & UpdateConfigDs.Tables(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777780)).Rows(index).Item(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777792)))
-                            RemoteNumber = 0
-                            LocalNumber = CompareVersionParts(Split(LocalVersion, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777814)), Split(RemoteVersion, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777808)))
-                            If LocalNumber >= RemoteNumber Then
+                            If CompareVersionParts(Split(LocalVersion, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777814)), Split(RemoteVersion, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777808))) >= 0 Then
                                 UpdateConfigDs.Tables(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777820)).Rows(index).Delete()
                                 CheckUpdateFiles()
                                 Exit Sub

@@ -112,10 +112,8 @@ Namespace Global.afPP5F3PPY0qOlwCnf
             Dim CalcTypeValue As Object
             Dim File_From_Time As DateTime
             Dim File_To_Ver As String
-            Dim File_From_VerNo As Integer
             Dim File_To_Time As DateTime
             Dim File_To_Ver_Str As String
-            Dim File_To_VerNo As Integer
             Dim strValueArr() As String
             Dim RegInfo As VALLERIA.clsProductRegInfo
             Dim SysInfo As VALLERIA.clsSystemInfo
@@ -129,20 +127,10 @@ Namespace Global.afPP5F3PPY0qOlwCnf
                     If IO.File.Exists(autoUpdate_File_To) Then
                         File_To_Ver_Str = WU7r5kbAKyE(autoUpdate_File_To)
                         File_From_Ver = WU7r5kbAKyE(autoUpdate_File_From)
-                        File_To_VerNo = 0
-                        File_From_VerNo = 0
                         File_To_Time = IO.File.GetLastWriteTime(autoUpdate_File_To)
                         File_From_Time = IO.File.GetLastWriteTime(autoUpdate_File_From)
-                        If Not JjKr5KumVQ8(File_To_Ver_Str) Then
-                            ' Dots are removed before parsing, so "1.2.3" becomes 123. An empty
-                            ' version counts as 0.
-                            File_To_VerNo = CInt(Replace(File_To_Ver_Str, ".", ""))
-                        End If
-                        If Not JjKr5KumVQ8(File_From_Ver) Then
-                            File_From_VerNo = CInt(Replace(File_From_Ver, ".", ""))
-                        End If
-                        ' A higher version or a newer write time alone is enough to replace the
-                        ' updater.
+                        ' A higher version (compared part by part; an empty version counts as 0) or a
+                        ' newer write time alone is enough to replace the updater.
                         If CompareVersionParts(File_From_Ver, File_To_Ver_Str) > 0 Or DateTime.Compare(File_From_Time, File_To_Time) > 0 Then
                             IO.File.Delete(autoUpdate_File_To)
                             ' Copy does not overwrite, so the delete above must come first.
