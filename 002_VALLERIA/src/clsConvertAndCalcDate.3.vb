@@ -108,7 +108,7 @@ FindNewYear:
 
             ' Two characters per day name.
             tmpDay = Mid(clsMyDBA.gInMemoryDBData.NongliRi, (lunarDay - 1) * 2 + 1, 2)
-            tmpMonth = Mid("     正二三四五六七八九十冬腊", lunarMonth, 1) & "月"
+            tmpMonth = Mid("     正二三四五六七八九十冬腊", lunarMonth + 5, 1) & "月"
 
             '干支历法
             For i = 0 To 59
@@ -170,11 +170,6 @@ FindNewYear:
 
             tmpChars = ExpandNongliCode(Mid(clsMyDBA.gInMemoryDBData.NongliYueFen, (tYear - 1899) * 8 + 1, 7))
 
-            ' A day past the month's end is clamped, so day 30 in a 29-day month becomes 29.
-            If tday > (29 + CInt(Mid(tmpChars, tMonth, 1))) Then
-                tday = 29 + CInt(Mid(tmpChars, tMonth, 1))
-            End If
-
             tmpDate = DateSerial(tYear, CInt(Mid(tmpChars, 15, 2)), CInt(Mid(tmpChars, 17, 2)))
             tmpChars = Left(tmpChars, 14)
             Leap = Val(clsMyDBA.gInMemoryDBData.NongliNumCn + Right(tmpChars, 1))
@@ -191,6 +186,11 @@ FindNewYear:
             End If
 
             tmpChars = Left(tmpChars, 13)
+
+            ' A day past the month's end is clamped, so day 30 in a 29-day month becomes 29.
+            If tday > (29 + CInt(Mid(tmpChars, tmpIndex + 1, 1))) Then
+                tday = 29 + CInt(Mid(tmpChars, tmpIndex + 1, 1))
+            End If
 
             Total = 0
             For i = 1 To tmpIndex
