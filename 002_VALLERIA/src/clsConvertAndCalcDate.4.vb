@@ -138,7 +138,8 @@ Partial Public Class clsConvertAndCalcDate
 
             ' Seconds are folded into the minute before rounding, e.g. 5:29:40 gives "5:30";
             ' Math.Round rounds an exact .5 to the even minute.
-            d = Hour(D1) & ":" & Math.Round(Minute(D1) + Second(D1) / 60, 0) '秒小于60 四舍五入
+            Dim tRound As DateTime = TimeSerial(Hour(D1), CInt(Math.Round(Minute(D1) + Second(D1) / 60, 0)), 0)
+            d = Hour(tRound) & ":" & Minute(tRound) '秒小于60 四舍五入
             ' The time is dropped so the comparison below counts whole days only.
             D1 = DateSerial(Year(D1), Month(D1), DateAndTime.Day(D1))
 
