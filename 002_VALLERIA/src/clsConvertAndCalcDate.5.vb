@@ -16,7 +16,7 @@ Partial Public Class clsConvertAndCalcDate
                     ' UpNumber(6) gives 六年.
                     Result = Result + Me.UpNumber(Y - 1874) & "年"
                 End If
-            Case Is <= 1910
+            Case Is <= 1911
                 Result = ""
                 If Y = 1909 Then
                     Result = Result & "元年"
@@ -40,7 +40,7 @@ Partial Public Class clsConvertAndCalcDate
                         Case 2000
                             Result = "元年"
                         Case Else
-                            Result = Result + Me.UpNumber(Y - 1949) & "年"
+                            Result = Result + Me.UpNumber(Y - 1949 + 1) & "年"
                     End Select
                 End If
         End Select
