@@ -40,8 +40,8 @@ Partial Public Class clsDataGridViewSetting
                 .Columns(StartCol).Width = ColWidth
                 Exit Sub
             End If
-            ' A reversed range shrinks to the single column EndCol.
-            If StartCol > EndCol Then StartCol = EndCol
+            ' A reversed range, or EndCol given alone, shrinks to the single column EndCol.
+            If StartCol > EndCol Or StartCol = -1 Then StartCol = EndCol
             ' For example, StartCol 2 and EndCol 99 on a 5-column grid set columns 2 to 4.
             If EndCol > .ColumnCount - 1 Then EndCol = .ColumnCount - 1
             For i = StartCol To EndCol
