@@ -184,6 +184,8 @@ Public Class clsFinanceStateAnalysis
         ' query runs.
         If ADO_Rst.EOF Then
             init()
+            ADO_Rst.Close()
+            ADO_DB.DbDisconnect()
             Exit Sub
         End If
 
@@ -353,8 +355,8 @@ Public Class clsFinanceStateAnalysis
             Temp_Value = ADO_Rst.Fields("").Value
             If Is_Null_Value(Temp_Value) Then Temp_Value = 0
             Repaid_Amount(i) = Temp_Value
+            ADO_Rst.Close()
         Next
-        ADO_Rst.Close()
 
         For i = 1 To 3
             Temp_Value = 0
@@ -365,8 +367,8 @@ Public Class clsFinanceStateAnalysis
             Temp_Value = ADO_Rst.Fields("").Value
             If Is_Null_Value(Temp_Value) Then Temp_Value = 0
             Debt_Amount(i) = Temp_Value
+            ADO_Rst.Close()
         Next
-        ADO_Rst.Close()
 
         '--------------------欠银行-----------------
         Owe_Bank = Debt_Amount(1) - Repaid_Amount(1)
@@ -527,7 +529,11 @@ Public Class clsFinanceStateAnalysis
         sSql = ""
         ADO_Rst = ADO_DB.QueryExt(sSql)
         ' An empty item list leaves the grid untouched and the progress bar at 8.
-        If ADO_Rst.EOF Then Exit Sub
+        If ADO_Rst.EOF Then
+            ADO_Rst.Close()
+            ADO_DB.DbDisconnect()
+            Exit Sub
+        End If
         ' RecordCount must be the true count, since the array size depends on it. ADO reports -1
         ' when the cursor cannot count.
         Left_Count = ADO_Rst.RecordCount
@@ -540,7 +546,11 @@ Public Class clsFinanceStateAnalysis
 
         sSql = ""
         ADO_Rst = ADO_DB.QueryExt(sSql)
-        If ADO_Rst.EOF Then Exit Sub
+        If ADO_Rst.EOF Then
+            ADO_Rst.Close()
+            ADO_DB.DbDisconnect()
+            Exit Sub
+        End If
         Right_Count = ADO_Rst.RecordCount
         ReDim Right_Item_Array(Right_Count)
         For i = 1 To Right_Count
@@ -573,8 +583,8 @@ Public Class clsFinanceStateAnalysis
             Item_Amount = ADO_Rst.Fields("").Value
             If Is_Null_Value(Item_Amount) Then Item_Amount = 0
             Table_Data(i, 2) = Item_Amount
+            ADO_Rst.Close()
         Next
-        ADO_Rst.Close()
 
         For i = 1 To Left_Count
             Total_Amount = Total_Amount + Table_Data(i, 2)
@@ -602,8 +612,8 @@ Public Class clsFinanceStateAnalysis
             Item_Amount = ADO_Rst.Fields("").Value
             If Is_Null_Value(Item_Amount) Then Item_Amount = 0
             Table_Data(i, 5) = Item_Amount
+            ADO_Rst.Close()
         Next
-        ADO_Rst.Close()
         ADO_Rst = Nothing
         ADO_DB.DbDisconnect()
 
