@@ -38,6 +38,9 @@ Public Class clsFixedCategory
         If bIsGoodRecord Then
             Get_Category_Name = ADORecordset.Fields(My.Resources.code40).Value
         End If
+        ADORecordset.Close()
+        ADORecordset = Nothing
+        DbDisconnect()
     End Function
     Public Function Have_Data_In_Relate_Table(ByVal id) As Boolean
         Dim Have_Data As Boolean = False
