@@ -21,7 +21,7 @@ Partial Public Class clsHoliday
         Else
             If InStr(txtDate, Chr(20134)) > 0 Then
                 ' With the Chr(20134) marker the month starts at the second character.
-                TheMon = Mid(txtDate, 2, InStr(txtDate, Chr(26372)) - 2)
+                TheMon = Mid(txtDate, 2, InStr(txtDate, Chr(26376)) - 2)
             Else
                 TheMon = Mid(txtDate, 1, InStr(txtDate, Chr(26376)) - 1)
             End If
@@ -68,7 +68,7 @@ Partial Public Class clsHoliday
                     strDate = modLunar.LunarCalendar.ConvertToGongli(NextYear, TheMon, TheDay, True, modLunar.LunarInfo, True)
                     If Not IsDate(strDate) Then
                         If TheDay = 30 Then
-                            strDate = modLunar.LunarCalendar.ConvertToGongli(tYear, TheMon, TheDay - 1, True, modLunar.LunarInfo, True)
+                            strDate = modLunar.LunarCalendar.ConvertToGongli(NextYear, TheMon, TheDay - 1, True, modLunar.LunarInfo, True)
                         End If
                     End If
                 End If
