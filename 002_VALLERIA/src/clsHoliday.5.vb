@@ -126,7 +126,7 @@ Partial Public Class clsHoliday
         End If
 
         ' A year field earlier than sYear also counts as passed, whatever the date check gave.
-        If IsNumeric(sYear) Then
+        If IsNumeric(sYear) And CDbl(sDate2) * 1 > 100 Then
             tmpVal = sDate2 - sYear
             If tmpVal * 1 < 0 Then
                 ret = True
