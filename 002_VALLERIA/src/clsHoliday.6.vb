@@ -171,7 +171,7 @@ Partial Public Class clsHoliday
             End If
             ' A date is kept only when it is a real date and isOutHolidayDate returns False for it
             ' with columns 8 and 7.
-            outHole = isOutHolidayDate(Indate, aryHoli(r, 8), aryHoli(r, 7))
+            outHole = IsDate(Indate) AndAlso isOutHolidayDate(Indate, aryHoli(r, 8), aryHoli(r, 7))
             If Not outHole And IsDate(Indate) Then
                 aryTempDate(1) &= p1
                 aryTempDate(4) &= p4
@@ -189,10 +189,10 @@ Partial Public Class clsHoliday
 
             '上一年的节日
             std_time = Split(aryHoli(r, 0), "/")
-            strMonth = std_time(1)
+            strMonth = If(UBound(std_time) >= 1, std_time(1), "")
             ' Multiplying by 1 makes the month numeric, so "9" is not compared against 10 as text.
             ' Only holidays in October to December also get last year's date.
-            If strMonth * 1 >= 10 Then
+            If strMonth <> "" AndAlso strMonth * 1 >= 10 Then
                 LastYear = Year(CurDate) - 1
                 Indate = Corr_Date_For_Holiday(aryHoli(r, 1), LastYear, aryHoli(r, 5))
                 If IsDate(Indate) Then
@@ -211,7 +211,7 @@ Partial Public Class clsHoliday
                     p3 = cls_Date.CStr_2(Indate) & "@"
                     p11 = aryHoli(r, 11) & "@"
                 End If
-                outHole = isOutHolidayDate(Indate, aryHoli(r, 8), aryHoli(r, 7))
+                outHole = IsDate(Indate) AndAlso isOutHolidayDate(Indate, aryHoli(r, 8), aryHoli(r, 7))
                 If Not outHole And IsDate(Indate) Then
                     aryTempDate(1) &= p1
                     aryTempDate(4) &= p4
@@ -230,8 +230,8 @@ Partial Public Class clsHoliday
 
             '下一年的节日
             std_time = Split(aryHoli(r, 0), "/")
-            strMonth = std_time(1)
-            If strMonth * 1 <= 3 Then
+            strMonth = If(UBound(std_time) >= 1, std_time(1), "")
+            If strMonth <> "" AndAlso strMonth * 1 <= 3 Then
                 NextYear = Year(CurDate) + 1
                 Indate = Corr_Date_For_Holiday(aryHoli(r, 1), NextYear, aryHoli(r, 5))
                 If IsDate(Indate) Then
@@ -250,7 +250,7 @@ Partial Public Class clsHoliday
                     p3 = cls_Date.CStr_2(Indate) & "@"
                     p11 = aryHoli(r, 11) & "@"
                 End If
-                outHole = isOutHolidayDate(Indate, aryHoli(r, 8), aryHoli(r, 7))
+                outHole = IsDate(Indate) AndAlso isOutHolidayDate(Indate, aryHoli(r, 8), aryHoli(r, 7))
                 If Not outHole And IsDate(Indate) Then
                     aryTempDate(1) &= p1
                     aryTempDate(4) &= p4
