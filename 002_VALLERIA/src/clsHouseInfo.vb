@@ -46,6 +46,10 @@ Public Class clsHouseInfo
             Get_House_Name = rs.Fields("name").Value
         End If
 
+        rs.Close()
+        rs = Nothing
+        DbDisconnect()
+
     End Function
 
     '检查监室的类型和名字的组合信息
