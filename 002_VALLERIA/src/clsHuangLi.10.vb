@@ -77,17 +77,17 @@ NextLunar:
         If termName1 = "" Then
             lunar1 = flwex7GUrK(cy4f6hLYUI(time1))
             lunar1 = Mid(lunar1, 1, InStr(lunar1, "") - 1)
-            resultText = i & "" & day1 & "" & lunar1
+            resultText = i & "-" & day1 & "-" & lunar1
         ElseIf termName2 = "" Then
             lunar2 = flwex7GUrK(cy4f6hLYUI(time2))
             lunar2 = Mid(lunar2, 1, InStr(lunar2, "") - 1)
-            resultText = i & "" & day2 & "" & lunar2
+            resultText = i & "-" & day2 & "-" & lunar2
         ElseIf i * 1 < 12 Then
             i = i + 1
             GoTo NextLunar
         End If
 
-        Return tYear & "年立春节气日期为" & resultText
+        Return tYear & "-" & resultText
 
     End Function
 
@@ -128,14 +128,14 @@ NextLunar:
 
         JieQiTime = getLiChunDate(pYear)
         NextFirstDayStr = JieQiTime
-        ' A leading "-" is removed before splitting, while a leading "+" makes the year negative.
+        ' A leading "-" is removed before splitting and then makes the year negative.
         If Mid(JieQiTime, 1, 1) = "-" Then
             NextFirstDayStr = Mid(JieQiTime, 2, Len(JieQiTime) - 1)
         End If
 
-        JieQiTimeS = Split(NextFirstDayStr, ":")
+        JieQiTimeS = Split(NextFirstDayStr, "-")
         liChunYear = JieQiTimeS(0)
-        If Mid(JieQiTime, 1, 1) = "+" Then
+        If Mid(JieQiTime, 1, 1) = "-" Then
             liChunYear = CDbl(liChunYear) * -1
         End If
         liChunMonth = JieQiTimeS(1)
