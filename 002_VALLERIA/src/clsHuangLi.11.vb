@@ -143,19 +143,19 @@ Partial Public Class clsHuangLi
         ' The sign is dropped, so a negative month value counts as its magnitude.
         lunarMonth = Math.Abs(lunarMonth)
 
-        ' Same year, monthPos 2, month 3 gives offset 1. Earlier year, monthPos 2, month 12
-        ' gives 12-12-2 = -2. Same year, monthPos 11, month 3 gives 3+12-11-1 = 3.
+        ' Same year, refMonthPos 2, month 3 gives offset 1. Earlier year, refMonthPos 2, month 12
+        ' gives 12-12-2 = -2. Same year, refMonthPos 11, month 3 gives 3+12-11-1 = 3.
         If lunarYear * 1 < refYear * 1 Then
-            If monthPos < 10 Then
-                monthOffset = lunarMonth - 12 - monthPos
+            If refMonthPos < 10 Then
+                monthOffset = lunarMonth - 12 - refMonthPos
             Else
-                monthOffset = lunarMonth - monthPos - 1
+                monthOffset = lunarMonth - refMonthPos - 1
             End If
         Else
-            If monthPos < 10 Then
-                monthOffset = lunarMonth - monthPos
+            If refMonthPos < 10 Then
+                monthOffset = lunarMonth - refMonthPos
             Else
-                monthOffset = lunarMonth + 12 - monthPos - 1
+                monthOffset = lunarMonth + 12 - refMonthPos - 1
             End If
         End If
 
