@@ -34,15 +34,17 @@ Partial Public Class clsHuangLi
                         ' The running day number is d - c + 1, so c=5, d=7 gives 3.
                         s = s & (Mid(j(i), 5, InStr(j(i), HuangLiLuJingbDA) - 5) & HuangLiLuJingxDqKc4 & (d - c + 1) & HuangLiLuJingZt5)
 
+                        s = s & HuangLiLuJingXs
+
                     End If
 
                 Else
 
                     s = s & j(i).Substring(4, Len(j(i)) - 4)
 
-                End If
+                    s = s & HuangLiLuJingXs
 
-                s = s & HuangLiLuJingXs
+                End If
 
             End If
 
