@@ -8,7 +8,7 @@ Partial Public Class clsHuangLi
         mark = ""
         entry = ""
 
-        If d * 1 >= 0 And d * 1 <= Len(almanacTable) Then
+        If d * 1 >= 0 And d * 1 < Len(almanacTable) Then
             entry = almanacTable(d)
         End If
 
@@ -20,6 +20,10 @@ Partial Public Class clsHuangLi
 
         If (d = 13278 Or d = 14070 Or d = 14553) Then
             entry = "2"
+        End If
+
+        If (entry = "0" Or entry = "2") Then
+            mark = entry
         End If
 
         If (entry = "测定") Then
