@@ -241,14 +241,16 @@ Partial Public Class clsHuangLi
         Dim is_biger As Boolean
 
         total = 0
-        ' Years above 10001 give 0. Otherwise the count sums leapMon from -4799 through EndY
-        ' inclusive.
+        ' Years above 10001 give 0. Otherwise the count is the number of years from -4799 through
+        ' EndY inclusive whose leapMon is not 0.
         is_biger = (EndY > 10001)
         If is_biger Then
             CalcTotalLeapM = total
         Else
             For L = -4799 To EndY
-                total = total + leapMon(L)
+                If leapMon(L) <> 0 Then
+                    total = total + 1
+                End If
             Next L
             CalcTotalLeapM = total
         End If
