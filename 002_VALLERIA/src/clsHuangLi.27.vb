@@ -58,8 +58,8 @@ Partial Public Class clsHuangLi
             newYearSign = Mid(newYearDate, 1, 1)
             newYearMonth = newYearNums(1)
             If newYearSign = "0" Then
-                newYearMonth = newYearNums(2)
-                newYearYear = newYearNums(1) * -1
+                newYearMonth = newYearNums(1)
+                newYearYear = newYearNums(0) * -1
             Else
                 newYearYear = newYearNums(0)
             End If
