@@ -18,9 +18,9 @@ Partial Public Class clsHuangLi
     ''' <remarks></remarks>
     Public Function NongCalendarInfo(ByVal y, ByVal m, ByVal d, ByVal h, ByVal mm1, _
                                      Optional ByVal TianGanType = "节气交接日(八字)", Optional ByVal BanZiShi = False)
-        ' The year range is checked first. Multiplying y by 1 turns a text year into a number, so
+        ' The year's numeric form and range are checked first. Multiplying y by 1 turns a text year into a number, so
         ' the comparison with the bounds is numeric rather than textual.
-        If y * 1 > Pic_YearMax Or y * 1 < Pic_YearMin Then
+        If Not IsNumeric(y) OrElse (y * 1 > Pic_YearMax Or y * 1 < Pic_YearMin) Then
             NongCalendarInfo = ""
         Else
             ' Only the numeric form of year, month and day is checked here, not their ranges.
