@@ -61,12 +61,12 @@ Partial Public Class clsHuangLi
         tFlag = Left(tDate, 1)
         If tFlag = "-" Then
             tReturn = Right(tDate, Len(tDate) - 1)
-            a = Split(tReturn, "年")
+            a = Split(tReturn, "-")
             tReturn = a(0) * -1
             tMonthStr = a(1) '月份字符串
             tDayStr = a(2) '日字符串
         Else
-            b = Split(tDate, "年")
+            b = Split(tDate, "-")
             tReturn = b(0)
             tMonthStr = b(1) '月份字符串
             tDayStr = b(2) '日字符串
@@ -130,7 +130,7 @@ Partial Public Class clsHuangLi
         Dim tArr1() As String
 
         tLiChunDate = getLiChunDate(d)
-        tArr1 = Split(tLiChunDate, "月")
+        tArr1 = Split(tLiChunDate, "-")
         t = Left(tLiChunDate, 1)
         n = tArr1(2)
         o = tArr1(1)
