@@ -59,11 +59,12 @@ Partial Public Class clsMeterInfo
                 myrec.Find("meter_no='" & Meter_No & "'", 0, ADODB.SearchDirectionEnum.adSearchForward, 1)
                 ' Find starts at the first row, then the cursor steps one row further. The result
                 ' is the reading after the match in the sort, which has the same or an earlier
-                ' date. If the match is the last row, the match itself is returned.
-                If Not myrec.AbsolutePosition = myrec.RecordCount Then
+                ' date. If the match is the last row, the match itself is returned. With no match,
+                ' an empty string is returned.
+                If Not myrec.EOF AndAlso Not myrec.AbsolutePosition = myrec.RecordCount Then
                     myrec.MoveNext()
                 End If
-                str_id = myrec.Fields("read_date").Value
+                str_id = If(myrec.EOF, "", myrec.Fields("read_date").Value)
             End If
             Get_Previous_Date = str_id
         End If
@@ -82,8 +83,8 @@ Partial Public Class clsMeterInfo
             Exit Function
         End If
 
-        ' These rows are ordered only by date, newest first, so the row after a match may belong
-        ' to another meter_no.
+        ' These rows are ordered only by date, newest first, so after a match the next row with
+        ' the same meter_no is searched for. With no match, an empty string is returned.
         str_sql = "select * from meter_data where house_no='" & SqlText(house_no) & "' and meter_type='" & SqlText(Meter_Type)
         str_sql = str_sql & "' order by read_date desc"
 
@@ -96,10 +97,13 @@ Partial Public Class clsMeterInfo
                 str_id = myrec.Fields("meter_data_id").Value
             Else
                 myrec.Find("meter_no='" & Meter_No & "'", 0, ADODB.SearchDirectionEnum.adSearchForward, 1)
-                If Not myrec.AbsolutePosition = myrec.RecordCount Then
-                    myrec.MoveNext()
+                str_id = If(myrec.EOF, "", myrec.Fields("meter_data_id").Value)
+                If Not myrec.EOF AndAlso Not myrec.AbsolutePosition = myrec.RecordCount Then
+                    myrec.Find("meter_no='" & Meter_No & "'", 1, ADODB.SearchDirectionEnum.adSearchForward)
+                    If Not myrec.EOF Then
+                        str_id = myrec.Fields("meter_data_id").Value
+                    End If
                 End If
-                str_id = myrec.Fields("meter_data_id").Value
             End If
             Get_Previous_Record = str_id
         End If
@@ -222,8 +226,10 @@ Partial Public Class clsMeterInfo
                         j = j + 1
                     Case 14
                         ' Consumption is column 9 times the difference in column 12, for example
-                        ' 10 * 50 = 500. Unlike the two columns above, it has no type check.
-                        theArray(row, j - 1) = theArray(row, 9) * theArray(row, 12)
+                        ' 10 * 50 = 500. It stays empty when column 9 is null.
+                        If Not IsDBNull(theArray(row, 9)) Then
+                            theArray(row, j - 1) = theArray(row, 9) * theArray(row, 12)
+                        End If
                         j = j + 1
                     Case Else
                         j = j + 1
@@ -259,8 +265,8 @@ Partial Public Class clsMeterInfo
         Else
             myrec.Find("meter_no='" & Meter_No & "'", 0, ADODB.SearchDirectionEnum.adSearchForward, 1)
             ' If the match is the last row there is no following reading, so an empty string is
-            ' returned instead of the match.
-            If Not myrec.AbsolutePosition = myrec.RecordCount Then
+            ' returned instead of the match, as it is with no match.
+            If Not myrec.EOF AndAlso Not myrec.AbsolutePosition = myrec.RecordCount Then
                 myrec.MoveNext()
                 str_id = myrec.Fields("read_date").Value
             Else
@@ -293,7 +299,7 @@ Partial Public Class clsMeterInfo
             Get_Next_Record = ""
         Else
             myrec.Find("meter_no='" & Meter_No & "'", 0, ADODB.SearchDirectionEnum.adSearchForward, 1)
-            If Not myrec.AbsolutePosition = myrec.RecordCount Then
+            If Not myrec.EOF AndAlso Not myrec.AbsolutePosition = myrec.RecordCount Then
                 myrec.MoveNext()
                 str_id = myrec.Fields("meter_data_id").Value
             Else
