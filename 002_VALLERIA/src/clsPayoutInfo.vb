@@ -264,6 +264,7 @@ Public Class clsPayoutInfo
         Dim last_fld
         Dim Col_Data(,) As Object
         Dim Col_Field() As Object
+        Dim Col_Id() As Object
         Dim Payout_Id
         Dim Tmp_text
         Dim ind, ind0, ind1, ind2, ind3
@@ -303,6 +304,7 @@ Public Class clsPayoutInfo
         ReDim Col_Data(rec_cnt - 1, fld_cnt - 1)
 
         ReDim Col_Field(rec_cnt - 1)
+        ReDim Col_Id(rec_cnt - 1)
 
         For ind1 = 1 To rec_cnt
             For ind0 = 1 To fld_cnt
@@ -318,6 +320,8 @@ Public Class clsPayoutInfo
             Pub_Recordset.MoveNext()
         Next
 
+        Pub_Recordset.Close()
+        Pub_Recordset = Nothing
         Payout_Id = Get_New_Id()
         ' Drops the first four characters of the new id so the remainder can be used as a number
         ' when the id is advanced at the end of each row.
@@ -328,6 +332,7 @@ Public Class clsPayoutInfo
             ' Source column 0 is never copied, since ind2 starts at 1; each built row starts with
             ' the new id text instead.
             Tmp_text = JYHKSTR1166 & Payout_Id
+            Col_Id(ind - 1) = Tmp_text
             Col_Field(ind - 1) &= Tmp_text & JYHKSTR225964
 
             For ind2 = 1 To fld_cnt - 1
@@ -349,12 +354,12 @@ Public Class clsPayoutInfo
 
             ' Payout_Id was cut to its numeric part above; multiplying by 1 forces numeric
             ' addition instead of string concatenation.
-            Payout_Id = Payout_Id * 1 + ind
+            Payout_Id = Payout_Id * 1 + 1
         Next
 
         For ind3 = 1 To rec_cnt
             Save_Data_Copy(JYHKSTR1094, JYHKSTR1114, _
-            JYHKSTR1136, Col_Field(ind3 - 1), Col_Field(0))
+            JYHKSTR1136, Col_Field(ind3 - 1), Col_Id(ind3 - 1))
         Next
 
         MsgBox(JYHKSTR226358, MsgBoxStyle.Exclamation, _
@@ -410,6 +415,9 @@ Public Class clsPayoutInfo
         Pub = Pub_Recordset.EOF
         If Pub Then
             ' With no rows since January 1, the function returns the empty string set above.
+            Pub_Recordset.Close()
+            Pub_Recordset = Nothing
+            DbDisconnect()
             Exit Function
         End If
 
@@ -491,6 +499,9 @@ Public Class clsPayoutInfo
         Pub_Recordset.Filter = JYHKSTR227000 & Year(Today)
         Pub = Pub_Recordset.EOF
         If Pub Then
+            Pub_Recordset.Close()
+            Pub_Recordset = Nothing
+            DbDisconnect()
             Exit Function
         End If
 
@@ -605,6 +616,9 @@ Public Class clsPayoutInfo
 
         Pub = Pub_Recordset.EOF
         If Pub Then
+            Pub_Recordset.Close()
+            Pub_Recordset = Nothing
+            DbDisconnect()
             Exit Function
         End If
 
