@@ -5,7 +5,7 @@ Public Class clsSendMail
 
     Public Function ValidateEmail(ByVal [email] As String) As Boolean
         Try
-            Dim emailRegEx As New Regex("^[a-zA-Z][\w]+@[\w]+\.[a-zA-Z]{2,3}$")
+            Dim emailRegEx As New Regex("^[a-zA-Z][\w.]+@[\w]+(\.[\w]+)*\.[a-zA-Z]{2,}$")
             Dim urlMatch As Match = emailRegEx.Match([email])
             Return urlMatch.Success
         Catch rexError As Exception
@@ -37,7 +37,7 @@ Public Class clsSendMail
                               Optional ByVal MakeACopyForAddress As String = "") As Boolean
         Try
             Dim t As Integer
-            Dim objMail As New System.Net.Mail.MailMessage(SendInfoEmailAddress, ReceiveEmailAddress)
+            Using objMail As New System.Net.Mail.MailMessage(SendInfoEmailAddress, ReceiveEmailAddress)
             Dim isSpareReceiveEmailAddress As Boolean
             ' An empty or Nothing body skips sending and the function returns False.
             isSpareReceiveEmailAddress = strStraightMatter <> ""
@@ -55,7 +55,8 @@ Public Class clsSendMail
                 End If
                 objMail.Priority = intMailPriority
                 objMail.Subject = strMotif
-                Dim strSend As New System.Net.Mail.SmtpClient(SmtpServer)
+                If MakeACopyForAddress <> "" Then objMail.CC.Add(MakeACopyForAddress)
+                Using strSend As New System.Net.Mail.SmtpClient(SmtpServer)
                 strSend.Credentials = New System.Net.NetworkCredential(LoginName, LoginPassword)
                 ' Only the recipient is checked, after the message is built; a rejected address
                 ' returns False without contacting the server.
@@ -66,7 +67,9 @@ Public Class clsSendMail
                 Else
                     Return False
                 End If
+                End Using
             End If
+            End Using
         Catch err As Exception
             ' Any failure ends here and the function returns False.
             MsgBox("发送过程出现异常,原因：" & err.Message, MsgBoxStyle.Exclamation, "异常")
