@@ -4,6 +4,8 @@ Option Explicit On
 Public Class clsShouZhiPlanInfo
    Inherits clsDatabaseLink
 
+    Private mSaveFailed As Boolean
+
     Public Function Get_New_Id() As String
         Dim max_Id As String
 
@@ -70,6 +72,7 @@ Public Class clsShouZhiPlanInfo
         Dim SQL As String
         Dim i As Integer
 
+        mSaveFailed = False
         Try
             Tmp_Date = "#" & FormatDateString(CStr(Today), "yyyy-MM-dd") & "#"
 
@@ -92,6 +95,7 @@ Public Class clsShouZhiPlanInfo
             DBRec.Close()
             DBRec = Nothing
         Catch ex As Exception
+            mSaveFailed = True
             MsgBox("Error: " & ex.Message, MsgBoxStyle.Exclamation, "Error")
         End Try
     End Sub
@@ -105,6 +109,7 @@ Public Class clsShouZhiPlanInfo
         Dim i As Integer
         Dim Eof_No_Record As Boolean
 
+        mSaveFailed = False
         Try
             Dim Tmp_SqlStr(6) As String
 
@@ -122,6 +127,10 @@ Public Class clsShouZhiPlanInfo
             DBRec = QueryExt(SQL)
             Eof_No_Record = DBRec.EOF
             If Eof_No_Record Then
+                mSaveFailed = True
+                DBRec.Close()
+                DBRec = Nothing
+                DbDisconnect()
                 Exit Sub
             End If
 
@@ -140,6 +149,7 @@ Public Class clsShouZhiPlanInfo
 
             DBRec = Nothing
         Catch ex As Exception
+            mSaveFailed = True
             MsgBox("Error: " & ex.Message, MsgBoxStyle.Exclamation, "Error")
         End Try
     End Sub
@@ -179,6 +189,8 @@ Public Class clsShouZhiPlanInfo
 
         DBRec = QueryExt(strSqlstr)
         tmpCount = DBRec.Fields("TableCount").Value
+        DBRec.Close()
+        DBRec = Nothing
 
         If tmpCount * 1 > 0 Then
             Exit Sub
@@ -198,11 +210,17 @@ Public Class clsShouZhiPlanInfo
         Is_New = Not o_In_Db(Tmp_Table_Name, Tmp_FieldId_Name, Tmp_Tmp_Id)
         If Is_New = True Then
             o_Insert(Tmp_Table_Name, Tmp_Field_Name, Tmp_Field_Value)
+            If mSaveFailed Then
+                Exit Sub
+            End If
             MsgInfo = "Data saved successfully."
             MsgBox(MsgInfo, MsgBoxStyle.Exclamation, Title)
             StdDb.Insert(GetTableDescription(Tmp_Table_Name), "Add")
         Else
             o_Update(Tmp_Table_Name, Tmp_Field_Name, Tmp_Field_Value, Tmp_FieldId_Name, Tmp_Tmp_Id)
+            If mSaveFailed Then
+                Exit Sub
+            End If
             MsgInfo = "Data updated successfully."
             MsgBox(MsgInfo, MsgBoxStyle.Exclamation, Title)
             StdDb.Insert(GetTableDescription(Tmp_Table_Name), "Modify")
@@ -342,6 +360,10 @@ Public Class clsShouZhiPlanInfo
                     DBRec = QueryExt(SQL)
                     recordset = DBRec
                     If Not recordset.EOF Then
+                        recordset = Nothing
+                        DBRec.Close()
+                        DBRec = Nothing
+                        DbDisconnect()
                         GoTo NextPeriod
                     End If
 
