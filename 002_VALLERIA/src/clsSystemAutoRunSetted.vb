@@ -40,6 +40,7 @@ Partial Public Class clsSystemAutoRunSetted
                     End If
                 End If
             End With
+            KeyLocal.Close()
         Catch ex As Exception
             MsgBox("设置应用程序开机自动运行出现异常,原因：" & ex.Message, MsgBoxStyle.Exclamation, "异常")
         End Try
@@ -76,6 +77,7 @@ Partial Public Class clsSystemAutoRunSetted
                     returnValue = True
                 End If
             End With
+            KeyLocal.Close()
         Catch ex As Exception
             MsgBox("检查应用程序是否自动运行出现异常,原因：" & ex.Message, MsgBoxStyle.Exclamation, "异常")
         End Try
