@@ -78,6 +78,7 @@ Public Class clsmyClsItemTable
         Dim intMaxNo As Integer
         If IsBlank(Tmp_Parent_Id) Then
             Get_Sort_Height_Max_No = 0
+            Exit Function
         End If
         strSQL = MaxNoSqlPart1 & Replace(Tmp_Parent_Id, "'", "''") & MaxNoSqlPart2
         RS = QueryExt(strSQL)
@@ -207,6 +208,7 @@ Public Class clsmyClsItemTable
         Else
             rexist = False
         End If
+        RS.Close()
         strSQL = MeetingSqlPart1 & Replace(Convert.ToString(id), "'", "''") & MeetingSqlPart2
         RS = QueryExt(strSQL)
         If Not RS.EOF Then
@@ -214,6 +216,9 @@ Public Class clsmyClsItemTable
         Else
             bMeeting = False
         End If
+        RS.Close()
+        RS = Nothing
+        DbDisconnect()
         ' A reference found by either query blocks deletion before the configured table list is
         ' checked.
         If rexist Or bMeeting Then
