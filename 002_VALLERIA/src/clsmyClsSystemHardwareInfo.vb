@@ -21,7 +21,7 @@ Partial Public Class clsmyClsSystemHardwareInfo
             temp = ""
             ' Keeps every second character starting at zero-based index 1, e.g. "ABCDEF" gives
             ' "BDF".
-            For i As Integer = 1 To Len(cpuInfo) Step 2
+            For i As Integer = 1 To Len(cpuInfo) - 1 Step 2
                 temp = temp & cpuInfo.Substring(i, 1)
             Next
             Return EncSt.En_Mi(temp)
