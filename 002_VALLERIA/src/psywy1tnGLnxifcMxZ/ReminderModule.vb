@@ -79,11 +79,11 @@ Namespace Global.psywy1tnGLnxifcMxZ
                 todayDayNumber = DateAndTime.Day(CDate(todayValue))
                 dayNumber = todayDayNumber
                 ' jieQi yields three name/day pairs, with names in 0, 2 and 4 and days in 1, 3 and
-                ' 5. The first day still ahead of today picks the term.
-                If dayNumber < jieQiParts(1) * 1 Then
+                ' 5. The first day on or after today picks the term.
+                If dayNumber <= jieQiParts(1) * 1 Then
                     termDate = DateSerial(Year(CDate(todayValue)), Month(CDate(todayValue)), CInt(jieQiParts(1)))
                     SolarTermText = jieQiParts(0)
-                ElseIf dayNumber < jieQiParts(3) * 1 Then
+                ElseIf dayNumber <= jieQiParts(3) * 1 Then
                     termDate = DateSerial(Year(CDate(todayValue)), Month(CDate(todayValue)), CInt(jieQiParts(3)))
                     SolarTermText = jieQiParts(2)
                 Else
@@ -223,6 +223,7 @@ Namespace Global.psywy1tnGLnxifcMxZ
                 tableName = StringTable.GetString(802516)
                 sql = StringTable.GetString(802560) & tableName & StringTable.GetString(802660)
                 GlobalModule.Rs = GlobalModule.Db.QueryExt(CStr(sql))
+                Try
                 ' An empty table gives ReDim records(-1, 6), a zero-row array, so the memo loop
                 ' below never runs.
                 lastIndex = GlobalModule.Rs.RecordCount - 1
@@ -256,9 +257,11 @@ Namespace Global.psywy1tnGLnxifcMxZ
                 Loop
                 ' All rows are copied into records before the recordset is closed and the
                 ' connection dropped. Later steps read only the array.
+                Finally
                 GlobalModule.Rs.Close()
                 GlobalModule.Rs = Nothing
                 GlobalModule.Db.DbDisconnect()
+                End Try
 
                 v = 0
                 memoText = StringTable.GetString(802686)
