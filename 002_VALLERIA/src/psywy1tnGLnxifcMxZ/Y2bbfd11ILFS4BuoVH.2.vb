@@ -298,6 +298,7 @@ op1:        CType(d, Control).Show()
             gPath.CloseAllFigures()
 
             ' Same outline, but the right and bottom edges are pulled in by 1 px.
+            If gdrxIaIUJSY IsNot Nothing Then gdrxIaIUJSY.Dispose()
             gdrxIaIUJSY = New Drawing2D.GraphicsPath
             gdrxIaIUJSY.AddLine(borderWidth, 0, formSender.Width - borderWidth, 0)
             gdrxIaIUJSY.AddLine(formSender.Width - 1, borderWidth, formSender.Width - 1, formSender.Height - borderWidth)
@@ -306,6 +307,7 @@ op1:        CType(d, Control).Show()
             gdrxIaIUJSY.CloseAllFigures()
 
             formSender.Region = New Region(gPath)
+            gPath.Dispose()
             formSender = Nothing
 
         Catch ex As Exception
