@@ -41,6 +41,7 @@ Namespace Global.psywy1tnGLnxifcMxZ
             strQuery = String.Concat(arrStr)
 
             IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(strQuery)
+            Try
 
             lngRecCount = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.RecordCount
             blnNewTop = (lngRecCount = 2)
@@ -87,9 +88,11 @@ Namespace Global.psywy1tnGLnxifcMxZ
 
             GeoxIXTL5jR = strTitle
 
+            Finally
             IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
             IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = Nothing
             IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
+            End Try
 
         End Sub
 
