@@ -15,7 +15,7 @@ Partial Module Y2bbfd11ILFS4BuoVH
                 S_frmScreenPhotoBoardTree.Close() '关闭视图树窗体
             End If
             S_frmScreenPhotoBoardTree = Nothing
-            ' Cleared while child forms are closing and set back only after the loop finishes.
+            ' Cleared while child forms are closing and set back when the loop finishes or fails.
             IsFormCanUpdateGridView = False
             ' Collects the names first, because closing a form removes it from OpenForms, and that
             ' collection cannot change while it is being enumerated.
@@ -50,6 +50,7 @@ Partial Module Y2bbfd11ILFS4BuoVH
             Next
             IsFormCanUpdateGridView = True
         Catch ex As Exception
+            IsFormCanUpdateGridView = True
             MsgBox("关闭视图树窗体和大屏设置窗体出错：" & ex.Message, MsgBoxStyle.Exclamation, "警告提示")
         End Try
     End Sub
