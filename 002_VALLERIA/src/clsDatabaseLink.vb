@@ -27,6 +27,7 @@ Public Class clsDatabaseLink
     Const CountDbConnectMax As Integer = 0
     Dim CookConnection As ADODB.Connection
     Dim CookApiConnection As ADODB.Connection
+    Dim SaveFailed As Boolean 'Set when the last Insert or Update wrote nothing
 
     ''' <summary>
     ''' Opens CookConnection unless it is already open. A failure is shown in a message box and not
@@ -378,6 +379,7 @@ Public Class clsDatabaseLink
 
         Dim TmpLValue As Integer
         Dim TmpHValue As Integer
+        SaveFailed = False
         Try
             If (Tmp_Filter = "Create_Date") Then
                 TmpFilter = TmpFilter & "=#" & Format_Date(Today, "yyyy-MM-dd") & "#"
@@ -416,6 +418,7 @@ Public Class clsDatabaseLink
             RS = Nothing
 
         Catch ex As Exception
+            SaveFailed = True
             MsgBox("通过数据进行更新时发生异常." & vbCrLf & ex.Message, vbExclamation, ERRRR)
             Exit Sub
         End Try
@@ -437,6 +440,7 @@ Public Class clsDatabaseLink
         Dim TmpLValue As Integer
         Dim TmpHValue As Integer
 
+        SaveFailed = False
         Try
 
             Dim Tmp_Sql_Str_Array(6) As String
@@ -453,7 +457,13 @@ Public Class clsDatabaseLink
 
             '通过   TmpSqlStr 获取指定表中的信息
             RS = QueryExt(TmpSqlStr)
-            If (RS.EOF = True) Then Exit Sub
+            If (RS.EOF = True) Then
+                SaveFailed = True
+                RS.Close()
+                RS = Nothing
+                DbDisconnect()
+                Exit Sub
+            End If
 
             '将字符串 Tmp_Field_Name 分割成一个数组
             TmpSplitArr = Split(Replace(Tmp_Field_Name, ",", Tmp_FieldD_mark), Tmp_FieldD_mark)
@@ -477,6 +487,7 @@ Public Class clsDatabaseLink
             RS.Close()
             RS = Nothing
         Catch ex As Exception
+            SaveFailed = True
             MsgBox("通过数据进行更新时发生异常." & vbCrLf & ex.Message, vbExclamation, ERRRR)
 
         End Try
@@ -531,13 +542,15 @@ Public Class clsDatabaseLink
             ' Tmp_FieldId_Name and its value are also in the field and value lists, because Insert
             ' writes just those.
             Insert(Tmp_Table_Name, Tmp_Field_Name, Tmp_Field_Value, Tmp_FieldId_Name)
+            If SaveFailed Then Exit Sub
             OpRecord.Insert(Get_Table_Desc(Tmp_Table_Name), "添加记录")
         Else
             Update(Tmp_Table_Name, Tmp_Field_Name, Tmp_Field_Value, Tmp_FieldId_Name, Tmp_Tmp_Id)
+            If SaveFailed Then Exit Sub
             OpRecord.Insert(Get_Table_Desc(Tmp_Table_Name), "更新记录")
         End If
 
-        ' Shown after logging, for inserts and updates alike.
+        ' Shown after logging, for inserts and updates alike; a failed write shows and logs nothing.
         If (isMsgbox = True) Then
             MsgBox(MsgInfo, MsgBoxStyle.Exclamation, Title)
         End If

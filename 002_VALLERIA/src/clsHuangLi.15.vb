@@ -103,12 +103,13 @@ Partial Public Class clsHuangLi
                         ' Adds the years passed, year - startYear. For example, year 30 with
                         ' start year 10 gives 20.
                         text = text & (Mid(lines(i), 5, InStr(lines(i), "/") - 5) & "" & (year - startYear) & "")
+                        text += ""
                     End If
                 Else
                     ' Keeps everything after the four-character key.
                     text += lines(i).Substring(4, Len(lines(i)) - 4)
+                    text += ""
                 End If
-                text += ""
             End If
         Next
 

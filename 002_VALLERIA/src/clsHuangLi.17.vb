@@ -59,11 +59,12 @@ Partial Public Class clsHuangLi
                     s = Mid(m(t), InStr(m(t), "") + 1, InStr(m(t), "") - InStr(m(t), "") - 1)
                     If d * 1 >= s * 1 Then
                         o &= Mid(m(t), 5, InStr(m(t), "") - 5) & "" & d - s & ""
+                        o &= ""
                     End If
                 Else
                     o &= m(t).Substring(4, Len(m(t)) - 4)
+                    o &= ""
                 End If
-                o &= ""
             End If
         Next
         If Not String.IsNullOrEmpty(o) Then

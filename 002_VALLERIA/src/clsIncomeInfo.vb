@@ -89,6 +89,8 @@ Public Class clsIncomeInfo
             Next
             gobjRs.MoveNext()
         Next
+        gobjRs.Close()
+        gobjRs = Nothing
         '添加主体
         tmp_id = Get_New_Id()
         tmp_id = Right(tmp_id, Len(tmp_id) - 4)
@@ -107,11 +109,11 @@ Public Class clsIncomeInfo
                     arrData(iii - 1) &= arr_org(iii - 1, f) & ","
                 End If
             Next
-            tmp_id = tmp_id * 1 + iii
+            tmp_id = tmp_id * 1 + 1
         Next
         '保存主体至Tmp_Income
         For ff = 1 To Recordset_Count
-            Save_Data_Copy("Tmp_Income", "Id", "", arrData(ff - 1), arrData(0))
+            Save_Data_Copy("Tmp_Income", "Id", "", arrData(ff - 1), Split(arrData(ff - 1), ",")(0))
         Next
         MsgBox("", MsgBoxStyle.Exclamation, "")
 
@@ -163,6 +165,9 @@ Public Class clsIncomeInfo
         SQL = Sub01.Build_Sql(CStr(Sql_Text)) & " where Income_Date >= #" & Sub01.Format_Date(CStr(DateSerial(Year(Today), 1, 1)), "") & "#"
         gobjRs = QueryExt(SQL)
         If gobjRs.EOF Then
+            gobjRs.Close()
+            gobjRs = Nothing
+            DbDisconnect()
             Exit Function
         End If
 
@@ -232,6 +237,9 @@ Public Class clsIncomeInfo
         '年度支出分析
         gobjRs.Filter = "Income_Year = " & Year(Today)
         If gobjRs.EOF Then
+            gobjRs.Close()
+            gobjRs = Nothing
+            DbDisconnect()
             Exit Function
         End If
         Pay_Total = 0
@@ -326,6 +334,9 @@ Public Class clsIncomeInfo
         SQL = "select * from M_Income where Income_Date >= #" & Sub01.Format_Date(CStr(DateSerial(Year(Today) - 1, 1, 1)), "") & "#"
         gobjRs = QueryExt(SQL)
         If gobjRs.EOF Then
+            gobjRs.Close()
+            gobjRs = Nothing
+            DbDisconnect()
             Exit Function
         End If
 

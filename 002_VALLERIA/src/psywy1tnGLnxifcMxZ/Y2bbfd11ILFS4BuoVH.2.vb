@@ -247,8 +247,8 @@ op1:        CType(d, Control).Show()
     Public Sub eiWxIOJafo9(ByVal d As Object)
         Dim Forms As String = "", Form As Form, Form_Name As String = ""
         Try
-            ' The flag stays False for the whole close loop. If an error is raised, it is left
-            ' False.
+            ' The flag stays False for the whole close loop and is set back when it finishes or
+            ' fails.
             cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.xEux3xmAhjp = False
 
 
@@ -272,6 +272,7 @@ op1:        CType(d, Control).Show()
 
             cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.xEux3xmAhjp = True
         Catch ex As Exception
+            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.xEux3xmAhjp = True
             MsgBox("关闭窗体时产生错误：" & ex.Message, vbExclamation + vbOKOnly, "系统提示")
         End Try
     End Sub
