@@ -286,6 +286,12 @@ Public Class MeterInfoTests
         Assert.Equal(2, CInt(meter.Get_Previous_Record("H1", "电表", "E1")))
         Assert.Equal(#2/1/2024#, CDate(meter.Get_Next_Date("H1", "电表", "E1")))
         Assert.Equal("", meter.Get_Next_Date("H1", "", "E1"))
+        ' A second meter read between E1's readings; E9 has no readings.
+        Execute("insert into meter_data (meter_data_id, house_no, meter_type, meter_no, read_date, read_value) values (4, 'H1', '电表', 'E2', '2024-02-15', 50)")
+        Assert.Equal(2, CInt(meter.Get_Previous_Record("H1", "电表", "E1")))
+        Assert.Equal("", meter.Get_Previous_Date("H1", "电表", "E9"))
+        Assert.Equal("", meter.Get_Previous_Record("H1", "电表", "E9"))
+        Assert.Equal("", meter.Get_Next_Date("H1", "电表", "E9"))
     End Sub
 
     ' The meter list (Frm_Meter_Record_Mgr, Frm_Meter_Record_Analysis): the readings the editor saves
@@ -307,6 +313,9 @@ Public Class MeterInfoTests
         Assert.Equal(12.0, CDbl(data(0, 13)))
         Assert.Equal(31, CInt(data(1, 8)))
         Assert.Equal(40.0, CDbl(data(1, 13)))
+        Execute("update M_Meter set Meter_UnitPrice = null where Meter_Id = 'M2'")
+        data = CType(CType(meter.getOilTableArray(""), Object())(1), Object(,))
+        Assert.Null(data(0, 13))
     End Sub
 End Class
 
@@ -364,6 +373,9 @@ Public Class ShouZhiPlanInfoTests
         Assert.Equal("房租", Scalar("select PlanNo from 计划申请 where PlanId = 'SZ1'"))
         Assert.Equal("1M", Scalar("select Cycle from ShouZhiPlan"))
         Assert.Equal("SZ2", plan.Get_New_Id())
+        ' A save that fails (a field the table lacks) reports no success.
+        Answering(Sub() plan.Save_Data("计划申请", "申请添加", "PlanId|NoSuchField", "SZ2|x", "SZ2", "", ""))
+        Assert.Single(Messages, "Data saved successfully.")
     End Sub
 End Class
 
@@ -384,6 +396,9 @@ Public Class HolidayInfoTests
         Assert.Equal({"节日已存在"}, Messages)
         Assert.True(holiday.Check_Holiday_Is_Unique("holiday_m", "Holiday_Name", "", "Holiday_Date", "10月1日", "Holiday_Type", "公历", "节日已存在", "提示"))
         Assert.Equal("5月3日", holiday.Get_Standard_Holiday_Date_Txt("5月3日", "公历"))
+        ' A first field of 100 or less is no year, so the start year does not mark it passed.
+        Assert.False(holiday.isOutHolidayDate("5,1,3", "", 2000))
+        Assert.True(holiday.isOutHolidayDate("1999,3,4", "", 2000))
     End Sub
 End Class
 
@@ -423,6 +438,7 @@ Public Class ItemTableTests
         Assert.Equal("ZC_0101", items.Get_New_Id("ZC", "ZC_01"))
         AddSubject(items, "ZC_0101", "早餐", "ZC_01", "0")
         Assert.Equal("ZC_0102", items.Get_New_Id("ZC", "ZC_01"))
+        Assert.Equal(0, items.Get_Sort_Height_Max_No(""))
         Assert.Equal("餐饮", items.Get_Item_Name("ZC_01"))
         Assert.Equal("支出", items.Get_Item_Type_Name("ZC"))
         Assert.True(items.Is_Over_Max_Value(600, "ZC_01"))

@@ -150,5 +150,7 @@ Public Class CalendarTests
         Assert.Equal("2025-1-29", hl.getSolarDateNewNongLiYear(2025))
         Assert.Equal(6, CInt(hl.gWeek(2024, 2, 10)))
         Assert.Equal("白羊座", hl.szodStr(hl.sZod(3, 25)))
+        ' A month's last day from the diary's Y-M-D date.
+        Assert.Equal(29, CInt(hl.getCurrMonthLastDay("2024-02-10")))
     End Sub
 End Class
