@@ -1,89 +1,89 @@
 Partial Public Class Frm_Bank_Card_Edit
     Inherits System.Windows.Forms.Form
 
-    Private tWjy2qk0Fa As String
+    Private m_CardId As String
 
-    Private o5JyvLTxoV As String
+    Private m_Original_Member As String
 
-    Private Sub OENrP7wp1M()
+    Private Sub Clear_Card_Input()
         '清空用于编辑的控件
-        j5bML5MfI1P.Text = ""
-        XqdMLt4CGeP.Value = Today
+        txtCardNo.Text = ""
+        dtpValidDate.Value = Today
         ' While this box is checked, the attachment text, picture and voucher path carry over to
         ' the next entry.
-        If Not MYWMbWYlV59.Checked Then
-            gU1ML3S919Q.Text = ""
-            B7LMbEFo6bs.ImageLocation = ""
+        If Not cbVoucherContinueAdd.Checked Then
+            txtFilePath.Text = ""
+            picVoucher.ImageLocation = ""
             voucherRelativePath = ""
         End If
     End Sub
 
-    Private Sub Sy9rs9d9wt()
+    Private Sub Init_Card_Form()
         Try
 
-            PaCrbBhaZM()
+            Load_Combo_Lists()
 
-            Dim RowNotExists As Boolean = Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(tWjy2qk0Fa)
+            Dim RowNotExists As Boolean = Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(m_CardId)
 
             ' A False result means editing the stored record. The date and first text box are
             ' locked, the carry-over box is hidden, and the record is loaded.
             If RowNotExists Then
                 Text = "修改银行卡"
-                XqdMLt4CGeP.Enabled = False
-                j5bML5MfI1P.ReadOnly = True
-                Bk1MDngp6s6.Enabled = False
-                y2ZMDcXUBsf.Enabled = False
-                ofkMbmKGrG0.Enabled = True
-                MYWMbWYlV59.Checked = False
-                MYWMbWYlV59.Visible = False
-                pLZMbDNYvDa.Visible = True
-                AcceptButton = MX7MD2XUV6y
+                dtpValidDate.Enabled = False
+                txtCardNo.ReadOnly = True
+                CmdSaveContinue.Enabled = False
+                CmdReset.Enabled = False
+                CmdCardCancel.Enabled = True
+                cbVoucherContinueAdd.Checked = False
+                cbVoucherContinueAdd.Visible = False
+                cmdDelete.Visible = True
+                AcceptButton = CmdSaveClose
 
-                dS7rAFV6OP()
+                Show_Card_Data()
 
             Else
                 With Me
                     .Text = "新增银行卡"
-                    .SRTMLWreNt0.Text = ""
-                    .j5bML5MfI1P.Text = ""
-                    .m2QMLn5EyBx.Text = ""
-                    .aySMLLxQeHD.Text = ""
-                    .AAKMbB4rcsn.Text = ""
-                    .Hd5MbGIhc6K.Text = ""
-                    .tOgMbMiGwii.Text = ""
-                    .KmrMb9jWZZr.Text = ""
-                    .UDIML017wLo.Text = ""
-                    .XqdMLt4CGeP.Value = Today
-                    .PUoMLVd2QUV.Text = ""
-                    .J5xML2bH97p.Checked = False
-                    .xsAMLg1WA0Z.Text = ""
-                    .SFuML8uWTJj.Text = ""
-                    .pdcMLeELVtM.Text = ""
-                    .tloMLI2VGtr.Text = ""
-                    .XqdMLt4CGeP.Enabled = True
-                    .j5bML5MfI1P.ReadOnly = False
-                    .gU1ML3S919Q.Text = ""
-                    .B7LMbEFo6bs.ImageLocation = ""
+                    .txtBankAddress.Text = ""
+                    .txtCardNo.Text = ""
+                    .txtCardType.Text = ""
+                    .txtBankName.Text = ""
+                    .txtBankPhone.Text = ""
+                    .txtCardPerson.Text = ""
+                    .txtClientPhone.Text = ""
+                    .txtOtherInfo.Text = ""
+                    .txtWebsite.Text = ""
+                    .dtpValidDate.Value = Today
+                    .txtRemark.Text = ""
+                    .cbIsEnabled.Checked = False
+                    .txtCreator.Text = ""
+                    .txtCreateDate.Text = ""
+                    .txtModifier.Text = ""
+                    .txtModifyDate.Text = ""
+                    .dtpValidDate.Enabled = True
+                    .txtCardNo.ReadOnly = False
+                    .txtFilePath.Text = ""
+                    .picVoucher.ImageLocation = ""
                     voucherRelativePath = ""
-                    .MYWMbWYlV59.Checked = False
-                    .MYWMbWYlV59.Visible = True
-                    .pLZMbDNYvDa.Visible = False
-                    .Bk1MDngp6s6.Enabled = True
-                    .y2ZMDcXUBsf.Enabled = True
-                    .ofkMbmKGrG0.Enabled = False
-                    .AcceptButton = .Bk1MDngp6s6
+                    .cbVoucherContinueAdd.Checked = False
+                    .cbVoucherContinueAdd.Visible = True
+                    .cmdDelete.Visible = False
+                    .CmdSaveContinue.Enabled = True
+                    .CmdReset.Enabled = True
+                    .CmdCardCancel.Enabled = False
+                    .AcceptButton = .CmdSaveContinue
                 End With
             End If
 
-            AyHMLXBC5md.SelectTab(0)
+            TabMain.SelectTab(0)
         Catch ex As Exception
             MsgBox("FormShowError" & ex.Message, MsgBoxStyle.Exclamation, "Information")
         End Try
     End Sub
 
-    Private Sub dS7rAFV6OP()
+    Private Sub Show_Card_Data()
         Try
-            Dim flag As Boolean = Not cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Xh7x33ytf63.In_Db(TableBank, KeyBank, tWjy2qk0Fa)
+            Dim flag As Boolean = Not cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Xh7x33ytf63.In_Db(TableBank, KeyBank, m_CardId)
 
             Dim infoStr As String
             Dim infoArr() As Object
@@ -95,7 +95,7 @@ Partial Public Class Frm_Bank_Card_Edit
             Else
                 Dim Relative_Path As String
 
-                infoStr = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Xh7x33ytf63.GetInfo(TableBank, KeyBank, FieldsBank, tWjy2qk0Fa)
+                infoStr = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Xh7x33ytf63.GetInfo(TableBank, KeyBank, FieldsBank, m_CardId)
 
                 ' The record is split on commas, so a comma inside any value shifts every later
                 ' index. Fewer than 18 parts throws, and the handler below reports it. Index 0 is
@@ -104,36 +104,36 @@ Partial Public Class Frm_Bank_Card_Edit
 
                 ' Field 5 is converted to a date. Text that cannot be read as one throws before
                 ' any other field is filled.
-                XqdMLt4CGeP.Value = infoArr(5)
-                j5bML5MfI1P.Text = infoArr(1)
-                m2QMLn5EyBx.Text = infoArr(2)
-                aySMLLxQeHD.Text = infoArr(3)
-                SRTMLWreNt0.Text = infoArr(4)
-                AAKMbB4rcsn.Text = infoArr(7)
-                UDIML017wLo.Text = infoArr(8)
-                tOgMbMiGwii.Text = infoArr(9)
-                KmrMb9jWZZr.Text = infoArr(10)
+                dtpValidDate.Value = infoArr(5)
+                txtCardNo.Text = infoArr(1)
+                txtCardType.Text = infoArr(2)
+                txtBankName.Text = infoArr(3)
+                txtBankAddress.Text = infoArr(4)
+                txtBankPhone.Text = infoArr(7)
+                txtWebsite.Text = infoArr(8)
+                txtClientPhone.Text = infoArr(9)
+                txtOtherInfo.Text = infoArr(10)
 
                 '显示成员姓名
-                o5JyvLTxoV = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.rnox3IosEMD.Get_Member_Name(infoArr(6))
-                Hd5MbGIhc6K.Text = o5JyvLTxoV
+                m_Original_Member = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.rnox3IosEMD.Get_Member_Name(infoArr(6))
+                txtCardPerson.Text = m_Original_Member
 
-                PUoMLVd2QUV.Text = infoArr(12)
+                txtRemark.Text = infoArr(12)
 
                 ' The checkbox shows the opposite of field 11, so a stored True leaves it
                 ' unchecked. A value that cannot convert to Boolean throws and stops the load.
                 flag = infoArr(11) = True
                 If flag Then
-                    J5xML2bH97p.Checked = False
+                    cbIsEnabled.Checked = False
                 Else
-                    J5xML2bH97p.Checked = True
+                    cbIsEnabled.Checked = True
                 End If
 
-                xsAMLg1WA0Z.Text = infoArr(13)
-                SFuML8uWTJj.Text = infoArr(14)
-                pdcMLeELVtM.Text = infoArr(15)
-                tloMLI2VGtr.Text = infoArr(16)
-                gU1ML3S919Q.Text = ""
+                txtCreator.Text = infoArr(13)
+                txtCreateDate.Text = infoArr(14)
+                txtModifier.Text = infoArr(15)
+                txtModifyDate.Text = infoArr(16)
+                txtFilePath.Text = ""
 
                 '管理附件
                 voucherRelativePath = infoArr(17)
@@ -141,7 +141,7 @@ Partial Public Class Frm_Bank_Card_Edit
                 Relative_Path = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.qR9xHMZQWao(infoArr(17))
 
                 '管理图片
-                B7LMbEFo6bs.ImageLocation = Relative_Path
+                picVoucher.ImageLocation = Relative_Path
 
             End If
         Catch ex As Exception

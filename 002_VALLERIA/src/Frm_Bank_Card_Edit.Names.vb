@@ -5,139 +5,14 @@ Partial Public Class Frm_Bank_Card_Edit
     ' and for the program's objects.
 
 #Region "Frm_Bank_Card_Edit.2.vb"
-    Private ReadOnly Property j5bML5MfI1P As System.Windows.Forms.TextBox
-        Get
-            Return txtCardNo
-        End Get
-    End Property
-    Private ReadOnly Property XqdMLt4CGeP As System.Windows.Forms.DateTimePicker
-        Get
-            Return dtpValidDate
-        End Get
-    End Property
-    Private ReadOnly Property m2QMLn5EyBx As System.Windows.Forms.ComboBox
-        Get
-            Return txtCardType
-        End Get
-    End Property
-    Private ReadOnly Property aySMLLxQeHD As System.Windows.Forms.TextBox
-        Get
-            Return txtBankName
-        End Get
-    End Property
-    Private ReadOnly Property SRTMLWreNt0 As System.Windows.Forms.TextBox
-        Get
-            Return txtBankAddress
-        End Get
-    End Property
-    Private ReadOnly Property Hd5MbGIhc6K As System.Windows.Forms.ComboBox
-        Get
-            Return txtCardPerson
-        End Get
-    End Property
-    Private ReadOnly Property AAKMbB4rcsn As System.Windows.Forms.TextBox
-        Get
-            Return txtBankPhone
-        End Get
-    End Property
-    Private ReadOnly Property UDIML017wLo As System.Windows.Forms.TextBox
-        Get
-            Return txtWebsite
-        End Get
-    End Property
-    Private ReadOnly Property tOgMbMiGwii As System.Windows.Forms.TextBox
-        Get
-            Return txtClientPhone
-        End Get
-    End Property
-    Private ReadOnly Property KmrMb9jWZZr As System.Windows.Forms.TextBox
-        Get
-            Return txtOtherInfo
-        End Get
-    End Property
-    Private ReadOnly Property PUoMLVd2QUV As System.Windows.Forms.TextBox
-        Get
-            Return txtRemark
-        End Get
-    End Property
-    Private ReadOnly Property J5xML2bH97p As System.Windows.Forms.CheckBox
-        Get
-            Return cbIsEnabled
-        End Get
-    End Property
-    Private ReadOnly Property xsAMLg1WA0Z As System.Windows.Forms.TextBox
-        Get
-            Return txtCreator
-        End Get
-    End Property
-    Private ReadOnly Property SFuML8uWTJj As System.Windows.Forms.TextBox
-        Get
-            Return txtCreateDate
-        End Get
-    End Property
-    Private ReadOnly Property pdcMLeELVtM As System.Windows.Forms.TextBox
-        Get
-            Return txtModifier
-        End Get
-    End Property
-    Private ReadOnly Property tloMLI2VGtr As System.Windows.Forms.TextBox
-        Get
-            Return txtModifyDate
-        End Get
-    End Property
-    Private ReadOnly Property MYWMbWYlV59 As System.Windows.Forms.CheckBox
-        Get
-            Return cbVoucherContinueAdd
-        End Get
-    End Property
-    Private ReadOnly Property gU1ML3S919Q As System.Windows.Forms.TextBox
-        Get
-            Return txtFilePath
-        End Get
-    End Property
-    Private ReadOnly Property B7LMbEFo6bs As System.Windows.Forms.PictureBox
-        Get
-            Return picVoucher
-        End Get
-    End Property
-    Private ReadOnly Property Bk1MDngp6s6 As System.Windows.Forms.Button
-        Get
-            Return CmdSaveContinue
-        End Get
-    End Property
-    Private ReadOnly Property y2ZMDcXUBsf As System.Windows.Forms.Button
-        Get
-            Return CmdReset
-        End Get
-    End Property
-    Private ReadOnly Property ofkMbmKGrG0 As System.Windows.Forms.Button
-        Get
-            Return CmdCardCancel
-        End Get
-    End Property
-    Private ReadOnly Property pLZMbDNYvDa As System.Windows.Forms.Button
-        Get
-            Return cmdDelete
-        End Get
-    End Property
-    Private ReadOnly Property MX7MD2XUV6y As System.Windows.Forms.Button
-        Get
-            Return CmdSaveClose
-        End Get
-    End Property
-    Private ReadOnly Property AyHMLXBC5md As System.Windows.Forms.TabControl
-        Get
-            Return TabMain
-        End Get
-    End Property
 
     ' 编辑的银行卡编号 (空 = 新增)
     Public Property CardId() As String
         Get
-            Return tWjy2qk0Fa
+            Return m_CardId
         End Get
         Set(ByVal value As String)
-            tWjy2qk0Fa = value
+            m_CardId = value
         End Set
     End Property
 
@@ -151,7 +26,7 @@ Partial Public Class Frm_Bank_Card_Edit
     End Property
 
     ' 加载卡类型与持卡人下拉框
-    Private Sub PaCrbBhaZM()
+    Private Sub Load_Combo_Lists()
         With txtCardType
             .BeginUpdate()
             .DataSource = Split(CardTypeList, "|")
@@ -166,12 +41,12 @@ Partial Public Class Frm_Bank_Card_Edit
     End Sub
 
     Private Sub Frm_Bank_Card_Edit_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        Sy9rs9d9wt()
+        Init_Card_Form()
     End Sub
 
     ' 重置：按新增或修改重新显示窗口
     Private Sub CmdReset_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdReset.Click
-        Sy9rs9d9wt()
+        Init_Card_Form()
     End Sub
 #End Region
 
@@ -239,13 +114,13 @@ Partial Public Class Frm_Bank_Card_Edit
 
     Private ReadOnly Property g_bankCardId As String
         Get
-            Return tWjy2qk0Fa
+            Return m_CardId
         End Get
     End Property
 
     Private ReadOnly Property g_Original_Member As String
         Get
-            Return o5JyvLTxoV
+            Return m_Original_Member
         End Get
     End Property
 
@@ -283,7 +158,7 @@ Partial Public Class Frm_Bank_Card_Edit
 
     ' 保存成功后清空输入，准备录入下一张卡
     Private Sub Reset_Input()
-        OENrP7wp1M()
+        Clear_Card_Input()
     End Sub
 
     ' 不是由银行卡管理窗口打开时，刷新打开它的窗口

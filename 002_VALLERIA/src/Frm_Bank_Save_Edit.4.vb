@@ -3,9 +3,9 @@ Imports ADODB
 Partial Public Class Frm_Bank_Save_Edit
     Inherits Form
 
-    Private HCAXSoK0vQ As Object
-    Private nKOXrub72y As Double
-    Private fGQXyXkAlN As Double
+    Private accountSerial As Object
+    Private limitAmount As Double
+    Private currentAmount As Double
     '凭证相对路径
 
     Private Sub LoadBankSaveInfo()
@@ -15,98 +15,98 @@ Partial Public Class Frm_Bank_Save_Edit
         Dim dueDate As Date
         Try
             ' When the record is not in the database the form closes and nothing below runs.
-            If Not SharedData.PublicObjects.BankQuery.In_Db(TableBankSave, KeyBankSave, iVoXq5MA9w) Then
+            If Not SharedData.PublicObjects.BankQuery.In_Db(TableBankSave, KeyBankSave, m_AccountId) Then
                 MsgBox("", MsgBoxStyle.Exclamation, "")
                 Close()
                 Exit Sub
             End If
 
-            infoText = SharedData.PublicObjects.BankQuery.GetInfo(TableBankSave, KeyBankSave, FieldsBankSave, iVoXq5MA9w)
+            infoText = SharedData.PublicObjects.BankQuery.GetInfo(TableBankSave, KeyBankSave, FieldsBankSave, m_AccountId)
             ' Fields are read by position up to index 25. A shorter record throws, and the Catch
             ' below reports it with the form partly filled.
             saveInfo = Split(infoText, "|")
 
             '向控件实例加载信息
-            wCBMxDnAf1o.Text = saveInfo(5)
-            XqdMLt4CGeP.Value = saveInfo(9)
-            j5bML5MfI1P.Text = Replace(SharedData.PublicObjects.BankQuery.GetInfo(TableBank, KeyBank, "Bank_Name|Card_Type|Card_No", saveInfo(3)), "|", "-").TrimEnd("-"c)
-            HCAXSoK0vQ = saveInfo(1)
-            KyKMx38o1ir.Text = saveInfo(2)
-            PqLMxLFDcfI.Text = saveInfo(4)
-            sjvMxEdBMNe.Text = SharedData.PublicObjects.BankQuery.Get_Bank_Save_Period_Name(saveInfo(10))
-            r9MMI0A6KmP.Text = CommonTools.CommonFunctions.FormatDecimal(saveInfo(6), 4)
-            Xf6MI3Fnb5f.Text = saveInfo(7)
-            cBbMfci0IGy.Text = FormatPercent(saveInfo(8), 4)
-            eWnMInVsSnc.Text = saveInfo(13)
-            PUoMLVd2QUV.Text = saveInfo(15)
-            PEJMxW2OV6t.Checked = saveInfo(11)
+            txtSaveType.Text = saveInfo(5)
+            dtpValidDate.Value = saveInfo(9)
+            txtCardNo.Text = Replace(SharedData.PublicObjects.BankQuery.GetInfo(TableBank, KeyBank, "Bank_Name|Card_Type|Card_No", saveInfo(3)), "|", "-").TrimEnd("-"c)
+            accountSerial = saveInfo(1)
+            txtAccountNo.Text = saveInfo(2)
+            txtCoinType.Text = saveInfo(4)
+            txtSavePeriod.Text = SharedData.PublicObjects.BankQuery.Get_Bank_Save_Period_Name(saveInfo(10))
+            txtPrincipalAmt.Text = CommonTools.CommonFunctions.FormatDecimal(saveInfo(6), 4)
+            txtPmtAmt.Text = saveInfo(7)
+            txtYearRate.Text = FormatPercent(saveInfo(8), 4)
+            txtTransferSaveIlluminate.Text = saveInfo(13)
+            txtRemark.Text = saveInfo(15)
+            cbIsAutoTransferSave.Checked = saveInfo(11)
 
             ' The second period name is shown only when the flag at index 11 is True and the type
             ' text at index 5 is not empty.
             If saveInfo(11) = True And saveInfo(5) <> "" Then
-                UNYMxB0m47J.Text = SharedData.PublicObjects.BankQuery.Get_Bank_Save_Period_Name(saveInfo(12))
-                UNYMxB0m47J.Visible = True
-                abEMxamvEq3.Visible = True
+                txtAutoTransferSavePeriod.Text = SharedData.PublicObjects.BankQuery.Get_Bank_Save_Period_Name(saveInfo(12))
+                txtAutoTransferSavePeriod.Visible = True
+                lblAutoTransferSave.Visible = True
             Else
-                UNYMxB0m47J.Visible = False
-                abEMxamvEq3.Visible = False
+                txtAutoTransferSavePeriod.Visible = False
+                lblAutoTransferSave.Visible = False
             End If
 
             ' The checkbox shows the inverse of the stored flag at index 14.
             If saveInfo(14) = True Then
-                J5xML2bH97p.Checked = False
+                cbIsEnabled.Checked = False
             Else
-                J5xML2bH97p.Checked = True
+                cbIsEnabled.Checked = True
             End If
 
-            xsAMLg1WA0Z.Text = saveInfo(16)
-            SFuML8uWTJj.Text = saveInfo(17)
-            pdcMLeELVtM.Text = saveInfo(18)
-            tloMLI2VGtr.Text = saveInfo(19)
+            txtCreator.Text = saveInfo(16)
+            txtCreateDate.Text = saveInfo(17)
+            txtModifier.Text = saveInfo(18)
+            txtModifyDate.Text = saveInfo(19)
 
             '到期日
             dueDate = DateAdd(DateInterval.Month, CDbl(saveInfo(10)), CDate(saveInfo(9)))
-            ue1MIodpAf4.Text = CommonTools.CommonFunctions.FormatDateText(CStr(dueDate), "")
+            txtEndDate.Text = CommonTools.CommonFunctions.FormatDateText(CStr(dueDate), "")
 
             With Me
                 If IsDate(saveInfo(20)) Then
-                    .UpKMDOvV6Z3.Value = saveInfo(20)
+                    .dtpStartDate.Value = saveInfo(20)
                 End If
                 If IsDate(saveInfo(21)) Then
-                    .DhUMIlsbsX5.Value = saveInfo(21)
+                    .dtpExpireDate.Value = saveInfo(21)
                 End If
                 If IsNumeric(saveInfo(22)) Then
-                    .wP3MIIFB64y.Value = saveInfo(22)
+                    .nudBillDay.Value = saveInfo(22)
                 End If
                 If IsNumeric(saveInfo(23)) Then
-                    .HgcMIdoj3Zf.Value = saveInfo(23)
+                    .nudRepaymentDay.Value = saveInfo(23)
                 End If
                 If IsNumeric(saveInfo(24)) Then
-                    .mJPMIRUoJy3.Text = CommonTools.CommonFunctions.FormatDecimal(saveInfo(24), 4)
-                    nKOXrub72y = saveInfo(24)
+                    .txtLimitBank.Text = CommonTools.CommonFunctions.FormatDecimal(saveInfo(24), 4)
+                    limitAmount = saveInfo(24)
                 Else
-                    .mJPMIRUoJy3.Text = saveInfo(24)
-                    nKOXrub72y = 0
+                    .txtLimitBank.Text = saveInfo(24)
+                    limitAmount = 0
                 End If
                 '盈亏信息
                 If IsNumeric(saveInfo(24)) And IsNumeric(saveInfo(6)) Then
-                    fGQXyXkAlN = saveInfo(6) - saveInfo(24)
-                    .cAhMIgNYBCK.Text = CommonTools.CommonFunctions.FormatDecimal(fGQXyXkAlN, 4)
+                    currentAmount = saveInfo(6) - saveInfo(24)
+                    .txtAmtCurrent.Text = CommonTools.CommonFunctions.FormatDecimal(currentAmount, 4)
                 Else
-                    .cAhMIgNYBCK.Text = ""
-                    fGQXyXkAlN = 0
+                    .txtAmtCurrent.Text = ""
+                    currentAmount = 0
                 End If
             End With
 
-            gU1ML3S919Q.Text = ""
+            txtFilePath.Text = ""
             ' The relative path is kept for saving. Only the display uses the absolute path.
             voucherRelativePath = saveInfo(25)
             '凭证路径
             imagePath = CommonTools.CommonFunctions.GetAbsolutePath(saveInfo(25))
-            B7LMbEFo6bs.ImageLocation = imagePath
-            KFiMsEs9VY()
-            jxRMAkfB83()
-            MIcMw8CJ28()
+            picVoucher.ImageLocation = imagePath
+            Load_Card_Info()
+            Calc_End_Date()
+            Calculate_Profit_Rate()
 
         Catch lError As Exception
             MsgBox("" + lError.Message, MsgBoxStyle.Exclamation, "")
@@ -123,10 +123,10 @@ Partial Public Class Frm_Bank_Save_Edit
         Dim textParts() As Object
         Try
             ' The list is filled only when there is no current record key.
-            If Not CommonTools.CommonFunctions.IsEmptyValue(iVoXq5MA9w) Then Exit Sub
+            If Not CommonTools.CommonFunctions.IsEmptyValue(m_AccountId) Then Exit Sub
 
             listItems = Split(FixedSaveTypeList, "|")
-            selectedText = j5bML5MfI1P.Text
+            selectedText = txtCardNo.Text
 
             If Not CommonTools.CommonFunctions.IsEmptyValue(selectedText) Then
                 textParts = Split(CStr(selectedText), "-")
@@ -152,7 +152,7 @@ Partial Public Class Frm_Bank_Save_Edit
                 End Try
             End If
 
-            With wCBMxDnAf1o
+            With txtSaveType
                 .BeginUpdate()
                 .DataSource = listItems
                 .EndUpdate()
@@ -172,7 +172,7 @@ Partial Public Class Frm_Bank_Save_Edit
         Dim comboText As Object
         Try
             With SharedData.PublicObjects.BankWithdrawInfo
-                comboText = O9vMxXhm2RV.Text
+                comboText = txtAccountNo_1.Text
                 isEmptyText = CommonTools.CommonFunctions.IsEmptyValue(comboText)
                 ' Empty text returns 0. After an error the function also returns 0.
                 If isEmptyText Then Exit Function

@@ -1,7 +1,7 @@
 Partial Public Class Frm_Bank_Save_Edit
     Inherits System.Windows.Forms.Form
 
-    Dim oRlXQlFlAP As Integer
+    Dim accountFillFlag As Integer
 
     Private Sub Frm_Bank_Save_Edit_Load()
         Dim Point_Info As Object = CmBo_Bank_Save_Point.Text
@@ -17,9 +17,9 @@ Partial Public Class Frm_Bank_Save_Edit
 
             ' The flag alternates calls: after an account lookup fills the method it is set to 1,
             ' so the next call writes the fixed text instead and resets it to 0.
-            If oRlXQlFlAP = 1 Then
+            If accountFillFlag = 1 Then
                 CmBo_Bank_Save_Style.Text = "现金"
-                oRlXQlFlAP = 0
+                accountFillFlag = 0
                 Exit Sub
             End If
 
@@ -33,7 +33,7 @@ Partial Public Class Frm_Bank_Save_Edit
             Account_Info = Bank_Save_Info.GetInfo("Bank_Account", "Bank_AccountNo", "Id", Account_Id)
             Account_Arr = Split(Account_Info, " ")
             CmBo_Bank_Save_Style.Text = Format_Info(Account_Arr(6), 4)
-            oRlXQlFlAP = 1
+            accountFillFlag = 1
 
         Catch ex As Exception
             MsgBox("调用信息出错！" & ex.Message, 48, "提示")
@@ -73,7 +73,7 @@ Partial Public Class Frm_Bank_Save_Edit
 
         TabCtrl_Bank_Save.SelectTab(0)
 
-        If Not Is_Empty(iVoXq5MA9w) Then Exit Sub
+        If Not Is_Empty(m_AccountId) Then Exit Sub
         If Is_Empty(Save_Point) Then Exit Sub
         If Is_Empty(Field_4) Then
             Field_4 = "无"
@@ -131,7 +131,7 @@ Partial Public Class Frm_Bank_Save_Edit
             Account_Id = Bank_Save_Info.Get_Account_Id(Account_Id)
             If Not Bank_Save_Info.In_Db("Bank_Account", "Id", Account_Id) Then Exit Sub
 
-            If Not Is_Empty(iVoXq5MA9w) Then
+            If Not Is_Empty(m_AccountId) Then
                 Diff_Money = Balance_Money - Save_Money
                 New_Balance = Balance_Money * 1 + Diff_Money * 1
                 If Balance_Money + New_Balance < 0 Then Exit Sub

@@ -1,58 +1,58 @@
 Partial Public Class Frm_Bank_Save_Edit
     Inherits Form
 
-    Private U4oXKkjhG9 As Boolean
-    Private S4EXNi4RWs As Boolean
-    Private MktX1wchf1 As Boolean
-    Private AUqXgI4REd As String
+    Private isComboLoaded As Boolean
+    Private isCodeCheckEnabled As Boolean
+    Private isCardCheckEnabled As Boolean
+    Private lastAccountNo As String
 
-    Private Sub ju4MPDcsEZ()
+    Private Sub Clear_Save_Input()
 
-        r9MMI0A6KmP.Text = ""
-        mJPMIRUoJy3.Text = ""
-        QdHMxmBPkue.Text = ""
+        txtPrincipalAmt.Text = ""
+        txtLimitBank.Text = ""
+        LabelBigNum.Text = ""
 
-        oRlXQlFlAP = 0
+        accountFillFlag = 0
 
-        AUqXgI4REd = O9vMxXhm2RV.Text
+        lastAccountNo = txtAccountNo_1.Text
 
         ' Both flags are lowered while the date text is cleared and always end up True afterwards.
-        If m2QMLn5EyBx.Text = "贷方报销" Or m2QMLn5EyBx.Text = "借方报销" Then
-            MktX1wchf1 = False
-            S4EXNi4RWs = False
-            j5bML5MfI1P.Text = ""
-            MktX1wchf1 = True
-            S4EXNi4RWs = True
+        If txtCardType.Text = "贷方报销" Or txtCardType.Text = "借方报销" Then
+            isCardCheckEnabled = False
+            isCodeCheckEnabled = False
+            txtCardNo.Text = ""
+            isCardCheckEnabled = True
+            isCodeCheckEnabled = True
         End If
 
-        KFiMsEs9VY()
-        F1eMkDZoSO()
+        Load_Card_Info()
+        LoadSaveTypeList()
 
-        If MYWMbWYlV59.Checked = False Then
-            gU1ML3S919Q.Text = ""
-            B7LMbEFo6bs.ImageLocation = ""
+        If cbVoucherContinueAdd.Checked = False Then
+            txtFilePath.Text = ""
+            picVoucher.ImageLocation = ""
             voucherRelativePath = ""
         End If
 
     End Sub
 
-    Private Sub KFiMsEs9VY()
+    Private Sub Load_Card_Info()
 
         Dim lDetype() As Object
 
-        If Not U4oXKkjhG9 Then Return
+        If Not isComboLoaded Then Return
 
         Try
             With cls_Bank_Save_Info
-                Dim lDealDate As Object = j5bML5MfI1P.Text
-                Dim lDealKind As Object = wCBMxDnAf1o.Text
+                Dim lDealDate As Object = txtCardNo.Text
+                Dim lDealKind As Object = txtSaveType.Text
 
                 If Is_Empty(lDealDate) Or Is_Empty(lDealKind) Then
-                    KyKMx38o1ir.Text = ""
-                    m2QMLn5EyBx.Text = ""
-                    QX5MI2gP0IL.Text = ""
-                    aySMLLxQeHD.Text = ""
-                    SRTMLWreNt0.Text = ""
+                    txtAccountNo.Text = ""
+                    txtCardType.Text = ""
+                    txtPerson.Text = ""
+                    txtBankName.Text = ""
+                    txtBankAddress.Text = ""
                     Return
                 End If
 
@@ -93,18 +93,18 @@ Partial Public Class Frm_Bank_Save_Edit
                 Dim lCardInfo() As Object
                 lCardInfo = Split(CStr(cls_DB.GetInfo(TableBank, KeyBank, "Card_Type|Member_Id|Bank_Name|Bank_Address", lDealCardId)), "|")
 
-                ' The account number is proposed only while iVoXq5MA9w is empty; otherwise the box
+                ' The account number is proposed only while m_AccountId is empty; otherwise the box
                 ' keeps its text.
-                If Is_Empty(iVoXq5MA9w) Then
+                If Is_Empty(m_AccountId) Then
                     ' Record number followed by serial, e.g. "R01" and "003" give "R0103".
-                    KyKMx38o1ir.Text = CStr(lRecordNum & lNewSerial)
+                    txtAccountNo.Text = CStr(lRecordNum & lNewSerial)
                 End If
 
-                m2QMLn5EyBx.Text = CStr(lCardInfo(0))
+                txtCardType.Text = CStr(lCardInfo(0))
                 ' Field 1 is a member id, shown as the member's name.
-                QX5MI2gP0IL.Text = CStr(cls_Member_Info.Get_Member_Name(lCardInfo(1)))
-                aySMLLxQeHD.Text = CStr(lCardInfo(2))
-                SRTMLWreNt0.Text = CStr(lCardInfo(3))
+                txtPerson.Text = CStr(cls_Member_Info.Get_Member_Name(lCardInfo(1)))
+                txtBankName.Text = CStr(lCardInfo(2))
+                txtBankAddress.Text = CStr(lCardInfo(3))
             End With
         Catch ex As Exception
             MsgBox("" & ex.Message, MsgBoxStyle.Exclamation, "")
@@ -112,13 +112,13 @@ Partial Public Class Frm_Bank_Save_Edit
 
     End Sub
 
-    Private Sub jxRMAkfB83()
+    Private Sub Calc_End_Date()
         Dim lPeriod As Integer = 0
 
-        If Not U4oXKkjhG9 Then Return
+        If Not isComboLoaded Then Return
 
         Try
-            Dim vDisp_Save_Period As Object = sjvMxEdBMNe.Text
+            Dim vDisp_Save_Period As Object = txtSavePeriod.Text
 
             If Is_Empty(vDisp_Save_Period) Then Return
 
@@ -127,7 +127,7 @@ Partial Public Class Frm_Bank_Save_Edit
 
             ' DateAdd clamps to month end, so 31 January plus one month gives the last day of
             ' February.
-            Dim lSavePeriod As Object = DateAdd(DateInterval.Month, lPeriod, XqdMLt4CGeP.Value)
+            Dim lSavePeriod As Object = DateAdd(DateInterval.Month, lPeriod, dtpValidDate.Value)
             Dim lCountDown As Object
 
             If IsDate(lSavePeriod) Then
@@ -136,8 +136,8 @@ Partial Public Class Frm_Bank_Save_Edit
                 lCountDown = ""
             End If
 
-            DN5MIt8FteD.Text = CStr(lCountDown)
-            ue1MIodpAf4.Text = Format_Date(CStr(lSavePeriod), "")
+            txtCountDown.Text = CStr(lCountDown)
+            txtEndDate.Text = Format_Date(CStr(lSavePeriod), "")
 
         Catch ex As Exception
 

@@ -9,7 +9,7 @@ Partial Public Class Frm_Bank_Save_Edit
             Dim Item_List() As Object
             Dim Kind As String
 
-            Save_Type = wCBMxDnAf1o.Text
+            Save_Type = txtSaveType.Text
 
             ' These two types share the first period and option lists.
             If Save_Type = "活期" Or Save_Type = "整存整取" Then
@@ -20,7 +20,7 @@ Partial Public Class Frm_Bank_Save_Edit
                 Item_List = Split(TransferSavePeriodShortList, "|")
             End If
 
-            With sjvMxEdBMNe
+            With txtSavePeriod
                 ' BeginUpdate and EndUpdate suspend redrawing while the list contents are
                 ' replaced.
                 .BeginUpdate()
@@ -28,27 +28,27 @@ Partial Public Class Frm_Bank_Save_Edit
                 .EndUpdate()
             End With
 
-            With UNYMxB0m47J
+            With txtAutoTransferSavePeriod
                 .BeginUpdate()
                 .DataSource = Item_List
                 .EndUpdate()
             End With
 
             If Save_Type = "活期" Then
-                PEJMxW2OV6t.Visible = False
+                cbIsAutoTransferSave.Visible = False
                 ' For this type the check box is hidden but forced to Checked.
-                PEJMxW2OV6t.Checked = True
-                Kind = m2QMLn5EyBx.Text
+                cbIsAutoTransferSave.Checked = True
+                Kind = txtCardType.Text
                 If Kind = "信用卡" Then
                     ' The period text is set after both lists are rebound, so binding the new data
                     ' source does not replace it.
-                    sjvMxEdBMNe.Text = "5年存期"
+                    txtSavePeriod.Text = "5年存期"
                 Else
-                    sjvMxEdBMNe.Text = "1年存期"
+                    txtSavePeriod.Text = "1年存期"
                 End If
             Else
-                PEJMxW2OV6t.Visible = True
-                PEJMxW2OV6t.Checked = False
+                cbIsAutoTransferSave.Visible = True
+                cbIsAutoTransferSave.Checked = False
             End If
 
         Catch ex As Exception
@@ -66,18 +66,18 @@ Partial Public Class Frm_Bank_Save_Edit
             Dim Kind As String
 
             Emp_Interest = ""
-            Kind = m2QMLn5EyBx.Text
+            Kind = txtCardType.Text
 
             If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(Kind) Then
                 If Kind = "信用卡" Then
                     ' For this kind the interest box shows "0.0" and no rate lookup runs.
-                    cBbMfci0IGy.Text = Format(0.0, "0.0")
+                    txtYearRate.Text = Format(0.0, "0.0")
                     Return
                 End If
             End If
 
-            Save_Type = wCBMxDnAf1o.Text
-            Period = sjvMxEdBMNe.Text
+            Save_Type = txtSaveType.Text
+            Period = txtSavePeriod.Text
             ' A rate is looked up only when the converted period is numeric. Otherwise the
             ' interest box is set to an empty string.
             Period = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Aa7x391wJIF.Get_Bank_Save_Period(Period)
@@ -87,7 +87,7 @@ Partial Public Class Frm_Bank_Save_Edit
                 Emp_Interest = CStr(cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Aa7x391wJIF.getBankRateInPeriod(CStr(Save_Type), CInt(Period)))
             End If
 
-            cBbMfci0IGy.Text = Emp_Interest
+            txtYearRate.Text = Emp_Interest
 
         Catch ex As Exception
             MsgBox("Debosit_Amount_Changed :" & ex.Message, MsgBoxStyle.Exclamation, "Bank Save Edit")
@@ -109,36 +109,36 @@ Partial Public Class Frm_Bank_Save_Edit
                 ' Every detail field is hidden first. They are shown again only when the card type
                 ' matches and the lookup branch below decides not to warn, so any early return
                 ' leaves them hidden.
-                .YTQMx937KrL.Visible = False
-                .PSHMxG13oMC.Visible = False
-                .XUoMI8d3JAQ.Visible = False
-                .jv8MIc97YrT.Visible = False
-                .Ft2MIeqlsD6.Visible = False
-                .VYlMxMjJBFl.Visible = False
-                .UpKMDOvV6Z3.Visible = False
-                .DhUMIlsbsX5.Visible = False
-                .wP3MIIFB64y.Visible = False
-                .HgcMIdoj3Zf.Visible = False
-                .mJPMIRUoJy3.Visible = False
-                .cAhMIgNYBCK.Visible = False
-                .uPiMxIZ480c.Visible = False
-                .AI3Mxdclofu.Visible = False
-                .QSvMxVj3FJw.Visible = False
-                .IxXMxh7MdUq.Text = "本金"
+                .lblCredit.Visible = False
+                .lblCredit1.Visible = False
+                .lblCredit2.Visible = False
+                .lblCredit3.Visible = False
+                .lblCredit4.Visible = False
+                .lblCredit5.Visible = False
+                .dtpStartDate.Visible = False
+                .dtpExpireDate.Visible = False
+                .nudBillDay.Visible = False
+                .nudRepaymentDay.Visible = False
+                .txtLimitBank.Visible = False
+                .txtAmtCurrent.Visible = False
+                .lblDay.Visible = False
+                .lblDay1.Visible = False
+                .btnNumber1.Visible = False
+                .lblPrincipal.Text = "本金"
 
                 ' The type and period lists are re-enabled here and disabled again once a card is
                 ' accepted below.
-                If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(iVoXq5MA9w) = True Then
-                    .wCBMxDnAf1o.Enabled = True
-                    .sjvMxEdBMNe.Enabled = True
+                If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(m_AccountId) = True Then
+                    .txtSaveType.Enabled = True
+                    .txtSavePeriod.Enabled = True
                 End If
             End With
 
-            If MktX1wchf1 = False Then
+            If isCardCheckEnabled = False Then
                 Return
             End If
 
-            Card_No = j5bML5MfI1P.Text
+            Card_No = txtCardNo.Text
 
             If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(Card_No) = True Then
                 Return
@@ -151,8 +151,8 @@ Partial Public Class Frm_Bank_Save_Edit
             Card_Type = Card_No_Arr(1)
 
             If Card_Type <> "信用卡" Then
-                If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(iVoXq5MA9w) = True Then
-                    mJPMIRUoJy3.Text = ""
+                If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(m_AccountId) = True Then
+                    txtLimitBank.Text = ""
                 End If
             Else
                 ' Single quotes in the code are doubled because the code is placed inside a quoted
@@ -162,38 +162,38 @@ Partial Public Class Frm_Bank_Save_Edit
                 cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(CStr(Sql))
 
                 ' The duplicate warning needs both a returned row and KntxQzGMOsb holding for
-                ' iVoXq5MA9w. Otherwise the fields are shown.
-                If Not cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.EOF And ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(iVoXq5MA9w) Then
+                ' m_AccountId. Otherwise the fields are shown.
+                If Not cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.EOF And ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(m_AccountId) Then
                     MsgBox("<card_exists_message>", MsgBoxStyle.Exclamation, "Bank Save Edit")
                     ' The flag stays False while the card box is cleared and focused, so any call
                     ' into this method or btnSave_Click during that time returns at its flag
                     ' check. It is set back to True afterwards.
-                    MktX1wchf1 = False
-                    j5bML5MfI1P.Text = ""
-                    j5bML5MfI1P.Focus()
-                    MktX1wchf1 = True
+                    isCardCheckEnabled = False
+                    txtCardNo.Text = ""
+                    txtCardNo.Focus()
+                    isCardCheckEnabled = True
                 Else
                     With Me
-                        .YTQMx937KrL.Visible = True
-                        .PSHMxG13oMC.Visible = True
-                        .XUoMI8d3JAQ.Visible = True
-                        .jv8MIc97YrT.Visible = True
-                        .Ft2MIeqlsD6.Visible = True
-                        .VYlMxMjJBFl.Visible = True
-                        .UpKMDOvV6Z3.Visible = True
-                        .DhUMIlsbsX5.Visible = True
-                        .wP3MIIFB64y.Visible = True
-                        .HgcMIdoj3Zf.Visible = True
-                        .mJPMIRUoJy3.Visible = True
-                        .cAhMIgNYBCK.Visible = True
-                        .QSvMxVj3FJw.Visible = True
-                        .uPiMxIZ480c.Visible = True
-                        .AI3Mxdclofu.Visible = True
-                        .IxXMxh7MdUq.Text = "已用额度"
+                        .lblCredit.Visible = True
+                        .lblCredit1.Visible = True
+                        .lblCredit2.Visible = True
+                        .lblCredit3.Visible = True
+                        .lblCredit4.Visible = True
+                        .lblCredit5.Visible = True
+                        .dtpStartDate.Visible = True
+                        .dtpExpireDate.Visible = True
+                        .nudBillDay.Visible = True
+                        .nudRepaymentDay.Visible = True
+                        .txtLimitBank.Visible = True
+                        .txtAmtCurrent.Visible = True
+                        .btnNumber1.Visible = True
+                        .lblDay.Visible = True
+                        .lblDay1.Visible = True
+                        .lblPrincipal.Text = "已用额度"
 
-                        If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(iVoXq5MA9w) = True Then
-                            .wCBMxDnAf1o.Enabled = False
-                            .sjvMxEdBMNe.Enabled = False
+                        If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(m_AccountId) = True Then
+                            .txtSaveType.Enabled = False
+                            .txtSavePeriod.Enabled = False
                         End If
                     End With
                 End If
@@ -213,12 +213,12 @@ Partial Public Class Frm_Bank_Save_Edit
             Dim Emp_Debit_Credit_Card_No_Arr() As String
             Dim IsValidCard As Boolean
 
-            ' This exits unless the flag is set and KntxQzGMOsb holds for iVoXq5MA9w.
-            If MktX1wchf1 = False Or Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(iVoXq5MA9w) Then
+            ' This exits unless the flag is set and KntxQzGMOsb holds for m_AccountId.
+            If isCardCheckEnabled = False Or Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(m_AccountId) Then
                 Return
             End If
 
-            Emp_Debit_Credit_Card_No = O9vMxXhm2RV.Text
+            Emp_Debit_Credit_Card_No = txtAccountNo_1.Text
 
             If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(Emp_Debit_Credit_Card_No) = True Then
                 Return
@@ -237,10 +237,10 @@ Partial Public Class Frm_Bank_Save_Edit
             MsgBox("<invalid_card_message>", MsgBoxStyle.Exclamation, "Bank Save Edit")
             ' The same flag pattern as in Disable_Enable_Controls keeps the clear and focus from
             ' re-running these checks.
-            MktX1wchf1 = False
-            O9vMxXhm2RV.Text = ""
-            O9vMxXhm2RV.Focus()
-            MktX1wchf1 = True
+            isCardCheckEnabled = False
+            txtAccountNo_1.Text = ""
+            txtAccountNo_1.Focus()
+            isCardCheckEnabled = True
 
         Catch ex As Exception
             MsgBox("btnSave_Click :" & ex.Message, MsgBoxStyle.Exclamation, "Bank Save Edit")

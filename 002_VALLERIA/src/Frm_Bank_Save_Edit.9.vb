@@ -13,11 +13,11 @@ Partial Public Class Frm_Bank_Save_Edit
         Dim s_Text, s_Query, s_Type, s_Code, s_Key
         Dim s_TmpStr() As Object
         Try
-            If Not S4EXNi4RWs Then
+            If Not isCodeCheckEnabled Then
                 Exit Sub
             End If
-            s_Text = Me.j5bML5MfI1P().Text
-            If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(s_Text) Or Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(iVoXq5MA9w) Then
+            s_Text = Me.txtCardNo.Text
+            If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(s_Text) Or Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(m_AccountId) Then
                 Exit Sub
             End If
             ' The text must split into at least three parts because indexes 1 and 2 are read.
@@ -40,10 +40,10 @@ Partial Public Class Frm_Bank_Save_Edit
                 ' Clearing this flag makes any nested call to this method during the text reset
                 ' below return at the first check, so the cleared box is not looked up again. It
                 ' is set back to True afterwards.
-                S4EXNi4RWs = False
-                Me.j5bML5MfI1P().Text = ""
-                Me.j5bML5MfI1P().Focus()
-                S4EXNi4RWs = True
+                isCodeCheckEnabled = False
+                Me.txtCardNo.Text = ""
+                Me.txtCardNo.Focus()
+                isCodeCheckEnabled = True
             End If
         Catch ex As Exception
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(317912) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(317948))
@@ -68,58 +68,58 @@ Partial Public Class Frm_Bank_Save_Edit
         Me.Close()
     End Sub
     Private Sub Btn_Execute_Click(sender As Object, e As EventArgs)
-        eb6MBb7Z0g()
+        btnSave_Click()
     End Sub
     Private Sub Btn_Amount_Focus_Click(sender As Object, e As EventArgs)
-        Me.r9MMI0A6KmP().Focus()
+        Me.txtPrincipalAmt.Focus()
     End Sub
     Private Sub Btn_Refresh_Click(sender As Object, e As EventArgs)
         cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.moix3PpjLHF.Insert(cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.moix3PpjLHF.Get_module_name(Me.Name), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(318058))
-        aG7MiqXJoi()
+        Calculate_Fee()
     End Sub
     Private Sub Btn_Save_Next_Click(sender As Object, e As EventArgs) Handles CmdSaveContinue.Click
         Try
-            If Not zYqMb7R1EG() Then
+            If Not Check_And_Save() Then
                 Exit Sub
             End If
-            Me.r9MMI0A6KmP().Focus()
-            o9IM9gX0GH()
-            KFiMsEs9VY()
-            jxRMAkfB83()
-            F1eMkDZoSO()
-            omCMcmt76r()
-            MIcMw8CJ28()
-            Y9kM7e1UOe()
+            Me.txtPrincipalAmt.Focus()
+            Clear_Save_Input()
+            Load_Card_Info()
+            Calc_End_Date()
+            LoadSaveTypeList()
+            Save_Type_Changed()
+            Calculate_Profit_Rate()
+            Debosit_Amount_Changed()
         Catch ex As Exception
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(318066) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(318102))
         End Try
     End Sub
     Private Sub Btn_Save_Close_Click(sender As Object, e As EventArgs) Handles CmdSaveClose.Click
-        If Not zYqMb7R1EG() Then
+        If Not Check_And_Save() Then
             Exit Sub
         End If
         Close()
     End Sub
     Private Sub Btn_Next_Click(sender As Object, e As EventArgs) Handles dtpValidDate.ValueChanged
-        jxRMAkfB83()
-        MIcMw8CJ28()
+        Calc_End_Date()
+        Calculate_Profit_Rate()
     End Sub
     Private Sub Btn_Check_Click(sender As Object, e As EventArgs) Handles txtCardNo.SelectedValueChanged
         Check_Account_Code()
-        i20MTx41ol()
-        KFiMsEs9VY()
-        F1eMkDZoSO()
+        Disable_Enable_Controls()
+        Load_Card_Info()
+        LoadSaveTypeList()
     End Sub
     Private Sub Btn_Reset_Click(sender As Object, e As EventArgs) Handles txtSavePeriod.SelectedValueChanged
-        jxRMAkfB83()
-        MIcMw8CJ28()
-        Y9kM7e1UOe()
+        Calc_End_Date()
+        Calculate_Profit_Rate()
+        Debosit_Amount_Changed()
     End Sub
     Private Sub Btn_New_Click(sender As Object, e As EventArgs) Handles txtSaveType.SelectedValueChanged
-        omCMcmt76r()
-        MIcMw8CJ28()
-        KFiMsEs9VY()
-        Y9kM7e1UOe()
+        Save_Type_Changed()
+        Calculate_Profit_Rate()
+        Load_Card_Info()
+        Debosit_Amount_Changed()
     End Sub
     Private Sub Btn_Transfer_Click(sender As Object, e As EventArgs) Handles CmdTranferLiveSave.Click
         ' The first check comes before the permission check. When it fails, the message is shown
@@ -129,7 +129,7 @@ Partial Public Class Frm_Bank_Save_Edit
             ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.NO1xHnRY19v()
             Exit Sub
         End If
-        If cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.qjdx3MOZVbl.User_Cmd_Operation_Allowed(Me.e3qMZ0vgX95().Name, Me.Name) = False Then
+        If cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.qjdx3MOZVbl.User_Cmd_Operation_Allowed(Me.CmdTranferLiveSave.Name, Me.Name) = False Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(318190), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(318220))
             Exit Sub
         End If
@@ -137,32 +137,32 @@ Partial Public Class Frm_Bank_Save_Edit
             ' The transfer window is the My.Forms default instance, so repeated clicks refill the
             ' same form and overwrite whatever was there.
             With My.Forms.Frm_Bank_Transfer_Live
-                .AccountId = iVoXq5MA9w
-                .XqdMLt4CGeP().Value = Me.XqdMLt4CGeP().Value
-                .KyKMx38o1ir().Text = Me.KyKMx38o1ir().Text
-                .j5bML5MfI1P().Text = Me.j5bML5MfI1P().Text
-                .PqLMxLFDcfI().Text = Me.PqLMxLFDcfI().Text
-                .m2QMLn5EyBx().Text = Me.m2QMLn5EyBx().Text
-                .QX5MI2gP0IL().Text = Me.QX5MI2gP0IL().Text
-                .aySMLLxQeHD().Text = Me.aySMLLxQeHD().Text
-                .SRTMLWreNt0().Text = Me.SRTMLWreNt0().Text
-                .wCBMxDnAf1o().Text = Me.wCBMxDnAf1o().Text
-                .sjvMxEdBMNe().Text = Me.sjvMxEdBMNe().Text
-                .ue1MIodpAf4().Text = Me.ue1MIodpAf4().Text
-                .DN5MIt8FteD().Text = Me.DN5MIt8FteD().Text
-                .r9MMI0A6KmP().Text = Me.r9MMI0A6KmP().Text
-                .cBbMfci0IGy().Text = Me.cBbMfci0IGy().Text
-                .dpTMIV4HrQk().Text = Me.dpTMIV4HrQk().Text
-                .amgMI5ahMPL().Text = Me.amgMI5ahMPL().Text
-                .jtYMIhONqYb().Text = Me.jtYMIhONqYb().Text
-                .EaMMIEdYeQu().Text = Me.EaMMIEdYeQu().Text
+                .AccountId = m_AccountId
+                .dtpValidDate.Value = Me.dtpValidDate.Value
+                .txtAccountNo.Text = Me.txtAccountNo.Text
+                .txtCardNo.Text = Me.txtCardNo.Text
+                .txtCoinType.Text = Me.txtCoinType.Text
+                .txtCardType.Text = Me.txtCardType.Text
+                .txtPerson.Text = Me.txtPerson.Text
+                .txtBankName.Text = Me.txtBankName.Text
+                .txtBankAddress.Text = Me.txtBankAddress.Text
+                .txtSaveType.Text = Me.txtSaveType.Text
+                .txtSavePeriod.Text = Me.txtSavePeriod.Text
+                .txtEndDate.Text = Me.txtEndDate.Text
+                .txtCountDown.Text = Me.txtCountDown.Text
+                .txtPrincipalAmt.Text = Me.txtPrincipalAmt.Text
+                .txtYearRate.Text = Me.txtYearRate.Text
+                .txtCurrentInterest.Text = Me.txtCurrentInterest.Text
+                .txtCurrentFV.Text = Me.txtCurrentFV.Text
+                .txtInterestTax.Text = Me.txtInterestTax.Text
+                .txtCurrRealInterest.Text = Me.txtCurrRealInterest.Text
                 ' The rate comes from the shared value rather than this form and is shown as a
                 ' percent with four decimals, for example 0.0125 shown as 1.2500%.
-                .QgZMIBD7fhw().Text = FormatPercent(cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.wYJxIp79XRg, 4)
-                .h7TMIiNRQ7C().Text = Me.h7TMIiNRQ7C().Text
-                .AU7MIO8dEds().Text = Me.AU7MIO8dEds().Text
-                .McHMIXiTZ2r().Text = Me.McHMIXiTZ2r().Text
-                .Xf6MI3Fnb5f().Text = Me.Xf6MI3Fnb5f().Text
+                .txtTaxRate.Text = FormatPercent(cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.wYJxIp79XRg, 4)
+                .txtCurrRealFV.Text = Me.txtCurrRealFV.Text
+                .txtCurrProfitRateInFV.Text = Me.txtCurrProfitRateInFV.Text
+                .txtCurrProfitRateInPrincipal.Text = Me.txtCurrProfitRateInPrincipal.Text
+                .txtPmtAmt.Text = Me.txtPmtAmt.Text
                 psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.a6pxIhqxyWe(My.Forms.Frm_Bank_Transfer_Live)
             End With
         Catch ex As Exception
@@ -173,30 +173,30 @@ Partial Public Class Frm_Bank_Save_Edit
         Dim d_Diff As Double
         ' Amounts outside 0 to 10,000,000,000,000 stop here, before the remaining amount is worked
         ' out.
-        If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.fpXxghNQCRs(Me.r9MMI0A6KmP(), 0.0, 10000000000000.0) Then
+        If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.fpXxghNQCRs(Me.txtPrincipalAmt, 0.0, 10000000000000.0) Then
             Exit Sub
         End If
         With Me
             ' The difference is worked out only when both boxes hold numbers. Otherwise the
             ' remaining box keeps its old text. For example, 1500 minus 1200.5 gives 299.5 before
             ' the helper call with 4.
-            If IsNumeric(.r9MMI0A6KmP().Text) And IsNumeric(.mJPMIRUoJy3().Text) Then
-                d_Diff = CDbl(.r9MMI0A6KmP().Text) - CDbl(.mJPMIRUoJy3().Text)
-                .cAhMIgNYBCK().Text = CStr(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.pXQxQUmJU44(d_Diff, 4))
+            If IsNumeric(.txtPrincipalAmt.Text) And IsNumeric(.txtLimitBank.Text) Then
+                d_Diff = CDbl(.txtPrincipalAmt.Text) - CDbl(.txtLimitBank.Text)
+                .txtAmtCurrent.Text = CStr(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.pXQxQUmJU44(d_Diff, 4))
             End If
         End With
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.SWNxQlc8xPC(Me.r9MMI0A6KmP())
-        MIcMw8CJ28()
+        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.SWNxQlc8xPC(Me.txtPrincipalAmt)
+        Calculate_Profit_Rate()
     End Sub
     Private Sub Txt_Amount_Enter(sender As Object, e As EventArgs)
         ' The tab control's position is added to the selected tab's position, giving a location
         ' relative to the form rather than the tab.
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.O9PxgmtUYuG(Me, Me.r9MMI0A6KmP(), Me.AyHMLXBC5md().Top + Me.AyHMLXBC5md().SelectedTab.Top, Me.AyHMLXBC5md().Left + Me.AyHMLXBC5md().SelectedTab.Left)
+        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.O9PxgmtUYuG(Me, Me.txtPrincipalAmt, Me.TabMain.Top + Me.TabMain.SelectedTab.Top, Me.TabMain.Left + Me.TabMain.SelectedTab.Left)
     End Sub
     Private Sub Btn_Clear_Click(sender As Object, e As EventArgs)
-        Me.QdHMxmBPkue().Text = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(318288)
-        ' The counter goes back to zero before vX3M2PwGJ0 runs.
-        oRlXQlFlAP = 0
-        vX3M2PwGJ0()
+        Me.LabelBigNum.Text = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(318288)
+        ' The counter goes back to zero before Frm_Bank_Save_Edit_Load runs.
+        accountFillFlag = 0
+        Frm_Bank_Save_Edit_Load()
     End Sub
 End Class

@@ -1,7 +1,7 @@
 Partial Public Class Frm_Bank_Transfer_Live
     Inherits System.Windows.Forms.Form
 
-    Private CvB9zPNYbG As String
+    Private m_AccountId As String
 
     ''' <summary>
     ''' Reads the form, asks for a period and a confirmation, then adds the amount to the account
@@ -18,32 +18,32 @@ Partial Public Class Frm_Bank_Transfer_Live
             , Income_Id, Remark_Data, Split_Str, Save_Type As String, Memo_Data, sSQL As Object
 
             With Me
-                Year_Month = .YjSMlVba92D.Text
-                Date_Data_Ori = .XqdMLt4CGeP.Value
-                SavePeriod = .sjvMxEdBMNe.Text
+                Year_Month = .txtCardNoLive.Text
+                Date_Data_Ori = .dtpValidDate.Value
+                SavePeriod = .txtSavePeriod.Text
                 SavePeriod = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Aa7x391wJIF.Get_Bank_Save_Period(SavePeriod)
-                Date_Data = .r9MMI0A6KmP.Text
-                Get_No = .wCBMxDnAf1o.Text
-                Get_Type = .Xf6MI3Fnb5f.Text
+                Date_Data = .txtPrincipalAmt.Text
+                Get_No = .txtSaveType.Text
+                Get_Type = .txtPmtAmt.Text
                 ' CDbl throws on text that is not a number, and nothing has been written yet at
                 ' this point.
-                Money_Data = CDbl(.TNWMlImvAyu.Text)
+                Money_Data = CDbl(.txtCurrRealFVLive.Text)
 
-                Pay_Money = .J7wMlRwEPKi.Text
+                Pay_Money = .txtLossOfInterest.Text
 
-                Total_Pay = CDbl(.likMllkujaO.Text)                                     '20120710
+                Total_Pay = CDbl(.txtCurrRealInterestLive.Text)                                     '20120710
 
-                TableCol(0) = .KyKMx38o1ir.Text
-                TableCol(1) = .QX5MI2gP0IL.Text
-                TableCol(2) = .aySMLLxQeHD.Text
-                TableCol(3) = .wCBMxDnAf1o.Text
+                TableCol(0) = .txtAccountNo.Text
+                TableCol(1) = .txtPerson.Text
+                TableCol(2) = .txtBankName.Text
+                TableCol(3) = .txtSaveType.Text
 
-                TableCol(4) = .sjvMxEdBMNe.Text
-                TableCol(5) = .r9MMI0A6KmP.Text
-                TableCol(6) = .cBbMfci0IGy.Text
-                TableCol(7) = .amgMI5ahMPL.Text
+                TableCol(4) = .txtSavePeriod.Text
+                TableCol(5) = .txtPrincipalAmt.Text
+                TableCol(6) = .txtYearRate.Text
+                TableCol(7) = .txtCurrentFV.Text
 
-                TableCol(8) = .PqLMxLFDcfI.Text
+                TableCol(8) = .txtCoinType.Text
             End With
 
             ' Check_Flg is True when no period is chosen, so the list is opened for the user to
@@ -51,8 +51,8 @@ Partial Public Class Frm_Bank_Transfer_Live
             Check_Flg = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(Year_Month)
             If Check_Flg Then
                 MsgBox("請選擇期間", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "輸入警告")
-                YjSMlVba92D.Focus()
-                YjSMlVba92D.DroppedDown = True
+                txtCardNoLive.Focus()
+                txtCardNoLive.DroppedDown = True
                 Exit Sub
             End If
 
@@ -132,15 +132,15 @@ Partial Public Class Frm_Bank_Transfer_Live
 
             Income_Info = Nothing                                                        '20120710
 
-            QdHMxmBPkue.Text = ""
+            Label1.Text = ""
 
             MsgBox("", MsgBoxStyle.Exclamation, "")
 
-            sSQL = "update M_Bank_Save_Info set Enable_Flag = False where Account_Id = '" & CvB9zPNYbG & "'"
+            sSQL = "update M_Bank_Save_Info set Enable_Flag = False where Account_Id = '" & m_AccountId & "'"
 
             cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.SqlExt(CStr(sSQL))        '20120710
 
-            sSQL = "update M_Bank_Save_Info set Is_Auto_Transfer_Save = False where Account_Id = '" & CvB9zPNYbG & "'"
+            sSQL = "update M_Bank_Save_Info set Is_Auto_Transfer_Save = False where Account_Id = '" & m_AccountId & "'"
 
             cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.SqlExt(CStr(sSQL))
 

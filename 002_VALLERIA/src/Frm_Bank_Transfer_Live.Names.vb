@@ -8,10 +8,10 @@ Partial Public Class Frm_Bank_Transfer_Live
     ' 转存的定期存款编号
     Public Property AccountId() As String
         Get
-            Return CvB9zPNYbG
+            Return m_AccountId
         End Get
         Set(ByVal value As String)
-            CvB9zPNYbG = value
+            m_AccountId = value
         End Set
     End Property
 
@@ -20,144 +20,9 @@ Partial Public Class Frm_Bank_Transfer_Live
             Return dtpValidDate
         End Get
     End Property
-    Friend ReadOnly Property KyKMx38o1ir As System.Windows.Forms.TextBox
-        Get
-            Return txtAccountNo
-        End Get
-    End Property
-    Friend ReadOnly Property j5bML5MfI1P As System.Windows.Forms.TextBox
-        Get
-            Return txtCardNo
-        End Get
-    End Property
-    Friend ReadOnly Property PqLMxLFDcfI As System.Windows.Forms.TextBox
-        Get
-            Return txtCoinType
-        End Get
-    End Property
-    Friend ReadOnly Property m2QMLn5EyBx As System.Windows.Forms.TextBox
-        Get
-            Return txtCardType
-        End Get
-    End Property
-    Friend ReadOnly Property QX5MI2gP0IL As System.Windows.Forms.TextBox
-        Get
-            Return txtPerson
-        End Get
-    End Property
-    Friend ReadOnly Property aySMLLxQeHD As System.Windows.Forms.TextBox
-        Get
-            Return txtBankName
-        End Get
-    End Property
-    Friend ReadOnly Property SRTMLWreNt0 As System.Windows.Forms.TextBox
-        Get
-            Return txtBankAddress
-        End Get
-    End Property
-    Friend ReadOnly Property wCBMxDnAf1o As System.Windows.Forms.TextBox
-        Get
-            Return txtSaveType
-        End Get
-    End Property
-    Friend ReadOnly Property sjvMxEdBMNe As System.Windows.Forms.TextBox
-        Get
-            Return txtSavePeriod
-        End Get
-    End Property
-    Friend ReadOnly Property ue1MIodpAf4 As System.Windows.Forms.TextBox
-        Get
-            Return txtEndDate
-        End Get
-    End Property
-    Friend ReadOnly Property DN5MIt8FteD As System.Windows.Forms.TextBox
-        Get
-            Return txtCountDown
-        End Get
-    End Property
-    Friend ReadOnly Property r9MMI0A6KmP As System.Windows.Forms.TextBox
-        Get
-            Return txtPrincipalAmt
-        End Get
-    End Property
-    Friend ReadOnly Property cBbMfci0IGy As System.Windows.Forms.TextBox
-        Get
-            Return txtYearRate
-        End Get
-    End Property
-    Friend ReadOnly Property dpTMIV4HrQk As System.Windows.Forms.TextBox
-        Get
-            Return txtCurrentInterest
-        End Get
-    End Property
-    Friend ReadOnly Property amgMI5ahMPL As System.Windows.Forms.TextBox
-        Get
-            Return txtCurrentFV
-        End Get
-    End Property
-    Friend ReadOnly Property jtYMIhONqYb As System.Windows.Forms.TextBox
-        Get
-            Return txtInterestTax
-        End Get
-    End Property
-    Friend ReadOnly Property EaMMIEdYeQu As System.Windows.Forms.TextBox
-        Get
-            Return txtCurrRealInterest
-        End Get
-    End Property
-    Friend ReadOnly Property QgZMIBD7fhw As System.Windows.Forms.TextBox
-        Get
-            Return txtTaxRate
-        End Get
-    End Property
-    Friend ReadOnly Property h7TMIiNRQ7C As System.Windows.Forms.TextBox
-        Get
-            Return txtCurrRealFV
-        End Get
-    End Property
-    Friend ReadOnly Property AU7MIO8dEds As System.Windows.Forms.TextBox
-        Get
-            Return txtCurrProfitRateInFV
-        End Get
-    End Property
-    Friend ReadOnly Property McHMIXiTZ2r As System.Windows.Forms.TextBox
-        Get
-            Return txtCurrProfitRateInPrincipal
-        End Get
-    End Property
-    Friend ReadOnly Property Xf6MI3Fnb5f As System.Windows.Forms.TextBox
-        Get
-            Return txtPmtAmt
-        End Get
-    End Property
 #End Region
 
 #Region "Frm_Bank_Transfer_Live.2.vb"
-    Private ReadOnly Property YjSMlVba92D As System.Windows.Forms.ComboBox
-        Get
-            Return txtCardNoLive
-        End Get
-    End Property
-    Private ReadOnly Property TNWMlImvAyu As System.Windows.Forms.TextBox
-        Get
-            Return txtCurrRealFVLive
-        End Get
-    End Property
-    Private ReadOnly Property J7wMlRwEPKi As System.Windows.Forms.TextBox
-        Get
-            Return txtLossOfInterest
-        End Get
-    End Property
-    Private ReadOnly Property likMllkujaO As System.Windows.Forms.TextBox
-        Get
-            Return txtCurrRealInterestLive
-        End Get
-    End Property
-    Private ReadOnly Property QdHMxmBPkue As System.Windows.Forms.Label
-        Get
-            Return Label1
-        End Get
-    End Property
 
     ' 确定：转入所选的活期账户
     Private Sub CmdConfirm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdConfirm.Click

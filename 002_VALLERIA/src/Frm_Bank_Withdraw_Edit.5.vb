@@ -1,7 +1,7 @@
 Partial Public Class Frm_Bank_Withdraw_Edit
     Inherits Form
 
-    Private lQ2CXDiNit As String
+    Private current_withdraw_id As String
 
     ''' <summary>
     ''' Account fields are refilled first, then the dependent controls. Unless the keep box is
@@ -43,8 +43,8 @@ Partial Public Class Frm_Bank_Withdraw_Edit
             Else
                 Select Case withdrawType
                     Case "Option1"
-                        ' The payee can be typed or picked only while lQ2CXDiNit is empty.
-                        If IsEmptyValue(lQ2CXDiNit) Then
+                        ' The payee can be typed or picked only while current_withdraw_id is empty.
+                        If IsEmptyValue(current_withdraw_id) Then
                             txtPayee.Enabled = True
                             btnSelectPayee.Visible = True
                         Else
@@ -99,9 +99,9 @@ Partial Public Class Frm_Bank_Withdraw_Edit
                         txtTransferName.Visible = False
                 End Select
             End If
-            ' When lQ2CXDiNit is empty, transfer text is cleared for every type except "Option3".
+            ' When current_withdraw_id is empty, transfer text is cleared for every type except "Option3".
             ' This includes "Option2", where those boxes are visible.
-            If IsEmptyValue(lQ2CXDiNit) Then
+            If IsEmptyValue(current_withdraw_id) Then
                 If Not withdrawType = "Option3" Then
                     txtTransferBank.Text = ""
                     txtTransferAccount.Text = ""

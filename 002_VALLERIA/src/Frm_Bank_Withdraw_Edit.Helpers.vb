@@ -1264,7 +1264,7 @@ Partial Public Class Frm_Bank_Withdraw_Edit
     Private Sub Frm_Bank_Withdraw_Edit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         strTrancation_No = WithdrawId
         current_module_name = WithdrawId
-        lQ2CXDiNit = WithdrawId
+        current_withdraw_id = WithdrawId
         CheckFormControl()
         is_form_loaded = True
     End Sub

@@ -12,10 +12,10 @@ Partial Public Class Frm_Family_Member_Edit
 
     Public Member_Id$
 
-    Dim UGv6wX2dKt As String
-    Dim NDc6GsaIa1 As String
+    Dim Old_Member_Code As String
+    Dim Old_Id_Card_No As String
 
-    Dim EwQ67AqpaX As Boolean
+    Dim Encode_Secret As Boolean
 
 
     Private Function Save_Current_Data() As Boolean
@@ -57,9 +57,9 @@ Partial Public Class Frm_Family_Member_Edit
                 Exit Function
             End If
 
-            ' Uniqueness is checked only when the code differs from UGv6wX2dKt, so re-saving a
+            ' Uniqueness is checked only when the code differs from Old_Member_Code, so re-saving a
             ' record with its own unchanged code does not fail.
-            If Member_Code <> UGv6wX2dKt Then
+            If Member_Code <> Old_Member_Code Then
                 If Not Family_Member_Data.Check_Field_Value_Is_Unique("Str_404490", "Str_404518", Member_Code, "Str_404544", "Str_404562") Then
                     txtMemberCode.Text = ""
                     txtMemberCode.Focus()
@@ -75,10 +75,10 @@ Partial Public Class Frm_Family_Member_Edit
             End If
 
             ' An empty ID card number is neither validated nor checked for uniqueness. A non-empty
-            ' one is checked for uniqueness only when it differs from NDc6GsaIa1.
+            ' one is checked for uniqueness only when it differs from Old_Id_Card_No.
             If Not Is_Empty_Value(Id_Card_No) Then
                 If Not Validate_Id_Card() Then Exit Function
-                If Id_Card_No <> NDc6GsaIa1 Then
+                If Id_Card_No <> Old_Id_Card_No Then
                     If Not Family_Member_Data.Check_Field_Value_Is_Unique("Str_404616", "Str_404644", Id_Card_No, "Str_404672", "Str_404696") Then
                         txtIdCard.Text = ""
                         txtIdCard.Focus()
@@ -124,12 +124,12 @@ Partial Public Class Frm_Family_Member_Edit
             End If
             If MsgBox(Confirm_Message, vbYesNo + vbQuestion, "Str_404894") = vbNo Then Exit Function
 
-            ' An empty secret also clears its note. The values are encoded only when EwQ67AqpaX is
+            ' An empty secret also clears its note. The values are encoded only when Encode_Secret is
             ' set; otherwise they are saved as entered.
             If Is_Empty_Value(Secret_Value) Then
                 Secret_Note = ""
                 Secret_Value = ""
-            ElseIf EwQ67AqpaX Then
+            ElseIf Encode_Secret Then
                 Secret_Note = Text_Coder.My_Encode(Secret_Note)
                 Secret_Value = Text_Coder.Product_Reg_Encode(Secret_Value)
             End If

@@ -37,15 +37,15 @@ Partial Public Class Frm_Holiday_Edit
             ' raises an index error, which the Catch reports.
             info_Table = Split(Info_Str, "|")
             Holiday_Name = info_Table(1)
-            Me.lp6Mp85Pp5J.Text = info_Table(2)
+            Me.txtHolidayName.Text = info_Table(2)
             Pinyin_next_1_str = info_Table(2)
             PinYin_Next = info_Table(1)
             Dept_Name_Str = info_Table(3)
 
             If InStr(Holiday_Name, "闰") > 0 Then
-                Me.DJXM2itJxG6.Checked = True
+                Me.cbRunMonth.Checked = True
             Else
-                Me.DJXM2itJxG6.Checked = False
+                Me.cbRunMonth.Checked = False
             End If
 
             If InStr(Holiday_Name, "星期") > 0 Then
@@ -54,22 +54,22 @@ Partial Public Class Frm_Holiday_Edit
                 ' The right part is always the last three characters of the name.
                 Right_Str = Strings.Right(Holiday_Name, 3)
                 Date_Txt = Left_Str & Mid_Str & Right_Str
-                Me.wp6MpgRW7A8.Text = "某月第n个星期几(公历)"
-                Me.xFtMpeIfrfi.Value = Month(Today)
-                Me.XgCMpcaLNdQ.Value = Microsoft.VisualBasic.DateAndTime.Day(Today)
-                Me.yfBM2MCJJp5.Text = Left_Str
-                Me.f2lM23Qfk0l.Text = Mid_Str
-                Me.uCaMp0y60l1.Text = Right_Str
+                Me.txtHolidayType.Text = "某月第n个星期几(公历)"
+                Me.NumericUpDownMonth.Value = Month(Today)
+                Me.NumericUpDownDay.Value = Microsoft.VisualBasic.DateAndTime.Day(Today)
+                Me.txtOtherMonth.Text = Left_Str
+                Me.txtOtherNo.Text = Mid_Str
+                Me.txtOtherWeekday.Text = Right_Str
             Else
                 Date_Txt = Db_Fun.Get_Standard_Holiday_Date_Txt(Holiday_Name, info_Table(3))
-                Me.wp6MpgRW7A8.Text = info_Table(3)
+                Me.txtHolidayType.Text = info_Table(3)
                 Name_Date_Str = Replace(Holiday_Name, "日", "")
                 ' Month and day come from the text before and after the separator. Non-numeric
                 ' parts make CDec throw.
-                Me.xFtMpeIfrfi.Value = CDec(Strings.Left(Name_Date_Str, InStr(Name_Date_Str, "月") - 1))
-                Me.XgCMpcaLNdQ.Value = CDec(Strings.Right(Name_Date_Str, Len(Name_Date_Str) - InStr(Name_Date_Str, "月")))
+                Me.NumericUpDownMonth.Value = CDec(Strings.Left(Name_Date_Str, InStr(Name_Date_Str, "月") - 1))
+                Me.NumericUpDownDay.Value = CDec(Strings.Right(Name_Date_Str, Len(Name_Date_Str) - InStr(Name_Date_Str, "月")))
             End If
-            Me.mSoMpRm06Df.Text = Date_Txt
+            Me.txtHolidayDate.Text = Date_Txt
 
             Type_Value = info_Table(4)
             If Type_Value = "" Then
@@ -79,50 +79,50 @@ Partial Public Class Frm_Holiday_Edit
             Else
                 Type_Text = info_Table(4) & ""
             End If
-            Me.vCDMpnhvH0r.Text = Type_Text
+            Me.txtHolidayCategory.Text = Type_Text
 
             If IsNullOrEmpty_Value(info_Table(5)) Then
-                Me.W8RM2BcbcbL.Value = Year(Today)
+                Me.nudStartYear.Value = Year(Today)
             Else
-                Me.W8RM2BcbcbL.Value = info_Table(5)
+                Me.nudStartYear.Value = info_Table(5)
             End If
 
-            ' An invalid non-empty value still checks FsRMptNmUMN below, because that test checks
+            ' An invalid non-empty value still checks cbIncludeEDate below, because that test checks
             ' only for emptiness, while this control shows today.
             If IsDate(info_Table(6)) Then
-                Me.pdJMDQN5Nuj.Value = info_Table(6)
+                Me.dtpEndDate.Value = info_Table(6)
             Else
-                Me.pdJMDQN5Nuj.Value = Today
+                Me.dtpEndDate.Value = Today
             End If
 
             If IsNullOrEmpty_Value(info_Table(5)) Then
-                Me.AMAMpoGDgId.Checked = False
+                Me.cbIncludeSYear.Checked = False
             Else
-                Me.AMAMpoGDgId.Checked = True
+                Me.cbIncludeSYear.Checked = True
             End If
 
             If IsNullOrEmpty_Value(info_Table(6)) Then
-                Me.FsRMptNmUMN.Checked = False
+                Me.cbIncludeEDate.Checked = False
             Else
-                Me.FsRMptNmUMN.Checked = True
+                Me.cbIncludeEDate.Checked = True
             End If
 
-            Me.NW2Mp21gEj4.Text = IIf(CBool(info_Table(7)), "重要", "一般")
-            Me.kwhMj36VU87.Text = info_Table(8)
-            Me.PUoMLVd2QUV.Text = info_Table(9)
+            Me.txtImportant.Text = IIf(CBool(info_Table(7)), "重要", "一般")
+            Me.txtBgSoundPath.Text = info_Table(8)
+            Me.txtRemark.Text = info_Table(9)
 
             ' This is inverted: the box is checked whenever field 10 is not True.
             If info_Table(10) = True Then
-                Me.J5xML2bH97p.Checked = False
+                Me.cbIsEnabled.Checked = False
             Else
-                Me.J5xML2bH97p.Checked = True
+                Me.cbIsEnabled.Checked = True
             End If
 
-            Me.xsAMLg1WA0Z.Text = info_Table(11)
-            Me.SFuML8uWTJj.Text = info_Table(12)
-            Me.pdcMLeELVtM.Text = info_Table(13)
-            Me.tloMLI2VGtr.Text = info_Table(14)
-            Me.gsaMDh91fQ7.Value = info_Table(15)
+            Me.txtCreator.Text = info_Table(11)
+            Me.txtCreateDate.Text = info_Table(12)
+            Me.txtModifier.Text = info_Table(13)
+            Me.txtModifyDate.Text = info_Table(14)
+            Me.nudAdvanceDay.Value = info_Table(15)
         Catch ex As Exception
             ' The form stays open after an error.
             MsgBox("" & ex.Message, MsgBoxStyle.Exclamation, "")

@@ -1,16 +1,16 @@
 Partial Public Class Frm_Holiday_Edit
     Inherits System.Windows.Forms.Form
 
-    Dim hiXdDtcwg4b As Boolean
-    Dim XUudDBj1nw0 As String
-    Dim gstdDFvegu3 As String
-    Dim N1sdD9VW0gS As String
+    Dim isSaved As Boolean
+    Dim oldHolName As String
+    Dim oldHolKey As String
+    Dim oldHolType As String
 
     ''' <summary>
     ''' Validates the form and saves one holiday record. Returns True only after Save_Data
     ''' completes. Every failed check, a No answer or an exception returns False.
     ''' </summary>
-    Private Function KV4dOZfI4F7() As Boolean
+    Private Function Save_Holiday() As Boolean
         Dim blnOption, blnSaved As Boolean
         Dim intYear As Integer
         Dim strData, strQuestion As String
@@ -24,21 +24,21 @@ Partial Public Class Frm_Holiday_Edit
 
         blnSaved = False 'define the initial state of the function
 
-        objPrefix = xFtMpeIfrfi.Value
+        objPrefix = NumericUpDownMonth.Value
 
-        objName = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(lp6Mp85Pp5J)
+        objName = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtHolidayName)
 
-        objSuffix = XgCMpcaLNdQ.Value
+        objSuffix = NumericUpDownDay.Value
 
-        objType = wp6MpgRW7A8.Text
+        objType = txtHolidayType.Text
 
-        objGroup = NW2Mp21gEj4.Text
+        objGroup = txtImportant.Text
 
-        objNote = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(PUoMLVd2QUV)
+        objNote = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtRemark)
 
-        objActive = J5xML2bH97p.Checked
+        objActive = cbIsEnabled.Checked
 
-        objCategory = vCDMpnhvH0r.Text
+        objCategory = txtHolidayCategory.Text
 
         ' Keeps only the text before the first occurrence of the separator, so whatever follows it
         ' in the combo text is not stored.
@@ -46,48 +46,48 @@ Partial Public Class Frm_Holiday_Edit
             objCategory = Strings.Left(objCategory, InStr(objCategory, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(475846)) - 1)
         End If
 
-        objLimitChecked = AMAMpoGDgId.Checked
+        objLimitChecked = cbIncludeSYear.Checked
 
-        objYear = W8RM2BcbcbL.Value
+        objYear = nudStartYear.Value
 
-        objYearChecked = FsRMptNmUMN.Checked
+        objYearChecked = cbIncludeEDate.Checked
 
-        objStartDate = pdJMDQN5Nuj.Value
+        objStartDate = dtpEndDate.Value
 
-        objKeyPart1 = yfBM2MCJJp5.Text
+        objKeyPart1 = txtOtherMonth.Text
 
-        objKeyPart2 = f2lM23Qfk0l.Text
+        objKeyPart2 = txtOtherNo.Text
 
-        objKeyPart3 = uCaMp0y60l1.Text
+        objKeyPart3 = txtOtherWeekday.Text
 
-        objText = kwhMj36VU87.Text
+        objText = txtBgSoundPath.Text
 
-        objRemark = gsaMDh91fQ7.Value
+        objRemark = nudAdvanceDay.Value
 
-        blnOption = DJXM2itJxG6.Checked
+        blnOption = cbRunMonth.Checked
 
-        AyHMLXBC5md.SelectTab(0)
+        TabMain.SelectTab(0)
 
         If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(objName) Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(475852), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(475874))
-            lp6Mp85Pp5J.Text = ""
-            lp6Mp85Pp5J.Focus()
+            txtHolidayName.Text = ""
+            txtHolidayName.Focus()
             Return blnSaved
         End If
 
         ' The limit is 50 characters, so a 51-character name is rejected.
         If Len(objName) > 50 Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(475890), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(475922))
-            lp6Mp85Pp5J.Text = ""
-            lp6Mp85Pp5J.Focus()
+            txtHolidayName.Text = ""
+            txtHolidayName.Focus()
             Return blnSaved
         End If
 
         ' The name is rejected if it contains either of the two strings.
         If InStr(objName, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(475938)) > 0 Or InStr(objName, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(475944)) > 0 Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(475950), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(475980))
-            lp6Mp85Pp5J.Text = ""
-            lp6Mp85Pp5J.Focus()
+            txtHolidayName.Text = ""
+            txtHolidayName.Focus()
             Return blnSaved
         End If
 
@@ -111,14 +111,14 @@ Partial Public Class Frm_Holiday_Edit
         ' the late-bound comparison numeric.
         If objLimitChecked And objYearChecked And (objYear * 1 > intYear * 1) Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476052), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476084))
-            W8RM2BcbcbL.Value = intYear
-            W8RM2BcbcbL.Focus()
+            nudStartYear.Value = intYear
+            nudStartYear.Focus()
             Return blnSaved
         End If
 
         ' Uniqueness is checked only when key, name or type differ from the values held in these
         ' fields. An unchanged record therefore does not collide with itself.
-        If objKey <> gstdDFvegu3 Or objName <> XUudDBj1nw0 Or objType <> N1sdD9VW0gS Then
+        If objKey <> oldHolKey Or objName <> oldHolName Or objType <> oldHolType Then
             If Not cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.yCmx3XSlSI6.Check_Holiday_Is_Unique(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476100), _
                                                                                             d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476130), _
                                                                                             CStr(objKey), _
@@ -128,8 +128,8 @@ Partial Public Class Frm_Holiday_Edit
                                                                                             CStr(objType), _
                                                                                             d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476222), _
                                                                                             d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476240)) Then
-                lp6Mp85Pp5J.Text = ""
-                lp6Mp85Pp5J.Focus()
+                txtHolidayName.Text = ""
+                txtHolidayName.Focus()
                 Return blnSaved
             End If
         End If
@@ -203,9 +203,9 @@ Partial Public Class Frm_Holiday_Edit
             ' both unchanged.
             blnSaved = True
 
-            hiXdDtcwg4b = True
+            isSaved = True
 
-            vMMdOO2O8du()
+            Clear_Holiday_Name()
         Catch ex As Exception
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476958) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476994))
         End Try
@@ -213,8 +213,8 @@ Partial Public Class Frm_Holiday_Edit
         Return blnSaved
     End Function
     '*************************************************************************************
-    Private Sub vMMdOO2O8du()
-        lp6Mp85Pp5J.Text = ""
+    Private Sub Clear_Holiday_Name()
+        txtHolidayName.Text = ""
 
     End Sub
 End Class

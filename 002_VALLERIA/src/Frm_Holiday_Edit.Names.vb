@@ -67,129 +67,6 @@ Partial Public Class Frm_Holiday_Edit
     End Property
 #End Region
 
-#Region "Frm_Holiday_Edit.3.vb, Frm_Holiday_Edit.4.vb"
-    Private ReadOnly Property AyHMLXBC5md() As System.Windows.Forms.TabControl
-        Get
-            Return TabMain
-        End Get
-    End Property
-    Private ReadOnly Property lp6Mp85Pp5J() As System.Windows.Forms.TextBox
-        Get
-            Return txtHolidayName
-        End Get
-    End Property
-    Private ReadOnly Property wp6MpgRW7A8() As System.Windows.Forms.ComboBox
-        Get
-            Return txtHolidayType
-        End Get
-    End Property
-    Private ReadOnly Property vCDMpnhvH0r() As System.Windows.Forms.ComboBox
-        Get
-            Return txtHolidayCategory
-        End Get
-    End Property
-    Private ReadOnly Property NW2Mp21gEj4() As System.Windows.Forms.ComboBox
-        Get
-            Return txtImportant
-        End Get
-    End Property
-    Private ReadOnly Property xFtMpeIfrfi() As System.Windows.Forms.NumericUpDown
-        Get
-            Return NumericUpDownMonth
-        End Get
-    End Property
-    Private ReadOnly Property XgCMpcaLNdQ() As System.Windows.Forms.NumericUpDown
-        Get
-            Return NumericUpDownDay
-        End Get
-    End Property
-    Private ReadOnly Property DJXM2itJxG6() As System.Windows.Forms.CheckBox
-        Get
-            Return cbRunMonth
-        End Get
-    End Property
-    Private ReadOnly Property yfBM2MCJJp5() As System.Windows.Forms.ComboBox
-        Get
-            Return txtOtherMonth
-        End Get
-    End Property
-    Private ReadOnly Property f2lM23Qfk0l() As System.Windows.Forms.ComboBox
-        Get
-            Return txtOtherNo
-        End Get
-    End Property
-    Private ReadOnly Property uCaMp0y60l1() As System.Windows.Forms.ComboBox
-        Get
-            Return txtOtherWeekday
-        End Get
-    End Property
-    Private ReadOnly Property mSoMpRm06Df() As System.Windows.Forms.TextBox
-        Get
-            Return txtHolidayDate
-        End Get
-    End Property
-    Private ReadOnly Property AMAMpoGDgId() As System.Windows.Forms.CheckBox
-        Get
-            Return cbIncludeSYear
-        End Get
-    End Property
-    Private ReadOnly Property W8RM2BcbcbL() As System.Windows.Forms.NumericUpDown
-        Get
-            Return nudStartYear
-        End Get
-    End Property
-    Private ReadOnly Property FsRMptNmUMN() As System.Windows.Forms.CheckBox
-        Get
-            Return cbIncludeEDate
-        End Get
-    End Property
-    Private ReadOnly Property pdJMDQN5Nuj() As System.Windows.Forms.DateTimePicker
-        Get
-            Return dtpEndDate
-        End Get
-    End Property
-    Private ReadOnly Property gsaMDh91fQ7() As System.Windows.Forms.NumericUpDown
-        Get
-            Return nudAdvanceDay
-        End Get
-    End Property
-    Private ReadOnly Property kwhMj36VU87() As System.Windows.Forms.TextBox
-        Get
-            Return txtBgSoundPath
-        End Get
-    End Property
-    Private ReadOnly Property PUoMLVd2QUV() As System.Windows.Forms.TextBox
-        Get
-            Return txtRemark
-        End Get
-    End Property
-    Private ReadOnly Property J5xML2bH97p() As System.Windows.Forms.CheckBox
-        Get
-            Return cbIsEnabled
-        End Get
-    End Property
-    Private ReadOnly Property xsAMLg1WA0Z() As System.Windows.Forms.TextBox
-        Get
-            Return txtCreator
-        End Get
-    End Property
-    Private ReadOnly Property SFuML8uWTJj() As System.Windows.Forms.TextBox
-        Get
-            Return txtCreateDate
-        End Get
-    End Property
-    Private ReadOnly Property pdcMLeELVtM() As System.Windows.Forms.TextBox
-        Get
-            Return txtModifier
-        End Get
-    End Property
-    Private ReadOnly Property tloMLI2VGtr() As System.Windows.Forms.TextBox
-        Get
-            Return txtModifyDate
-        End Get
-    End Property
-#End Region
-
 #Region "Frm_Holiday_Edit.5.vb"
     Private ReadOnly Property TXT_Holiday_Name() As System.Windows.Forms.TextBox
         Get
@@ -299,7 +176,7 @@ Partial Public Class Frm_Holiday_Edit
     End Function
 
     Private Function Save_Data() As Boolean
-        Return KV4dOZfI4F7()
+        Return Save_Holiday()
     End Function
 
     Private Sub Load_Holiday_Kind()

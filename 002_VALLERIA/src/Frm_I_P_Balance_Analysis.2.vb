@@ -1,18 +1,18 @@
 Partial Public Class Frm_I_P_Balance_Analysis
     Inherits Form
 
-    Private yPpdr4U9E4h() As Object
-    Private gcSdra7uZEa() As Object
-    Private TkRdrXVWYoh() As Object
-    Private W0PdrtEosiA() As Object
-    Private AxidrBUeLyQ() As Object
+    Private Year_Labels() As Object
+    Private Quarter_Labels() As Object
+    Private Month_Labels() As Object
+    Private Day_Labels() As Object
+    Private Summary_Lines() As Object
 
     ''' <summary>
-    ''' Builds the two summary lines in AxidrBUeLyQ(1) and (2). The first ticked box among
-    ''' qhsM7DyM5pN, hPdM7W71bKU and iuBM7QKWl1u picks the branch. AxidrBUeLyQ must already hold an
+    ''' Builds the two summary lines in Summary_Lines(1) and (2). The first ticked box among
+    ''' rbBalanceQuarterAnalysis, rbBalanceMonthAnalysis and rbBalanceDayAnalysis picks the branch. Summary_Lines must already hold an
     ''' array with index 2 or the first write throws; index 0 is not used.
     ''' </summary>
-    Private Sub KoUdKyk2eCY()
+    Private Sub Build_Summary_Lines()
         Dim Str_Temp_Fir As Object
         Dim Str_Temp_Sed As Object
         Dim Str_Temp_Thr As Object
@@ -27,33 +27,33 @@ Partial Public Class Frm_I_P_Balance_Analysis
         Dim Bln_Pot_Fou_Boo As Boolean
 
 
-        Bln_Pot_Fir_Boo = RxyM7LHkyon.Checked
+        Bln_Pot_Fir_Boo = rbBalanceYearAnalysis.Checked
 
-        Bln_Pot_Sed_Boo = qhsM7DyM5pN.Checked
+        Bln_Pot_Sed_Boo = rbBalanceQuarterAnalysis.Checked
 
-        Bln_Pot_Thr_Boo = hPdM7W71bKU.Checked
+        Bln_Pot_Thr_Boo = rbBalanceMonthAnalysis.Checked
 
-        Bln_Pot_Fou_Boo = iuBM7QKWl1u.Checked
+        Bln_Pot_Fou_Boo = rbBalanceDayAnalysis.Checked
 
         ' Clear both lines first so that non-numeric input, or no ticked box, leaves them empty
         ' rather than holding text from the last call.
-        AxidrBUeLyQ(1) = ""
+        Summary_Lines(1) = ""
 
-        AxidrBUeLyQ(2) = ""
+        Summary_Lines(2) = ""
 
         With Me
 
-            Str_Temp_Fir = .nsYMgEmBQBy.Text
+            Str_Temp_Fir = .txtYear.Text
 
-            Str_Temp_Thr = .A9qMgQxdw8N.Text
+            Str_Temp_Thr = .txtQuarter.Text
 
-            Str_Temp_Sed = .IiaM75RMKZp.Text
+            Str_Temp_Sed = .txtMonth.Text
 
         End With
 
         ' The text is checked with IsNumeric; empty or blank input fails the check and adds
         ' nothing. The text is appended exactly as typed, not reformatted.
-        Bln_Judge_Fir_Boo = qhsM7DyM5pN.Checked
+        Bln_Judge_Fir_Boo = rbBalanceQuarterAnalysis.Checked
 
         If Bln_Judge_Fir_Boo Then
 
@@ -63,15 +63,15 @@ Partial Public Class Frm_I_P_Balance_Analysis
 
                 ' Assigns rather than appends, so in every branch the first-field part always
                 ' starts the line.
-                AxidrBUeLyQ(1) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504322) & Str_Temp_Fir
+                Summary_Lines(1) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504322) & Str_Temp_Fir
 
-                AxidrBUeLyQ(2) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504362) & Str_Temp_Fir
+                Summary_Lines(2) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504362) & Str_Temp_Fir
 
             End If
 
         Else
 
-            Bln_Judge_Tha_Boo = hPdM7W71bKU.Checked
+            Bln_Judge_Tha_Boo = rbBalanceMonthAnalysis.Checked
 
             If Bln_Judge_Tha_Boo Then
 
@@ -79,22 +79,22 @@ Partial Public Class Frm_I_P_Balance_Analysis
 
                 If Bln_Judge_Fir_Boo Then
 
-                    AxidrBUeLyQ(1) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504402) & Str_Temp_Fir
+                    Summary_Lines(1) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504402) & Str_Temp_Fir
 
-                    AxidrBUeLyQ(2) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504442) & Str_Temp_Fir
+                    Summary_Lines(2) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504442) & Str_Temp_Fir
 
                 End If
 
-                ' This test and the next can never both be true. The A9qMgQxdw8N part gets one
+                ' This test and the next can never both be true. The txtQuarter part gets one
                 ' label when it follows the first field and another when it stands alone. If it is
                 ' not numeric, nothing is added.
                 Bln_Judge_Tha_Boo = IsNumeric(Str_Temp_Fir) And IsNumeric(Str_Temp_Thr)
 
                 If Bln_Judge_Tha_Boo Then
 
-                    AxidrBUeLyQ(1) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504482) & Str_Temp_Thr
+                    Summary_Lines(1) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504482) & Str_Temp_Thr
 
-                    AxidrBUeLyQ(2) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504548) & Str_Temp_Thr
+                    Summary_Lines(2) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504548) & Str_Temp_Thr
 
                 End If
 
@@ -102,15 +102,15 @@ Partial Public Class Frm_I_P_Balance_Analysis
 
                 If Bln_Judge_Tha_Boo Then
 
-                    AxidrBUeLyQ(1) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504614) & Str_Temp_Thr
+                    Summary_Lines(1) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504614) & Str_Temp_Thr
 
-                    AxidrBUeLyQ(2) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504670) & Str_Temp_Thr
+                    Summary_Lines(2) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504670) & Str_Temp_Thr
 
                 End If
 
             Else
 
-                Bln_Judge_Tha_Boo = iuBM7QKWl1u.Checked
+                Bln_Judge_Tha_Boo = rbBalanceDayAnalysis.Checked
 
                 If Bln_Judge_Tha_Boo Then
 
@@ -118,9 +118,9 @@ Partial Public Class Frm_I_P_Balance_Analysis
 
                     If Bln_Judge_Fir_Boo Then
 
-                        AxidrBUeLyQ(1) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504726) & Str_Temp_Fir
+                        Summary_Lines(1) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504726) & Str_Temp_Fir
 
-                        AxidrBUeLyQ(2) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504766) & Str_Temp_Fir
+                        Summary_Lines(2) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504766) & Str_Temp_Fir
 
                     End If
 
@@ -128,9 +128,9 @@ Partial Public Class Frm_I_P_Balance_Analysis
 
                     If Bln_Judge_Tha_Boo Then
 
-                        AxidrBUeLyQ(1) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504806) & Str_Temp_Thr
+                        Summary_Lines(1) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504806) & Str_Temp_Thr
 
-                        AxidrBUeLyQ(2) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504872) & Str_Temp_Thr
+                        Summary_Lines(2) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504872) & Str_Temp_Thr
 
                     End If
 
@@ -138,22 +138,22 @@ Partial Public Class Frm_I_P_Balance_Analysis
 
                     If Bln_Judge_Tha_Boo Then
 
-                        AxidrBUeLyQ(1) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504938) & Str_Temp_Thr
+                        Summary_Lines(1) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504938) & Str_Temp_Thr
 
-                        AxidrBUeLyQ(2) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504994) & Str_Temp_Thr
+                        Summary_Lines(2) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504994) & Str_Temp_Thr
 
                     End If
 
-                    ' Parts always go in the order nsYMgEmBQBy, A9qMgQxdw8N, IiaM75RMKZp. This
-                    ' pair of tests picks the IiaM75RMKZp label by whether an earlier part was
+                    ' Parts always go in the order txtYear, txtQuarter, txtMonth. This
+                    ' pair of tests picks the txtMonth label by whether an earlier part was
                     ' written.
                     Bln_Judge_Tha_Boo = (IsNumeric(Str_Temp_Fir) Or IsNumeric(Str_Temp_Thr)) And IsNumeric(Str_Temp_Sed)
 
                     If Bln_Judge_Tha_Boo Then
 
-                        AxidrBUeLyQ(1) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(505050) & Str_Temp_Sed
+                        Summary_Lines(1) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(505050) & Str_Temp_Sed
 
-                        AxidrBUeLyQ(2) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(505102) & Str_Temp_Sed
+                        Summary_Lines(2) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(505102) & Str_Temp_Sed
 
                     End If
 
@@ -161,9 +161,9 @@ Partial Public Class Frm_I_P_Balance_Analysis
 
                     If Bln_Judge_Tha_Boo Then
 
-                        AxidrBUeLyQ(1) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(505154) & Str_Temp_Sed
+                        Summary_Lines(1) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(505154) & Str_Temp_Sed
 
-                        AxidrBUeLyQ(2) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(505196) & Str_Temp_Sed
+                        Summary_Lines(2) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(505196) & Str_Temp_Sed
 
                     End If
 
@@ -176,30 +176,30 @@ Partial Public Class Frm_I_P_Balance_Analysis
 
         ' If KntxQzGMOsb is true for either line, both are cleared together, so the two lines are
         ' always both empty or both prefixed.
-        Bln_Judge_Tha_Boo = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(AxidrBUeLyQ(1)) Or ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(AxidrBUeLyQ(2))
+        Bln_Judge_Tha_Boo = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(Summary_Lines(1)) Or ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(Summary_Lines(2))
 
         If Bln_Judge_Tha_Boo Then
 
-            AxidrBUeLyQ(1) = ""
+            Summary_Lines(1) = ""
 
-            AxidrBUeLyQ(2) = ""
+            Summary_Lines(2) = ""
 
         Else
 
-            AxidrBUeLyQ(1) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(505238) & AxidrBUeLyQ(1)
+            Summary_Lines(1) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(505238) & Summary_Lines(1)
 
-            AxidrBUeLyQ(2) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(505256) & AxidrBUeLyQ(2)
+            Summary_Lines(2) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(505256) & Summary_Lines(2)
 
         End If
 
     End Sub
 
     ''' <summary>
-    ''' Writes two display values into one array, picked by the first ticked box of RxyM7LHkyon,
-    ''' qhsM7DyM5pN, hPdM7W71bKU, iuBM7QKWl1u. The other arrays keep their earlier contents, and the
+    ''' Writes two display values into one array, picked by the first ticked box of rbBalanceYearAnalysis,
+    ''' rbBalanceQuarterAnalysis, rbBalanceMonthAnalysis, rbBalanceDayAnalysis. The other arrays keep their earlier contents, and the
     ''' chosen array must allow index 2.
     ''' </summary>
-    Private Sub GMTdK1eYdc1(ByVal Obj_Value_Fir As Object, ByVal Obj_Value_Sed As Object)
+    Private Sub Build_Period_Labels(ByVal Obj_Value_Fir As Object, ByVal Obj_Value_Sed As Object)
         Dim Str_Temp_Fir As Object
         Dim Str_Temp_Sed As Object
         Dim Bln_Judge_Boo As Boolean
@@ -207,22 +207,22 @@ Partial Public Class Frm_I_P_Balance_Analysis
         Dim Str_Temp_Thi As Object
 
 
-        Bln_Judge_Boo = RxyM7LHkyon.Checked
+        Bln_Judge_Boo = rbBalanceYearAnalysis.Checked
 
         If Bln_Judge_Boo Then
 
             ' This branch ignores both arguments; its two values come only from looked-up text.
             Str_Temp_Sed = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(505274)
 
-            yPpdr4U9E4h(1) = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(CStr(Str_Temp_Sed))
+            Year_Labels(1) = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(CStr(Str_Temp_Sed))
 
             Str_Temp_Sed = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(505352)
 
-            yPpdr4U9E4h(2) = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(CStr(Str_Temp_Sed))
+            Year_Labels(2) = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(CStr(Str_Temp_Sed))
 
         Else
 
-            Bln_Judge_Boo = qhsM7DyM5pN.Checked
+            Bln_Judge_Boo = rbBalanceQuarterAnalysis.Checked
 
             If Bln_Judge_Boo Then
 
@@ -238,7 +238,7 @@ Partial Public Class Frm_I_P_Balance_Analysis
 
                 Str_Temp_Fir &= ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(CStr(Str_Temp_Fou))
 
-                gcSdra7uZEa(1) = Str_Temp_Fir
+                Quarter_Labels(1) = Str_Temp_Fir
 
                 Str_Temp_Thi = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(505626)
 
@@ -250,11 +250,11 @@ Partial Public Class Frm_I_P_Balance_Analysis
 
                 Str_Temp_Fir &= ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(CStr(Str_Temp_Fou))
 
-                gcSdra7uZEa(2) = Str_Temp_Fir
+                Quarter_Labels(2) = Str_Temp_Fir
 
             Else
 
-                Bln_Judge_Boo = hPdM7W71bKU.Checked
+                Bln_Judge_Boo = rbBalanceMonthAnalysis.Checked
 
                 If Bln_Judge_Boo Then
 
@@ -268,7 +268,7 @@ Partial Public Class Frm_I_P_Balance_Analysis
 
                     Str_Temp_Fir &= ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(CStr(Str_Temp_Fou))
 
-                    TkRdrXVWYoh(1) = Str_Temp_Fir
+                    Month_Labels(1) = Str_Temp_Fir
 
                     Str_Temp_Thi = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(506010)
 
@@ -280,11 +280,11 @@ Partial Public Class Frm_I_P_Balance_Analysis
 
                     Str_Temp_Fir &= ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(CStr(Str_Temp_Fou))
 
-                    TkRdrXVWYoh(2) = Str_Temp_Fir
+                    Month_Labels(2) = Str_Temp_Fir
 
                 Else
 
-                    Bln_Judge_Boo = iuBM7QKWl1u.Checked
+                    Bln_Judge_Boo = rbBalanceDayAnalysis.Checked
 
                     If Bln_Judge_Boo Then
 
@@ -298,7 +298,7 @@ Partial Public Class Frm_I_P_Balance_Analysis
 
                         Str_Temp_Fir &= ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(CStr(Str_Temp_Fou))
 
-                        W0PdrtEosiA(1) = Str_Temp_Fir
+                        Day_Labels(1) = Str_Temp_Fir
 
                         Str_Temp_Thi = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(506378)
 
@@ -310,7 +310,7 @@ Partial Public Class Frm_I_P_Balance_Analysis
 
                         Str_Temp_Fir &= ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(CStr(Str_Temp_Fou))
 
-                        W0PdrtEosiA(2) = Str_Temp_Fir
+                        Day_Labels(2) = Str_Temp_Fir
 
                     End If
 

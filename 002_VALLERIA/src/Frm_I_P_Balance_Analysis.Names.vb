@@ -28,48 +28,6 @@ Partial Public Class Frm_I_P_Balance_Analysis
         End Get
     End Property
 
-    Private ReadOnly Property RxyM7LHkyon As RadioButton
-        Get
-            Return rbBalanceYearAnalysis
-        End Get
-    End Property
-
-    Private ReadOnly Property qhsM7DyM5pN As RadioButton
-        Get
-            Return rbBalanceQuarterAnalysis
-        End Get
-    End Property
-
-    Private ReadOnly Property hPdM7W71bKU As RadioButton
-        Get
-            Return rbBalanceMonthAnalysis
-        End Get
-    End Property
-
-    Private ReadOnly Property iuBM7QKWl1u As RadioButton
-        Get
-            Return rbBalanceDayAnalysis
-        End Get
-    End Property
-
-    Private ReadOnly Property nsYMgEmBQBy As ComboBox
-        Get
-            Return txtYear
-        End Get
-    End Property
-
-    Private ReadOnly Property A9qMgQxdw8N As ComboBox
-        Get
-            Return txtQuarter
-        End Get
-    End Property
-
-    Private ReadOnly Property IiaM75RMKZp As ComboBox
-        Get
-            Return txtMonth
-        End Get
-    End Property
-
     Private ReadOnly Property Cmb_Quarter As ComboBox
         Get
             Return txtQuarter
