@@ -4,7 +4,7 @@ Imports System.Windows.Forms.DataVisualization.Charting
 Partial Public Class Frm_Finance_Budget_Analysis
     Inherits System.Windows.Forms.Form
 
-    Private T5Suo9yYTq As Double
+    Private ChartCursorX As Double
 
     Private Sub Chart1_MouseMove_7(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         Dim pos As HitTestResult = Chart1.HitTest(e.X, e.Y)
@@ -102,7 +102,7 @@ Partial Public Class Frm_Finance_Budget_Analysis
         ' The chart needs focus so that Chart1_KeyDown receives the arrow, Enter and Backspace
         ' keys.
         Chart1.Focus()
-        T5Suo9yYTq = Chart1.ChartAreas("ChartArea1").CursorX.Position
+        ChartCursorX = Chart1.ChartAreas("ChartArea1").CursorX.Position
     End Sub
 
     Private Sub Chart1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles DataGridView3.KeyDown
@@ -142,7 +142,7 @@ Partial Public Class Frm_Finance_Budget_Analysis
                 If isShift = True Then Exit Sub
                 'zoom方法，控制图表放缩比例,ZoomReset（）放到原来的比例
                 Chart1.ChartAreas("ChartArea1").AxisX.ScaleView.Zoom(pos2, (pos - pos2), DateTimeIntervalType.Number, True)
-                T5Suo9yYTq = Chart1.ChartAreas("ChartArea1").CursorX.Position
+                ChartCursorX = Chart1.ChartAreas("ChartArea1").CursorX.Position
                 ' Clear the selection so the next Enter does not zoom the same range again.
                 Chart1.ChartAreas("ChartArea1").CursorX.SelectionStart = Double.NaN
                 Chart1.ChartAreas("ChartArea1").CursorX.SelectionEnd = Double.NaN
@@ -151,7 +151,7 @@ Partial Public Class Frm_Finance_Budget_Analysis
                 If isShift = True Then
                     ' ZoomReset(1) undoes one saved zoom level, not all of them.
                     Chart1.ChartAreas("ChartArea1").AxisX.ScaleView.ZoomReset(1)
-                    T5Suo9yYTq = Chart1.ChartAreas("ChartArea1").CursorX.Position
+                    ChartCursorX = Chart1.ChartAreas("ChartArea1").CursorX.Position
                     Chart1.ChartAreas("ChartArea1").CursorX.SelectionStart = Double.NaN
                     Chart1.ChartAreas("ChartArea1").CursorX.SelectionEnd = Double.NaN
                 End If

@@ -17,7 +17,7 @@ Partial Public Class Frm_FixedAssets_Edit
         Set(ByVal Value As String)
             _FixedId = Value
             sAssetID = Value
-            H6rdd5eGf9D = Value
+            CurrentFixedId = Value
         End Set
 
     End Property
@@ -40,7 +40,7 @@ Partial Public Class Frm_FixedAssets_Edit
         End Get
         Set(ByVal Value As String)
             _DepriciateWay = Value
-            GkYddku4OmI = Value
+            CurrentDepriciateWay = Value
         End Set
     End Property
 
@@ -149,90 +149,6 @@ Partial Public Class Frm_FixedAssets_Edit
 
 #Region "Names"
     ' The fields of this window (Frm_FixedAssets_Edit.vb) under the names its pieces use.
-    Private ReadOnly Property KXNMpXaYddl As DateTimePicker
-        Get
-            Return dtpFixedAcquiredDate
-        End Get
-    End Property
-
-    Private ReadOnly Property DvdMftPJ5M6 As TextBox
-        Get
-            Return txtAmt
-        End Get
-    End Property
-
-    Private ReadOnly Property ItOMg0ukQnh As ComboBox
-        Get
-            Return txtFixedCategory
-        End Get
-    End Property
-
-    Private ReadOnly Property q6BMpmtCGoj As ComboBox
-        Get
-            Return txtFixedAcquireWay
-        End Get
-    End Property
-
-    Private ReadOnly Property TACMgoWQFiX As TextBox
-        Get
-            Return txtFixedName
-        End Get
-    End Property
-
-    Private ReadOnly Property DUBMpODMVO3 As ComboBox
-        Get
-            Return txtFixedPeople
-        End Get
-    End Property
-
-    Private ReadOnly Property MWQMpGro5Og As TextBox
-        Get
-            Return txtFixedPlace
-        End Get
-    End Property
-
-    Private ReadOnly Property Rv1MpENLfGm As ComboBox
-        Get
-            Return txtFixedScrapWay
-        End Get
-    End Property
-
-    Private ReadOnly Property i5bMpiaPx2J As TextBox
-        Get
-            Return txtFixedTypeModel
-        End Get
-    End Property
-
-    Private ReadOnly Property PUoMLVd2QUV As TextBox
-        Get
-            Return txtRemark
-        End Get
-    End Property
-
-    Private ReadOnly Property gDJMpDx1hKX As CheckBox
-        Get
-            Return cbIncludeScrap
-        End Get
-    End Property
-
-    Private ReadOnly Property TeVMpQhK6bI As DateTimePicker
-        Get
-            Return dtpFixedScrapDate
-        End Get
-    End Property
-
-    Private ReadOnly Property gU1ML3S919Q As TextBox
-        Get
-            Return txtFilePath
-        End Get
-    End Property
-
-    Private ReadOnly Property AyHMLXBC5md As TabControl
-        Get
-            Return TabMain
-        End Get
-    End Property
-
     Private ReadOnly Property TabControl1 As TabControl
         Get
             Return TabMain
@@ -593,9 +509,6 @@ Partial Public Class Frm_FixedAssets_Edit
         Return My_Parent_Form IsNot Nothing
     End Function
 
-    Private Sub jqfzlbc00V()
-        ReInit_UI()
-    End Sub
     Private Sub pubClearVoucherContent()
         txtFilePath.Text = ""
         picVoucher.ImageLocation = ""

@@ -3,12 +3,12 @@ Imports System.IO.File
 Partial Public Class Frm_FixedAssets_Edit
     Inherits Form
 
-    Private H6rdd5eGf9D As String
-    Private r2rddCmkgFR As String
+    Private CurrentFixedId As String
+    Private OriginalFixedPeople As String
 
-    Private Function KNiz8rr1FB() As Boolean
+    Private Function Save_Fixed_Asset() As Boolean
         Dim sql As String = ""
-        KNiz8rr1FB = False
+        Save_Fixed_Asset = False
 
         Dim confirmText As String
         Dim NowDjabh
@@ -28,94 +28,94 @@ Partial Public Class Frm_FixedAssets_Edit
         Dim djabh
         Dim jb As clsFixedAssetsInfo
 
-        Djrq = KXNMpXaYddl.Value
-        Fsje = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(DvdMftPJ5M6)
-        djlx = ItOMg0ukQnh.Text
-        zy = q6BMpmtCGoj.Text
-        xmmc = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(TACMgoWQFiX)
-        ksbm = DUBMpODMVO3.Text
-        ksmx = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(MWQMpGro5Og)
-        ly = Rv1MpENLfGm.Text
-        yt = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(i5bMpiaPx2J)
-        bz = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(PUoMLVd2QUV)
-        IsChecked = gDJMpDx1hKX.Checked
-        tlrq = TeVMpQhK6bI.Value
-        Pzlj = gU1ML3S919Q.Text
+        Djrq = dtpFixedAcquiredDate.Value
+        Fsje = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtAmt)
+        djlx = txtFixedCategory.Text
+        zy = txtFixedAcquireWay.Text
+        xmmc = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtFixedName)
+        ksbm = txtFixedPeople.Text
+        ksmx = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtFixedPlace)
+        ly = txtFixedScrapWay.Text
+        yt = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtFixedTypeModel)
+        bz = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtRemark)
+        IsChecked = cbIncludeScrap.Checked
+        tlrq = dtpFixedScrapDate.Value
+        Pzlj = txtFilePath.Text
 
         If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(ly) Then
             ly = ""
         End If
 
-        AyHMLXBC5md.SelectTab(0)
+        TabMain.SelectTab(0)
 
         If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(djlx) Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(460788), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(460810))
-            ItOMg0ukQnh.Text = ""
-            ItOMg0ukQnh.Focus()
-            ItOMg0ukQnh.DroppedDown = True
+            txtFixedCategory.Text = ""
+            txtFixedCategory.Focus()
+            txtFixedCategory.DroppedDown = True
             Exit Function
         End If
 
         If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(xmmc) Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(460826), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(460848))
-            TACMgoWQFiX.Text = ""
-            TACMgoWQFiX.Focus()
+            txtFixedName.Text = ""
+            txtFixedName.Focus()
             Exit Function
         End If
 
         If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(ksmx) Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(460864), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(460886))
-            MWQMpGro5Og.Text = ""
-            MWQMpGro5Og.Focus()
+            txtFixedPlace.Text = ""
+            txtFixedPlace.Focus()
             Exit Function
         End If
 
         If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(ksbm) Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(460902), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(460922))
-            DUBMpODMVO3.Text = ""
-            DUBMpODMVO3.Focus()
-            DUBMpODMVO3.DroppedDown = True
+            txtFixedPeople.Text = ""
+            txtFixedPeople.Focus()
+            txtFixedPeople.DroppedDown = True
             Exit Function
         End If
 
-        If ksbm <> r2rddCmkgFR Then
-            If Not cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.rnox3IosEMD.isFamilyMemberEnabled(DUBMpODMVO3, CStr(ksbm), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(460938)) Then
+        If ksbm <> OriginalFixedPeople Then
+            If Not cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.rnox3IosEMD.isFamilyMemberEnabled(txtFixedPeople, CStr(ksbm), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(460938)) Then
                 Exit Function
             End If
         End If
 
         If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(zy) Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(460948), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(460970))
-            q6BMpmtCGoj.Text = ""
-            q6BMpmtCGoj.Focus()
-            q6BMpmtCGoj.DroppedDown = True
+            txtFixedAcquireWay.Text = ""
+            txtFixedAcquireWay.Focus()
+            txtFixedAcquireWay.DroppedDown = True
             Exit Function
         End If
 
         If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(Fsje) Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(460986), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(461004))
-            DvdMftPJ5M6.Text = ""
-            DvdMftPJ5M6.Focus()
+            txtAmt.Text = ""
+            txtAmt.Focus()
             Exit Function
         End If
 
-        If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.fpXxghNQCRs(DvdMftPJ5M6, 0.0, 1.0E+13) Then
+        If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.fpXxghNQCRs(txtAmt, 0.0, 1.0E+13) Then
             Exit Function
         End If
 
         If IsChecked Then
             If DateDiff(DateInterval.Day, CDate(tlrq), CDate(Djrq)) >= 0 Then
                 MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(461020), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(461048))
-                TeVMpQhK6bI.Value = Today
-                TeVMpQhK6bI.Focus()
+                dtpFixedScrapDate.Value = Today
+                dtpFixedScrapDate.Focus()
                 Exit Function
             End If
 
             If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(ly) Then
                 MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(461064), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(461086))
-                Rv1MpENLfGm.Text = ""
-                Rv1MpENLfGm.Focus()
-                Rv1MpENLfGm.DroppedDown = True
+                txtFixedScrapWay.Text = ""
+                txtFixedScrapWay.Focus()
+                txtFixedScrapWay.DroppedDown = True
                 Exit Function
             End If
         End If
@@ -127,7 +127,7 @@ Partial Public Class Frm_FixedAssets_Edit
             End If
         End If
 
-        If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(H6rdd5eGf9D) Then
+        If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(CurrentFixedId) Then
             confirmText = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(461154)
         Else
             confirmText = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(461172)
@@ -142,8 +142,8 @@ Partial Public Class Frm_FixedAssets_Edit
 
             jb = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.qgwx3CxZAot
 
-            If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(H6rdd5eGf9D) Then
-                NowDjabh = H6rdd5eGf9D
+            If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(CurrentFixedId) Then
+                NowDjabh = CurrentFixedId
             Else
                 NowDjabh = jb.Get_New_No(djabh, Djrq)
             End If
@@ -180,9 +180,9 @@ Partial Public Class Frm_FixedAssets_Edit
             jb.Save_Data(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(461374), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(461406), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(461426), sql, CStr(NowDjabh), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(461862), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(461878), True)
             jb = Nothing
 
-            KNiz8rr1FB = True
+            Save_Fixed_Asset = True
 
-            jqfzlbc00V()
+            ReInit_UI()
         Catch ex As Exception
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(461894) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(461930))
         End Try

@@ -1,7 +1,7 @@
 Partial Public Class Frm_FixedAssets_Edit
     Inherits System.Windows.Forms.Form
 
-    Private GkYddku4OmI As String
+    Private CurrentDepriciateWay As String
 
     Private Sub ReInit_UI()
 
@@ -58,7 +58,7 @@ Partial Public Class Frm_FixedAssets_Edit
 
         Try
             ' With no method set, the default method "預設" is used.
-            My_Method = GkYddku4OmI
+            My_Method = CurrentDepriciateWay
             If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(My_Method) Then
                 My_Method = "預設"
             End If
@@ -292,7 +292,7 @@ Partial Public Class Frm_FixedAssets_Edit
     ''' 開新視窗瀏覽檔案目錄
     ''' </summary>
     Private Sub btn_OpenBrowsingWindow_Click(sender As System.Object, e As System.EventArgs) Handles CmdFilePathSelected.Click
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.jmixHarDxOM(voucherRelativePath, "圖片檔案(*.png,*.jpg,*.bmp,*.jpeg,*.jpe,*.jfif,*.gif,*.tiff)|*.png;*.jpg;*.bmp;*.jpeg;*.jpe;*.jfif;*.gif;*.tiff", "選取圖片檔案", "", "檔案總管", H6rdd5eGf9D, txt_refVoucherFilePath, pic_Voucher_Image, Me)
+        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.jmixHarDxOM(voucherRelativePath, "圖片檔案(*.png,*.jpg,*.bmp,*.jpeg,*.jpe,*.jfif,*.gif,*.tiff)|*.png;*.jpg;*.bmp;*.jpeg;*.jpe;*.jfif;*.gif;*.tiff", "選取圖片檔案", "", "檔案總管", CurrentFixedId, txt_refVoucherFilePath, pic_Voucher_Image, Me)
     End Sub
 
 End Class

@@ -10,9 +10,9 @@ Partial Public Class Frm_FixedAssets_Mgr
             ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.NO1xHnRY19v()
             Exit Sub
         End If
-        ' Permission is checked against the Name of mI2MhGAM2O2() and this form's Name. A refused
+        ' Permission is checked against the Name of DataToolDelete and this form's Name. A refused
         ' user gets a message and the record stays.
-        If Not cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.qjdx3MOZVbl.User_Cmd_Operation_Allowed(mI2MhGAM2O2().Name, Me.Name) Then
+        If Not cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.qjdx3MOZVbl.User_Cmd_Operation_Allowed(DataToolDelete.Name, Me.Name) Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(471896), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(471926))
             Exit Sub
         End If
@@ -40,7 +40,7 @@ Partial Public Class Frm_FixedAssets_Mgr
     End Sub
 
     Private Sub SelectAllRecords_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-        SDKddT3j1PG()
+        DataView.SelectAll()
     End Sub
 
     '上移
@@ -48,7 +48,7 @@ Partial Public Class Frm_FixedAssets_Mgr
         Dim vsgrid As System.Windows.Forms.DataGridView
         Dim vCurRow As Integer
         Dim boolFlag As Boolean
-        vsgrid = tR2Mjd7AQvd()
+        vsgrid = DataView
 
         ' With no selected row, SelectedRows(0) would throw, so do nothing.
         If vsgrid.SelectedRows.Count < 1 Then
@@ -61,7 +61,7 @@ Partial Public Class Frm_FixedAssets_Mgr
 
         If boolFlag Then
             vsgrid.Rows(vCurRow - 1).Selected = True
-            BkSdd7thACY()
+            ReadSetUseRowIndex()
         End If
         vsgrid = Nothing
     End Sub
@@ -72,7 +72,7 @@ Partial Public Class Frm_FixedAssets_Mgr
         Dim vsgrid As System.Windows.Forms.DataGridView
         Dim boolFlag As Boolean
 
-        vsgrid = tR2Mjd7AQvd()
+        vsgrid = DataView
 
         If vsgrid.SelectedRows.Count < 1 Then Exit Sub
 
@@ -83,7 +83,7 @@ Partial Public Class Frm_FixedAssets_Mgr
 
         If boolFlag Then
             vsgrid.Rows(vCurRow + 1).Selected = True
-            BkSdd7thACY()
+            ReadSetUseRowIndex()
         End If
         vsgrid = Nothing
     End Sub
@@ -93,7 +93,7 @@ Partial Public Class Frm_FixedAssets_Mgr
         Dim DataGridView1 As System.Windows.Forms.DataGridView
         Dim boolFlag As Boolean
 
-        DataGridView1 = tR2Mjd7AQvd()
+        DataGridView1 = DataView
 
         ' On an empty grid, Rows(RowCount - 1) would be Rows(-1) and throw.
         boolFlag = DataGridView1.RowCount < 1
@@ -103,20 +103,20 @@ Partial Public Class Frm_FixedAssets_Mgr
         ' For example, with 10 rows, index 9 is selected.
         DataGridView1.Rows(DataGridView1.RowCount - 1).Selected = True
 
-        BkSdd7thACY()
+        ReadSetUseRowIndex()
         DataGridView1 = Nothing
     End Sub
 
     Private Sub Cut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DataToolMagnify.Click
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.AwcxH8bQXcB(B2lMjXYt1U6())
+        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.AwcxH8bQXcB(rtbDataView)
     End Sub
 
     Private Sub Paste_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DataToolShrink.Click
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.LNWxHldUnsF(B2lMjXYt1U6())
+        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.LNWxHldUnsF(rtbDataView)
     End Sub
 
     Private Sub Font_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DataToolRecover.Click
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.vHBxHU3bKdE(B2lMjXYt1U6())
+        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.vHBxHU3bKdE(rtbDataView)
     End Sub
 
     '导出
@@ -127,8 +127,8 @@ Partial Public Class Frm_FixedAssets_Mgr
             ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.NO1xHnRY19v()
             Exit Sub
         End If
-        ' Export checks permission with wj2MhIBH9FW().Name, not the member that delete uses.
-        If Not cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.qjdx3MOZVbl.User_Cmd_Operation_Allowed(wj2MhIBH9FW().Name, Me.Name) Then
+        ' Export checks permission with DataToolOutData.Name, not the member that delete uses.
+        If Not cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.qjdx3MOZVbl.User_Cmd_Operation_Allowed(DataToolOutData.Name, Me.Name) Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(472014), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(472044))
             Exit Sub
         End If
@@ -138,8 +138,8 @@ Partial Public Class Frm_FixedAssets_Mgr
         ' same instance is passed to a6pxIhqxyWe.
         ProcessBarForm = My.Forms.Frm_ProcessBar
 
-        ProcessBarForm.OutObj = kReMhnT8T4H()
-        ProcessBarForm.vsgrid = tR2Mjd7AQvd()
+        ProcessBarForm.OutObj = rtbDataView
+        ProcessBarForm.vsgrid = DataView
         psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.a6pxIhqxyWe(My.Forms.Frm_ProcessBar)
         ProcessBarForm = Nothing
     End Sub
@@ -150,7 +150,7 @@ Partial Public Class Frm_FixedAssets_Mgr
     End Sub
 
     Private Sub Help_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-        BkSdd7thACY()
+        ReadSetUseRowIndex()
     End Sub
 
     '窗体加载
@@ -165,7 +165,7 @@ Partial Public Class Frm_FixedAssets_Mgr
             ' form name.
             cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.moix3PpjLHF.Insert(cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.moix3PpjLHF.Get_module_name(Me.Name), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(472060))
 
-            qa7ddP6ZPEf()
+            Init_ComboBox()
 
             initForm()
 
@@ -176,19 +176,19 @@ Partial Public Class Frm_FixedAssets_Mgr
             Me.AutoScroll = True
 
             Dim Panel_left As SplitContainer
-            Panel_left = lXuMb0y88Dd()
+            Panel_left = SplitMainArea
             Panel_left.Panel1.AutoScroll = True
             Panel_left.Panel2.AutoScroll = True
             Panel_left = Nothing
 
             Dim wb As SplitContainer
-            wb = dPsMh3hmPbl()
+            wb = SplitTitle
             wb.Panel1.AutoScroll = True
             wb.Panel2.AutoScroll = True
             wb = Nothing
 
             Dim Panel_right As SplitContainer
-            Panel_right = EkXMjimoCbK()
+            Panel_right = SplitContainer1
             Panel_right.Panel1.AutoScroll = True
             Panel_right.Panel2.AutoScroll = True
             Panel_right = Nothing
@@ -199,36 +199,36 @@ Partial Public Class Frm_FixedAssets_Mgr
     End Sub
 
     Private Sub Copy2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ToolStripMenuCopy.Click
-        B2lMjXYt1U6().Copy()
+        rtbDataView.Copy()
     End Sub
 
     Private Sub SelectAll2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ToolStripMenuSelectAll.Click
-        B2lMjXYt1U6().SelectAll()
+        rtbDataView.SelectAll()
     End Sub
 
     Private Sub Cut2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ToolStripMenuMagnify.Click
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.AwcxH8bQXcB(B2lMjXYt1U6())
+        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.AwcxH8bQXcB(rtbDataView)
     End Sub
 
     Private Sub Paste2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ToolStripMenuShrink.Click
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.LNWxHldUnsF(B2lMjXYt1U6())
+        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.LNWxHldUnsF(rtbDataView)
     End Sub
 
     Private Sub Font2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ToolStripMenuRecovery.Click
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.vHBxHU3bKdE(B2lMjXYt1U6())
+        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.vHBxHU3bKdE(rtbDataView)
     End Sub
 
     Private Sub AddToFavorite_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-        mFXddb3xuuc()
+        ReadSetUseRowIndex()
     End Sub
 
     Private Sub AddBookmark_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-        sM6ddcIEjHl()
+        ReadSetUseRowIndex()
     End Sub
 
     '窗体关闭执行
     Private Sub Frm_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        vyYddG04sKM()
+        DisconnectDatabase()
     End Sub
 
     Private Sub UserLink_LinkClicked(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.LinkClickedEventArgs)

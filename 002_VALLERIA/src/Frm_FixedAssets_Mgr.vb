@@ -214,38 +214,6 @@ Partial Public Class Frm_FixedAssets_Mgr
         End Get
     End Property
 
-    Private Function tR2Mjd7AQvd() As DataGridView
-        Return DataView
-    End Function
-
-    Private Function B2lMjXYt1U6() As RichTextBox
-        Return rtbDataView
-    End Function
-
-    Private Function kReMhnT8T4H() As RichTextBox
-        Return rtbDataView
-    End Function
-
-    Private Function mI2MhGAM2O2() As ToolStripButton
-        Return DataToolDelete
-    End Function
-
-    Private Function wj2MhIBH9FW() As ToolStripButton
-        Return DataToolOutData
-    End Function
-
-    Private Function lXuMb0y88Dd() As SplitContainer
-        Return SplitMainArea
-    End Function
-
-    Private Function dPsMh3hmPbl() As SplitContainer
-        Return SplitTitle
-    End Function
-
-    Private Function EkXMjimoCbK() As SplitContainer
-        Return SplitContainer1
-    End Function
-
     ' The shared objects under the names of this form.
     Private ReadOnly Property gFixedAssetsInfo As clsFixedAssetsInfo
         Get
@@ -343,30 +311,6 @@ Partial Public Class Frm_FixedAssets_Mgr
 
     Private Sub RefreshAdoConnection()
         DatabaseLink.DbDisconnect()
-    End Sub
-
-    Private Sub SDKddT3j1PG()
-        DataView.SelectAll()
-    End Sub
-
-    Private Sub BkSdd7thACY()
-        ReadSetUseRowIndex()
-    End Sub
-
-    Private Sub qa7ddP6ZPEf()
-        Init_ComboBox()
-    End Sub
-
-    Private Sub vyYddG04sKM()
-        DisconnectDatabase()
-    End Sub
-
-    Private Sub mFXddb3xuuc()
-        ReadSetUseRowIndex()
-    End Sub
-
-    Private Sub sM6ddcIEjHl()
-        ReadSetUseRowIndex()
     End Sub
 
     ' The query fields, grid and buttons under the names the analysis window sets when it opens

@@ -141,10 +141,10 @@ Partial Public Class Frm_Income_Mgr
         GetDataGridId = strResult
 
         '行数：记录总数，列数：字段个数
-        tR2Mjd7AQvd.RowCount = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.RecordCount
-        tR2Mjd7AQvd.ColumnCount = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields.Count
+        dgData.RowCount = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.RecordCount
+        dgData.ColumnCount = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields.Count
 
-        MyDataGridView = tR2Mjd7AQvd
+        MyDataGridView = dgData
 
         For i = 0 To MyDataGridView.ColumnCount - 1
             MyDataGridView.Columns(i).HeaderCell.Value = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields(i).Name
@@ -175,15 +175,15 @@ Partial Public Class Frm_Income_Mgr
         '格式设置
         MySheetDataBase = IvMVFjmINM6r8NkuBh.uTpx31m1Rt6
 
-        MySheetDataBase.DataGridViewFormatSetting(tR2Mjd7AQvd, "", False, -1, "宋体")
+        MySheetDataBase.DataGridViewFormatSetting(dgData, "", False, -1, "宋体")
         ' These column indexes are positional, so reordering the detail query's fields moves
         ' these formats onto other columns.
-        MySheetDataBase.DataGridViewColFormat(tR2Mjd7AQvd, "0.0000", 5, -1)
-        MySheetDataBase.DataGridViewColFormat(tR2Mjd7AQvd, "0.0000", 8, -1)
-        MySheetDataBase.Set_Number_Right_Display(tR2Mjd7AQvd, 5, 6)
-        MySheetDataBase.Set_Number_Right_Display(tR2Mjd7AQvd, 8, 8)
-        MySheetDataBase.Set_Data_YesOrNo_Display(tR2Mjd7AQvd, 11, 11)
-        MySheetDataBase.DataGridViewColFormat(tR2Mjd7AQvd, "yyyy-MM-dd", 1, -1)
+        MySheetDataBase.DataGridViewColFormat(dgData, "0.0000", 5, -1)
+        MySheetDataBase.DataGridViewColFormat(dgData, "0.0000", 8, -1)
+        MySheetDataBase.Set_Number_Right_Display(dgData, 5, 6)
+        MySheetDataBase.Set_Number_Right_Display(dgData, 8, 8)
+        MySheetDataBase.Set_Data_YesOrNo_Display(dgData, 11, 11)
+        MySheetDataBase.DataGridViewColFormat(dgData, "yyyy-MM-dd", 1, -1)
 
         MySheetDataBase = Nothing
 
@@ -195,9 +195,9 @@ Partial Public Class Frm_Income_Mgr
         End If
         sql_Detail = sql_Detail & " Order By 序号"
 
-        UNpdn3jjtgQwQ1GIbO.XZQxHtoQ082(tR2Mjd7AQvd, CStr(sql_Detail), False)
+        UNpdn3jjtgQwQ1GIbO.XZQxHtoQ082(dgData, CStr(sql_Detail), False)
 
-        With tR2Mjd7AQvd
+        With dgData
             ' Freezing column 3 keeps columns 0 to 3 in view when the grid scrolls sideways.
             .Columns(3).Frozen = True
         End With
@@ -282,10 +282,4 @@ Partial Public Class Frm_Income_Mgr
         End Try
     End Sub
 #End Region
-
-    Private ReadOnly Property tR2Mjd7AQvd() As DataGridView
-        Get
-            Return dgData
-        End Get
-    End Property
 End Class

@@ -236,12 +236,6 @@ Partial Public Class Frm_Meter_Record_Analysis
         End Get
     End Property
 
-    Private ReadOnly Property vsyMZ2sWn4d As System.Windows.Forms.DataVisualization.Charting.Chart
-        Get
-            Return DataPivotChart
-        End Get
-    End Property
-
     Private ReadOnly Property DataGridView1 As DataGridView
         Get
             Return DataView
@@ -448,13 +442,6 @@ Partial Public Class Frm_Meter_Record_Analysis
         Tools.UiHelper.PrintText(ctrl)
     End Sub
 
-    Private Sub ec6dj0alMyc(ByVal e As KeyEventArgs)
-        chartCursorSelect(e)
-    End Sub
-
-    Private Sub heidjWZCppI(ByVal e As KeyEventArgs)
-        chartCursorMove(e)
-    End Sub
 #End Region
 
 End Class

@@ -2,10 +2,10 @@ Partial Public Class Frm_Meter_Record_Analysis
     Inherits System.Windows.Forms.Form
 
     '----------多体发电机组组态 数据请求分析 start  ---曲线控件------------------
-    Dim T2xdPyDJHCt As Double
+    Dim ChartCursorX As Double
     Private Sub ResetChart(d As Object, e As EventArgs) Handles cmdOutputChart.Click
         '图标重置
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.tdxxIKGsdQA(lMYMZtv4kfY, vsyMZ2sWn4d)
+        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.tdxxIKGsdQA(lMYMZtv4kfY, DataPivotChart)
     End Sub
 #Region "曲线图"
     Private Sub Chart_KeyDown(ByVal d As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataPivotChart.KeyDown
@@ -15,7 +15,7 @@ Partial Public Class Frm_Meter_Record_Analysis
         Dim PanningShift As Boolean
 
         ' In reading mode, keys do nothing and mouse clicks highlight points instead.
-        lngshilei = sFIMZi2tDSu.Checked
+        lngshilei = chkReadingMode.Checked
         If lngshilei Then
             Exit Sub
         End If
@@ -25,19 +25,19 @@ Partial Public Class Frm_Meter_Record_Analysis
         If lngshilei Then
             PanningShift = e.Shift
             If PanningShift Then
-                Call ec6dj0alMyc(e)
+                Call chartCursorSelect(e)
             Else
-                Call heidjWZCppI(e)
+                Call chartCursorMove(e)
             End If
         ElseIf e.KeyCode = Keys.Return Then
             ' Order the selection so a is the lower bound whatever the drag direction. For
             ' example, Start 8 and End 3 give a = 3 and b = 8, a view from 3 of width 5.
-            If vsyMZ2sWn4d.ChartAreas("ChartArea1").CursorX.SelectionStart > vsyMZ2sWn4d.ChartAreas("ChartArea1").CursorX.SelectionEnd Then
-                a = vsyMZ2sWn4d.ChartAreas("ChartArea1").CursorX.SelectionEnd
-                b = vsyMZ2sWn4d.ChartAreas("ChartArea1").CursorX.SelectionStart
+            If DataPivotChart.ChartAreas("ChartArea1").CursorX.SelectionStart > DataPivotChart.ChartAreas("ChartArea1").CursorX.SelectionEnd Then
+                a = DataPivotChart.ChartAreas("ChartArea1").CursorX.SelectionEnd
+                b = DataPivotChart.ChartAreas("ChartArea1").CursorX.SelectionStart
             Else
-                b = vsyMZ2sWn4d.ChartAreas("ChartArea1").CursorX.SelectionEnd
-                a = vsyMZ2sWn4d.ChartAreas("ChartArea1").CursorX.SelectionStart
+                b = DataPivotChart.ChartAreas("ChartArea1").CursorX.SelectionEnd
+                a = DataPivotChart.ChartAreas("ChartArea1").CursorX.SelectionStart
             End If
             ' A zero-width selection gives no range to zoom to.
             If a = b OrElse Double.IsNaN(a) OrElse Double.IsNaN(b) Then
@@ -45,27 +45,27 @@ Partial Public Class Frm_Meter_Record_Analysis
             End If
             ' Passing True saves the previous view, so the Backspace branch can step back one
             ' level with ZoomReset(1).
-            vsyMZ2sWn4d.ChartAreas("ChartArea1").AxisX.ScaleView.Zoom(a, b - a, DataVisualization.Charting.DateTimeIntervalType.Number, True)
-            T2xdPyDJHCt = vsyMZ2sWn4d.ChartAreas("ChartArea1").CursorX.Position
+            DataPivotChart.ChartAreas("ChartArea1").AxisX.ScaleView.Zoom(a, b - a, DataVisualization.Charting.DateTimeIntervalType.Number, True)
+            ChartCursorX = DataPivotChart.ChartAreas("ChartArea1").CursorX.Position
             ' Clear the selection once it has been applied as a zoom.
-            vsyMZ2sWn4d.ChartAreas("ChartArea1").CursorX.SelectionStart = Double.NaN
-            vsyMZ2sWn4d.ChartAreas("ChartArea1").CursorX.SelectionEnd = Double.NaN
+            DataPivotChart.ChartAreas("ChartArea1").CursorX.SelectionStart = Double.NaN
+            DataPivotChart.ChartAreas("ChartArea1").CursorX.SelectionEnd = Double.NaN
         ElseIf e.KeyCode = Keys.Back Then
-            vsyMZ2sWn4d.ChartAreas("ChartArea1").AxisX.ScaleView.ZoomReset(1)
-            T2xdPyDJHCt = vsyMZ2sWn4d.ChartAreas("ChartArea1").CursorX.Position
-            vsyMZ2sWn4d.ChartAreas("ChartArea1").CursorX.SelectionStart = Double.NaN
-            vsyMZ2sWn4d.ChartAreas("ChartArea1").CursorX.SelectionEnd = Double.NaN
+            DataPivotChart.ChartAreas("ChartArea1").AxisX.ScaleView.ZoomReset(1)
+            ChartCursorX = DataPivotChart.ChartAreas("ChartArea1").CursorX.Position
+            DataPivotChart.ChartAreas("ChartArea1").CursorX.SelectionStart = Double.NaN
+            DataPivotChart.ChartAreas("ChartArea1").CursorX.SelectionEnd = Double.NaN
         End If
     End Sub
 
     Private Sub Chart_CursorPositionChanged(ByVal d As Object, ByVal e As System.EventArgs) Handles DataPivotChart.CursorPositionChanged
 
         Dim esc_key As Boolean
-        esc_key = sFIMZi2tDSu.Checked
+        esc_key = chkReadingMode.Checked
         If esc_key Then
             Exit Sub
         End If
-        With vsyMZ2sWn4d
+        With DataPivotChart
             ' Look up ChartArea1 only after confirming it exists.
             esc_key = (.ChartAreas.IndexOf("ChartArea1") = -1)
 
@@ -73,7 +73,7 @@ Partial Public Class Frm_Meter_Record_Analysis
                 ' The chart takes focus so that later key presses reach Chart_KeyDown.
                 .Focus()
                 '将CursorX的当前位置赋值在变量中，键盘操作时，查看选择的X轴信息
-                T2xdPyDJHCt = vsyMZ2sWn4d.ChartAreas("ChartArea1").CursorX.Position
+                ChartCursorX = DataPivotChart.ChartAreas("ChartArea1").CursorX.Position
             End If
         End With
     End Sub
@@ -83,12 +83,12 @@ Partial Public Class Frm_Meter_Record_Analysis
         Dim l As DataVisualization.Charting.DataPoint    '点击的曲线上的点
         Dim m As Object
         Dim n As DataVisualization.Charting.HitTestResult
-        n = vsyMZ2sWn4d.HitTest(e.X, e.Y)      '点击坐标
+        n = DataPivotChart.HitTest(e.X, e.Y)      '点击坐标
 
-        If Not sFIMZi2tDSu.Checked Then
+        If Not chkReadingMode.Checked Then
             Exit Sub
         End If
-        If vsyMZ2sWn4d.Series.Count < 1 Then
+        If DataPivotChart.Series.Count < 1 Then
             Exit Sub
         End If
 
@@ -111,7 +111,7 @@ Partial Public Class Frm_Meter_Record_Analysis
         ' any other area or series name falls through to Series(0).
         If m.Name = "ChartArea3" Or m.Name = "s3" Then
             '遍历曲线中所有值，先全部恢复，再将选中的点填充
-            For Each l In vsyMZ2sWn4d.Series(2).Points
+            For Each l In DataPivotChart.Series(2).Points
                 l.BackSecondaryColor = Color.Black
                 l.BackHatchStyle = DataVisualization.Charting.ChartHatchStyle.None
                 l.BorderWidth = 1
@@ -119,7 +119,7 @@ Partial Public Class Frm_Meter_Record_Analysis
             '判断是否单击到曲线中的值，单击到值才相应
             If n.ChartElementType = DataVisualization.Charting.ChartElementType.DataPoint Or n.ChartElementType = DataVisualization.Charting.ChartElementType.LegendItem Then
                 Me.Cursor = Cursors.Hand
-                l = vsyMZ2sWn4d.Series(2).Points(n.PointIndex)
+                l = DataPivotChart.Series(2).Points(n.PointIndex)
                 l.BackSecondaryColor = Color.White
                 l.BackHatchStyle = DataVisualization.Charting.ChartHatchStyle.Percent25
                 l.BorderWidth = 2
@@ -127,14 +127,14 @@ Partial Public Class Frm_Meter_Record_Analysis
                 Me.Cursor = Cursors.Default
             End If
         ElseIf m.Name = "ChartArea2" Or m.Name = "s2" Then
-            For Each l In vsyMZ2sWn4d.Series(1).Points
+            For Each l In DataPivotChart.Series(1).Points
                 l.BackSecondaryColor = Color.Black
                 l.BackHatchStyle = DataVisualization.Charting.ChartHatchStyle.None
                 l.BorderWidth = 1
             Next
             If n.ChartElementType = DataVisualization.Charting.ChartElementType.DataPoint Or n.ChartElementType = DataVisualization.Charting.ChartElementType.LegendItem Then
                 Me.Cursor = Cursors.Hand
-                l = vsyMZ2sWn4d.Series(1).Points(n.PointIndex)
+                l = DataPivotChart.Series(1).Points(n.PointIndex)
                 l.BackSecondaryColor = Color.White
                 l.BackHatchStyle = DataVisualization.Charting.ChartHatchStyle.Percent25
                 l.BorderWidth = 2
@@ -142,14 +142,14 @@ Partial Public Class Frm_Meter_Record_Analysis
                 Me.Cursor = Cursors.Default
             End If
         Else
-            For Each l In vsyMZ2sWn4d.Series(0).Points
+            For Each l In DataPivotChart.Series(0).Points
                 l.BackSecondaryColor = Color.Black
                 l.BackHatchStyle = DataVisualization.Charting.ChartHatchStyle.None
                 l.BorderWidth = 1
             Next
             If n.ChartElementType = DataVisualization.Charting.ChartElementType.DataPoint Or n.ChartElementType = DataVisualization.Charting.ChartElementType.LegendItem Then
                 Me.Cursor = Cursors.Hand
-                l = vsyMZ2sWn4d.Series(0).Points(n.PointIndex)
+                l = DataPivotChart.Series(0).Points(n.PointIndex)
                 l.BackSecondaryColor = Color.White
                 l.BackHatchStyle = DataVisualization.Charting.ChartHatchStyle.Percent25
                 l.BorderWidth = 2

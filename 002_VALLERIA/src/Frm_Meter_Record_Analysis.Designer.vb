@@ -84,7 +84,7 @@ Partial Class Frm_Meter_Record_Analysis
         Me.RadioButton8 = New System.Windows.Forms.RadioButton()
         Me.RadioButtonMode2 = New System.Windows.Forms.RadioButton()
         Me.RadioButtonMode3 = New System.Windows.Forms.RadioButton()
-        Me.sFIMZi2tDSu = New System.Windows.Forms.CheckBox()
+        Me.chkReadingMode = New System.Windows.Forms.CheckBox()
         Me.SplitContainer4 = New System.Windows.Forms.SplitContainer()
         Me.SplitContainer5 = New System.Windows.Forms.SplitContainer()
         Me.DataContextMenu = New System.Windows.Forms.ContextMenuStrip(Me.components)
@@ -580,7 +580,7 @@ Partial Class Frm_Meter_Record_Analysis
         Me.panelOther.Controls.Add(Me.RadioButton8)
         Me.panelOther.Controls.Add(Me.RadioButtonMode2)
         Me.panelOther.Controls.Add(Me.RadioButtonMode3)
-        Me.panelOther.Controls.Add(Me.sFIMZi2tDSu)
+        Me.panelOther.Controls.Add(Me.chkReadingMode)
         Me.panelOther.Controls.Add(Me.SplitContainer4)
         Me.panelOther.Controls.Add(Me.SplitContainer5)
         Me.panelOther.Location = New System.Drawing.Point(1092, 0)
@@ -920,14 +920,14 @@ Partial Class Frm_Meter_Record_Analysis
         Me.RadioButtonMode3.Text = "RadioButtonMode3"
         Me.RadioButtonMode3.UseVisualStyleBackColor = True
         '
-        'sFIMZi2tDSu
+        'chkReadingMode
         '
-        Me.sFIMZi2tDSu.Location = New System.Drawing.Point(364, 247)
-        Me.sFIMZi2tDSu.Name = "sFIMZi2tDSu"
-        Me.sFIMZi2tDSu.Size = New System.Drawing.Size(150, 17)
-        Me.sFIMZi2tDSu.TabIndex = 80
-        Me.sFIMZi2tDSu.Text = "sFIMZi2tDSu"
-        Me.sFIMZi2tDSu.UseVisualStyleBackColor = True
+        Me.chkReadingMode.Location = New System.Drawing.Point(364, 247)
+        Me.chkReadingMode.Name = "chkReadingMode"
+        Me.chkReadingMode.Size = New System.Drawing.Size(150, 17)
+        Me.chkReadingMode.TabIndex = 80
+        Me.chkReadingMode.Text = "sFIMZi2tDSu"
+        Me.chkReadingMode.UseVisualStyleBackColor = True
         '
         'SplitContainer4
         '
@@ -1133,7 +1133,7 @@ Partial Class Frm_Meter_Record_Analysis
     Friend WithEvents RadioButton8 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButtonMode2 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButtonMode3 As System.Windows.Forms.RadioButton
-    Friend WithEvents sFIMZi2tDSu As System.Windows.Forms.CheckBox
+    Friend WithEvents chkReadingMode As System.Windows.Forms.CheckBox
     Friend WithEvents SplitContainer4 As System.Windows.Forms.SplitContainer
     Friend WithEvents SplitContainer5 As System.Windows.Forms.SplitContainer
     Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem

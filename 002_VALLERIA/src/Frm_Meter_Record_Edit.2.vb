@@ -12,7 +12,7 @@ Partial Public Class Frm_Meter_Record_Edit
         End Get
         Set(ByVal value As String)
             suMeterId = value
-            vsKdscmu94I = value
+            CurrentMeterId = value
         End Set
     End Property
 

@@ -3,9 +3,9 @@ Imports System.IO
 Partial Public Class Frm_Meter_Record_Edit
     Inherits Form
 
-    Dim vsKdscmu94I As String
+    Dim CurrentMeterId As String
 
-    Private Function SPRdP3PLsgR() As Boolean
+    Private Function Save_Meter_Record() As Boolean
         Dim My_Remark As String = ""
         Dim Confirm_Text As String
         Dim Day_Gap As Object
@@ -22,33 +22,33 @@ Partial Public Class Frm_Meter_Record_Edit
         Dim ClsMeter_Record_Info As clsMeterInfo
         Dim Parent_Form As Object
 
-        SPRdP3PLsgR = False
+        Save_Meter_Record = False
 
-        Fuel_Date = Mi1kkoTAA2r.Value
-        Reading = oXRxgZ47mmi(pV4kktSEUd0)
-        Station_Text = sPokk08XfpM.Text
-        Card_No = xYkkkg9JWab.Text
-        Liter_Value = oXRxgZ47mmi(PUoMLVd2QUV)
-        Last_Reading = RXhk995yxPX.Text
-        Last_Date = taekknBjbUQ.Text
-        Amount_Value = oXRxgZ47mmi(h99k9irHgoW)
-        Voucher_File = gU1ML3S919Q.Text
+        Fuel_Date = dtpCurrentDate.Value
+        Reading = oXRxgZ47mmi(txtCurrentRecord)
+        Station_Text = txtHouseId.Text
+        Card_No = txtMeterType.Text
+        Liter_Value = oXRxgZ47mmi(txtRecordGap)
+        Last_Reading = txtPreviousRecord.Text
+        Last_Date = txtPreviousDate.Text
+        Amount_Value = oXRxgZ47mmi(txtFee)
+        Voucher_File = txtFilePath.Text
         ' Switch to the first tab so the controls that get focus below are visible.
-        AyHMLXBC5md.SelectTab(0)
+        TabMain.SelectTab(0)
 
         If KntxQzGMOsb(Station_Text) Then
             MsgBox("加油地点不得为空，请选择", MsgBoxStyle.Exclamation, "温馨提示")
-            sPokk08XfpM.Text = ""
-            sPokk08XfpM.Focus()
-            sPokk08XfpM.DroppedDown = True
+            txtHouseId.Text = ""
+            txtHouseId.Focus()
+            txtHouseId.DroppedDown = True
             Exit Function
         End If
 
         If KntxQzGMOsb(Card_No) Then
             MsgBox("未选择加油卡，请录入", MsgBoxStyle.Exclamation, "温馨提示")
-            xYkkkg9JWab.Text = ""
-            xYkkkg9JWab.Focus()
-            xYkkkg9JWab.DroppedDown = True
+            txtMeterType.Text = ""
+            txtMeterType.Focus()
+            txtMeterType.DroppedDown = True
             Exit Function
         End If
 
@@ -59,27 +59,27 @@ Partial Public Class Frm_Meter_Record_Edit
             ' per day passes.
             If Day_Gap * 1 <= 0 Then
                 MsgBox("加油日期不得小于或等于前一次加油日期", MsgBoxStyle.Exclamation, "温馨提示")
-                Mi1kkoTAA2r.Value = VB.Today
-                Mi1kkoTAA2r.Focus()
+                dtpCurrentDate.Value = VB.Today
+                dtpCurrentDate.Focus()
                 Exit Function
             End If
         End If
 
         If KntxQzGMOsb(Amount_Value) Then
             MsgBox("加油金额不得为空,请录入", MsgBoxStyle.Exclamation, "提示")
-            h99k9irHgoW.Text = ""
-            h99k9irHgoW.Focus()
+            txtFee.Text = ""
+            txtFee.Focus()
             Exit Function
-        ElseIf Not fpXxghNQCRs(h99k9irHgoW, 0, 10000000000000.0) Then
+        ElseIf Not fpXxghNQCRs(txtFee, 0, 10000000000000.0) Then
             Exit Function
         End If
 
         If KntxQzGMOsb(Reading) Then
             MsgBox("本次读数不得为空,请录入", MsgBoxStyle.Exclamation, "提示")
-            pV4kktSEUd0.Text = ""
-            pV4kktSEUd0.Focus()
+            txtCurrentRecord.Text = ""
+            txtCurrentRecord.Focus()
             Exit Function
-        ElseIf Not fpXxghNQCRs(pV4kktSEUd0, 0, 10000000000000.0) Then
+        ElseIf Not fpXxghNQCRs(txtCurrentRecord, 0, 10000000000000.0) Then
             Exit Function
         End If
 
@@ -88,8 +88,8 @@ Partial Public Class Frm_Meter_Record_Edit
             ' "1000". An equal reading is also rejected.
             If Reading * 1 <= Last_Reading * 1 Then
                 MsgBox("本次读数不得小于或等于上时读数,请重新录入", MsgBoxStyle.Exclamation, "提示")
-                pV4kktSEUd0.Text = ""
-                pV4kktSEUd0.Focus()
+                txtCurrentRecord.Text = ""
+                txtCurrentRecord.Focus()
                 Exit Function
             End If
         End If
@@ -103,7 +103,7 @@ Partial Public Class Frm_Meter_Record_Edit
 
         ' A non-empty id means an existing record is being edited, and its id is reused at save
         ' time.
-        If Not KntxQzGMOsb(vsKdscmu94I) Then
+        If Not KntxQzGMOsb(CurrentMeterId) Then
             Confirm_Text = "确定要修改该加油流水吗？"
         Else
             Confirm_Text = "确定要录入该加油流水吗？"
@@ -122,9 +122,9 @@ Partial Public Class Frm_Meter_Record_Edit
                 Last_Date = Fuel_Date
             End If
 
-            ClsMeter_Record_Info = G3yx3kiCyXu
-            If Not KntxQzGMOsb(vsKdscmu94I) Then
-                Record_Id = vsKdscmu94I
+            ClsMeter_Record_Info = MeterInfo
+            If Not KntxQzGMOsb(CurrentMeterId) Then
+                Record_Id = CurrentMeterId
             Else
                 Record_Id = ClsMeter_Record_Info.Get_New_Id()
             End If
@@ -156,8 +156,8 @@ Partial Public Class Frm_Meter_Record_Edit
             ' Set before the form is cleared and the parent refreshed, because the record is
             ' already saved; an error after this point still shows the message below but returns
             ' True.
-            SPRdP3PLsgR = True
-            MZ9dPMy66Cl()
+            Save_Meter_Record = True
+            Clear_For_Next_Entry()
 
             ' Late-bound, so the parent must expose Load_Meter_Data and Refresh_Summary.
             Parent_Form = My_Parent_Form
@@ -169,14 +169,14 @@ Partial Public Class Frm_Meter_Record_Edit
         End Try
     End Function
 
-    Private Sub MZ9dPMy66Cl()
-        pV4kktSEUd0.Text = ""
-        pV4kktSEUd0.Focus()
+    Private Sub Clear_For_Next_Entry()
+        txtCurrentRecord.Text = ""
+        txtCurrentRecord.Focus()
 
         ' When this box is checked, the voucher fields are kept for the next entry.
-        If Not MYWMbWYlV59.Checked Then
-            gU1ML3S919Q.Text = ""
-            B7LMbEFo6bs.ImageLocation = ""
+        If Not cbVoucherContinueAdd.Checked Then
+            txtFilePath.Text = ""
+            picVoucher.ImageLocation = ""
             voucherRelativePath = ""
         End If
     End Sub

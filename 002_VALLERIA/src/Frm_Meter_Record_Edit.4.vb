@@ -224,90 +224,6 @@ Partial Public Class Frm_Meter_Record_Edit
 #Region "Names"
     ' The fields of this window (Frm_Meter_Record_Edit.vb) and the shared objects under the names
     ' its pieces use.
-    Private ReadOnly Property Mi1kkoTAA2r As DateTimePicker
-        Get
-            Return dtpCurrentDate
-        End Get
-    End Property
-
-    Private ReadOnly Property pV4kktSEUd0 As TextBox
-        Get
-            Return txtCurrentRecord
-        End Get
-    End Property
-
-    Private ReadOnly Property sPokk08XfpM As ComboBox
-        Get
-            Return txtHouseId
-        End Get
-    End Property
-
-    Private ReadOnly Property xYkkkg9JWab As ComboBox
-        Get
-            Return txtMeterType
-        End Get
-    End Property
-
-    Private ReadOnly Property RXhk995yxPX As TextBox
-        Get
-            Return txtPreviousRecord
-        End Get
-    End Property
-
-    Private ReadOnly Property taekknBjbUQ As TextBox
-        Get
-            Return txtPreviousDate
-        End Get
-    End Property
-
-    Private ReadOnly Property h99k9irHgoW As TextBox
-        Get
-            Return txtFee
-        End Get
-    End Property
-
-    Private ReadOnly Property PUoMLVd2QUV As TextBox
-        Get
-            Return txtRecordGap
-        End Get
-    End Property
-
-    Private ReadOnly Property gU1ML3S919Q As TextBox
-        Get
-            Return txtFilePath
-        End Get
-    End Property
-
-    Private ReadOnly Property AyHMLXBC5md As TabControl
-        Get
-            Return TabMain
-        End Get
-    End Property
-
-    Private ReadOnly Property MYWMbWYlV59 As CheckBox
-        Get
-            Return cbVoucherContinueAdd
-        End Get
-    End Property
-
-    Private ReadOnly Property B7LMbEFo6bs As PictureBox
-        Get
-            Return picVoucher
-        End Get
-    End Property
-
-    Private ReadOnly Property PtCMbQWieDl As Button
-        Get
-            Return cmdDelete
-        End Get
-    End Property
-
-    Private ReadOnly Property G3yx3kiCyXu As clsMeterInfo
-        Get
-            Return MeterInfo
-        End Get
-    End Property
-
     Private ReadOnly Property dtpRecordDate As DateTimePicker
         Get
             Return dtpCurrentDate
@@ -444,20 +360,12 @@ Partial Public Class Frm_Meter_Record_Edit
         End Class
     End Class
 
-    Private Sub LANdPaPu2oZ()
-        CalculateUsage()
-    End Sub
-
-    Private Sub e4DdP4lyDXl()
-        MZ9dPMy66Cl()
-    End Sub
-
     Private Sub InitialNewRecord()
         CalculateUsage()
     End Sub
 
     Private Function SaveRecord() As Boolean
-        Return SPRdP3PLsgR()
+        Return Save_Meter_Record()
     End Function
 
     Private Sub DeleteRecord()

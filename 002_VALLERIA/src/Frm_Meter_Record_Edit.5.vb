@@ -4,58 +4,58 @@ Partial Public Class Frm_Meter_Record_Edit
     Private Sub Btn_Save_New_Click(ByVal d As Object, ByVal e As EventArgs) Handles CmdSaveContinue.Click
         ' A False result ends the handler here, so the entered values stay on screen for
         ' correction and nothing is cleared.
-        If Not SPRdP3PLsgR() Then
+        If Not Save_Meter_Record() Then
             Return
         End If
         ' Clearing runs only after a successful result. Focus then moves to that input, ready for
         ' the next reading.
-        e4DdP4lyDXl()
-        pV4kktSEUd0().Focus()
+        Clear_For_Next_Entry()
+        txtCurrentRecord.Focus()
     End Sub
 
     Private Sub Btn_Save_Click(ByVal d As Object, ByVal e As EventArgs) Handles CmdSaveClose.Click
         ' The window closes only on success. On False it stays open with its values.
-        If Not SPRdP3PLsgR() Then
+        If Not Save_Meter_Record() Then
             Return
         End If
         Close()
     End Sub
 
     Private Sub Input_Changed1(ByVal d As Object, ByVal e As EventArgs) Handles txtCurrentRecord.TextChanged
-        LANdPaPu2oZ()
+        CalculateUsage()
     End Sub
 
     Private Sub Input_Changed2(ByVal d As Object, ByVal e As EventArgs) Handles dtpCurrentDate.ValueChanged
-        LANdPaPu2oZ()
+        CalculateUsage()
     End Sub
 
     Private Sub Btn_New_Click(ByVal d As Object, ByVal e As EventArgs) Handles CmdReset.Click
-        e4DdP4lyDXl()
+        Clear_For_Next_Entry()
     End Sub
 
     Private Sub Menu_New_Click(ByVal d As Object, ByVal e As EventArgs)
-        e4DdP4lyDXl()
+        Clear_For_Next_Entry()
     End Sub
 
     Private Sub Input_Changed3(ByVal d As Object, ByVal e As EventArgs) Handles txtUnitFee.TextChanged
-        LANdPaPu2oZ()
+        CalculateUsage()
     End Sub
 
     Private Sub Popup_List_Enter(ByVal d As Object, ByVal e As EventArgs)
         ' The popup position adds the selected tab page's offset to the tab control's own offset,
         ' top before left, so the list sits over the page rather than at the control's corner.
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.O9PxgmtUYuG(Me, h99k9irHgoW(), AyHMLXBC5md().Top + AyHMLXBC5md().SelectedTab.Top, AyHMLXBC5md().Left + AyHMLXBC5md().SelectedTab.Left)
+        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.O9PxgmtUYuG(Me, txtFee, TabMain.Top + TabMain.SelectedTab.Top, TabMain.Left + TabMain.SelectedTab.Left)
     End Sub
 
     Private Sub Popup_List_Click(ByVal d As Object, ByVal e As EventArgs) Handles btnNumber.Click
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.O9PxgmtUYuG(Me, h99k9irHgoW(), AyHMLXBC5md().Top + AyHMLXBC5md().SelectedTab.Top, AyHMLXBC5md().Left + AyHMLXBC5md().SelectedTab.Left)
+        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.O9PxgmtUYuG(Me, txtFee, TabMain.Top + TabMain.SelectedTab.Top, TabMain.Left + TabMain.SelectedTab.Left)
     End Sub
 
     Private Sub Number_Box_Setup(ByVal d As Object, ByVal e As EventArgs) Handles txtFee.Leave
         ' The allowed range is 0 through 10,000,000,000,000, so negative readings are out of
         ' range.
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.fpXxghNQCRs(h99k9irHgoW(), 0.0, 10000000000000.0)
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.SWNxQlc8xPC(h99k9irHgoW())
+        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.fpXxghNQCRs(txtFee, 0.0, 10000000000000.0)
+        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.SWNxQlc8xPC(txtFee)
     End Sub
 
     Private Sub Btn_Add_House_Click(ByVal d As Object, ByVal e As EventArgs) Handles CmdHouseAdd.Click
@@ -63,14 +63,14 @@ Partial Public Class Frm_Meter_Record_Edit
     End Sub
 
     Private Sub Voucher_Show(ByVal d As Object, ByVal e As EventArgs) Handles cmdDelete.Click
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.v9oxH3cY0g7(PtCMbQWieDl(), gU1ML3S919Q(), B7LMbEFo6bs())
+        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.v9oxH3cY0g7(cmdDelete, txtFilePath, picVoucher)
     End Sub
 
     Private Sub Voucher_Mouse_Handler(ByVal d As Object, ByVal e As MouseEventArgs) Handles picVoucher.MouseDoubleClick
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.f2HxH4Weyuo(Me, B7LMbEFo6bs())
+        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.f2HxH4Weyuo(Me, picVoucher)
     End Sub
 
     Private Sub Btn_Voucher_Upload_Click(ByVal d As Object, ByVal e As EventArgs) Handles CmdFilePathSelected.Click
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.jmixHarDxOM(voucherRelativePath, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(613116), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(613134), "", d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(613184), vsKdscmu94I, gU1ML3S919Q(), B7LMbEFo6bs(), Me)
+        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.jmixHarDxOM(voucherRelativePath, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(613116), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(613134), "", d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(613184), CurrentMeterId, txtFilePath, picVoucher, Me)
     End Sub
 End Class

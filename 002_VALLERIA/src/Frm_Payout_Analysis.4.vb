@@ -10,7 +10,7 @@ Partial Public Class Frm_Payout_Analysis
     ''' in a message box and not rethrown. Errors from DataViewTable happen before the Try and
     ''' reach the caller.
     ''' </summary>
-    Private Sub SDIdoQKBQLn(Optional d As String = "")
+    Private Sub Load_Analysis_Data(Optional d As String = "")
         Dim yValues As Object() = Nothing
         Dim lastRow As Object = Nothing
         Dim xValues As Object() = Nothing
@@ -56,30 +56,30 @@ Partial Public Class Frm_Payout_Analysis
 
         rst = New ADODB.Recordset
         DataViewTable()
-        If sFIMZi2tDSu().Checked Then
+        If rbBiscuit.Checked Then
             chartMode = 2
-        ElseIf SVfMZGid8Qh().Checked Then
+        ElseIf rbCurve.Checked Then
             chartMode = 3
         Else
             chartMode = 1
         End If
 
         Try
-            gridSource = tR2Mjd7AQvd()
+            gridSource = DataView
             payoutInfo = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.my6x3tdTfqv
             statusTalk = payoutInfo.Get_Analysis_On_Status_In_Payout_Analysis()
             ' The same check is applied to each cell value below. When it holds, the status
             ' label is cleared and hidden.
             If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(statusTalk) Then
-                V0MM72oLZ0D().Text = CStr(statusTalk)
-                V0MM72oLZ0D().Visible = True
+                Label7.Text = CStr(statusTalk)
+                Label7.Visible = True
             Else
-                V0MM72oLZ0D().Text = ""
-                V0MM72oLZ0D().Visible = False
+                Label7.Text = ""
+                Label7.Visible = False
             End If
             payoutInfo = Nothing
 
-            sqlText = gXFdoN2aQ63(d)
+            sqlText = Get_Analysis_Sql(d)
             rst = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(CStr(sqlText))
             ' Sorts on the second field, so grid rows are filled in that order.
             rst.Sort = rst.Fields(1).Name & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642274)
@@ -118,7 +118,7 @@ Partial Public Class Frm_Payout_Analysis
             If Not rst.EOF Then
                 rst.MoveFirst()
             End If
-            KYTMZogJa1N().Text = CStr(gGedogWieoe())
+            LabelStatisticAnalysis.Text = CStr(Get_Total_Amount())
             ' The recordset and connection are released here. Everything after this point
             ' works only from the grid.
             rst.Close()
@@ -148,21 +148,21 @@ Partial Public Class Frm_Payout_Analysis
             source = Nothing
 
             If CallByName(gridSource, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642792), CallType.Get) = 0 Then
-                itemCount = vsyMZ2sWn4d().ChartAreas.Count
+                itemCount = DataPivotChart.ChartAreas.Count
                 ' The count is taken before the loop and index 0 is removed every time.
                 ' Removing by the loop index would skip items as the collection shrinks.
                 For removeIndex = 0 To itemCount - 1
-                    vsyMZ2sWn4d().ChartAreas.RemoveAt(0)
+                    DataPivotChart.ChartAreas.RemoveAt(0)
                 Next
-                itemCount = vsyMZ2sWn4d().Titles.Count
+                itemCount = DataPivotChart.Titles.Count
                 For titleIndex = 0 To itemCount - 1
-                    vsyMZ2sWn4d().Titles.RemoveAt(0)
+                    DataPivotChart.Titles.RemoveAt(0)
                 Next
                 ' This return leaves the existing series and legends in place.
                 Exit Sub
             End If
 
-            chart = vsyMZ2sWn4d()
+            chart = DataPivotChart
             ' lastRow is rowCount - 1, so the X and Y arrays hold exactly one entry per grid
             ' row. With 5 rows, UBound is 5, lastRow is 4, and the arrays run 0 to 4.
             lastRow = UBound(cells, 1) - 1
@@ -181,7 +181,7 @@ Partial Public Class Frm_Payout_Analysis
             chart.ChartAreas.Clear()
             labelFont = New Font(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642812), 10.0F, FontStyle.Bold)
             area = New ChartArea(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642820))
-            If BoAMZRsIC8Y().Checked Then
+            If rb3D.Checked Then
                 enable3D = True
             Else
                 enable3D = False
@@ -196,9 +196,9 @@ Partial Public Class Frm_Payout_Analysis
             areaBackColor = Color.FromName(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642854))
             areaGradient = GradientStyle.HorizontalCenter
             ' The transparent, gradient-free background, the missing zoom cursor and the
-            ' legend tooltip all follow sFIMZi2tDSu alone. The series type checks SVfMZGid8Qh
+            ' legend tooltip all follow rbBiscuit alone. The series type checks rbCurve
             ' first, so if both are checked a spline is drawn with these pie-mode settings.
-            If sFIMZi2tDSu().Checked Then
+            If rbBiscuit.Checked Then
                 areaBackColor = Color.Transparent
                 areaGradient = GradientStyle.None
             End If
@@ -215,12 +215,12 @@ Partial Public Class Frm_Payout_Analysis
 
             series = New Series(CStr(seriesNames(0)))
             ' Only the pie branch shows the series in the legend. The other two hide it.
-            If SVfMZGid8Qh().Checked Then
+            If rbCurve.Checked Then
                 chartType = SeriesChartType.Spline
                 series.BorderWidth = 4
                 series.Color = Color.Red
                 series.IsVisibleInLegend = False
-            ElseIf sFIMZi2tDSu().Checked Then
+            ElseIf rbBiscuit.Checked Then
                 chartType = SeriesChartType.Pie
                 series.BorderWidth = 1
                 series.Color = Color.SkyBlue
@@ -253,7 +253,7 @@ Partial Public Class Frm_Payout_Analysis
 
             ' Cursor selection, zoom and scrollbar only apply to the X axis, so they are set
             ' up for spline and column charts only, never for pie.
-            If Not sFIMZi2tDSu().Checked Then
+            If Not rbBiscuit.Checked Then
                 chart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643184)).CursorX.IsUserEnabled = True
                 chart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643200)).CursorX.IsUserSelectionEnabled = True
                 chart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643216)).AxisX.ScaleView.Zoomable = True
@@ -275,7 +275,7 @@ Partial Public Class Frm_Payout_Analysis
             tipSeries.ToolTip = toolTipText
             ' A legend tooltip is only set in pie mode, the only mode where the series appears
             ' in the legend.
-            If sFIMZi2tDSu().Checked Then
+            If rbBiscuit.Checked Then
                 tipSeries.LegendToolTip = toolTipText
             End If
             tipSeries.LabelToolTip = labelToolTip

@@ -365,21 +365,9 @@ Partial Public Class Frm_Payout_Analysis
         End Set
     End Property
 
-    Private ReadOnly Property vsyMZ2sWn4d As System.Windows.Forms.DataVisualization.Charting.Chart
-        Get
-            Return DataPivotChart
-        End Get
-    End Property
-
     Private ReadOnly Property Chart_Cns1 As System.Windows.Forms.DataVisualization.Charting.Chart
         Get
             Return DataPivotChart
-        End Get
-    End Property
-
-    Private ReadOnly Property tR2Mjd7AQvd As DataGridView
-        Get
-            Return DataView
         End Get
     End Property
 
@@ -398,36 +386,6 @@ Partial Public Class Frm_Payout_Analysis
     Private ReadOnly Property Txt_output As RichTextBox
         Get
             Return rtbDataView
-        End Get
-    End Property
-
-    Private ReadOnly Property sFIMZi2tDSu As RadioButton
-        Get
-            Return rbBiscuit
-        End Get
-    End Property
-
-    Private ReadOnly Property SVfMZGid8Qh As RadioButton
-        Get
-            Return rbCurve
-        End Get
-    End Property
-
-    Private ReadOnly Property BoAMZRsIC8Y As RadioButton
-        Get
-            Return rb3D
-        End Get
-    End Property
-
-    Private ReadOnly Property V0MM72oLZ0D As Label
-        Get
-            Return Label7
-        End Get
-    End Property
-
-    Private ReadOnly Property KYTMZogJa1N As Label
-        Get
-            Return LabelStatisticAnalysis
         End Get
     End Property
 
@@ -725,16 +683,16 @@ Partial Public Class Frm_Payout_Analysis
     End Function
 
     Private Sub QueryData(ByVal Condition As String)
-        SDIdoQKBQLn(Condition)
+        Load_Analysis_Data(Condition)
     End Sub
 
     Private Sub SearchData(ByVal Condition As String)
-        SDIdoQKBQLn(Condition)
+        Load_Analysis_Data(Condition)
     End Sub
 
     ' The payouts under the conditions, totalled by subject, month, family member or source as the
     ' analysis kind asks: the name first, then the amount.
-    Private Function gXFdoN2aQ63(ByVal Condition As String) As String
+    Private Function Get_Analysis_Sql(ByVal Condition As String) As String
         Dim Source_Sql As String = "(SELECT * FROM M_Payout" & Condition & ") p"
         If rbDateAnalysis.Checked Then
             Return "SELECT strftime('%Y-%m', p.Payout_Date) AS 月份, Sum(p.Amt * p.Amount) AS 金额 FROM " & Source_Sql & " GROUP BY strftime('%Y-%m', p.Payout_Date)"
@@ -747,7 +705,7 @@ Partial Public Class Frm_Payout_Analysis
     End Function
 
     ' The total of the amounts in the grid.
-    Private Function gGedogWieoe() As String
+    Private Function Get_Total_Amount() As String
         H_total = 0
         For Each Row As DataGridViewRow In DataView.Rows
             If IsNumeric(Row.Cells(1).Value) Then H_total += CDbl(Row.Cells(1).Value)
@@ -819,7 +777,7 @@ Partial Public Class Frm_Payout_Analysis
 End Class
 
 ''' <summary>
-''' The name of the chart area the payout analysis draws in (the area SDIdoQKBQLn adds).
+''' The name of the chart area the payout analysis draws in (the area Load_Analysis_Data adds).
 ''' </summary>
 Public Class _Declare
 

@@ -4,8 +4,8 @@ Partial Public Class Frm_Payout_Edit
   Private KSpdJ1RrcED As String
   '父窗口
   Public My_Parent_Form As Object
-  Private PB6dJQAR3cm As Boolean
-  Private zEDdJg0o23U As Integer
+  Private CardCheckEnabled As Boolean
+  Private DiscountShownFlag As Integer
 
   Private Sub btn_confirm_Click(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
     GetCardDiscount()
@@ -21,10 +21,10 @@ Partial Public Class Frm_Payout_Edit
 
       ' 1 means the stored value is on screen, so a second click hides it again and resets the
       ' flag instead of querying.
-      If zEDdJg0o23U = 1 Then
+      If DiscountShownFlag = 1 Then
         lbl_customer_discount.Text = VALLERIA.KSMessage.messageShow.ShowBalance
         ' Back to 0 so the next click looks the card up again.
-        zEDdJg0o23U = 0
+        DiscountShownFlag = 0
         Exit Sub
       End If
 
@@ -49,7 +49,7 @@ Partial Public Class Frm_Payout_Edit
       ' The seventh field of the customer info is shown to 4 decimals, and the flag marks it as
       ' displayed.
       lbl_customer_discount.Text = CStr(CLM.CLM_String.FormatDecimal(infoArray(6), 4))
-      zEDdJg0o23U = 1
+      DiscountShownFlag = 1
     Catch ex As Exception
       MsgBox(VALLERIA.KSMessage.messageShow.SystemError + ex.Message, MsgBoxStyle.Exclamation, VALLERIA.KSMessage.messageShow.MessageTitle)
     End Try
@@ -60,7 +60,7 @@ Partial Public Class Frm_Payout_Edit
     Dim cardParts As String()
     Try
       ' Validates only while the guard flag is True and KSpdJ1RrcED is empty.
-      If PB6dJQAR3cm = False Or CLM.CLM_String.IsNullOrEmpty(KSpdJ1RrcED) = False Then
+      If CardCheckEnabled = False Or CLM.CLM_String.IsNullOrEmpty(KSpdJ1RrcED) = False Then
         Exit Sub
       End If
       card_number = txtCustomerCardNumber.Text
@@ -78,10 +78,10 @@ Partial Public Class Frm_Payout_Edit
       MsgBox(VALLERIA.KSMessage.messageShow.CardNumberError, MsgBoxStyle.Exclamation, VALLERIA.KSMessage.messageShow.MessageTitle)
       ' Clearing the text raises TextChanged, which calls back into this method. The flag is
       ' dropped first so that nested call returns at once, then restored.
-      PB6dJQAR3cm = False
+      CardCheckEnabled = False
       txtCustomerCardNumber.Text = ""
       txtCustomerCardNumber.Focus()
-      PB6dJQAR3cm = True
+      CardCheckEnabled = True
     Catch ex As Exception
       MsgBox(VALLERIA.KSMessage.messageShow.SystemError + ex.Message, MsgBoxStyle.Exclamation, VALLERIA.KSMessage.messageShow.MessageTitle)
       Exit Sub
@@ -205,7 +205,7 @@ Partial Public Class Frm_Payout_Edit
     CheckCardNumber()
     ' Any edit to the card number hides a previously shown value and resets the toggle.
     lbl_customer_discount.Text = VALLERIA.KSMessage.messageShow.ShowBalance
-    zEDdJg0o23U = 0
+    DiscountShownFlag = 0
   End Sub
 
   Private Sub Input_Amount_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtAmount.DoubleClick

@@ -18,20 +18,20 @@ NextLunar:
         termDayDiff = D0(tmpYear, i + 1, 1) - D0(tmpYear, i, 1)
 
         idx0 = 2 * i - 2
-        time0 = zclfWIwg0L(tmpYear, idx0, 1)
-        date0 = GFAf7IZjvd(tmpYear, Math.Floor(time0))
+        time0 = SolarTermDayOfYear(tmpYear, idx0, 1)
+        date0 = DayToMonthDay(tmpYear, Math.Floor(time0))
         month0 = Math.Floor(date0 / 100)
         day0 = date0 Mod 100
 
         idx1 = 2 * i - 1
-        time1 = zclfWIwg0L(tmpYear, idx1, 1)
-        date1 = GFAf7IZjvd(tmpYear, Math.Floor(time1))
+        time1 = SolarTermDayOfYear(tmpYear, idx1, 1)
+        date1 = DayToMonthDay(tmpYear, Math.Floor(time1))
         month1 = Math.Floor(date1 / 100)
         day1 = date1 Mod 100
 
         idx2 = 2 * i
-        time2 = zclfWIwg0L(tmpYear, idx2, 1)
-        date2 = GFAf7IZjvd(tmpYear, Math.Floor(time2))
+        time2 = SolarTermDayOfYear(tmpYear, idx2, 1)
+        date2 = DayToMonthDay(tmpYear, Math.Floor(time2))
         month2 = Math.Floor(date2 / 100)
         day2 = date2 Mod 100
 
@@ -40,8 +40,8 @@ NextLunar:
         If idx3 > 24 Then
             idx3 = idx3 - 24
         End If
-        time3 = zclfWIwg0L(tmpYear, idx3, 1)
-        date3 = GFAf7IZjvd(tmpYear, Math.Floor(time3))
+        time3 = SolarTermDayOfYear(tmpYear, idx3, 1)
+        date3 = DayToMonthDay(tmpYear, Math.Floor(time3))
         month3 = Math.Floor(date3 / 100)
         day3 = date3 Mod 100
 
@@ -65,21 +65,21 @@ NextLunar:
             day2 = day3
         End If
 
-        idx1 = hXBfo4tRsp(idx1 - 1, 24) + 1
-        idx2 = hXBfo4tRsp(idx2 - 1, 24) + 1
+        idx1 = RealMod(idx1 - 1, 24) + 1
+        idx2 = RealMod(idx2 - 1, 24) + 1
         If day2 > termDayDiff Then
             day2 = day2 - termDayDiff
         End If
 
-        termName1 = HtFefHVRJV(idx1)
-        termName2 = HtFefHVRJV(idx2)
+        termName1 = PairText(idx1)
+        termName2 = PairText(idx2)
         resultText = ""
         If termName1 = "" Then
-            lunar1 = flwex7GUrK(cy4f6hLYUI(time1))
+            lunar1 = DayFractionToTime(FracPart(time1))
             lunar1 = Mid(lunar1, 1, InStr(lunar1, "") - 1)
             resultText = i & "-" & day1 & "-" & lunar1
         ElseIf termName2 = "" Then
-            lunar2 = flwex7GUrK(cy4f6hLYUI(time2))
+            lunar2 = DayFractionToTime(FracPart(time2))
             lunar2 = Mid(lunar2, 1, InStr(lunar2, "") - 1)
             resultText = i & "-" & day2 & "-" & lunar2
         ElseIf i * 1 < 12 Then
@@ -121,7 +121,7 @@ NextLunar:
         isOverJieQiTime = overJieQiFlag
     End Function
 
-    Private Function OM1fYLPLcj(ByVal pYear, ByVal pMonth, ByVal pDay, ByVal pHour, ByVal pMinute) As Object
+    Private Function GetLiChunYearCycleIndex(ByVal pYear, ByVal pMonth, ByVal pDay, ByVal pHour, ByVal pMinute) As Object
 
         Dim liChunYear, liChunMonth, liChunDay, JieQiTimeS() As String
         Dim JieQiTime, NextFirstDayStr, dayDiff As Object
@@ -141,13 +141,13 @@ NextLunar:
         liChunMonth = JieQiTimeS(1)
         liChunDay = JieQiTimeS(2)
 
-        dayDiff = RiefcHIQbL(pYear, pMonth, pDay) - RiefcHIQbL(liChunYear, liChunMonth, liChunDay)
+        dayDiff = GetTotalDays(pYear, pMonth, pDay) - GetTotalDays(liChunYear, liChunMonth, liChunDay)
 
         ' A date before the spring-start day counts toward the previous year.
         If dayDiff * 1 < 0 Then
             pYear = pYear - 1
         End If
 
-        Return Math.Floor(hXBfo4tRsp(pYear - 3, 60))
+        Return Math.Floor(RealMod(pYear - 3, 60))
     End Function
 End Class

@@ -4,7 +4,7 @@ Partial Public Class clsHuangLi
     ''' Returns the two-character month label for the given date. Time and mode are passed only
     ''' to the year label lookup for the chosen start-of-spring date.
     ''' </summary>
-    Private Function BGffpaeMp8(yearValue, monthValue, dayValue, hourValue, minuteValue, secondValue, modeValue)
+    Private Function MonthGanZhiText(yearValue, monthValue, dayValue, hourValue, minuteValue, secondValue, modeValue)
         Dim stemIndex, branchIndex
         Dim liChunParts() As String, prevLiChunParts() As String
         Dim liChunDate, prevLiChunDate, monthPos, prevMonthPos
@@ -30,7 +30,7 @@ Partial Public Class clsHuangLi
         Dim dayGanZhiInfo, refMonthPos, unusedText
 
         currentLunarMonth = lunMon(yearValue, monthValue, dayValue, False)
-        dayGanZhiInfo = apker535Gk(yearValue, monthValue, dayValue, 1)
+        dayGanZhiInfo = CalcLunarDate(yearValue, monthValue, dayValue, 1)
         solarDate = lunDate(yearValue, monthValue, dayValue)
         dateText = ""
         baseYear = yearValue
@@ -103,24 +103,24 @@ Partial Public Class clsHuangLi
             lunarYear = lunMon(yearValue, monthValue, dayValue, True)
         End If
 
-        monthInfo = v2ZeDMsIOK(currentLunarMonth)
-        dateInfo = s6aenc3DQc(solarDate)
+        monthInfo = LunarMonthName(currentLunarMonth)
+        dateInfo = LunarDayName(solarDate)
         liChunLunMonth = lunMon(liChunParts(0), liChunParts(1), liChunParts(2), False)
         prevLiChunLunMonth = lunMon(prevLiChunParts(0), prevLiChunParts(1), prevLiChunParts(2), False)
-        liChunInfo = apker535Gk(liChunParts(0), liChunParts(1), liChunParts(2), 1)
+        liChunInfo = CalcLunarDate(liChunParts(0), liChunParts(1), liChunParts(2), 1)
         liChunLunDate = lunDate(liChunParts(0), liChunParts(1), liChunParts(2))
-        monthBranch = v2ZeDMsIOK(liChunLunMonth)
-        prevMonthBranch = v2ZeDMsIOK(prevLiChunLunMonth)
+        monthBranch = LunarMonthName(liChunLunMonth)
+        prevMonthBranch = LunarMonthName(prevLiChunLunMonth)
         monthBranches = ""
         monthPos = monthBranches.IndexOf(monthBranch) + 1
         prevMonthPos = monthBranches.IndexOf(prevMonthBranch) + 1
-        dayInfo = s6aenc3DQc(liChunLunDate)
+        dayInfo = LunarDayName(liChunLunDate)
         stems = ""
         branches = ""
 
         ' A negative difference means the date falls before the lunar new year. The previous
         ' year's start of spring then becomes the reference.
-        dayDiff = RiefcHIQbL(yearValue, monthValue, dayValue) - RiefcHIQbL(newYearYear, newYearMonth, newYearDay)
+        dayDiff = GetTotalDays(yearValue, monthValue, dayValue) - GetTotalDays(newYearYear, newYearMonth, newYearDay)
         refYear = liChunParts(0)
         refMonthPos = monthPos
         refMonth = liChunParts(1)
@@ -133,7 +133,7 @@ Partial Public Class clsHuangLi
             refDay = prevLiChunParts(2)
         End If
 
-        yearGanZhi = gzStr(qWef0rWwVZ(refYear, refMonth, refDay, hourValue, minuteValue, secondValue, modeValue))
+        yearGanZhi = gzStr(GetLiChunYearCycleIndex(refYear, refMonth, refDay, hourValue, minuteValue))
         yearStem = Mid(yearGanZhi, 1, 1)
         yearBranch = Mid(yearGanZhi, 2, 1)
         yearStemPos = stems.IndexOf(yearStem)

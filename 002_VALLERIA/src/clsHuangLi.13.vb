@@ -1,31 +1,31 @@
 Partial Public Class clsHuangLi
-    Dim OOseWdfylJ
-    Dim xubeEhlH3T
-    Private Function t8mfVEMPCS(ByVal y, ByVal m, ByVal d, ByVal h, Optional ByVal TianGanType = "节气交接日(八字)", Optional ByVal BanZiShi = False)
+    Dim DayCorrectionTableB
+    Dim DayCorrectionTableA
+    Private Function GetDayCycleIndex(ByVal y, ByVal m, ByVal d, ByVal h, Optional ByVal TianGanType = "节气交接日(八字)", Optional ByVal BanZiShi = False)
         Dim dayNum
         Dim nextDay As Boolean
         ' At hour 23 the day count moves to the next day. The one exception is type "大月小月(八字)"
         ' with BanZiShi True, where it stays on the current day.
         nextDay = (TianGanType = "大月小月(八字)" And h * 1 = 23 And BanZiShi = False Or TianGanType <> "大月小月(八字)" And h * 1 = 23) And h <> 24
         If nextDay Then
-            dayNum = RiefcHIQbL(y, m, d) + 1
+            dayNum = GetTotalDays(y, m, d) + 1
         Else
-            dayNum = RiefcHIQbL(y, m, d)
+            dayNum = GetTotalDays(y, m, d)
         End If
-        Return Math.Round(hXBfo4tRsp(dayNum + 15, 60))
+        Return Math.Round(RealMod(dayNum + 15, 60))
     End Function
     Public Function hGz(ByVal y, ByVal m, ByVal d, ByVal h, Optional ByVal TianGanType = "节气交接日(八字)", Optional ByVal BanZiShi = False)
         ' A day holds twelve double-hours, so the day's cycle number times 12 plus the hour's slot
         ' gives a running hour count.
-        Dim hourNum = 12 * lZ7fLR6Iy4(t8mfVEMPCS(y, m, d, h, TianGanType, BanZiShi)) + Math.Round((h + 1) / 2) - 11
+        Dim hourNum = 12 * Mod10(GetDayCycleIndex(y, m, d, h, TianGanType, BanZiShi)) + Math.Round((h + 1) / 2) - 11
         ' Hour 23 gives 12*D + 12 - 11, and subtracting 12 makes it 12*D - 11. That equals hour 0
-        ' of day D, which t8mfVEMPCS has already moved to.
+        ' of day D, which GetDayCycleIndex has already moved to.
         If h = 23 Then
             hourNum = hourNum - 12
         End If
-        Return Math.Round(hXBfo4tRsp(hourNum, 60))
+        Return Math.Round(RealMod(hourNum, 60))
     End Function
-    Private Function zclfWIwg0L(ByVal y, ByVal jq, ByVal fix)
+    Private Function SolarTermDayOfYear(ByVal y, ByVal jq, ByVal fix)
         Dim jd
         Dim angle
         Dim corr1
@@ -38,20 +38,20 @@ Partial Public Class clsHuangLi
         ' With fix = 1 the periodic corrections are added; otherwise the mean value is returned,
         ' counted from the start of year y.
         If fix = 1 Then
-            result = jd + corr1 + corr2 - RiefcHIQbL(y, 1, 0) - 1721425
+            result = jd + corr1 + corr2 - GetTotalDays(y, 1, 0) - 1721425
         Else
-            result = jd - RiefcHIQbL(y, 1, 0) - 1721425
+            result = jd - GetTotalDays(y, 1, 0) - 1721425
         End If
         Return result
     End Function
-    Private Function UvVfEedhYH(ByVal d)
+    Private Function GetDayCorrectionB(ByVal d)
         Dim flag As String
         Dim index
         flag = ""
         ' Subtracting -82856 adds 82856, so d = -82856 reads the first table character.
         index = d - -82856
-        If index * 1 >= 0 And index * 1 <= Len(OOseWdfylJ) Then
-            flag = OOseWdfylJ.Chars(index)
+        If index * 1 >= 0 And index * 1 <= Len(DayCorrectionTableB) Then
+            flag = DayCorrectionTableB.Chars(index)
         End If
         If flag = "一九" Then
             flag = 1
@@ -64,13 +64,13 @@ Partial Public Class clsHuangLi
         End If
         Return CInt(flag)
     End Function
-    Private Function GKaf8Nsklc(ByVal d)
+    Private Function GetDayCorrectionA(ByVal d)
         Dim flag As String
         Dim ch As String
         flag = ""
         ch = ""
-        If d * 1 >= 0 And d * 1 < Len(xubeEhlH3T) Then
-            ch = xubeEhlH3T.Chars(d)
+        If d * 1 >= 0 And d * 1 < Len(DayCorrectionTableA) Then
+            ch = DayCorrectionTableA.Chars(d)
         End If
         If d = 18710 Then
             ch = 0

@@ -1,7 +1,7 @@
 Imports Microsoft.VisualBasic.CompilerServices
 Imports d5N5F4RpdWOUL186dq
 Partial Public Class clsHuangLi
-    Private Function nGOfzZoeMv(ByVal d, ByVal e, ByVal h)
+    Private Function ShuJiuText(ByVal d, ByVal e, ByVal h)
 
 
         Dim strFulltime As String
@@ -33,7 +33,7 @@ Partial Public Class clsHuangLi
             Else
                 vNum = i
             End If
-            arrWeekMonth(i - 1) = vNum & "" & HtFefHVRJV(i)
+            arrWeekMonth(i - 1) = vNum & "" & PairText(i)
         Next
 
         ReDim arrHL(23)
@@ -65,24 +65,24 @@ Partial Public Class clsHuangLi
 
         strFulltime = ""
         iToday = D0(d, e, h)
-        iGan = lZ7fLR6Iy4(t8mfVEMPCS(d, e, h, 0, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(108860), False))
-        iZhi = Fg9fJT36h8(t8mfVEMPCS(d, e, h, 0, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(108882), False))
+        iGan = Mod10(GetDayCycleIndex(d, e, h, 0, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(108860), False))
+        iZhi = Mod12(GetDayCycleIndex(d, e, h, 0, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(108882), False))
 
         ' The Math member is resolved by name at run time, so an unmatched name throws then, not
         ' at compile time.
-        iJieQi11 = NewLateBinding.LateGet(Nothing, GetType(Math), tP2EFTTpDdevTJcmwC.zbPxagZoIwl(108904), New Object() {zclfWIwg0L(d, 11, 1)}, Nothing, Nothing, Nothing)
+        iJieQi11 = NewLateBinding.LateGet(Nothing, GetType(Math), tP2EFTTpDdevTJcmwC.zbPxagZoIwl(108904), New Object() {SolarTermDayOfYear(d, 11, 1)}, Nothing, Nothing, Nothing)
         ' The term-13 check below is reached only when this term-11 window and the stem test both
         ' hold.
         If iToday >= iJieQi11 And iToday < iJieQi11 + 10 And iGan = 3 Then
             strFulltime &= tP2EFTTpDdevTJcmwC.zbPxagZoIwl(108918)
-            iJieQi13 = NewLateBinding.LateGet(Nothing, GetType(Math), tP2EFTTpDdevTJcmwC.zbPxagZoIwl(108926), New Object() {zclfWIwg0L(d, 13, 1)}, Nothing, Nothing, Nothing)
+            iJieQi13 = NewLateBinding.LateGet(Nothing, GetType(Math), tP2EFTTpDdevTJcmwC.zbPxagZoIwl(108926), New Object() {SolarTermDayOfYear(d, 13, 1)}, Nothing, Nothing, Nothing)
             If iToday >= iJieQi13 And iToday < iJieQi13 + 12 And iZhi = 8 Then
                 strFulltime &= tP2EFTTpDdevTJcmwC.zbPxagZoIwl(108940)
             End If
         End If
 
-        iJieQi12 = NewLateBinding.LateGet(Nothing, GetType(Math), tP2EFTTpDdevTJcmwC.zbPxagZoIwl(108948), New Object() {zclfWIwg0L(d, 12, 1)}, Nothing, Nothing, Nothing)
-        iJieQi15 = NewLateBinding.LateGet(Nothing, GetType(Math), tP2EFTTpDdevTJcmwC.zbPxagZoIwl(108962), New Object() {zclfWIwg0L(d, 15, 1)}, Nothing, Nothing, Nothing)
+        iJieQi12 = NewLateBinding.LateGet(Nothing, GetType(Math), tP2EFTTpDdevTJcmwC.zbPxagZoIwl(108948), New Object() {SolarTermDayOfYear(d, 12, 1)}, Nothing, Nothing, Nothing)
+        iJieQi15 = NewLateBinding.LateGet(Nothing, GetType(Math), tP2EFTTpDdevTJcmwC.zbPxagZoIwl(108962), New Object() {SolarTermDayOfYear(d, 15, 1)}, Nothing, Nothing, Nothing)
         ' Brings the day stem into 1..10 (VB Mod keeps the sign of the dividend), e.g. iGan 3
         ' gives -3, then 7. iGengDay is then iFirst - 1 days before today, so iGan 7 gives today
         ' itself.
@@ -107,8 +107,8 @@ Partial Public Class clsHuangLi
             End If
         End If
 
-        iJieQi24 = NewLateBinding.LateGet(Nothing, GetType(Math), tP2EFTTpDdevTJcmwC.zbPxagZoIwl(109040), New Object() {zclfWIwg0L(d, 24, 1)}, Nothing, Nothing, Nothing)
-        iLastJieQi24 = NewLateBinding.LateGet(Nothing, GetType(Math), tP2EFTTpDdevTJcmwC.zbPxagZoIwl(109054), New Object() {zclfWIwg0L(d - 1, 24, 1)}, Nothing, Nothing, Nothing)
+        iJieQi24 = NewLateBinding.LateGet(Nothing, GetType(Math), tP2EFTTpDdevTJcmwC.zbPxagZoIwl(109040), New Object() {SolarTermDayOfYear(d, 24, 1)}, Nothing, Nothing, Nothing)
+        iLastJieQi24 = NewLateBinding.LateGet(Nothing, GetType(Math), tP2EFTTpDdevTJcmwC.zbPxagZoIwl(109054), New Object() {SolarTermDayOfYear(d - 1, 24, 1)}, Nothing, Nothing, Nothing)
         iDaysFromDongZhi = iToday - iJieQi24
         ' Adds the previous year's D0 span so that last year's term-24 date and iToday are on one
         ' day scale.
@@ -130,15 +130,15 @@ Partial Public Class clsHuangLi
                 ' Outside December the count runs from last year's term 24. Both results are
                 ' 1-based.
                 iNine = NewLateBinding.LateGet(Nothing, GetType(Math), tP2EFTTpDdevTJcmwC.zbPxagZoIwl(109068), New Object() {iDaysFromLastDongZhi / 9}, Nothing, Nothing, Nothing) + 1
-                iDay = NewLateBinding.LateGet(Nothing, GetType(Math), tP2EFTTpDdevTJcmwC.zbPxagZoIwl(109082), New Object() {hXBfo4tRsp(iDaysFromLastDongZhi, 9)}, Nothing, Nothing, Nothing) + 1
+                iDay = NewLateBinding.LateGet(Nothing, GetType(Math), tP2EFTTpDdevTJcmwC.zbPxagZoIwl(109082), New Object() {RealMod(iDaysFromLastDongZhi, 9)}, Nothing, Nothing, Nothing) + 1
             End If
-            ' Bounds iNine before it indexes s6aenc3DQc.
+            ' Bounds iNine before it indexes LunarDayName.
             If iNine * 1 >= 0 And iNine * 1 <= 30 Then
-                strFulltime &= NewLateBinding.LateGet(s6aenc3DQc(iNine), Nothing, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(109096), New Object() {1}, Nothing, Nothing, Nothing) & tP2EFTTpDdevTJcmwC.zbPxagZoIwl(109110) & tP2EFTTpDdevTJcmwC.zbPxagZoIwl(109116) & iDay & tP2EFTTpDdevTJcmwC.zbPxagZoIwl(109122)
+                strFulltime &= NewLateBinding.LateGet(LunarDayName(iNine), Nothing, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(109096), New Object() {1}, Nothing, Nothing, Nothing) & tP2EFTTpDdevTJcmwC.zbPxagZoIwl(109110) & tP2EFTTpDdevTJcmwC.zbPxagZoIwl(109116) & iDay & tP2EFTTpDdevTJcmwC.zbPxagZoIwl(109122)
             End If
         End If
 
-        nGOfzZoeMv = strFulltime
+        ShuJiuText = strFulltime
 
     End Function
 

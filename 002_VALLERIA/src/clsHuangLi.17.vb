@@ -1,9 +1,9 @@
 Partial Public Class clsHuangLi
-    Private Function tZ0eZv6tfb(ByVal d)
+    Private Function JianChuChar(ByVal d)
         ' The index is d Mod 7, so d = 9 picks index 2.
-        tZ0eZv6tfb = "毕业执成危收开建除满平定执破".Chars(d Mod 7)
+        JianChuChar = "毕业执成危收开建除满平定执破".Chars(d Mod 7)
     End Function
-    Private Function cvved7Qykk(ByVal d)
+    Private Function MonthStartText(ByVal d)
         Dim t
         If d <= 0 Then
             ' A count of zero or less runs back into the previous year's twelfth month: d = 0
@@ -12,9 +12,9 @@ Partial Public Class clsHuangLi
         Else
             t = "从正月" & d & "开始算"
         End If
-        cvved7Qykk = t
+        MonthStartText = t
     End Function
-    Private Function flwex7GUrK(ByVal d)
+    Private Function DayFractionToTime(ByVal d)
         Dim v, r, s
         ' Both parts are truncated, not rounded: 0.5208 of a day is 12.4992 hours, giving "12:29".
         r = Math.Floor(d * 24)
@@ -24,7 +24,7 @@ Partial Public Class clsHuangLi
             s = "0" & s
         End If
         v = r & ":" & s
-        flwex7GUrK = v
+        DayFractionToTime = v
     End Function
     Public Function szodStr(ByVal v)
         szodStr = "摩羯水瓶双鱼白羊金牛双子巨蟹狮子处女天秤天蝎射手".Substring(2 * v, 2) & "座"
@@ -34,11 +34,11 @@ Partial Public Class clsHuangLi
         ' sixty-pair cycle.
         gzStr = "甲乙丙丁戊己庚辛壬癸".Chars(v Mod 10) & "子丑寅卯辰巳午未申酉戌亥".Chars(v Mod 12)
     End Function
-    Private Function s2ieO1HO4u(ByVal d)
-        s2ieO1HO4u = "鼠牛虎兔龙蛇马羊猴鸡狗猪".Chars(d)
+    Private Function ShengXiaoChar(ByVal d)
+        ShengXiaoChar = "鼠牛虎兔龙蛇马羊猴鸡狗猪".Chars(d)
     End Function
 
-    Private Function CyAehqHteG(d, e, h)
+    Private Function GetFestivalText(d, e, h)
         Dim m() As String = {"", "", "", "", "", "", "", "", "", "",
             "", "", "", "", "", "", "", "", "", "",
             "", "", "", "", "", "", "", "", "", "",
@@ -70,6 +70,6 @@ Partial Public Class clsHuangLi
         If Not String.IsNullOrEmpty(o) Then
             o = Mid(o, 1, Len(o) - 1)
         End If
-        CyAehqHteG = o
+        GetFestivalText = o
     End Function
 End Class

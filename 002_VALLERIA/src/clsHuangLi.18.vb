@@ -73,9 +73,9 @@ Partial Public Class clsHuangLi
         ' Multiplying by 1 forces a numeric compare; input matching neither branch returns an
         ' empty string.
         If d * 1 = 1 Then
-            yuanren = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(112350) & flwex7GUrK(e) & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(112360)
+            yuanren = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(112350) & DayFractionToTime(e) & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(112360)
         ElseIf (d = 15 Or d = 16) And e * 1 > 0 Then
-            yuanren = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(112366) & flwex7GUrK(e) & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(112376)
+            yuanren = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(112366) & DayFractionToTime(e) & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(112376)
         End If
         YuanRenText = yuanren
     End Function

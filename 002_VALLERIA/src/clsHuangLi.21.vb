@@ -1,20 +1,20 @@
 Partial Public Class clsHuangLi
-    Private Kl9e2poXZ6 As Object
+    Private LeapTableStartYear As Object
 
     Public Function leapMon(ByVal y As Object) As Object
         Dim monthText As String
         Dim offset As Object, tableLength As Integer
         monthText = ""
-        ' Years below -1187 are computed by rkQfMwNf9w instead of the table.
+        ' Years below -1187 are computed by EarlyLeapMonths instead of the table.
         If y * 1 < -1187 Then
-            monthText = CStr(rkQfMwNf9w(y))
+            monthText = CStr(EarlyLeapMonths(y))
         ElseIf y * 1 >= 1901 And y * 1 <= 2100 Then
             ' The leap-month table is blank: for the years it covers, ChineseLunisolarCalendar gives
             ' the leap month's place in the year (0 for none), one past the month it repeats.
             monthText = CStr(Math.Max(New Globalization.ChineseLunisolarCalendar().GetLeapMonth(CInt(y)) - 1, 0))
         Else
-            monthText = CStr("".Chars(CInt(y - Kl9e2poXZ6)))
-            offset = y - Kl9e2poXZ6
+            monthText = CStr("".Chars(CInt(y - LeapTableStartYear)))
+            offset = y - LeapTableStartYear
             tableLength = Len("00000002200111102102112220000001110111111100")
             ' Season words map to months 10 through 12. Any other text goes straight to CInt.
             Select Case monthText
@@ -72,6 +72,6 @@ Partial Public Class clsHuangLi
     ByVal c2 As Object, _
     ByVal c3 As Object _
     ) As Object
-        PeriodicTerm = cy4f6hLYUI(rate * x) * 2 * Math.PI + c0 - c2 * t * t - c3 * t * t * t
+        PeriodicTerm = FracPart(rate * x) * 2 * Math.PI + c0 - c2 * t * t - c3 * t * t * t
     End Function
 End Class

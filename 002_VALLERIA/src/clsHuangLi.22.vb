@@ -4,10 +4,10 @@ Option Explicit On
 Partial Public Class clsHuangLi
 
     ''求每年农历的闰月
-    Private GDweNusJBm() As Object
-    Private ln2euaAlNE() As Object
-    Private o3ReYy6Dd6() As Object
-    Private KAjepsqKSs() As Object
+    Private LeapMonthTable() As Object
+    Private EraBaseTable() As Object
+    Private EraOffsetTable() As Object
+    Private EraStepTable() As Object
 
     Private Function CalcLunarDate(ByVal y As Object, ByVal m As Object, ByVal d As Object, Optional ByVal dayx As Object = 1) As Object
         Dim sunAnomaly As Double, moonAnomaly As Double, latArg As Double, meanPhase As Double, sunCoef As Double, baseDay As Double, jd As Double, k As Double
@@ -33,7 +33,7 @@ Partial Public Class clsHuangLi
         ' Adds 8/24 of a day to the phase so new-moon days are counted in UTC+8.
         timeZone = 8
         resultDay = -1
-        jd = wNhf2Gdunh(y, m, d)
+        jd = JulianDayNumber(y, m, d)
         ' The search window runs from the day before the date to 30 days after, so the month
         ' containing the date is always among the candidates.
         jdPrev = jd - 1
@@ -46,12 +46,12 @@ Partial Public Class clsHuangLi
         centuryT = (y - 1899.5) / 100
         ' Together with baseDay and the 28*k and 1.53058868*k terms, each lunation advances
         ' 29+0.53058868 = 29.53058868 days.
-        meanPhase = BCjeKh36U4(kBase, centuryT, 0, 0.75933, 0.0002172, 0.000000155) + 0.53058868 * kBase - 0.000837 * centuryT + timeZone / 24 + 0.5
+        meanPhase = PeriodicTerm(kBase, centuryT, 0, 0.75933, 0.0002172, 0.000000155) + 0.53058868 * kBase - 0.000837 * centuryT + timeZone / 24 + 0.5
         sunCoef = 0.1734 - 0.000393 * centuryT
         baseDay = 693595 + 29 * kBase
-        sunAnomaly = BCjeKh36U4(kBase, centuryT, 0.08084821133, 359.2242 / radDeg, 0.0000333 / radDeg, 0.00000347 / radDeg)
-        moonAnomaly = BCjeKh36U4(kBase, centuryT, 0.07171366128, 306.0253 / radDeg, -0.0107306 / radDeg, -0.00001236 / radDeg)
-        latArg = BCjeKh36U4(kBase, centuryT, 0.08519585128, 21.2964 / radDeg, 0.0016528 / radDeg, 0.00000239 / radDeg)
+        sunAnomaly = PeriodicTerm(kBase, centuryT, 0.08084821133, 359.2242 / radDeg, 0.0000333 / radDeg, 0.00000347 / radDeg)
+        moonAnomaly = PeriodicTerm(kBase, centuryT, 0.07171366128, 306.0253 / radDeg, -0.0107306 / radDeg, -0.00001236 / radDeg)
+        latArg = PeriodicTerm(kBase, centuryT, 0.08519585128, 21.2964 / radDeg, 0.0016528 / radDeg, 0.00000239 / radDeg)
         k = kStart
         monthDays = 0
         tVal = 0
@@ -123,19 +123,19 @@ Partial Public Class clsHuangLi
             If eraIdx = -1 Then
                 eraBase = 0
             Else
-                eraBase = ln2euaAlNE(eraIdx)
+                eraBase = EraBaseTable(eraIdx)
             End If
 
             If eraIdx = -1 Then
                 eraStep = 0
             Else
-                eraStep = KAjepsqKSs(eraIdx)
+                eraStep = EraStepTable(eraIdx)
             End If
 
             If eraIdx = -1 Then
                 eraCount = 0
             Else
-                eraCount = monthIndex + o3ReYy6Dd6(eraIdx)
+                eraCount = monthIndex + EraOffsetTable(eraIdx)
             End If
 
             ' eraIdx -1 uses the computed new moon. Other eras take a linear rule from the tables.
@@ -148,13 +148,13 @@ Partial Public Class clsHuangLi
             ' The day corrections apply only on the computed path. corrA is indexed by
             ' monthIndex+15819.
             If eraIdx = -1 Then
-                corrA = GKaf8Nsklc(kBase + Math.Floor(k) + 15819)
+                corrA = GetDayCorrectionA(kBase + Math.Floor(k) + 15819)
             Else
                 corrA = 0
             End If
 
             If eraIdx = -1 Then
-                corrB = UvVfEedhYH(kBase + Math.Floor(k))
+                corrB = GetDayCorrectionB(kBase + Math.Floor(k))
             Else
                 corrB = 0
             End If
@@ -193,13 +193,13 @@ Partial Public Class clsHuangLi
                     End If
 
                     If eraIdx = -1 Then
-                        nextCorrA = GKaf8Nsklc(kBase + Math.Floor(k) + 15819 + 1)
+                        nextCorrA = GetDayCorrectionA(kBase + Math.Floor(k) + 15819 + 1)
                     Else
                         nextCorrA = 0
                     End If
 
                     If eraIdx = -1 Then
-                        nextCorrB = UvVfEedhYH(kBase + Math.Floor(k) + 1)
+                        nextCorrB = GetDayCorrectionB(kBase + Math.Floor(k) + 1)
                     Else
                         nextCorrB = 0
                     End If
@@ -216,7 +216,7 @@ Partial Public Class clsHuangLi
                         thisStart = Math.Floor(newMoonDay)
                     End If
 
-                    rVal = cy4f6hLYUI(newMoonDay)
+                    rVal = FracPart(newMoonDay)
                     lastK = k
                     resultDay = CInt(dayOffset + 1)
                     monthDays = nextStart - thisStart
@@ -279,7 +279,7 @@ Partial Public Class clsHuangLi
         ' The table covers years -1187 to 2302 at index y+1187. Other years give 0.
         leap = (y <= 2302 And y >= -1187)
         If leap Then
-            T1 = GDweNusJBm(y + 1187)
+            T1 = LeapMonthTable(y + 1187)
         End If
         leapNum = T1
     End Function

@@ -103,12 +103,12 @@ Partial Public Class clsHuangLi
         End If
 
         lunarMonthText = lunMon(sYear, sMonth, sDay, False)
-        apkerResult = apker535Gk(sYear, sMonth, sDay, 1)
+        apkerResult = CalcLunarDate(sYear, sMonth, sDay, 1)
         lunarDateText = lunDate(sYear, sMonth, sDay)    ' 阴历日期
-        ganZhiText = iX4fle4TmC(sYear, sMonth, sDay)
-        holidayText = kxBfUtDJEP(lunarYear, lunarMonthText, lunarDateText)
-        festivalText = CyAehqHteG(sYear, sMonth, sDay)
-        dayNumber = nGOfzZoeMv(sYear, sMonth, sDay)
+        ganZhiText = GetEraName(sYear, sMonth, sDay)
+        holidayText = GetHolidayText(lunarYear, lunarMonthText, lunarDateText)
+        festivalText = GetFestivalText(sYear, sMonth, sDay)
+        dayNumber = ShuJiuText(sYear, sMonth, sDay)
 
         strResult = ""
         extraText = holidayText

@@ -1,7 +1,7 @@
 Imports Microsoft.VisualBasic.CompilerServices
 
 Partial Public Class clsHuangLi
-    Private fiWRa9iyQI As Object
+    Private ArcSecPerRadian As Object
 
     'Time at which the Moon-Sun longitude difference reaches W
     Private Function MoonSunAngleToTime(ByVal W)
@@ -13,7 +13,7 @@ Partial Public Class clsHuangLi
         ' time; -1 uses every Moon term.
         t += (W - MoonSunAngle(t, 3, 3)) / v
         ' Replaces the mean rate with the actual relative rate at t before the finer steps.
-        v = MoonSpeed(t) - BXNfXGXMuq(t)
+        v = MoonSpeed(t) - SunSpeed(t)
         t += (W - MoonSunAngle(t, 20, 10)) / v
         t += (W - MoonSunAngle(t, -1, 60)) / v
         MoonSunAngleToTime = t
@@ -21,7 +21,7 @@ Partial Public Class clsHuangLi
 
     'Apparent longitude difference between Moon and Sun
     Private Function MoonSunAngle(ByVal T, ByVal moonTerms, ByVal sunTerms)
-        MoonSunAngle = MoonLon(T, moonTerms) + MoonLonAberration(T) - (LCwfB4UCqH(T, sunTerms) + gxc_sunLon(T) + Math.PI)
+        MoonSunAngle = MoonLon(T, moonTerms) + MoonLonAberration(T) - (EarthLon(T, sunTerms) + gxc_sunLon(T) + Math.PI)
     End Function
 
     'Moon's angular speed
@@ -53,8 +53,8 @@ Partial Public Class clsHuangLi
         Dim sum As Double
         Dim series, i, j, count, table
         Dim t2, t3, t4, t5, tn, dt, lon As Double
-        lGDf4aepcG()
-        table = ScORfY0Flr(xt)
+        InitArrays()
+        table = MoonSeriesTables(xt)
         lon = 0
         tn = 1
         t2 = T * T
@@ -63,7 +63,7 @@ Partial Public Class clsHuangLi
         t5 = t4 * T
         dt = T - 10
         If xt = 0 Then
-            lon += (3.81034409 + 8399.684730072 * T - 0.00003319 * t2 + 0.0000000311 * t3 - 0.0000000002033 * t4) * fiWRa9iyQI
+            lon += (3.81034409 + 8399.684730072 * T - 0.00003319 * t2 + 0.0000000311 * t3 - 0.0000000002033 * t4) * ArcSecPerRadian
             lon += 5028.792262 * T + 1.1124406 * t2 + 0.00007699 * t3 - 0.000023479 * t4 - 0.0000000178 * t5
             ' This quadratic correction applies only once T passes 10.
             If dt > 0 Then
@@ -95,7 +95,7 @@ Partial Public Class clsHuangLi
             lon += sum * tn
             tn *= T
         Next
-        If xt <> 2 Then lon /= fiWRa9iyQI
+        If xt <> 2 Then lon /= ArcSecPerRadian
         MoonSeriesCalc = lon
     End Function
 
@@ -112,7 +112,7 @@ Partial Public Class clsHuangLi
             - 0.03342 * Math.Cos(4.669257 + 628.307585 * t)) / v
         angle = MoonLon(t, 20) - (4.8950632 + 628.3319653318 * t + 0.000005297 * t * t _
             + 0.0334166 * Math.Cos(4.669257 + 628.307585 * t) + 0.0002061 * Math.Cos(2.67823 + 628.307585 * t) * t _
-            + 0.000349 * Math.Cos(4.6261 + 1256.61517 * t) - 20.5 / fiWRa9iyQI)
+            + 0.000349 * Math.Cos(4.6261 + 1256.61517 * t) - 20.5 / ArcSecPerRadian)
         v = 7771.38 - 914 * Math.Sin(0.7848 + 8328.691425 * t + 0.0001523 * t * t) _
             - 179 * Math.Sin(2.543 + 15542.7543 * t) - 160 * Math.Sin(0.1874 + 7214.0629 * t)
         ' Only this single step is taken after the first guess.

@@ -106,16 +106,16 @@ Partial Public Class clsHuangLi
         ' 0.5 - 0.5 - 8/24 = -1/3.
         frac = (hh + (mi + ss / 60) / 60) / 24 - 0.5 - tz / 24
         If gr = 1 Then
-            jd = RiefcHIQbL(yr, mo, dy) + 1721425 + frac
+            jd = GetTotalDays(yr, mo, dy) + 1721425 + frac
         Else
-            jd = RiefcHIQbL(yr, mo, dy) + 1721425 + frac
+            jd = GetTotalDays(yr, mo, dy) + 1721425 + frac
         End If
         JulianDay = jd
     End Function
     '计算星期 
     Public Function gWeek(ByVal y As Object, ByVal m As Object, ByVal d As Object) As Object
         Dim w
-        w = RiefcHIQbL(y, m, d) Mod 7
+        w = GetTotalDays(y, m, d) Mod 7
         ' VB Mod keeps the sign of the dividend, so negative remainders are moved into 0 to 6.
         If w * 1 < 0 Then w = w + 7
         gWeek = w

@@ -5,27 +5,11 @@
 Partial Public Class clsHuangLi
 
     '------- 日数、儒略日 -------
-    Private Function RiefcHIQbL(ByVal y, ByVal m, ByVal d)
-        Return GetTotalDays(y, m, d)
-    End Function
-
     Private Function getDayNum(ByVal y, ByVal m, ByVal d)
         Return GetTotalDays(y, m, d)
     End Function
 
-    Private Function wNhf2Gdunh(ByVal y, ByVal m, ByVal d)
-        Return JulianDayNumber(y, m, d)
-    End Function
-
-    Private Function BCjeKh36U4(ByVal x, ByVal t, ByVal rate, ByVal c0, ByVal c2, ByVal c3)
-        Return PeriodicTerm(x, t, rate, c0, c2, c3)
-    End Function
-
     '------- 取模、小数部分 -------
-    Private Function hXBfo4tRsp(ByVal d, ByVal e)
-        Return RealMod(d, e)
-    End Function
-
     Private Function posMod(ByVal d, ByVal e)
         Return RealMod(d, e)
     End Function
@@ -46,10 +30,6 @@ Partial Public Class clsHuangLi
         Return RealMod(d, e)
     End Function
 
-    Private Function cy4f6hLYUI(ByVal d)
-        Return FracPart(d)
-    End Function
-
     Private Function FractionPart(ByVal d)
         Return FracPart(d)
     End Function
@@ -67,45 +47,33 @@ Partial Public Class clsHuangLi
     End Function
 
     '------- 天干、地支序号 -------
-    Private Function lZ7fLR6Iy4(ByVal d)
-        Return Mod10(d)
-    End Function
-
     Private Function GetYearValue(ByVal d)
         Return Mod10(d)
     End Function
 
-    Private Function Fg9fJT36h8(ByVal d)
-        Return Mod12(d)
-    End Function
-
     '------- 节气 -------
     Private Function GetJieQi(ByVal y, ByVal jq, ByVal fix)
-        Return zclfWIwg0L(y, jq, fix)
+        Return SolarTermDayOfYear(y, jq, fix)
     End Function
 
     Private Function getJieQiTime(ByVal y, ByVal jq, ByVal fix)
-        Return zclfWIwg0L(y, jq, fix)
+        Return SolarTermDayOfYear(y, jq, fix)
     End Function
 
     Private Function getTermDayOfYear(ByVal y, ByVal jq, ByVal fix)
-        Return zclfWIwg0L(y, jq, fix)
+        Return SolarTermDayOfYear(y, jq, fix)
     End Function
 
     Private Function TermDays(ByVal y, ByVal jq, ByVal fix)
-        Return zclfWIwg0L(y, jq, fix)
+        Return SolarTermDayOfYear(y, jq, fix)
     End Function
 
     Private Function calcDayNum(ByVal y, ByVal jq, ByVal fix)
-        Return zclfWIwg0L(y, jq, fix)
+        Return SolarTermDayOfYear(y, jq, fix)
     End Function
 
     Private Function yearOffset(ByVal d, ByVal e)
         Return calcDateValue(d, e)
-    End Function
-
-    Private Function HtFefHVRJV(ByVal d)
-        Return PairText(d)
     End Function
 
     Private Function getJieQiName(ByVal d)
@@ -126,7 +94,7 @@ Partial Public Class clsHuangLi
     Private Function jqIndex(ByVal y, ByVal m, ByVal d)
         Dim k
         For k = 24 To 1 Step -1
-            If D0(y, m, d) >= Math.Floor(zclfWIwg0L(y, k, 1)) Then
+            If D0(y, m, d) >= Math.Floor(SolarTermDayOfYear(y, k, 1)) Then
                 Return k
             End If
         Next
@@ -134,10 +102,6 @@ Partial Public Class clsHuangLi
     End Function
 
     '------- 月日 -------
-    Private Function GFAf7IZjvd(ByVal yr, ByVal dayNum)
-        Return DayToMonthDay(yr, dayNum)
-    End Function
-
     Private Function GetMonthDay(ByVal yr, ByVal dayNum)
         Return DayToMonthDay(yr, dayNum)
     End Function
@@ -151,14 +115,10 @@ Partial Public Class clsHuangLi
     End Function
 
     Private Function formatTime(ByVal d)
-        Return flwex7GUrK(d)
+        Return DayFractionToTime(d)
     End Function
 
     '------- 农历日、月 -------
-    Private Function apker535Gk(ByVal y, ByVal m, ByVal d, Optional ByVal dayx = 1)
-        Return CalcLunarDate(y, m, d, dayx)
-    End Function
-
     Private Function getDayInfo(ByVal y, ByVal m, ByVal d, Optional ByVal dayx = 1)
         Return CalcLunarDate(y, m, d, dayx)
     End Function
@@ -175,20 +135,12 @@ Partial Public Class clsHuangLi
         Return CalcLunarDate(y, m, d, dayx)
     End Function
 
-    Private Function v2ZeDMsIOK(ByVal d)
-        Return LunarMonthName(d)
-    End Function
-
     Private Function getLunarMonthName(ByVal d)
         Return LunarMonthName(d)
     End Function
 
     Private Function getLunMonName(ByVal d)
         Return LunarMonthName(d)
-    End Function
-
-    Private Function s6aenc3DQc(ByVal d)
-        Return LunarDayName(d)
     End Function
 
     Private Function getLunarDayName(ByVal d)
@@ -200,16 +152,12 @@ Partial Public Class clsHuangLi
     End Function
 
     Private Function getShengXiao(ByVal d)
-        Return s2ieO1HO4u(d)
+        Return ShengXiaoChar(d)
     End Function
 
     '------- 年、月、日干支 -------
     Private Function getYearGanZhi(ByVal y, ByVal m, ByVal d, ByVal h, ByVal mi)
-        Return OM1fYLPLcj(y, m, d, h, mi)
-    End Function
-
-    Private Function qWef0rWwVZ(ByVal y, ByVal m, ByVal d, ByVal h, ByVal mi, ByVal s, ByVal mode)
-        Return OM1fYLPLcj(y, m, d, h, mi)
+        Return GetLiChunYearCycleIndex(y, m, d, h, mi)
     End Function
 
     Private Function GetLunarYear(ByVal y, ByVal m, ByVal d, ByVal h)
@@ -221,22 +169,14 @@ Partial Public Class clsHuangLi
     End Function
 
     Private Function getYueGanZhiStr(ByVal y, ByVal m, ByVal d, ByVal h, ByVal mi, ByVal s, ByVal mode)
-        Return BGffpaeMp8(y, m, d, h, mi, s, mode)
+        Return MonthGanZhiText(y, m, d, h, mi, s, mode)
     End Function
 
     Private Function getRiGanZhi(ByVal y, ByVal m, ByVal d, ByVal h, Optional ByVal TianGanType = "节气交接日(八字)", Optional ByVal BanZiShi = False)
-        Return t8mfVEMPCS(y, m, d, h, TianGanType, BanZiShi)
+        Return GetDayCycleIndex(y, m, d, h, TianGanType, BanZiShi)
     End Function
 
     '------- 节日 -------
-    Private Function iX4fle4TmC(ByVal y, ByVal m, ByVal d)
-        Return GetEraName(y, m, d)
-    End Function
-
-    Private Function kxBfUtDJEP(ByVal y, ByVal m, ByVal d)
-        Return GetHolidayText(y, m, d)
-    End Function
-
     '''<summary>
     ''' The record NongCalendarInfo returns; the routine that built it is not in the sources, so the
     ''' callers get "" (no information), as for a year out of range.
@@ -266,7 +206,7 @@ Partial Public Class clsHuangLi
     ''' <summary>
     ''' The leap months of the years before -1187 (leapMon); nothing in the sources fills it.
     ''' </summary>
-    Private rkQfMwNf9w As Object
+    Private EarlyLeapMonths As Object
 
     Private Class CallTable
         Public Shared Function CheckValue(ByVal Value As Object) As Boolean

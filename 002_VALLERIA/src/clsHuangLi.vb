@@ -5,12 +5,12 @@ Partial Public Class clsHuangLi
     Private FLjROF2pgC As Object()
     Private itZRDm0Lgl As Object()
     Private zrYRna2FLf As Object()
-    Private ScORfY0Flr As Object()
-    Private PS6RenbID7 As Object()
-    Private zEERR7IxEL As Object()
-    Private pudRq8TbbJ As Object()
-    Private uwpRStAPyU As Object()
-    Private Y6GRKELSmi As Object()
+    Private MoonSeriesTables As Object()
+    Private MoonLonSeries As Object()
+    Private MoonLonSeries0 As Object()
+    Private MoonLonSeries1 As Object()
+    Private MoonLonSeries2 As Object()
+    Private MoonLonSeries3 As Object()
     Private z6KRrK0oaT As Object()
     Private HQfRyDuleF As Object()
     Private uutR1qSkh5 As Object()
@@ -27,10 +27,10 @@ Partial Public Class clsHuangLi
     ''' </summary>
     Private Sub InitArrays()
 
-        PS6RenbID7(0) = zEERR7IxEL
-        PS6RenbID7(1) = pudRq8TbbJ
-        PS6RenbID7(2) = uwpRStAPyU
-        PS6RenbID7(3) = Y6GRKELSmi
+        MoonLonSeries(0) = MoonLonSeries0
+        MoonLonSeries(1) = MoonLonSeries1
+        MoonLonSeries(2) = MoonLonSeries2
+        MoonLonSeries(3) = MoonLonSeries3
 
         z6KRrK0oaT(0) = HQfRyDuleF
         z6KRrK0oaT(1) = uutR1qSkh5
@@ -40,11 +40,11 @@ Partial Public Class clsHuangLi
         wbPRQowJqi(1) = VSrRHmLaws
         wbPRQowJqi(2) = NOeRIHXGgA
 
-        ' ScORfY0Flr becomes a two-level table: its entries hold four, three and three arrays in
+        ' MoonSeriesTables becomes a two-level table: its entries hold four, three and three arrays in
         ' that order.
-        ScORfY0Flr(0) = PS6RenbID7
-        ScORfY0Flr(1) = z6KRrK0oaT
-        ScORfY0Flr(2) = wbPRQowJqi
+        MoonSeriesTables(0) = MoonLonSeries
+        MoonSeriesTables(1) = z6KRrK0oaT
+        MoonSeriesTables(2) = wbPRQowJqi
 
         DpuRxSFPjR(0) = yhMRZyrrkN
         DpuRxSFPjR(1) = FLjROF2pgC
