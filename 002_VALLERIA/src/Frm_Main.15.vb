@@ -25,104 +25,104 @@ Partial Public Class Frm_Main
             '需要重新登录时隐藏主窗体，显示登录窗体
             If App_Login_Show_State = 100 Then
                 Me.Visible = False
-                Dim jjj1 As Frm_Login
-                jjj1 = Frm_Login
+                Dim FrmLogin As Frm_Login
+                FrmLogin = Frm_Login
                 ' Timer ticks keep arriving while the modal login is open. The Visible check stops
                 ' a second ShowDialog from being started on those ticks.
-                If Not jjj1.Visible Then
-                    jjj1.ShowDialog()
-                    jjj1.Activate()
+                If Not FrmLogin.Visible Then
+                    FrmLogin.ShowDialog()
+                    FrmLogin.Activate()
                 End If
-                jjj1 = Nothing
+                FrmLogin = Nothing
                 ' Only reached after the login dialog closes, so the re-login prompt is not raised
                 ' again on later ticks.
                 App_Login_Show_State = 1
             End If
             '登录窗体显示时刷新时间
-            Dim jjj2 As Frm_Login
-            jjj2 = Frm_Login
-            If jjj2.Visible Then
-                jjj2.DisplayDateTime()
+            Dim FrmLoginTime As Frm_Login
+            FrmLoginTime = Frm_Login
+            If FrmLoginTime.Visible Then
+                FrmLoginTime.DisplayDateTime()
             End If
-            jjj2 = Nothing
+            FrmLoginTime = Nothing
             '每5次执行一次检查
             If Frm_Main_Close_TickCount Mod 5 = 0 Then
                 Refresh_Main_Status()
                 Check_Timed_Tasks()
                 '提醒窗体显示时刷新提醒信息
-                Dim jjj3 As Frm_Notify_Date_Tip
-                jjj3 = Frm_Notify_Date_Tip
-                If jjj3.Visible Then
-                    jjj3.getNotifyTipInfo()
+                Dim FrmNotifyDateTip As Frm_Notify_Date_Tip
+                FrmNotifyDateTip = Frm_Notify_Date_Tip
+                If FrmNotifyDateTip.Visible Then
+                    FrmNotifyDateTip.getNotifyTipInfo()
                 End If
-                jjj3 = Nothing
+                FrmNotifyDateTip = Nothing
                 '日记窗体显示时刷新日期
-                Dim jjj4 As Frm_Calendar_Diary
-                jjj4 = Frm_Calendar_Diary
-                If jjj4.Visible Then
-                    jjj4.lbTime.Text = Format(Now, "yyyy-MM-dd") & " " & Get_Hour_Name(Hour(Now))
+                Dim FrmCalendarDiary As Frm_Calendar_Diary
+                FrmCalendarDiary = Frm_Calendar_Diary
+                If FrmCalendarDiary.Visible Then
+                    FrmCalendarDiary.lbTime.Text = Format(Now, "yyyy-MM-dd") & " " & Get_Hour_Name(Hour(Now))
                 End If
-                jjj4 = Nothing
+                FrmCalendarDiary = Nothing
                 '节假日提醒窗体超过40秒自动关闭
-                Dim jjj5 As Frm_Holiday_Warning
-                jjj5 = Frm_Holiday_Warning
-                If jjj5.Visible And jjj5.isCurrFormLoadAndOpened Then
+                Dim FrmHolidayWarning As Frm_Holiday_Warning
+                FrmHolidayWarning = Frm_Holiday_Warning
+                If FrmHolidayWarning.Visible And FrmHolidayWarning.isCurrFormLoadAndOpened Then
                     ' Seconds since the window recorded currTime. For example, 10:00:00 to
                     ' 10:00:41 gives 41, which is over 40, so the window closes.
-                    Dim h As Integer = CInt(DateDiff(DateInterval.Second, jjj5.currTime, Now))
+                    Dim h As Integer = CInt(DateDiff(DateInterval.Second, FrmHolidayWarning.currTime, Now))
                     If h > 40 Then
-                        jjj5.Close()
+                        FrmHolidayWarning.Close()
                     End If
                 End If
-                jjj5 = Nothing
+                FrmHolidayWarning = Nothing
                 '存款提醒窗体超过30秒自动关闭
-                Dim jjj6 As Frm_Bank_Save_Warning
-                jjj6 = Frm_Bank_Save_Warning
-                If jjj6.Visible And jjj6.isCurrFormLoadAndOpened Then
+                Dim FrmBankSaveWarning As Frm_Bank_Save_Warning
+                FrmBankSaveWarning = Frm_Bank_Save_Warning
+                If FrmBankSaveWarning.Visible And FrmBankSaveWarning.isCurrFormLoadAndOpened Then
                     '计算上次操作时间至今已超多少秒
-                    Dim m_time_sec As Integer = CInt(DateDiff(DateInterval.Second, jjj6.currTime, Now))
+                    Dim m_time_sec As Integer = CInt(DateDiff(DateInterval.Second, FrmBankSaveWarning.currTime, Now))
                     If m_time_sec > 30 Then
-                        jjj6.Close()
+                        FrmBankSaveWarning.Close()
                     End If
                 End If
-                jjj6 = Nothing
+                FrmBankSaveWarning = Nothing
                 '详细信息窗体
-                Dim jjj7 As Frm_Calendar_More_Detail
-                jjj7 = Frm_Calendar_More_Detail
-                If jjj7.Visible Then
-                    If jjj7.isCloseCurrForm Then
-                        jjj7.Close()
+                Dim FrmCalendarMoreDetail As Frm_Calendar_More_Detail
+                FrmCalendarMoreDetail = Frm_Calendar_More_Detail
+                If FrmCalendarMoreDetail.Visible Then
+                    If FrmCalendarMoreDetail.isCloseCurrForm Then
+                        FrmCalendarMoreDetail.Close()
                     End If
-                    If Not Is_Null_Or_Empty_Str(jjj7.strCompletePercent) Then
-                        Dim str交班提示 As String = jjj7.rtInfoStart + jjj7.strCompletePercent
-                        jjj7.rtbDataView.Text = str交班提示
-                        jjj7.rtbDataView.Refresh()
-                        If InStr(jjj7.strCompletePercent, "") > 0 Then
-                            jjj7.strCompletePercent = ""
-                            jjj7.rtbDataView.Text = jjj7.rtDisplayString
+                    If Not Is_Null_Or_Empty_Str(FrmCalendarMoreDetail.strCompletePercent) Then
+                        Dim str交班提示 As String = FrmCalendarMoreDetail.rtInfoStart + FrmCalendarMoreDetail.strCompletePercent
+                        FrmCalendarMoreDetail.rtbDataView.Text = str交班提示
+                        FrmCalendarMoreDetail.rtbDataView.Refresh()
+                        If InStr(FrmCalendarMoreDetail.strCompletePercent, "") > 0 Then
+                            FrmCalendarMoreDetail.strCompletePercent = ""
+                            FrmCalendarMoreDetail.rtbDataView.Text = FrmCalendarMoreDetail.rtDisplayString
                         End If
                     End If
                 End If
-                jjj7 = Nothing
+                FrmCalendarMoreDetail = Nothing
                 '延时关机提示窗体
-                Dim jjj8 As Frm_YanShiShutdownTip
-                jjj8 = Frm_YanShiShutdownTip
+                Dim FrmYanShiShutdownTip As Frm_YanShiShutdownTip
+                FrmYanShiShutdownTip = Frm_YanShiShutdownTip
                 ' The tip is shown only while it is hidden, so a later pass does not show it
                 ' again.
-                If Not jjj8.Visible Then
+                If Not FrmYanShiShutdownTip.Visible Then
                     ' Needs a positive delay in minutes, a non-negative lead in seconds, and a
                     ' shutdown type.
-                    If jjj8.ShutAfterMinute > 0 And jjj8.ShutAheadSecond >= 0 And Not (jjj8.strShutdownType = "") Then
+                    If FrmYanShiShutdownTip.ShutAfterMinute > 0 And FrmYanShiShutdownTip.ShutAheadSecond >= 0 And Not (FrmYanShiShutdownTip.strShutdownType = "") Then
                         '重新计算时间
-                        Dim intShutTimeDiff As Integer = CInt(DateDiff(DateInterval.Second, jjj8.currSetShutdownTime, Now))
+                        Dim intShutTimeDiff As Integer = CInt(DateDiff(DateInterval.Second, FrmYanShiShutdownTip.currSetShutdownTime, Now))
                         ' The delay is in minutes, and the difference is in seconds. A value of 3
                         ' shows the tip once 180 seconds have passed since currSetShutdownTime.
-                        If intShutTimeDiff >= jjj8.ShutAfterMinute * 60 Then
+                        If intShutTimeDiff >= FrmYanShiShutdownTip.ShutAfterMinute * 60 Then
                             Frm_YanShiShutdownTip.Show()
                         End If
                     End If
                 End If
-                jjj8 = Nothing
+                FrmYanShiShutdownTip = Nothing
             End If
             '每100次执行一次
             If Frm_Main_Close_TickCount Mod 100 = 0 Then
@@ -163,14 +163,14 @@ Partial Public Class Frm_Main
             Cancel_TopMost()
         End If
         Clear_Login_Info()
-        Dim jjj1 As Frm_Login
-        jjj1 = Frm_Login
-        If Not jjj1.Visible Then
+        Dim FrmLogin As Frm_Login
+        FrmLogin = Frm_Login
+        If Not FrmLogin.Visible Then
             ' ShowDialog blocks this handler until the login window closes.
-            jjj1.ShowDialog()
-            jjj1.Activate()
+            FrmLogin.ShowDialog()
+            FrmLogin.Activate()
         End If
-        jjj1 = Nothing
+        FrmLogin = Nothing
     End Sub
 
     Private Sub Menu_System_Tool_Click(ByVal d As Object, ByVal e As System.EventArgs)

@@ -1,5 +1,4 @@
 Imports cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh
-Imports VALLERIA.c9Ibrk3claKpxOlSbW
 Imports System.Security.Cryptography
 Imports System.Drawing.Imaging
 Imports System.Management
@@ -20,13 +19,13 @@ Partial Public Class Frm_Main
         End If
         ' The permission lookup is keyed on the form's Name. Renaming the form changes which
         ' permission entry governs this command.
-        If User_Operation_Allowed(GblbDxXSK98LIB7PfZ.LqSSeFb9t.Frm_Family_Member_Mgr.Name) = False Then
+        If User_Operation_Allowed(My.Forms.Frm_Family_Member_Mgr.Name) = False Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(571912), vbOKOnly + vbExclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(571942))
             Exit Sub
         End If
         ' yMqxgFBfJ0p runs only after both checks pass, and always before the screen is opened.
         ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.yMqxgFBfJ0p()
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.kFRxIdMikOt(GblbDxXSK98LIB7PfZ.LqSSeFb9t.Frm_Family_Member_Mgr)
+        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.kFRxIdMikOt(My.Forms.Frm_Family_Member_Mgr)
     End Sub
     Private Sub MenuActionOne_Click(ByVal d As Object, ByVal e As System.EventArgs)
         ' This command runs neither the readiness check nor the permission check, and always
@@ -44,12 +43,12 @@ Partial Public Class Frm_Main
             ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.NO1xHnRY19v()
             Exit Sub
         End If
-        If User_Operation_Allowed(GblbDxXSK98LIB7PfZ.LqSSeFb9t.Frm_House_Mgr.Name) = False Then
+        If User_Operation_Allowed(My.Forms.Frm_House_Mgr.Name) = False Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(572030), vbOKOnly + vbExclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(572060))
             Exit Sub
         End If
         ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.yMqxgFBfJ0p()
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.kFRxIdMikOt(GblbDxXSK98LIB7PfZ.LqSSeFb9t.Frm_House_Mgr)
+        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.kFRxIdMikOt(My.Forms.Frm_House_Mgr)
 
     End Sub
 
@@ -65,12 +64,12 @@ Partial Public Class Frm_Main
             ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.NO1xHnRY19v()
             Exit Sub
         End If
-        If User_Operation_Allowed(GblbDxXSK98LIB7PfZ.LqSSeFb9t.Frm_Finance_Forecast.Name) = False Then
+        If User_Operation_Allowed(My.Forms.Frm_Finance_Forecast.Name) = False Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(572148), vbOKOnly + vbExclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(572178))
             Exit Sub
         End If
         ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.yMqxgFBfJ0p()
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.kFRxIdMikOt(GblbDxXSK98LIB7PfZ.LqSSeFb9t.Frm_Finance_Forecast)
+        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.kFRxIdMikOt(My.Forms.Frm_Finance_Forecast)
 
     End Sub
 
@@ -82,12 +81,12 @@ Partial Public Class Frm_Main
         End If
         ' This second forecast command checks the same permission and opens the same form instance
         ' as FinanceForecast_Click. Only its message keys differ.
-        If User_Operation_Allowed(GblbDxXSK98LIB7PfZ.LqSSeFb9t.Frm_Finance_Forecast.Name) = False Then
+        If User_Operation_Allowed(My.Forms.Frm_Finance_Forecast.Name) = False Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(572266), vbOKOnly + vbExclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(572296))
             Exit Sub
         End If
         ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.yMqxgFBfJ0p()
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.kFRxIdMikOt(GblbDxXSK98LIB7PfZ.LqSSeFb9t.Frm_Finance_Forecast)
+        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.kFRxIdMikOt(My.Forms.Frm_Finance_Forecast)
     End Sub
     Private Sub LockSystem_Click(ByVal d As Object, ByVal e As System.EventArgs)
         ' Locking is available without the readiness or permission checks that guard the feature
@@ -112,12 +111,12 @@ Partial Public Class Frm_Main
             ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.NO1xHnRY19v()
             Exit Sub
         End If
-        If User_Operation_Allowed(GblbDxXSK98LIB7PfZ.LqSSeFb9t.Frm_Payout_Analysis.Name) = False Then
+        If User_Operation_Allowed(My.Forms.Frm_Payout_Analysis.Name) = False Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(572384), vbOKOnly + vbExclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(572414))
             Exit Sub
         End If
         ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.yMqxgFBfJ0p()
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.kFRxIdMikOt(GblbDxXSK98LIB7PfZ.LqSSeFb9t.Frm_Payout_Analysis)
+        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.kFRxIdMikOt(My.Forms.Frm_Payout_Analysis)
     End Sub
     Private Sub IncomeAnalysis_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles MenuIncomeAnalysis.Click
         If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.VJYxHKkUQio() = False Then
@@ -125,12 +124,12 @@ Partial Public Class Frm_Main
             ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.NO1xHnRY19v()
             Exit Sub
         End If
-        If User_Operation_Allowed(GblbDxXSK98LIB7PfZ.LqSSeFb9t.Frm_Income_Analysis.Name) = False Then
+        If User_Operation_Allowed(My.Forms.Frm_Income_Analysis.Name) = False Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(572502), vbOKOnly + vbExclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(572532))
             Exit Sub
         End If
         ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.yMqxgFBfJ0p()
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.kFRxIdMikOt(GblbDxXSK98LIB7PfZ.LqSSeFb9t.Frm_Income_Analysis)
+        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.kFRxIdMikOt(My.Forms.Frm_Income_Analysis)
     End Sub
 
     Private Sub IPBalanceAnalysis_Click(ByVal d As Object, ByVal e As System.EventArgs)
@@ -139,12 +138,12 @@ Partial Public Class Frm_Main
             ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.NO1xHnRY19v()
             Exit Sub
         End If
-        If User_Operation_Allowed(GblbDxXSK98LIB7PfZ.LqSSeFb9t.Frm_I_P_Balance_Analysis.Name) = False Then
+        If User_Operation_Allowed(My.Forms.Frm_I_P_Balance_Analysis.Name) = False Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(572620), vbOKOnly + vbExclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(572650))
             Exit Sub
         End If
         ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.yMqxgFBfJ0p()
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.kFRxIdMikOt(GblbDxXSK98LIB7PfZ.LqSSeFb9t.Frm_I_P_Balance_Analysis)
+        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.kFRxIdMikOt(My.Forms.Frm_I_P_Balance_Analysis)
     End Sub
 
     Private Sub PayoutMgr_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles MenuPayout.Click
@@ -153,13 +152,13 @@ Partial Public Class Frm_Main
             ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.NO1xHnRY19v()
             Exit Sub
         End If
-        If User_Operation_Allowed(GblbDxXSK98LIB7PfZ.LqSSeFb9t.Frm_Payout_Mgr.Name) = False Then
+        If User_Operation_Allowed(My.Forms.Frm_Payout_Mgr.Name) = False Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(572738), vbOKOnly + vbExclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(572768))
             Exit Sub
         End If
         ' Unlike most screens here, this one opens through zNnxIxxrC3f, and yMqxgFBfJ0p is not
         ' called first. Keep that difference in mind when making the handlers alike.
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.zNnxIxxrC3f(GblbDxXSK98LIB7PfZ.LqSSeFb9t.Frm_Payout_Mgr)
+        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.zNnxIxxrC3f(My.Forms.Frm_Payout_Mgr)
     End Sub
 
     Private Sub IncomeMgr_Click(ByVal d As Object, ByVal e As System.EventArgs) Handles MenuIncome.Click
@@ -168,13 +167,13 @@ Partial Public Class Frm_Main
             ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.NO1xHnRY19v()
             Exit Sub
         End If
-        If User_Operation_Allowed(GblbDxXSK98LIB7PfZ.LqSSeFb9t.Frm_Income_Mgr.Name) = False Then
+        If User_Operation_Allowed(My.Forms.Frm_Income_Mgr.Name) = False Then
             MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(572856), vbOKOnly + vbExclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(572886))
             Exit Sub
         End If
         ' This takes the same path as the payout manager: zNnxIxxrC3f, with no yMqxgFBfJ0p call
         ' before it.
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.zNnxIxxrC3f(GblbDxXSK98LIB7PfZ.LqSSeFb9t.Frm_Income_Mgr)
+        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.zNnxIxxrC3f(My.Forms.Frm_Income_Mgr)
     End Sub
 
 End Class

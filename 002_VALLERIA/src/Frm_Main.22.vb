@@ -241,26 +241,26 @@ Partial Public Class Frm_Main
 
             '弹出事物提醒窗
             Dim blnFormIsHaided As Boolean
-            Dim evo As Frm_Notify_Date_Tip
+            Dim FrmNotifyDateTip As Frm_Notify_Date_Tip
 
             ' The popup only opens after an earlier left single click has armed it on mouse-up.
             ' Because mouse-down fires before mouse-up, arming affects the next press, not the
             ' current one.
             If NotifyForm_Popup_Enabled = False Then Exit Sub
 
-            evo = Frm_Notify_Date_Tip
-            blnFormIsHaided = Not evo.Visible
+            FrmNotifyDateTip = Frm_Notify_Date_Tip
+            blnFormIsHaided = Not FrmNotifyDateTip.Visible
 
             ' Show only when hidden, so a press on an already visible tip does nothing and keeps
             ' the earlier popup time.
             If blnFormIsHaided = True Then
                 '最后弹出时间
                 Last_Popup_Form_Time = Now
-                evo.Show()
+                FrmNotifyDateTip.Show()
             End If
 
             ' This only drops the local reference; the tip form stays open.
-            evo = Nothing
+            FrmNotifyDateTip = Nothing
 
 
         Catch ex As Exception
@@ -287,7 +287,7 @@ Partial Public Class Frm_Main
 
             End If
 
-            Dim evo As Frm_Notify_Date_Tip
+            Dim FrmNotifyDateTip As Frm_Notify_Date_Tip
             Dim blnFormIsShown As Boolean
 
             NotifyForm_Popup_Enabled = False
@@ -295,13 +295,13 @@ Partial Public Class Frm_Main
             '最后弹出时间
             Last_Popup_Form_Time = Now
 
-            evo = Frm_Notify_Date_Tip
-            blnFormIsShown = evo.Visible
+            FrmNotifyDateTip = Frm_Notify_Date_Tip
+            blnFormIsShown = FrmNotifyDateTip.Visible
             ' Close is called only when the form is visible.
             If blnFormIsShown = True Then
-                evo.Close()
+                FrmNotifyDateTip.Close()
             End If
-            evo = Nothing
+            FrmNotifyDateTip = Nothing
 
 
         Catch ex As Exception

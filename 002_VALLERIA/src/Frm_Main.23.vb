@@ -17,7 +17,7 @@ Partial Public Class Frm_Main
 
     Private ecnd9i1fcaX As Boolean
 
-    Private Ytld95FLAIo As Object
+    Private notifyClickTime As Object
 
     Private Sub NotifyIconMain_MouseClick(ByVal d As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles JALTAZO_Notify.MouseClick
         Dim FrmNotifyDateTip As Frm_Notify_Date_Tip
@@ -30,7 +30,7 @@ Partial Public Class Frm_Main
                 Return
             End If
             ecnd9i1fcaX = False
-            Ytld95FLAIo = Now
+            notifyClickTime = Now
             Dim IsNoteDateNotifyTipShowingFlag As Boolean
             FrmNotifyDateTip = Frm_Notify_Date_Tip
             IsNoteDateNotifyTipShowingFlag = FrmNotifyDateTip.Visible

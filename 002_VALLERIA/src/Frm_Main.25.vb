@@ -635,11 +635,3 @@ Partial Public Class Frm_Main
 #End Region
 
 End Class
-
-Friend NotInheritable Class GblbDxXSK98LIB7PfZ
-    Friend Shared ReadOnly Property LqSSeFb9t As My.MyProject.MyForms
-        Get
-            Return My.Forms
-        End Get
-    End Property
-End Class

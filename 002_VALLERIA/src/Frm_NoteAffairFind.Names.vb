@@ -4,10 +4,6 @@
 ''' </summary>
 Partial Public Class Frm_NoteAffairFind
 
-    Friend Function FiVk9D4WkSi() As TextBox
-        Return txtFind
-    End Function
-
 End Class
 
 Class ZdbMoveForm

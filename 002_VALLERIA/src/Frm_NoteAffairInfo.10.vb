@@ -4,7 +4,7 @@ Partial Public Class Frm_NoteAffairInfo
 
 #Region "定义局部变量"
 
-    Private AabdT07Oka2 As Integer '记录每次搜索的开始位置
+    Private findStartPos As Integer '记录每次搜索的开始位置
 #End Region
 
 #Region "替换全部文本"
@@ -15,22 +15,22 @@ Partial Public Class Frm_NoteAffairInfo
         Dim lenFind As Integer
         Try
             '1、初始化
-            AabdT07Oka2 = 0
-            lenFind = aygkG9w6nqs().TextLength
-            rtb = aygkG9w6nqs()
+            findStartPos = 0
+            lenFind = txtNoteInfo.TextLength
+            rtb = txtNoteInfo
             '2、循环搜索
-            isFound = Not AabdT07Oka2 = -1
+            isFound = Not findStartPos = -1
             While isFound
                 '往后位移
-                AabdT07Oka2 += lenStr
+                findStartPos += lenStr
                 '查找开始
-                AabdT07Oka2 = rtb.Find(txtFind, AabdT07Oka2, RichTextBoxFinds.MatchCase)
+                findStartPos = rtb.Find(txtFind, findStartPos, RichTextBoxFinds.MatchCase)
                 If rtb.SelectedText = txtFind Then
                     rtb.SelectedText = rtb.SelectedText.Replace(txtFind, txtReplace)
                     lenStr = Len(txtReplace)
                 End If
                 ' Find returns -1 when there is no further match, which ends the loop.
-                isFound = Not AabdT07Oka2 = -1
+                isFound = Not findStartPos = -1
             End While
             rtb = Nothing
         Catch ex As Exception
@@ -54,14 +54,14 @@ Partial Public Class Frm_NoteAffairInfo
 
 #Region "显示查找替换窗体"
 
-    Private Sub kjydGzf5nNg(Optional ByVal isShowFindFrom As Boolean = False)
+    Private Sub ShowFindReplaceForm(Optional ByVal isShowFindFrom As Boolean = False)
         Dim frmFind As Frm_NoteAffairFind
         Dim strFind As String
         Dim isOpenedFindFrom As Boolean = False '查找窗体是否已打开
         strFind = ""
-        aygkG9w6nqs().Focus()
+        txtNoteInfo.Focus()
         '获取查找的内容
-        strFind = aygkG9w6nqs().SelectedText
+        strFind = txtNoteInfo.SelectedText
         frmFind = Frm_NoteAffairFind
         If isShowFindFrom Then
             frmFind.displayReplaceInterface()
@@ -73,7 +73,7 @@ Partial Public Class Frm_NoteAffairInfo
         ' An open dialog only gets the new search text and is shown again, keeping its current
         ' position.
         If isOpenedFindFrom Then
-            frmFind.FiVk9D4WkSi().Text = strFind
+            frmFind.txtFind.Text = strFind
             frmFind.Visible = True
             Return
         End If
@@ -100,21 +100,21 @@ Partial Public Class Frm_NoteAffairInfo
 #Region "查看修改记录"
 
 
-    Private Sub sNcdcherlZb()
+    Private Sub ViewModifyRecord()
         Dim Pk As Object
         Dim dgv As DataGridView
         Try
-            If hGUdT8cMehq Then
+            If isDiagnoseShown Then
                 Exit Sub
             End If
             '获取dgv
-            dgv = tR2Mjd7AQvd()
+            dgv = DataView
             If dgv.SelectedRows.Count < 1 Then
                 MsgBox("请选择当前要查看的事项", MsgBoxStyle.Exclamation, "提示")
                 Exit Sub
             End If
             Pk = dgv.SelectedRows(0).Cells(0).Value
-            zL2dGUaHOn8(Pk)
+            ShowModifyRecord(Pk)
             dgv = Nothing
         Catch ex As Exception
 
@@ -127,17 +127,17 @@ Partial Public Class Frm_NoteAffairInfo
 
 #Region "切换记录"
 
-    Private Sub f7WdcdA5PPU()
+    Private Sub SwitchRecord()
         Dim Pk As Object, dgv As DataGridView
         Dim rtb As rtbPrint.rtbPrintCtrl.rtbPrintCtrl
         Dim isEditMode As Boolean
 
         Try
-            isEditMode = hGUdT8cMehq
+            isEditMode = isDiagnoseShown
             If isEditMode Then
                 Exit Sub
             End If
-            dgv = tR2Mjd7AQvd()
+            dgv = DataView
             isEditMode = dgv.SelectedRows.Count < 1
             If isEditMode Then
                 MsgBox("请先选择具体的事项！", MsgBoxStyle.Exclamation, "提示")
@@ -148,13 +148,13 @@ Partial Public Class Frm_NoteAffairInfo
             ' unchanged without a message.
             isEditMode = IsDate(Pk)
             If isEditMode Then
-                IThkrGZcDfu.Value = CDate(Pk)
-                rtb = aygkG9w6nqs()
+                DateTimePicker1.Value = CDate(Pk)
+                rtb = txtNoteInfo
                 rtb.Visible = True
-                tR2Mjd7AQvd.Visible = False
-                IThkrGZcDfu.Enabled = True
-                DCAM8DdD2Te.Visible = True
-                QMikrEfeEx0.Visible = False
+                DataView.Visible = False
+                DateTimePicker1.Enabled = True
+                CmdSave.Visible = True
+                cmdNewNote.Visible = False
                 rtb = Nothing
             End If
             dgv = Nothing
@@ -169,7 +169,7 @@ Partial Public Class Frm_NoteAffairInfo
 
 #Region "判断内容是否退出"
 
-    Private Sub yvjdcxweuyr()
+    Private Sub CheckNoteModified()
         Dim strText As String = ""
         Dim strRtf As String = ""
         Dim recDate As Object = Nothing
@@ -180,24 +180,24 @@ Partial Public Class Frm_NoteAffairInfo
             ' content use the filtered note, and a quote removed by the filter alone counts as a
             ' change.
             rtfFilterUnOkChar()
-            strText = aygkG9w6nqs().Text
-            strRtf = aygkG9w6nqs().Rtf
-            isChanged = (OSmdTuJhAXa <> strRtf) And Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(OSmdTuJhAXa)
+            strText = txtNoteInfo.Text
+            strRtf = txtNoteInfo.Rtf
+            isChanged = (loadedNoteInfo <> strRtf) And Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(loadedNoteInfo)
             If Not isChanged Then
                 Exit Sub
             End If
-            recDate = s5HdTYjgxl5
+            recDate = loadedNoteDate
             ' CDate throws if the stored record time is not a date, and the catch below reports it
             ' as a save failure.
             strDate = Format(CDate(recDate), "yyyy-MM-dd HH:mm")
             isChanged = MsgBox(strDate & " 的记录内容已修改，是否保存？", MsgBoxStyle.YesNo Or MsgBoxStyle.Exclamation, "提示") = MsgBoxResult.Yes
             If isChanged Then
-                J1rdGbkarIw(recDate, mx7krBPK4Xr().Text, strText, strRtf, aygkG9w6nqs().BackColor, True)
-                aygkG9w6nqs().Rtf = strRtf
+                Save_RTFInfo(recDate, Label2.Text, strText, strRtf, txtNoteInfo.BackColor, True)
+                txtNoteInfo.Rtf = strRtf
             Else
                 ' Declining restores the RTF captured when the record was loaded, which discards
                 ' both the edits and the filtering.
-                aygkG9w6nqs().Rtf = OSmdTuJhAXa
+                txtNoteInfo.Rtf = loadedNoteInfo
             End If
         Catch ex As Exception
             MsgBox("保存修改时发生异常:" & ex.Message, MsgBoxStyle.Exclamation, "提示")

@@ -2,22 +2,22 @@ Imports VALLERIA.cV0f4diHATHKN6iuuF
 Partial Public Class Frm_NoteAffairInfo
     Inherits Form
 
-    Private OSmdTuJhAXa As Object
-    Private s5HdTYjgxl5 As Object
-    Private I8vdTVcLSj4 As Boolean
-    Private hGUdT8cMehq As Boolean
+    Private loadedNoteInfo As Object
+    Private loadedNoteDate As Object
+    Private isFillingData As Boolean
+    Private isDiagnoseShown As Boolean
 
-    Private Sub wFvdGBfNUbJ()
+    Private Sub LoadFormData()
         Try
             ' The flag stays True while the controls are filled. It is cleared before JS1dGt3l1Ab
             ' and uRedGaOxPiS run.
-            I8vdTVcLSj4 = True
+            isFillingData = True
 
             Dim strSql As Object
             Dim rcdCreateDate As Object
             Dim tbCreateDate As TextBox
 
-            tbCreateDate = Tw6MplXisv4
+            tbCreateDate = txtContent
             tbCreateDate.Text = "示例单位名称"
             tbCreateDate.ForeColor = Color.Gray
             tbCreateDate = Nothing
@@ -52,18 +52,18 @@ Partial Public Class Frm_NoteAffairInfo
             With Me
                 ' The date must be set to today before GetDataFromDb, which reads this control's
                 ' value.
-                .IThkrGZcDfu.Value = Today
-                .aygkG9w6nqs.Text = ""
-                .mx7krBPK4Xr.Text = rcdCreateDate
-                .tR2Mjd7AQvd.Visible = False
-                .IThkrGZcDfu.Enabled = True
-                .DCAM8DdD2Te.Visible = True
-                .QMikrEfeEx0.Visible = False
+                .DateTimePicker1.Value = Today
+                .txtNoteInfo.Text = ""
+                .Label2.Text = rcdCreateDate
+                .DataView.Visible = False
+                .DateTimePicker1.Enabled = True
+                .CmdSave.Visible = True
+                .cmdNewNote.Visible = False
             End With
 
             tOndGXW8wWA()
 
-            I8vdTVcLSj4 = False
+            isFillingData = False
 
             JS1dGt3l1Ab()
             uRedGaOxPiS()
@@ -104,7 +104,7 @@ Partial Public Class Frm_NoteAffairInfo
             '-----设置datagridview行数
             Dim dtgView As DataGridView
 
-            dtgView = tR2Mjd7AQvd
+            dtgView = DataView
 
             ' Rows are sized from RecordCount, and the loop below calls MoveNext once per row, so
             ' rows follow the recordset order.
@@ -157,15 +157,15 @@ Partial Public Class Frm_NoteAffairInfo
 
             dtGridFormat = IvMVFjmINM6r8NkuBh.uTpx31m1Rt6
 
-            dtGridFormat.DataGridViewFormatSetting(tR2Mjd7AQvd, "TPS_IPR_NoteAffairInfo", False, -1, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(626736))
-            dtGridFormat.DataGridViewColFormat(tR2Mjd7AQvd, "TPS_IPR_NoteAffairInfo", 0, -1)
+            dtGridFormat.DataGridViewFormatSetting(DataView, "TPS_IPR_NoteAffairInfo", False, -1, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(626736))
+            dtGridFormat.DataGridViewColFormat(DataView, "TPS_IPR_NoteAffairInfo", 0, -1)
 
             dtGridFormat = Nothing
 
             '-----设置固定格式
             Dim dtgFormatView As DataGridView
 
-            dtgFormatView = tR2Mjd7AQvd
+            dtgFormatView = DataView
 
             ' These fixed settings come after the two format calls, so they take precedence over
             ' any of the same settings those calls make.
@@ -205,16 +205,16 @@ Partial Public Class Frm_NoteAffairInfo
 
             stdMDIChildForm = Me
 
-            ' After a month is listed, date picking is disabled and QMikrEfeEx0 replaces
-            ' DCAM8DdD2Te. This reverses the state set at load.
-            stdMDIChildForm.IThkrGZcDfu.Enabled = False
-            stdMDIChildForm.DCAM8DdD2Te.Visible = False
-            stdMDIChildForm.QMikrEfeEx0.Visible = True
+            ' After a month is listed, date picking is disabled and cmdNewNote replaces
+            ' CmdSave. This reverses the state set at load.
+            stdMDIChildForm.DateTimePicker1.Enabled = False
+            stdMDIChildForm.CmdSave.Visible = False
+            stdMDIChildForm.cmdNewNote.Visible = True
             stdMDIChildForm = Nothing
 
             ' Reached only when the whole listing succeeds. An exception leaves the flag as it
             ' was.
-            hGUdT8cMehq = False
+            isDiagnoseShown = False
 
         Catch ex As Exception
             MsgBox("读取服药信息数据发生错误:" & ex.Message, MsgBoxStyle.Exclamation, "系统提示")
@@ -236,7 +236,7 @@ Partial Public Class Frm_NoteAffairInfo
             Dim clrBack As Color = Color.White
 
             colorValue = ""
-            dateValue = IThkrGZcDfu.Value
+            dateValue = DateTimePicker1.Value
 
             strSql = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(626828) & _
                      ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.pwnxHggTBmL(dateValue, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(626914)) & _
@@ -253,11 +253,11 @@ Partial Public Class Frm_NoteAffairInfo
             End With
 
             ' These keep the loaded note and the date it was loaded for.
-            OSmdTuJhAXa = strNoteInfo
-            s5HdTYjgxl5 = dateValue
+            loadedNoteInfo = strNoteInfo
+            loadedNoteDate = dateValue
 
             ' The note is assigned as RTF markup, not plain text.
-            aygkG9w6nqs.Rtf = strNoteInfo
+            txtNoteInfo.Rtf = strNoteInfo
 
             '----设置背景色
             If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(colorValue) Then
@@ -266,7 +266,7 @@ Partial Public Class Frm_NoteAffairInfo
                 clrBack = ColorTranslator.FromWin32(CInt(colorValue))
             End If
 
-            aygkG9w6nqs.BackColor = clrBack
+            txtNoteInfo.BackColor = clrBack
 
             IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
             IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = Nothing

@@ -3,32 +3,32 @@ Partial Public Class Frm_NoteAffairInfo
 
     Private Sub LoadInDiagnose()
         Try
-            Dim str3ss As String = ""
-            Dim sqlouts As String = "exec pub_load_patient_diagnose  0,'in'"
-            Dim freeori As String = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(Tw6MplXisv4)
+            Dim strParam As String = ""
+            Dim strSql As String = "exec pub_load_patient_diagnose  0,'in'"
+            Dim strContent As String = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtContent)
             ' A gray "出院诊断" text is treated as empty, so it is never sent to the procedure.
-            Dim flag As Boolean = (freeori = "出院诊断") And (Tw6MplXisv4.ForeColor = Color.Gray)
+            Dim flag As Boolean = (strContent = "出院诊断") And (txtContent.ForeColor = Color.Gray)
 
             If flag Then
-                freeori = ""
+                strContent = ""
             End If
 
-            flag = Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(freeori)
+            flag = Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(strContent)
             If flag Then
                 ' The text is wrapped in ^ marks inside an element and passed as a third
                 ' procedure argument.
-                str3ss = " <RichTextBox 赋值= ""^" + freeori + "^"" />"
+                strParam = " <RichTextBox 赋值= ""^" + strContent + "^"" />"
             End If
 
-            flag = Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(str3ss)
+            flag = Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(strParam)
             If flag Then
                 ' Doubling single quotes keeps the text inside the T-SQL string literal.
-                sqlouts = sqlouts + " , '" + str3ss.Replace("'", "''") + "'"
+                strSql = strSql + " , '" + strParam.Replace("'", "''") + "'"
             End If
 
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(sqlouts)
+            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(strSql)
 
-            With tR2Mjd7AQvd
+            With DataView
                 ' RowCount rejects a negative value, so a recordset reporting -1 records ends
                 ' in the Catch.
                 .RowCount = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.RecordCount
@@ -68,10 +68,10 @@ Partial Public Class Frm_NoteAffairInfo
             With cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.uTpx31m1Rt6
                 ' The saved layout is applied first so that the frozen column, widths and
                 ' styles set below override it.
-                .DataGridViewFormatSetting(tR2Mjd7AQvd, "DGVinDiagFormat", False, -1, "入院诊断")
+                .DataGridViewFormatSetting(DataView, "DGVinDiagFormat", False, -1, "入院诊断")
             End With
 
-            With tR2Mjd7AQvd
+            With DataView
                 ' Freezing column 2 also freezes columns 0 and 1, so at least three columns,
                 ' and so six fields, are needed here.
                 .Columns(2).Frozen = True
@@ -95,14 +95,14 @@ Partial Public Class Frm_NoteAffairInfo
             End With
 
             With Me
-                .IThkrGZcDfu.Enabled = False
-                .DCAM8DdD2Te.Visible = False
-                .QMikrEfeEx0.Visible = True
+                .DateTimePicker1.Enabled = False
+                .CmdSave.Visible = False
+                .cmdNewNote.Visible = True
             End With
 
             ' This is set only after the whole load succeeds, and LoadOutDiagnose returns at
             ' once while it is False.
-            hGUdT8cMehq = True
+            isDiagnoseShown = True
 
         Catch ex As Exception
             ' After an error the grid may hold part of the rows, and the flag keeps its
@@ -120,15 +120,15 @@ Partial Public Class Frm_NoteAffairInfo
     Private Sub LoadOutDiagnose()
         Try
             ' This runs only after a load has set the flag.
-            If Not hGUdT8cMehq Then
+            If Not isDiagnoseShown Then
                 Return
             End If
 
-            Dim sqlouts As String = "exec pub_load_patient_diagnose  0,'out'"
+            Dim strSql As String = "exec pub_load_patient_diagnose  0,'out'"
 
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(sqlouts)
+            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(strSql)
 
-            With tR2Mjd7AQvd
+            With DataView
                 .RowCount = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.RecordCount
                 ' The mapping is the same as in LoadInDiagnose: header i takes the name of
                 ' field i+1.
@@ -158,10 +158,10 @@ Partial Public Class Frm_NoteAffairInfo
 
             '设置列头
             With cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.uTpx31m1Rt6
-                .DataGridViewFormatSetting(tR2Mjd7AQvd, "DGVoutDiagFormat", False, -1, "入院诊断")
+                .DataGridViewFormatSetting(DataView, "DGVoutDiagFormat", False, -1, "入院诊断")
             End With
 
-            With tR2Mjd7AQvd
+            With DataView
                 .Columns(2).Frozen = True
                 .Visible = True
                 .Columns(.ColumnCount - 1).Width = 80
@@ -183,12 +183,12 @@ Partial Public Class Frm_NoteAffairInfo
             End With
 
             With Me
-                .IThkrGZcDfu.Enabled = False
-                .DCAM8DdD2Te.Visible = False
-                .QMikrEfeEx0.Visible = True
+                .DateTimePicker1.Enabled = False
+                .CmdSave.Visible = False
+                .cmdNewNote.Visible = True
             End With
 
-            hGUdT8cMehq = True
+            isDiagnoseShown = True
 
         Catch ex As Exception
             MsgBox("加载出院诊断信息发生错误：" + ex.Message, MsgBoxStyle.Exclamation, "出院诊断")

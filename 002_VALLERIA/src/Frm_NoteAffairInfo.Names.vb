@@ -762,12 +762,6 @@ Partial Public Class Frm_NoteAffairInfo
         End Get
     End Property
 
-    Private ReadOnly Property aygkG9w6nqs As rtbPrint.rtbPrintCtrl.rtbPrintCtrl
-        Get
-            Return txtNoteInfo
-        End Get
-    End Property
-
     Private ReadOnly Property rtb_MainShow1 As rtbPrint.rtbPrintCtrl.rtbPrintCtrl
         Get
             Return txtNoteInfo
@@ -804,12 +798,6 @@ Partial Public Class Frm_NoteAffairInfo
         End Get
     End Property
 
-    Private ReadOnly Property tR2Mjd7AQvd As DataGridView
-        Get
-            Return DataView
-        End Get
-    End Property
-
     Private ReadOnly Property vsgrid As DataGridView
         Get
             Return DataView
@@ -823,12 +811,6 @@ Partial Public Class Frm_NoteAffairInfo
     End Property
 
     Private ReadOnly Property dtpNoteDate As DateTimePicker
-        Get
-            Return DateTimePicker1
-        End Get
-    End Property
-
-    Private ReadOnly Property IThkrGZcDfu As DateTimePicker
         Get
             Return DateTimePicker1
         End Get
@@ -882,12 +864,6 @@ Partial Public Class Frm_NoteAffairInfo
         End Get
     End Property
 
-    Private ReadOnly Property Tw6MplXisv4 As TextBox
-        Get
-            Return txtContent
-        End Get
-    End Property
-
     Private ReadOnly Property txtTitle As Label
         Get
             Return Label2
@@ -895,12 +871,6 @@ Partial Public Class Frm_NoteAffairInfo
     End Property
 
     Private ReadOnly Property txtCCTitle As Label
-        Get
-            Return Label2
-        End Get
-    End Property
-
-    Private ReadOnly Property mx7krBPK4Xr As Label
         Get
             Return Label2
         End Get
@@ -936,12 +906,6 @@ Partial Public Class Frm_NoteAffairInfo
         End Get
     End Property
 
-    Private ReadOnly Property DCAM8DdD2Te As Button
-        Get
-            Return CmdSave
-        End Get
-    End Property
-
     Private ReadOnly Property Menu_PicHidden As Button
         Get
             Return CmdSave
@@ -955,12 +919,6 @@ Partial Public Class Frm_NoteAffairInfo
     End Property
 
     Private ReadOnly Property btnNew As Button
-        Get
-            Return cmdNewNote
-        End Get
-    End Property
-
-    Private ReadOnly Property QMikrEfeEx0 As Button
         Get
             Return cmdNewNote
         End Get
@@ -1229,16 +1187,12 @@ Partial Public Class Frm_NoteAffairInfo
         Save_RTFInfo(h_Date, h_Title, h_Info, h_RecoderInfo, h_BackColor, _true)
     End Sub
 
-    Private Sub J1rdGbkarIw(ByVal h_Date As Object, ByVal h_Title As Object, ByVal h_Info As Object, ByVal h_RecoderInfo As Object, ByVal h_BackColor As Object, Optional ByVal _true As Object = False)
-        Save_RTFInfo(h_Date, h_Title, h_Info, h_RecoderInfo, h_BackColor, _true)
-    End Sub
-
     Private Sub SaveAffair(ByVal h_Date As Object, ByVal h_Title As Object, ByVal h_Info As Object, ByVal h_RecoderInfo As Object, ByVal h_BackColor As Object, Optional ByVal _true As Object = False)
         Save_RTFInfo(h_Date, h_Title, h_Info, h_RecoderInfo, h_BackColor, _true)
     End Sub
 
     Private Sub CheckSaveNote()
-        yvjdcxweuyr()
+        CheckNoteModified()
     End Sub
 
     ' 删除当前日期的记事
@@ -1251,15 +1205,15 @@ Partial Public Class Frm_NoteAffairInfo
     End Sub
 
     Private Sub OpenSelectedAffair()
-        f7WdcdA5PPU()
+        SwitchRecord()
     End Sub
 
     Private Sub EditSelectedAffair()
-        f7WdcdA5PPU()
+        SwitchRecord()
     End Sub
 
     Private Sub EditNoteAffair()
-        f7WdcdA5PPU()
+        SwitchRecord()
     End Sub
 
     Private Sub ClearNoteInfoUI()
@@ -1287,7 +1241,7 @@ Partial Public Class Frm_NoteAffairInfo
     End Sub
 
     Private Sub ShowFindForm()
-        kjydGzf5nNg()
+        ShowFindReplaceForm()
     End Sub
 
     ' 在记事中查找查找框里的文字
@@ -1375,7 +1329,7 @@ Partial Public Class Frm_NoteAffairInfo
     Private Sub ResetFileReport()
     End Sub
 
-    Private Sub zL2dGUaHOn8(ByVal Pk As Object)
+    Private Sub ShowModifyRecord(ByVal Pk As Object)
     End Sub
 
     Private Sub plSdG4kyOBb()

@@ -25,7 +25,7 @@ Partial Public Class Frm_ScreenAlbumManagement
     End Sub
 
     '按下鼠标时记住光标在照片上的位置，拖动时照片随光标移动
-    Private Sub miOdznnjC3U(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub photo_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
         mouseOffset = New Point(-e.X, -e.Y)
     End Sub
 

@@ -467,7 +467,7 @@ CONTINUE_GET_BIG_IMG_NAME:
                                     ' Mouse handlers are attached only to the picture boxes, the
                                     ' top layer of each slot, so dragging and double-clicking
                                     ' start on the frame image.
-                                    AddHandler ctlPicture.MouseDown, AddressOf miOdznnjC3U
+                                    AddHandler ctlPicture.MouseDown, AddressOf photo_MouseDown
                                     AddHandler ctlPicture.MouseMove, AddressOf photo_MouseMove
                                     AddHandler ctlPicture.MouseUp, AddressOf photo_MouseUp
                                     AddHandler ctlPicture.MouseDoubleClick, AddressOf movePanel_MouseDoubleClick

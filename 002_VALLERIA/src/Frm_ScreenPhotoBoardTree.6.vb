@@ -16,16 +16,16 @@ Imports System.Windows.Forms.DataVisualization.Charting
 Partial Public Class Frm_ScreenPhotoBoardTree
     Inherits System.Windows.Forms.Form
 
-    Private fyVxd13HDsQ As Boolean
-    Private Th5xdQ5qY3C As Integer
-    Private Shared PmXxdMhglbu As Bitmap()
-    Private Shared R76xd4j9OKs As Bitmap()
-    Private Shared zNhxdaEetwC As Bitmap()
-    Private Shared PWuxdth35vm As Integer
+    Private isBoardStopped As Boolean
+    Private ornamentTickCount As Integer
+    Private Shared floatHeadImages As Bitmap()
+    Private Shared slideImages As Bitmap()
+    Private Shared panelBackImages As Bitmap()
+    Private Shared slideImageIndex As Integer
     Private Shared r0DxdBFKLTL As Boolean
     Private WDAxd9PL6YY As Boolean
-    Private Shared eD2xdi4pLtR As Bitmap()
-    Private sKgxd52Uc4I As Boolean
+    Private Shared floatHeartImages As Bitmap()
+    Private isFloatHeadStopped As Boolean
     Private GmKxdCpyMKe As Boolean
 
     Private Sub createNewOrnamentFloatHead(ByVal d As Form)
@@ -89,7 +89,7 @@ Partial Public Class Frm_ScreenPhotoBoardTree
             Dim currentLocation As Point
             Dim currentX As Integer
             Dim currentY As Integer
-            Dim setLocation As nc0A49HI3a8DBHlPyT
+            Dim setLocation As SetFormLocationDelagate
 
 
             While True
@@ -192,7 +192,7 @@ Partial Public Class Frm_ScreenPhotoBoardTree
 
                 End If
 
-                setLocation = New nc0A49HI3a8DBHlPyT(AddressOf iIcxh9f2fGn)
+                setLocation = New SetFormLocationDelagate(AddressOf 设置窗体位置)
 
                 ' BeginInvoke is asynchronous, so the next read of d.Location may not yet show
                 ' this move.
@@ -203,7 +203,7 @@ Partial Public Class Frm_ScreenPhotoBoardTree
             End While
 
             ' Closing is also queued onto the form's own thread, after any pending moves.
-            Dim closeFloatHead As aHv70uyH0EYe5Qekdg = New aHv70uyH0EYe5Qekdg(AddressOf Mm7xhFUOYB7)
+            Dim closeFloatHead As FormDelegate = New FormDelegate(AddressOf 关闭窗体)
 
             d.BeginInvoke(closeFloatHead, New Object() {d})
 
@@ -224,7 +224,7 @@ Partial Public Class Frm_ScreenPhotoBoardTree
             ' An operation record is written before the action runs.
             cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.moix3PpjLHF.Insert(cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.moix3PpjLHF.Get_module_name(Me.Name), "操作")
 
-            eVWxhtOG7Fa()
+            SwitchSleepState()
 
         Catch ex As Exception
 
@@ -251,7 +251,7 @@ Partial Public Class Frm_ScreenPhotoBoardTree
 
             End If
 
-            If fyVxd13HDsQ Then
+            If isBoardStopped Then
 
                 Close()
 
@@ -297,7 +297,7 @@ Partial Public Class Frm_ScreenPhotoBoardTree
 
             ' These early returns skip the increment at the end, so the whole schedule pauses
             ' while the board is stopped or hidden.
-            If fyVxd13HDsQ Then
+            If isBoardStopped Then
 
                 Return
 
@@ -309,25 +309,25 @@ Partial Public Class Frm_ScreenPhotoBoardTree
 
             End If
 
-            If Th5xdQ5qY3C Mod 2 = 0 And Not sKgxd52Uc4I And Not isSleepForever Then
+            If ornamentTickCount Mod 2 = 0 And Not isFloatHeadStopped And Not isSleepForever Then
 
                 ' Round(UBound * Rnd) gives the first and last index half the chance of the
                 ' others. With UBound 4, index 0 comes up only when Rnd < 0.125.
-                floatHeadIndex = CInt(Math.Round(UBound(PmXxdMhglbu) * Rnd()))
+                floatHeadIndex = CInt(Math.Round(UBound(floatHeadImages) * Rnd()))
 
                 ' A new Bitmap is built from the shared entry, so each float window gets its own
                 ' image.
-                floatHead = New Bitmap(PmXxdMhglbu(floatHeadIndex))
+                floatHead = New Bitmap(floatHeadImages(floatHeadIndex))
 
-                fWsxhmRPAMe(floatHead)
+                createNewOrnamentFloatHeartForm(floatHead)
 
             End If
 
-            If Th5xdQ5qY3C Mod 2 = 0 And Not GmKxdCpyMKe And Not isSleepForever Then
+            If ornamentTickCount Mod 2 = 0 And Not GmKxdCpyMKe And Not isSleepForever Then
 
-                floatHeartIndex = CInt(Math.Round(UBound(eD2xdi4pLtR) * Rnd()))
+                floatHeartIndex = CInt(Math.Round(UBound(floatHeartImages) * Rnd()))
 
-                floatHeart = New Bitmap(eD2xdi4pLtR(floatHeartIndex))
+                floatHeart = New Bitmap(floatHeartImages(floatHeartIndex))
 
                 createNewOrnamentFloatHeartForm(floatHeart)
 
@@ -335,35 +335,35 @@ Partial Public Class Frm_ScreenPhotoBoardTree
 
             ' Tick 0 is a multiple of every modulus below, so it is skipped to avoid firing every
             ' effect at once on the first tick.
-            If Th5xdQ5qY3C > 0 Then
+            If ornamentTickCount > 0 Then
 
-                panelC = TL0kNQwD8LB()
+                panelC = myPanelPhoto
 
                 ' The checks run from the largest modulus down, so a tick that is a multiple of
                 ' several takes the first. At tick 240 (a multiple of 80, 60, 40 and 20) image 0
                 ' wins; at tick 120 image 1 wins. At most one background change happens per tick.
-                If Th5xdQ5qY3C Mod 80 = 0 Then
+                If ornamentTickCount Mod 80 = 0 Then
 
-                    ' zNhxdaEetwC must hold at least 8 images, indices 0..7.
-                    panelC.BackgroundImage = zNhxdaEetwC(0)
-
-                    panelC.Update()
-
-                ElseIf Th5xdQ5qY3C Mod 60 = 0 Then
-
-                    panelC.BackgroundImage = zNhxdaEetwC(1)
+                    ' panelBackImages must hold at least 8 images, indices 0..7.
+                    panelC.BackgroundImage = panelBackImages(0)
 
                     panelC.Update()
 
-                ElseIf Th5xdQ5qY3C Mod 40 = 0 Then
+                ElseIf ornamentTickCount Mod 60 = 0 Then
 
-                    panelC.BackgroundImage = zNhxdaEetwC(2)
+                    panelC.BackgroundImage = panelBackImages(1)
 
                     panelC.Update()
 
-                ElseIf Th5xdQ5qY3C Mod 20 = 0 Then
+                ElseIf ornamentTickCount Mod 40 = 0 Then
 
-                    panelC.BackgroundImage = zNhxdaEetwC(3)
+                    panelC.BackgroundImage = panelBackImages(2)
+
+                    panelC.Update()
+
+                ElseIf ornamentTickCount Mod 20 = 0 Then
+
+                    panelC.BackgroundImage = panelBackImages(3)
 
                     panelC.Update()
 
@@ -373,11 +373,11 @@ Partial Public Class Frm_ScreenPhotoBoardTree
 
                 ' Labels follow the same rule: the largest modulus wins. Tick 180 shows image 4,
                 ' not 5 or 6.
-                If Th5xdQ5qY3C Mod 60 = 0 Then
+                If ornamentTickCount Mod 60 = 0 Then
 
-                    ornamentBitmap4 = zNhxdaEetwC(4)
+                    ornamentBitmap4 = panelBackImages(4)
 
-                    labelOrnament4 = uhWkNLdlDea()
+                    labelOrnament4 = picDongHua_1
                     labelOrnament4.Width = ornamentBitmap4.Width
                     labelOrnament4.Height = ornamentBitmap4.Height
                     labelOrnament4.Image = ornamentBitmap4
@@ -385,11 +385,11 @@ Partial Public Class Frm_ScreenPhotoBoardTree
 
                     labelOrnament4 = Nothing
 
-                ElseIf Th5xdQ5qY3C Mod 45 = 0 Then
+                ElseIf ornamentTickCount Mod 45 = 0 Then
 
-                    ornamentBitmap5 = zNhxdaEetwC(5)
+                    ornamentBitmap5 = panelBackImages(5)
 
-                    labelOrnament5 = uhWkNLdlDea()
+                    labelOrnament5 = picDongHua_1
                     labelOrnament5.Width = ornamentBitmap5.Width
                     labelOrnament5.Height = ornamentBitmap5.Height
                     labelOrnament5.Image = ornamentBitmap5
@@ -397,11 +397,11 @@ Partial Public Class Frm_ScreenPhotoBoardTree
 
                     labelOrnament5 = Nothing
 
-                ElseIf Th5xdQ5qY3C Mod 30 = 0 Then
+                ElseIf ornamentTickCount Mod 30 = 0 Then
 
-                    ornamentBitmap6 = zNhxdaEetwC(6)
+                    ornamentBitmap6 = panelBackImages(6)
 
-                    labelOrnament6 = uhWkNLdlDea()
+                    labelOrnament6 = picDongHua_1
                     labelOrnament6.Width = ornamentBitmap6.Width
                     labelOrnament6.Height = ornamentBitmap6.Height
                     labelOrnament6.Image = ornamentBitmap6
@@ -409,11 +409,11 @@ Partial Public Class Frm_ScreenPhotoBoardTree
 
                     labelOrnament6 = Nothing
 
-                ElseIf Th5xdQ5qY3C Mod 15 = 0 Then
+                ElseIf ornamentTickCount Mod 15 = 0 Then
 
-                    ornamentBitmap7 = zNhxdaEetwC(7)
+                    ornamentBitmap7 = panelBackImages(7)
 
-                    labelOrnament7 = uhWkNLdlDea()
+                    labelOrnament7 = picDongHua_1
                     labelOrnament7.Width = ornamentBitmap7.Width
                     labelOrnament7.Height = ornamentBitmap7.Height
                     labelOrnament7.Image = ornamentBitmap7
@@ -423,27 +423,27 @@ Partial Public Class Frm_ScreenPhotoBoardTree
 
                 End If
 
-                If Th5xdQ5qY3C Mod 16 = 0 Then
+                If ornamentTickCount Mod 16 = 0 Then
 
-                    ms5xhBymAYT()
+                    照片轮流滚动显示
 
                 End If
 
-                If Th5xdQ5qY3C Mod 22 = 0 And Not WDAxd9PL6YY And Not r0DxdBFKLTL Then
+                If ornamentTickCount Mod 22 = 0 And Not WDAxd9PL6YY And Not r0DxdBFKLTL Then
 
                     Randomize()
 
                     ' The chosen index is kept in a shared field, so it is visible to every board
                     ' instance.
-                    PWuxdth35vm = CInt(Math.Round(UBound(R76xd4j9OKs) * Rnd()))
+                    slideImageIndex = CInt(Math.Round(UBound(slideImages) * Rnd()))
 
-                    vghxhkcPpKa(R76xd4j9OKs(PWuxdth35vm))
+                    ShowSlideForm(slideImages(slideImageIndex))
 
                 End If
 
             End If
 
-            Th5xdQ5qY3C += 1
+            ornamentTickCount += 1
 
         Catch ex As Exception
 

@@ -85,16 +85,6 @@ Partial Public Class Frm_ScreenPhotoBoardTree
             Return picDongHua_5
         End Get
     End Property
-
-    '照片板的背景面板
-    Private Function TL0kNQwD8LB() As Panel
-        Return myPanelPhoto
-    End Function
-
-    '显示装饰图片的标签
-    Private Function uhWkNLdlDea() As Label
-        Return picDongHua_1
-    End Function
 #End Region
 
 #Region "对象"
@@ -172,8 +162,6 @@ Partial Public Class Frm_ScreenPhotoBoardTree
     Private Delegate Sub MoveFormDelegate(ByVal frm As Form, ByVal x As Integer, ByVal y As Integer)
     Private Delegate Sub MoveDelagate(ByVal frm As Form)
     Private Delegate Sub SetFormLocationDelagate(ByVal frm As Form, ByVal x As Integer, ByVal y As Integer)
-    Private Delegate Sub nc0A49HI3a8DBHlPyT(ByVal frm As Form, ByVal x As Integer, ByVal y As Integer)
-    Private Delegate Sub aHv70uyH0EYe5Qekdg(ByVal frm As Form)
 
     Private Sub CloseForm(ByVal frm As Form)
         关闭窗体(frm)
@@ -183,19 +171,11 @@ Partial Public Class Frm_ScreenPhotoBoardTree
         关闭窗体(frm)
     End Sub
 
-    Private Sub Mm7xhFUOYB7(ByVal frm As Form)
-        关闭窗体(frm)
-    End Sub
-
     Private Sub MoveForm(ByVal frm As Form, ByVal x As Integer, ByVal y As Integer)
         设置窗体位置(frm, x, y)
     End Sub
 
     Private Sub setsetFormLocation(ByVal frm As Form, ByVal x As Integer, ByVal y As Integer)
-        设置窗体位置(frm, x, y)
-    End Sub
-
-    Private Sub iIcxh9f2fGn(ByVal frm As Form, ByVal x As Integer, ByVal y As Integer)
         设置窗体位置(frm, x, y)
     End Sub
 
@@ -228,19 +208,7 @@ Partial Public Class Frm_ScreenPhotoBoardTree
     End Sub
 
     '漂浮头像、滑过的图片、轮显照片和右键菜单的操作
-    Private Sub fWsxhmRPAMe(ByVal img As Bitmap)
-        createNewOrnamentFloatHeartForm(img)
-    End Sub
-
-    Private Sub vghxhkcPpKa(ByVal img As Bitmap)
-        ShowSlideForm(img)
-    End Sub
-
-    Private Sub ms5xhBymAYT()
-        照片轮流滚动显示()
-    End Sub
-
-    Private Sub eVWxhtOG7Fa()
+    Private Sub SwitchSleepState()
         切换睡眠状态(Nothing, Nothing)
     End Sub
 #End Region

@@ -5,7 +5,7 @@ Partial Public Class Frm_ShouZhiPlan_Add
     ''' Checks the form and saves a new plan. Returns True only once the record has been saved;
     ''' every failed check shows a warning, focuses the field and returns False.
     ''' </summary>
-    Private Function dQkxZCSWu17() As Boolean
+    Private Function Check_And_Save_Plan() As Boolean
         Dim pass As Boolean = False
         Dim _str As String = ""
         Dim _message As String
@@ -36,31 +36,31 @@ Partial Public Class Frm_ShouZhiPlan_Add
         pass = False
 
         '支出类型
-        _sType = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(aYcM7eWimBW)
-        _item = dAkM8aoUTOv.Text
+        _sType = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtProject)
+        _item = txtSubjectId.Text
         '经费金额
-        _amount = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(DvdMftPJ5M6)
-        _price = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(IfXM7oe9hit)
-        _category = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(uPTMFEXs5IL)
-        _source = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(QJwM7RJZKwv)
-        _member = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(FMgMc3Qo6Ln)
-        _account = KyKMx38o1ir.Text
+        _amount = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtAmt)
+        _price = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtAmount)
+        _category = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtUnit)
+        _source = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtOccurSource)
+        _member = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtFamilyMember)
+        _account = txtAccountNo.Text
 
         '一次性计划：终止日期与开始日期相同
-        If K3DMDDVu9oe.Text = "一次性" Then
+        If txtOccurFreq.Text = "一次性" Then
             ' A one-time plan ends on its start date, so this is set before either date is read
             ' below.
-            pdJMDQN5Nuj.Value = UpKMDOvV6Z3.Value
+            dtpEndDate.Value = dtpStartDate.Value
         End If
 
-        _plan_no = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(mfskBTwb0lO)
-        _cycle = K3DMDDVu9oe.Text
-        _custom_days = WidMDRxwo5f.Value
+        _plan_no = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtPlanName)
+        _cycle = txtOccurFreq.Text
+        _custom_days = nudCustomDay.Value
 
         '计划开始日期
-        _from_date = UpKMDOvV6Z3.Value
+        _from_date = dtpStartDate.Value
         '计划终止日期
-        _to_date = pdJMDQN5Nuj.Value
+        _to_date = dtpEndDate.Value
 
         ' The term is a count plus a unit, "天" (days) or "月" (months). An unknown cycle gives
         ' "0天", which gets the 365-day limit below.
@@ -108,14 +108,14 @@ Partial Public Class Frm_ShouZhiPlan_Add
         '计划终止日期不能早于计划开始日期
         If DateDiff(DateInterval.Day, CDate(_from_date), CDate(_to_date)) < 0 Then
             MsgBox("计划终止日期不能早于计划开始日期。", MsgBoxStyle.Exclamation, "警告")
-            pdJMDQN5Nuj.Focus()
+            dtpEndDate.Focus()
             Exit Function
         End If
 
         '计划终止日期不能早于今天
         If DateDiff(DateInterval.Day, Today, CDate(_to_date)) < 0 Then
             MsgBox("计划终止日期不能早于今天。", MsgBoxStyle.Exclamation, "警告")
-            pdJMDQN5Nuj.Focus()
+            dtpEndDate.Focus()
             Exit Function
         End If
 
@@ -166,101 +166,101 @@ Partial Public Class Frm_ShouZhiPlan_Add
 
         If _over Then
             MsgBox(_str, MsgBoxStyle.Exclamation, "警告")
-            pdJMDQN5Nuj.Focus()
+            dtpEndDate.Focus()
             Exit Function
         End If
 
         '支出项目不能空
         If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(_item) Then
             MsgBox("请填写支出项目。", MsgBoxStyle.Exclamation, "警告")
-            dAkM8aoUTOv.Text = ""
-            c6iMRg8wbPq.Focus()
+            txtSubjectId.Text = ""
+            txtSubject.Focus()
             Exit Function
         End If
 
         '支出类型不能空
         If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(_sType) Then
             MsgBox("请填写支出类型。", MsgBoxStyle.Exclamation, "警告")
-            aYcM7eWimBW.Text = ""
-            aYcM7eWimBW.Focus()
-            aYcM7eWimBW.DroppedDown = True
+            txtProject.Text = ""
+            txtProject.Focus()
+            txtProject.DroppedDown = True
             Exit Function
         End If
 
         '经费金额
         If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(_amount) Then
             MsgBox("经费金额不能是空。", MsgBoxStyle.Exclamation, "警告")
-            DvdMftPJ5M6.Text = ""
-            DvdMftPJ5M6.Focus()
+            txtAmt.Text = ""
+            txtAmt.Focus()
             Exit Function
         End If
         ' Saving continues only when this range check on the amount control, with bounds 0 and
         ' 10000000000000, returns True.
-        If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.fpXxghNQCRs(DvdMftPJ5M6, 0, 10000000000000.0) Then
+        If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.fpXxghNQCRs(txtAmt, 0, 10000000000000.0) Then
             Exit Function
         End If
         If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.zKZxg3hMuc1(_item, _amount) Then
-            DvdMftPJ5M6.Focus()
+            txtAmt.Focus()
             Exit Function
         End If
 
         '单价
         If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(_price) Then
             MsgBox("请填写单价。", MsgBoxStyle.Exclamation, "警告")
-            IfXM7oe9hit.Text = ""
-            IfXM7oe9hit.Focus()
+            txtAmount.Text = ""
+            txtAmount.Focus()
             Exit Function
         End If
-        If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.fpXxghNQCRs(IfXM7oe9hit, 0, 10000000000000.0) Then
+        If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.fpXxghNQCRs(txtAmount, 0, 10000000000000.0) Then
             Exit Function
         End If
 
-        dHZxZbD3PIe()
+        Calc_Amount
 
         '支出类别
         If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(_category) Then
             MsgBox("请选择支出类别。", MsgBoxStyle.Exclamation, "警告")
-            uPTMFEXs5IL.Text = ""
-            uPTMFEXs5IL.Focus()
-            uPTMFEXs5IL.DroppedDown = True
+            txtUnit.Text = ""
+            txtUnit.Focus()
+            txtUnit.DroppedDown = True
             Exit Function
         End If
 
         '经费来源
         If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(_source) Then
             MsgBox("请选择经费来源。", MsgBoxStyle.Exclamation, "警告")
-            QJwM7RJZKwv.Text = ""
-            QJwM7RJZKwv.Focus()
-            QJwM7RJZKwv.DroppedDown = True
+            txtOccurSource.Text = ""
+            txtOccurSource.Focus()
+            txtOccurSource.DroppedDown = True
             Exit Function
         End If
 
         '经办人
         If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(_member) Then
             MsgBox("请选择经办人。", MsgBoxStyle.Exclamation, "警告")
-            FMgMc3Qo6Ln.Text = ""
-            FMgMc3Qo6Ln.Focus()
-            FMgMc3Qo6Ln.DroppedDown = True
+            txtFamilyMember.Text = ""
+            txtFamilyMember.Focus()
+            txtFamilyMember.DroppedDown = True
             Exit Function
         End If
 
         '计划编号
         If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(_plan_no) Then
             MsgBox("请填写计划编号。", MsgBoxStyle.Exclamation, "警告")
-            mfskBTwb0lO.Focus()
+            txtPlanName.Focus()
             Exit Function
         End If
         ' The 100-character limit is checked before the database lookup for duplicates.
         If Len(_plan_no) > 100 Then
             MsgBox("计划编号不能超过100个字符。", MsgBoxStyle.Exclamation, "警告")
-            mfskBTwb0lO.Text = ""
-            mfskBTwb0lO.Focus()
+            txtPlanName.Text = ""
+            txtPlanName.Focus()
             Exit Function
         End If
         If cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.F4rx32bJ0sL.IsExist_In_Db(CStr(_plan_no)) Then
             MsgBox("该计划编号已经存在，请重新填写。", MsgBoxStyle.Exclamation, "警告")
-            mfskBTwb0lO.Text = ""
-            mfskBTwb0lO.Focus()
+            txtPlanName.Text = ""
+            txtPlanName.Focus()
             Exit Function
         End If
 
@@ -286,13 +286,13 @@ Partial Public Class Frm_ShouZhiPlan_Add
             ' These values are read again from the controls, so the record holds what the controls
             ' show at save time. The plan number, dates and term keep the values that were checked
             ' above.
-            _sType = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(aYcM7eWimBW)
-            _item = dAkM8aoUTOv.Text
-            _amount = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(DvdMftPJ5M6)
-            _price = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(IfXM7oe9hit)
-            _category = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(uPTMFEXs5IL)
-            _source = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(QJwM7RJZKwv)
-            _member = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(FMgMc3Qo6Ln)
+            _sType = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtProject)
+            _item = txtSubjectId.Text
+            _amount = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtAmt)
+            _price = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtAmount)
+            _category = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtUnit)
+            _source = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtOccurSource)
+            _member = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtFamilyMember)
 
             lSQL &= _sType & "|"
             lSQL &= _item & "|"
@@ -326,7 +326,7 @@ Partial Public Class Frm_ShouZhiPlan_Add
 
             pass = True
 
-            OGQxZmQh40H()
+            Clear_Form
 
             ' The list form is reloaded so the new plan appears without reopening it.
             f = My.Forms.Frm_ShouZhiPlan_Mgr

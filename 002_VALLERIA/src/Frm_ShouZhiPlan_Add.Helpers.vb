@@ -252,90 +252,6 @@ Partial Public Class Frm_ShouZhiPlan_Add
 #End Region
 
 #Region "The pieces' names of the controls"
-    Private ReadOnly Property UpKMDOvV6Z3() As System.Windows.Forms.DateTimePicker
-        Get
-            Return dtpStartDate
-        End Get
-    End Property
-
-    Private ReadOnly Property pdJMDQN5Nuj() As System.Windows.Forms.DateTimePicker
-        Get
-            Return dtpEndDate
-        End Get
-    End Property
-
-    Private ReadOnly Property K3DMDDVu9oe() As System.Windows.Forms.ComboBox
-        Get
-            Return txtOccurFreq
-        End Get
-    End Property
-
-    Private ReadOnly Property WidMDRxwo5f() As System.Windows.Forms.NumericUpDown
-        Get
-            Return nudCustomDay
-        End Get
-    End Property
-
-    Private ReadOnly Property mfskBTwb0lO() As System.Windows.Forms.TextBox
-        Get
-            Return txtPlanName
-        End Get
-    End Property
-
-    Private ReadOnly Property aYcM7eWimBW() As System.Windows.Forms.ComboBox
-        Get
-            Return txtProject
-        End Get
-    End Property
-
-    Private ReadOnly Property dAkM8aoUTOv() As System.Windows.Forms.TextBox
-        Get
-            Return txtSubjectId
-        End Get
-    End Property
-
-    Private ReadOnly Property c6iMRg8wbPq() As System.Windows.Forms.TextBox
-        Get
-            Return txtSubject
-        End Get
-    End Property
-
-    Private ReadOnly Property DvdMftPJ5M6() As System.Windows.Forms.TextBox
-        Get
-            Return txtAmt
-        End Get
-    End Property
-
-    Private ReadOnly Property IfXM7oe9hit() As System.Windows.Forms.TextBox
-        Get
-            Return txtAmount
-        End Get
-    End Property
-
-    Private ReadOnly Property uPTMFEXs5IL() As System.Windows.Forms.ComboBox
-        Get
-            Return txtUnit
-        End Get
-    End Property
-
-    Private ReadOnly Property QJwM7RJZKwv() As System.Windows.Forms.ComboBox
-        Get
-            Return txtOccurSource
-        End Get
-    End Property
-
-    Private ReadOnly Property FMgMc3Qo6Ln() As System.Windows.Forms.ComboBox
-        Get
-            Return txtFamilyMember
-        End Get
-    End Property
-
-    Private ReadOnly Property KyKMx38o1ir() As System.Windows.Forms.ComboBox
-        Get
-            Return txtAccountNo
-        End Get
-    End Property
-
     Private ReadOnly Property dtp_StartDate() As System.Windows.Forms.DateTimePicker
         Get
             Return dtpStartDate
@@ -620,21 +536,13 @@ Partial Public Class Frm_ShouZhiPlan_Add
         CtrlInit()
     End Sub
 
-    Private Sub OGQxZmQh40H()
-        Clear_Form()
-    End Sub
-
     Private Sub InitOtherCtrl()
         Clear_Input()
     End Sub
 
     Private Function Save_Plan() As Boolean
-        Return dQkxZCSWu17()
+        Return Check_And_Save_Plan()
     End Function
-
-    Private Sub dHZxZbD3PIe()
-        Calc_Amount()
-    End Sub
 
     Private Sub Update_Summary()
         Calc_Amount()
