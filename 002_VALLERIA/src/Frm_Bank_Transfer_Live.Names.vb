@@ -15,11 +15,6 @@ Partial Public Class Frm_Bank_Transfer_Live
         End Set
     End Property
 
-    Friend ReadOnly Property XqdMLt4CGeP As System.Windows.Forms.DateTimePicker
-        Get
-            Return dtpValidDate
-        End Get
-    End Property
 #End Region
 
 #Region "Frm_Bank_Transfer_Live.2.vb"

@@ -17,78 +17,6 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
         End Get
     End Property
 
-    Private ReadOnly Property vsyMZ2sWn4d() As System.Windows.Forms.DataVisualization.Charting.Chart
-        Get
-            Return DataPivotChart
-        End Get
-    End Property
-
-    Private ReadOnly Property tR2Mjd7AQvd() As System.Windows.Forms.DataGridView
-        Get
-            Return DataView
-        End Get
-    End Property
-
-    Private ReadOnly Property sFIMZi2tDSu() As System.Windows.Forms.RadioButton
-        Get
-            Return rbBiscuit
-        End Get
-    End Property
-
-    Private ReadOnly Property SVfMZGid8Qh() As System.Windows.Forms.RadioButton
-        Get
-            Return rbCurve
-        End Get
-    End Property
-
-    Private ReadOnly Property BoAMZRsIC8Y() As System.Windows.Forms.RadioButton
-        Get
-            Return rb3D
-        End Get
-    End Property
-
-    Private ReadOnly Property pm7MZOiL8oK() As System.Windows.Forms.RadioButton
-        Get
-            Return rbSaveTypeAnalysis
-        End Get
-    End Property
-
-    Private ReadOnly Property UCNMZXDpUiY() As System.Windows.Forms.RadioButton
-        Get
-            Return rbCardNoAnalysis
-        End Get
-    End Property
-
-    Private ReadOnly Property meOMZmiugt5() As System.Windows.Forms.RadioButton
-        Get
-            Return rbCardTypeAnalysis
-        End Get
-    End Property
-
-    Private ReadOnly Property kVmMZdF5Sqf() As System.Windows.Forms.RadioButton
-        Get
-            Return rbBankNameAnalysis
-        End Get
-    End Property
-
-    Private ReadOnly Property jKtMZeUhO80() As System.Windows.Forms.RadioButton
-        Get
-            Return rbFamilyMemberAnalysis
-        End Get
-    End Property
-
-    Private ReadOnly Property se1Ml00c3tZ() As System.Windows.Forms.RadioButton
-        Get
-            Return rbTransferAccountNoAnalysis
-        End Get
-    End Property
-
-    Private ReadOnly Property zfxMlooLQ12() As System.Windows.Forms.RadioButton
-        Get
-            Return rbOperateTypeAnalysis
-        End Get
-    End Property
-
     Private ReadOnly Property DgvHistory() As System.Windows.Forms.DataGridView
         Get
             Return DataView
@@ -472,21 +400,16 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
 #End Region
 
 #Region "分析"
-    ' The analysis (RqHing3a18) on the conditions of Get_Bank_Statistic.
-    Private Function rTCifpddPr() As String
-        Return Get_Bank_Statistic()
-    End Function
-
     Private Function GetChartData() As String
         Return Get_Bank_Statistic()
     End Function
 
     Private Sub RefreshChart(ByVal Condition As String)
-        RqHing3a18(Condition)
+        Show_Withdraw_Analysis(Condition)
     End Sub
 
     Private Sub LoadBankData(ByVal Condition As String)
-        RqHing3a18(Condition)
+        Show_Withdraw_Analysis(Condition)
     End Sub
 
     Private Sub InitControls()

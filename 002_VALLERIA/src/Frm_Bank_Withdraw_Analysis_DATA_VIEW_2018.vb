@@ -4,7 +4,7 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
     Inherits System.Windows.Forms.Form
 
     '================================================!!!!!
-    Private Sub RqHing3a18(Optional ByVal d As String = "")
+    Private Sub Show_Withdraw_Analysis(Optional ByVal d As String = "")
         '================================================!!!!!
         Dim series1Values() As Object
         Dim series2Values() As Object
@@ -79,9 +79,9 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
         ' nothing, this row reaches the grid and is hidden by the empty-row check below.
         Dim tableData(0, 3) As Object
         Dim viewMode As Object
-        If sFIMZi2tDSu.Checked Then
+        If rbBiscuit.Checked Then
             viewMode = 2
-        ElseIf SVfMZGid8Qh.Checked Then
+        ElseIf rbCurve.Checked Then
             viewMode = 3
         Else
             viewMode = 1
@@ -91,26 +91,26 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
             ' The report type is chosen here, before any query, so headers and grid column
             ' count are right even when the first query returns no rows. The selection below
             ' repeats the same order of checks and must stay in step with this one.
-            If kVmMZdF5Sqf.Checked Then
+            If rbBankNameAnalysis.Checked Then
                 reportType = 5
-            ElseIf pm7MZOiL8oK.Checked Then
+            ElseIf rbSaveTypeAnalysis.Checked Then
                 reportType = 2
-            ElseIf UCNMZXDpUiY.Checked Then
+            ElseIf rbCardNoAnalysis.Checked Then
                 reportType = 3
-            ElseIf meOMZmiugt5.Checked Then
+            ElseIf rbCardTypeAnalysis.Checked Then
                 reportType = 4
-            ElseIf jKtMZeUhO80.Checked Then
+            ElseIf rbFamilyMemberAnalysis.Checked Then
                 reportType = 6
-            ElseIf se1Ml00c3tZ.Checked Then
+            ElseIf rbTransferAccountNoAnalysis.Checked Then
                 reportType = 7
-            ElseIf zfxMlooLQ12.Checked Then
+            ElseIf rbOperateTypeAnalysis.Checked Then
                 reportType = 8
             Else
                 reportType = 1
             End If
 
-            grid = tR2Mjd7AQvd
-            firstQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysis"), rTCifpddPr())
+            grid = DataView
+            firstQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysis"), Get_Bank_Statistic())
             ' This recordset field is shared with the second query, which overwrites it. The
             ' first result must therefore be fully copied into sourceData before that query
             ' runs.
@@ -141,41 +141,41 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
                     Next
                 End With
 
-                If kVmMZdF5Sqf.Checked Then
+                If rbBankNameAnalysis.Checked Then
                     reportType = 5
                     ' keyColumn is the sourceData column each report type groups on, so the
                     ' first query must return at least keyColumn + 1 fields. Type 6, for
                     ' example, needs 18.
                     keyColumn = 9
-                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysisGroup5"), rTCifpddPr())
-                ElseIf pm7MZOiL8oK.Checked Then
+                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysisGroup5"), Get_Bank_Statistic())
+                ElseIf rbSaveTypeAnalysis.Checked Then
                     reportType = 2
                     keyColumn = 5
-                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysisGroup2"), rTCifpddPr())
-                ElseIf UCNMZXDpUiY.Checked Then
+                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysisGroup2"), Get_Bank_Statistic())
+                ElseIf rbCardNoAnalysis.Checked Then
                     reportType = 3
                     keyColumn = 7
-                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysisGroup3"), rTCifpddPr())
-                ElseIf meOMZmiugt5.Checked Then
+                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysisGroup3"), Get_Bank_Statistic())
+                ElseIf rbCardTypeAnalysis.Checked Then
                     reportType = 4
                     keyColumn = 8
-                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysisGroup4"), rTCifpddPr())
-                ElseIf jKtMZeUhO80.Checked Then
+                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysisGroup4"), Get_Bank_Statistic())
+                ElseIf rbFamilyMemberAnalysis.Checked Then
                     reportType = 6
                     keyColumn = 17
-                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysisGroup6"), rTCifpddPr())
-                ElseIf se1Ml00c3tZ.Checked Then
+                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysisGroup6"), Get_Bank_Statistic())
+                ElseIf rbTransferAccountNoAnalysis.Checked Then
                     reportType = 7
                     keyColumn = 3
-                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysisGroup7"), rTCifpddPr())
-                ElseIf zfxMlooLQ12.Checked Then
+                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysisGroup7"), Get_Bank_Statistic())
+                ElseIf rbOperateTypeAnalysis.Checked Then
                     reportType = 8
                     keyColumn = 13
-                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysisGroup8"), rTCifpddPr())
+                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysisGroup8"), Get_Bank_Statistic())
                 Else
                     reportType = 1
                     keyColumn = 1
-                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysisGroup1"), rTCifpddPr())
+                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysisGroup1"), Get_Bank_Statistic())
                 End If
 
                 ' The second query supplies one group key per row in field 0. Each key becomes
@@ -322,8 +322,8 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
                 Next
             End With
 
-            ' tR2Mjd7AQvd is the same control as grid, assigned at the start.
-            With tR2Mjd7AQvd
+            ' DataView is the same control as grid, assigned at the start.
+            With DataView
                 For i = 0 To .RowCount - 1
                     .Rows(i).Cells(0).Style.ForeColor = Color.Black
                     .Columns(0).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
@@ -381,7 +381,7 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
             If grid.RowCount = 1 Then
                 ' Only chart areas and titles are removed before leaving. Series and legends
                 ' from the previous run remain in their collections.
-                With vsyMZ2sWn4d
+                With DataPivotChart
                     itemCount = .ChartAreas.Count
                     For i = 0 To itemCount - 1
                         .ChartAreas.RemoveAt(0)
@@ -398,7 +398,7 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
             ' horizontal-center gradient.
             areaColor = Color.FromName("White")
             areaGradient = GradientStyle.HorizontalCenter
-            If sFIMZi2tDSu.Checked Then
+            If rbBiscuit.Checked Then
                 areaColor = Color.Transparent
                 areaGradient = GradientStyle.None
             End If
@@ -406,7 +406,7 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
             ' Type 7 has one value per key and gets a single series. The other types chart
             ' columns 1 to 3 as three series.
             If reportType = 7 Then
-                With vsyMZ2sWn4d
+                With DataPivotChart
                     areaCount = .ChartAreas.Count
                     For i = 1 To areaCount
                         .ChartAreas.RemoveAt(0)
@@ -426,7 +426,7 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
                     .ChartAreas.Clear()
                     singleLabelFont = New Font("宋体", 10, FontStyle.Bold)
                     singleArea = New ChartArea("Area1")
-                    If BoAMZRsIC8Y.Checked Then
+                    If rb3D.Checked Then
                         singleEnable3D = True
                     Else
                         singleEnable3D = False
@@ -453,12 +453,12 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
                     ' Series names must be unique within the chart, since Series.Add rejects a
                     ' duplicate name.
                     singleSeries = New Series(CStr(seriesNames(0)))
-                    If SVfMZGid8Qh.Checked Then
+                    If rbCurve.Checked Then
                         singleChartType = SeriesChartType.Spline
                         singleSeries.BorderWidth = 4
                         singleSeries.Color = Color.Red
                         singleSeries.IsVisibleInLegend = False
-                    ElseIf sFIMZi2tDSu.Checked Then
+                    ElseIf rbBiscuit.Checked Then
                         singleChartType = SeriesChartType.Pie
                         singleSeries.BorderWidth = 1
                         singleSeries.Color = Color.SkyBlue
@@ -489,7 +489,7 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
 
                     ' Pie charts have no axes, so cursor, zoom and scroll bar are set only for
                     ' the spline and column views.
-                    If Not sFIMZi2tDSu.Checked Then
+                    If Not rbBiscuit.Checked Then
                         .ChartAreas("Area1").CursorX.IsUserEnabled = True
                         .ChartAreas("Area1").CursorX.IsUserSelectionEnabled = True
                         .ChartAreas("Area1").AxisX.ScaleView.Zoomable = True
@@ -515,14 +515,14 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
                         .ToolTip = singleToolTip
                         ' Legend tooltips are set only in the pie view, where the legend lists
                         ' the points.
-                        If sFIMZi2tDSu.Checked Then
+                        If rbBiscuit.Checked Then
                             .LegendToolTip = singleToolTip
                         End If
                         .LabelToolTip = singleLabelToolTip
                     End With
                 End With
             Else
-                With vsyMZ2sWn4d
+                With DataPivotChart
                     lastIndex = UBound(tableData, 1)
                     ReDim xValues(lastIndex)
                     ReDim series1Values(lastIndex)
@@ -543,7 +543,7 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
                     .ChartAreas.Clear()
                     labelFont = New Font("宋体", 10, FontStyle.Bold)
                     areaMain = New ChartArea("Area1")
-                    If BoAMZRsIC8Y.Checked Then
+                    If rb3D.Checked Then
                         enable3D = True
                     Else
                         enable3D = False
@@ -570,7 +570,7 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
 
                     ' A pie area draws only one series, so the pie view gets three areas side
                     ' by side, one per series.
-                    If sFIMZi2tDSu.Checked Then
+                    If rbBiscuit.Checked Then
                         titleMain.Text = "现金"
                         titleMain.IsDockedInsideChartArea = True
                         titleMain.DockedToChartArea = "Area1"
@@ -654,7 +654,7 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
                     series2 = New Series(CStr(seriesNames(1)))
                     series3 = New Series(CStr(seriesNames(2)))
 
-                    If SVfMZGid8Qh.Checked Then
+                    If rbCurve.Checked Then
                         chartType = SeriesChartType.Spline
                         With series1
                             .BorderWidth = 4
@@ -668,7 +668,7 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
                             .BorderWidth = 4
                             .Color = Color.Green
                         End With
-                    ElseIf sFIMZi2tDSu.Checked Then
+                    ElseIf rbBiscuit.Checked Then
                         ' Each series is bound to its own area here, one pie per area.
                         chartType = SeriesChartType.Pie
                         With series1
@@ -711,7 +711,7 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
                         End With
                     End If
 
-                    If Not sFIMZi2tDSu.Checked Then
+                    If Not rbBiscuit.Checked Then
                         .ChartAreas("Area1").CursorX.IsUserEnabled = True
                         .ChartAreas("Area1").CursorX.IsUserSelectionEnabled = True
                         .ChartAreas("Area1").AxisX.ScaleView.Zoomable = True
@@ -751,7 +751,7 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
                     legendThird = New Legend("Legend3")
                     legendFont = New Font("宋体", 9, FontStyle.Regular)
 
-                    If sFIMZi2tDSu.Checked Then
+                    If rbBiscuit.Checked Then
                         .Legends.Clear()
                         .Legends.Add(legendMain)
                         .Legends.Add(legendSecond)
@@ -827,21 +827,21 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
                     labelToolTipText = ""
                     With series1
                         .ToolTip = toolTipText
-                        If sFIMZi2tDSu.Checked Then
+                        If rbBiscuit.Checked Then
                             .LegendToolTip = toolTipText
                         End If
                         .LabelToolTip = labelToolTipText
                     End With
                     With series2
                         .ToolTip = toolTipText
-                        If sFIMZi2tDSu.Checked Then
+                        If rbBiscuit.Checked Then
                             .LegendToolTip = toolTipText
                         End If
                         .LabelToolTip = labelToolTipText
                     End With
                     With series3
                         .ToolTip = toolTipText
-                        If sFIMZi2tDSu.Checked Then
+                        If rbBiscuit.Checked Then
                             .LegendToolTip = toolTipText
                         End If
                         .LabelToolTip = labelToolTipText

@@ -357,7 +357,7 @@ Partial Class Frm_Payout_Mgr
         '
         Me.tsddTools.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
         Me.tsddTools.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFrontDisplaySettings, Me.mnuBackRegisterSettings})
-        Me.tsddTools.Image = CType(resources.GetObject("U5PMha3Rcv4.Image"), System.Drawing.Image)
+        Me.tsddTools.Image = CType(resources.GetObject("tsddTools.Image"), System.Drawing.Image)
         Me.tsddTools.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsddTools.Name = "tsddTools"
         Me.tsddTools.Size = New System.Drawing.Size(69, 22)

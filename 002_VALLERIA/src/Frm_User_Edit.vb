@@ -353,7 +353,7 @@ Public Class Frm_User_Edit
 
             If _parentForm IsNot Nothing Then
                 With _parentForm
-                    .qhy4DOUDTjO()
+                    .GetDataFromDb()
                     .Open_Add_Form(_parentForm)
                 End With
             End If
@@ -373,7 +373,7 @@ Public Class Frm_User_Edit
 
         If _parentForm IsNot Nothing Then
             With _parentForm
-                .qhy4DOUDTjO()
+                .GetDataFromDb()
                 .Open_Add_Form(_parentForm)
             End With
         End If

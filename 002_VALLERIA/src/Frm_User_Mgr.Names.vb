@@ -104,10 +104,6 @@ Partial Public Class Frm_User_Mgr
         UpdateListView()
     End Sub
 
-    ''' <summary>The list reloads after Frm_User_Edit saved (called by it).</summary>
-    Public Sub qhy4DOUDTjO()
-        GetDataFromDb()
-    End Sub
 #End Region
 
 #Region "Frm_User_Mgr.2.vb (add, delete, views, row moves)"

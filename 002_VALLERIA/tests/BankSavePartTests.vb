@@ -229,7 +229,7 @@ Public Class BankTransferLiveTests
         Answering(Sub() ed.Show())
         Dim tr As New Frm_Bank_Transfer_Live()
         tr.AccountId = ed.AccountId
-        tr.XqdMLt4CGeP.Value = ed.dtpValidDate.Value
+        tr.dtpValidDate.Value = ed.dtpValidDate.Value
         For Each name As String In {"txtAccountNo", "txtCardNo", "txtCoinType", "txtCardType", "txtPerson", "txtBankName", "txtSaveType", "txtSavePeriod",
                                     "txtEndDate", "txtPrincipalAmt", "txtYearRate", "txtCurrentFV", "txtCurrentInterest", "txtCurrRealInterest"}
             SetText(tr, name, TextOf(ed, name))
