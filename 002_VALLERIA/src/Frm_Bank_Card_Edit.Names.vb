@@ -4,7 +4,7 @@ Partial Public Class Frm_Bank_Card_Edit
     ' The names the pieces of this window use for its controls (declared in Frm_Bank_Card_Edit.vb)
     ' and for the program's objects.
 
-#Region "Frm_Bank_Card_Edit.2.vb"
+#Region "Frm_Bank_Card_Edit.ShowCard.vb"
 
     ' 编辑的银行卡编号 (空 = 新增)
     Public Property CardId() As String
@@ -50,7 +50,7 @@ Partial Public Class Frm_Bank_Card_Edit
     End Sub
 #End Region
 
-#Region "Frm_Bank_Card_Edit.3.vb"
+#Region "Frm_Bank_Card_Edit.SaveCard.vb"
     Private ReadOnly Property dtpTran_Date As System.Windows.Forms.DateTimePicker
         Get
             Return dtpValidDate
@@ -169,7 +169,7 @@ Partial Public Class Frm_Bank_Card_Edit
     End Sub
 #End Region
 
-#Region "Frm_Bank_Card_Edit.4.vb"
+#Region "Frm_Bank_Card_Edit.ButtonHandlers.vb"
     Private ReadOnly Property Frm_Save_Bank_card_Edit_Number_Textbox As System.Windows.Forms.TextBox
         Get
             Return txtCardNo

@@ -157,7 +157,7 @@ Partial Public Class Frm_Bank_Card_Mgr
     End Sub
 #End Region
 
-#Region "Frm_Bank_Card_Mgr.2.vb"
+#Region "Frm_Bank_Card_Mgr.DeleteAndNavigate.vb"
     Private ReadOnly Property DataGridView1 As System.Windows.Forms.DataGridView
         Get
             Return DataView
@@ -241,7 +241,7 @@ Partial Public Class Frm_Bank_Card_Mgr
     End Sub
 #End Region
 
-#Region "Frm_Bank_Card_Mgr.3.vb"
+#Region "Frm_Bank_Card_Mgr.FormEvents.vb"
     Private ReadOnly Property rtb As RichTextBox
         Get
             Return rtbDataView

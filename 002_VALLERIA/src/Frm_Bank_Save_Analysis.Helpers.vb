@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The names the pieces of Frm_Bank_Save_Analysis use for the controls of its designer (the layout in
-''' Frm_Bank_Save_Analysis.2.Designer.vb names them one way, the code another) and the helpers they call.
+''' Frm_Bank_Save_Analysis.Layout.Designer.vb names them one way, the code another) and the helpers they call.
 ''' </summary>
 Partial Public Class Frm_Bank_Save_Analysis
 
@@ -785,7 +785,7 @@ Partial Public Class Frm_Bank_Save_Analysis
 #End Region
 
 #Region "另一版本的控件"
-    ' The chart's mouse and key handlers (Frm_Bank_Save_Analysis.4.vb and .5.vb, which nothing wires)
+    ' The chart's mouse and key handlers (Frm_Bank_Save_Analysis.ChartClick.vb and .5.vb, which nothing wires)
     ' name a selection check box, a hover check box and a tool tip of another version of this form;
     ' it does not create them.
     Friend WithEvents chkSelect, ToolStrip_Check As System.Windows.Forms.CheckBox

@@ -165,7 +165,7 @@ Partial Public Class Frm_Bank_Save_Edit
     End Sub
 #End Region
 
-#Region "Frm_Bank_Save_Edit.2.vb"
+#Region "Frm_Bank_Save_Edit.LoadCombos.vb"
     Private ReadOnly Property txtBillDate As System.Windows.Forms.DateTimePicker
         Get
             Return dtpValidDate
@@ -286,7 +286,7 @@ Partial Public Class Frm_Bank_Save_Edit
     End Sub
 #End Region
 
-#Region "Frm_Bank_Save_Edit.3.vb"
+#Region "Frm_Bank_Save_Edit.PrepareForm.vb"
     Private ReadOnly Property Lbl_Mode As System.Windows.Forms.Label
         Get
             Return lblPrincipal
@@ -483,7 +483,7 @@ Partial Public Class Frm_Bank_Save_Edit
     End Sub
 #End Region
 
-#Region "Frm_Bank_Save_Edit.4.vb .. .10.vb"
+#Region "Frm_Bank_Save_Edit.LoadSaveInfo.vb .. .10.vb"
 
     Private Class SharedData
         Public Class PublicObjects
@@ -568,7 +568,7 @@ Partial Public Class Frm_Bank_Save_Edit
 
 #End Region
 
-#Region "Frm_Bank_Save_Edit.5.vb"
+#Region "Frm_Bank_Save_Edit.PointAndSave.vb"
     Private ReadOnly Property CmBo_Bank_Save_Point As System.Windows.Forms.ComboBox
         Get
             Return txtAccountNo_1
@@ -662,7 +662,7 @@ Partial Public Class Frm_Bank_Save_Edit
     End Function
 #End Region
 
-#Region "Frm_Bank_Save_Edit.7.vb"
+#Region "Frm_Bank_Save_Edit.ProfitAndFee.vb"
     Private ReadOnly Property Text_Current_FV As System.Windows.Forms.TextBox
         Get
             Return txtCurrentFV

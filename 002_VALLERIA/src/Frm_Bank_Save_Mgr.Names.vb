@@ -4,7 +4,7 @@ Partial Public Class Frm_Bank_Save_Mgr
     ' The names the pieces of this window use for its controls (declared in Frm_Bank_Save_Mgr.vb)
     ' and for the program's objects and routines.
 
-#Region "Frm_Bank_Save_Mgr.2.vb"
+#Region "Frm_Bank_Save_Mgr.InitForm.vb"
     Private ReadOnly Property tbDeviceUnit As System.Windows.Forms.ComboBox
         Get
             Return txtSaveType
@@ -117,7 +117,7 @@ Partial Public Class Frm_Bank_Save_Mgr
     End Class
 #End Region
 
-#Region "Frm_Bank_Save_Mgr.3.vb"
+#Region "Frm_Bank_Save_Mgr.LoadData.vb"
     Private ReadOnly Property Begin_Date_DateTimePicker As System.Windows.Forms.DateTimePicker
         Get
             Return dtpStartDate
@@ -219,7 +219,7 @@ Partial Public Class Frm_Bank_Save_Mgr
     End Function
 #End Region
 
-#Region "Frm_Bank_Save_Mgr.4.vb"
+#Region "Frm_Bank_Save_Mgr.Filter.vb"
     Private ReadOnly Property dgvBankSave As System.Windows.Forms.DataGridView
         Get
             Return DataView
@@ -333,7 +333,7 @@ Partial Public Class Frm_Bank_Save_Mgr
     End Class
 #End Region
 
-#Region "Frm_Bank_Save_Mgr.5.vb"
+#Region "Frm_Bank_Save_Mgr.DeleteAndNavigate.vb"
     Private ReadOnly Property DataGridView2 As System.Windows.Forms.RichTextBox
         Get
             Return rtbDataView
@@ -435,7 +435,7 @@ Partial Public Class Frm_Bank_Save_Mgr
     End Sub
 #End Region
 
-#Region "Frm_Bank_Save_Mgr.6.vb"
+#Region "Frm_Bank_Save_Mgr.LinkClick.vb"
     Private Sub lc_SetSheet()
         Tools.UiHelper.PageSetupText(rtbDataView)
     End Sub

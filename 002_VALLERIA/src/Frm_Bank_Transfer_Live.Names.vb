@@ -17,7 +17,7 @@ Partial Public Class Frm_Bank_Transfer_Live
 
 #End Region
 
-#Region "Frm_Bank_Transfer_Live.2.vb"
+#Region "Frm_Bank_Transfer_Live.SaveTransfer.vb"
 
     ' 确定：转入所选的活期账户
     Private Sub CmdConfirm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdConfirm.Click
@@ -25,7 +25,7 @@ Partial Public Class Frm_Bank_Transfer_Live
     End Sub
 #End Region
 
-#Region "Frm_Bank_Transfer_Live.3.vb"
+#Region "Frm_Bank_Transfer_Live.FormEvents.vb"
     Private ReadOnly Property CmbAccount As System.Windows.Forms.ComboBox
         Get
             Return txtCardNoLive

@@ -392,7 +392,7 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
 #End Region
 
 #Region "另一版本的控件"
-    ' The chart's mouse and key handlers (Frm_Bank_Withdraw_Analysis.4.vb and .5.vb) and miOther_Click,
+    ' The chart's mouse and key handlers (Frm_Bank_Withdraw_Analysis.ChartClick.vb and .5.vb) and miOther_Click,
     ' which nothing wires, name check boxes and a tree of another version of this form; it does not
     ' create them.
     Friend WithEvents CheckBox1, chkShowLabel As System.Windows.Forms.CheckBox

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The names the pieces of Frm_Bank_Withdraw_Mgr (and the withdrawal analysis that opens it) use for
-''' the controls its designer (Frm_Bank_Withdraw_Mgr.2.Designer.vb) creates, and the helpers they call.
+''' the controls its designer (Frm_Bank_Withdraw_Mgr.Layout.Designer.vb) creates, and the helpers they call.
 ''' </summary>
 Partial Public Class Frm_Bank_Withdraw_Mgr
 

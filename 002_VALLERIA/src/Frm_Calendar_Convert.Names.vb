@@ -5,7 +5,7 @@
 ''' </summary>
 Partial Public Class Frm_Calendar_Convert
 
-#Region "公历 (Frm_Calendar_Convert.2.vb, .3, .5, .6, .7)"
+#Region "公历 (Frm_Calendar_Convert.InitData.vb, .ConvertDate.vb, .DateDifference.vb, .LoadAndInputs.vb, .PrevNextDay.vb)"
     Private ReadOnly Property nudYearAD() As System.Windows.Forms.NumericUpDown
         Get
             Return nudYear
@@ -148,7 +148,7 @@ Partial Public Class Frm_Calendar_Convert
     End Property
 #End Region
 
-#Region "农历 (Frm_Calendar_Convert.2.vb, .4, .6)"
+#Region "农历 (Frm_Calendar_Convert.InitData.vb, .ToGongli.vb, .LoadAndInputs.vb)"
     Private ReadOnly Property nudYearNL() As System.Windows.Forms.NumericUpDown
         Get
             Return nudYear_1
@@ -246,7 +246,7 @@ Partial Public Class Frm_Calendar_Convert
     End Property
 #End Region
 
-#Region "日期间隔 (Frm_Calendar_Convert.2.vb, .5)"
+#Region "日期间隔 (Frm_Calendar_Convert.InitData.vb, .DateDifference.vb)"
     Private ReadOnly Property dtpDayAD() As System.Windows.Forms.DateTimePicker
         Get
             Return dtpStartDate

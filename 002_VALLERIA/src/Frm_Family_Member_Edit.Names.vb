@@ -5,7 +5,7 @@
 ''' </summary>
 Partial Public Class Frm_Family_Member_Edit
 
-#Region "Frm_Family_Member_Edit.2.vb (the fields under their names in that piece)"
+#Region "Frm_Family_Member_Edit.ClearAndRelations.vb (the fields under their names in that piece)"
     Private ReadOnly Property 姓名TextBox As TextBox
         Get
             Return txtField1
@@ -103,7 +103,7 @@ Partial Public Class Frm_Family_Member_Edit
     End Property
 #End Region
 
-#Region "Frm_Family_Member_Edit.3.vb (showing a member)"
+#Region "Frm_Family_Member_Edit.ShowMember.vb (showing a member)"
     Private ReadOnly Property txtName As TextBox
         Get
             Return txtField1
@@ -251,7 +251,7 @@ Partial Public Class Frm_Family_Member_Edit
     End Property
 #End Region
 
-#Region "Frm_Family_Member_Edit.4.vb (the birthday in the lunar calendar)"
+#Region "Frm_Family_Member_Edit.BindData.vb (the birthday in the lunar calendar)"
     Private ReadOnly Property Dat_Birthday As DateTimePicker
         Get
             Return dtpField5
@@ -309,7 +309,7 @@ Partial Public Class Frm_Family_Member_Edit
     End Property
 #End Region
 
-#Region "Frm_Family_Member_Edit.5.vb (saving a member)"
+#Region "Frm_Family_Member_Edit.SaveMember.vb (saving a member)"
     Private ReadOnly Property txtMemberCode As TextBox
         Get
             Return txtField1
@@ -367,7 +367,7 @@ Partial Public Class Frm_Family_Member_Edit
     End Property
 #End Region
 
-#Region "Frm_Family_Member_Edit.6.vb and .7.vb (the note, its password and the photo)"
+#Region "Frm_Family_Member_Edit.BirthAndEvents.vb and .7.vb (the note, its password and the photo)"
     Private ReadOnly Property txtBirthDate As TextBox
         Get
             Return txtField7

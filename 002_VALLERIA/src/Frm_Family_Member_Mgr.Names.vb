@@ -72,7 +72,7 @@ Partial Public Class Frm_Family_Member_Mgr
     End Property
 #End Region
 
-#Region "Frm_Family_Member_Mgr.2.vb (the condition, add and modify)"
+#Region "Frm_Family_Member_Mgr.FilterAndOpen.vb (the condition, add and modify)"
     Private ReadOnly Property Member_Birth_Begin_WhenStart As DateTimePicker
         Get
             Return dtpStartDate
@@ -130,7 +130,7 @@ Partial Public Class Frm_Family_Member_Mgr
     End Property
 #End Region
 
-#Region "Frm_Family_Member_Mgr.3.vb and .4.vb (delete, views, moves, export)"
+#Region "Frm_Family_Member_Mgr.DeleteAndNavigate.vb and .4.vb (delete, views, moves, export)"
     Private ReadOnly Property DataGridViewMaster As DataGridView
         Get
             Return DataView

@@ -337,7 +337,7 @@ Partial Public Class Frm_Finance_Budget_Mgr
     End Property
 
     ''' <summary>
-    ''' The objects frm_Finance_Budget_Mgr.3.vb reaches through GblTyHjk_UISYS.
+    ''' The objects Frm_Finance_Budget_Mgr.DeleteAndNavigate.vb reaches through GblTyHjk_UISYS.
     ''' </summary>
     Private NotInheritable Class GblTyHjk_UISYS
         Public Shared ReadOnly Property UI_Permission() As clsUserInfo
@@ -372,7 +372,7 @@ Partial Public Class Frm_Finance_Budget_Mgr
     End Class
 
     ''' <summary>
-    ''' The database, recordset and grid settings Frm_Finance_Budget_Mgr.2.vb reaches through
+    ''' The database, recordset and grid settings Frm_Finance_Budget_Mgr.LoadData.vb reaches through
     ''' cpbDml.
     ''' </summary>
     Private NotInheritable Class cpbDml
@@ -399,7 +399,7 @@ Partial Public Class Frm_Finance_Budget_Mgr
     End Class
 
     ''' <summary>
-    ''' The text helpers Frm_Finance_Budget_Mgr.2.vb calls through Dml.
+    ''' The text helpers Frm_Finance_Budget_Mgr.LoadData.vb calls through Dml.
     ''' </summary>
     Private NotInheritable Class Dml
         Public Shared Function IsBlank(ByVal Value As Object) As Boolean
@@ -425,7 +425,7 @@ Partial Public Class Frm_Finance_Budget_Mgr
     End Class
 
     ''' <summary>
-    ''' The length of an order code in the statement of Frm_Finance_Budget_Mgr.2.vb.
+    ''' The length of an order code in the statement of Frm_Finance_Budget_Mgr.LoadData.vb.
     ''' </summary>
     Private NotInheritable Class ParameterInformation
         Public Const List_leng As Integer = 20

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The names Frm_Finance_State_Analysis.2.vb uses for the form's controls, objects and helpers; each
+''' The names Frm_Finance_State_Analysis.Analysis.vb uses for the form's controls, objects and helpers; each
 ''' reads the control the designer lays out, or hands on to the program's own.
 ''' </summary>
 Partial Public Class Frm_Finance_State_Analysis

@@ -4,7 +4,7 @@
 ''' </summary>
 Partial Public Class Frm_Holiday_Edit
 
-#Region "Frm_Holiday_Edit.2.vb"
+#Region "Frm_Holiday_Edit.DefaultValues.vb"
     Private ReadOnly Property nudMonth() As System.Windows.Forms.NumericUpDown
         Get
             Return NumericUpDownMonth
@@ -67,7 +67,7 @@ Partial Public Class Frm_Holiday_Edit
     End Property
 #End Region
 
-#Region "Frm_Holiday_Edit.5.vb"
+#Region "Frm_Holiday_Edit.DateAndMusic.vb"
     Private ReadOnly Property TXT_Holiday_Name() As System.Windows.Forms.TextBox
         Get
             Return txtHolidayName
@@ -120,7 +120,7 @@ Partial Public Class Frm_Holiday_Edit
     End Property
 #End Region
 
-#Region "Frm_Holiday_Edit.6.vb"
+#Region "Frm_Holiday_Edit.EventHandlers.vb"
     Private ReadOnly Property txt_holiday_mp3() As System.Windows.Forms.TextBox
         Get
             Return txtBgSoundPath

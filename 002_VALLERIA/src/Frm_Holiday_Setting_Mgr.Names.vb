@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The names the pieces of Frm_Holiday_Setting_Mgr use for its controls (those its layout in
-''' Frm_Holiday_Setting_Mgr.2.Designer.vb creates) and for the program's objects and routines; each
+''' Frm_Holiday_Setting_Mgr.Layout.Designer.vb creates) and for the program's objects and routines; each
 ''' hands on to the control or routine of the program that does the job.
 ''' </summary>
 Partial Public Class Frm_Holiday_Setting_Mgr
@@ -77,7 +77,7 @@ Partial Public Class Frm_Holiday_Setting_Mgr
     End Function
 #End Region
 
-#Region "查询栏 (Frm_Holiday_Setting_Mgr.vb, Frm_Holiday_Setting_Mgr.2.vb)"
+#Region "查询栏 (Frm_Holiday_Setting_Mgr.vb, Frm_Holiday_Setting_Mgr.FilterAndOpen.vb)"
     Private ReadOnly Property PubHolidayType_txt() As System.Windows.Forms.ComboBox
         Get
             Return cbo_ZYLX
@@ -299,7 +299,7 @@ Partial Public Class Frm_Holiday_Setting_Mgr
     End Function
 
     ''' <summary>
-    ''' The window's own text, data and export routines (Frm_Holiday_Setting_Mgr.4.vb).
+    ''' The window's own text, data and export routines (Frm_Holiday_Setting_Mgr.FormEvents.vb).
     ''' </summary>
     Private Class CommonHelper
         ''' <summary>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The controls of this window under the other names its pieces use (Frm_I_P_Balance_Analysis.2.vb
+''' The controls of this window under the other names its pieces use (Frm_I_P_Balance_Analysis.SummaryLabels.vb
 ''' to .5.vb), the queries of the balance analysis and the helpers they call.
 ''' </summary>
 Partial Public Class Frm_I_P_Balance_Analysis

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The controls of this window under the other names its pieces use (Frm_PI_Compare_Stat.vb,
-''' .2.vb, .3.vb), and the helpers they call.
+''' .ShowData.vb, .FormEvents.vb), and the helpers they call.
 ''' </summary>
 Partial Public Class Frm_PI_Compare_Stat
 

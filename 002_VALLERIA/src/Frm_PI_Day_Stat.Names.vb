@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The controls of this window under the other names its pieces use (the layout in
-''' Frm_PI_Day_Stat.2.Designer.vb and the code in Frm_PI_Day_Stat.vb/.2.vb/.3.vb), and the shared
+''' Frm_PI_Day_Stat.Layout.Designer.vb and the code in Frm_PI_Day_Stat.vb/.ShowData.vb/.TypeSelect.vb), and the shared
 ''' objects and helpers they call.
 ''' </summary>
 Partial Public Class Frm_PI_Day_Stat

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The controls of this window under the other names its pieces use (the layout in
-''' Frm_PI_Year_Stat.2.designer.vb and the code in Frm_PI_Year_Stat.2.vb/.3.vb), and the helpers
+''' Frm_PI_Year_Stat.Layout.Designer.vb and the code in Frm_PI_Year_Stat.ShowData.vb/.FormEvents.vb), and the helpers
 ''' they call.
 ''' </summary>
 Partial Public Class Frm_PI_Year_Stat

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The controls of this window under the other names its pieces use (the layout in
-''' Frm_Payout_Period_Compare_Stat.2.Designer.vb and the code in its .vb/.2.vb/.3.vb/.4.vb pieces),
+''' Frm_Payout_Period_Compare_Stat.Layout.Designer.vb and the code in its .vb/.TimeFormat.vb/.ShowData.vb/.FormEvents.vb pieces),
 ''' and the shared objects and helpers they call.
 ''' </summary>
 Partial Public Class Frm_Payout_Period_Compare_Stat

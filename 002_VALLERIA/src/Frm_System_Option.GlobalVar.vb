@@ -1,5 +1,5 @@
 ''' <summary>
-''' GlobalVar: the program's state under the names Frm_System_Option.3.vb and
+''' GlobalVar: the program's state under the names Frm_System_Option.Save.vb and
 ''' Frm_Today_Holiday_Warning use (VALLERIA.GlobalVar.X); each member hands on to the program's own
 ''' object or value.
 ''' </summary>

@@ -5,7 +5,7 @@
 ''' </summary>
 Partial Public Class Frm_System_Option
 
-#Region "Frm_System_Option.3.vb (the options record, the rates and the other settings)"
+#Region "Frm_System_Option.Save.vb (the options record, the rates and the other settings)"
     Private ReadOnly Property TabOptions As TabControl
         Get
             Return TabMain
@@ -217,7 +217,7 @@ Partial Public Class Frm_System_Option
     End Class
 #End Region
 
-#Region "Frm_System_Option.2.vb (colours, folder, player, load and close)"
+#Region "Frm_System_Option.VideoAndColor.vb (colours, folder, player, load and close)"
     Private ReadOnly Property ColorDialog1 As ColorDialog
         Get
             Return ColorDialogSystemSetting
@@ -316,14 +316,14 @@ Partial Public Class Frm_System_Option
         Next
     End Sub
 
-    ' The two sound previews start idle (the marks Frm_System_Option.4.vb reads).
+    ' The two sound previews start idle (the marks Frm_System_Option.DataButtons.vb reads).
     Private Sub Init_Setting_Controls()
         lblAllTime.Text = "00:00:00"
         lblRatio.Text = "速度:1"
     End Sub
 #End Region
 
-#Region "Frm_System_Option.4.vb (choosing and hearing the sound files)"
+#Region "Frm_System_Option.DataButtons.vb (choosing and hearing the sound files)"
     Private Sub Ctl_Play(ByVal File_Path As Object, ByVal State_Label As Object)
         Video_Play_File(File_Path, State_Label)
     End Sub

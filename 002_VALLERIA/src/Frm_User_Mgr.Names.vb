@@ -106,7 +106,7 @@ Partial Public Class Frm_User_Mgr
 
 #End Region
 
-#Region "Frm_User_Mgr.2.vb (add, delete, views, row moves)"
+#Region "Frm_User_Mgr.EditAndViews.vb (add, delete, views, row moves)"
     Private ReadOnly Property DataGridView1 As DataGridView
         Get
             Return DataView
@@ -233,7 +233,7 @@ Partial Public Class Frm_User_Mgr
     End Sub
 #End Region
 
-#Region "Frm_User_Mgr.3.vb (delete, export, moves in the text view)"
+#Region "Frm_User_Mgr.MenuHandlers.vb (delete, export, moves in the text view)"
     Private ReadOnly Property ToolStripMenuItem4 As ToolStripButton
         Get
             Return DataToolDelete

@@ -45,7 +45,7 @@ Public Class BudgetTests
     ' yearly budget for the payouts and one for a payout subject under it are saved. Modify: the
     ' editor opened with a budget's id shows it and saves the changed amount over it. Delete: the
     ' manager's DeleteRecord removes the selected budget (the manager's list query is another
-    ' product's, Frm_Finance_Budget_Mgr.2.vb, so the row is put in the grid here).
+    ' product's, Frm_Finance_Budget_Mgr.LoadData.vb, so the row is put in the grid here).
     <Fact>
     Public Sub AddsModifiesAndDeletesBudgetsAndRefusesAnEmptyAmount()
         Dim frm As New Frm_Finance_Budget_Edit()

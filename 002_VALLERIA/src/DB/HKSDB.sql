@@ -530,7 +530,7 @@ CREATE TABLE ic_pregnant_record (
     District_Code INTEGER
 );
 
--- Read by the deposit editor's given SQL on every card choice (Frm_Bank_Save_Edit.6.vb).
+-- Read by the deposit editor's given SQL on every card choice (Frm_Bank_Save_Edit.CardInfo.vb).
 CREATE TABLE Bank_Record_Info (
     Record_Num TEXT(100),
     Cal_Kind_Id TEXT(50)
@@ -843,7 +843,7 @@ CREATE TABLE PersonExamount (
 );
 
 -------------------------------------------------------------------------------------------------
--- Views the payout and income managers list (given SQL in Frm_Payout_Mgr.2.vb; M_Sql_Table rows
+-- Views the payout and income managers list (given SQL in Frm_Payout_Mgr.LoadData.vb; M_Sql_Table rows
 -- IncomeCount, IncomeSum, IncomeDetail), the first twelve columns as the grids show them and the
 -- rest for the managers' filters.
 -------------------------------------------------------------------------------------------------
@@ -970,10 +970,10 @@ SELECT Holiday_Id AS 假日编号, Holiday_Category AS 假日类型, Holiday_Dat
        Enable_Flag AS 删除标记
 FROM M_Sys_Holiday;
 
--- The withdrawal manager's list (given SQL in Frm_Bank_Withdraw_Mgr.2.vb: SELECT Distinct * FROM
+-- The withdrawal manager's list (given SQL in Frm_Bank_Withdraw_Mgr.LoadData.vb: SELECT Distinct * FROM
 -- vIEW계좌통합_계좌정보통합 where 1=1 ...), read by position: 0 the id, 1 the date, 3 the account
 -- number, 11 an account id the form turns into its number, 16 the amount, 17 the member name; sorted
--- on CUST_NO; filtered (Frm_Bank_Withdraw_Mgr.3.vb GetCondition) on the column names.
+-- on CUST_NO; filtered (Frm_Bank_Withdraw_Mgr.FilterAndOpen.vb GetCondition) on the column names.
 CREATE VIEW vIEW계좌통합_계좌정보통합 AS
 SELECT w.Save_Withdraw_Id AS RecordCode, w.Operate_Date AS WithdrawDate, w.Operate_Type AS Director,
        s.Account_No AS Account_No, b.Bank_Name AS BankCode, b.Card_No AS Card_No, b.Card_Type AS Card_Type,
@@ -1113,7 +1113,7 @@ INSERT INTO M_Sql_Table (Sql_Name, Sql_Str) VALUES ('BankSaveAnalysisGroup6', 's
 -- The withdrawal analysis (Frm_Bank_Withdraw_Analysis_DATA_VIEW_2018.vb): 18 fields read by position
 -- (1 the date, 3 the transfer account, 5/7/8/9/13/17 the group keys, 16 the amount), then the group
 -- keys; the form appends " where ..." on SBTime, SBCustomer, Account_No, Remark, Amt
--- (Frm_Bank_Withdraw_Analysis.2.vb Get_Bank_Statistic).
+-- (Frm_Bank_Withdraw_Analysis.StatisticAndView.vb Get_Bank_Statistic).
 INSERT INTO M_Sql_Table (Sql_Name, Sql_Str) VALUES ('BankWithdrawAnalysis', 'select Save_Withdraw_Id, Operate_Date, Account_No, Transfer_Account_No, Use_Type, Save_Type, Coin_Type, Card_No, Card_Type, Bank_Name, Transfer_Account_Name, Transfer_Bank_Name, Use_Illuminate, Operate_Type, Remark, Convert_Account_Id, Amt, Member_Name from (select w.*, w.Operate_Date as SBTime, f.Member_Name, f.Member_Name as SBCustomer, s.Account_No, s.Save_Type, s.Coin_Type, b.Card_No, b.Card_Type, b.Bank_Name from M_Bank_Save_Withdraw w left join M_Bank_Save_Info s on s.Account_Id = w.Account_Id left join M_Sys_Bank b on b.Card_Id = s.Card_Id left join M_Sys_Family f on f.Member_Id = w.Member_Id) as V');
 INSERT INTO M_Sql_Table (Sql_Name, Sql_Str) VALUES ('BankWithdrawAnalysisGroup1', 'select distinct cast(strftime(''%m'', Operate_Date) as integer) from (select w.*, w.Operate_Date as SBTime, f.Member_Name, f.Member_Name as SBCustomer, s.Account_No, s.Save_Type, s.Coin_Type, b.Card_No, b.Card_Type, b.Bank_Name from M_Bank_Save_Withdraw w left join M_Bank_Save_Info s on s.Account_Id = w.Account_Id left join M_Sys_Bank b on b.Card_Id = s.Card_Id left join M_Sys_Family f on f.Member_Id = w.Member_Id) as V');
 INSERT INTO M_Sql_Table (Sql_Name, Sql_Str) VALUES ('BankWithdrawAnalysisGroup2', 'select distinct Save_Type from (select w.*, w.Operate_Date as SBTime, f.Member_Name, f.Member_Name as SBCustomer, s.Account_No, s.Save_Type, s.Coin_Type, b.Card_No, b.Card_Type, b.Bank_Name from M_Bank_Save_Withdraw w left join M_Bank_Save_Info s on s.Account_Id = w.Account_Id left join M_Sys_Bank b on b.Card_Id = s.Card_Id left join M_Sys_Family f on f.Member_Id = w.Member_Id) as V');
