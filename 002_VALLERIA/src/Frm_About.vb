@@ -3,7 +3,7 @@
 ''' </summary>
 Public Class Frm_About
     Private Sub Frm_About_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        LabelVersion.Text = cV0f4diHATHKN6iuuF.VersionInfo
+        LabelVersion.Text = SharedState.VersionInfo
     End Sub
 
     Private Sub CmdConfirm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdConfirm.Click

@@ -20,7 +20,7 @@ End Class
 
 Class CommonFun
     Public Shared Function GetSafeText(ByVal ctrl As Object) As String
-        Return afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.GetSafeText(ctrl)
+        Return SystemRoutines.AppRoutines.GetSafeText(ctrl)
     End Function
 
     Public Shared Function IsNothingOrEmpty(ByVal Value As Object) As Boolean
@@ -28,7 +28,7 @@ Class CommonFun
     End Function
 
     Public Shared Sub DropFileToTextBox(ByVal e As Object, ByVal txt As Object, ByVal tabs As Object, ByVal tabIndex As Integer)
-        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.DropMediaFile(e, txt, tabs, tabIndex)
+        SystemRoutines.AppRoutines.DropMediaFile(e, txt, tabs, tabIndex)
     End Sub
 End Class
 

@@ -40,7 +40,7 @@ Class FormFunction
 
     ' 刷新提醒：到期的事务提醒窗
     Public Shared Sub RefreshRemindInfo()
-        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.pfJrVJqNFRx()
+        SystemRoutines.AppRoutines.ShowAffairsRemindWarning()
     End Sub
 
     Public Shared Sub FontZoomIn(ByVal rtb As RichTextBox)

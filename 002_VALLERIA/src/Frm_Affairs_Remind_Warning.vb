@@ -21,7 +21,7 @@ Public Class Frm_Affairs_Remind_Warning
                 .Columns(4).HeaderCell.Value = "提前天数"
                 .Columns(5).HeaderCell.Value = "事务说明"
             End With
-            rsRemind = cV0f4diHATHKN6iuuF.DatabaseLink.QueryExt("select * from M_Sys_Info where Field_Name like 'MyAffairsRemindFlag《%'")
+            rsRemind = SharedState.DatabaseLink.QueryExt("select * from M_Sys_Info where Field_Name like 'MyAffairsRemindFlag《%'")
             Do While Not rsRemind.EOF
                 strName = rsRemind.Fields("Field_Name").Value & ""
                 strDates = Strings.Right(strName, 17)
@@ -33,7 +33,7 @@ Public Class Frm_Affairs_Remind_Warning
             Loop
             rsRemind.Close()
             rsRemind = Nothing
-            cV0f4diHATHKN6iuuF.DatabaseLink.DbDisconnect()
+            SharedState.DatabaseLink.DbDisconnect()
         Catch ex As Exception
             MsgBox("读取事务提醒时错误：" & ex.Message, MsgBoxStyle.Exclamation, "持家系统提示")
         End Try
@@ -52,7 +52,7 @@ Public Class Frm_Affairs_Remind_Warning
     Private Sub Frm_Affairs_Remind_Warning_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         isCurrFormLoadAndOpened = False
         If cbIKnowTodayAffairRemind.Checked Then
-            cV0f4diHATHKN6iuuF.SystemInfo.Save_Data("M_Sys_Info", "Field_Name", "Field_Name|Filed_Value|Remark", "cbIKnowTodayAffairRemind|" & Format(Today, "yyyy-MM-dd") & "|", "cbIKnowTodayAffairRemind", "", "")
+            SharedState.SystemInfo.Save_Data("M_Sys_Info", "Field_Name", "Field_Name|Filed_Value|Remark", "cbIKnowTodayAffairRemind|" & Format(Today, "yyyy-MM-dd") & "|", "cbIKnowTodayAffairRemind", "", "")
         End If
     End Sub
 End Class

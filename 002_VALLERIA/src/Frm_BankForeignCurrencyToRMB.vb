@@ -44,6 +44,6 @@ Public Class Frm_BankForeignCurrencyToRMB
     End Sub
 
     Private Sub Frm_BankForeignCurrencyToRMB_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.DVwxIrWlgtT(Me)
+        FormManagement.FormRoutines.ReleaseMemoryOnFormClose(Me)
     End Sub
 End Class

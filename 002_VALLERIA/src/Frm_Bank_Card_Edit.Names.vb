@@ -32,12 +32,12 @@ Partial Public Class Frm_Bank_Card_Edit
             .DataSource = Split(CardTypeList, "|")
             .EndUpdate()
         End With
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.MYexgg416mu(txtCardPerson, "FamilyMember")
+        SystemRoutines.AppRoutines.FillComboFromSql(txtCardPerson, "FamilyMember")
     End Sub
 
     ' 成员编辑窗口关闭后刷新持卡人下拉框
     Public Sub fun_refresh_all()
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.MYexgg416mu(txtCardPerson, "FamilyMember")
+        SystemRoutines.AppRoutines.FillComboFromSql(txtCardPerson, "FamilyMember")
     End Sub
 
     Private Sub Frm_Bank_Card_Edit_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -214,25 +214,25 @@ Partial Public Class Frm_Bank_Card_Edit
     End Function
 
     Private Sub DeleteVoucher(ByVal tableName As String, ByVal keyField As String, ByVal voucherField As String, ByVal id As Object, ByVal moduleNo As Integer)
-        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.qH5rRODLdyh(tableName, keyField, voucherField, id, 0)
+        SystemRoutines.AppRoutines.DeleteVoucherListFile(tableName, keyField, voucherField, id, 0)
     End Sub
 
     Private Sub SelectVoucherFile(ByVal dialog As Object, ByVal txt As Object, ByVal pic As Object)
-        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.X05rRU1N4gL(dialog, txt, pic)
+        SystemRoutines.AppRoutines.PickVoucherImage(dialog, txt, pic)
     End Sub
 
     Private Sub OpenVoucherFile(ByVal frm As Object, ByVal pic As Object)
-        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.MdArRblbbUs(frm, pic)
+        SystemRoutines.AppRoutines.ShowVoucherFullScreen(frm, pic)
     End Sub
 
     Private Sub OpenImageViewer(ByVal relativePath As Object, ByVal tableName As Object, ByVal fieldNames As Object, ByVal fieldValues As Object, _
                                 ByVal keyField As Object, ByVal id As Object, ByVal txt As Object, ByVal pic As Object, ByVal frm As Object)
-        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.kAIrRtqGCnb(relativePath, tableName, fieldNames, fieldValues, keyField, id, txt, pic, frm)
+        SystemRoutines.AppRoutines.DeleteVoucherImage(relativePath, tableName, fieldNames, fieldValues, keyField, id, txt, pic, frm)
     End Sub
 
     Private Class Public_Form
         Public Shared Sub Save_Form_State(ByVal frm As Form)
-            psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.DVwxIrWlgtT(frm)
+            FormManagement.FormRoutines.ReleaseMemoryOnFormClose(frm)
         End Sub
     End Class
 #End Region

@@ -23,7 +23,7 @@ Partial Public Class Frm_Bank_Card_Edit
 
             Load_Combo_Lists()
 
-            Dim RowNotExists As Boolean = Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(m_CardId)
+            Dim RowNotExists As Boolean = Not AppModules.AppFunctions.IsEmptyOrDbNull(m_CardId)
 
             ' A False result means editing the stored record. The date and first text box are
             ' locked, the carry-over box is hidden, and the record is loaded.
@@ -83,7 +83,7 @@ Partial Public Class Frm_Bank_Card_Edit
 
     Private Sub Show_Card_Data()
         Try
-            Dim flag As Boolean = Not cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Xh7x33ytf63.In_Db(TableBank, KeyBank, m_CardId)
+            Dim flag As Boolean = Not SharedState.GlobalDefinitions.BankCard.In_Db(TableBank, KeyBank, m_CardId)
 
             Dim infoStr As String
             Dim infoArr() As Object
@@ -95,7 +95,7 @@ Partial Public Class Frm_Bank_Card_Edit
             Else
                 Dim Relative_Path As String
 
-                infoStr = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Xh7x33ytf63.GetInfo(TableBank, KeyBank, FieldsBank, m_CardId)
+                infoStr = SharedState.GlobalDefinitions.BankCard.GetInfo(TableBank, KeyBank, FieldsBank, m_CardId)
 
                 ' The record is split on commas, so a comma inside any value shifts every later
                 ' index. Fewer than 18 parts throws, and the handler below reports it. Index 0 is
@@ -115,7 +115,7 @@ Partial Public Class Frm_Bank_Card_Edit
                 txtOtherInfo.Text = infoArr(10)
 
                 '显示成员姓名
-                m_Original_Member = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.rnox3IosEMD.Get_Member_Name(infoArr(6))
+                m_Original_Member = SharedState.GlobalDefinitions.FamilyMember.Get_Member_Name(infoArr(6))
                 txtCardPerson.Text = m_Original_Member
 
                 txtRemark.Text = infoArr(12)
@@ -138,7 +138,7 @@ Partial Public Class Frm_Bank_Card_Edit
                 '管理附件
                 voucherRelativePath = infoArr(17)
 
-                Relative_Path = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.qR9xHMZQWao(infoArr(17))
+                Relative_Path = SystemRoutines.AppRoutines.GetVoucherAbsolutePath(infoArr(17))
 
                 '管理图片
                 picVoucher.ImageLocation = Relative_Path

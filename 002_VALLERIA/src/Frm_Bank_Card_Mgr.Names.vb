@@ -308,7 +308,7 @@ Partial Public Class Frm_Bank_Card_Mgr
     End Sub
 
     Private Sub FormtoCheckClose()
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.DVwxIrWlgtT(Me)
+        FormManagement.FormRoutines.ReleaseMemoryOnFormClose(Me)
     End Sub
 
     ' 初始化：下拉框的数据源，查询条件与表格
@@ -344,7 +344,7 @@ Partial Public Class Frm_Bank_Card_Mgr
 
 #Region "Frm_Bank_Card_Mgr_bk.vb"
     Private Function DecryptString(ByVal id As Integer) As String
-        Return d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(id)
+        Return StringLookup.HiddenStringTable.GetHiddenText(id)
     End Function
 
     Private ReadOnly Property txtMgrFeeItem As System.Windows.Forms.TextBox
@@ -391,7 +391,7 @@ Partial Public Class Frm_Bank_Card_Mgr
     Private Class UiHelpers
         Public Class FormHelper
             Public Shared Sub ShowChildForm(ByVal frm As Object)
-                psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.J5lxIZSRNlv(frm)
+                FormManagement.FormRoutines.ShowFormModalOrModeless(frm)
             End Sub
         End Class
     End Class

@@ -5,46 +5,46 @@ Namespace SysCode
     Class SysModule
         Public Shared Property Rs() As Object
             Get
-                Return cV0f4diHATHKN6iuuF.GlobalDefinitions.Rs
+                Return SharedState.GlobalDefinitions.Rs
             End Get
             Set(ByVal value As Object)
-                cV0f4diHATHKN6iuuF.GlobalDefinitions.Rs = value
+                SharedState.GlobalDefinitions.Rs = value
             End Set
         End Property
 
         Public Shared ReadOnly Property DbQuery() As clsDatabaseLink
             Get
-                Return cV0f4diHATHKN6iuuF.GlobalDefinitions.DatabaseLink
+                Return SharedState.GlobalDefinitions.DatabaseLink
             End Get
         End Property
 
         Public Shared ReadOnly Property DbConnect() As clsDatabaseLink
             Get
-                Return cV0f4diHATHKN6iuuF.GlobalDefinitions.DatabaseLink
+                Return SharedState.GlobalDefinitions.DatabaseLink
             End Get
         End Property
 
         Public Shared ReadOnly Property DateTool() As clsHuangLi
             Get
-                Return cV0f4diHATHKN6iuuF.GlobalDefinitions.HuangLi
+                Return SharedState.GlobalDefinitions.HuangLi
             End Get
         End Property
 
         Public Shared ReadOnly Property MemberInfo() As clsFamilyMember
             Get
-                Return cV0f4diHATHKN6iuuF.GlobalDefinitions.FamilyMember
+                Return SharedState.GlobalDefinitions.FamilyMember
             End Get
         End Property
 
         Public Shared ReadOnly Property DgvSetting() As clsDataGridViewSetting
             Get
-                Return cV0f4diHATHKN6iuuF.GlobalDefinitions.DataGridViewSetting
+                Return SharedState.GlobalDefinitions.DataGridViewSetting
             End Get
         End Property
 
         Public Shared ReadOnly Property OperateLog() As clsSystemLogRecord
             Get
-                Return cV0f4diHATHKN6iuuF.GlobalDefinitions.SystemLogRecord
+                Return SharedState.GlobalDefinitions.SystemLogRecord
             End Get
         End Property
     End Class

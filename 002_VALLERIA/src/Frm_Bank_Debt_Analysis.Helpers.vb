@@ -690,7 +690,7 @@ Namespace PubTools
         End Function
 
         Public Shared Function CheckNumWithNull(ByVal ctrl As Object, ByVal MinValue As Double, ByVal MaxValue As Double, ByVal sValue As String, ByVal bInteger As Boolean, ByVal bEqual As Boolean) As Boolean
-            Return afPP5F3PPY0qOlwCnf.modPublic_System.gfValidateNumber(ctrl, MinValue, MaxValue, sValue, bInteger, bEqual)
+            Return SystemRoutines.modPublic_System.gfValidateNumber(ctrl, MinValue, MaxValue, sValue, bInteger, bEqual)
         End Function
 
         Public Shared Function RoundNum(ByVal Value As Object, ByVal Digits As Integer) As Double
@@ -704,7 +704,7 @@ Namespace RateTools
         ' The nominal rate of an effective rate (clsBankSaveInfo.nominal).
         Public Shared ReadOnly Property Converter() As clsBankSaveInfo
             Get
-                Return cV0f4diHATHKN6iuuF.GlobalDefinitions.BankSaveInfo
+                Return SharedState.GlobalDefinitions.BankSaveInfo
             End Get
         End Property
     End Class

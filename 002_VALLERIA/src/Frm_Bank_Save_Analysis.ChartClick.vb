@@ -37,10 +37,10 @@ Partial Public Class Frm_Bank_Save_Analysis
 
         ' CallByName reads these properties by name at run time, so the hit object must expose
         ' them or the call throws. Anything matching neither test falls through to Series(0).
-        If CallByName(chartObject, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(301952), CallType.Get) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(301964) Or CallByName(chartObject, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(301982), CallType.Get) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(301994) Then
+        If CallByName(chartObject, StringLookup.HiddenStringTable.GetHiddenText(301952), CallType.Get) = StringLookup.HiddenStringTable.GetHiddenText(301964) Or CallByName(chartObject, StringLookup.HiddenStringTable.GetHiddenText(301982), CallType.Get) = StringLookup.HiddenStringTable.GetHiddenText(301994) Then
 
             '根据点击的点是否已经是选中状态，判断本次是选中还是取消
-            If Chart1.Series(2).Points(result.PointIndex).CustomProperties = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(302258) Then
+            If Chart1.Series(2).Points(result.PointIndex).CustomProperties = StringLookup.HiddenStringTable.GetHiddenText(302258) Then
                 ' Read the old state before the reset below wipes it. Only a value equal to the
                 ' compared string counts as already selected.
                 flag = True
@@ -65,17 +65,17 @@ Partial Public Class Frm_Bank_Save_Analysis
             ' index only clears the series.
             If result.ChartElementType = ChartElementType.DataPoint Then
                 dataPoint = Chart1.Series(2).Points(result.PointIndex)
-                dataPoint.CustomProperties = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(302288)
+                dataPoint.CustomProperties = StringLookup.HiddenStringTable.GetHiddenText(302288)
             End If
 
             If result.ChartElementType = ChartElementType.LegendItem Then
                 dataPoint = Chart1.Series(2).Points(result.PointIndex)
-                dataPoint.CustomProperties = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(302322)
+                dataPoint.CustomProperties = StringLookup.HiddenStringTable.GetHiddenText(302322)
             End If
 
-        ElseIf CallByName(chartObject, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(302006), CallType.Get) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(302018) Or CallByName(chartObject, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(302036), CallType.Get) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(302048) Then
+        ElseIf CallByName(chartObject, StringLookup.HiddenStringTable.GetHiddenText(302006), CallType.Get) = StringLookup.HiddenStringTable.GetHiddenText(302018) Or CallByName(chartObject, StringLookup.HiddenStringTable.GetHiddenText(302036), CallType.Get) = StringLookup.HiddenStringTable.GetHiddenText(302048) Then
 
-            If Chart1.Series(1).Points(result.PointIndex).CustomProperties = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(302160) Then
+            If Chart1.Series(1).Points(result.PointIndex).CustomProperties = StringLookup.HiddenStringTable.GetHiddenText(302160) Then
                 flag = True
             Else
                 flag = False
@@ -92,17 +92,17 @@ Partial Public Class Frm_Bank_Save_Analysis
 
             If result.ChartElementType = ChartElementType.DataPoint Then
                 dataPoint = Chart1.Series(1).Points(result.PointIndex)
-                dataPoint.CustomProperties = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(302190)
+                dataPoint.CustomProperties = StringLookup.HiddenStringTable.GetHiddenText(302190)
             End If
 
             If result.ChartElementType = ChartElementType.LegendItem Then
                 dataPoint = Chart1.Series(1).Points(result.PointIndex)
-                dataPoint.CustomProperties = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(302224)
+                dataPoint.CustomProperties = StringLookup.HiddenStringTable.GetHiddenText(302224)
             End If
 
         Else
 
-            If Chart1.Series(0).Points(result.PointIndex).CustomProperties = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(302062) Then
+            If Chart1.Series(0).Points(result.PointIndex).CustomProperties = StringLookup.HiddenStringTable.GetHiddenText(302062) Then
                 flag = True
             Else
                 flag = False
@@ -119,12 +119,12 @@ Partial Public Class Frm_Bank_Save_Analysis
 
             If result.ChartElementType = ChartElementType.DataPoint Then
                 dataPoint = Chart1.Series(0).Points(result.PointIndex)
-                dataPoint.CustomProperties = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(302092)
+                dataPoint.CustomProperties = StringLookup.HiddenStringTable.GetHiddenText(302092)
             End If
 
             If result.ChartElementType = ChartElementType.LegendItem Then
                 dataPoint = Chart1.Series(0).Points(result.PointIndex)
-                dataPoint.CustomProperties = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(302126)
+                dataPoint.CustomProperties = StringLookup.HiddenStringTable.GetHiddenText(302126)
             End If
 
         End If

@@ -17,26 +17,26 @@ Partial Public Class Frm_Bank_Save_Edit
                 Exit Sub
             End If
             s_Text = Me.txtCardNo.Text
-            If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(s_Text) Or Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(m_AccountId) Then
+            If AppModules.AppFunctions.IsEmptyOrDbNull(s_Text) Or Not AppModules.AppFunctions.IsEmptyOrDbNull(m_AccountId) Then
                 Exit Sub
             End If
             ' The text must split into at least three parts because indexes 1 and 2 are read.
             ' Shorter text raises an index error, which the Catch below reports in a message box.
-            s_TmpStr = Split(CStr(s_Text), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(317704))
+            s_TmpStr = Split(CStr(s_Text), StringLookup.HiddenStringTable.GetHiddenText(317704))
             s_Code = s_TmpStr(2)
             s_Type = s_TmpStr(1)
-            If s_Type <> d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(317710) Then
+            If s_Type <> StringLookup.HiddenStringTable.GetHiddenText(317710) Then
                 Exit Sub
             End If
             ' Single quotes are doubled so the code can sit inside a quoted SQL literal without
             ' ending it early.
-            s_Key = Replace(CStr(s_Code), "'", "''") & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(317718)
-            s_Query = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(317730) & s_Key & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(317832)
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(CStr(s_Query))
+            s_Key = Replace(CStr(s_Code), "'", "''") & StringLookup.HiddenStringTable.GetHiddenText(317718)
+            s_Query = StringLookup.HiddenStringTable.GetHiddenText(317730) & s_Key & StringLookup.HiddenStringTable.GetHiddenText(317832)
+            SharedState.GlobalDefinitions.Rs = SharedState.GlobalDefinitions.DatabaseLink.QueryExt(CStr(s_Query))
             ' Only EOF is tested, so any returned row, not a particular match count, counts as the
             ' code already existing.
-            If Not cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.EOF Then
-                MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(317838), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(317896))
+            If Not SharedState.GlobalDefinitions.Rs.EOF Then
+                MsgBox(StringLookup.HiddenStringTable.GetHiddenText(317838), MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(317896))
                 ' Clearing this flag makes any nested call to this method during the text reset
                 ' below return at the first check, so the cleared box is not looked up again. It
                 ' is set back to True afterwards.
@@ -46,7 +46,7 @@ Partial Public Class Frm_Bank_Save_Edit
                 isCodeCheckEnabled = True
             End If
         Catch ex As Exception
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(317912) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(317948))
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(317912) & ex.Message, MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(317948))
         End Try
     End Sub
     Private Sub Frm_Bank_Save_Edit_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
@@ -55,13 +55,13 @@ Partial Public Class Frm_Bank_Save_Edit
                 ' The parent's method is called by name at run time, so a missing or renamed
                 ' member fails only here. Setting the flag afterwards stops a second close from
                 ' calling it again.
-                CallByName(My_Parent_Form, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(317964), CallType.Method)
+                CallByName(My_Parent_Form, StringLookup.HiddenStringTable.GetHiddenText(317964), CallType.Method)
                 isOpenedFromMainMgr = True
             End If
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.moix3PpjLHF.Insert(cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.moix3PpjLHF.Get_module_name(Me.Name), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(317998))
-            psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.DVwxIrWlgtT(Me)
+            SharedState.GlobalDefinitions.SystemLogRecord.Insert(SharedState.GlobalDefinitions.SystemLogRecord.Get_module_name(Me.Name), StringLookup.HiddenStringTable.GetHiddenText(317998))
+            FormManagement.FormRoutines.ReleaseMemoryOnFormClose(Me)
         Catch ex As Exception
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(318006) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(318042))
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(318006) & ex.Message, MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(318042))
         End Try
     End Sub
     Private Sub Btn_Close_Click(sender As Object, e As EventArgs) Handles CmdClose.Click
@@ -74,7 +74,7 @@ Partial Public Class Frm_Bank_Save_Edit
         Me.txtPrincipalAmt.Focus()
     End Sub
     Private Sub Btn_Refresh_Click(sender As Object, e As EventArgs)
-        cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.moix3PpjLHF.Insert(cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.moix3PpjLHF.Get_module_name(Me.Name), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(318058))
+        SharedState.GlobalDefinitions.SystemLogRecord.Insert(SharedState.GlobalDefinitions.SystemLogRecord.Get_module_name(Me.Name), StringLookup.HiddenStringTable.GetHiddenText(318058))
         Calculate_Fee()
     End Sub
     Private Sub Btn_Save_Next_Click(sender As Object, e As EventArgs) Handles CmdSaveContinue.Click
@@ -91,7 +91,7 @@ Partial Public Class Frm_Bank_Save_Edit
             Calculate_Profit_Rate()
             Debosit_Amount_Changed()
         Catch ex As Exception
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(318066) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(318102))
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(318066) & ex.Message, MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(318102))
         End Try
     End Sub
     Private Sub Btn_Save_Close_Click(sender As Object, e As EventArgs) Handles CmdSaveClose.Click
@@ -123,14 +123,14 @@ Partial Public Class Frm_Bank_Save_Edit
     End Sub
     Private Sub Btn_Transfer_Click(sender As Object, e As EventArgs) Handles CmdTranferLiveSave.Click
         ' The first check comes before the permission check. When it fails, the message is shown
-        ' and NO1xHnRY19v runs before leaving.
-        If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.VJYxHKkUQio() Then
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(318118), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(318174))
-            ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.NO1xHnRY19v()
+        ' and ShowLoginForm runs before leaving.
+        If Not AppModules.AppFunctions.VerifyCurrentLogin() Then
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(318118), MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(318174))
+            AppModules.AppFunctions.ShowLoginForm()
             Exit Sub
         End If
-        If cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.qjdx3MOZVbl.User_Cmd_Operation_Allowed(Me.CmdTranferLiveSave.Name, Me.Name) = False Then
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(318190), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(318220))
+        If SharedState.GlobalDefinitions.UserInfo.User_Cmd_Operation_Allowed(Me.CmdTranferLiveSave.Name, Me.Name) = False Then
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(318190), MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(318220))
             Exit Sub
         End If
         Try
@@ -158,22 +158,22 @@ Partial Public Class Frm_Bank_Save_Edit
                 .txtCurrRealInterest.Text = Me.txtCurrRealInterest.Text
                 ' The rate comes from the shared value rather than this form and is shown as a
                 ' percent with four decimals, for example 0.0125 shown as 1.2500%.
-                .txtTaxRate.Text = FormatPercent(cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.wYJxIp79XRg, 4)
+                .txtTaxRate.Text = FormatPercent(SharedState.RuntimeState.FeeRate, 4)
                 .txtCurrRealFV.Text = Me.txtCurrRealFV.Text
                 .txtCurrProfitRateInFV.Text = Me.txtCurrProfitRateInFV.Text
                 .txtCurrProfitRateInPrincipal.Text = Me.txtCurrProfitRateInPrincipal.Text
                 .txtPmtAmt.Text = Me.txtPmtAmt.Text
-                psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.a6pxIhqxyWe(My.Forms.Frm_Bank_Transfer_Live)
+                FormManagement.FormRoutines.ShowFormAsDialog(My.Forms.Frm_Bank_Transfer_Live)
             End With
         Catch ex As Exception
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(318236) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(318272))
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(318236) & ex.Message, MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(318272))
         End Try
     End Sub
     Private Sub Txt_Amount_Validated(sender As Object, e As EventArgs) Handles txtPrincipalAmt.Validated
         Dim d_Diff As Double
         ' Amounts outside 0 to 10,000,000,000,000 stop here, before the remaining amount is worked
         ' out.
-        If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.fpXxghNQCRs(Me.txtPrincipalAmt, 0.0, 10000000000000.0) Then
+        If Not AppModules.AppFunctions.ValidateNumericInput(Me.txtPrincipalAmt, 0.0, 10000000000000.0) Then
             Exit Sub
         End If
         With Me
@@ -182,19 +182,19 @@ Partial Public Class Frm_Bank_Save_Edit
             ' the helper call with 4.
             If IsNumeric(.txtPrincipalAmt.Text) And IsNumeric(.txtLimitBank.Text) Then
                 d_Diff = CDbl(.txtPrincipalAmt.Text) - CDbl(.txtLimitBank.Text)
-                .txtAmtCurrent.Text = CStr(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.pXQxQUmJU44(d_Diff, 4))
+                .txtAmtCurrent.Text = CStr(AppModules.AppFunctions.RoundAndFormatNum(d_Diff, 4))
             End If
         End With
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.SWNxQlc8xPC(Me.txtPrincipalAmt)
+        AppModules.AppFunctions.FormatControlNumber(Me.txtPrincipalAmt)
         Calculate_Profit_Rate()
     End Sub
     Private Sub Txt_Amount_Enter(sender As Object, e As EventArgs)
         ' The tab control's position is added to the selected tab's position, giving a location
         ' relative to the form rather than the tab.
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.O9PxgmtUYuG(Me, Me.txtPrincipalAmt, Me.TabMain.Top + Me.TabMain.SelectedTab.Top, Me.TabMain.Left + Me.TabMain.SelectedTab.Left)
+        AppModules.AppFunctions.ShowNumberKeyboard(Me, Me.txtPrincipalAmt, Me.TabMain.Top + Me.TabMain.SelectedTab.Top, Me.TabMain.Left + Me.TabMain.SelectedTab.Left)
     End Sub
     Private Sub Btn_Clear_Click(sender As Object, e As EventArgs)
-        Me.LabelBigNum.Text = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(318288)
+        Me.LabelBigNum.Text = StringLookup.HiddenStringTable.GetHiddenText(318288)
         ' The counter goes back to zero before Frm_Bank_Save_Edit_Load runs.
         accountFillFlag = 0
         Frm_Bank_Save_Edit_Load()

@@ -15,7 +15,7 @@ Partial Public Class Frm_Bank_Save_Edit
             isComboLoaded = True
             isCardCheckEnabled = True
             InnerChangeFlag = True
-            If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(m_AccountId) Then
+            If AppModules.AppFunctions.IsEmptyOrDbNull(m_AccountId) Then
                 Text = "新增存款"
                 Empty()
                 txtCardNo.Enabled = True
@@ -86,7 +86,7 @@ Partial Public Class Frm_Bank_Save_Edit
                 txtPrincipalAmt.Focus()
                 Exit Function
             End If
-            If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.fpXxghNQCRs(txtPrincipalAmt, 0.0, 10000000000000.0) Then Exit Function
+            If Not AppModules.AppFunctions.ValidateNumericInput(txtPrincipalAmt, 0.0, 10000000000000.0) Then Exit Function
             ' 年利率可写成 0.0275 或 2.75%
             yearRate = rateText
             If Not IsNumeric(yearRate) And Not IsEmptyValue(yearRate) Then
@@ -282,7 +282,7 @@ Partial Public Class Frm_Bank_Save_Edit
 
     ' 用 M_Sql_Table 中的 SQL 填充下拉框
     Private Sub myLoadComboBox(ByVal ctrl As Object, ByVal SqlName As String, ByVal h As Boolean, ByVal m As Boolean, ByVal n As String, ByVal o As Boolean)
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.MYexgg416mu(ctrl, SqlName, h, m, n, o)
+        SystemRoutines.AppRoutines.FillComboFromSql(ctrl, SqlName, h, m, n, o)
     End Sub
 #End Region
 
@@ -501,7 +501,7 @@ Partial Public Class Frm_Bank_Save_Edit
 
             Public Shared ReadOnly Property BankWithdrawInfo As clsBankWithdrawInfo
                 Get
-                    Return cV0f4diHATHKN6iuuF.GlobalDefinitions.BankWithdrawInfo
+                    Return SharedState.GlobalDefinitions.BankWithdrawInfo
                 End Get
             End Property
 
@@ -533,7 +533,7 @@ Partial Public Class Frm_Bank_Save_Edit
             End Function
 
             Public Shared Function GetAbsolutePath(ByVal RelativePath As Object) As Object
-                Return ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.qR9xHMZQWao(RelativePath)
+                Return SystemRoutines.AppRoutines.GetVoucherAbsolutePath(RelativePath)
             End Function
 
             Public Shared Function IsEmptyValue(ByVal Value As Object) As Boolean
@@ -627,7 +627,7 @@ Partial Public Class Frm_Bank_Save_Edit
 
     Private ReadOnly Property Bank_Withdraw_Info As clsBankWithdrawInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.BankWithdrawInfo
+            Return SharedState.GlobalDefinitions.BankWithdrawInfo
         End Get
     End Property
 

@@ -11,7 +11,7 @@ Partial Class Frm_Bank_Save_Edit
         End If
         With My.Forms.Frm_BankForeignCurrencyToRMB
             .ForeignCurrencyAmt = foreignAmount
-            Call psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.a6pxIhqxyWe(My.Forms.Frm_BankForeignCurrencyToRMB)
+            Call FormManagement.FormRoutines.ShowFormAsDialog(My.Forms.Frm_BankForeignCurrencyToRMB)
         End With
     End Sub
     Private Sub ClearUseData_Click(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -30,44 +30,44 @@ Partial Class Frm_Bank_Save_Edit
     End Sub
     Private Sub SetDivTotalAmount_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNumber.Click
         ' The position adds the selected page's offset to the tab control's own offset.
-        Call ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.O9PxgmtUYuG(Me, txtPrincipalAmt, TabMain.Top + TabMain.SelectedTab.Top, TabMain.Left + TabMain.SelectedTab.Left)
+        Call AppModules.AppFunctions.ShowNumberKeyboard(Me, txtPrincipalAmt, TabMain.Top + TabMain.SelectedTab.Top, TabMain.Left + TabMain.SelectedTab.Left)
     End Sub
     Private Sub AmountLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLimitBank.Leave
         Dim AccountBalance As Double
         Dim amounts As Boolean
         ' If the check on txtLimitBank with bounds 0 and 10000000000000.0 fails, leave at once, so
         ' txtAmtCurrent keeps its previous value.
-        amounts = Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.fpXxghNQCRs(txtLimitBank, 0, 10000000000000.0)
+        amounts = Not AppModules.AppFunctions.ValidateNumericInput(txtLimitBank, 0, 10000000000000.0)
         If amounts Then
             Exit Sub
         End If
         With Me
-            amounts = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(m_AccountId)
+            amounts = AppModules.AppFunctions.IsEmptyOrDbNull(m_AccountId)
             If amounts Then
                 ' Both fields are tested first because the subtraction below converts the text to
                 ' Double implicitly, and non-numeric text would throw. Example: 1000 and 25.5 give
                 ' 974.5.
                 If (IsNumeric(.txtPrincipalAmt.Text) And IsNumeric(.txtLimitBank.Text)) Then
                     AccountBalance = .txtPrincipalAmt.Text - .txtLimitBank.Text
-                    .txtAmtCurrent.Text = CStr(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.pXQxQUmJU44(AccountBalance, 4))
+                    .txtAmtCurrent.Text = CStr(AppModules.AppFunctions.RoundAndFormatNum(AccountBalance, 4))
                 End If
             End If
         End With
         ' This runs whenever the check on txtLimitBank passed, even if no net amount was written.
-        Call ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.SWNxQlc8xPC(txtLimitBank)
+        Call AppModules.AppFunctions.FormatControlNumber(txtLimitBank)
     End Sub
 
     Private Sub SetDivAmount_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNumber1.Click
-        Call ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.O9PxgmtUYuG(Me, txtLimitBank, TabMain.Top + TabMain.SelectedTab.Top, TabMain.Left + TabMain.SelectedTab.Left)
+        Call AppModules.AppFunctions.ShowNumberKeyboard(Me, txtLimitBank, TabMain.Top + TabMain.SelectedTab.Top, TabMain.Left + TabMain.SelectedTab.Left)
     End Sub
     ''' <summary>
     ''' Makes the same call as SetDivAmount_Click.
     ''' </summary>
     Private Sub SetDivAmountAgain_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Call ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.O9PxgmtUYuG(Me, txtLimitBank, TabMain.Top + TabMain.SelectedTab.Top, TabMain.Left + TabMain.SelectedTab.Left)
+        Call AppModules.AppFunctions.ShowNumberKeyboard(Me, txtLimitBank, TabMain.Top + TabMain.SelectedTab.Top, TabMain.Left + TabMain.SelectedTab.Left)
     End Sub
     Private Sub CopyColour_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Call psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.celxIqSWUcE(txtPrincipalAmt, LinkLabel_Amt)
+        Call FormManagement.FormRoutines.CopyBackColor(txtPrincipalAmt, LinkLabel_Amt)
     End Sub
     Private Sub OpenBankCardMgr_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdCardAdd.Click
         Call My.Forms.Frm_Bank_Card_Mgr.Open_Add_Form(Me, False)
@@ -76,13 +76,13 @@ Partial Class Frm_Bank_Save_Edit
         Call Calculate_Profit_Rate()
     End Sub
     Private Sub OpenPath_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
-        Call ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.v9oxH3cY0g7(cmdDelete, txtFilePath, picVoucher)
+        Call AppModules.AppFunctions.ClearVoucherImage(cmdDelete, txtFilePath, picVoucher)
     End Sub
     Private Sub CreateUserControl_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picVoucher.MouseClick
-        Call ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.f2HxH4Weyuo(Me, picVoucher)
+        Call SystemRoutines.AppRoutines.ShowVoucherFullScreen(Me, picVoucher)
     End Sub
     Private Sub InputByScan_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdFilePathSelected.Click
-        Call ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.jmixHarDxOM(voucherRelativePath, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(318300), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(318336), "", d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(318386), m_AccountId, txtFilePath, picVoucher, Me)
+        Call AppModules.AppFunctions.SelectVoucherImage(voucherRelativePath, StringLookup.HiddenStringTable.GetHiddenText(318300), StringLookup.HiddenStringTable.GetHiddenText(318336), "", StringLookup.HiddenStringTable.GetHiddenText(318386), m_AccountId, txtFilePath, picVoucher, Me)
     End Sub
 
 End Class

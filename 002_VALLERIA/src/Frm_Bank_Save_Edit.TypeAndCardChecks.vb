@@ -68,7 +68,7 @@ Partial Public Class Frm_Bank_Save_Edit
             Emp_Interest = ""
             Kind = txtCardType.Text
 
-            If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(Kind) Then
+            If Not AppModules.AppFunctions.IsEmptyOrDbNull(Kind) Then
                 If Kind = "信用卡" Then
                     ' For this kind the interest box shows "0.0" and no rate lookup runs.
                     txtYearRate.Text = Format(0.0, "0.0")
@@ -80,11 +80,11 @@ Partial Public Class Frm_Bank_Save_Edit
             Period = txtSavePeriod.Text
             ' A rate is looked up only when the converted period is numeric. Otherwise the
             ' interest box is set to an empty string.
-            Period = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Aa7x391wJIF.Get_Bank_Save_Period(Period)
+            Period = SharedState.GlobalDefinitions.BankSaveInfo.Get_Bank_Save_Period(Period)
 
-            If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(Save_Type) And IsNumeric(Period) Then
+            If Not AppModules.AppFunctions.IsEmptyOrDbNull(Save_Type) And IsNumeric(Period) Then
                 '--------------------------------------------------
-                Emp_Interest = CStr(cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Aa7x391wJIF.getBankRateInPeriod(CStr(Save_Type), CInt(Period)))
+                Emp_Interest = CStr(SharedState.GlobalDefinitions.BankSaveInfo.getBankRateInPeriod(CStr(Save_Type), CInt(Period)))
             End If
 
             txtYearRate.Text = Emp_Interest
@@ -128,7 +128,7 @@ Partial Public Class Frm_Bank_Save_Edit
 
                 ' The type and period lists are re-enabled here and disabled again once a card is
                 ' accepted below.
-                If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(m_AccountId) = True Then
+                If AppModules.AppFunctions.IsEmptyOrDbNull(m_AccountId) = True Then
                     .txtSaveType.Enabled = True
                     .txtSavePeriod.Enabled = True
                 End If
@@ -140,7 +140,7 @@ Partial Public Class Frm_Bank_Save_Edit
 
             Card_No = txtCardNo.Text
 
-            If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(Card_No) = True Then
+            If AppModules.AppFunctions.IsEmptyOrDbNull(Card_No) = True Then
                 Return
             End If
 
@@ -151,7 +151,7 @@ Partial Public Class Frm_Bank_Save_Edit
             Card_Type = Card_No_Arr(1)
 
             If Card_Type <> "信用卡" Then
-                If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(m_AccountId) = True Then
+                If AppModules.AppFunctions.IsEmptyOrDbNull(m_AccountId) = True Then
                     txtLimitBank.Text = ""
                 End If
             Else
@@ -159,11 +159,11 @@ Partial Public Class Frm_Bank_Save_Edit
                 ' SQL literal.
                 Sql_Part = Replace(CStr(Card_Code), "'", "''") & "'"
                 Sql = "select b.Account_Id from M_Bank_Save_Info b, M_Sys_Bank c where b.Card_Id = c.Card_Id and c.Card_No = '" & Sql_Part & ""
-                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(CStr(Sql))
+                SharedState.GlobalDefinitions.Rs = SharedState.GlobalDefinitions.DatabaseLink.QueryExt(CStr(Sql))
 
-                ' The duplicate warning needs both a returned row and KntxQzGMOsb holding for
+                ' The duplicate warning needs both a returned row and IsEmptyOrDbNull holding for
                 ' m_AccountId. Otherwise the fields are shown.
-                If Not cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.EOF And ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(m_AccountId) Then
+                If Not SharedState.GlobalDefinitions.Rs.EOF And AppModules.AppFunctions.IsEmptyOrDbNull(m_AccountId) Then
                     MsgBox("<card_exists_message>", MsgBoxStyle.Exclamation, "Bank Save Edit")
                     ' The flag stays False while the card box is cleared and focused, so any call
                     ' into this method or btnSave_Click during that time returns at its flag
@@ -191,7 +191,7 @@ Partial Public Class Frm_Bank_Save_Edit
                         .lblDay1.Visible = True
                         .lblPrincipal.Text = "已用额度"
 
-                        If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(m_AccountId) = True Then
+                        If AppModules.AppFunctions.IsEmptyOrDbNull(m_AccountId) = True Then
                             .txtSaveType.Enabled = False
                             .txtSavePeriod.Enabled = False
                         End If
@@ -213,14 +213,14 @@ Partial Public Class Frm_Bank_Save_Edit
             Dim Emp_Debit_Credit_Card_No_Arr() As String
             Dim IsValidCard As Boolean
 
-            ' This exits unless the flag is set and KntxQzGMOsb holds for m_AccountId.
-            If isCardCheckEnabled = False Or Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(m_AccountId) Then
+            ' This exits unless the flag is set and IsEmptyOrDbNull holds for m_AccountId.
+            If isCardCheckEnabled = False Or Not AppModules.AppFunctions.IsEmptyOrDbNull(m_AccountId) Then
                 Return
             End If
 
             Emp_Debit_Credit_Card_No = txtAccountNo_1.Text
 
-            If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(Emp_Debit_Credit_Card_No) = True Then
+            If AppModules.AppFunctions.IsEmptyOrDbNull(Emp_Debit_Credit_Card_No) = True Then
                 Return
             End If
 
@@ -228,7 +228,7 @@ Partial Public Class Frm_Bank_Save_Edit
             ' Only the third dash-separated part is checked as a card number.
             Emp_Debit_Credit_Card_No = Emp_Debit_Credit_Card_No_Arr(2)
 
-            IsValidCard = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Aa7x391wJIF.isValidCreditCard(Emp_Debit_Credit_Card_No)
+            IsValidCard = SharedState.GlobalDefinitions.BankSaveInfo.isValidCreditCard(Emp_Debit_Credit_Card_No)
 
             If IsValidCard = True Then
                 Return

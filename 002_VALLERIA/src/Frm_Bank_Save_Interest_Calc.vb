@@ -5,7 +5,7 @@ Partial Public Class Frm_Bank_Save_Interest_Calc
     Private Sub Frm_Bank_Save_Interest_Calc_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' The close is logged before the form is removed from the list.
         SysLog.Insert(SysLog.Get_module_name(Me.Name), "窗体被关闭")
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.DVwxIrWlgtT(Me)
+        FormManagement.FormRoutines.ReleaseMemoryOnFormClose(Me)
     End Sub
     Private Sub CmdClose_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdClose.Click
         Me.Close()
@@ -169,7 +169,7 @@ Partial Public Class Frm_Bank_Save_Interest_Calc
                 End If
                 预计利息 = .Get_Interest(本利金额, 本金总额)
                 txtInterest.Text = RoundNumber(预计利息, 4)
-                税款 = 预计利息 * afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.currentBankTaxRate
+                税款 = 预计利息 * SystemRoutines.AppRoutines.currentBankTaxRate
                 txtTax.Text = RoundNumber(税款, 4)
                 txtRealInterest.Text = RoundNumber(预计利息 - 税款, 4)
                 txtBenliAmt.Text = RoundNumber((本利金额 * 1) - (税款 * 1), 4)
@@ -240,7 +240,7 @@ Partial Public Class Frm_Bank_Save_Interest_Calc
         End Try
     End Sub
     Private Sub txtAmt_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAmt.TextChanged
-        LabelBigNum.Text = afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.eEZrVplCEat(txtAmt.Text)
+        LabelBigNum.Text = SystemRoutines.AppRoutines.AmountToChineseCapitals(txtAmt.Text)
     End Sub
 
     Private Sub SetAmtFocus(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -254,7 +254,7 @@ Partial Public Class Frm_Bank_Save_Interest_Calc
         If b = True Then
             Exit Sub
         End If
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.SWNxQlc8xPC(txtAmt)
+        AppModules.AppFunctions.FormatControlNumber(txtAmt)
     End Sub
 
     Private Sub txtAmt_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAmt.DoubleClick
@@ -291,15 +291,15 @@ Partial Public Class Frm_Bank_Save_Interest_Calc
 #Region "名字"
     ' 金额、利率的范围检查与数字键盘 (程序的共用过程)
     Private Function IsTextBoxNumberInRange(ByVal txt As Object, ByVal minValue As Double, ByVal maxValue As Double) As Boolean
-        Return ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.fpXxghNQCRs(txt, minValue, maxValue)
+        Return AppModules.AppFunctions.ValidateNumericInput(txt, minValue, maxValue)
     End Function
 
     Private Function CheckTextBoxNumber(ByVal txt As Object, ByVal minValue As Double, ByVal maxValue As Double, ByVal text As String, ByVal n As Boolean, ByVal o As Boolean) As Boolean
-        Return ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.hhpxgxoe5VM(txt, minValue, maxValue, text, n, o)
+        Return AppModules.AppFunctions.ValidateNumberRange(txt, minValue, maxValue, text, n, o)
     End Function
 
     Private Sub 若失去焦点则延迟删除TextBox中的非数字字符(ByVal frm As Object, ByVal txt As Object, ByVal yOffset As Integer, ByVal xOffset As Integer)
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.O9PxgmtUYuG(frm, txt, yOffset, xOffset)
+        AppModules.AppFunctions.ShowNumberKeyboard(frm, txt, yOffset, xOffset)
     End Sub
 #End Region
 End Class

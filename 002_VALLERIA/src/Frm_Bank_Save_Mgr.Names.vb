@@ -89,7 +89,7 @@ Partial Public Class Frm_Bank_Save_Mgr
     ' 查询条件的下拉框 (存款类型、是否可用、卡类型与存款人)
     Private Sub Frm_Bank_Save_Mgr_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         InitComboData()
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.MYexgg416mu(txtSavePerson, "FamilyMember")
+        SystemRoutines.AppRoutines.FillComboFromSql(txtSavePerson, "FamilyMember")
     End Sub
 
     ' 给查询框加上提示
@@ -327,7 +327,7 @@ Partial Public Class Frm_Bank_Save_Mgr
     Private Class FormLib
         Public Class FormUtils
             Public Shared Sub ShowChildForm(ByVal frm As Object)
-                psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.J5lxIZSRNlv(frm)
+                FormManagement.FormRoutines.ShowFormModalOrModeless(frm)
             End Sub
         End Class
     End Class
@@ -413,7 +413,7 @@ Partial Public Class Frm_Bank_Save_Mgr
     End Sub
 
     Private Sub LIB_Show_Form(ByVal frm As Object)
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.J5lxIZSRNlv(frm)
+        FormManagement.FormRoutines.ShowFormModalOrModeless(frm)
     End Sub
 
     Private Function LIB_Is_Empty(ByVal Value As Object) As Boolean
@@ -426,7 +426,7 @@ Partial Public Class Frm_Bank_Save_Mgr
 
     ' 删除记录的凭证文件
     Private Sub LIB_Delete_Relate_Data(ByVal TableName As String, ByVal KeyField As String, ByVal VoucherField As String, ByVal Id As Object, ByVal ModuleNo As Integer)
-        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.qH5rRODLdyh(TableName, KeyField, VoucherField, Id, 0)
+        SystemRoutines.AppRoutines.DeleteVoucherListFile(TableName, KeyField, VoucherField, Id, 0)
     End Sub
 
     ' 未接到工具栏的“首条”
@@ -532,7 +532,7 @@ Partial Public Class Frm_Bank_Save_Mgr
     End Sub
 
     Private Sub Save_Form_Layout()
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.DVwxIrWlgtT(Me)
+        FormManagement.FormRoutines.ReleaseMemoryOnFormClose(Me)
     End Sub
 
     Private Sub Set_Form_Font(ByVal frm As Form)

@@ -17,7 +17,7 @@ Partial Public Class Frm_Bank_Transfer_Live
                 interval = BankSaveInfo.Get_Bank_Save_Period(interval)
                 '现值
                 PV = .TxtPrincipal.Text
-                Live_Rate = afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.currentBankSavingRate
+                Live_Rate = SystemRoutines.AppRoutines.currentBankSavingRate
                 Year_Rate = .TxtYearRate.Text
                 Fineshdate = .TxtFinishDate.Text
                 Paid_Interest = .TxtPaidInterest.Text

@@ -96,13 +96,13 @@ Partial Public Class Frm_Bank_Transfer_Live
 
     Private ReadOnly Property Interest_Tax_Rate As Double
         Get
-            Return afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.currentBankTaxRate
+            Return SystemRoutines.AppRoutines.currentBankTaxRate
         End Get
     End Property
 
     Private ReadOnly Property BankSaveInfo As clsBankSaveInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.BankSaveInfo
+            Return SharedState.GlobalDefinitions.BankSaveInfo
         End Get
     End Property
 
@@ -116,7 +116,7 @@ Partial Public Class Frm_Bank_Transfer_Live
 
     ' 活期账户列表
     Private Sub Init_Form()
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.MYexgg416mu(txtCardNoLive, "BankLiveAccountList", True)
+        SystemRoutines.AppRoutines.FillComboFromSql(txtCardNoLive, "BankLiveAccountList", True)
     End Sub
 
     Private Sub Main_Compute()
@@ -124,7 +124,7 @@ Partial Public Class Frm_Bank_Transfer_Live
     End Sub
 
     Private Sub DestroyObject(ByVal frm As Form)
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.DVwxIrWlgtT(frm)
+        FormManagement.FormRoutines.ReleaseMemoryOnFormClose(frm)
     End Sub
 #End Region
 

@@ -21,7 +21,7 @@ Partial Public Class Frm_Bank_Transfer_Live
                 Year_Month = .txtCardNoLive.Text
                 Date_Data_Ori = .dtpValidDate.Value
                 SavePeriod = .txtSavePeriod.Text
-                SavePeriod = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Aa7x391wJIF.Get_Bank_Save_Period(SavePeriod)
+                SavePeriod = SharedState.GlobalDefinitions.BankSaveInfo.Get_Bank_Save_Period(SavePeriod)
                 Date_Data = .txtPrincipalAmt.Text
                 Get_No = .txtSaveType.Text
                 Get_Type = .txtPmtAmt.Text
@@ -48,7 +48,7 @@ Partial Public Class Frm_Bank_Transfer_Live
 
             ' Check_Flg is True when no period is chosen, so the list is opened for the user to
             ' pick one.
-            Check_Flg = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(Year_Month)
+            Check_Flg = AppModules.AppFunctions.IsEmptyOrDbNull(Year_Month)
             If Check_Flg Then
                 MsgBox("請選擇期間", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "輸入警告")
                 txtCardNoLive.Focus()
@@ -61,14 +61,14 @@ Partial Public Class Frm_Bank_Transfer_Live
             ' A period text with fewer than three parts throws here, and the Catch reports it.
             Account_In_Id = Period_Lst(2)
 
-            Account_In_Id = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Aa7x391wJIF.Get_Account_Id(Account_In_Id)
+            Account_In_Id = SharedState.GlobalDefinitions.BankSaveInfo.Get_Account_Id(Account_In_Id)
 
-            Account_Info = Split(CStr(cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Aa7x391wJIF.Get_Bank_Account_No_Info(Account_In_Id)), "|")
+            Account_Info = Split(CStr(SharedState.GlobalDefinitions.BankSaveInfo.Get_Bank_Account_No_Info(Account_In_Id)), "|")
 
             Balance_Money = Account_Info(3)
 
-            Txr_Dollar_Unit = "$" & ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.pXQxQUmJU44(Money_Data, 4)
-            Txr_Dollar_Unit = Txr_Dollar_Unit & ("" & ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.pXQxQUmJU44(Pay_Money, 4) & "")
+            Txr_Dollar_Unit = "$" & AppModules.AppFunctions.RoundAndFormatNum(Money_Data, 4)
+            Txr_Dollar_Unit = Txr_Dollar_Unit & ("" & AppModules.AppFunctions.RoundAndFormatNum(Pay_Money, 4) & "")
 
             ' Check_Flg is reused here and is True when the user answers No. Nothing has been
             ' saved yet, so cancelling changes no data.
@@ -84,11 +84,11 @@ Partial Public Class Frm_Bank_Transfer_Live
             ' "1000" + 250.5 gives 1250.5.
             Balance_Money = Balance_Money + Money_Data
 
-            Bank_Save_Info = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Aa7x391wJIF
+            Bank_Save_Info = SharedState.GlobalDefinitions.BankSaveInfo
             Bank_Save_Info.Update_Custom(TableBankSave, KeyBankSave, CStr(Account_In_Id), "Principal_Amt", CStr(Balance_Money))
             Bank_Save_Info = Nothing
 
-            Income_Info = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.tEQx3F91VEn
+            Income_Info = SharedState.GlobalDefinitions.IncomeInfo
 
             Income_Id = Income_Info.Get_New_Id()                                        '20120710 add-ID
 
@@ -110,7 +110,7 @@ Partial Public Class Frm_Bank_Transfer_Live
             Memo_Data = Memo_Data & ("" & TableCol(7) & Split_Str)
 
             Remark_Data = Remark_Data & Income_Id & "|"
-            Remark_Data = Remark_Data & ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.pwnxHggTBmL(CStr(Today), "yyyy-MM-dd") + "|"
+            Remark_Data = Remark_Data & AppModules.AppFunctions.FormatDateByPattern(CStr(Today), "yyyy-MM-dd") + "|"
             Remark_Data &= "|"
             Remark_Data &= "|"
             ' The record stores Total_Pay here, while the balance was raised by Money_Data.
@@ -121,11 +121,11 @@ Partial Public Class Frm_Bank_Transfer_Live
             Remark_Data &= "|"
             Remark_Data = Remark_Data & (Memo_Data & "|")
             Remark_Data &= "True|"
-            Remark_Data = Remark_Data & cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.gUIxIwNelRQ & "|"
+            Remark_Data = Remark_Data & SharedState.GlobalDefinitions.LoginName & "|"
             ' Each Now call is made separately, so the two timestamps can differ slightly.
-            Remark_Data = Remark_Data & ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.MhHxHHBn392(Now) & "|"
-            Remark_Data = Remark_Data & cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.gUIxIwNelRQ & "|"
-            Remark_Data = Remark_Data & ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.MhHxHHBn392(Now) & "|"
+            Remark_Data = Remark_Data & AppModules.AppFunctions.FormatDateTimeValue(Now) & "|"
+            Remark_Data = Remark_Data & SharedState.GlobalDefinitions.LoginName & "|"
+            Remark_Data = Remark_Data & AppModules.AppFunctions.FormatDateTimeValue(Now) & "|"
             Remark_Data &= ""
 
             Income_Info.Save_Data(TableIncome, KeyIncome, FieldsIncome, Remark_Data, Income_Id, Save_Type, "", True)          '20120710
@@ -138,11 +138,11 @@ Partial Public Class Frm_Bank_Transfer_Live
 
             sSQL = "update M_Bank_Save_Info set Enable_Flag = False where Account_Id = '" & m_AccountId & "'"
 
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.SqlExt(CStr(sSQL))        '20120710
+            SharedState.GlobalDefinitions.DatabaseLink.SqlExt(CStr(sSQL))        '20120710
 
             sSQL = "update M_Bank_Save_Info set Is_Auto_Transfer_Save = False where Account_Id = '" & m_AccountId & "'"
 
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.SqlExt(CStr(sSQL))
+            SharedState.GlobalDefinitions.DatabaseLink.SqlExt(CStr(sSQL))
 
             ' My.Forms returns the default instance and creates one if none exists.
             Bank_Save_Mgr = My.Forms.Frm_Bank_Save_Mgr

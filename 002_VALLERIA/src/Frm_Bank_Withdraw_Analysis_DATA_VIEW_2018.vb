@@ -110,34 +110,34 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
             End If
 
             grid = DataView
-            firstQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysis"), Get_Bank_Statistic())
+            firstQuery = String.Concat(Public_Main.GetSqlStr("BankWithdrawAnalysis"), Get_Bank_Statistic())
             ' This recordset field is shared with the second query, which overwrites it. The
             ' first result must therefore be fully copied into sourceData before that query
             ' runs.
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(CStr(firstQuery))
+            SharedState.GlobalDefinitions.Rs = SharedState.GlobalDefinitions.DatabaseLink.QueryExt(CStr(firstQuery))
 
-            If Not cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.EOF Then
+            If Not SharedState.GlobalDefinitions.Rs.EOF Then
                 ' Sizing the buffer from RecordCount relies on the recordset reporting the
                 ' actual number of rows rather than -1.
-                lastRow = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.RecordCount - 1
-                lastField = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields.Count - 1
+                lastRow = SharedState.GlobalDefinitions.Rs.RecordCount - 1
+                lastField = SharedState.GlobalDefinitions.Rs.Fields.Count - 1
                 ReDim sourceData(lastRow, lastField)
 
-                With cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Aa7x391wJIF
+                With SharedState.GlobalDefinitions.BankSaveInfo
                     For i = 0 To lastRow
                         j = 1
                         fieldStart = 1
                         Do While j <= lastField + 1
-                            sourceData(i, j - 1) = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields(j - 1).Value
-                            If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(sourceData(i, j - 1)) Then
+                            sourceData(i, j - 1) = SharedState.GlobalDefinitions.Rs.Fields(j - 1).Value
+                            If AppModules.AppFunctions.IsEmptyOrDbNull(sourceData(i, j - 1)) Then
                                 ' The tests of column 3 against an empty string rely on this
-                                ' step. Any value flagged by KntxQzGMOsb is stored as an empty
+                                ' step. Any value flagged by IsEmptyOrDbNull is stored as an empty
                                 ' string in every column.
                                 sourceData(i, j - 1) = ""
                             End If
                             j = j + 1
                         Loop
-                        cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.MoveNext()
+                        SharedState.GlobalDefinitions.Rs.MoveNext()
                     Next
                 End With
 
@@ -147,41 +147,41 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
                     ' first query must return at least keyColumn + 1 fields. Type 6, for
                     ' example, needs 18.
                     keyColumn = 9
-                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysisGroup5"), Get_Bank_Statistic())
+                    secondQuery = String.Concat(Public_Main.GetSqlStr("BankWithdrawAnalysisGroup5"), Get_Bank_Statistic())
                 ElseIf rbSaveTypeAnalysis.Checked Then
                     reportType = 2
                     keyColumn = 5
-                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysisGroup2"), Get_Bank_Statistic())
+                    secondQuery = String.Concat(Public_Main.GetSqlStr("BankWithdrawAnalysisGroup2"), Get_Bank_Statistic())
                 ElseIf rbCardNoAnalysis.Checked Then
                     reportType = 3
                     keyColumn = 7
-                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysisGroup3"), Get_Bank_Statistic())
+                    secondQuery = String.Concat(Public_Main.GetSqlStr("BankWithdrawAnalysisGroup3"), Get_Bank_Statistic())
                 ElseIf rbCardTypeAnalysis.Checked Then
                     reportType = 4
                     keyColumn = 8
-                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysisGroup4"), Get_Bank_Statistic())
+                    secondQuery = String.Concat(Public_Main.GetSqlStr("BankWithdrawAnalysisGroup4"), Get_Bank_Statistic())
                 ElseIf rbFamilyMemberAnalysis.Checked Then
                     reportType = 6
                     keyColumn = 17
-                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysisGroup6"), Get_Bank_Statistic())
+                    secondQuery = String.Concat(Public_Main.GetSqlStr("BankWithdrawAnalysisGroup6"), Get_Bank_Statistic())
                 ElseIf rbTransferAccountNoAnalysis.Checked Then
                     reportType = 7
                     keyColumn = 3
-                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysisGroup7"), Get_Bank_Statistic())
+                    secondQuery = String.Concat(Public_Main.GetSqlStr("BankWithdrawAnalysisGroup7"), Get_Bank_Statistic())
                 ElseIf rbOperateTypeAnalysis.Checked Then
                     reportType = 8
                     keyColumn = 13
-                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysisGroup8"), Get_Bank_Statistic())
+                    secondQuery = String.Concat(Public_Main.GetSqlStr("BankWithdrawAnalysisGroup8"), Get_Bank_Statistic())
                 Else
                     reportType = 1
                     keyColumn = 1
-                    secondQuery = String.Concat(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("BankWithdrawAnalysisGroup1"), Get_Bank_Statistic())
+                    secondQuery = String.Concat(Public_Main.GetSqlStr("BankWithdrawAnalysisGroup1"), Get_Bank_Statistic())
                 End If
 
                 ' The second query supplies one group key per row in field 0. Each key becomes
                 ' one grid row, in the order returned.
-                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(CStr(secondQuery))
-                lastRow = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.RecordCount - 1
+                SharedState.GlobalDefinitions.Rs = SharedState.GlobalDefinitions.DatabaseLink.QueryExt(CStr(secondQuery))
+                lastRow = SharedState.GlobalDefinitions.Rs.RecordCount - 1
                 lastSourceRow = UBound(sourceData, 1)
                 ' Columns of tableData: 0 is the group key, 1 the total of rows with an empty
                 ' column 3, 2 the total of the other rows, and 3 is column 1 minus column 2.
@@ -193,10 +193,10 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
                     If reportType = 1 Then
                         ' Type 1 keys are kept as text so they compare as strings with the
                         ' month number below.
-                        tableData(i, 0) = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields(0).Value & ""
+                        tableData(i, 0) = SharedState.GlobalDefinitions.Rs.Fields(0).Value & ""
                     Else
-                        tableData(i, 0) = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields(0).Value
-                        If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(tableData(i, 0)) Then
+                        tableData(i, 0) = SharedState.GlobalDefinitions.Rs.Fields(0).Value
+                        If AppModules.AppFunctions.IsEmptyOrDbNull(tableData(i, 0)) Then
                             tableData(i, 0) = ""
                         End If
                     End If
@@ -239,12 +239,12 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
 
                     ' Advances the key recordset. The inner loop reads only sourceData, so the
                     ' recordset position stays in step with i.
-                    cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.MoveNext()
+                    SharedState.GlobalDefinitions.Rs.MoveNext()
                 Next
 
-                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
-                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = Nothing
-                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
+                SharedState.GlobalDefinitions.Rs.Close()
+                SharedState.GlobalDefinitions.Rs = Nothing
+                SharedState.GlobalDefinitions.DatabaseLink.DbDisconnect()
             End If
 
             Select Case reportType
@@ -287,7 +287,7 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
                 ' Hides the single placeholder row when both its key and first amount are
                 ' flagged. And evaluates every operand, so tableData must have at least one
                 ' row at this point.
-                If .RowCount < 2 And ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(tableData(0, 0)) And ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(tableData(0, 1)) Then
+                If .RowCount < 2 And AppModules.AppFunctions.IsEmptyOrDbNull(tableData(0, 0)) And AppModules.AppFunctions.IsEmptyOrDbNull(tableData(0, 1)) Then
                     .RowCount = 0
                 End If
 
@@ -295,7 +295,7 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
                 ' flagged amounts into 0 so the totals below add numbers.
                 For i = 0 To UBound(tableData, 1)
                     For j = 0 To UBound(tableData, 2)
-                        If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(tableData(i, j)) Then
+                        If AppModules.AppFunctions.IsEmptyOrDbNull(tableData(i, j)) Then
                             If j = 0 Then
                                 tableData(i, j) = ""
                             Else
@@ -356,7 +356,7 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
                 End If
             End With
 
-            With cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.uTpx31m1Rt6
+            With SharedState.GlobalDefinitions.DataGridViewSetting
                 .DataGridViewFormatSetting(grid, "Frm_Bank_Withdraw_Analysis", False, -1, "宋体")
                 firstColumnWidth = 110
                 ' Types 3 and 8 get a wider first column, 150 instead of 110. Amount columns

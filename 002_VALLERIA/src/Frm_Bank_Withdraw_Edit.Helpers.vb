@@ -1243,9 +1243,9 @@ Partial Public Class Frm_Bank_Withdraw_Edit
         txt.SelectAll()
     End Sub
 
-    ' The amount in Chinese capitals (kpIQrfgo5pplo2IeCt.eEZrVplCEat).
+    ' The amount in Chinese capitals (AppRoutines.AmountToChineseCapitals).
     Private Sub Show_Amount_In_Words(ByVal txt As Control, ByVal lbl As Control)
-        lbl.Text = afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.eEZrVplCEat(txt.Text)
+        lbl.Text = SystemRoutines.AppRoutines.AmountToChineseCapitals(txt.Text)
     End Sub
 
     Private Function GetFlowFormName() As String
@@ -1278,20 +1278,20 @@ End Class
 Class ADOClass
     ' The number in the control, in Chinese capitals.
     Public Shared Sub MsgText(ByVal ctrl As Object)
-        ctrl.Text = afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.eEZrVplCEat(ctrl.Text)
+        ctrl.Text = SystemRoutines.AppRoutines.AmountToChineseCapitals(ctrl.Text)
     End Sub
 End Class
 
 Class StringPool
     Public Shared Function GetString(ByVal id As Integer) As String
-        Return d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(id)
+        Return StringLookup.HiddenStringTable.GetHiddenText(id)
     End Function
 End Class
 
 Namespace Texts
     Class TextTable
         Public Shared Function GetText(ByVal id As Integer) As String
-            Return d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(id)
+            Return StringLookup.HiddenStringTable.GetHiddenText(id)
         End Function
     End Class
 End Namespace

@@ -449,7 +449,7 @@ Partial Public Class Frm_Bank_Withdraw_Mgr
     End Function
 
     Private Sub Save_Grid_Query(ByVal Grid As Object, ByVal Sql As String, ByVal ColorByPrefix As Boolean)
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.XZQxHtoQ082(Grid, Sql, ColorByPrefix)
+        AppModules.AppFunctions.ColorGridRows(Grid, Sql, ColorByPrefix)
     End Sub
 
     Private Sub Calc_Grid_Total()
@@ -498,7 +498,7 @@ Partial Public Class Frm_Bank_Withdraw_Mgr
     End Function
 
     Private Function DecryptText(ByVal Id As Integer) As String
-        Return d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(Id)
+        Return StringLookup.HiddenStringTable.GetHiddenText(Id)
     End Function
 
     Private ReadOnly Property Refresh_On_Close() As Boolean
@@ -566,14 +566,14 @@ Class FuncLib
     End Function
 
     Public Shared Sub BackToLoginForm()
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.ShowLoginForm()
+        AppModules.AppFunctions.ShowLoginForm()
     End Sub
 End Class
 
 Namespace StringStore
     Class StringTable
         Public Shared Function GetString(ByVal id As Integer) As String
-            Return d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(id)
+            Return StringLookup.HiddenStringTable.GetHiddenText(id)
         End Function
     End Class
 End Namespace
@@ -581,7 +581,7 @@ End Namespace
 Namespace AppText
     Class TextTable
         Public Shared Function GetText(ByVal id As Integer) As String
-            Return d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(id)
+            Return StringLookup.HiddenStringTable.GetHiddenText(id)
         End Function
     End Class
 End Namespace

@@ -285,7 +285,7 @@ Partial Public Class Frm_Buy_Or_Rent_House
 
     Private Class g_code
         Public Shared Function GroupCode(ByVal id As Integer) As String
-            Return d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(id)
+            Return StringLookup.HiddenStringTable.GetHiddenText(id)
         End Function
     End Class
 
@@ -297,7 +297,7 @@ Partial Public Class Frm_Buy_Or_Rent_House
 
     Private Class CreateSFObs
         Public Shared Sub CreateSerialNumber(ByVal ctrl As Object, ByVal iMin As Double, ByVal iMax As Double, ByVal sValue As String, ByVal bInteger As Boolean, ByVal bEqual As Boolean)
-            afPP5F3PPY0qOlwCnf.modPublic_System.gfValidateNumber(ctrl, iMin, iMax, sValue, bInteger, bEqual)
+            SystemRoutines.modPublic_System.gfValidateNumber(ctrl, iMin, iMax, sValue, bInteger, bEqual)
         End Sub
 
         Public Shared Sub CreateSellPrice(ByVal ctrl As Object, ByVal iMin As Double, ByVal iMax As Double)
@@ -316,7 +316,7 @@ Partial Public Class Frm_Buy_Or_Rent_House
     End Function
 
     Private Function CheckTextRangeEx(ByVal ctrl As Object, ByVal iMin As Double, ByVal iMax As Double, ByVal sValue As String, ByVal bInteger As Boolean, ByVal bEqual As Boolean) As Boolean
-        Return afPP5F3PPY0qOlwCnf.modPublic_System.gfValidateNumber(ctrl, iMin, iMax, sValue, bInteger, bEqual)
+        Return SystemRoutines.modPublic_System.gfValidateNumber(ctrl, iMin, iMax, sValue, bInteger, bEqual)
     End Function
 
     Private Function IsErrorValue(ByVal Value As Object) As Boolean

@@ -388,7 +388,7 @@ Partial Public Class Frm_Calendar_Diary
 
     Private ReadOnly Property NongLiOption As Object
         Get
-            Return cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.RV4xIzpKZ1e
+            Return SharedState.RuntimeState.GanZhiCalcMethod
         End Get
     End Property
 
@@ -501,7 +501,7 @@ Partial Public Class Frm_Calendar_Diary
     End Function
 
     Private Sub Session_Relogin()
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.ShowLoginForm()
+        AppModules.AppFunctions.ShowLoginForm()
     End Sub
 
     Private Function Value_IsEmpty(ByVal Value As Object) As Boolean

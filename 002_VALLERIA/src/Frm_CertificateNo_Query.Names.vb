@@ -10,12 +10,12 @@ Partial Public Class Frm_CertificateNo_Query
 
         '号码位数、数字、出生日期、地区代码和校验码的检查 (不合格时提示)
         Public Shared Function IsValidCertificateNo(ByVal CertificateNo As Object) As Boolean
-            Return afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.CheckIdCard(CertificateNo)
+            Return SystemRoutines.AppRoutines.CheckIdCard(CertificateNo)
         End Function
 
         '18 位号码的校验码
         Public Shared Function VerifyCertificateNo(ByVal CertificateNo As Object) As Object
-            Return afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.GetIdCardCheckCode(CertificateNo)
+            Return SystemRoutines.AppRoutines.GetIdCardCheckCode(CertificateNo)
         End Function
     End Class
 
@@ -66,7 +66,7 @@ Partial Public Class Frm_CertificateNo_Query
 
     Private Class Module_SkinChange
         Public Shared Sub UnSkin(ByVal frm As Form)
-            psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.DVwxIrWlgtT(frm)
+            FormManagement.FormRoutines.ReleaseMemoryOnFormClose(frm)
         End Sub
     End Class
 

@@ -513,7 +513,7 @@ Partial Public Class Frm_Family_Member_Edit
     ' 干支计算方式
     Private ReadOnly Property CalendarOption As String
         Get
-            Return cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.RV4xIzpKZ1e
+            Return SharedState.RuntimeState.GanZhiCalcMethod
         End Get
     End Property
 
@@ -543,7 +543,7 @@ Partial Public Class Frm_Family_Member_Edit
 
     Private Class baziCalculator
         Public Shared Function getBirthdayBaZi(ByVal Birth_Date As Object) As Object
-            Return HuangLi.getNongliFromDate(Birth_Date, 0, cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.RV4xIzpKZ1e, False)
+            Return HuangLi.getNongliFromDate(Birth_Date, 0, SharedState.RuntimeState.GanZhiCalcMethod, False)
         End Function
     End Class
 #End Region
@@ -590,7 +590,7 @@ Partial Public Class Frm_Family_Member_Edit
     End Sub
 
     Private Function Validate_Id_Card() As Boolean
-        Return afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.CheckIdCard(txtField3.Text)
+        Return SystemRoutines.AppRoutines.CheckIdCard(txtField3.Text)
     End Function
 
     Private Function Validate_Other_Input() As Boolean
@@ -668,7 +668,7 @@ Partial Public Class Frm_Family_Member_Edit
 
     ' The photo shown large.
     Private Sub PreViewImage(ByVal Relative_Path As String, ByVal h As String, ByVal m As String, ByVal n As String, ByVal o As String, ByVal Id As String, ByVal pic As PictureBox, ByVal Path_Box As Control, ByVal frm As Form)
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.ShowBigPhoto(frm, pic)
+        AppModules.AppFunctions.ShowBigPhoto(frm, pic)
     End Sub
 #End Region
 

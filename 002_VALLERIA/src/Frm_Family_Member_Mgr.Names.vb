@@ -262,7 +262,7 @@ Partial Public Class Frm_Family_Member_Mgr
     Private Class g_existing_select_info
         Public Shared ReadOnly Property FamilyMember As clsFamilyMember
             Get
-                Return cV0f4diHATHKN6iuuF.GlobalDefinitions.FamilyMember
+                Return SharedState.GlobalDefinitions.FamilyMember
             End Get
         End Property
 
@@ -333,7 +333,7 @@ Partial Public Class Frm_Family_Member_Mgr
     Private Function GetBirthDayInfo(ByVal Birth_Date As Object) As Object
         If Not IsDate(Birth_Date) Then Return ""
         Try
-            Return HuangLi.getNongliFromDate(Format(CDate(Birth_Date), "yyyy-M-d-H"), 0, cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.RV4xIzpKZ1e, False)
+            Return HuangLi.getNongliFromDate(Format(CDate(Birth_Date), "yyyy-M-d-H"), 0, SharedState.RuntimeState.GanZhiCalcMethod, False)
         Catch ex As Exception
             Return ""
         End Try

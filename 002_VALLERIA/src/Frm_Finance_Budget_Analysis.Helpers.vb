@@ -257,7 +257,7 @@ Partial Public Class Frm_Finance_Budget_Analysis
 
     ' The subject picker, filling the code box and the name box.
     Private Sub Sort_Input_Data(ByVal frm As Object, ByVal idBox As Object, ByVal nameBox As Object, ByVal filter As String)
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.ShowSubjectTree(frm, idBox, nameBox, filter)
+        AppModules.AppFunctions.ShowSubjectTree(frm, idBox, nameBox, filter)
     End Sub
 
     Private Sub ShowProcessForm(ByVal frm As Form)

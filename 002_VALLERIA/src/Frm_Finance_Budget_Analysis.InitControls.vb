@@ -1,5 +1,5 @@
-Imports VALLERIA.cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh
-Imports VALLERIA.d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC
+Imports VALLERIA.SharedState.RuntimeState
+Imports VALLERIA.StringLookup.HiddenStringTable
 Partial Public Class Frm_Finance_Budget_Analysis
     Inherits Form
 
@@ -8,37 +8,37 @@ Partial Public Class Frm_Finance_Budget_Analysis
     Private Sub ChartAxisScrolling()
         ' Keep the cursor between 0 and 75 before moving the view, so the view never follows it
         ' past that range.
-        If Chart.ChartAreas(zbPxagZoIwl(414848)).CursorX.Position < 0 Then
-            Chart.ChartAreas(zbPxagZoIwl(414864)).CursorX.Position = 0
-        ElseIf Chart.ChartAreas(zbPxagZoIwl(414880)).CursorX.Position > 75 Then
-            Chart.ChartAreas(zbPxagZoIwl(414896)).CursorX.Position = 75
+        If Chart.ChartAreas(GetHiddenText(414848)).CursorX.Position < 0 Then
+            Chart.ChartAreas(GetHiddenText(414864)).CursorX.Position = 0
+        ElseIf Chart.ChartAreas(GetHiddenText(414880)).CursorX.Position > 75 Then
+            Chart.ChartAreas(GetHiddenText(414896)).CursorX.Position = 75
         End If
         ' Shift the visible window just enough to bring the cursor back in: with view position 10
         ' and size 20, a cursor at 35 moves the position to 15.
-        If Chart.ChartAreas(zbPxagZoIwl(414912)).CursorX.Position < Chart.ChartAreas(zbPxagZoIwl(414928)).AxisX.ScaleView.Position Then
-            Chart.ChartAreas(zbPxagZoIwl(414944)).AxisX.ScaleView.Position = Chart.ChartAreas(zbPxagZoIwl(414960)).CursorX.Position
-        ElseIf Chart.ChartAreas(zbPxagZoIwl(414976)).CursorX.Position > Chart.ChartAreas(zbPxagZoIwl(414992)).AxisX.ScaleView.Position + Chart.ChartAreas(zbPxagZoIwl(415008)).AxisX.ScaleView.Size Then
-            Chart.ChartAreas(zbPxagZoIwl(415024)).AxisX.ScaleView.Position = Chart.ChartAreas(zbPxagZoIwl(415040)).CursorX.Position - Chart.ChartAreas(zbPxagZoIwl(415056)).AxisX.ScaleView.Size
+        If Chart.ChartAreas(GetHiddenText(414912)).CursorX.Position < Chart.ChartAreas(GetHiddenText(414928)).AxisX.ScaleView.Position Then
+            Chart.ChartAreas(GetHiddenText(414944)).AxisX.ScaleView.Position = Chart.ChartAreas(GetHiddenText(414960)).CursorX.Position
+        ElseIf Chart.ChartAreas(GetHiddenText(414976)).CursorX.Position > Chart.ChartAreas(GetHiddenText(414992)).AxisX.ScaleView.Position + Chart.ChartAreas(GetHiddenText(415008)).AxisX.ScaleView.Size Then
+            Chart.ChartAreas(GetHiddenText(415024)).AxisX.ScaleView.Position = Chart.ChartAreas(GetHiddenText(415040)).CursorX.Position - Chart.ChartAreas(GetHiddenText(415056)).AxisX.ScaleView.Size
         End If
     End Sub
 
     Private Sub Chart_KeyDown(e As KeyEventArgs)
         Dim CurPos As System.Windows.Forms.DataVisualization.Charting.Cursor
         If (e.KeyCode = Keys.Right) Then
-            CurPos = Chart.ChartAreas(zbPxagZoIwl(415072)).CursorX
-            CurPos.Position += Chart.ChartAreas(zbPxagZoIwl(415088)).CursorX.Interval
+            CurPos = Chart.ChartAreas(GetHiddenText(415072)).CursorX
+            CurPos.Position += Chart.ChartAreas(GetHiddenText(415088)).CursorX.Interval
         ElseIf (e.KeyCode = Keys.Left) Then
-            CurPos = Chart.ChartAreas(zbPxagZoIwl(415104)).CursorX
-            CurPos.Position -= Chart.ChartAreas(zbPxagZoIwl(415120)).CursorX.Interval
+            CurPos = Chart.ChartAreas(GetHiddenText(415104)).CursorX
+            CurPos.Position -= Chart.ChartAreas(GetHiddenText(415120)).CursorX.Interval
         End If
         ' This runs for every key, not only the arrows, so the clamp and selection reset always
         ' apply.
         ChartAxisScrolling()
         ' Read after the clamp, so the stored position is never outside 0 to 75.
-        Me.curPosMouse = Chart.ChartAreas(zbPxagZoIwl(415136)).CursorX.Position
+        Me.curPosMouse = Chart.ChartAreas(GetHiddenText(415136)).CursorX.Position
         ' NaN on both ends clears any highlighted range once the cursor moves.
-        Chart.ChartAreas(zbPxagZoIwl(415152)).CursorX.SelectionStart = Double.NaN
-        Chart.ChartAreas(zbPxagZoIwl(415168)).CursorX.SelectionEnd = Double.NaN
+        Chart.ChartAreas(GetHiddenText(415152)).CursorX.SelectionStart = Double.NaN
+        Chart.ChartAreas(GetHiddenText(415168)).CursorX.SelectionEnd = Double.NaN
     End Sub
 
 #Region "DataBase"
@@ -50,13 +50,13 @@ Partial Public Class Frm_Finance_Budget_Analysis
         Try
             Dim pCombo As ComboBox = Cmb_Item
             StrList = ""
-            Sep = zbPxagZoIwl(415184)
-            SqlStr = zbPxagZoIwl(415190)
-            s8uxIuTcCe2 = Qfwx3NuOw8n.QueryExt(SqlStr)
-            If s8uxIuTcCe2.EOF Then
-                s8uxIuTcCe2.Close()
-                s8uxIuTcCe2 = Nothing
-                Qfwx3NuOw8n.DbDisconnect()
+            Sep = GetHiddenText(415184)
+            SqlStr = GetHiddenText(415190)
+            Rs = DatabaseLink.QueryExt(SqlStr)
+            If Rs.EOF Then
+                Rs.Close()
+                Rs = Nothing
+                DatabaseLink.DbDisconnect()
                 ArrList = Split("", Sep)
                 With pCombo
                     .BeginUpdate()
@@ -65,15 +65,15 @@ Partial Public Class Frm_Finance_Budget_Analysis
                 End With
                 Exit Sub
             End If
-            Do While Not s8uxIuTcCe2.EOF
+            Do While Not Rs.EOF
                 ' Each value is prefixed with the separator, so the split list starts with an
                 ' empty item.
-                StrList = StrList & (Sep & s8uxIuTcCe2.Fields(0).Value)
-                s8uxIuTcCe2.MoveNext()
+                StrList = StrList & (Sep & Rs.Fields(0).Value)
+                Rs.MoveNext()
             Loop
-            s8uxIuTcCe2.Close()
-            s8uxIuTcCe2 = Nothing
-            Qfwx3NuOw8n.DbDisconnect()
+            Rs.Close()
+            Rs = Nothing
+            DatabaseLink.DbDisconnect()
             ArrList = Split(StrList, Sep)
             With pCombo
                 .BeginUpdate()
@@ -81,7 +81,7 @@ Partial Public Class Frm_Finance_Budget_Analysis
                 .EndUpdate()
             End With
         Catch ex As Exception
-            MsgBox(zbPxagZoIwl(415530) + ex.Message, MsgBoxStyle.Exclamation, zbPxagZoIwl(415566))
+            MsgBox(GetHiddenText(415530) + ex.Message, MsgBoxStyle.Exclamation, GetHiddenText(415566))
         End Try
     End Sub
 

@@ -332,12 +332,12 @@ Partial Public Class Frm_Finance_Budget_Edit
 
     ' The amount in capital Chinese numerals.
     Private Sub Show_Amount_Tip(ByVal txt As Control, ByVal lbl As Label)
-        lbl.Text = afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.eEZrVplCEat(txt.Text)
+        lbl.Text = SystemRoutines.AppRoutines.AmountToChineseCapitals(txt.Text)
     End Sub
 
     ' The subject picker, filling the code box and the name box.
     Private Sub Show_Select_Form(ByVal frm As Object, ByVal idBox As Object, ByVal nameBox As Object, ByVal filter As String)
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.ShowSubjectTree(frm, idBox, nameBox, filter)
+        AppModules.AppFunctions.ShowSubjectTree(frm, idBox, nameBox, filter)
     End Sub
 #End Region
 

@@ -348,7 +348,7 @@ Partial Public Class Frm_Finance_Budget_Mgr
 
         Public Shared ReadOnly Property BudgetInfo() As clsBudgetInfo
             Get
-                Return cV0f4diHATHKN6iuuF.GlobalDefinitions.BudgetInfo
+                Return SharedState.GlobalDefinitions.BudgetInfo
             End Get
         End Property
 
@@ -378,10 +378,10 @@ Partial Public Class Frm_Finance_Budget_Mgr
     Private NotInheritable Class cpbDml
         Public Shared Property Rs() As Object
             Get
-                Return cV0f4diHATHKN6iuuF.GlobalDefinitions.Rs
+                Return SharedState.GlobalDefinitions.Rs
             End Get
             Set(ByVal value As Object)
-                cV0f4diHATHKN6iuuF.GlobalDefinitions.Rs = value
+                SharedState.GlobalDefinitions.Rs = value
             End Set
         End Property
 
@@ -449,7 +449,7 @@ Partial Public Class Frm_Finance_Budget_Mgr
 
     Private NotInheritable Class FRM_BASE_CLASS_MDI
         Public Shared Function MRDPBSCLT(ByVal id As Integer) As String
-            Return d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(id)
+            Return StringLookup.HiddenStringTable.GetHiddenText(id)
         End Function
     End Class
 #End Region
@@ -543,7 +543,7 @@ Partial Public Class Frm_Finance_Budget_Mgr
     End Function
 
     Private Sub Show_Login()
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.NO1xHnRY19v()
+        AppModules.AppFunctions.ShowLoginForm()
     End Sub
 
     ' No budget is closed for changes.

@@ -22,7 +22,7 @@ Partial Public Class Frm_Finance_Forecast
             ' with whatever it held.
             TextContent.GetDailyDisplayTextContent(rtbDataView, DataView, -1, -1)
         Catch ex As Exception
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(433736) + ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(433772))
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(433736) + ex.Message, MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(433772))
         End Try
     End Sub
 

@@ -384,15 +384,15 @@ Public Class Frm_FixedAsset_Category_Edit
   End Function
 
   Private Function gf_LostFocus_Numeric(ByVal ctrl As Object, ByVal iMin As Double, ByVal iMax As Double, ByVal sValue As String, ByVal bInteger As Boolean, ByVal bEqual As Boolean) As Boolean
-    Return afPP5F3PPY0qOlwCnf.modPublic_System.gfValidateNumber(ctrl, iMin, iMax, sValue, bInteger, bEqual)
+    Return SystemRoutines.modPublic_System.gfValidateNumber(ctrl, iMin, iMax, sValue, bInteger, bEqual)
   End Function
 
   Private Function gf_Check_Input(ByVal ctrl As Object, ByVal iR As Integer) As Boolean
-    Return afPP5F3PPY0qOlwCnf.modPublic_System.gfValidateInteger(ctrl, iR)
+    Return SystemRoutines.modPublic_System.gfValidateInteger(ctrl, iR)
   End Function
 
   Private Sub gf_Child_Form_Position_free(ByVal frm As Form)
-    psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.DVwxIrWlgtT(frm)
+    FormManagement.FormRoutines.ReleaseMemoryOnFormClose(frm)
   End Sub
 #End Region
 

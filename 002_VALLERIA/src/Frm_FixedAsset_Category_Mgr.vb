@@ -148,7 +148,7 @@ Partial Class Frm_FixedAsset_Category_Mgr
     Private Class Module1
         ' 窗体的位置和大小
         Public Shared Sub Rst(ByVal frm As Form)
-            ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.dG2xgBYpK97(frm)
+            AppModules.AppFunctions.ApplyFormEnableSetting(frm)
         End Sub
     End Class
 
@@ -182,7 +182,7 @@ Partial Class Frm_FixedAsset_Category_Mgr
     End Property
 
     Private Sub Show_Login_Form()
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.ShowLoginForm()
+        AppModules.AppFunctions.ShowLoginForm()
     End Sub
 
     Private Sub User_Relogin()

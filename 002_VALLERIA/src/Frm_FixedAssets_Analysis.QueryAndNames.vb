@@ -235,7 +235,7 @@ Partial Public Class Frm_FixedAssets_Analysis
 
     Private Class StringResources
         Public Shared Function GetText(ByVal id As Integer) As String
-            Return d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(id)
+            Return StringLookup.HiddenStringTable.GetHiddenText(id)
         End Function
     End Class
 

@@ -52,14 +52,14 @@ Partial Public Class Frm_FixedAssets_Edit
         End With
 
         ' With no category chosen, no lookup is made and all fields stay blank.
-        If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(My_Category_Type) Then
+        If AppModules.AppFunctions.IsEmptyOrDbNull(My_Category_Type) Then
             Exit Sub
         End If
 
         Try
             ' With no method set, the default method "預設" is used.
             My_Method = CurrentDepriciateWay
-            If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(My_Method) Then
+            If AppModules.AppFunctions.IsEmptyOrDbNull(My_Method) Then
                 My_Method = "預設"
             End If
 
@@ -68,7 +68,7 @@ Partial Public Class Frm_FixedAssets_Edit
             ' reports it.
             My_Category_Type = Microsoft.VisualBasic.Left(CStr(My_Category_Type), InStr(CStr(My_Category_Type), "-") - 1)
 
-            My_Result = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.NpJx341KBQP.GetInfo("Fixed_Assets_Category", "Life,Percent", "Category_ID", CStr(My_Category_Type))
+            My_Result = SharedState.GlobalDefinitions.FixedCategory.GetInfo("Fixed_Assets_Category", "Life,Percent", "Category_ID", CStr(My_Category_Type))
             ' The looked-up result is split on ":". Index 3 is read as the life in months and
             ' index 2 as the rate. A result with fewer than four parts throws into the Catch.
             My_Category_Info = Split(CStr(My_Result), ":")
@@ -77,13 +77,13 @@ Partial Public Class Frm_FixedAssets_Edit
                 .TxtLife.Text = CStr(My_Category_Info(3) & "個月")
                 .txtPercent.Text = FormatPercent(My_Category_Info(2), 4)
                 ' Months elapsed are counted up to today, not up to the manual date.
-                .txtMonth_depreciation.Text = CStr(cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.hTSx3wmMRIk.copyDatedif(CDate(My_Acq_Date), Today, "m")) & "個月"
+                .txtMonth_depreciation.Text = CStr(SharedState.GlobalDefinitions.HuangLi.copyDatedif(CDate(My_Acq_Date), Today, "m")) & "個月"
 
                 ' The end date is the acquisition date plus the life in months. 2020/01/15 plus 36
                 ' months gives 2023/01/15. DateAdd clamps to the month's last day, so 2020/01/31
                 ' plus 1 month gives 2020/02/29.
                 My_Deadline = DateAdd(DateInterval.Month, CDbl(My_Category_Info(3)), CDate(My_Acq_Date))
-                .txt_Deadline.Text = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.pwnxHggTBmL(CStr(My_Deadline), "yyyy/MM/dd")
+                .txt_Deadline.Text = AppModules.AppFunctions.FormatDateByPattern(CStr(My_Deadline), "yyyy/MM/dd")
 
                 '是否為有效的數字
                 Dim Is_data_format_fine As Boolean
@@ -101,7 +101,7 @@ Partial Public Class Frm_FixedAssets_Edit
 
                         ' Monthly depreciation is the value times the rate. 12000 at a rate of
                         ' 0.025 gives 300.
-                        .txtMonthly_depreciation.Text = CStr(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.pXQxQUmJU44(My_Asset_Value * My_Category_Info(2), 4))
+                        .txtMonthly_depreciation.Text = CStr(AppModules.AppFunctions.RoundAndFormatNum(My_Asset_Value * My_Category_Info(2), 4))
 
                         Dim Is_date_fine As Boolean
                         Is_date_fine = IsNumeric(My_Category_Info(3)) And IsDate(My_Acq_Date)
@@ -109,14 +109,14 @@ Partial Public Class Frm_FixedAssets_Edit
                         If Is_date_fine = True Then
                             '計算累計值
                             Dim My_Depreciation As Object
-                            My_Depreciation = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.qgwx3CxZAot.A_D_Sel(My_Asset_Value, My_Asset_Value * My_Category_Info(2), My_Category_Info(3), My_Acq_Date, My_Manual_Date, My_Method)
-                            .txtAccumulated_Depreciation.Text = CStr(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.pXQxQUmJU44(My_Depreciation, 4))
+                            My_Depreciation = SharedState.GlobalDefinitions.FixedAssetsInfo.A_D_Sel(My_Asset_Value, My_Asset_Value * My_Category_Info(2), My_Category_Info(3), My_Acq_Date, My_Manual_Date, My_Method)
+                            .txtAccumulated_Depreciation.Text = CStr(AppModules.AppFunctions.RoundAndFormatNum(My_Depreciation, 4))
 
                             '計算剩餘金額
                             My_Depreciation = My_Asset_Value - .txtAccumulated_Depreciation.Text
-                            .txtValue.Text = CStr(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.pXQxQUmJU44(My_Depreciation, 4))
+                            .txtValue.Text = CStr(AppModules.AppFunctions.RoundAndFormatNum(My_Depreciation, 4))
 
-                            .txtSituation.Text = CStr(cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.qgwx3CxZAot.Get_Fixed_Situation(My_Category_Info(3), My_Acq_Date, My_Manual_Date))
+                            .txtSituation.Text = CStr(SharedState.GlobalDefinitions.FixedAssetsInfo.Get_Fixed_Situation(My_Category_Info(3), My_Acq_Date, My_Manual_Date))
                         End If
 
                     End If
@@ -143,7 +143,7 @@ Partial Public Class Frm_FixedAssets_Edit
             Select Case My_Input_Checked
 
                 Case True
-                    Is_Reason_Empty = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(Me.cmbManual_Reason.Text)
+                    Is_Reason_Empty = AppModules.AppFunctions.IsEmptyOrDbNull(Me.cmbManual_Reason.Text)
                     ' Manual mode needs a reason first. Without one, the box is unchecked and the
                     ' reason list is opened for a choice.
                     If Is_Reason_Empty Then
@@ -174,8 +174,8 @@ Partial Public Class Frm_FixedAssets_Edit
 
     Private Sub Frm_FixedAssets_Edit_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
-        cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.moix3PpjLHF.Insert(cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.moix3PpjLHF.Get_module_name(Me.Name), "關閉了資產類別編輯視窗。")
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.DVwxIrWlgtT(Me)
+        SharedState.GlobalDefinitions.SystemLogRecord.Insert(SharedState.GlobalDefinitions.SystemLogRecord.Get_module_name(Me.Name), "關閉了資產類別編輯視窗。")
+        FormManagement.FormRoutines.ReleaseMemoryOnFormClose(Me)
 
     End Sub
 
@@ -192,7 +192,7 @@ Partial Public Class Frm_FixedAssets_Edit
     End Sub
 
     Private Sub 離開主選單視窗ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
-        cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.moix3PpjLHF.Insert(cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.moix3PpjLHF.Get_module_name(Me.Name), "個別離開固定資產編輯視窗。")
+        SharedState.GlobalDefinitions.SystemLogRecord.Insert(SharedState.GlobalDefinitions.SystemLogRecord.Get_module_name(Me.Name), "個別離開固定資產編輯視窗。")
         Closing_child()
     End Sub
 
@@ -261,15 +261,15 @@ Partial Public Class Frm_FixedAssets_Edit
     End Sub
 
     Private Sub txtAsset_Value_Leave(sender As Object, e As System.EventArgs) Handles txtAmt.Leave
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.SWNxQlc8xPC(txtAsset_Value)
+        AppModules.AppFunctions.FormatControlNumber(txtAsset_Value)
     End Sub
 
     Private Sub TabControl1_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles TabMain.SelectedIndexChanged
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.O9PxgmtUYuG(Me, txtAsset_Value, Me.TabControl1.Top + Me.TabControl1.SelectedTab.Top, Me.TabControl1.Left + Me.TabControl1.SelectedTab.Left)
+        AppModules.AppFunctions.ShowNumberKeyboard(Me, txtAsset_Value, Me.TabControl1.Top + Me.TabControl1.SelectedTab.Top, Me.TabControl1.Left + Me.TabControl1.SelectedTab.Left)
     End Sub
 
     Private Sub TabControl1_Click(sender As Object, e As System.EventArgs) Handles btnNumber.Click
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.O9PxgmtUYuG(Me, txtAsset_Value, Me.TabControl1.Top + Me.TabControl1.SelectedTab.Top, Me.TabControl1.Left + Me.TabControl1.SelectedTab.Left)
+        AppModules.AppFunctions.ShowNumberKeyboard(Me, txtAsset_Value, Me.TabControl1.Top + Me.TabControl1.SelectedTab.Top, Me.TabControl1.Left + Me.TabControl1.SelectedTab.Left)
     End Sub
 
     Private Sub 顯示家庭成員ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles CmdFamilyAdd.Click
@@ -281,18 +281,18 @@ Partial Public Class Frm_FixedAssets_Edit
     End Sub
 
     Private Sub btnDeleteVoucherImg_Click(sender As Object, e As System.EventArgs) Handles cmdDelete.Click
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.v9oxH3cY0g7(btnDeleteVoucherImg, txt_refVoucherFilePath, pic_Voucher_Image)
+        AppModules.AppFunctions.ClearVoucherImage(btnDeleteVoucherImg, txt_refVoucherFilePath, pic_Voucher_Image)
     End Sub
 
     Private Sub pic_Voucher_Image_MouseDoubleClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles picVoucher.MouseDoubleClick
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.f2HxH4Weyuo(Me, pic_Voucher_Image)
+        SystemRoutines.AppRoutines.ShowVoucherFullScreen(Me, pic_Voucher_Image)
     End Sub
 
     ''' <summary>
     ''' 開新視窗瀏覽檔案目錄
     ''' </summary>
     Private Sub btn_OpenBrowsingWindow_Click(sender As System.Object, e As System.EventArgs) Handles CmdFilePathSelected.Click
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.jmixHarDxOM(voucherRelativePath, "圖片檔案(*.png,*.jpg,*.bmp,*.jpeg,*.jpe,*.jfif,*.gif,*.tiff)|*.png;*.jpg;*.bmp;*.jpeg;*.jpe;*.jfif;*.gif;*.tiff", "選取圖片檔案", "", "檔案總管", CurrentFixedId, txt_refVoucherFilePath, pic_Voucher_Image, Me)
+        AppModules.AppFunctions.SelectVoucherImage(voucherRelativePath, "圖片檔案(*.png,*.jpg,*.bmp,*.jpeg,*.jpe,*.jfif,*.gif,*.tiff)|*.png;*.jpg;*.bmp;*.jpeg;*.jpe;*.jfif;*.gif;*.tiff", "選取圖片檔案", "", "檔案總管", CurrentFixedId, txt_refVoucherFilePath, pic_Voucher_Image, Me)
     End Sub
 
 End Class

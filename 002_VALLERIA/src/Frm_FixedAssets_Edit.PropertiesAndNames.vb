@@ -494,7 +494,7 @@ Partial Public Class Frm_FixedAssets_Edit
     End Sub
 
     Private Function GetFullPath(ByVal RelativePath As Object) As String
-        Return CStr(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.qR9xHMZQWao(RelativePath))
+        Return CStr(SystemRoutines.AppRoutines.GetVoucherAbsolutePath(RelativePath))
     End Function
 
     Private Sub Clear_Data()

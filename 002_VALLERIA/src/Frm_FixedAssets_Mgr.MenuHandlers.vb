@@ -4,16 +4,16 @@ Partial Public Class Frm_FixedAssets_Mgr
     '删除记录
     Private Sub DeleteRecord_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DataToolDelete.Click
         ' The permission check runs only after this check passes. On failure a message is shown,
-        ' NO1xHnRY19v is called and nothing is deleted.
-        If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.VJYxHKkUQio() Then
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(471824), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(471880))
-            ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.NO1xHnRY19v()
+        ' ShowLoginForm is called and nothing is deleted.
+        If Not AppModules.AppFunctions.VerifyCurrentLogin() Then
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(471824), MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(471880))
+            AppModules.AppFunctions.ShowLoginForm()
             Exit Sub
         End If
         ' Permission is checked against the Name of DataToolDelete and this form's Name. A refused
         ' user gets a message and the record stays.
-        If Not cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.qjdx3MOZVbl.User_Cmd_Operation_Allowed(DataToolDelete.Name, Me.Name) Then
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(471896), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(471926))
+        If Not SharedState.GlobalDefinitions.UserInfo.User_Cmd_Operation_Allowed(DataToolDelete.Name, Me.Name) Then
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(471896), MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(471926))
             Exit Sub
         End If
         ' Switch to table view first, so DeleteRecord always runs with the table shown, whichever
@@ -108,39 +108,39 @@ Partial Public Class Frm_FixedAssets_Mgr
     End Sub
 
     Private Sub Cut_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DataToolMagnify.Click
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.AwcxH8bQXcB(rtbDataView)
+        FormManagement.FormRoutines.EnlargeRichTextFont(rtbDataView)
     End Sub
 
     Private Sub Paste_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DataToolShrink.Click
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.LNWxHldUnsF(rtbDataView)
+        FormManagement.FormRoutines.ReduceRichTextFont(rtbDataView)
     End Sub
 
     Private Sub Font_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DataToolRecover.Click
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.vHBxHU3bKdE(rtbDataView)
+        FormManagement.FormRoutines.RestoreRichTextFont(rtbDataView)
     End Sub
 
     '导出
     Private Sub Export_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DataToolOutData.Click
         ' Same guard order as delete: this check, then the permission check, then the export.
-        If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.VJYxHKkUQio() Then
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(471942), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(471998))
-            ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.NO1xHnRY19v()
+        If Not AppModules.AppFunctions.VerifyCurrentLogin() Then
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(471942), MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(471998))
+            AppModules.AppFunctions.ShowLoginForm()
             Exit Sub
         End If
         ' Export checks permission with DataToolOutData.Name, not the member that delete uses.
-        If Not cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.qjdx3MOZVbl.User_Cmd_Operation_Allowed(DataToolOutData.Name, Me.Name) Then
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(472014), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(472044))
+        If Not SharedState.GlobalDefinitions.UserInfo.User_Cmd_Operation_Allowed(DataToolOutData.Name, Me.Name) Then
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(472014), MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(472044))
             Exit Sub
         End If
 
         Dim ProcessBarForm As Frm_ProcessBar
         ' My.Forms returns the default instance. OutObj and vsgrid must be set on it before the
-        ' same instance is passed to a6pxIhqxyWe.
+        ' same instance is passed to ShowFormAsDialog.
         ProcessBarForm = My.Forms.Frm_ProcessBar
 
         ProcessBarForm.OutObj = rtbDataView
         ProcessBarForm.vsgrid = DataView
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.a6pxIhqxyWe(My.Forms.Frm_ProcessBar)
+        FormManagement.FormRoutines.ShowFormAsDialog(My.Forms.Frm_ProcessBar)
         ProcessBarForm = Nothing
     End Sub
 
@@ -163,13 +163,13 @@ Partial Public Class Frm_FixedAssets_Mgr
 
             ' Use of this module is recorded under the name that Get_module_name derives from the
             ' form name.
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.moix3PpjLHF.Insert(cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.moix3PpjLHF.Get_module_name(Me.Name), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(472060))
+            SharedState.GlobalDefinitions.SystemLogRecord.Insert(SharedState.GlobalDefinitions.SystemLogRecord.Get_module_name(Me.Name), StringLookup.HiddenStringTable.GetHiddenText(472060))
 
             Init_ComboBox()
 
             initForm()
 
-            ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.dG2xgBYpK97(Me)
+            AppModules.AppFunctions.ApplyFormEnableSetting(Me)
 
             ' Scrollbars let controls that do not fit the window or a splitter panel still be
             ' reached.
@@ -194,7 +194,7 @@ Partial Public Class Frm_FixedAssets_Mgr
             Panel_right = Nothing
 
         Catch ex As Exception
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(472068) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(472104))
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(472068) & ex.Message, MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(472104))
         End Try
     End Sub
 
@@ -207,15 +207,15 @@ Partial Public Class Frm_FixedAssets_Mgr
     End Sub
 
     Private Sub Cut2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ToolStripMenuMagnify.Click
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.AwcxH8bQXcB(rtbDataView)
+        FormManagement.FormRoutines.EnlargeRichTextFont(rtbDataView)
     End Sub
 
     Private Sub Paste2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ToolStripMenuShrink.Click
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.LNWxHldUnsF(rtbDataView)
+        FormManagement.FormRoutines.ReduceRichTextFont(rtbDataView)
     End Sub
 
     Private Sub Font2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ToolStripMenuRecovery.Click
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.vHBxHU3bKdE(rtbDataView)
+        FormManagement.FormRoutines.RestoreRichTextFont(rtbDataView)
     End Sub
 
     Private Sub AddToFavorite_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
@@ -232,7 +232,7 @@ Partial Public Class Frm_FixedAssets_Mgr
     End Sub
 
     Private Sub UserLink_LinkClicked(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.LinkClickedEventArgs)
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.Y5kxQoFr3dw(eventArgs.LinkText)
+        Public_Main.Open_Link(eventArgs.LinkText)
     End Sub
 
 End Class

@@ -269,7 +269,7 @@ Partial Public Class Frm_FixedAssets_Mgr
     End Function
 
     Private Sub Init_System_State()
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.ShowLoginForm()
+        AppModules.AppFunctions.ShowLoginForm()
     End Sub
 
     Private Function Product_Is_Registration() As Boolean

@@ -30,7 +30,7 @@ Partial Public Class Frm_HanZiKangXi_Query
     End Function
 
     Private Sub WindowState_Reset(ByVal frm As Form)
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.DVwxIrWlgtT(frm)
+        FormManagement.FormRoutines.ReleaseMemoryOnFormClose(frm)
     End Sub
 
 End Class

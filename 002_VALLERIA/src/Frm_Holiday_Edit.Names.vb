@@ -235,11 +235,11 @@ Partial Public Class Frm_Holiday_Edit
     End Sub
 
     Private Sub Mp3Drag_DragDrop(ByVal e As DragEventArgs, ByVal Target As TextBox, ByVal Tabs As Object, ByVal TabIndex As Integer)
-        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.DropMediaFile(e, Target, Tabs, TabIndex)
+        SystemRoutines.AppRoutines.DropMediaFile(e, Target, Tabs, TabIndex)
     End Sub
 
     Private Sub Show_Help()
-        afPP5F3PPY0qOlwCnf.UpdateModule.ShowHelp()
+        SystemRoutines.UpdateModule.ShowHelp()
     End Sub
 
 End Class

@@ -26,7 +26,7 @@ Partial Public Class Frm_Holiday_Edit
 
         objPrefix = NumericUpDownMonth.Value
 
-        objName = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtHolidayName)
+        objName = AppModules.AppFunctions.CleanControlText(txtHolidayName)
 
         objSuffix = NumericUpDownDay.Value
 
@@ -34,7 +34,7 @@ Partial Public Class Frm_Holiday_Edit
 
         objGroup = txtImportant.Text
 
-        objNote = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtRemark)
+        objNote = AppModules.AppFunctions.CleanControlText(txtRemark)
 
         objActive = cbIsEnabled.Checked
 
@@ -42,8 +42,8 @@ Partial Public Class Frm_Holiday_Edit
 
         ' Keeps only the text before the first occurrence of the separator, so whatever follows it
         ' in the combo text is not stored.
-        If InStr(objCategory, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(475846)) > 0 Then
-            objCategory = Strings.Left(objCategory, InStr(objCategory, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(475846)) - 1)
+        If InStr(objCategory, StringLookup.HiddenStringTable.GetHiddenText(475846)) > 0 Then
+            objCategory = Strings.Left(objCategory, InStr(objCategory, StringLookup.HiddenStringTable.GetHiddenText(475846)) - 1)
         End If
 
         objLimitChecked = cbIncludeSYear.Checked
@@ -68,8 +68,8 @@ Partial Public Class Frm_Holiday_Edit
 
         TabMain.SelectTab(0)
 
-        If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(objName) Then
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(475852), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(475874))
+        If AppModules.AppFunctions.IsEmptyOrDbNull(objName) Then
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(475852), MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(475874))
             txtHolidayName.Text = ""
             txtHolidayName.Focus()
             Return blnSaved
@@ -77,28 +77,28 @@ Partial Public Class Frm_Holiday_Edit
 
         ' The limit is 50 characters, so a 51-character name is rejected.
         If Len(objName) > 50 Then
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(475890), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(475922))
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(475890), MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(475922))
             txtHolidayName.Text = ""
             txtHolidayName.Focus()
             Return blnSaved
         End If
 
         ' The name is rejected if it contains either of the two strings.
-        If InStr(objName, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(475938)) > 0 Or InStr(objName, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(475944)) > 0 Then
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(475950), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(475980))
+        If InStr(objName, StringLookup.HiddenStringTable.GetHiddenText(475938)) > 0 Or InStr(objName, StringLookup.HiddenStringTable.GetHiddenText(475944)) > 0 Then
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(475950), MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(475980))
             txtHolidayName.Text = ""
             txtHolidayName.Focus()
             Return blnSaved
         End If
 
-        If objType = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(475996) Then
-            objType = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476024)
+        If objType = StringLookup.HiddenStringTable.GetHiddenText(475996) Then
+            objType = StringLookup.HiddenStringTable.GetHiddenText(476024)
             ' The three key parts are joined with no separator between them.
             objKey = objKeyPart1 & objKeyPart2 & objKeyPart3
         Else
-            objKey = objPrefix & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476032) & objSuffix
-            If objType = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476038) And blnOption Then
-                objKey = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476046) & objKey
+            objKey = objPrefix & StringLookup.HiddenStringTable.GetHiddenText(476032) & objSuffix
+            If objType = StringLookup.HiddenStringTable.GetHiddenText(476038) And blnOption Then
+                objKey = StringLookup.HiddenStringTable.GetHiddenText(476046) & objKey
             End If
         End If
 
@@ -110,7 +110,7 @@ Partial Public Class Frm_Holiday_Edit
         ' than the start date's year is rejected and reset to that year. Multiplying by 1 makes
         ' the late-bound comparison numeric.
         If objLimitChecked And objYearChecked And (objYear * 1 > intYear * 1) Then
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476052), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476084))
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(476052), MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(476084))
             nudStartYear.Value = intYear
             nudStartYear.Focus()
             Return blnSaved
@@ -119,15 +119,15 @@ Partial Public Class Frm_Holiday_Edit
         ' Uniqueness is checked only when key, name or type differ from the values held in these
         ' fields. An unchanged record therefore does not collide with itself.
         If objKey <> oldHolKey Or objName <> oldHolName Or objType <> oldHolType Then
-            If Not cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.yCmx3XSlSI6.Check_Holiday_Is_Unique(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476100), _
-                                                                                            d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476130), _
+            If Not SharedState.GlobalDefinitions.Holiday.Check_Holiday_Is_Unique(StringLookup.HiddenStringTable.GetHiddenText(476100), _
+                                                                                            StringLookup.HiddenStringTable.GetHiddenText(476130), _
                                                                                             CStr(objKey), _
-                                                                                            d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476166), _
+                                                                                            StringLookup.HiddenStringTable.GetHiddenText(476166), _
                                                                                             CStr(objName), _
-                                                                                            d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476194), _
+                                                                                            StringLookup.HiddenStringTable.GetHiddenText(476194), _
                                                                                             CStr(objType), _
-                                                                                            d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476222), _
-                                                                                            d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476240)) Then
+                                                                                            StringLookup.HiddenStringTable.GetHiddenText(476222), _
+                                                                                            StringLookup.HiddenStringTable.GetHiddenText(476240)) Then
                 txtHolidayName.Text = ""
                 txtHolidayName.Focus()
                 Return blnSaved
@@ -135,21 +135,21 @@ Partial Public Class Frm_Holiday_Edit
         End If
 
         ' A non-empty Holiday_Id means an existing record is edited, so the question text differs.
-        If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(Holiday_Id) Then
-            strQuestion = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476256)
+        If Not AppModules.AppFunctions.IsEmptyOrDbNull(Holiday_Id) Then
+            strQuestion = StringLookup.HiddenStringTable.GetHiddenText(476256)
         Else
-            strQuestion = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476274)
+            strQuestion = StringLookup.HiddenStringTable.GetHiddenText(476274)
         End If
 
         ' The dialog offers only Yes and No. Anything but No continues to the save.
-        If MsgBox(strQuestion, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476298)) = MsgBoxResult.No Then
+        If MsgBox(strQuestion, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, StringLookup.HiddenStringTable.GetHiddenText(476298)) = MsgBoxResult.No Then
             Return blnSaved
         End If
 
         Try
-            objHoliday = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.yCmx3XSlSI6
+            objHoliday = SharedState.GlobalDefinitions.Holiday
 
-            If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(Holiday_Id) Then 'check if holiday_id has been set
+            If Not AppModules.AppFunctions.IsEmptyOrDbNull(Holiday_Id) Then 'check if holiday_id has been set
                 objId = Holiday_Id
             Else
                 objId = objHoliday.Get_New_Id() 'if not, generate new id
@@ -157,11 +157,11 @@ Partial Public Class Frm_Holiday_Edit
 
             ' The order of fields here is the record layout. The remark goes last with no trailing
             ' separator.
-            strData = objId & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476314)
-            strData &= objKey & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476320)
-            strData &= objName & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476326)
-            strData &= objType & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476332)
-            strData &= objCategory & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476338)
+            strData = objId & StringLookup.HiddenStringTable.GetHiddenText(476314)
+            strData &= objKey & StringLookup.HiddenStringTable.GetHiddenText(476320)
+            strData &= objName & StringLookup.HiddenStringTable.GetHiddenText(476326)
+            strData &= objType & StringLookup.HiddenStringTable.GetHiddenText(476332)
+            strData &= objCategory & StringLookup.HiddenStringTable.GetHiddenText(476338)
 
             ' These fields are blanked only after the year check has used them, so unticked
             ' options store empty fields.
@@ -173,28 +173,28 @@ Partial Public Class Frm_Holiday_Edit
                 objStartDate = ""
             End If
 
-            strData &= objYear & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476344)
-            strData &= ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.pwnxHggTBmL(CStr(objStartDate), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476350)) & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476374)
-            strData &= IIf(objGroup = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476380), True, False) & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476388)
-            strData &= objText & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476394)
-            strData &= objNote & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476400)
+            strData &= objYear & StringLookup.HiddenStringTable.GetHiddenText(476344)
+            strData &= AppModules.AppFunctions.FormatDateByPattern(CStr(objStartDate), StringLookup.HiddenStringTable.GetHiddenText(476350)) & StringLookup.HiddenStringTable.GetHiddenText(476374)
+            strData &= IIf(objGroup = StringLookup.HiddenStringTable.GetHiddenText(476380), True, False) & StringLookup.HiddenStringTable.GetHiddenText(476388)
+            strData &= objText & StringLookup.HiddenStringTable.GetHiddenText(476394)
+            strData &= objNote & StringLookup.HiddenStringTable.GetHiddenText(476400)
             ' Stores the opposite of the Active checkbox.
-            strData &= IIf(objActive, False, True) & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476406)
+            strData &= IIf(objActive, False, True) & StringLookup.HiddenStringTable.GetHiddenText(476406)
             ' Both user/timestamp pairs are filled with the current user and time, for new and
             ' existing records alike.
-            strData &= cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.gUIxIwNelRQ & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476412)
-            strData &= ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.MhHxHHBn392(Now) & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476418)
-            strData &= cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.gUIxIwNelRQ & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476424)
-            strData &= ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.MhHxHHBn392(Now) & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476430)
+            strData &= SharedState.GlobalDefinitions.LoginName & StringLookup.HiddenStringTable.GetHiddenText(476412)
+            strData &= AppModules.AppFunctions.FormatDateTimeValue(Now) & StringLookup.HiddenStringTable.GetHiddenText(476418)
+            strData &= SharedState.GlobalDefinitions.LoginName & StringLookup.HiddenStringTable.GetHiddenText(476424)
+            strData &= AppModules.AppFunctions.FormatDateTimeValue(Now) & StringLookup.HiddenStringTable.GetHiddenText(476430)
             strData &= objRemark
 
-            objHoliday.Save_Data(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476436), _
-                                 d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476466), _
-                                 d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476490), _
+            objHoliday.Save_Data(StringLookup.HiddenStringTable.GetHiddenText(476436), _
+                                 StringLookup.HiddenStringTable.GetHiddenText(476466), _
+                                 StringLookup.HiddenStringTable.GetHiddenText(476490), _
                                  strData, _
                                  CStr(objId), _
-                                 d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476926), _
-                                 d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476942), _
+                                 StringLookup.HiddenStringTable.GetHiddenText(476926), _
+                                 StringLookup.HiddenStringTable.GetHiddenText(476942), _
                                  True)
 
             objHoliday = Nothing
@@ -207,7 +207,7 @@ Partial Public Class Frm_Holiday_Edit
 
             Clear_Holiday_Name()
         Catch ex As Exception
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476958) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(476994))
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(476958) & ex.Message, MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(476994))
         End Try
 
         Return blnSaved

@@ -267,7 +267,7 @@ Partial Public Class Frm_Holiday_Setting_Mgr
     End Sub
 
     Private Sub RefreshHolidayReminder()
-        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.ShowTodayHolidayWarning()
+        SystemRoutines.AppRoutines.ShowTodayHolidayWarning()
     End Sub
 
     Private Sub RichTextBox_Print(ByVal rtb As RichTextBox)

@@ -9,7 +9,7 @@ Partial Public Class Frm_Holiday_View
     ''' </summary>
     Private ReadOnly Property HolidayArray As Object(,)
         Get
-            Return afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.m_HolidayInfoArr
+            Return SystemRoutines.AppRoutines.m_HolidayInfoArr
         End Get
     End Property
 

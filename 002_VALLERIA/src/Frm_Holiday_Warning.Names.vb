@@ -15,7 +15,7 @@ Partial Public Class Frm_Holiday_Warning
     ''' </summary>
     Private ReadOnly Property OBJ_oraSQL As String
         Get
-            Return cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.RV4xIzpKZ1e
+            Return SharedState.RuntimeState.GanZhiCalcMethod
         End Get
     End Property
 
@@ -24,7 +24,7 @@ Partial Public Class Frm_Holiday_Warning
     ''' </summary>
     Private ReadOnly Property g_HolidayData As Object(,)
         Get
-            Return afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.m_HolidayInfoArr
+            Return SystemRoutines.AppRoutines.m_HolidayInfoArr
         End Get
     End Property
 

@@ -200,7 +200,7 @@ Partial Public Class Frm_House_Edit
     Private Class UiCommon
         Public Class FormManager
             Public Shared Sub OnFormClosed(ByVal frm As Form)
-                psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.DVwxIrWlgtT(frm)
+                FormManagement.FormRoutines.ReleaseMemoryOnFormClose(frm)
             End Sub
         End Class
 
@@ -209,16 +209,16 @@ Partial Public Class Frm_House_Edit
             End Sub
 
             Public Shared Sub ViewAttachment(ByVal player As Object, ByVal txt As Object, ByVal pic As Object)
-                ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.f2HxH4Weyuo(CType(pic, Control).FindForm(), pic)
+                SystemRoutines.AppRoutines.ShowVoucherFullScreen(CType(pic, Control).FindForm(), pic)
             End Sub
 
             Public Shared Sub picture_import(ByVal frm As Object, ByVal pic As Object)
-                ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.f2HxH4Weyuo(frm, pic)
+                SystemRoutines.AppRoutines.ShowVoucherFullScreen(frm, pic)
             End Sub
 
             Public Shared Sub FileImport(ByVal relativePath As Object, ByVal filter As Object, ByVal title As Object, ByVal initialDir As Object, ByVal caption As Object, _
                                          ByVal dialog As Object, ByVal txt As Object, ByVal pic As Object, ByVal frm As Object)
-                ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.jmixHarDxOM(relativePath, filter, title, initialDir, caption, dialog, txt, pic, frm)
+                AppModules.AppFunctions.SelectVoucherImage(relativePath, filter, title, initialDir, caption, dialog, txt, pic, frm)
             End Sub
         End Class
     End Class
@@ -232,7 +232,7 @@ Partial Public Class Frm_House_Edit
     End Function
 
     Private Function FUN_Reserve_Word(ByVal RelativePath As String) As String
-        Return CStr(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.qR9xHMZQWao(RelativePath))
+        Return CStr(SystemRoutines.AppRoutines.GetVoucherAbsolutePath(RelativePath))
     End Function
 
     Private Sub Load_House()

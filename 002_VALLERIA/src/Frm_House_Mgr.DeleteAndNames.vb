@@ -411,7 +411,7 @@ Partial Public Class Frm_House_Mgr
     End Class
 
     Private Function GetResString(ByVal id As Integer) As String
-        Return d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(id)
+        Return StringLookup.HiddenStringTable.GetHiddenText(id)
     End Function
 
     Private Sub Init_Form()
@@ -439,7 +439,7 @@ Partial Public Class Frm_House_Mgr
     End Sub
 
     Private Sub Show_System_Not_Ready()
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.ShowLoginForm()
+        AppModules.AppFunctions.ShowLoginForm()
     End Sub
 
     Private Sub Exit_Funtion()

@@ -166,10 +166,10 @@ Public Class Module_Main
 
     Public Shared Property RS As Object
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.Rs
+            Return SharedState.GlobalDefinitions.Rs
         End Get
         Set(ByVal value As Object)
-            cV0f4diHATHKN6iuuF.GlobalDefinitions.Rs = value
+            SharedState.GlobalDefinitions.Rs = value
         End Set
     End Property
 

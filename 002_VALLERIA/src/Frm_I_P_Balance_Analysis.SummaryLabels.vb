@@ -63,9 +63,9 @@ Partial Public Class Frm_I_P_Balance_Analysis
 
                 ' Assigns rather than appends, so in every branch the first-field part always
                 ' starts the line.
-                Summary_Lines(1) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504322) & Str_Temp_Fir
+                Summary_Lines(1) = StringLookup.HiddenStringTable.GetHiddenText(504322) & Str_Temp_Fir
 
-                Summary_Lines(2) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504362) & Str_Temp_Fir
+                Summary_Lines(2) = StringLookup.HiddenStringTable.GetHiddenText(504362) & Str_Temp_Fir
 
             End If
 
@@ -79,9 +79,9 @@ Partial Public Class Frm_I_P_Balance_Analysis
 
                 If Bln_Judge_Fir_Boo Then
 
-                    Summary_Lines(1) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504402) & Str_Temp_Fir
+                    Summary_Lines(1) = StringLookup.HiddenStringTable.GetHiddenText(504402) & Str_Temp_Fir
 
-                    Summary_Lines(2) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504442) & Str_Temp_Fir
+                    Summary_Lines(2) = StringLookup.HiddenStringTable.GetHiddenText(504442) & Str_Temp_Fir
 
                 End If
 
@@ -92,9 +92,9 @@ Partial Public Class Frm_I_P_Balance_Analysis
 
                 If Bln_Judge_Tha_Boo Then
 
-                    Summary_Lines(1) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504482) & Str_Temp_Thr
+                    Summary_Lines(1) &= StringLookup.HiddenStringTable.GetHiddenText(504482) & Str_Temp_Thr
 
-                    Summary_Lines(2) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504548) & Str_Temp_Thr
+                    Summary_Lines(2) &= StringLookup.HiddenStringTable.GetHiddenText(504548) & Str_Temp_Thr
 
                 End If
 
@@ -102,9 +102,9 @@ Partial Public Class Frm_I_P_Balance_Analysis
 
                 If Bln_Judge_Tha_Boo Then
 
-                    Summary_Lines(1) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504614) & Str_Temp_Thr
+                    Summary_Lines(1) &= StringLookup.HiddenStringTable.GetHiddenText(504614) & Str_Temp_Thr
 
-                    Summary_Lines(2) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504670) & Str_Temp_Thr
+                    Summary_Lines(2) &= StringLookup.HiddenStringTable.GetHiddenText(504670) & Str_Temp_Thr
 
                 End If
 
@@ -118,9 +118,9 @@ Partial Public Class Frm_I_P_Balance_Analysis
 
                     If Bln_Judge_Fir_Boo Then
 
-                        Summary_Lines(1) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504726) & Str_Temp_Fir
+                        Summary_Lines(1) = StringLookup.HiddenStringTable.GetHiddenText(504726) & Str_Temp_Fir
 
-                        Summary_Lines(2) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504766) & Str_Temp_Fir
+                        Summary_Lines(2) = StringLookup.HiddenStringTable.GetHiddenText(504766) & Str_Temp_Fir
 
                     End If
 
@@ -128,9 +128,9 @@ Partial Public Class Frm_I_P_Balance_Analysis
 
                     If Bln_Judge_Tha_Boo Then
 
-                        Summary_Lines(1) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504806) & Str_Temp_Thr
+                        Summary_Lines(1) &= StringLookup.HiddenStringTable.GetHiddenText(504806) & Str_Temp_Thr
 
-                        Summary_Lines(2) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504872) & Str_Temp_Thr
+                        Summary_Lines(2) &= StringLookup.HiddenStringTable.GetHiddenText(504872) & Str_Temp_Thr
 
                     End If
 
@@ -138,9 +138,9 @@ Partial Public Class Frm_I_P_Balance_Analysis
 
                     If Bln_Judge_Tha_Boo Then
 
-                        Summary_Lines(1) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504938) & Str_Temp_Thr
+                        Summary_Lines(1) &= StringLookup.HiddenStringTable.GetHiddenText(504938) & Str_Temp_Thr
 
-                        Summary_Lines(2) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(504994) & Str_Temp_Thr
+                        Summary_Lines(2) &= StringLookup.HiddenStringTable.GetHiddenText(504994) & Str_Temp_Thr
 
                     End If
 
@@ -151,9 +151,9 @@ Partial Public Class Frm_I_P_Balance_Analysis
 
                     If Bln_Judge_Tha_Boo Then
 
-                        Summary_Lines(1) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(505050) & Str_Temp_Sed
+                        Summary_Lines(1) &= StringLookup.HiddenStringTable.GetHiddenText(505050) & Str_Temp_Sed
 
-                        Summary_Lines(2) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(505102) & Str_Temp_Sed
+                        Summary_Lines(2) &= StringLookup.HiddenStringTable.GetHiddenText(505102) & Str_Temp_Sed
 
                     End If
 
@@ -161,9 +161,9 @@ Partial Public Class Frm_I_P_Balance_Analysis
 
                     If Bln_Judge_Tha_Boo Then
 
-                        Summary_Lines(1) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(505154) & Str_Temp_Sed
+                        Summary_Lines(1) &= StringLookup.HiddenStringTable.GetHiddenText(505154) & Str_Temp_Sed
 
-                        Summary_Lines(2) &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(505196) & Str_Temp_Sed
+                        Summary_Lines(2) &= StringLookup.HiddenStringTable.GetHiddenText(505196) & Str_Temp_Sed
 
                     End If
 
@@ -174,9 +174,9 @@ Partial Public Class Frm_I_P_Balance_Analysis
         End If
 
 
-        ' If KntxQzGMOsb is true for either line, both are cleared together, so the two lines are
+        ' If IsEmptyOrDbNull is true for either line, both are cleared together, so the two lines are
         ' always both empty or both prefixed.
-        Bln_Judge_Tha_Boo = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(Summary_Lines(1)) Or ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(Summary_Lines(2))
+        Bln_Judge_Tha_Boo = AppModules.AppFunctions.IsEmptyOrDbNull(Summary_Lines(1)) Or AppModules.AppFunctions.IsEmptyOrDbNull(Summary_Lines(2))
 
         If Bln_Judge_Tha_Boo Then
 
@@ -186,9 +186,9 @@ Partial Public Class Frm_I_P_Balance_Analysis
 
         Else
 
-            Summary_Lines(1) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(505238) & Summary_Lines(1)
+            Summary_Lines(1) = StringLookup.HiddenStringTable.GetHiddenText(505238) & Summary_Lines(1)
 
-            Summary_Lines(2) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(505256) & Summary_Lines(2)
+            Summary_Lines(2) = StringLookup.HiddenStringTable.GetHiddenText(505256) & Summary_Lines(2)
 
         End If
 
@@ -212,13 +212,13 @@ Partial Public Class Frm_I_P_Balance_Analysis
         If Bln_Judge_Boo Then
 
             ' This branch ignores both arguments; its two values come only from looked-up text.
-            Str_Temp_Sed = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(505274)
+            Str_Temp_Sed = StringLookup.HiddenStringTable.GetHiddenText(505274)
 
-            Year_Labels(1) = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(CStr(Str_Temp_Sed))
+            Year_Labels(1) = Public_Main.GetSqlStr(CStr(Str_Temp_Sed))
 
-            Str_Temp_Sed = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(505352)
+            Str_Temp_Sed = StringLookup.HiddenStringTable.GetHiddenText(505352)
 
-            Year_Labels(2) = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(CStr(Str_Temp_Sed))
+            Year_Labels(2) = Public_Main.GetSqlStr(CStr(Str_Temp_Sed))
 
         Else
 
@@ -226,29 +226,29 @@ Partial Public Class Frm_I_P_Balance_Analysis
 
             If Bln_Judge_Boo Then
 
-                Str_Temp_Thi = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(505430)
+                Str_Temp_Thi = StringLookup.HiddenStringTable.GetHiddenText(505430)
 
-                Str_Temp_Fou = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(505528)
+                Str_Temp_Fou = StringLookup.HiddenStringTable.GetHiddenText(505528)
 
                 ' Each value is converted text, then the argument, then converted text. An
                 ' argument of Nothing joins as empty text, giving just the two texts together.
-                Str_Temp_Fir = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(CStr(Str_Temp_Thi))
+                Str_Temp_Fir = Public_Main.GetSqlStr(CStr(Str_Temp_Thi))
 
                 Str_Temp_Fir &= Obj_Value_Fir
 
-                Str_Temp_Fir &= ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(CStr(Str_Temp_Fou))
+                Str_Temp_Fir &= Public_Main.GetSqlStr(CStr(Str_Temp_Fou))
 
                 Quarter_Labels(1) = Str_Temp_Fir
 
-                Str_Temp_Thi = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(505626)
+                Str_Temp_Thi = StringLookup.HiddenStringTable.GetHiddenText(505626)
 
-                Str_Temp_Fou = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(505724)
+                Str_Temp_Fou = StringLookup.HiddenStringTable.GetHiddenText(505724)
 
-                Str_Temp_Fir = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(CStr(Str_Temp_Thi))
+                Str_Temp_Fir = Public_Main.GetSqlStr(CStr(Str_Temp_Thi))
 
                 Str_Temp_Fir &= Obj_Value_Sed
 
-                Str_Temp_Fir &= ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(CStr(Str_Temp_Fou))
+                Str_Temp_Fir &= Public_Main.GetSqlStr(CStr(Str_Temp_Fou))
 
                 Quarter_Labels(2) = Str_Temp_Fir
 
@@ -258,27 +258,27 @@ Partial Public Class Frm_I_P_Balance_Analysis
 
                 If Bln_Judge_Boo Then
 
-                    Str_Temp_Thi = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(505822)
+                    Str_Temp_Thi = StringLookup.HiddenStringTable.GetHiddenText(505822)
 
-                    Str_Temp_Fou = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(505916)
+                    Str_Temp_Fou = StringLookup.HiddenStringTable.GetHiddenText(505916)
 
-                    Str_Temp_Fir = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(CStr(Str_Temp_Thi))
+                    Str_Temp_Fir = Public_Main.GetSqlStr(CStr(Str_Temp_Thi))
 
                     Str_Temp_Fir &= Obj_Value_Fir
 
-                    Str_Temp_Fir &= ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(CStr(Str_Temp_Fou))
+                    Str_Temp_Fir &= Public_Main.GetSqlStr(CStr(Str_Temp_Fou))
 
                     Month_Labels(1) = Str_Temp_Fir
 
-                    Str_Temp_Thi = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(506010)
+                    Str_Temp_Thi = StringLookup.HiddenStringTable.GetHiddenText(506010)
 
-                    Str_Temp_Fou = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(506104)
+                    Str_Temp_Fou = StringLookup.HiddenStringTable.GetHiddenText(506104)
 
-                    Str_Temp_Fir = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(CStr(Str_Temp_Thi))
+                    Str_Temp_Fir = Public_Main.GetSqlStr(CStr(Str_Temp_Thi))
 
                     Str_Temp_Fir &= Obj_Value_Sed
 
-                    Str_Temp_Fir &= ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(CStr(Str_Temp_Fou))
+                    Str_Temp_Fir &= Public_Main.GetSqlStr(CStr(Str_Temp_Fou))
 
                     Month_Labels(2) = Str_Temp_Fir
 
@@ -288,27 +288,27 @@ Partial Public Class Frm_I_P_Balance_Analysis
 
                     If Bln_Judge_Boo Then
 
-                        Str_Temp_Thi = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(506198)
+                        Str_Temp_Thi = StringLookup.HiddenStringTable.GetHiddenText(506198)
 
-                        Str_Temp_Fou = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(506288)
+                        Str_Temp_Fou = StringLookup.HiddenStringTable.GetHiddenText(506288)
 
-                        Str_Temp_Fir = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(CStr(Str_Temp_Thi))
+                        Str_Temp_Fir = Public_Main.GetSqlStr(CStr(Str_Temp_Thi))
 
                         Str_Temp_Fir &= Obj_Value_Fir
 
-                        Str_Temp_Fir &= ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(CStr(Str_Temp_Fou))
+                        Str_Temp_Fir &= Public_Main.GetSqlStr(CStr(Str_Temp_Fou))
 
                         Day_Labels(1) = Str_Temp_Fir
 
-                        Str_Temp_Thi = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(506378)
+                        Str_Temp_Thi = StringLookup.HiddenStringTable.GetHiddenText(506378)
 
-                        Str_Temp_Fou = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(506468)
+                        Str_Temp_Fou = StringLookup.HiddenStringTable.GetHiddenText(506468)
 
-                        Str_Temp_Fir = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(CStr(Str_Temp_Thi))
+                        Str_Temp_Fir = Public_Main.GetSqlStr(CStr(Str_Temp_Thi))
 
                         Str_Temp_Fir &= Obj_Value_Sed
 
-                        Str_Temp_Fir &= ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(CStr(Str_Temp_Fou))
+                        Str_Temp_Fir &= Public_Main.GetSqlStr(CStr(Str_Temp_Fou))
 
                         Day_Labels(2) = Str_Temp_Fir
 

@@ -105,7 +105,7 @@ Partial Class Frm_Income_Analysis
         Me.SplitContainerMain.FixedPanel = System.Windows.Forms.FixedPanel.Panel2
         Me.SplitContainerMain.IsSplitterFixed = True
         Me.SplitContainerMain.Location = New System.Drawing.Point(0, 0)
-        Me.SplitContainerMain.Name = "zbPxagZoIwl(511232)"
+        Me.SplitContainerMain.Name = "GetHiddenText(511232)"
         Me.SplitContainerMain.Orientation = System.Windows.Forms.Orientation.Horizontal
         '
         'SplitContainerMain.Panel1
@@ -126,7 +126,7 @@ Partial Class Frm_Income_Analysis
         Me.SplitContainerTop.FixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.SplitContainerTop.IsSplitterFixed = True
         Me.SplitContainerTop.Location = New System.Drawing.Point(0, 0)
-        Me.SplitContainerTop.Name = "zbPxagZoIwl(511264)"
+        Me.SplitContainerTop.Name = "GetHiddenText(511264)"
         Me.SplitContainerTop.Orientation = System.Windows.Forms.Orientation.Horizontal
         '
         'SplitContainerTop.Panel1
@@ -183,10 +183,10 @@ Partial Class Frm_Income_Analysis
         'Button4
         '
         Me.Button4.Location = New System.Drawing.Point(888, 86)
-        Me.Button4.Name = "zbPxagZoIwl(511298)"
+        Me.Button4.Name = "GetHiddenText(511298)"
         Me.Button4.Size = New System.Drawing.Size(87, 24)
         Me.Button4.TabIndex = 22
-        Me.Button4.Text = "zbPxagZoIwl(511330)"
+        Me.Button4.Text = "GetHiddenText(511330)"
         Me.Button4.UseVisualStyleBackColor = True
         '
         'GroupBox3
@@ -194,7 +194,7 @@ Partial Class Frm_Income_Analysis
         Me.GroupBox3.Controls.Add(Me.RadioButton9)
         Me.GroupBox3.Controls.Add(Me.RadioButton8)
         Me.GroupBox3.Location = New System.Drawing.Point(635, 9)
-        Me.GroupBox3.Name = "zbPxagZoIwl(511350)"
+        Me.GroupBox3.Name = "GetHiddenText(511350)"
         Me.GroupBox3.Size = New System.Drawing.Size(119, 39)
         Me.GroupBox3.TabIndex = 64
         Me.GroupBox3.TabStop = False
@@ -203,10 +203,10 @@ Partial Class Frm_Income_Analysis
         '
         Me.RadioButton9.AutoSize = True
         Me.RadioButton9.Location = New System.Drawing.Point(62, 14)
-        Me.RadioButton9.Name = "zbPxagZoIwl(511368)"
+        Me.RadioButton9.Name = "GetHiddenText(511368)"
         Me.RadioButton9.Size = New System.Drawing.Size(47, 16)
         Me.RadioButton9.TabIndex = 6
-        Me.RadioButton9.Text = "zbPxagZoIwl(511380)"
+        Me.RadioButton9.Text = "GetHiddenText(511380)"
         Me.RadioButton9.UseVisualStyleBackColor = True
         '
         'RadioButton8
@@ -214,18 +214,18 @@ Partial Class Frm_Income_Analysis
         Me.RadioButton8.AutoSize = True
         Me.RadioButton8.Checked = True
         Me.RadioButton8.Location = New System.Drawing.Point(11, 14)
-        Me.RadioButton8.Name = "zbPxagZoIwl(511388)"
+        Me.RadioButton8.Name = "GetHiddenText(511388)"
         Me.RadioButton8.Size = New System.Drawing.Size(47, 16)
         Me.RadioButton8.TabIndex = 5
         Me.RadioButton8.TabStop = True
-        Me.RadioButton8.Text = "zbPxagZoIwl(511400)"
+        Me.RadioButton8.Text = "GetHiddenText(511400)"
         Me.RadioButton8.UseVisualStyleBackColor = True
         '
         'TextBox3
         '
         Me.TextBox3.Dock = System.Windows.Forms.DockStyle.Right
         Me.TextBox3.Location = New System.Drawing.Point(1035, 0)
-        Me.TextBox3.Name = "zbPxagZoIwl(511408)"
+        Me.TextBox3.Name = "GetHiddenText(511408)"
         Me.TextBox3.Size = New System.Drawing.Size(52, 21)
         Me.TextBox3.TabIndex = 63
         Me.TextBox3.Visible = False
@@ -233,90 +233,90 @@ Partial Class Frm_Income_Analysis
         'Button5
         '
         Me.Button5.Location = New System.Drawing.Point(980, 86)
-        Me.Button5.Name = "zbPxagZoIwl(511436)"
+        Me.Button5.Name = "GetHiddenText(511436)"
         Me.Button5.Size = New System.Drawing.Size(64, 24)
         Me.Button5.TabIndex = 23
-        Me.Button5.Text = "zbPxagZoIwl(511456)"
+        Me.Button5.Text = "GetHiddenText(511456)"
         Me.Button5.UseVisualStyleBackColor = True
         '
         'Button3
         '
         Me.Button3.Location = New System.Drawing.Point(796, 86)
-        Me.Button3.Name = "zbPxagZoIwl(511472)"
+        Me.Button3.Name = "GetHiddenText(511472)"
         Me.Button3.Size = New System.Drawing.Size(87, 24)
         Me.Button3.TabIndex = 21
-        Me.Button3.Text = "zbPxagZoIwl(511494)"
+        Me.Button3.Text = "GetHiddenText(511494)"
         Me.Button3.UseVisualStyleBackColor = True
         '
         'Button2
         '
         Me.Button2.Location = New System.Drawing.Point(726, 86)
-        Me.Button2.Name = "zbPxagZoIwl(511520)"
+        Me.Button2.Name = "GetHiddenText(511520)"
         Me.Button2.Size = New System.Drawing.Size(64, 24)
         Me.Button2.TabIndex = 20
-        Me.Button2.Text = "zbPxagZoIwl(511550)"
+        Me.Button2.Text = "GetHiddenText(511550)"
         Me.Button2.UseVisualStyleBackColor = True
         '
         'Button1
         '
         Me.Button1.Location = New System.Drawing.Point(656, 86)
-        Me.Button1.Name = "zbPxagZoIwl(511562)"
+        Me.Button1.Name = "GetHiddenText(511562)"
         Me.Button1.Size = New System.Drawing.Size(64, 24)
         Me.Button1.TabIndex = 19
-        Me.Button1.Text = "zbPxagZoIwl(511582)"
+        Me.Button1.Text = "GetHiddenText(511582)"
         Me.Button1.UseVisualStyleBackColor = True
         '
         'ButtonQuery
         '
         Me.ButtonQuery.Location = New System.Drawing.Point(586, 86)
-        Me.ButtonQuery.Name = "zbPxagZoIwl(511598)"
+        Me.ButtonQuery.Name = "GetHiddenText(511598)"
         Me.ButtonQuery.Size = New System.Drawing.Size(64, 24)
         Me.ButtonQuery.TabIndex = 18
-        Me.ButtonQuery.Text = "zbPxagZoIwl(511624)"
+        Me.ButtonQuery.Text = "GetHiddenText(511624)"
         Me.ButtonQuery.UseVisualStyleBackColor = True
         '
         'ComboBox2
         '
-        Me.ComboBox2.DisplayMember = "zbPxagZoIwl(511640)"
+        Me.ComboBox2.DisplayMember = "GetHiddenText(511640)"
         Me.ComboBox2.FormattingEnabled = True
         Me.ComboBox2.Location = New System.Drawing.Point(390, 88)
-        Me.ComboBox2.Name = "zbPxagZoIwl(511646)"
+        Me.ComboBox2.Name = "GetHiddenText(511646)"
         Me.ComboBox2.Size = New System.Drawing.Size(175, 20)
         Me.ComboBox2.TabIndex = 17
-        Me.ComboBox2.ValueMember = "zbPxagZoIwl(511678)"
+        Me.ComboBox2.ValueMember = "GetHiddenText(511678)"
         '
         'Label10
         '
         Me.Label10.Location = New System.Drawing.Point(330, 88)
-        Me.Label10.Name = "zbPxagZoIwl(511684)"
+        Me.Label10.Name = "GetHiddenText(511684)"
         Me.Label10.Size = New System.Drawing.Size(60, 20)
         Me.Label10.TabIndex = 62
-        Me.Label10.Text = "zbPxagZoIwl(511700)"
+        Me.Label10.Text = "GetHiddenText(511700)"
         Me.Label10.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'CheckBox2
         '
         Me.CheckBox2.AutoSize = True
         Me.CheckBox2.Location = New System.Drawing.Point(254, 90)
-        Me.CheckBox2.Name = "zbPxagZoIwl(511712)"
+        Me.CheckBox2.Name = "GetHiddenText(511712)"
         Me.CheckBox2.Size = New System.Drawing.Size(72, 16)
         Me.CheckBox2.TabIndex = 16
-        Me.CheckBox2.Text = "zbPxagZoIwl(511744)"
+        Me.CheckBox2.Text = "GetHiddenText(511744)"
         Me.CheckBox2.UseVisualStyleBackColor = True
         '
         'Label9
         '
         Me.Label9.Location = New System.Drawing.Point(38, 89)
-        Me.Label9.Name = "zbPxagZoIwl(511756)"
+        Me.Label9.Name = "GetHiddenText(511756)"
         Me.Label9.Size = New System.Drawing.Size(39, 20)
         Me.Label9.TabIndex = 60
-        Me.Label9.Text = "zbPxagZoIwl(511784)"
+        Me.Label9.Text = "GetHiddenText(511784)"
         Me.Label9.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'TextBox2
         '
         Me.TextBox2.Location = New System.Drawing.Point(78, 88)
-        Me.TextBox2.Name = "zbPxagZoIwl(511792)"
+        Me.TextBox2.Name = "GetHiddenText(511792)"
         Me.TextBox2.ReadOnly = True
         Me.TextBox2.Size = New System.Drawing.Size(166, 21)
         Me.TextBox2.TabIndex = 15
@@ -324,73 +324,73 @@ Partial Class Frm_Income_Analysis
         'Label8
         '
         Me.Label8.Location = New System.Drawing.Point(605, 56)
-        Me.Label8.Name = "zbPxagZoIwl(511816)"
+        Me.Label8.Name = "GetHiddenText(511816)"
         Me.Label8.Size = New System.Drawing.Size(33, 20)
         Me.Label8.TabIndex = 57
-        Me.Label8.Text = "zbPxagZoIwl(511832)"
+        Me.Label8.Text = "GetHiddenText(511832)"
         Me.Label8.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'TextBox1
         '
         Me.TextBox1.Location = New System.Drawing.Point(639, 55)
-        Me.TextBox1.Name = "zbPxagZoIwl(511840)"
+        Me.TextBox1.Name = "GetHiddenText(511840)"
         Me.TextBox1.Size = New System.Drawing.Size(95, 21)
         Me.TextBox1.TabIndex = 14
         '
         'ComboBox1
         '
-        Me.ComboBox1.DisplayMember = "zbPxagZoIwl(511864)"
+        Me.ComboBox1.DisplayMember = "GetHiddenText(511864)"
         Me.ComboBox1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBox1.FormattingEnabled = True
         Me.ComboBox1.Location = New System.Drawing.Point(522, 56)
-        Me.ComboBox1.Name = "zbPxagZoIwl(511870)"
+        Me.ComboBox1.Name = "GetHiddenText(511870)"
         Me.ComboBox1.Size = New System.Drawing.Size(74, 20)
         Me.ComboBox1.TabIndex = 13
-        Me.ComboBox1.ValueMember = "zbPxagZoIwl(511900)"
+        Me.ComboBox1.ValueMember = "GetHiddenText(511900)"
         '
         'Label7
         '
         Me.Label7.Location = New System.Drawing.Point(462, 56)
-        Me.Label7.Name = "zbPxagZoIwl(511906)"
+        Me.Label7.Name = "GetHiddenText(511906)"
         Me.Label7.Size = New System.Drawing.Size(60, 20)
         Me.Label7.TabIndex = 55
-        Me.Label7.Text = "zbPxagZoIwl(511938)"
+        Me.Label7.Text = "GetHiddenText(511938)"
         Me.Label7.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'CheckBox1
         '
         Me.CheckBox1.AutoSize = True
         Me.CheckBox1.Location = New System.Drawing.Point(410, 60)
-        Me.CheckBox1.Name = "zbPxagZoIwl(511950)"
+        Me.CheckBox1.Name = "GetHiddenText(511950)"
         Me.CheckBox1.Size = New System.Drawing.Size(48, 16)
         Me.CheckBox1.TabIndex = 12
-        Me.CheckBox1.Text = "zbPxagZoIwl(511980)"
+        Me.CheckBox1.Text = "GetHiddenText(511980)"
         Me.CheckBox1.UseVisualStyleBackColor = True
         '
         'Label6
         '
         Me.Label6.Location = New System.Drawing.Point(387, 57)
-        Me.Label6.Name = "zbPxagZoIwl(511988)"
+        Me.Label6.Name = "GetHiddenText(511988)"
         Me.Label6.Size = New System.Drawing.Size(19, 20)
         Me.Label6.TabIndex = 52
-        Me.Label6.Text = "zbPxagZoIwl(512004)"
+        Me.Label6.Text = "GetHiddenText(512004)"
         Me.Label6.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label5
         '
         Me.Label5.Location = New System.Drawing.Point(325, 58)
-        Me.Label5.Name = "zbPxagZoIwl(512010)"
+        Me.Label5.Name = "GetHiddenText(512010)"
         Me.Label5.Size = New System.Drawing.Size(19, 20)
         Me.Label5.TabIndex = 51
-        Me.Label5.Text = "zbPxagZoIwl(512026)"
+        Me.Label5.Text = "GetHiddenText(512026)"
         Me.Label5.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'DateTimePicker4
         '
-        Me.DateTimePicker4.CustomFormat = "zbPxagZoIwl(512032)"
+        Me.DateTimePicker4.CustomFormat = "GetHiddenText(512032)"
         Me.DateTimePicker4.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DateTimePicker4.Location = New System.Drawing.Point(347, 56)
-        Me.DateTimePicker4.Name = "zbPxagZoIwl(512040)"
+        Me.DateTimePicker4.Name = "GetHiddenText(512040)"
         Me.DateTimePicker4.ShowUpDown = True
         Me.DateTimePicker4.Size = New System.Drawing.Size(38, 21)
         Me.DateTimePicker4.TabIndex = 11
@@ -398,18 +398,18 @@ Partial Class Frm_Income_Analysis
         'Label4
         '
         Me.Label4.Location = New System.Drawing.Point(211, 57)
-        Me.Label4.Name = "zbPxagZoIwl(512066)"
+        Me.Label4.Name = "GetHiddenText(512066)"
         Me.Label4.Size = New System.Drawing.Size(60, 20)
         Me.Label4.TabIndex = 49
-        Me.Label4.Text = "zbPxagZoIwl(512082)"
+        Me.Label4.Text = "GetHiddenText(512082)"
         Me.Label4.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'DateTimePicker3
         '
-        Me.DateTimePicker3.CustomFormat = "zbPxagZoIwl(512094)"
+        Me.DateTimePicker3.CustomFormat = "GetHiddenText(512094)"
         Me.DateTimePicker3.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DateTimePicker3.Location = New System.Drawing.Point(274, 56)
-        Me.DateTimePicker3.Name = "zbPxagZoIwl(512106)"
+        Me.DateTimePicker3.Name = "GetHiddenText(512106)"
         Me.DateTimePicker3.ShowUpDown = True
         Me.DateTimePicker3.Size = New System.Drawing.Size(50, 21)
         Me.DateTimePicker3.TabIndex = 10
@@ -417,27 +417,27 @@ Partial Class Frm_Income_Analysis
         'Label3
         '
         Me.Label3.Location = New System.Drawing.Point(191, 57)
-        Me.Label3.Name = "zbPxagZoIwl(512130)"
+        Me.Label3.Name = "GetHiddenText(512130)"
         Me.Label3.Size = New System.Drawing.Size(19, 20)
         Me.Label3.TabIndex = 47
-        Me.Label3.Text = "zbPxagZoIwl(512146)"
+        Me.Label3.Text = "GetHiddenText(512146)"
         Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label2
         '
         Me.Label2.Location = New System.Drawing.Point(129, 58)
-        Me.Label2.Name = "zbPxagZoIwl(512152)"
+        Me.Label2.Name = "GetHiddenText(512152)"
         Me.Label2.Size = New System.Drawing.Size(19, 20)
         Me.Label2.TabIndex = 46
-        Me.Label2.Text = "zbPxagZoIwl(512168)"
+        Me.Label2.Text = "GetHiddenText(512168)"
         Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'DateTimePicker2
         '
-        Me.DateTimePicker2.CustomFormat = "zbPxagZoIwl(512174)"
+        Me.DateTimePicker2.CustomFormat = "GetHiddenText(512174)"
         Me.DateTimePicker2.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DateTimePicker2.Location = New System.Drawing.Point(151, 56)
-        Me.DateTimePicker2.Name = "zbPxagZoIwl(512182)"
+        Me.DateTimePicker2.Name = "GetHiddenText(512182)"
         Me.DateTimePicker2.ShowUpDown = True
         Me.DateTimePicker2.Size = New System.Drawing.Size(38, 21)
         Me.DateTimePicker2.TabIndex = 9
@@ -445,18 +445,18 @@ Partial Class Frm_Income_Analysis
         'Label1
         '
         Me.Label1.Location = New System.Drawing.Point(15, 57)
-        Me.Label1.Name = "zbPxagZoIwl(512212)"
+        Me.Label1.Name = "GetHiddenText(512212)"
         Me.Label1.Size = New System.Drawing.Size(60, 20)
         Me.Label1.TabIndex = 44
-        Me.Label1.Text = "zbPxagZoIwl(512228)"
+        Me.Label1.Text = "GetHiddenText(512228)"
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'DateTimePicker1
         '
-        Me.DateTimePicker1.CustomFormat = "zbPxagZoIwl(512240)"
+        Me.DateTimePicker1.CustomFormat = "GetHiddenText(512240)"
         Me.DateTimePicker1.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DateTimePicker1.Location = New System.Drawing.Point(78, 56)
-        Me.DateTimePicker1.Name = "zbPxagZoIwl(512252)"
+        Me.DateTimePicker1.Name = "GetHiddenText(512252)"
         Me.DateTimePicker1.ShowUpDown = True
         Me.DateTimePicker1.Size = New System.Drawing.Size(50, 21)
         Me.DateTimePicker1.TabIndex = 8
@@ -467,7 +467,7 @@ Partial Class Frm_Income_Analysis
         Me.GroupBox2.Controls.Add(Me.RadioButton6)
         Me.GroupBox2.Controls.Add(Me.RadioButton5)
         Me.GroupBox2.Location = New System.Drawing.Point(430, 9)
-        Me.GroupBox2.Name = "zbPxagZoIwl(512280)"
+        Me.GroupBox2.Name = "GetHiddenText(512280)"
         Me.GroupBox2.Size = New System.Drawing.Size(189, 39)
         Me.GroupBox2.TabIndex = 11
         Me.GroupBox2.TabStop = False
@@ -476,20 +476,20 @@ Partial Class Frm_Income_Analysis
         '
         Me.RadioButton7.AutoSize = True
         Me.RadioButton7.Location = New System.Drawing.Point(120, 14)
-        Me.RadioButton7.Name = "zbPxagZoIwl(512296)"
+        Me.RadioButton7.Name = "GetHiddenText(512296)"
         Me.RadioButton7.Size = New System.Drawing.Size(59, 16)
         Me.RadioButton7.TabIndex = 7
-        Me.RadioButton7.Text = "zbPxagZoIwl(512314)"
+        Me.RadioButton7.Text = "GetHiddenText(512314)"
         Me.RadioButton7.UseVisualStyleBackColor = True
         '
         'RadioButton6
         '
         Me.RadioButton6.AutoSize = True
         Me.RadioButton6.Location = New System.Drawing.Point(71, 14)
-        Me.RadioButton6.Name = "zbPxagZoIwl(512324)"
+        Me.RadioButton6.Name = "GetHiddenText(512324)"
         Me.RadioButton6.Size = New System.Drawing.Size(47, 16)
         Me.RadioButton6.TabIndex = 6
-        Me.RadioButton6.Text = "zbPxagZoIwl(512346)"
+        Me.RadioButton6.Text = "GetHiddenText(512346)"
         Me.RadioButton6.UseVisualStyleBackColor = True
         '
         'RadioButton5
@@ -497,11 +497,11 @@ Partial Class Frm_Income_Analysis
         Me.RadioButton5.AutoSize = True
         Me.RadioButton5.Checked = True
         Me.RadioButton5.Location = New System.Drawing.Point(11, 14)
-        Me.RadioButton5.Name = "zbPxagZoIwl(512354)"
+        Me.RadioButton5.Name = "GetHiddenText(512354)"
         Me.RadioButton5.Size = New System.Drawing.Size(59, 16)
         Me.RadioButton5.TabIndex = 5
         Me.RadioButton5.TabStop = True
-        Me.RadioButton5.Text = "zbPxagZoIwl(512370)"
+        Me.RadioButton5.Text = "GetHiddenText(512370)"
         Me.RadioButton5.UseVisualStyleBackColor = True
         '
         'GroupBox1
@@ -511,7 +511,7 @@ Partial Class Frm_Income_Analysis
         Me.GroupBox1.Controls.Add(Me.RadioButton2)
         Me.GroupBox1.Controls.Add(Me.RadioButton1)
         Me.GroupBox1.Location = New System.Drawing.Point(12, 9)
-        Me.GroupBox1.Name = "zbPxagZoIwl(512380)"
+        Me.GroupBox1.Name = "GetHiddenText(512380)"
         Me.GroupBox1.Size = New System.Drawing.Size(404, 39)
         Me.GroupBox1.TabIndex = 10
         Me.GroupBox1.TabStop = False
@@ -520,30 +520,30 @@ Partial Class Frm_Income_Analysis
         '
         Me.RadioButton4.AutoSize = True
         Me.RadioButton4.Location = New System.Drawing.Point(287, 14)
-        Me.RadioButton4.Name = "zbPxagZoIwl(512404)"
+        Me.RadioButton4.Name = "GetHiddenText(512404)"
         Me.RadioButton4.Size = New System.Drawing.Size(107, 16)
         Me.RadioButton4.TabIndex = 4
-        Me.RadioButton4.Text = "zbPxagZoIwl(512440)"
+        Me.RadioButton4.Text = "GetHiddenText(512440)"
         Me.RadioButton4.UseVisualStyleBackColor = True
         '
         'RadioButton3
         '
         Me.RadioButton3.AutoSize = True
         Me.RadioButton3.Location = New System.Drawing.Point(178, 14)
-        Me.RadioButton3.Name = "zbPxagZoIwl(512458)"
+        Me.RadioButton3.Name = "GetHiddenText(512458)"
         Me.RadioButton3.Size = New System.Drawing.Size(107, 16)
         Me.RadioButton3.TabIndex = 3
-        Me.RadioButton3.Text = "zbPxagZoIwl(512488)"
+        Me.RadioButton3.Text = "GetHiddenText(512488)"
         Me.RadioButton3.UseVisualStyleBackColor = True
         '
         'RadioButton2
         '
         Me.RadioButton2.AutoSize = True
         Me.RadioButton2.Location = New System.Drawing.Point(94, 14)
-        Me.RadioButton2.Name = "zbPxagZoIwl(512506)"
+        Me.RadioButton2.Name = "GetHiddenText(512506)"
         Me.RadioButton2.Size = New System.Drawing.Size(83, 16)
         Me.RadioButton2.TabIndex = 2
-        Me.RadioButton2.Text = "zbPxagZoIwl(512538)"
+        Me.RadioButton2.Text = "GetHiddenText(512538)"
         Me.RadioButton2.UseVisualStyleBackColor = True
         '
         'RadioButton1
@@ -551,11 +551,11 @@ Partial Class Frm_Income_Analysis
         Me.RadioButton1.AutoSize = True
         Me.RadioButton1.Checked = True
         Me.RadioButton1.Location = New System.Drawing.Point(11, 14)
-        Me.RadioButton1.Name = "zbPxagZoIwl(512552)"
+        Me.RadioButton1.Name = "GetHiddenText(512552)"
         Me.RadioButton1.Size = New System.Drawing.Size(83, 16)
         Me.RadioButton1.TabIndex = 1
         Me.RadioButton1.TabStop = True
-        Me.RadioButton1.Text = "zbPxagZoIwl(512590)"
+        Me.RadioButton1.Text = "GetHiddenText(512590)"
         Me.RadioButton1.UseVisualStyleBackColor = True
         '
         'Chart1
@@ -571,33 +571,33 @@ Partial Class Frm_Income_Analysis
         Me.Chart1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Chart1.IsSoftShadows = False
         Me.Chart1.Location = New System.Drawing.Point(0, 0)
-        Me.Chart1.Name = "zbPxagZoIwl(512604)"
+        Me.Chart1.Name = "GetHiddenText(512604)"
         Series1.BorderColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
         Series1.ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Pie
         Series1.Color = System.Drawing.Color.FromArgb(CType(CType(180, Byte), Integer), CType(CType(65, Byte), Integer), CType(CType(140, Byte), Integer), CType(CType(240, Byte), Integer))
-        Series1.CustomProperties = "zbPxagZoIwl(512636)"
-        Series1.Font = New System.Drawing.Font("zbPxagZoIwl(512822)", 8.25!, System.Drawing.FontStyle.Bold)
-        Series1.Label = "zbPxagZoIwl(512850)"
+        Series1.CustomProperties = "GetHiddenText(512636)"
+        Series1.Font = New System.Drawing.Font("GetHiddenText(512822)", 8.25!, System.Drawing.FontStyle.Bold)
+        Series1.Label = "GetHiddenText(512850)"
         Series1.MarkerStyle = System.Windows.Forms.DataVisualization.Charting.MarkerStyle.Circle
-        Series1.Name = "zbPxagZoIwl(512878)"
-        DataPoint1.CustomProperties = "zbPxagZoIwl(512896)"
+        Series1.Name = "GetHiddenText(512878)"
+        DataPoint1.CustomProperties = "GetHiddenText(512896)"
         DataPoint1.IsValueShownAsLabel = False
-        DataPoint1.LegendText = "zbPxagZoIwl(512940)"
-        DataPoint2.CustomProperties = "zbPxagZoIwl(512950)"
+        DataPoint1.LegendText = "GetHiddenText(512940)"
+        DataPoint2.CustomProperties = "GetHiddenText(512950)"
         DataPoint2.IsValueShownAsLabel = False
-        DataPoint2.LegendText = "zbPxagZoIwl(512994)"
-        DataPoint3.CustomProperties = "zbPxagZoIwl(513004)"
+        DataPoint2.LegendText = "GetHiddenText(512994)"
+        DataPoint3.CustomProperties = "GetHiddenText(513004)"
         DataPoint3.IsValueShownAsLabel = False
-        DataPoint3.LegendText = "zbPxagZoIwl(513048)"
-        DataPoint4.CustomProperties = "zbPxagZoIwl(513058)"
-        DataPoint4.LegendText = "zbPxagZoIwl(513102)"
-        DataPoint5.CustomProperties = "zbPxagZoIwl(513112)"
-        DataPoint5.LegendText = "zbPxagZoIwl(513156)"
-        DataPoint6.LegendText = "zbPxagZoIwl(513166)"
-        DataPoint7.CustomProperties = "zbPxagZoIwl(513176)"
-        DataPoint7.LegendText = "zbPxagZoIwl(513220)"
-        DataPoint8.LegendText = "zbPxagZoIwl(513230)"
-        DataPoint9.LegendText = "zbPxagZoIwl(513240)"
+        DataPoint3.LegendText = "GetHiddenText(513048)"
+        DataPoint4.CustomProperties = "GetHiddenText(513058)"
+        DataPoint4.LegendText = "GetHiddenText(513102)"
+        DataPoint5.CustomProperties = "GetHiddenText(513112)"
+        DataPoint5.LegendText = "GetHiddenText(513156)"
+        DataPoint6.LegendText = "GetHiddenText(513166)"
+        DataPoint7.CustomProperties = "GetHiddenText(513176)"
+        DataPoint7.LegendText = "GetHiddenText(513220)"
+        DataPoint8.LegendText = "GetHiddenText(513230)"
+        DataPoint9.LegendText = "GetHiddenText(513240)"
         Series1.Points.Add(DataPoint1)
         Series1.Points.Add(DataPoint2)
         Series1.Points.Add(DataPoint3)
@@ -616,20 +616,20 @@ Partial Class Frm_Income_Analysis
         'ContextMenuStripGrid
         '
         Me.ContextMenuStripGrid.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem1, Me.ToolStripMenuItem2})
-        Me.ContextMenuStripGrid.Name = "zbPxagZoIwl(513250)"
+        Me.ContextMenuStripGrid.Name = "GetHiddenText(513250)"
         Me.ContextMenuStripGrid.Size = New System.Drawing.Size(125, 48)
         '
         'ToolStripMenuItem1
         '
-        Me.ToolStripMenuItem1.Name = "zbPxagZoIwl(513284)"
+        Me.ToolStripMenuItem1.Name = "GetHiddenText(513284)"
         Me.ToolStripMenuItem1.Size = New System.Drawing.Size(124, 22)
-        Me.ToolStripMenuItem1.Text = "zbPxagZoIwl(513320)"
+        Me.ToolStripMenuItem1.Text = "GetHiddenText(513320)"
         '
         'ToolStripMenuItem2
         '
-        Me.ToolStripMenuItem2.Name = "zbPxagZoIwl(513332)"
+        Me.ToolStripMenuItem2.Name = "GetHiddenText(513332)"
         Me.ToolStripMenuItem2.Size = New System.Drawing.Size(124, 22)
-        Me.ToolStripMenuItem2.Text = "zbPxagZoIwl(513366)"
+        Me.ToolStripMenuItem2.Text = "GetHiddenText(513366)"
         '
         'SplitContainerBottom
         '
@@ -637,7 +637,7 @@ Partial Class Frm_Income_Analysis
         Me.SplitContainerBottom.FixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.SplitContainerBottom.IsSplitterFixed = True
         Me.SplitContainerBottom.Location = New System.Drawing.Point(0, 0)
-        Me.SplitContainerBottom.Name = "zbPxagZoIwl(513378)"
+        Me.SplitContainerBottom.Name = "GetHiddenText(513378)"
         '
         'SplitContainerBottom.Panel1
         '
@@ -658,7 +658,7 @@ Partial Class Frm_Income_Analysis
         Me.DataGridView1.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle1.BackColor = System.Drawing.SystemColors.Control
-        DataGridViewCellStyle1.Font = New System.Drawing.Font("zbPxagZoIwl(513412)", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        DataGridViewCellStyle1.Font = New System.Drawing.Font("GetHiddenText(513412)", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
         DataGridViewCellStyle1.ForeColor = System.Drawing.SystemColors.WindowText
         DataGridViewCellStyle1.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle1.SelectionForeColor = System.Drawing.SystemColors.HighlightText
@@ -668,7 +668,7 @@ Partial Class Frm_Income_Analysis
         Me.DataGridView1.ContextMenuStrip = Me.ContextMenuStripGrid
         DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle2.BackColor = System.Drawing.SystemColors.Window
-        DataGridViewCellStyle2.Font = New System.Drawing.Font("zbPxagZoIwl(513420)", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        DataGridViewCellStyle2.Font = New System.Drawing.Font("GetHiddenText(513420)", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
         DataGridViewCellStyle2.ForeColor = System.Drawing.SystemColors.ControlText
         DataGridViewCellStyle2.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle2.SelectionForeColor = System.Drawing.SystemColors.HighlightText
@@ -676,11 +676,11 @@ Partial Class Frm_Income_Analysis
         Me.DataGridView1.DefaultCellStyle = DataGridViewCellStyle2
         Me.DataGridView1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.DataGridView1.Location = New System.Drawing.Point(0, 0)
-        Me.DataGridView1.Name = "zbPxagZoIwl(513428)"
+        Me.DataGridView1.Name = "GetHiddenText(513428)"
         Me.DataGridView1.ReadOnly = True
         DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle3.BackColor = System.Drawing.SystemColors.Control
-        DataGridViewCellStyle3.Font = New System.Drawing.Font("zbPxagZoIwl(513448)", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        DataGridViewCellStyle3.Font = New System.Drawing.Font("GetHiddenText(513448)", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
         DataGridViewCellStyle3.ForeColor = System.Drawing.SystemColors.WindowText
         DataGridViewCellStyle3.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle3.SelectionForeColor = System.Drawing.SystemColors.HighlightText
@@ -699,7 +699,7 @@ Partial Class Frm_Income_Analysis
         Me.RichTextBox1.ContextMenuStrip = Me.ContextMenuStripText
         Me.RichTextBox1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.RichTextBox1.Location = New System.Drawing.Point(0, 0)
-        Me.RichTextBox1.Name = "zbPxagZoIwl(513456)"
+        Me.RichTextBox1.Name = "GetHiddenText(513456)"
         Me.RichTextBox1.ReadOnly = True
         Me.RichTextBox1.Size = New System.Drawing.Size(441, 170)
         Me.RichTextBox1.TabIndex = 20
@@ -708,40 +708,40 @@ Partial Class Frm_Income_Analysis
         'ContextMenuStripText
         '
         Me.ContextMenuStripText.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SelectAllToolStripMenuItem, Me.CopyToolStripMenuItem, Me.ToolStripMenuItem3, Me.ToolStripMenuItem4, Me.ToolStripMenuItem5})
-        Me.ContextMenuStripText.Name = "zbPxagZoIwl(513482)"
+        Me.ContextMenuStripText.Name = "GetHiddenText(513482)"
         Me.ContextMenuStripText.Size = New System.Drawing.Size(146, 114)
         '
         'SelectAllToolStripMenuItem
         '
-        Me.SelectAllToolStripMenuItem.Name = "zbPxagZoIwl(513516)"
+        Me.SelectAllToolStripMenuItem.Name = "GetHiddenText(513516)"
         Me.SelectAllToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.A), System.Windows.Forms.Keys)
         Me.SelectAllToolStripMenuItem.Size = New System.Drawing.Size(145, 22)
-        Me.SelectAllToolStripMenuItem.Text = "zbPxagZoIwl(513564)"
+        Me.SelectAllToolStripMenuItem.Text = "GetHiddenText(513564)"
         '
         'CopyToolStripMenuItem
         '
-        Me.CopyToolStripMenuItem.Name = "zbPxagZoIwl(513572)"
+        Me.CopyToolStripMenuItem.Name = "GetHiddenText(513572)"
         Me.CopyToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
         Me.CopyToolStripMenuItem.Size = New System.Drawing.Size(145, 22)
-        Me.CopyToolStripMenuItem.Text = "zbPxagZoIwl(513610)"
+        Me.CopyToolStripMenuItem.Text = "GetHiddenText(513610)"
         '
         'ToolStripMenuItem3
         '
-        Me.ToolStripMenuItem3.Name = "zbPxagZoIwl(513618)"
+        Me.ToolStripMenuItem3.Name = "GetHiddenText(513618)"
         Me.ToolStripMenuItem3.Size = New System.Drawing.Size(145, 22)
-        Me.ToolStripMenuItem3.Text = "zbPxagZoIwl(513662)"
+        Me.ToolStripMenuItem3.Text = "GetHiddenText(513662)"
         '
         'ToolStripMenuItem4
         '
-        Me.ToolStripMenuItem4.Name = "zbPxagZoIwl(513670)"
+        Me.ToolStripMenuItem4.Name = "GetHiddenText(513670)"
         Me.ToolStripMenuItem4.Size = New System.Drawing.Size(145, 22)
-        Me.ToolStripMenuItem4.Text = "zbPxagZoIwl(513712)"
+        Me.ToolStripMenuItem4.Text = "GetHiddenText(513712)"
         '
         'ToolStripMenuItem5
         '
-        Me.ToolStripMenuItem5.Name = "zbPxagZoIwl(513720)"
+        Me.ToolStripMenuItem5.Name = "GetHiddenText(513720)"
         Me.ToolStripMenuItem5.Size = New System.Drawing.Size(145, 22)
-        Me.ToolStripMenuItem5.Text = "zbPxagZoIwl(513766)"
+        Me.ToolStripMenuItem5.Text = "GetHiddenText(513766)"
         '
         'SplitContainerNote
         '
@@ -749,7 +749,7 @@ Partial Class Frm_Income_Analysis
         Me.SplitContainerNote.FixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.SplitContainerNote.IsSplitterFixed = True
         Me.SplitContainerNote.Location = New System.Drawing.Point(0, 0)
-        Me.SplitContainerNote.Name = "zbPxagZoIwl(513774)"
+        Me.SplitContainerNote.Name = "GetHiddenText(513774)"
         Me.SplitContainerNote.Orientation = System.Windows.Forms.Orientation.Horizontal
         '
         'SplitContainerNote.Panel1
@@ -769,20 +769,20 @@ Partial Class Frm_Income_Analysis
         '
         Me.Label11.AutoSize = True
         Me.Label11.Location = New System.Drawing.Point(17, 7)
-        Me.Label11.Name = "zbPxagZoIwl(513808)"
+        Me.Label11.Name = "GetHiddenText(513808)"
         Me.Label11.Size = New System.Drawing.Size(41, 12)
         Me.Label11.TabIndex = 6
-        Me.Label11.Text = "zbPxagZoIwl(513842)"
+        Me.Label11.Text = "GetHiddenText(513842)"
         Me.Label11.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'Label12
         '
         Me.Label12.AutoSize = True
         Me.Label12.Location = New System.Drawing.Point(17, 18)
-        Me.Label12.Name = "zbPxagZoIwl(513858)"
+        Me.Label12.Name = "GetHiddenText(513858)"
         Me.Label12.Size = New System.Drawing.Size(41, 12)
         Me.Label12.TabIndex = 7
-        Me.Label12.Text = "zbPxagZoIwl(513906)"
+        Me.Label12.Text = "GetHiddenText(513906)"
         '
         'Frm_Income_Analysis
         '
@@ -793,11 +793,11 @@ Partial Class Frm_Income_Analysis
         Me.AutoSize = True
         Me.ClientSize = New System.Drawing.Size(1087, 479)
         Me.Controls.Add(Me.SplitContainerMain)
-        Me.Icon = CType(resources.GetObject("zbPxagZoIwl(513922)"), System.Drawing.Icon)
-        Me.Name = "zbPxagZoIwl(513946)"
+        Me.Icon = CType(resources.GetObject("GetHiddenText(513922)"), System.Drawing.Icon)
+        Me.Name = "GetHiddenText(513946)"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "zbPxagZoIwl(513988)"
+        Me.Text = "GetHiddenText(513988)"
         Me.SplitContainerMain.Panel1.ResumeLayout(False)
         Me.SplitContainerMain.Panel2.ResumeLayout(False)
         Me.SplitContainerMain.ResumeLayout(False)

@@ -839,7 +839,7 @@ Partial Public Class Frm_Income_Analysis
     End Sub
 
     Private Sub QueryResult(ByVal frm As Form, ByVal IdControl As Control, ByVal NameControl As Control, ByVal FilterType As String)
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.ShowSubjectTree(frm, IdControl, NameControl, FilterType)
+        AppModules.AppFunctions.ShowSubjectTree(frm, IdControl, NameControl, FilterType)
     End Sub
 
     Private Sub ChangeSelectionByKey(ByVal e As KeyEventArgs)
@@ -858,7 +858,7 @@ End Class
 Public Class ModTools
 
     Public Shared Sub Bind_TextBox(ByVal ctrl As Object, ByVal SqlName As Object, ByVal h As Boolean, ByVal m As Boolean, ByVal n As String, ByVal o As Boolean)
-        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.is3rVTjcfc2(ctrl, SqlName, h, m, n, o)
+        SystemRoutines.AppRoutines.FillComboFromSql(ctrl, SqlName, h, m, n, o)
     End Sub
 
 End Class

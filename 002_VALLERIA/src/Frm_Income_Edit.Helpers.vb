@@ -23,16 +23,16 @@ Friend NotInheritable Class MainFrm
 
     Public Shared ReadOnly Property IncomeInfo() As clsIncomeInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.IncomeInfo
+            Return SharedState.GlobalDefinitions.IncomeInfo
         End Get
     End Property
 
     Public Shared Property Rs() As Object
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.Rs
+            Return SharedState.GlobalDefinitions.Rs
         End Get
         Set(ByVal value As Object)
-            cV0f4diHATHKN6iuuF.GlobalDefinitions.Rs = value
+            SharedState.GlobalDefinitions.Rs = value
         End Set
     End Property
 
@@ -75,7 +75,7 @@ End Class
 Friend NotInheritable Class String_Module
     Friend NotInheritable Class String_Table
         Public Shared Function Get_String(ByVal id As Integer) As String
-            Return d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(id)
+            Return StringLookup.HiddenStringTable.GetHiddenText(id)
         End Function
     End Class
 End Class

@@ -358,11 +358,11 @@ Partial Public Class Frm_Income_Edit
     Private DocumentClass As clsFamilyMember = FamilyMember
 
     Private Sub SetupComboBox(ByVal ctrl As Object, ByVal sqlName As String, ByVal addBlank As Boolean, ByVal selectFirst As Boolean, ByVal defaultText As String, ByVal readOnlyList As Boolean)
-        UNpdn3jjtgQwQ1GIbO.MYexgg416mu(ctrl, sqlName, addBlank, selectFirst, defaultText, readOnlyList)
+        SystemRoutines.AppRoutines.FillComboFromSql(ctrl, sqlName, addBlank, selectFirst, defaultText, readOnlyList)
     End Sub
 
     Private Sub ReadComboBoxItems(ByVal ctrl As Object, ByVal sqlName As String, ByVal defaultText As String)
-        UNpdn3jjtgQwQ1GIbO.MYexgg416mu(ctrl, sqlName, False, False, defaultText, True)
+        SystemRoutines.AppRoutines.FillComboFromSql(ctrl, sqlName, False, False, defaultText, True)
     End Sub
 
     Private Sub UpdateTypeDisplay()
@@ -374,6 +374,6 @@ Partial Public Class Frm_Income_Edit
     End Function
 
     Private Function GetVoucherFullPath(ByVal relativePath As Object) As Object
-        Return UNpdn3jjtgQwQ1GIbO.qR9xHMZQWao(relativePath)
+        Return SystemRoutines.AppRoutines.GetVoucherAbsolutePath(relativePath)
     End Function
 End Class

@@ -386,15 +386,15 @@ Partial Public Class Frm_Income_Edit
     End Sub
 
     Private Sub Select_Picture(ByVal btn As Object, ByVal pathCtrl As Object, ByVal pic As Object)
-        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.X05rRU1N4gL(OpenFileDialog1, pathCtrl, pic)
+        SystemRoutines.AppRoutines.PickVoucherImage(OpenFileDialog1, pathCtrl, pic)
     End Sub
 
     Private Sub Show_Big_Picture(ByVal frm As Object, ByVal pic As Object)
-        UNpdn3jjtgQwQ1GIbO.f2HxH4Weyuo(frm, pic)
+        SystemRoutines.AppRoutines.ShowVoucherFullScreen(frm, pic)
     End Sub
 
     Private Sub Upload_Voucher(ByVal relativePath As Object, ByVal folder As Object, ByVal tableName As Object, ByVal filter As Object, ByVal fieldName As Object, ByVal id As Object, ByVal pathCtrl As Object, ByVal pic As Object, ByVal frm As Object)
-        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.X05rRU1N4gL(OpenFileDialog1, pathCtrl, pic)
+        SystemRoutines.AppRoutines.PickVoucherImage(OpenFileDialog1, pathCtrl, pic)
     End Sub
 
     Private Sub Unregister_From_Event(ByVal frm As Form)

@@ -89,7 +89,7 @@ Partial Public Class Frm_Income_Mgr
     Private UserAuth As clsUserInfo = UserInfo
 
     Private Function DecodeStr(ByVal id As Integer) As String
-        Return d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(id)
+        Return StringLookup.HiddenStringTable.GetHiddenText(id)
     End Function
 
     Private Function Data_Conn() As Boolean

@@ -1,5 +1,5 @@
-Imports cV0f4diHATHKN6iuuF
-Imports ETSTJN66JF2kELy8Kc
+Imports SharedState
+Imports AppModules
 
 Partial Public Class Frm_Income_Mgr
     Inherits System.Windows.Forms.Form
@@ -11,7 +11,7 @@ Partial Public Class Frm_Income_Mgr
         Dim Init_Info() As Object
         Dim Last_Month As Date
 
-        Init_Text = IvMVFjmINM6r8NkuBh.Mq3x3g2Ph6P.GetInfo(TableOption, KeyOption, FieldsOption, CStr(1))
+        Init_Text = GlobalDefinitions.SystemSetting.GetInfo(TableOption, KeyOption, FieldsOption, CStr(1))
         ' Init_Info(5) is read below, so the settings text must split into at least six parts
         ' or the index fails.
         Init_Info = Split(Init_Text, "|", -1, CompareMethod.Binary)
@@ -24,8 +24,8 @@ Partial Public Class Frm_Income_Mgr
 #Region "初始化"
 
     Private Sub Form_Load_State()
-        UNpdn3jjtgQwQ1GIbO.MYexgg416mu(cb_Statistic_Type, "删除", False, False, "", True)
-        UNpdn3jjtgQwQ1GIbO.MYexgg416mu(cb_stock_class, "注销", False, False, "", True)
+        SystemRoutines.AppRoutines.FillComboFromSql(cb_Statistic_Type, "删除", False, False, "", True)
+        SystemRoutines.AppRoutines.FillComboFromSql(cb_stock_class, "注销", False, False, "", True)
     End Sub
 #End Region
 
@@ -98,34 +98,34 @@ Partial Public Class Frm_Income_Mgr
 
         '记录总数
         sql_Name = "IncomeCount"
-        sql = UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(CStr(sql_Name)) & where_clause
+        sql = Public_Main.GetSqlStr(CStr(sql_Name)) & where_clause
 
-        IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(CStr(sql))
-        data_count = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.RecordCount
-        IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
+        GlobalDefinitions.Rs = GlobalDefinitions.DatabaseLink.QueryExt(CStr(sql))
+        data_count = GlobalDefinitions.Rs.RecordCount
+        GlobalDefinitions.Rs.Close()
 
         '合计
         sql_Name = "IncomeSum"
-        sql = UNpdn3jjtgQwQ1GIbO.oPixgya91Y8(CStr(sql_Name)) & where_clause
+        sql = Public_Main.GetSqlStr(CStr(sql_Name)) & where_clause
 
-        IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(CStr(sql))
-        data_sum = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields("合计金额").Value
+        GlobalDefinitions.Rs = GlobalDefinitions.DatabaseLink.QueryExt(CStr(sql))
+        data_sum = GlobalDefinitions.Rs.Fields("合计金额").Value
 
         ' A null total becomes 0, so the summary and the average still format when no rows
         ' match.
-        blState = UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(data_sum)
+        blState = AppFunctions.IsEmptyOrDbNull(data_sum)
         If blState Then
             data_sum = 0
         End If
 
-        IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
+        GlobalDefinitions.Rs.Close()
 
         '明细
-        sql_Detail = UNpdn3jjtgQwQ1GIbO.oPixgya91Y8("IncomeDetail") & where_clause
+        sql_Detail = Public_Main.GetSqlStr("IncomeDetail") & where_clause
 
-        IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(CStr(sql_Detail))
-        IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Sort = "序号"
-        MyRecordCount = CStr(IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.RecordCount)
+        GlobalDefinitions.Rs = GlobalDefinitions.DatabaseLink.QueryExt(CStr(sql_Detail))
+        GlobalDefinitions.Rs.Sort = "序号"
+        MyRecordCount = CStr(GlobalDefinitions.Rs.RecordCount)
 
         ' With no rows, the average is shown as 0 instead of dividing by zero.
         blState = (data_count = 0)
@@ -136,26 +136,26 @@ Partial Public Class Frm_Income_Mgr
             data_avg = data_sum / data_count
         End If
 
-        strResult = strText_Count & MyRecordCount & strSpace & strText_Sum & UNpdn3jjtgQwQ1GIbO.pXQxQUmJU44(data_sum, 4)
-        strResult = strResult & strSpace & strText_Avg & UNpdn3jjtgQwQ1GIbO.pXQxQUmJU44(data_avg, 4) & strText_End
+        strResult = strText_Count & MyRecordCount & strSpace & strText_Sum & AppFunctions.RoundAndFormatNum(data_sum, 4)
+        strResult = strResult & strSpace & strText_Avg & AppFunctions.RoundAndFormatNum(data_avg, 4) & strText_End
         GetDataGridId = strResult
 
         '行数：记录总数，列数：字段个数
-        dgData.RowCount = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.RecordCount
-        dgData.ColumnCount = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields.Count
+        dgData.RowCount = GlobalDefinitions.Rs.RecordCount
+        dgData.ColumnCount = GlobalDefinitions.Rs.Fields.Count
 
         MyDataGridView = dgData
 
         For i = 0 To MyDataGridView.ColumnCount - 1
-            MyDataGridView.Columns(i).HeaderCell.Value = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields(i).Name
+            MyDataGridView.Columns(i).HeaderCell.Value = GlobalDefinitions.Rs.Fields(i).Name
         Next
 
         For j = 0 To MyDataGridView.RowCount - 1
             For k = 0 To MyDataGridView.ColumnCount - 1
-                cell_value = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields(k).Value
+                cell_value = GlobalDefinitions.Rs.Fields(k).Value
 
                 ' Null field values are shown as empty cells.
-                blState = UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(cell_value)
+                blState = AppFunctions.IsEmptyOrDbNull(cell_value)
                 If blState Then
                     cell_value = ""
                 End If
@@ -163,17 +163,17 @@ Partial Public Class Frm_Income_Mgr
                 MyDataGridView.Rows(j).Cells(k).Value = cell_value
             Next
 
-            IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.MoveNext()
+            GlobalDefinitions.Rs.MoveNext()
         Next
 
         MyDataGridView = Nothing
 
-        IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
-        IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = Nothing
-        IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
+        GlobalDefinitions.Rs.Close()
+        GlobalDefinitions.Rs = Nothing
+        GlobalDefinitions.DatabaseLink.DbDisconnect()
 
         '格式设置
-        MySheetDataBase = IvMVFjmINM6r8NkuBh.uTpx31m1Rt6
+        MySheetDataBase = GlobalDefinitions.DataGridViewSetting
 
         MySheetDataBase.DataGridViewFormatSetting(dgData, "", False, -1, "宋体")
         ' These column indexes are positional, so reordering the detail query's fields moves
@@ -187,7 +187,7 @@ Partial Public Class Frm_Income_Mgr
 
         MySheetDataBase = Nothing
 
-        blState = UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(where_clause)
+        blState = AppFunctions.IsEmptyOrDbNull(where_clause)
         If blState Then
             sql_Detail = sql_Detail & " Where 1=1 "
         Else
@@ -195,7 +195,7 @@ Partial Public Class Frm_Income_Mgr
         End If
         sql_Detail = sql_Detail & " Order By 序号"
 
-        UNpdn3jjtgQwQ1GIbO.XZQxHtoQ082(dgData, CStr(sql_Detail), False)
+        AppFunctions.ColorGridRows(dgData, CStr(sql_Detail), False)
 
         With dgData
             ' Freezing column 3 keeps columns 0 to 3 in view when the grid scrolls sideways.
@@ -239,7 +239,7 @@ Partial Public Class Frm_Income_Mgr
             End If
 
             '1 按照机构编码查询
-            condition1 = Not UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(company_code)
+            condition1 = Not AppFunctions.IsEmptyOrDbNull(company_code)
             If condition1 Then
                 condition2 = Not IsNumeric(company_code)
                 If condition2 Then
@@ -252,7 +252,7 @@ Partial Public Class Frm_Income_Mgr
             End If
 
             '2 按照年度查询
-            condition2 = Not UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(company_year)
+            condition2 = Not AppFunctions.IsEmptyOrDbNull(company_year)
             If condition2 Then
                 condition1 = Not IsNumeric(company_year)
                 If condition1 Then
@@ -268,7 +268,7 @@ Partial Public Class Frm_Income_Mgr
             where_clause = MakeWhereClause()
 
             strAnalysis = ""
-            strStatus = IvMVFjmINM6r8NkuBh.tEQx3F91VEn.Get_Analysis_On_Status() & strAnalysis
+            strStatus = GlobalDefinitions.IncomeInfo.Get_Analysis_On_Status() & strAnalysis
             ' Besides returning the summary, this call refills the grid.
             strStatus = strStatus & GetDataGridId(where_clause)
 

@@ -299,7 +299,7 @@ Partial Public Class Frm_Income_Mgr
     End Sub
 
     Private Sub Form_Display(ByVal frm As Form)
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.J5lxIZSRNlv(frm)
+        FormManagement.FormRoutines.ShowFormModalOrModeless(frm)
     End Sub
 
     Private Sub LoadFormSettings()

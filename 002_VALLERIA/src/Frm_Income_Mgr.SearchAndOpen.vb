@@ -205,7 +205,7 @@ Partial Public Class Frm_Income_Mgr
     End Function
 
     Private Sub myOpenForm(ByVal frm As Form)
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.J5lxIZSRNlv(frm)
+        FormManagement.FormRoutines.ShowFormModalOrModeless(frm)
     End Sub
 
     Private Sub Handle_DB_Error()

@@ -426,7 +426,7 @@ Partial Public Class Frm_Income_Period_Compare_Stat
     Private IsRegenerateSysLog As Boolean
 
     Private Sub Create_Form_XML()
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.DVwxIrWlgtT(Me)
+        FormManagement.FormRoutines.ReleaseMemoryOnFormClose(Me)
     End Sub
 
     Private Sub Init_Controls()
@@ -478,7 +478,7 @@ End Class
 Public Class FormatCombo
 
     Public Shared Sub ComboAddTypeItem(ByVal ctrl As ComboBox, ByVal SqlName As String, ByVal h As Boolean, ByVal m As Boolean, ByVal n As String, ByVal o As Boolean)
-        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.is3rVTjcfc2(ctrl, SqlName, h, m, n, o)
+        SystemRoutines.AppRoutines.FillComboFromSql(ctrl, SqlName, h, m, n, o)
     End Sub
 
 End Class

@@ -7,7 +7,7 @@ Partial Public Class Frm_Income_Subject_Stat
     Private is_subsys As Boolean
 
     Private Sub CloseApplication()
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.DVwxIrWlgtT(Me)
+        FormManagement.FormRoutines.ReleaseMemoryOnFormClose(Me)
     End Sub
 
     Private Sub setting_report_condition(ByVal frm As Form)
@@ -15,7 +15,7 @@ Partial Public Class Frm_Income_Subject_Stat
     End Sub
 
     Private Sub initcbxData(ByVal ctrl As Object, ByVal SqlName As Object, ByVal h As Boolean, ByVal m As Boolean, ByVal n As String, ByVal o As Boolean)
-        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.is3rVTjcfc2(ctrl, SqlName, h, m, n, o)
+        SystemRoutines.AppRoutines.FillComboFromSql(ctrl, SqlName, h, m, n, o)
     End Sub
 
     Private Function getcbxValue(ByVal ctrl As Object) As String

@@ -15,7 +15,7 @@ Public Class Frm_Login
     Private Sub Frm_Login_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         IsLogined = False
         IsCloseThisFormInQuitApp = False
-        txtUserName.Text = cV0f4diHATHKN6iuuF.LoginName
+        txtUserName.Text = SharedState.LoginName
         txtPassword.Text = ""
         Call DisplayDateTime()
     End Sub
@@ -33,14 +33,14 @@ Public Class Frm_Login
             End If
 
             '检查用户名及密码
-            If Not cV0f4diHATHKN6iuuF.UserInfo.CheckUserAccountDirected(objUserName, cV0f4diHATHKN6iuuF.EncryptCodeFunc.md5(objPassword, 32)) Then
+            If Not SharedState.UserInfo.CheckUserAccountDirected(objUserName, SharedState.EncryptCodeFunc.md5(objPassword, 32)) Then
                 MsgBox("登录名或密码错误，或该用户已停用.", MsgBoxStyle.Exclamation, "提醒")
                 txtPassword.Text = ""
                 txtPassword.Focus()
                 Exit Sub
             End If
 
-            cV0f4diHATHKN6iuuF.LoginName = CStr(objUserName)
+            SharedState.LoginName = CStr(objUserName)
             IsLogined = True
             Me.Close()
 

@@ -1,34 +1,34 @@
 ' The helper layers that the Frm_Main, Frm_Main_Home_Page and Frm_Main_SuspensionWindow pieces call
 ' under names of their own. Each member hands on to the routine of the program that does that job:
-' login check kpIQrfgo5pplo2IeCt.IsUserAuthorized, login window UNpdn3jjtgQwQ1GIbO.ShowLoginForm,
+' login check AppRoutines.IsUserAuthorized, login window AppFunctions.ShowLoginForm,
 ' rights and registration GlobalDefinitions.UserInfo / ProductRegInfo, child windows
-' Y2bbfd11ILFS4BuoVH.kFRxIdMikOt (MDI child) / a6pxIhqxyWe (dialog), the sound before a module
-' opens UNpdn3jjtgQwQ1GIbO.yMqxgFBfJ0p, hidden strings tP2EFTTpDdevTJcmwC.zbPxagZoIwl.
+' FormRoutines.ShowFormAsMdiChild (MDI child) / ShowFormAsDialog (dialog), the sound before a module
+' opens AppFunctions.PlayAssistantSound, hidden strings HiddenStringTable.GetHiddenText.
 
 Public NotInheritable Class mdl_Main
     Public Shared Function User_Is_Logged_In() As Boolean
-        Return afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.IsUserAuthorized()
+        Return SystemRoutines.AppRoutines.IsUserAuthorized()
     End Function
 
     Public Shared Sub Login_Form_Show()
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.ShowLoginForm()
+        AppModules.AppFunctions.ShowLoginForm()
     End Sub
 
     Public Shared Sub Prepare_Child_Show()
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.yMqxgFBfJ0p()
+        AppModules.AppFunctions.PlayAssistantSound()
     End Sub
 End Class
 
 Public NotInheritable Class mdl_Public
     Public Shared ReadOnly Property Current_User As clsUserInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.UserInfo
+            Return SharedState.GlobalDefinitions.UserInfo
         End Get
     End Property
 
     Public Shared ReadOnly Property Product_Info As clsProductRegInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.ProductRegInfo
+            Return SharedState.GlobalDefinitions.ProductRegInfo
         End Get
     End Property
 End Class
@@ -49,19 +49,19 @@ End Class
 
 Public NotInheritable Class Text_Resource
     Public Shared Function GetFunctionText(ByVal Id As Integer) As String
-        Return d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(Id)
+        Return StringLookup.HiddenStringTable.GetHiddenText(Id)
     End Function
 End Class
 
 Public NotInheritable Class Decoder
     Public Shared Function GetString(ByVal Id As Integer) As String
-        Return d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(Id)
+        Return StringLookup.HiddenStringTable.GetHiddenText(Id)
     End Function
 End Class
 
 Public NotInheritable Class String_Resource
     Public Shared Function Get_String(ByVal Id As Integer) As String
-        Return d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(Id)
+        Return StringLookup.HiddenStringTable.GetHiddenText(Id)
     End Function
 End Class
 
@@ -75,7 +75,7 @@ Public NotInheritable Class Mdl_Common
     End Sub
 
     Public Shared Sub ShowRemindForm()
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.J5lxIZSRNlv(My.Forms.Frm_Affairs_Remind_Warning, True)
+        FormManagement.FormRoutines.ShowFormModalOrModeless(My.Forms.Frm_Affairs_Remind_Warning, True)
     End Sub
 
     Public Shared Function IsFileLocked(ByVal FileName As String) As Boolean
@@ -95,20 +95,20 @@ Public NotInheritable Class Mdl_GlobalVar
 
     Public Shared ReadOnly Property CurUser As clsUserInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.UserInfo
+            Return SharedState.GlobalDefinitions.UserInfo
         End Get
     End Property
 
     Public Shared ReadOnly Property SoftReg As clsProductRegInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.ProductRegInfo
+            Return SharedState.GlobalDefinitions.ProductRegInfo
         End Get
     End Property
 End Class
 
 Public NotInheritable Class Mdl_FormHelper
     Public Shared Sub ShowChildForm(ByVal frm As Object)
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.kFRxIdMikOt(frm)
+        FormManagement.FormRoutines.ShowFormAsMdiChild(frm)
     End Sub
 
     Public Shared Sub ShowPopupMessage(ByVal pnl As Object, ByVal lbl As Object, ByVal strMsg As String, ByVal isShow As Boolean)
@@ -126,11 +126,11 @@ End Class
 Namespace FunctionModule
     Public NotInheritable Class Funcs
         Public Shared Function IsProductActivated() As Boolean
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.ProductRegInfo.Product_Is_Registration()
+            Return SharedState.GlobalDefinitions.ProductRegInfo.Product_Is_Registration()
         End Function
 
         Public Shared Sub ShowRegisterPrompt()
-            psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.a6pxIhqxyWe(My.Forms.Frm_ProductRegister)
+            FormManagement.FormRoutines.ShowFormAsDialog(My.Forms.Frm_ProductRegister)
         End Sub
 
         Public Shared Sub PrepareShowChildForm()
@@ -142,15 +142,15 @@ Namespace FunctionModule
         End Function
 
         Public Shared Function ConfirmQuitApplication() As Boolean
-            Return ETSTJN66JF2kELy8Kc.ModPublic.AskConfirm()
+            Return AppModules.ModPublic.AskConfirm()
         End Function
 
         Public Shared Sub BeforeQuitApplication()
-            afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.nlZrVygnSZF()
+            SystemRoutines.AppRoutines.AutoBackupOnExit()
         End Sub
 
         Public Shared Sub SaveUserSettings()
-            afPP5F3PPY0qOlwCnf.clsSystemProcess.SaveUserLoginActionToDBSysOption()
+            SystemRoutines.clsSystemProcess.SaveUserLoginActionToDBSysOption()
         End Sub
 
         Public Shared Sub OpenAccountSearch()
@@ -164,7 +164,7 @@ End Namespace
 Namespace FormModule
     Public NotInheritable Class FormOperator
         Public Shared Sub ShowChildForm(ByVal frm As Object)
-            psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.kFRxIdMikOt(frm)
+            FormManagement.FormRoutines.ShowFormAsMdiChild(frm)
         End Sub
 
         Public Shared IsQuitState As Boolean
@@ -197,38 +197,38 @@ Public NotInheritable Class ModCls
 
     Public Shared ReadOnly Property psClsScr As clsSystemInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.SystemInfo
+            Return SharedState.GlobalDefinitions.SystemInfo
         End Get
     End Property
 
     Public Shared ReadOnly Property psClsSubject As clsPayoutInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.PayoutInfo
+            Return SharedState.GlobalDefinitions.PayoutInfo
         End Get
     End Property
 
     Public Shared ReadOnly Property psClsBudget As clsBudgetInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.BudgetInfo
+            Return SharedState.GlobalDefinitions.BudgetInfo
         End Get
     End Property
 
     Public Shared ReadOnly Property psClsPlan As clsShouZhiPlanInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.ShouZhiPlanInfo
+            Return SharedState.GlobalDefinitions.ShouZhiPlanInfo
         End Get
     End Property
 
     Public Shared ReadOnly Property psClsAccount As clsBankSaveInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.BankSaveInfo
+            Return SharedState.GlobalDefinitions.BankSaveInfo
         End Get
     End Property
 End Class
 
 Public NotInheritable Class BorderlessFormsMod
     Public Shared Sub ShowForm(ByVal frm As Object)
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.a6pxIhqxyWe(frm)
+        FormManagement.FormRoutines.ShowFormAsDialog(frm)
     End Sub
 
     Public Shared Sub ShowBrowser()
@@ -258,7 +258,7 @@ Namespace AppUtility
         End Function
 
         Public Shared Sub ShowSetupScreen()
-            psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.a6pxIhqxyWe(My.Forms.Frm_System_Option)
+            FormManagement.FormRoutines.ShowFormAsDialog(My.Forms.Frm_System_Option)
         End Sub
     End Class
 End Namespace
@@ -284,7 +284,7 @@ Public NotInheritable Class AppControl
     End Sub
 
     Public Shared Sub CloseAllForm()
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.CloseSonForm(True)
+        FormManagement.FormRoutines.CloseSonForm(True)
     End Sub
 End Class
 
@@ -293,13 +293,13 @@ Public NotInheritable Class GlobalVariables
 
     Public Shared ReadOnly Property userRights As clsUserInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.UserInfo
+            Return SharedState.GlobalDefinitions.UserInfo
         End Get
     End Property
 
     Public Shared ReadOnly Property registration As clsProductRegInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.ProductRegInfo
+            Return SharedState.GlobalDefinitions.ProductRegInfo
         End Get
     End Property
 End Class
@@ -317,7 +317,7 @@ End Class
 
 Public NotInheritable Class ContactUnit
     Public Shared Sub Contact_Me(ByVal my_mail As Object, ByVal my_subject As Object, ByVal my_body As Object)
-        cV0f4diHATHKN6iuuF.GlobalDefinitions.ContactMe.Contact_Me(my_mail, my_subject, my_body)
+        SharedState.GlobalDefinitions.ContactMe.Contact_Me(my_mail, my_subject, my_body)
     End Sub
 End Class
 
@@ -341,37 +341,37 @@ Public NotInheritable Class GlobalVars
 
     Public Shared ReadOnly Property CalendarHelper As clsHuangLi
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.HuangLi
+            Return SharedState.GlobalDefinitions.HuangLi
         End Get
     End Property
 
     Public Shared ReadOnly Property HolidayHelper As clsHoliday
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.Holiday
+            Return SharedState.GlobalDefinitions.Holiday
         End Get
     End Property
 
     Public Shared ReadOnly Property SubjectManager As clsPayoutInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.PayoutInfo
+            Return SharedState.GlobalDefinitions.PayoutInfo
         End Get
     End Property
 
     Public Shared ReadOnly Property BudgetManager As clsBudgetInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.BudgetInfo
+            Return SharedState.GlobalDefinitions.BudgetInfo
         End Get
     End Property
 
     Public Shared ReadOnly Property PlanManager As clsShouZhiPlanInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.ShouZhiPlanInfo
+            Return SharedState.GlobalDefinitions.ShouZhiPlanInfo
         End Get
     End Property
 
     Public Shared ReadOnly Property AccountManager As clsBankSaveInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.BankSaveInfo
+            Return SharedState.GlobalDefinitions.BankSaveInfo
         End Get
     End Property
 End Class
@@ -394,7 +394,7 @@ Public NotInheritable Class MainTasks
     End Sub
 
     Public Shared Sub BackupData()
-        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.KSAutoBackup()
+        SystemRoutines.AppRoutines.KSAutoBackup()
     End Sub
 
     Public Shared Function IsBlankValue(ByVal Value As Object) As Boolean

@@ -118,19 +118,19 @@ Partial Public Class Frm_Main
 #Region "登录、权限与窗体打开"
     Private ReadOnly Property CurrUser As clsUserInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.UserInfo
+            Return SharedState.GlobalDefinitions.UserInfo
         End Get
     End Property
 
     Private ReadOnly Property g_Current_User As clsUserInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.UserInfo
+            Return SharedState.GlobalDefinitions.UserInfo
         End Get
     End Property
 
     Private ReadOnly Property AuthenticationImplements As clsUserInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.UserInfo
+            Return SharedState.GlobalDefinitions.UserInfo
         End Get
     End Property
 
@@ -168,55 +168,55 @@ Partial Public Class Frm_Main
 
     Private ReadOnly Property Gbl_User_Right As clsUserInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.UserInfo
+            Return SharedState.GlobalDefinitions.UserInfo
         End Get
     End Property
 
     Private ReadOnly Property Gbl_Product_Reg As clsProductRegInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.ProductRegInfo
+            Return SharedState.GlobalDefinitions.ProductRegInfo
         End Get
     End Property
 
     Private ReadOnly Property dtrclsUserInfo As clsUserInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.UserInfo
+            Return SharedState.GlobalDefinitions.UserInfo
         End Get
     End Property
 
     Private ReadOnly Property dtrclsProductInfo As clsProductRegInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.ProductRegInfo
+            Return SharedState.GlobalDefinitions.ProductRegInfo
         End Get
     End Property
 
     Private ReadOnly Property dtrclsSysConfig As clsSystemInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.SystemInfo
+            Return SharedState.GlobalDefinitions.SystemInfo
         End Get
     End Property
 
     Private ReadOnly Property strCurrLoginUserName As String
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.LoginName
+            Return SharedState.GlobalDefinitions.LoginName
         End Get
     End Property
 
     Private ReadOnly Property strCurrUserName As String
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.LoginName
+            Return SharedState.GlobalDefinitions.LoginName
         End Get
     End Property
 
     Private ReadOnly Property strAppPath As String
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.AppPath
+            Return SharedState.GlobalDefinitions.AppPath
         End Get
     End Property
 
     Private ReadOnly Property gcurExeFolder As String
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.AppPath & "\"
+            Return SharedState.GlobalDefinitions.AppPath & "\"
         End Get
     End Property
 
@@ -237,39 +237,39 @@ Partial Public Class Frm_Main
     End Sub
 
     Private Sub Open_Single_Form(ByVal frm As Form)
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.a6pxIhqxyWe(frm)
+        FormManagement.FormRoutines.ShowFormAsDialog(frm)
     End Sub
 
     Private Sub Open_Single_Form_Max(ByVal frm As Form)
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.kFRxIdMikOt(frm)
+        FormManagement.FormRoutines.ShowFormAsMdiChild(frm)
     End Sub
 
     Private Sub Frm_MDI_Child_Show(ByVal frm As Form)
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.kFRxIdMikOt(frm)
+        FormManagement.FormRoutines.ShowFormAsMdiChild(frm)
     End Sub
 
     Private Sub Frm_Dialog_Show(ByVal frm As Form)
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.a6pxIhqxyWe(frm)
+        FormManagement.FormRoutines.ShowFormAsDialog(frm)
     End Sub
 
     Private Sub OpenFormMutual(ByVal frm As Form)
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.kFRxIdMikOt(frm)
+        FormManagement.FormRoutines.ShowFormAsMdiChild(frm)
     End Sub
 
     Private Sub OpenFormDialog(ByVal frm As Form)
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.a6pxIhqxyWe(frm)
+        FormManagement.FormRoutines.ShowFormAsDialog(frm)
     End Sub
 
     Private Sub Open_Mgr_Form(ByVal frm As Form)
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.kFRxIdMikOt(frm)
+        FormManagement.FormRoutines.ShowFormAsMdiChild(frm)
     End Sub
 
     Private Sub Open_Analysis_Form(ByVal frm As Form)
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.kFRxIdMikOt(frm)
+        FormManagement.FormRoutines.ShowFormAsMdiChild(frm)
     End Sub
 
     Private Sub openRegisterForm(ByVal frm As Form)
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.a6pxIhqxyWe(frm)
+        FormManagement.FormRoutines.ShowFormAsDialog(frm)
     End Sub
 
     Private Sub ShowAbout()
@@ -281,7 +281,7 @@ Partial Public Class Frm_Main
     End Sub
 
     Private Sub CloseAllMenuEnabledModule()
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.CloseSonForm(False)
+        FormManagement.FormRoutines.CloseSonForm(False)
     End Sub
 
     Private Sub OpenLockAccountSearch()
@@ -301,15 +301,15 @@ Partial Public Class Frm_Main
     End Sub
 
     Private Sub ShowMeterDataBackup()
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.a6pxIhqxyWe(My.Forms.Frm_Backup)
+        FormManagement.FormRoutines.ShowFormAsDialog(My.Forms.Frm_Backup)
     End Sub
 
     Private Sub ShowMeterDataRecover()
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.a6pxIhqxyWe(My.Forms.Frm_Backup)
+        FormManagement.FormRoutines.ShowFormAsDialog(My.Forms.Frm_Backup)
     End Sub
 
     Private Sub ShowBasicSysSetting()
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.a6pxIhqxyWe(My.Forms.Frm_System_Option)
+        FormManagement.FormRoutines.ShowFormAsDialog(My.Forms.Frm_System_Option)
     End Sub
 
     ' No routine of the program starts the Windows tools (calculator, keyboard, Office); the tool
@@ -340,18 +340,18 @@ Partial Public Class Frm_Main
     End Sub
 
     Private Sub Clear_Login_Info()
-        cV0f4diHATHKN6iuuF.GlobalDefinitions.LoginName = ""
-        cV0f4diHATHKN6iuuF.GlobalDefinitions.LoginPassword = ""
+        SharedState.GlobalDefinitions.LoginName = ""
+        SharedState.GlobalDefinitions.LoginPassword = ""
     End Sub
 #End Region
 
 #Region "启动"
     Private Sub InitSystemInfo()
-        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.ijarVEd9Xce()
+        SystemRoutines.AppRoutines.ijarVEd9Xce()
     End Sub
 
     Private Sub LoadStartupSettings()
-        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.p7trVF1Jq6e()
+        SystemRoutines.AppRoutines.LoadSuspendWindowSetting()
     End Sub
 
     ' 启动时的初始化: 热键 (RegisterHotKey_Fun) 与启动音乐 (openBackgroundSoundSetupForm) 程序里没有调用
@@ -373,7 +373,7 @@ Partial Public Class Frm_Main
     End Sub
 
     Private Sub Update_Status_Info()
-        txtStatus.Text = cV0f4diHATHKN6iuuF.GlobalDefinitions.LoginName & "  " & Format(Now, "yyyy-MM-dd HH:mm:ss")
+        txtStatus.Text = SharedState.GlobalDefinitions.LoginName & "  " & Format(Now, "yyyy-MM-dd HH:mm:ss")
     End Sub
 
     Private Sub Check_Timed_Tasks()
@@ -428,11 +428,11 @@ Partial Public Class Frm_Main
     End Sub
 
     Private Sub Clear_BackUp_Warning()
-        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.U6RrVx4Ak2w()
+        SystemRoutines.AppRoutines.DeleteOldAffairsRemindFlags()
     End Sub
 
     Private Sub Receipt_show()
-        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.goirVLXutts()
+        SystemRoutines.AppRoutines.ShowPayoutInputTip()
     End Sub
 
     Private Sub Menu_Warning_Show()
@@ -444,15 +444,15 @@ Partial Public Class Frm_Main
     End Sub
 
     Private Sub Caller_Warning_Show()
-        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.lrGrVPuHMed()
+        SystemRoutines.AppRoutines.ShowBankSaveWarning()
     End Sub
 
     Private Sub Load_Calendar_Alarm()
-        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.BOurV0foJeT()
+        SystemRoutines.AppRoutines.ShowHolidayWarning()
     End Sub
 
     Private Sub Load_Memo_Alarm()
-        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.ShowTodayHolidayWarning()
+        SystemRoutines.AppRoutines.ShowTodayHolidayWarning()
     End Sub
 
     Private Sub Load_Birthday_Alarm()
@@ -491,48 +491,48 @@ Partial Public Class Frm_Main
 
 #Region "窗口菜单"
     Private Sub MenuCloseWindow_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuCloseWindow.Click
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.CloseMDIForm()
+        FormManagement.FormRoutines.CloseMDIForm()
     End Sub
 
     Private Sub MenuCloseAllWindow_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuCloseAllWindow.Click
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.CloseSonForm(False)
+        FormManagement.FormRoutines.CloseSonForm(False)
     End Sub
 
     Private Sub MenuMinimizeAllWindow_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuMinimizeAllWindow.Click
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.CloseBusinessSearchMDI()
+        FormManagement.FormRoutines.CloseBusinessSearchMDI()
     End Sub
 
     Private Sub MenuMaxmizeAllWindow_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuMaxmizeAllWindow.Click
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.MaxAllForm()
+        FormManagement.FormRoutines.MaxAllForm()
     End Sub
 
     Private Sub MenuRestoreAllWindow_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuRestoreAllWindow.Click
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.ReturnMinForm()
+        FormManagement.FormRoutines.ReturnMinForm()
     End Sub
 
     Private Sub MenuHorizontal_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuHorizontal.Click
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.TileHorizontalMixSetToForms()
+        FormManagement.FormRoutines.TileHorizontalMixSetToForms()
     End Sub
 
     Private Sub MenuVertical_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuVertical.Click
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.TileVerticalMixSetToForms()
+        FormManagement.FormRoutines.TileVerticalMixSetToForms()
     End Sub
 
     Private Sub MenuCascade_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuCascade.Click
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.CascadeSetMixToForms()
+        FormManagement.FormRoutines.CascadeSetMixToForms()
     End Sub
 #End Region
 
 #Region "帮助菜单"
     '在线升级：检查更新，再显示更新提示窗口
     Private Sub Upgrade_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuUpgrade.Click, cmUpgrade.Click
-        afPP5F3PPY0qOlwCnf.UpdateModule.CheckUpdate()
-        afPP5F3PPY0qOlwCnf.UpdateModule.ShowUpdateMsgBox()
+        SystemRoutines.UpdateModule.CheckUpdate()
+        SystemRoutines.UpdateModule.ShowUpdateMsgBox()
     End Sub
 
     '帮助
     Private Sub Help_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuJALTAZOHelp.Click, ToolJALTAZOHelp.Click, cmJALTAZOHelp.Click
-        afPP5F3PPY0qOlwCnf.UpdateModule.ShowHelp()
+        SystemRoutines.UpdateModule.ShowHelp()
     End Sub
 #End Region
 
@@ -581,14 +581,6 @@ Partial Public Class Frm_Main
         End Get
     End Property
 
-    Friend Function IsxY4uosbUJ() As ToolStrip
-        Return JALTAZO_Tool
-    End Function
-
-    Friend Function ptNY4wKfkYn() As MenuStrip
-        Return JALTAZO_Menu
-    End Function
-
     Friend ReadOnly Property ToolStripMenuItem设置1 As ToolStripMenuItem
         Get
             Return MenuDisplaySuspend
@@ -598,18 +590,6 @@ Partial Public Class Frm_Main
     Friend ReadOnly Property ToolStripMenuItem设置2 As ToolStripMenuItem
         Get
             Return cmSuspendDisplay
-        End Get
-    End Property
-
-    Friend ReadOnly Property YPvM0lC8XB1 As ToolStripMenuItem
-        Get
-            Return MenuAlarm
-        End Get
-    End Property
-
-    Friend ReadOnly Property ig3M0Rf8UEr As ToolStripMenuItem
-        Get
-            Return MenuAlarm
         End Get
     End Property
 
@@ -625,13 +605,6 @@ Partial Public Class Frm_Main
         End Get
     End Property
 
-    Friend Function E43MqViEit4() As ToolStripStatusLabel
-        Return txtStatus
-    End Function
-
-    Friend Function NQZMotSNwml() As ToolStripStatusLabel
-        Return txtStatus
-    End Function
 #End Region
 
 End Class

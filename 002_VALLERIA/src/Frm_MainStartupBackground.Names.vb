@@ -1,5 +1,5 @@
 ' Names that the start window uses and no piece defines: the start-up progress is the one the
-' start-up worker (kpIQrfgo5pplo2IeCt.kf9rVKXEs5f) sets; after this window closes comes the login.
+' start-up worker (AppRoutines.DoStartupWork) sets; after this window closes comes the login.
 Partial Class Frm_MainStartupBackground
 
     Private m_MouseX As Integer
@@ -7,16 +7,16 @@ Partial Class Frm_MainStartupBackground
 
     Private Property StartupProgress As Integer
         Get
-            Return Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.e83rv2WAO70
+            Return RuntimeState.StartupPercent
         End Get
         Set(ByVal value As Integer)
-            Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.e83rv2WAO70 = value
+            RuntimeState.StartupPercent = value
         End Set
     End Property
 
     ' 启动工作：在线程池线程上运行；工作结束后 (出错的步骤已提示) 启动窗体关闭
     Private Sub OpenMainFrm(ByVal state As Object)
-        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.kf9rVKXEs5f()
+        SystemRoutines.AppRoutines.DoStartupWork()
         StartupProgress = 100
     End Sub
 
@@ -26,14 +26,14 @@ Partial Class Frm_MainStartupBackground
     End Sub
 
     Private Sub LoginAndOpenStartForms()
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.ShowLoginForm()
+        AppModules.AppFunctions.ShowLoginForm()
         If Not My.Forms.Frm_Login.IsLogined Then Exit Sub
         My.Forms.Frm_Main.InformationAndTipFormSet()
-        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.KGBrV3XRrjY()
+        SystemRoutines.AppRoutines.OpenDefaultWindow()
     End Sub
 
     Private Sub SetFormRegionEllipse(ByVal frm As Form)
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.CUixID5QStE(frm)
+        FormManagement.FormRoutines.SetFormRoundCorners(frm)
     End Sub
 
     Private Sub SetMouse(ByVal X As Integer, ByVal Y As Integer)

@@ -141,11 +141,11 @@ Partial Public Class Frm_Main_Home_Page
     End Function
 
     Private Sub ReleaseDB()
-        cV0f4diHATHKN6iuuF.GlobalDefinitions.DatabaseLink.DbDisconnect()
+        SharedState.GlobalDefinitions.DatabaseLink.DbDisconnect()
     End Sub
 
     Private Sub CloseDB()
-        cV0f4diHATHKN6iuuF.GlobalDefinitions.DatabaseLink.DbDisconnect()
+        SharedState.GlobalDefinitions.DatabaseLink.DbDisconnect()
     End Sub
 
     Private Function IsFieldEmpty(ByVal Value As Object) As Boolean
@@ -154,7 +154,7 @@ Partial Public Class Frm_Main_Home_Page
 
     Private ReadOnly Property g_Finance_Analysis As clsFinanceStateAnalysis
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.FinanceStateAnalysis
+            Return SharedState.GlobalDefinitions.FinanceStateAnalysis
         End Get
     End Property
 
@@ -171,30 +171,30 @@ Partial Public Class Frm_Main_Home_Page
 
 #Region "链接的检查"
     Private Function ModifyOrAddPermission() As Boolean
-        Return afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.IsUserAuthorized()
+        Return SystemRoutines.AppRoutines.IsUserAuthorized()
     End Function
 
     Private Sub Unauthorized_Operation()
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.ShowLoginForm()
+        AppModules.AppFunctions.ShowLoginForm()
     End Sub
 
     Private Function CheckDataOperation() As Boolean
-        Return afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.IsUserAuthorized()
+        Return SystemRoutines.AppRoutines.IsUserAuthorized()
     End Function
 
     Private Sub HandleDataOperationDenied()
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.ShowLoginForm()
+        AppModules.AppFunctions.ShowLoginForm()
     End Sub
 
     Private ReadOnly Property License_Info As clsProductRegInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.ProductRegInfo
+            Return SharedState.GlobalDefinitions.ProductRegInfo
         End Get
     End Property
 
     Private ReadOnly Property Login_User As clsUserInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.UserInfo
+            Return SharedState.GlobalDefinitions.UserInfo
         End Get
     End Property
 
@@ -217,10 +217,10 @@ Partial Public Class Frm_Main_Home_Page
 #Region "月比较与底部信息"
     Private Property Stamm_Recordset As Object
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.Rs
+            Return SharedState.GlobalDefinitions.Rs
         End Get
         Set(ByVal value As Object)
-            cV0f4diHATHKN6iuuF.GlobalDefinitions.Rs = value
+            SharedState.GlobalDefinitions.Rs = value
         End Set
     End Property
 
@@ -266,13 +266,13 @@ End Class
 Friend NotInheritable Class module_Utility
     Friend Shared ReadOnly Property auditLog As clsSystemLogRecord
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.SystemLogRecord
+            Return SharedState.GlobalDefinitions.SystemLogRecord
         End Get
     End Property
 
     Friend Shared ReadOnly Property userAccess As clsUserInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.UserInfo
+            Return SharedState.GlobalDefinitions.UserInfo
         End Get
     End Property
 
@@ -285,11 +285,11 @@ End Class
 
 Friend NotInheritable Class Form_Helper
     Friend Shared Sub Show_Child_Form(ByVal frm As Object)
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.kFRxIdMikOt(frm)
+        FormManagement.FormRoutines.ShowFormAsMdiChild(frm)
     End Sub
 
     Friend Shared Sub Show_Dialog_Form(ByVal frm As Object)
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.a6pxIhqxyWe(frm)
+        FormManagement.FormRoutines.ShowFormAsDialog(frm)
     End Sub
 
     Friend Shared Sub Output_Control(ByVal strTitle As String, ByVal chart As Object)
@@ -299,11 +299,11 @@ End Class
 
 Friend NotInheritable Class PIFunc
     Friend Shared Sub Show_Form_Central(ByVal frm As Object)
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.kFRxIdMikOt(frm)
+        FormManagement.FormRoutines.ShowFormAsMdiChild(frm)
     End Sub
 
     Friend Shared Sub Show_Form_Popup(ByVal frm As Object)
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.a6pxIhqxyWe(frm)
+        FormManagement.FormRoutines.ShowFormAsDialog(frm)
     End Sub
 
     Friend Shared Sub ControlPanelStatRepaint(ByVal pnl As Object, ByVal ctrl As Object, ByVal strText As String, ByVal isShow As Boolean)
@@ -314,14 +314,14 @@ End Class
 Friend NotInheritable Class m_General
     Friend Shared ReadOnly Property userTools As clsUserInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.UserInfo
+            Return SharedState.GlobalDefinitions.UserInfo
         End Get
     End Property
 End Class
 
 Friend NotInheritable Class Datenbank_Verbindung
     Friend Shared Function QueryExt(ByVal Sql As String) As Object
-        cV0f4diHATHKN6iuuF.GlobalDefinitions.Rs = cV0f4diHATHKN6iuuF.GlobalDefinitions.DatabaseLink.QueryExt(Sql)
-        Return cV0f4diHATHKN6iuuF.GlobalDefinitions.Rs
+        SharedState.GlobalDefinitions.Rs = SharedState.GlobalDefinitions.DatabaseLink.QueryExt(Sql)
+        Return SharedState.GlobalDefinitions.Rs
     End Function
 End Class

@@ -4,23 +4,23 @@ Partial Public Class Frm_Main_Home_Page
 
     ''' <summary>
     ''' Runs the two checks in order and stops at the first one that fails. Only a failure of the
-    ''' first check also calls NO1xHnRY19v before returning.
+    ''' first check also calls ShowLoginForm before returning.
     ''' </summary>
     Private Sub LinkLabel8_LinkClicked(ByVal d As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel8.LinkClicked
         Dim F As Frm_Bank_Save_Mgr
-        If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.VJYxHKkUQio() Then
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(592346), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(592402))
-            ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.NO1xHnRY19v()
+        If Not AppModules.AppFunctions.VerifyCurrentLogin() Then
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(592346), MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(592402))
+            AppModules.AppFunctions.ShowLoginForm()
             Return
         End If
         ' Reading the Name through My.Forms creates the default instance if none exists yet, so
         ' the form is built even when permission is refused.
-        If Not cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.qjdx3MOZVbl.User_Operation_Allowed(My.Forms.Frm_Bank_Save_Mgr.Name) Then
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(592418), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(592448))
+        If Not SharedState.GlobalDefinitions.UserInfo.User_Operation_Allowed(My.Forms.Frm_Bank_Save_Mgr.Name) Then
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(592418), MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(592448))
             Return
         End If
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.yMqxgFBfJ0p()
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.kFRxIdMikOt(My.Forms.Frm_Bank_Save_Mgr)
+        AppModules.AppFunctions.PlayAssistantSound()
+        FormManagement.FormRoutines.ShowFormAsMdiChild(My.Forms.Frm_Bank_Save_Mgr)
         F = My.Forms.Frm_Bank_Save_Mgr
         F.ClearContentSelected()
         F.RadioButton_PI.Checked = False
@@ -36,20 +36,20 @@ Partial Public Class Frm_Main_Home_Page
     ''' </summary>
     Private Sub LinkLabel9_LinkClicked(ByVal d As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel9.LinkClicked
         Dim F As Frm_PI_Day_Stat
-        If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.VJYxHKkUQio() Then
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(592464), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(592520))
-            ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.NO1xHnRY19v()
+        If Not AppModules.AppFunctions.VerifyCurrentLogin() Then
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(592464), MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(592520))
+            AppModules.AppFunctions.ShowLoginForm()
             Return
         End If
-        If Not cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.qjdx3MOZVbl.User_Operation_Allowed(My.Forms.Frm_PI_Day_Stat.Name) Then
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(592536), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(592566))
+        If Not SharedState.GlobalDefinitions.UserInfo.User_Operation_Allowed(My.Forms.Frm_PI_Day_Stat.Name) Then
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(592536), MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(592566))
             Return
         End If
 
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.yMqxgFBfJ0p()
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.kFRxIdMikOt(My.Forms.Frm_PI_Day_Stat)
+        AppModules.AppFunctions.PlayAssistantSound()
+        FormManagement.FormRoutines.ShowFormAsMdiChild(My.Forms.Frm_PI_Day_Stat)
         F = My.Forms.Frm_PI_Day_Stat
-        F.txtDateSelected.Text = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(592582)
+        F.txtDateSelected.Text = StringLookup.HiddenStringTable.GetHiddenText(592582)
         F.updateTypeSelected()
         F.Show_Data()
         F = Nothing

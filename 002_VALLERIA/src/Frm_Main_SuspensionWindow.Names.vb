@@ -72,13 +72,13 @@ Partial Public Class Frm_Main_SuspensionWindow
     ' 悬浮窗的设置 (置顶、透明度、位置、自动隐藏) 存于系统信息表
     Private ReadOnly Property loc_mdb As clsDatabaseLink
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.DatabaseLink
+            Return SharedState.GlobalDefinitions.DatabaseLink
         End Get
     End Property
 
     Private ReadOnly Property g_oData As clsDatabaseLink
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.DatabaseLink
+            Return SharedState.GlobalDefinitions.DatabaseLink
         End Get
     End Property
 
@@ -114,7 +114,7 @@ Partial Public Class Frm_Main_SuspensionWindow
     End Sub
 
     Private Sub MoveSuspensionWIndows(ByVal frm As Form, ByVal X As Integer, ByVal Y As Integer)
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.SetFormLocation(frm, X, Y)
+        AppModules.AppFunctions.SetFormLocation(frm, X, Y)
     End Sub
 
     Private Sub SaveWindowLocation(ByVal frm As Form, ByVal X As Integer, ByVal Y As Integer)
@@ -137,7 +137,7 @@ Partial Public Class Frm_Main_SuspensionWindow
     End Sub
 
     Private Sub ReloadADO()
-        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.RefreshCurrentDateInfo()
+        SystemRoutines.AppRoutines.RefreshCurrentDateInfo()
         m_Main.DateText = Format(Today, "yyyy-MM-dd")
         m_Main.WeekText = Format(Today, "dddd")
     End Sub
@@ -242,7 +242,7 @@ Friend NotInheritable Class m_Main
 
     Friend Shared ReadOnly Property HolidayCalc As clsHoliday
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.Holiday
+            Return SharedState.GlobalDefinitions.Holiday
         End Get
     End Property
 End Class

@@ -5,7 +5,7 @@ Partial Public Class Frm_Meter_Record_Analysis
     Dim ChartCursorX As Double
     Private Sub ResetChart(d As Object, e As EventArgs) Handles cmdOutputChart.Click
         '图标重置
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.tdxxIKGsdQA(lMYMZtv4kfY, DataPivotChart)
+        FormManagement.FormRoutines.ResetChartZoom(lMYMZtv4kfY, DataPivotChart)
     End Sub
 #Region "曲线图"
     Private Sub Chart_KeyDown(ByVal d As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataPivotChart.KeyDown

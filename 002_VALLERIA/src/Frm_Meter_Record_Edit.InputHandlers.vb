@@ -44,18 +44,18 @@ Partial Public Class Frm_Meter_Record_Edit
     Private Sub Popup_List_Enter(ByVal d As Object, ByVal e As EventArgs)
         ' The popup position adds the selected tab page's offset to the tab control's own offset,
         ' top before left, so the list sits over the page rather than at the control's corner.
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.O9PxgmtUYuG(Me, txtFee, TabMain.Top + TabMain.SelectedTab.Top, TabMain.Left + TabMain.SelectedTab.Left)
+        AppModules.AppFunctions.ShowNumberKeyboard(Me, txtFee, TabMain.Top + TabMain.SelectedTab.Top, TabMain.Left + TabMain.SelectedTab.Left)
     End Sub
 
     Private Sub Popup_List_Click(ByVal d As Object, ByVal e As EventArgs) Handles btnNumber.Click
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.O9PxgmtUYuG(Me, txtFee, TabMain.Top + TabMain.SelectedTab.Top, TabMain.Left + TabMain.SelectedTab.Left)
+        AppModules.AppFunctions.ShowNumberKeyboard(Me, txtFee, TabMain.Top + TabMain.SelectedTab.Top, TabMain.Left + TabMain.SelectedTab.Left)
     End Sub
 
     Private Sub Number_Box_Setup(ByVal d As Object, ByVal e As EventArgs) Handles txtFee.Leave
         ' The allowed range is 0 through 10,000,000,000,000, so negative readings are out of
         ' range.
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.fpXxghNQCRs(txtFee, 0.0, 10000000000000.0)
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.SWNxQlc8xPC(txtFee)
+        AppModules.AppFunctions.ValidateNumericInput(txtFee, 0.0, 10000000000000.0)
+        AppModules.AppFunctions.FormatControlNumber(txtFee)
     End Sub
 
     Private Sub Btn_Add_House_Click(ByVal d As Object, ByVal e As EventArgs) Handles CmdHouseAdd.Click
@@ -63,14 +63,14 @@ Partial Public Class Frm_Meter_Record_Edit
     End Sub
 
     Private Sub Voucher_Show(ByVal d As Object, ByVal e As EventArgs) Handles cmdDelete.Click
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.v9oxH3cY0g7(cmdDelete, txtFilePath, picVoucher)
+        AppModules.AppFunctions.ClearVoucherImage(cmdDelete, txtFilePath, picVoucher)
     End Sub
 
     Private Sub Voucher_Mouse_Handler(ByVal d As Object, ByVal e As MouseEventArgs) Handles picVoucher.MouseDoubleClick
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.f2HxH4Weyuo(Me, picVoucher)
+        SystemRoutines.AppRoutines.ShowVoucherFullScreen(Me, picVoucher)
     End Sub
 
     Private Sub Btn_Voucher_Upload_Click(ByVal d As Object, ByVal e As EventArgs) Handles CmdFilePathSelected.Click
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.jmixHarDxOM(voucherRelativePath, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(613116), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(613134), "", d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(613184), CurrentMeterId, txtFilePath, picVoucher, Me)
+        AppModules.AppFunctions.SelectVoucherImage(voucherRelativePath, StringLookup.HiddenStringTable.GetHiddenText(613116), StringLookup.HiddenStringTable.GetHiddenText(613134), "", StringLookup.HiddenStringTable.GetHiddenText(613184), CurrentMeterId, txtFilePath, picVoucher, Me)
     End Sub
 End Class

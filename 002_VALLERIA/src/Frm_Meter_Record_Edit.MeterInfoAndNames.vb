@@ -328,10 +328,10 @@ Partial Public Class Frm_Meter_Record_Edit
 
         Public Shared Property rs As Object
             Get
-                Return cV0f4diHATHKN6iuuF.GlobalDefinitions.Rs
+                Return SharedState.GlobalDefinitions.Rs
             End Get
             Set(ByVal value As Object)
-                cV0f4diHATHKN6iuuF.GlobalDefinitions.Rs = value
+                SharedState.GlobalDefinitions.Rs = value
             End Set
         End Property
     End Class
@@ -355,7 +355,7 @@ Partial Public Class Frm_Meter_Record_Edit
             End Function
 
             Public Shared Function GetVoucherPath(ByVal RelativePath As String) As Object
-                Return ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.qR9xHMZQWao(RelativePath)
+                Return SystemRoutines.AppRoutines.GetVoucherAbsolutePath(RelativePath)
             End Function
         End Class
     End Class

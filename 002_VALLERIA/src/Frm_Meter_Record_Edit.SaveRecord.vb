@@ -25,18 +25,18 @@ Partial Public Class Frm_Meter_Record_Edit
         Save_Meter_Record = False
 
         Fuel_Date = dtpCurrentDate.Value
-        Reading = oXRxgZ47mmi(txtCurrentRecord)
+        Reading = CleanControlText(txtCurrentRecord)
         Station_Text = txtHouseId.Text
         Card_No = txtMeterType.Text
-        Liter_Value = oXRxgZ47mmi(txtRecordGap)
+        Liter_Value = CleanControlText(txtRecordGap)
         Last_Reading = txtPreviousRecord.Text
         Last_Date = txtPreviousDate.Text
-        Amount_Value = oXRxgZ47mmi(txtFee)
+        Amount_Value = CleanControlText(txtFee)
         Voucher_File = txtFilePath.Text
         ' Switch to the first tab so the controls that get focus below are visible.
         TabMain.SelectTab(0)
 
-        If KntxQzGMOsb(Station_Text) Then
+        If IsEmptyOrDbNull(Station_Text) Then
             MsgBox("加油地点不得为空，请选择", MsgBoxStyle.Exclamation, "温馨提示")
             txtHouseId.Text = ""
             txtHouseId.Focus()
@@ -44,7 +44,7 @@ Partial Public Class Frm_Meter_Record_Edit
             Exit Function
         End If
 
-        If KntxQzGMOsb(Card_No) Then
+        If IsEmptyOrDbNull(Card_No) Then
             MsgBox("未选择加油卡，请录入", MsgBoxStyle.Exclamation, "温馨提示")
             txtMeterType.Text = ""
             txtMeterType.Focus()
@@ -65,21 +65,21 @@ Partial Public Class Frm_Meter_Record_Edit
             End If
         End If
 
-        If KntxQzGMOsb(Amount_Value) Then
+        If IsEmptyOrDbNull(Amount_Value) Then
             MsgBox("加油金额不得为空,请录入", MsgBoxStyle.Exclamation, "提示")
             txtFee.Text = ""
             txtFee.Focus()
             Exit Function
-        ElseIf Not fpXxghNQCRs(txtFee, 0, 10000000000000.0) Then
+        ElseIf Not ValidateNumericInput(txtFee, 0, 10000000000000.0) Then
             Exit Function
         End If
 
-        If KntxQzGMOsb(Reading) Then
+        If IsEmptyOrDbNull(Reading) Then
             MsgBox("本次读数不得为空,请录入", MsgBoxStyle.Exclamation, "提示")
             txtCurrentRecord.Text = ""
             txtCurrentRecord.Focus()
             Exit Function
-        ElseIf Not fpXxghNQCRs(txtCurrentRecord, 0, 10000000000000.0) Then
+        ElseIf Not ValidateNumericInput(txtCurrentRecord, 0, 10000000000000.0) Then
             Exit Function
         End If
 
@@ -94,7 +94,7 @@ Partial Public Class Frm_Meter_Record_Edit
             End If
         End If
 
-        If Not KntxQzGMOsb(Voucher_File) Then
+        If Not IsEmptyOrDbNull(Voucher_File) Then
             If Not File.Exists(CStr(Voucher_File)) Then
                 MsgBox("凭证文件不存在,请重新选择", MsgBoxStyle.Exclamation, "提示")
                 Exit Function
@@ -103,7 +103,7 @@ Partial Public Class Frm_Meter_Record_Edit
 
         ' A non-empty id means an existing record is being edited, and its id is reused at save
         ' time.
-        If Not KntxQzGMOsb(CurrentMeterId) Then
+        If Not IsEmptyOrDbNull(CurrentMeterId) Then
             Confirm_Text = "确定要修改该加油流水吗？"
         Else
             Confirm_Text = "确定要录入该加油流水吗？"
@@ -115,28 +115,28 @@ Partial Public Class Frm_Meter_Record_Edit
         Try
             ' Empty previous reading or date means there is no earlier record, so the current
             ' values are stored in their place.
-            If KntxQzGMOsb(Last_Reading) Then
+            If IsEmptyOrDbNull(Last_Reading) Then
                 Last_Reading = Reading
             End If
-            If KntxQzGMOsb(Last_Date) Then
+            If IsEmptyOrDbNull(Last_Date) Then
                 Last_Date = Fuel_Date
             End If
 
             ClsMeter_Record_Info = MeterInfo
-            If Not KntxQzGMOsb(CurrentMeterId) Then
+            If Not IsEmptyOrDbNull(CurrentMeterId) Then
                 Record_Id = CurrentMeterId
             Else
                 Record_Id = ClsMeter_Record_Info.Get_New_Id()
             End If
 
-            If Not KntxQzGMOsb(Voucher_File) Then
-                Me.voucherRelativePath = DjixHISbufP(CStr(Voucher_File), CStr(Record_Id), CDate(Fuel_Date))
+            If Not IsEmptyOrDbNull(Voucher_File) Then
+                Me.voucherRelativePath = SystemRoutines.AppRoutines.CopyVoucherImageFile(CStr(Voucher_File), CStr(Record_Id), CDate(Fuel_Date))
             End If
 
             My_Remark = Record_Id & ",油卡号:"
             My_Remark &= Card_No & ",上次加油日期:"
-            My_Remark &= pwnxHggTBmL(CStr(Last_Date), "yyyy-MM-dd") & ",加油日期:"
-            My_Remark &= pwnxHggTBmL(CStr(Fuel_Date), "yyyy-MM-dd") & ",加油金额:"
+            My_Remark &= FormatDateByPattern(CStr(Last_Date), "yyyy-MM-dd") & ",加油日期:"
+            My_Remark &= FormatDateByPattern(CStr(Fuel_Date), "yyyy-MM-dd") & ",加油金额:"
             My_Remark &= Amount_Value & ",上时读数:"
             My_Remark &= Last_Reading & ",本次读数:"
             My_Remark &= Reading & ",加油地点:"
@@ -144,10 +144,10 @@ Partial Public Class Frm_Meter_Record_Edit
             ' remark.
             My_Remark &= VB.Left(CStr(Station_Text), InStr(CStr(Station_Text), "-") - 1) & ",升数:"
             My_Remark &= Liter_Value & ",录入人:"
-            My_Remark &= gUIxIwNelRQ & ",录入时间:"
-            My_Remark &= MhHxHHBn392(Now) & ",修改人:"
-            My_Remark &= gUIxIwNelRQ & ",修改时间:"
-            My_Remark &= MhHxHHBn392(Now) & ",凭证路径为:"
+            My_Remark &= LoginName & ",录入时间:"
+            My_Remark &= FormatDateTimeValue(Now) & ",修改人:"
+            My_Remark &= LoginName & ",修改时间:"
+            My_Remark &= FormatDateTimeValue(Now) & ",凭证路径为:"
             My_Remark &= voucherRelativePath
 
             ClsMeter_Record_Info.Save_Data("", "", "", My_Remark, CStr(Record_Id), "", "", True)

@@ -486,7 +486,7 @@ Partial Public Class Frm_Meter_Record_Mgr
     End Function
 
     Private Sub ResetSystemState()
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.ShowLoginForm()
+        AppModules.AppFunctions.ShowLoginForm()
     End Sub
 
     Private Sub Close_Db_Conn()
@@ -503,7 +503,7 @@ Partial Public Class Frm_Meter_Record_Mgr
     End Function
 
     Private Sub ShowWrongPwdDlg()
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.ShowLoginForm()
+        AppModules.AppFunctions.ShowLoginForm()
     End Sub
 
     Private Function PadCode(ByVal Value As Object, ByVal Length As Integer) As String

@@ -5,7 +5,7 @@ Partial Public Class Frm_NoteAffairInfo
         Try
             Dim strParam As String = ""
             Dim strSql As String = "exec pub_load_patient_diagnose  0,'in'"
-            Dim strContent As String = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtContent)
+            Dim strContent As String = AppModules.AppFunctions.CleanControlText(txtContent)
             ' A gray "出院诊断" text is treated as empty, so it is never sent to the procedure.
             Dim flag As Boolean = (strContent = "出院诊断") And (txtContent.ForeColor = Color.Gray)
 
@@ -13,34 +13,34 @@ Partial Public Class Frm_NoteAffairInfo
                 strContent = ""
             End If
 
-            flag = Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(strContent)
+            flag = Not AppModules.AppFunctions.IsEmptyOrDbNull(strContent)
             If flag Then
                 ' The text is wrapped in ^ marks inside an element and passed as a third
                 ' procedure argument.
                 strParam = " <RichTextBox 赋值= ""^" + strContent + "^"" />"
             End If
 
-            flag = Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(strParam)
+            flag = Not AppModules.AppFunctions.IsEmptyOrDbNull(strParam)
             If flag Then
                 ' Doubling single quotes keeps the text inside the T-SQL string literal.
                 strSql = strSql + " , '" + strParam.Replace("'", "''") + "'"
             End If
 
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(strSql)
+            SharedState.GlobalDefinitions.Rs = SharedState.GlobalDefinitions.DatabaseLink.QueryExt(strSql)
 
             With DataView
                 ' RowCount rejects a negative value, so a recordset reporting -1 records ends
                 ' in the Catch.
-                .RowCount = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.RecordCount
+                .RowCount = SharedState.GlobalDefinitions.Rs.RecordCount
                 ' The grid gets three columns fewer than the recordset has fields. With 10
                 ' fields it gets 7 columns: columns 0–4 show fields 1–5, column 5 holds 【检查】
                 ' and column 6 holds 【治疗】. Field 0 and fields 6–9 are never shown. With fewer
                 ' than 5 fields the label columns cannot be addressed and the Catch runs.
-                .ColumnCount = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields.Count - 3
+                .ColumnCount = SharedState.GlobalDefinitions.Rs.Fields.Count - 3
 
                 '主要诊断
                 For i = 0 To .ColumnCount - 3
-                    .Columns(i).HeaderCell.Value = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields(i + 1).Name
+                    .Columns(i).HeaderCell.Value = SharedState.GlobalDefinitions.Rs.Fields(i + 1).Name
                 Next
 
                 .Columns(.ColumnCount - 1).HeaderCell.Value = "【治疗】："
@@ -48,24 +48,24 @@ Partial Public Class Frm_NoteAffairInfo
 
                 For m = 0 To .RowCount - 1
                     For n = 0 To .ColumnCount - 3
-                        .Rows(m).Cells(n).Value = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields(n + 1).Value
+                        .Rows(m).Cells(n).Value = SharedState.GlobalDefinitions.Rs.Fields(n + 1).Value
                     Next
                     .Rows(m).Cells(.ColumnCount - 1).Value = "【治疗】："
                     .Rows(m).Cells(.ColumnCount - 2).Value = "【检查】："
                     ' There is one MoveNext per grid row, so rows keep recordset order and
                     ' RowCount bounds the reads.
-                    cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.MoveNext()
+                    SharedState.GlobalDefinitions.Rs.MoveNext()
                 Next
             End With
 
             ' The recordset is released before the connection is dropped, and the shared field
             ' holds Nothing until the next query.
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = Nothing
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
+            SharedState.GlobalDefinitions.Rs.Close()
+            SharedState.GlobalDefinitions.Rs = Nothing
+            SharedState.GlobalDefinitions.DatabaseLink.DbDisconnect()
 
             '设置列头
-            With cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.uTpx31m1Rt6
+            With SharedState.GlobalDefinitions.DataGridViewSetting
                 ' The saved layout is applied first so that the frozen column, widths and
                 ' styles set below override it.
                 .DataGridViewFormatSetting(DataView, "DGVinDiagFormat", False, -1, "入院诊断")
@@ -108,10 +108,10 @@ Partial Public Class Frm_NoteAffairInfo
             ' After an error the grid may hold part of the rows, and the flag keeps its
             ' earlier value.
             MsgBox("加载入院诊断信息发生错误：" + ex.Message, MsgBoxStyle.Exclamation, "入院诊断")
-            If cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 IsNot Nothing Then
-                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
-                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = Nothing
-                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
+            If SharedState.GlobalDefinitions.Rs IsNot Nothing Then
+                SharedState.GlobalDefinitions.Rs.Close()
+                SharedState.GlobalDefinitions.Rs = Nothing
+                SharedState.GlobalDefinitions.DatabaseLink.DbDisconnect()
             End If
         End Try
     End Sub
@@ -126,17 +126,17 @@ Partial Public Class Frm_NoteAffairInfo
 
             Dim strSql As String = "exec pub_load_patient_diagnose  0,'out'"
 
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(strSql)
+            SharedState.GlobalDefinitions.Rs = SharedState.GlobalDefinitions.DatabaseLink.QueryExt(strSql)
 
             With DataView
-                .RowCount = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.RecordCount
+                .RowCount = SharedState.GlobalDefinitions.Rs.RecordCount
                 ' The mapping is the same as in LoadInDiagnose: header i takes the name of
                 ' field i+1.
-                .ColumnCount = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields.Count - 3
+                .ColumnCount = SharedState.GlobalDefinitions.Rs.Fields.Count - 3
 
                 '主要诊断
                 For i = 0 To .ColumnCount - 3
-                    .Columns(i).HeaderCell.Value = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields(i + 1).Name
+                    .Columns(i).HeaderCell.Value = SharedState.GlobalDefinitions.Rs.Fields(i + 1).Name
                 Next
 
                 .Columns(.ColumnCount - 1).HeaderCell.Value = "【其它】："
@@ -144,20 +144,20 @@ Partial Public Class Frm_NoteAffairInfo
 
                 For m = 0 To .RowCount - 1
                     For n = 0 To .ColumnCount - 3
-                        .Rows(m).Cells(n).Value = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields(n + 1).Value
+                        .Rows(m).Cells(n).Value = SharedState.GlobalDefinitions.Rs.Fields(n + 1).Value
                     Next
                     .Rows(m).Cells(.ColumnCount - 1).Value = "【其它】："
                     .Rows(m).Cells(.ColumnCount - 2).Value = "【时间】："
-                    cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.MoveNext()
+                    SharedState.GlobalDefinitions.Rs.MoveNext()
                 Next
             End With
 
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = Nothing
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
+            SharedState.GlobalDefinitions.Rs.Close()
+            SharedState.GlobalDefinitions.Rs = Nothing
+            SharedState.GlobalDefinitions.DatabaseLink.DbDisconnect()
 
             '设置列头
-            With cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.uTpx31m1Rt6
+            With SharedState.GlobalDefinitions.DataGridViewSetting
                 .DataGridViewFormatSetting(DataView, "DGVoutDiagFormat", False, -1, "入院诊断")
             End With
 
@@ -192,10 +192,10 @@ Partial Public Class Frm_NoteAffairInfo
 
         Catch ex As Exception
             MsgBox("加载出院诊断信息发生错误：" + ex.Message, MsgBoxStyle.Exclamation, "出院诊断")
-            If cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 IsNot Nothing Then
-                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
-                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = Nothing
-                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
+            If SharedState.GlobalDefinitions.Rs IsNot Nothing Then
+                SharedState.GlobalDefinitions.Rs.Close()
+                SharedState.GlobalDefinitions.Rs = Nothing
+                SharedState.GlobalDefinitions.DatabaseLink.DbDisconnect()
             End If
         End Try
     End Sub

@@ -182,7 +182,7 @@ Partial Public Class Frm_NoteAffairInfo
             rtfFilterUnOkChar()
             strText = txtNoteInfo.Text
             strRtf = txtNoteInfo.Rtf
-            isChanged = (loadedNoteInfo <> strRtf) And Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(loadedNoteInfo)
+            isChanged = (loadedNoteInfo <> strRtf) And Not AppModules.AppFunctions.IsEmptyOrDbNull(loadedNoteInfo)
             If Not isChanged Then
                 Exit Sub
             End If

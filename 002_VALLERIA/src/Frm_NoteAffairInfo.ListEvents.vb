@@ -30,7 +30,7 @@ Partial Public Class Frm_NoteAffairInfo
                 End If
 
                 ' 设置打印文档名称
-                PrintDocument1.DocumentName = My.Resources.tP2EFTTpDdevTJcmwC.jszXWKXyVvxLuxIT & m_iPageCount.ToString
+                PrintDocument1.DocumentName = My.Resources.NotePrintTexts.jszXWKXyVvxLuxIT & m_iPageCount.ToString
                 m_bFirstPage = False
             End If
 
@@ -43,7 +43,7 @@ Partial Public Class Frm_NoteAffairInfo
             End If
 
         Catch ex As Exception
-            MsgBox("" & ex.Message, MsgBoxStyle.Exclamation, My.Resources.tP2EFTTpDdevTJcmwC.LkyXNw76wQ86bFcM)
+            MsgBox("" & ex.Message, MsgBoxStyle.Exclamation, My.Resources.NotePrintTexts.LkyXNw76wQ86bFcM)
         End Try
     End Sub
     ''' <summary>
@@ -57,7 +57,7 @@ Partial Public Class Frm_NoteAffairInfo
         Try
             Dim p As TreeNode = e.Node
             If p Is Nothing Then
-                MsgBox(My.Resources.tP2EFTTpDdevTJcmwC.CoEXfEJuwGT7V3xl9L, MsgBoxStyle.Exclamation, My.Resources.tP2EFTTpDdevTJcmwC.aXkwW1bOLS4BaeSmly)
+                MsgBox(My.Resources.NotePrintTexts.CoEXfEJuwGT7V3xl9L, MsgBoxStyle.Exclamation, My.Resources.NotePrintTexts.aXkwW1bOLS4BaeSmly)
                 TV_List1.Focus()
                 Exit Sub
             End If
@@ -65,7 +65,7 @@ Partial Public Class Frm_NoteAffairInfo
             If IsEmptyString(strDate) Then Exit Sub
 
             With txtHint
-                .Text = My.Resources.tP2EFTTpDdevTJcmwC.ofwXM72Egspcy6blyv
+                .Text = My.Resources.NotePrintTexts.ofwXM72Egspcy6blyv
                 .ForeColor = Color.Gray
             End With
 
@@ -90,7 +90,7 @@ Partial Public Class Frm_NoteAffairInfo
             ' the edit branch.
             m_bEditing = False
         Catch exc As Exception
-            MsgBox(My.Resources.tP2EFTTpDdevTJcmwC.zQUwbFwE0Mpw1TGQWR & exc.Message, MsgBoxStyle.Exclamation, My.Resources.tP2EFTTpDdevTJcmwC.FlbOeonaQpZV7b1caz)
+            MsgBox(My.Resources.NotePrintTexts.zQUwbFwE0Mpw1TGQWR & exc.Message, MsgBoxStyle.Exclamation, My.Resources.NotePrintTexts.FlbOeonaQpZV7b1caz)
         End Try
     End Sub
     Private Sub dgvAffairList_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataView.CellClick
@@ -120,7 +120,7 @@ Partial Public Class Frm_NoteAffairInfo
                         System.Diagnostics.Process.Start(strFile)
                     End If
 
-                    If iCol = .ColumnCount - 1 And strCellValue.ToString = My.Resources.tP2EFTTpDdevTJcmwC.TqLxGUfQ9tQYtqfsk7 Then
+                    If iCol = .ColumnCount - 1 And strCellValue.ToString = My.Resources.NotePrintTexts.TqLxGUfQ9tQYtqfsk7 Then
                         strFile = CStr(.Rows(intRow).Cells(6).Value)
                         System.Diagnostics.Process.Start(strFile)
                     End If
@@ -135,13 +135,13 @@ Partial Public Class Frm_NoteAffairInfo
                     strCellValue = .CurrentCell.Value
                     iCol = .CurrentCell.ColumnIndex
 
-                    If iCol = .ColumnCount - 1 And strCellValue.ToString = My.Resources.tP2EFTTpDdevTJcmwC.slsVJaS9USv8ufM7Jy Then
+                    If iCol = .ColumnCount - 1 And strCellValue.ToString = My.Resources.NotePrintTexts.slsVJaS9USv8ufM7Jy Then
                         EditSelectedAffair()
                     End If
                 End With
             End If
         Catch ex As Exception
-            MsgBox(My.Resources.tP2EFTTpDdevTJcmwC.tqhf4ez6W7Dl46A08y & ex.Message, MsgBoxStyle.Exclamation, My.Resources.tP2EFTTpDdevTJcmwC.cezfw1pNf6SlBY3zj1)
+            MsgBox(My.Resources.NotePrintTexts.tqhf4ez6W7Dl46A08y & ex.Message, MsgBoxStyle.Exclamation, My.Resources.NotePrintTexts.cezfw1pNf6SlBY3zj1)
         End Try
     End Sub
 

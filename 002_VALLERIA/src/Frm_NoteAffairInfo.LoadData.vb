@@ -1,4 +1,4 @@
-Imports VALLERIA.cV0f4diHATHKN6iuuF
+Imports VALLERIA.SharedState
 Partial Public Class Frm_NoteAffairInfo
     Inherits Form
 
@@ -24,26 +24,26 @@ Partial Public Class Frm_NoteAffairInfo
 
             rcdCreateDate = ""
 
-            strSql = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(626106) & Year(Today)
-            IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(strSql)
+            strSql = StringLookup.HiddenStringTable.GetHiddenText(626106) & Year(Today)
+            GlobalDefinitions.Rs = GlobalDefinitions.DatabaseLink.QueryExt(strSql)
 
             ' When the first query, built with the current year, returns nothing, a second query
             ' is tried.
-            If IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.EOF Then
-                strSql = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(626260)
-                IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(strSql)
+            If GlobalDefinitions.Rs.EOF Then
+                strSql = StringLookup.HiddenStringTable.GetHiddenText(626260)
+                GlobalDefinitions.Rs = GlobalDefinitions.DatabaseLink.QueryExt(strSql)
             End If
 
-            If Not IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.EOF Then
-                rcdCreateDate = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(626362)).Value
+            If Not GlobalDefinitions.Rs.EOF Then
+                rcdCreateDate = GlobalDefinitions.Rs.Fields(StringLookup.HiddenStringTable.GetHiddenText(626362)).Value
             End If
 
             ' Each method closes its recordset and disconnects after its own query.
-            IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
-            IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = Nothing
-            IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
+            GlobalDefinitions.Rs.Close()
+            GlobalDefinitions.Rs = Nothing
+            GlobalDefinitions.DatabaseLink.DbDisconnect()
 
-            If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(rcdCreateDate) Then
+            If AppModules.AppFunctions.IsEmptyOrDbNull(rcdCreateDate) Then
                 rcdCreateDate = ""
             End If
 
@@ -99,7 +99,7 @@ Partial Public Class Frm_NoteAffairInfo
                      "WHERE convert(nvarchar(10),dInfluenceDate,23) like '" & Replace(strYearMonth & "", "'", "''") & _
                      "%' AND rid =htgjdwjz(626362) "
 
-            IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(strSql)
+            GlobalDefinitions.Rs = GlobalDefinitions.DatabaseLink.QueryExt(strSql)
 
             '-----设置datagridview行数
             Dim dtgView As DataGridView
@@ -108,12 +108,12 @@ Partial Public Class Frm_NoteAffairInfo
 
             ' Rows are sized from RecordCount, and the loop below calls MoveNext once per row, so
             ' rows follow the recordset order.
-            dtgView.RowCount = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.RecordCount
-            dtgView.ColumnCount = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields.Count + 1
+            dtgView.RowCount = GlobalDefinitions.Rs.RecordCount
+            dtgView.ColumnCount = GlobalDefinitions.Rs.Fields.Count + 1
 
             '------设置filed名称
             For loops = 0 To dtgView.ColumnCount - 2
-                dtgView.Columns(loops).HeaderCell.Value = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields(loops).Name
+                dtgView.Columns(loops).HeaderCell.Value = GlobalDefinitions.Rs.Fields(loops).Name
             Next
 
             dtgView.Columns(dtgView.ColumnCount - 1).HeaderCell.Value = "操作"
@@ -123,9 +123,9 @@ Partial Public Class Frm_NoteAffairInfo
 
                 For colsLohs = 0 To dtgView.ColumnCount - 2
 
-                    fldValue = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields(colsLohs).Value
+                    fldValue = GlobalDefinitions.Rs.Fields(colsLohs).Value
 
-                    If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(fldValue) Then
+                    If AppModules.AppFunctions.IsEmptyOrDbNull(fldValue) Then
                         fldValue = ""
                     End If
 
@@ -142,22 +142,22 @@ Partial Public Class Frm_NoteAffairInfo
                 '----添加操作列
                 dtgView.Rows(rowsLohs).Cells(dtgView.ColumnCount - 1).Value = "" '查看，编辑，删除提示信息。
 
-                IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.MoveNext()
+                GlobalDefinitions.Rs.MoveNext()
 
             Next
 
             dtgView = Nothing
 
-            IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
-            IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = Nothing
-            IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
+            GlobalDefinitions.Rs.Close()
+            GlobalDefinitions.Rs = Nothing
+            GlobalDefinitions.DatabaseLink.DbDisconnect()
 
             '----格式设置
             Dim dtGridFormat As clsDataGridViewSetting
 
-            dtGridFormat = IvMVFjmINM6r8NkuBh.uTpx31m1Rt6
+            dtGridFormat = GlobalDefinitions.DataGridViewSetting
 
-            dtGridFormat.DataGridViewFormatSetting(DataView, "TPS_IPR_NoteAffairInfo", False, -1, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(626736))
+            dtGridFormat.DataGridViewFormatSetting(DataView, "TPS_IPR_NoteAffairInfo", False, -1, StringLookup.HiddenStringTable.GetHiddenText(626736))
             dtGridFormat.DataGridViewColFormat(DataView, "TPS_IPR_NoteAffairInfo", 0, -1)
 
             dtGridFormat = Nothing
@@ -238,17 +238,17 @@ Partial Public Class Frm_NoteAffairInfo
             colorValue = ""
             dateValue = DateTimePicker1.Value
 
-            strSql = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(626828) & _
-                     ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.pwnxHggTBmL(dateValue, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(626914)) & _
-                     d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(626938)
+            strSql = StringLookup.HiddenStringTable.GetHiddenText(626828) & _
+                     AppModules.AppFunctions.FormatDateByPattern(dateValue, StringLookup.HiddenStringTable.GetHiddenText(626914)) & _
+                     StringLookup.HiddenStringTable.GetHiddenText(626938)
 
-            IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(strSql)
+            GlobalDefinitions.Rs = GlobalDefinitions.DatabaseLink.QueryExt(strSql)
 
-            With IvMVFjmINM6r8NkuBh.s8uxIuTcCe2
+            With GlobalDefinitions.Rs
                 If Not .EOF Then
-                    strNoteInfo = .Fields(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(626944)).Value
-                    strOtherInfo = .Fields(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(626966)).Value
-                    colorValue = .Fields(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(626994)).Value
+                    strNoteInfo = .Fields(StringLookup.HiddenStringTable.GetHiddenText(626944)).Value
+                    strOtherInfo = .Fields(StringLookup.HiddenStringTable.GetHiddenText(626966)).Value
+                    colorValue = .Fields(StringLookup.HiddenStringTable.GetHiddenText(626994)).Value
                 End If
             End With
 
@@ -260,7 +260,7 @@ Partial Public Class Frm_NoteAffairInfo
             txtNoteInfo.Rtf = strNoteInfo
 
             '----设置背景色
-            If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(colorValue) Then
+            If Not AppModules.AppFunctions.IsEmptyOrDbNull(colorValue) Then
                 ' FromWin32 reads the integer as 0x00BBGGRR, so 255 gives red and 16711680 gives
                 ' blue. With no stored colour the box stays white.
                 clrBack = ColorTranslator.FromWin32(CInt(colorValue))
@@ -268,12 +268,12 @@ Partial Public Class Frm_NoteAffairInfo
 
             txtNoteInfo.BackColor = clrBack
 
-            IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
-            IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = Nothing
-            IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
+            GlobalDefinitions.Rs.Close()
+            GlobalDefinitions.Rs = Nothing
+            GlobalDefinitions.DatabaseLink.DbDisconnect()
 
         Catch ex As Exception
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(627020) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(627056))
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(627020) & ex.Message, MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(627056))
         End Try
 
     End Sub

@@ -1402,7 +1402,7 @@ Class ClsGlobal
 
     Public Shared ReadOnly Property strCurrentUserName As String
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.LoginName
+            Return SharedState.GlobalDefinitions.LoginName
         End Get
     End Property
 End Class

@@ -19,11 +19,11 @@ Partial Public Class Frm_Notify_Date_Tip
     End Function
 
     Private Function GetWeekInfo(ByVal d As Date) As Object
-        Return afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.GetWeekOfYear(Format(d, "yyyy-M-d"))
+        Return SystemRoutines.AppRoutines.GetWeekOfYear(Format(d, "yyyy-M-d"))
     End Function
 
     Private Sub OriginScreen(ByVal frm As Object, ByVal X As Integer, ByVal Y As Integer)
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.SetFormLocation(frm, X, Y)
+        AppModules.AppFunctions.SetFormLocation(frm, X, Y)
     End Sub
 
 End Class

@@ -7,7 +7,7 @@ Partial Public Class Frm_Number_Keyboard
     End Function
 
     Private Sub ReComponent(ByVal frm As Form)
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.DVwxIrWlgtT(frm)
+        FormManagement.FormRoutines.ReleaseMemoryOnFormClose(frm)
     End Sub
 
 End Class

@@ -87,7 +87,7 @@ Partial Public Class Frm_PI_Compare_Stat
     Private Save_Flag As Boolean
 
     Private Sub save_control()
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.DVwxIrWlgtT(Me)
+        FormManagement.FormRoutines.ReleaseMemoryOnFormClose(Me)
     End Sub
 
     Private Sub Forms_Resize()
@@ -117,7 +117,7 @@ Namespace Texts
     Public Class TextPool
 
         Public Shared Function GetText(ByVal id As Integer) As String
-            Return d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(id)
+            Return StringLookup.HiddenStringTable.GetHiddenText(id)
         End Function
 
     End Class

@@ -216,7 +216,7 @@ Partial Public Class Frm_PI_Day_Stat
     Private IsAppExit As Boolean
 
     Private Sub ExitApplication()
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.DVwxIrWlgtT(Me)
+        FormManagement.FormRoutines.ReleaseMemoryOnFormClose(Me)
     End Sub
 
 End Class
@@ -258,7 +258,7 @@ Public Class PubModule
 
     ' Display width of a text: its length in bytes of the default encoding.
     Public Shared Function StrLenB(ByVal Text As Object) As Integer
-        Return ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.WD4xgMYfTCE(CStr(Text & ""))
+        Return AppModules.AppFunctions.GetByteLength(CStr(Text & ""))
     End Function
 
 End Class

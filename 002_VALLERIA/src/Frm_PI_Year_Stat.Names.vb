@@ -170,7 +170,7 @@ Partial Public Class Frm_PI_Year_Stat
 
     ' Display width of a text: its length in bytes of the default encoding.
     Private Function StrWidth(ByVal Text As Object) As Integer
-        Return ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.WD4xgMYfTCE(CStr(Text & ""))
+        Return AppModules.AppFunctions.GetByteLength(CStr(Text & ""))
     End Function
 
 End Class

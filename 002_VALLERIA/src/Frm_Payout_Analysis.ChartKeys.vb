@@ -33,38 +33,38 @@ Partial Public Class Frm_Payout_Analysis
     If e.KeyCode = Keys.Right Then
       ' Read the anchor before moving so the selection starts at the old position.
       If Double.IsNaN(rg) Then
-        rg = DataPivotChart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(641008)).CursorX.Position
+        rg = DataPivotChart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(641008)).CursorX.Position
       End If
-      xAxisCursor = DataPivotChart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(641024)).CursorX
-      xAxisCursor.Position = xAxisCursor.Position + DataPivotChart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(641040)).CursorX.Interval
+      xAxisCursor = DataPivotChart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(641024)).CursorX
+      xAxisCursor.Position = xAxisCursor.Position + DataPivotChart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(641040)).CursorX.Interval
     ElseIf e.KeyCode = Keys.Left Then
       If Double.IsNaN(rg) Then
-        rg = DataPivotChart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(641056)).CursorX.Position
+        rg = DataPivotChart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(641056)).CursorX.Position
       End If
-      xAxisCursor = DataPivotChart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(641072)).CursorX
-      xAxisCursor.Position = xAxisCursor.Position - DataPivotChart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(641088)).CursorX.Interval
+      xAxisCursor = DataPivotChart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(641072)).CursorX
+      xAxisCursor.Position = xAxisCursor.Position - DataPivotChart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(641088)).CursorX.Interval
     End If
     ' Clamp before the selection end is written, so it never lies outside 0 to 75.
     KeepCursorInView()
-    DataPivotChart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(641104)).CursorX.SelectionStart = rg
-    DataPivotChart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(641120)).CursorX.SelectionEnd = DataPivotChart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(641136)).CursorX.Position
+    DataPivotChart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(641104)).CursorX.SelectionStart = rg
+    DataPivotChart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(641120)).CursorX.SelectionEnd = DataPivotChart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(641136)).CursorX.Position
   End Sub
 
   ''' <summary>
   ''' Limits the cursor to 0 through 75, then scrolls the view just enough to show it.
   ''' </summary>
   Private Sub KeepCursorInView()
-    If DataPivotChart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(641152)).CursorX.Position < 0 Then
-      DataPivotChart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(641168)).CursorX.Position = 0
-    ElseIf DataPivotChart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(641184)).CursorX.Position > 75 Then
-      DataPivotChart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(641200)).CursorX.Position = 75
+    If DataPivotChart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(641152)).CursorX.Position < 0 Then
+      DataPivotChart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(641168)).CursorX.Position = 0
+    ElseIf DataPivotChart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(641184)).CursorX.Position > 75 Then
+      DataPivotChart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(641200)).CursorX.Position = 75
     End If
     ' With the view at 20 and size 10, a cursor at 31 moves the view to 21, leaving the cursor on
     ' the right edge.
-    If DataPivotChart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(641216)).CursorX.Position < DataPivotChart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(641232)).AxisX.ScaleView.Position Then
-      DataPivotChart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(641248)).AxisX.ScaleView.Position = DataPivotChart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(641264)).CursorX.Position
-    ElseIf DataPivotChart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(641280)).CursorX.Position > DataPivotChart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(641296)).AxisX.ScaleView.Position + DataPivotChart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(641312)).AxisX.ScaleView.Size Then
-      DataPivotChart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(641328)).AxisX.ScaleView.Position = DataPivotChart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(641344)).CursorX.Position - DataPivotChart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(641360)).AxisX.ScaleView.Size
+    If DataPivotChart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(641216)).CursorX.Position < DataPivotChart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(641232)).AxisX.ScaleView.Position Then
+      DataPivotChart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(641248)).AxisX.ScaleView.Position = DataPivotChart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(641264)).CursorX.Position
+    ElseIf DataPivotChart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(641280)).CursorX.Position > DataPivotChart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(641296)).AxisX.ScaleView.Position + DataPivotChart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(641312)).AxisX.ScaleView.Size Then
+      DataPivotChart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(641328)).AxisX.ScaleView.Position = DataPivotChart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(641344)).CursorX.Position - DataPivotChart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(641360)).AxisX.ScaleView.Size
     End If
   End Sub
 
@@ -75,21 +75,21 @@ Partial Public Class Frm_Payout_Analysis
   Private Sub MoveCursorByKey(ByVal e As System.Windows.Forms.KeyEventArgs)
     Dim xAxisCursor As System.Windows.Forms.DataVisualization.Charting.Cursor
     If e.KeyCode = Keys.Right Then
-      xAxisCursor = DataPivotChart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(641376)).CursorX
-      xAxisCursor.Position = xAxisCursor.Position + DataPivotChart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(641392)).CursorX.Interval
+      xAxisCursor = DataPivotChart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(641376)).CursorX
+      xAxisCursor.Position = xAxisCursor.Position + DataPivotChart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(641392)).CursorX.Interval
     ElseIf e.KeyCode = Keys.Left Then
-      xAxisCursor = DataPivotChart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(641408)).CursorX
-      xAxisCursor.Position = xAxisCursor.Position - DataPivotChart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(641424)).CursorX.Interval
+      xAxisCursor = DataPivotChart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(641408)).CursorX
+      xAxisCursor.Position = xAxisCursor.Position - DataPivotChart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(641424)).CursorX.Interval
     End If
     KeepCursorInView()
-    rg = DataPivotChart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(641440)).CursorX.Position
-    DataPivotChart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(641456)).CursorX.SelectionStart = Double.NaN
-    DataPivotChart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(641472)).CursorX.SelectionEnd = Double.NaN
+    rg = DataPivotChart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(641440)).CursorX.Position
+    DataPivotChart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(641456)).CursorX.SelectionStart = Double.NaN
+    DataPivotChart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(641472)).CursorX.SelectionEnd = Double.NaN
   End Sub
 
   Private Sub InitInputBoxes()
-    ModuleCommon.SetAutoComplete(txtFilter1, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(641488), False, False, "", True)
-    ModuleCommon.SetAutoComplete(txtFilter2, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(641552), False, False, "", True)
+    ModuleCommon.SetAutoComplete(txtFilter1, StringLookup.HiddenStringTable.GetHiddenText(641488), False, False, "", True)
+    ModuleCommon.SetAutoComplete(txtFilter2, StringLookup.HiddenStringTable.GetHiddenText(641552), False, False, "", True)
   End Sub
 
   Private Sub SetAllNothing()

@@ -66,11 +66,11 @@ Partial Public Class Frm_Payout_Analysis
 
         Try
             gridSource = DataView
-            payoutInfo = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.my6x3tdTfqv
+            payoutInfo = SharedState.GlobalDefinitions.PayoutInfo
             statusTalk = payoutInfo.Get_Analysis_On_Status_In_Payout_Analysis()
             ' The same check is applied to each cell value below. When it holds, the status
             ' label is cleared and hidden.
-            If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(statusTalk) Then
+            If Not AppModules.AppFunctions.IsEmptyOrDbNull(statusTalk) Then
                 Label7.Text = CStr(statusTalk)
                 Label7.Visible = True
             Else
@@ -80,23 +80,23 @@ Partial Public Class Frm_Payout_Analysis
             payoutInfo = Nothing
 
             sqlText = Get_Analysis_Sql(d)
-            rst = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(CStr(sqlText))
+            rst = SharedState.GlobalDefinitions.DatabaseLink.QueryExt(CStr(sqlText))
             ' Sorts on the second field, so grid rows are filled in that order.
-            rst.Sort = rst.Fields(1).Name & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642274)
+            rst.Sort = rst.Fields(1).Name & StringLookup.HiddenStringTable.GetHiddenText(642274)
             ' The grid's row and column counts are set from the recordset before filling. The
             ' loops below read these counts back, and the row loop advances the recordset once
             ' per grid row.
-            CallByName(gridSource, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642288), CallType.Let, rst.RecordCount)
-            CallByName(gridSource, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642308), CallType.Let, rst.Fields.Count)
+            CallByName(gridSource, StringLookup.HiddenStringTable.GetHiddenText(642288), CallType.Let, rst.RecordCount)
+            CallByName(gridSource, StringLookup.HiddenStringTable.GetHiddenText(642308), CallType.Let, rst.Fields.Count)
 
             table = gridSource
-            For colIndex = 0 To CallByName(table, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642334), CallType.Get) - 1
-                CallByName(CallByName(CallByName(table, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642360), CallType.Get, colIndex), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642378), CallType.Get), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642402), CallType.Let, rst.Fields(colIndex).Name)
+            For colIndex = 0 To CallByName(table, StringLookup.HiddenStringTable.GetHiddenText(642334), CallType.Get) - 1
+                CallByName(CallByName(CallByName(table, StringLookup.HiddenStringTable.GetHiddenText(642360), CallType.Get, colIndex), StringLookup.HiddenStringTable.GetHiddenText(642378), CallType.Get), StringLookup.HiddenStringTable.GetHiddenText(642402), CallType.Let, rst.Fields(colIndex).Name)
             Next
-            For rowIndex = 0 To CallByName(table, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642416), CallType.Get) - 1
-                For itemIndex = 0 To CallByName(table, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642436), CallType.Get) - 1
+            For rowIndex = 0 To CallByName(table, StringLookup.HiddenStringTable.GetHiddenText(642416), CallType.Get) - 1
+                For itemIndex = 0 To CallByName(table, StringLookup.HiddenStringTable.GetHiddenText(642436), CallType.Get) - 1
                     cellValue = rst.Fields(itemIndex).Value
-                    If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(cellValue) Then
+                    If AppModules.AppFunctions.IsEmptyOrDbNull(cellValue) Then
                         cellValue = ""
                     End If
                     ' Column 0 keeps its value as read, because it becomes the chart's X
@@ -106,13 +106,13 @@ Partial Public Class Frm_Payout_Analysis
                     If IsNumeric(cellValue) And itemIndex >= 1 Then
                         cellValue = CDbl(cellValue)
                     End If
-                    CallByName(CallByName(CallByName(table, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642462), CallType.Get, rowIndex), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642474), CallType.Get, itemIndex), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642488), CallType.Let, cellValue)
+                    CallByName(CallByName(CallByName(table, StringLookup.HiddenStringTable.GetHiddenText(642462), CallType.Get, rowIndex), StringLookup.HiddenStringTable.GetHiddenText(642474), CallType.Get, itemIndex), StringLookup.HiddenStringTable.GetHiddenText(642488), CallType.Let, cellValue)
                 Next
                 rst.MoveNext()
             Next
             table = Nothing
 
-            rst.Sort = rst.Fields(1).Name & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642502)
+            rst.Sort = rst.Fields(1).Name & StringLookup.HiddenStringTable.GetHiddenText(642502)
             ' MoveFirst is only called when the recordset has a current record, so an empty
             ' result never reaches it.
             If Not rst.EOF Then
@@ -123,31 +123,31 @@ Partial Public Class Frm_Payout_Analysis
             ' works only from the grid.
             rst.Close()
             rst = Nothing
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
+            SharedState.GlobalDefinitions.DatabaseLink.DbDisconnect()
 
-            gridSetting = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.uTpx31m1Rt6
-            gridSetting.DataGridViewFormatSetting(gridSource, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642516), False, -1, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642550))
-            gridSetting.DataGridViewColFormat(gridSource, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642558), 1, -1)
+            gridSetting = SharedState.GlobalDefinitions.DataGridViewSetting
+            gridSetting.DataGridViewFormatSetting(gridSource, StringLookup.HiddenStringTable.GetHiddenText(642516), False, -1, StringLookup.HiddenStringTable.GetHiddenText(642550))
+            gridSetting.DataGridViewColFormat(gridSource, StringLookup.HiddenStringTable.GetHiddenText(642558), 1, -1)
             gridSetting = Nothing
 
             source = gridSource
-            rowCount = CallByName(source, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642578), CallType.Get)
-            colMax = CallByName(source, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642598), CallType.Get) - 1
+            rowCount = CallByName(source, StringLookup.HiddenStringTable.GetHiddenText(642578), CallType.Get)
+            colMax = CallByName(source, StringLookup.HiddenStringTable.GetHiddenText(642598), CallType.Get) - 1
             ' ReDim takes upper bounds, so cells has rowCount + 1 rows. Row 0 is filled from
             ' the columns themselves, and grid row n lands in cells row n + 1. For 5 grid rows
             ' and 3 columns, cells is 6 by 3.
             ReDim cells(rowCount, colMax)
-            For headerIndex = 0 To CallByName(source, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642624), CallType.Get) - 1
-                cells(0, headerIndex) = CallByName(CallByName(CallByName(source, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642650), CallType.Get, headerIndex), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642668), CallType.Get), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642692), CallType.Get)
+            For headerIndex = 0 To CallByName(source, StringLookup.HiddenStringTable.GetHiddenText(642624), CallType.Get) - 1
+                cells(0, headerIndex) = CallByName(CallByName(CallByName(source, StringLookup.HiddenStringTable.GetHiddenText(642650), CallType.Get, headerIndex), StringLookup.HiddenStringTable.GetHiddenText(642668), CallType.Get), StringLookup.HiddenStringTable.GetHiddenText(642692), CallType.Get)
             Next
-            For dataRow = 0 To CallByName(source, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642706), CallType.Get) - 1
-                For dataCol = 0 To CallByName(source, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642726), CallType.Get) - 1
-                    cells(dataRow + 1, dataCol) = CallByName(CallByName(CallByName(source, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642752), CallType.Get, dataRow), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642764), CallType.Get, dataCol), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642778), CallType.Get)
+            For dataRow = 0 To CallByName(source, StringLookup.HiddenStringTable.GetHiddenText(642706), CallType.Get) - 1
+                For dataCol = 0 To CallByName(source, StringLookup.HiddenStringTable.GetHiddenText(642726), CallType.Get) - 1
+                    cells(dataRow + 1, dataCol) = CallByName(CallByName(CallByName(source, StringLookup.HiddenStringTable.GetHiddenText(642752), CallType.Get, dataRow), StringLookup.HiddenStringTable.GetHiddenText(642764), CallType.Get, dataCol), StringLookup.HiddenStringTable.GetHiddenText(642778), CallType.Get)
                 Next
             Next
             source = Nothing
 
-            If CallByName(gridSource, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642792), CallType.Get) = 0 Then
+            If CallByName(gridSource, StringLookup.HiddenStringTable.GetHiddenText(642792), CallType.Get) = 0 Then
                 itemCount = DataPivotChart.ChartAreas.Count
                 ' The count is taken before the loop and index 0 is removed every time.
                 ' Removing by the loop index would skip items as the collection shrinks.
@@ -179,21 +179,21 @@ Partial Public Class Frm_Payout_Analysis
             ' After Clear, the area created below is the only one. Every lookup by name
             ' further down has to resolve to it.
             chart.ChartAreas.Clear()
-            labelFont = New Font(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642812), 10.0F, FontStyle.Bold)
-            area = New ChartArea(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642820))
+            labelFont = New Font(StringLookup.HiddenStringTable.GetHiddenText(642812), 10.0F, FontStyle.Bold)
+            area = New ChartArea(StringLookup.HiddenStringTable.GetHiddenText(642820))
             If rb3D.Checked Then
                 enable3D = True
             Else
                 enable3D = False
             End If
             chart.ChartAreas.Add(area)
-            chart.BackColor = Color.FromName(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642836))
+            chart.BackColor = Color.FromName(StringLookup.HiddenStringTable.GetHiddenText(642836))
             chart.BackSecondaryColor = Color.White
             chart.BackImageTransparentColor = Color.White
             chart.BorderlineColor = Color.ForestGreen
             chart.BorderlineDashStyle = ChartDashStyle.Solid
             chart.BorderlineWidth = 2
-            areaBackColor = Color.FromName(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642854))
+            areaBackColor = Color.FromName(StringLookup.HiddenStringTable.GetHiddenText(642854))
             areaGradient = GradientStyle.HorizontalCenter
             ' The transparent, gradient-free background, the missing zoom cursor and the
             ' legend tooltip all follow rbBiscuit alone. The series type checks rbCurve
@@ -202,14 +202,14 @@ Partial Public Class Frm_Payout_Analysis
                 areaBackColor = Color.Transparent
                 areaGradient = GradientStyle.None
             End If
-            chart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642904)).BackColor = areaBackColor
-            chart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642920)).BackGradientStyle = areaGradient
-            chart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642936)).AxisX.IsMarginVisible = True
-            chart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642952)).Area3DStyle.Enable3D = enable3D
+            chart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(642904)).BackColor = areaBackColor
+            chart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(642920)).BackGradientStyle = areaGradient
+            chart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(642936)).AxisX.IsMarginVisible = True
+            chart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(642952)).Area3DStyle.Enable3D = enable3D
             chart.Palette = ChartColorPalette.BrightPastel
             chart.Titles.Clear()
-            titleFont = New Font(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642968), 16.0F, FontStyle.Bold)
-            title = New Title(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642976), Docking.Top, titleFont, Color.Red)
+            titleFont = New Font(StringLookup.HiddenStringTable.GetHiddenText(642968), 16.0F, FontStyle.Bold)
+            title = New Title(StringLookup.HiddenStringTable.GetHiddenText(642976), Docking.Top, titleFont, Color.Red)
             chart.Titles.Add(title)
             chart.Series.Clear()
 
@@ -225,11 +225,11 @@ Partial Public Class Frm_Payout_Analysis
                 series.BorderWidth = 1
                 series.Color = Color.SkyBlue
                 series.IsVisibleInLegend = True
-                series(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642994)) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643024)
-                series(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643040)) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643074)
+                series(StringLookup.HiddenStringTable.GetHiddenText(642994)) = StringLookup.HiddenStringTable.GetHiddenText(643024)
+                series(StringLookup.HiddenStringTable.GetHiddenText(643040)) = StringLookup.HiddenStringTable.GetHiddenText(643074)
             Else
                 chartType = SeriesChartType.Column
-                series(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643092)) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643120)
+                series(StringLookup.HiddenStringTable.GetHiddenText(643092)) = StringLookup.HiddenStringTable.GetHiddenText(643120)
                 series.BorderWidth = 1
                 series.Color = Color.YellowGreen
                 series.IsVisibleInLegend = False
@@ -242,25 +242,25 @@ Partial Public Class Frm_Payout_Analysis
 
             ' series.Legend has to name this legend, and DockedToChartArea has to name the
             ' area added above. Otherwise the chart cannot resolve them.
-            legend = New Legend(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643140))
+            legend = New Legend(StringLookup.HiddenStringTable.GetHiddenText(643140))
             chart.Legends.Clear()
             chart.Legends.Add(legend)
-            series.Legend = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643154)
+            series.Legend = StringLookup.HiddenStringTable.GetHiddenText(643154)
             legend.IsDockedInsideChartArea = False
-            legend.DockedToChartArea = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643168)
+            legend.DockedToChartArea = StringLookup.HiddenStringTable.GetHiddenText(643168)
             legend.Alignment = StringAlignment.Near
             legend.BackColor = Color.Transparent
 
             ' Cursor selection, zoom and scrollbar only apply to the X axis, so they are set
             ' up for spline and column charts only, never for pie.
             If Not rbBiscuit.Checked Then
-                chart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643184)).CursorX.IsUserEnabled = True
-                chart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643200)).CursorX.IsUserSelectionEnabled = True
-                chart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643216)).AxisX.ScaleView.Zoomable = True
-                chart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643232)).AxisX.ScrollBar.IsPositionedInside = True
-                chart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643248)).AxisX.ScrollBar.BackColor = Color.White
-                chart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643264)).AxisX.ScrollBar.ButtonColor = Color.LightGreen
-                chart.ChartAreas(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643280)).AxisX.ScrollBar.LineColor = Color.DarkGreen
+                chart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(643184)).CursorX.IsUserEnabled = True
+                chart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(643200)).CursorX.IsUserSelectionEnabled = True
+                chart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(643216)).AxisX.ScaleView.Zoomable = True
+                chart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(643232)).AxisX.ScrollBar.IsPositionedInside = True
+                chart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(643248)).AxisX.ScrollBar.BackColor = Color.White
+                chart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(643264)).AxisX.ScrollBar.ButtonColor = Color.LightGreen
+                chart.ChartAreas(StringLookup.HiddenStringTable.GetHiddenText(643280)).AxisX.ScrollBar.LineColor = Color.DarkGreen
             End If
 
             ' Grid row 1 through row lastRow + 1 become points in the same order as the grid.
@@ -268,9 +268,9 @@ Partial Public Class Frm_Payout_Analysis
                 series.Points.AddXY(xValues(addIndex - 1), yValues(addIndex - 1))
             Next
             chart.Series.Add(series)
-            series.LabelFormat = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643296)
-            toolTipText = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643308)
-            labelToolTip = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643380)
+            series.LabelFormat = StringLookup.HiddenStringTable.GetHiddenText(643296)
+            toolTipText = StringLookup.HiddenStringTable.GetHiddenText(643308)
+            labelToolTip = StringLookup.HiddenStringTable.GetHiddenText(643380)
             tipSeries = series
             tipSeries.ToolTip = toolTipText
             ' A legend tooltip is only set in pie mode, the only mode where the series appears
@@ -287,9 +287,9 @@ Partial Public Class Frm_Payout_Analysis
             If rst IsNot Nothing AndAlso rst.State <> ADODB.ObjectStateEnum.adStateClosed Then
                 rst.Close()
                 rst = Nothing
-                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
+                SharedState.GlobalDefinitions.DatabaseLink.DbDisconnect()
             End If
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643430) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(643466))
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(643430) & ex.Message, MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(643466))
         End Try
     End Sub
 End Class

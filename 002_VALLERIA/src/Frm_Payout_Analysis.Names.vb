@@ -735,7 +735,7 @@ Partial Public Class Frm_Payout_Analysis
     End Sub
 
     Private Sub ShowSubjectSearch(ByVal frm As Form, ByVal IdControl As Control, ByVal NameControl As Control, ByVal FilterType As String)
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.ShowSubjectTree(frm, IdControl, NameControl, FilterType)
+        AppModules.AppFunctions.ShowSubjectTree(frm, IdControl, NameControl, FilterType)
     End Sub
 
     Private Function Get_Checked_Items(ByVal ctrl As Object) As String
@@ -781,7 +781,7 @@ End Class
 ''' </summary>
 Public Class _Declare
 
-    Public Shared ReadOnly ChartArea As String = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(642820)
+    Public Shared ReadOnly ChartArea As String = StringLookup.HiddenStringTable.GetHiddenText(642820)
 
 End Class
 
@@ -802,7 +802,7 @@ End Class
 Public Class ModuleCommon
 
     Public Shared Sub SetAutoComplete(ByVal ctrl As Object, ByVal SqlName As Object, ByVal h As Boolean, ByVal m As Boolean, ByVal n As String, ByVal o As Boolean)
-        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.is3rVTjcfc2(ctrl, SqlName, h, m, n, o)
+        SystemRoutines.AppRoutines.FillComboFromSql(ctrl, SqlName, h, m, n, o)
     End Sub
 
 End Class

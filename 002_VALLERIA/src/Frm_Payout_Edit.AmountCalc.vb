@@ -65,7 +65,7 @@ Dim BudgetInfo As clsBudgetInfo
 					Exit Sub
 				End If
 				
-				BudgetInfo = cV0f4diHATHKN6iuuF.GlobalDefinitions.BudgetInfo
+				BudgetInfo = SharedState.GlobalDefinitions.BudgetInfo
 				BudgetInfo.Check_Input_Amt_bugdet(Obj,TablePayout,"Payout_Date",dtpPayoutDate.Value)				
 				
 				AccuAmt = BudgetInfo.Curr_Sub_Accu_amt
@@ -163,7 +163,7 @@ Dim PayoutInfo As clsPayoutInfo
 					Exit Sub
 				End If
 				
-				ItemTable = cV0f4diHATHKN6iuuF.GlobalDefinitions.ItemTable						
+				ItemTable = SharedState.GlobalDefinitions.ItemTable						
 				
 				InfoStr = ItemTable.GetInfo(TableItem,KeyItem,FieldsItem,CStr(Obj))
 				InfoArr = Split(InfoStr,"|")
@@ -180,7 +180,7 @@ Dim PayoutInfo As clsPayoutInfo
 					Exit Sub
 				End If
 			
-				PayoutInfo = cV0f4diHATHKN6iuuF.GlobalDefinitions.PayoutInfo
+				PayoutInfo = SharedState.GlobalDefinitions.PayoutInfo
 				
 				CurrAmt = PayoutInfo.Get_Subject_Current_Sum_Amt(Obj)
 				PrevAmt = PayoutInfo.Get_Subject_Previous_Sum_Amt(Obj)

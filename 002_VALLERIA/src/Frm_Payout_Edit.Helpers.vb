@@ -195,15 +195,15 @@ Friend NotInheritable Class CLM
         End Sub
 
         Public Shared Sub ClearVoucher(ByVal tipCtrl As Object, ByVal pathCtrl As Object, ByVal pic As Object)
-            UNpdn3jjtgQwQ1GIbO.v9oxH3cY0g7(tipCtrl, pathCtrl, pic)
+            AppFunctions.ClearVoucherImage(tipCtrl, pathCtrl, pic)
         End Sub
 
         Public Shared Sub ShowVoucher(ByVal frm As Object, ByVal pic As Object)
-            UNpdn3jjtgQwQ1GIbO.f2HxH4Weyuo(frm, pic)
+            SystemRoutines.AppRoutines.ShowVoucherFullScreen(frm, pic)
         End Sub
 
         Public Shared Sub UploadVoucher(ByVal relativePath As Object, ByVal folder As Object, ByVal tableName As Object, ByVal filter As Object, ByVal fieldName As Object, ByVal id As Object, ByVal pathCtrl As Object, ByVal pic As Object, ByVal frm As Object)
-            UNpdn3jjtgQwQ1GIbO.jmixHarDxOM(relativePath, filter, folder, tableName, fieldName, DirectCast(frm, Frm_Payout_Edit).OpenFileDialog1, pathCtrl, pic, frm)
+            AppFunctions.SelectVoucherImage(relativePath, filter, folder, tableName, fieldName, DirectCast(frm, Frm_Payout_Edit).OpenFileDialog1, pathCtrl, pic, frm)
         End Sub
     End Class
 End Class

@@ -51,7 +51,7 @@ Public Class Frm_Payout_Input_Tip
         Try
             ' Close below raises FormClosing, which saves the same value a second time.
             Update_Remember_Info_Tip_Val_InHlp()
-            psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.kFRxIdMikOt(Frm_Payout_Mgr)
+            FormManagement.FormRoutines.ShowFormAsMdiChild(Frm_Payout_Mgr)
             ' Skipped if opening the entry form throws, leaving this dialog open.
             Me.Close()
         Catch ex As Exception

@@ -329,7 +329,7 @@ Partial Public Class Frm_Payout_Mgr
 
     Private NotInheritable Class ModFunctions
         Public Shared Function FormatAmount(ByVal value As Object, ByVal digits As Integer) As Object
-            Return UNpdn3jjtgQwQ1GIbO.pXQxQUmJU44(value, digits)
+            Return AppFunctions.RoundAndFormatNum(value, digits)
         End Function
 
         ''' <summary>Copies the record into the table of deleted records before it is deleted.</summary>

@@ -194,6 +194,6 @@ Partial Public Class Frm_Payout_Mgr
     End Sub
 
     Private Sub Show_Singleton(ByVal frm As Form)
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.J5lxIZSRNlv(frm)
+        FormManagement.FormRoutines.ShowFormModalOrModeless(frm)
     End Sub
 End Class

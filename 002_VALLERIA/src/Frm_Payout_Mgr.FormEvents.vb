@@ -371,7 +371,7 @@ Partial Class Frm_Payout_Mgr
     End Sub
 
     Private Sub Open_Form(ByVal frm As Form)
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.J5lxIZSRNlv(frm)
+        FormManagement.FormRoutines.ShowFormModalOrModeless(frm)
     End Sub
 
     Private Sub Release_Form_Resources()

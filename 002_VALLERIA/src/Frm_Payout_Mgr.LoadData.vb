@@ -188,7 +188,7 @@ Partial Public Class Frm_Payout_Mgr
     End Property
 
     Private Sub SetGridSource(ByVal dgv As DataGridView, ByVal sql As String, ByVal colorByPrefix As Boolean)
-        UNpdn3jjtgQwQ1GIbO.XZQxHtoQ082(dgv, sql, colorByPrefix)
+        AppFunctions.ColorGridRows(dgv, sql, colorByPrefix)
     End Sub
 
     Private Sub Adjust_Grid()

@@ -150,7 +150,7 @@ Partial Public Class Frm_Payout_Mgr
     End Sub
 
     Private Sub Set_TextBox_Input(ByVal ctrl As Object, ByVal itemsText As String, ByVal addBlank As Boolean, ByVal selectFirst As Boolean, ByVal defaultText As String, ByVal readOnlyList As Boolean)
-        UNpdn3jjtgQwQ1GIbO.MYexgg416mu(ctrl, itemsText, addBlank, selectFirst, defaultText, readOnlyList)
+        SystemRoutines.AppRoutines.FillComboFromSql(ctrl, itemsText, addBlank, selectFirst, defaultText, readOnlyList)
     End Sub
 
 End Class

@@ -430,7 +430,7 @@ Partial Public Class Frm_Payout_Period_Compare_Stat
     End Sub
 
     Private Sub ComboFillData(ByVal ctrl As Object, ByVal SqlName As Object, ByVal h As Boolean, ByVal m As Boolean, ByVal n As String, ByVal o As Boolean)
-        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.is3rVTjcfc2(ctrl, SqlName, h, m, n, o)
+        SystemRoutines.AppRoutines.FillComboFromSql(ctrl, SqlName, h, m, n, o)
     End Sub
 
     Private Function Get_Selected_Code(ByVal ctrl As Object) As String
@@ -449,7 +449,7 @@ End Class
 Public Class G9
 
     Public Shared Function [Get](ByVal id As Integer) As String
-        Return d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(id)
+        Return StringLookup.HiddenStringTable.GetHiddenText(id)
     End Function
 
 End Class

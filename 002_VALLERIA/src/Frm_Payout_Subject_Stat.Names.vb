@@ -13,11 +13,11 @@ Partial Public Class Frm_Payout_Subject_Stat
     Private CloseCleanup As Boolean
 
     Private Sub Cleanup()
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.DVwxIrWlgtT(Me)
+        FormManagement.FormRoutines.ReleaseMemoryOnFormClose(Me)
     End Sub
 
     Private Sub MYclsBindingSource(ByVal ctrl As Object, ByVal SqlName As Object, ByVal h As Boolean, ByVal m As Boolean, ByVal n As String, ByVal o As Boolean)
-        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.is3rVTjcfc2(ctrl, SqlName, h, m, n, o)
+        SystemRoutines.AppRoutines.FillComboFromSql(ctrl, SqlName, h, m, n, o)
     End Sub
 
     Private Function FormatSqlDate(ByVal Value As Object, ByVal FormatText As String) As String

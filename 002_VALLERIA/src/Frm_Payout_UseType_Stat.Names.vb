@@ -34,7 +34,7 @@ Partial Public Class Frm_Payout_UseType_Stat
     Private g_iTS_Way As Integer
 
     Private Sub Close_Printer()
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.DVwxIrWlgtT(Me)
+        FormManagement.FormRoutines.ReleaseMemoryOnFormClose(Me)
     End Sub
 
     Private Function Format_Date_String(ByVal Value As Object, ByVal FormatText As String) As String
@@ -59,7 +59,7 @@ Partial Public Class Frm_Payout_UseType_Stat
 
     ' The subject picker; the caption is the caller's.
     Private Sub Select_Subject(ByVal frm As Form, ByVal IdControl As Control, ByVal NameControl As Control, ByVal Caption As String)
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.ShowSubjectTree(frm, IdControl, NameControl)
+        AppModules.AppFunctions.ShowSubjectTree(frm, IdControl, NameControl)
     End Sub
 
 End Class

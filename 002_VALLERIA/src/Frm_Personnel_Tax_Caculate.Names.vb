@@ -189,14 +189,14 @@ Partial Public Class Frm_Personnel_Tax_Caculate
     '数据库状态 (忙/空闲)
     Private Property Db_State As Integer
         Get
-            Return cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.itNxIP9sBoT
+            Return SharedState.RuntimeState.DatabaseState
         End Get
         Set(ByVal value As Integer)
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.itNxIP9sBoT = value
+            SharedState.RuntimeState.DatabaseState = value
         End Set
     End Property
-    Private Const Db_State_Busy As Integer = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.W3KxIjljZHT
-    Private Const Db_State_Idle As Integer = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.QvpxIm4wTG7
+    Private Const Db_State_Busy As Integer = SharedState.RuntimeState.DatabaseStateBusy
+    Private Const Db_State_Idle As Integer = SharedState.RuntimeState.DatabaseStateIdle
 
     '鼠标指针
     Private Property CursorState As Cursor
@@ -222,7 +222,7 @@ Partial Public Class Frm_Personnel_Tax_Caculate
 #Region "过程"
     '按 M_Sql_Table 中该名称的 SQL 填充下拉列表
     Private Sub Dep_Doc_DropdownList(ByVal ctrl As Object, ByVal SqlName As Object, ByVal h As Boolean, ByVal m As Boolean, ByVal n As String, ByVal o As Boolean)
-        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.is3rVTjcfc2(ctrl, SqlName, h, m, n, o)
+        SystemRoutines.AppRoutines.FillComboFromSql(ctrl, SqlName, h, m, n, o)
     End Sub
 
     '按所选项目和金额取适用税率和速算扣除数
@@ -280,7 +280,7 @@ Partial Public Class Frm_Personnel_Tax_Caculate
 
     Private Class cls
         Public Shared Sub clewind(ByVal frm As Form)
-            psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.DVwxIrWlgtT(frm)
+            FormManagement.FormRoutines.ReleaseMemoryOnFormClose(frm)
         End Sub
 
         Public Shared Sub SetFocusStyle(ByVal ctrl As Control, ByVal color As Color)

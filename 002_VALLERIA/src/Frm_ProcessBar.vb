@@ -8,7 +8,7 @@ Public Class Frm_ProcessBar
     Public vsgrid As Object
 
     Private Sub Frm_ProcessBar_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
-        afPP5F3PPY0qOlwCnf.KSBackup(OutObj, vsgrid, ProgressBar1, LabelInfo, Me)
+        SystemRoutines.KSBackup(OutObj, vsgrid, ProgressBar1, LabelInfo, Me)
         Me.Close()
     End Sub
 End Class

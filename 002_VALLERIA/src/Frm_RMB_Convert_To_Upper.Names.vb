@@ -4,7 +4,7 @@
 Friend Class CAcc
     '小写金额转为人民币大写
     Public Shared Function ToUpperMoney(ByVal amount As Object) As String
-        Return afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.eEZrVplCEat(amount)
+        Return SystemRoutines.AppRoutines.AmountToChineseCapitals(amount)
     End Function
 
     '检查金额是否为数字并在 minValue 到 maxValue 之间 (不合格时提示并清空)
@@ -36,7 +36,7 @@ Partial Public Class Frm_RMB_Convert_To_Upper
 
     Private Class cCommonFun
         Public Shared Sub RemoveFromList(ByVal frm As Form)
-            psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.DVwxIrWlgtT(frm)
+            FormManagement.FormRoutines.ReleaseMemoryOnFormClose(frm)
         End Sub
     End Class
 

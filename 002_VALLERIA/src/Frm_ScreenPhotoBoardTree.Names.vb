@@ -121,7 +121,7 @@ Partial Public Class Frm_ScreenPhotoBoardTree
     Private Class ProtectedStrings
         Public Class Decoder
             Public Shared Function GetString(ByVal id As Integer) As String
-                Return d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(id)
+                Return StringLookup.HiddenStringTable.GetHiddenText(id)
             End Function
         End Class
     End Class
@@ -129,7 +129,7 @@ Partial Public Class Frm_ScreenPhotoBoardTree
     Private Class StringProtection
         Public Class StringTable
             Public Shared Function GetString(ByVal id As Integer) As String
-                Return d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(id)
+                Return StringLookup.HiddenStringTable.GetHiddenText(id)
             End Function
         End Class
     End Class

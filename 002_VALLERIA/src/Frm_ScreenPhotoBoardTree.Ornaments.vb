@@ -198,7 +198,7 @@ Partial Public Class Frm_ScreenPhotoBoardTree
                 ' this move.
                 d.BeginInvoke(setLocation, New Object() {d, currentX, currentY - moveStepY})
 
-                psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.NXkxHPYqEqk(30)
+                VALLERIA.Tools.Delay(30)
 
             End While
 
@@ -222,7 +222,7 @@ Partial Public Class Frm_ScreenPhotoBoardTree
         Try
 
             ' An operation record is written before the action runs.
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.moix3PpjLHF.Insert(cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.moix3PpjLHF.Get_module_name(Me.Name), "操作")
+            SharedState.GlobalDefinitions.SystemLogRecord.Insert(SharedState.GlobalDefinitions.SystemLogRecord.Get_module_name(Me.Name), "操作")
 
             SwitchSleepState()
 
@@ -241,7 +241,7 @@ Partial Public Class Frm_ScreenPhotoBoardTree
 
             ' The registration check comes first, so an unregistered copy closes before any
             ' transparency or topmost setting is applied.
-            If Not cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.jr4x3jYmRgu.Product_Is_Registration() Then
+            If Not SharedState.RuntimeState.jr4x3jYmRgu.Product_Is_Registration() Then
 
                 MsgBox("软件尚未注册，无法使用该功能！", MsgBoxStyle.Exclamation, "提示")
 
@@ -259,10 +259,10 @@ Partial Public Class Frm_ScreenPhotoBoardTree
 
             End If
 
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.OuAx3c8yWG2.setFormTransparent(Me, True)
+            SharedState.GlobalDefinitions.APIFunction.setFormTransparent(Me, True)
 
             ' isShowFormTopMost must be set before Load; later changes are not applied here.
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.OuAx3c8yWG2.SetFormTopmost(Me, isShowFormTopMost)
+            SharedState.GlobalDefinitions.APIFunction.SetFormTopmost(Me, isShowFormTopMost)
 
         Catch ex As Exception
 

@@ -36,14 +36,14 @@ Partial Public Class Frm_ShouZhiPlan_Add
         pass = False
 
         '支出类型
-        _sType = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtProject)
+        _sType = AppModules.AppFunctions.CleanControlText(txtProject)
         _item = txtSubjectId.Text
         '经费金额
-        _amount = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtAmt)
-        _price = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtAmount)
-        _category = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtUnit)
-        _source = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtOccurSource)
-        _member = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtFamilyMember)
+        _amount = AppModules.AppFunctions.CleanControlText(txtAmt)
+        _price = AppModules.AppFunctions.CleanControlText(txtAmount)
+        _category = AppModules.AppFunctions.CleanControlText(txtUnit)
+        _source = AppModules.AppFunctions.CleanControlText(txtOccurSource)
+        _member = AppModules.AppFunctions.CleanControlText(txtFamilyMember)
         _account = txtAccountNo.Text
 
         '一次性计划：终止日期与开始日期相同
@@ -53,7 +53,7 @@ Partial Public Class Frm_ShouZhiPlan_Add
             dtpEndDate.Value = dtpStartDate.Value
         End If
 
-        _plan_no = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtPlanName)
+        _plan_no = AppModules.AppFunctions.CleanControlText(txtPlanName)
         _cycle = txtOccurFreq.Text
         _custom_days = nudCustomDay.Value
 
@@ -161,7 +161,7 @@ Partial Public Class Frm_ShouZhiPlan_Add
                 _str = "计划的起止时间不能超过50年。"
                 _max_day = 600
             End If
-            _over = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.hTSx3wmMRIk.copyDatedif(CDate(_from_date), CDate(_to_date), "m") > _max_day
+            _over = SharedState.GlobalDefinitions.HuangLi.copyDatedif(CDate(_from_date), CDate(_to_date), "m") > _max_day
         End If
 
         If _over Then
@@ -171,7 +171,7 @@ Partial Public Class Frm_ShouZhiPlan_Add
         End If
 
         '支出项目不能空
-        If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(_item) Then
+        If AppModules.AppFunctions.IsEmptyOrDbNull(_item) Then
             MsgBox("请填写支出项目。", MsgBoxStyle.Exclamation, "警告")
             txtSubjectId.Text = ""
             txtSubject.Focus()
@@ -179,7 +179,7 @@ Partial Public Class Frm_ShouZhiPlan_Add
         End If
 
         '支出类型不能空
-        If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(_sType) Then
+        If AppModules.AppFunctions.IsEmptyOrDbNull(_sType) Then
             MsgBox("请填写支出类型。", MsgBoxStyle.Exclamation, "警告")
             txtProject.Text = ""
             txtProject.Focus()
@@ -188,7 +188,7 @@ Partial Public Class Frm_ShouZhiPlan_Add
         End If
 
         '经费金额
-        If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(_amount) Then
+        If AppModules.AppFunctions.IsEmptyOrDbNull(_amount) Then
             MsgBox("经费金额不能是空。", MsgBoxStyle.Exclamation, "警告")
             txtAmt.Text = ""
             txtAmt.Focus()
@@ -196,29 +196,29 @@ Partial Public Class Frm_ShouZhiPlan_Add
         End If
         ' Saving continues only when this range check on the amount control, with bounds 0 and
         ' 10000000000000, returns True.
-        If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.fpXxghNQCRs(txtAmt, 0, 10000000000000.0) Then
+        If Not AppModules.AppFunctions.ValidateNumericInput(txtAmt, 0, 10000000000000.0) Then
             Exit Function
         End If
-        If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.zKZxg3hMuc1(_item, _amount) Then
+        If AppModules.AppFunctions.IsAmountOverLimit(_item, _amount) Then
             txtAmt.Focus()
             Exit Function
         End If
 
         '单价
-        If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(_price) Then
+        If AppModules.AppFunctions.IsEmptyOrDbNull(_price) Then
             MsgBox("请填写单价。", MsgBoxStyle.Exclamation, "警告")
             txtAmount.Text = ""
             txtAmount.Focus()
             Exit Function
         End If
-        If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.fpXxghNQCRs(txtAmount, 0, 10000000000000.0) Then
+        If Not AppModules.AppFunctions.ValidateNumericInput(txtAmount, 0, 10000000000000.0) Then
             Exit Function
         End If
 
         Calc_Amount
 
         '支出类别
-        If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(_category) Then
+        If AppModules.AppFunctions.IsEmptyOrDbNull(_category) Then
             MsgBox("请选择支出类别。", MsgBoxStyle.Exclamation, "警告")
             txtUnit.Text = ""
             txtUnit.Focus()
@@ -227,7 +227,7 @@ Partial Public Class Frm_ShouZhiPlan_Add
         End If
 
         '经费来源
-        If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(_source) Then
+        If AppModules.AppFunctions.IsEmptyOrDbNull(_source) Then
             MsgBox("请选择经费来源。", MsgBoxStyle.Exclamation, "警告")
             txtOccurSource.Text = ""
             txtOccurSource.Focus()
@@ -236,7 +236,7 @@ Partial Public Class Frm_ShouZhiPlan_Add
         End If
 
         '经办人
-        If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(_member) Then
+        If AppModules.AppFunctions.IsEmptyOrDbNull(_member) Then
             MsgBox("请选择经办人。", MsgBoxStyle.Exclamation, "警告")
             txtFamilyMember.Text = ""
             txtFamilyMember.Focus()
@@ -245,7 +245,7 @@ Partial Public Class Frm_ShouZhiPlan_Add
         End If
 
         '计划编号
-        If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(_plan_no) Then
+        If AppModules.AppFunctions.IsEmptyOrDbNull(_plan_no) Then
             MsgBox("请填写计划编号。", MsgBoxStyle.Exclamation, "警告")
             txtPlanName.Focus()
             Exit Function
@@ -257,7 +257,7 @@ Partial Public Class Frm_ShouZhiPlan_Add
             txtPlanName.Focus()
             Exit Function
         End If
-        If cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.F4rx32bJ0sL.IsExist_In_Db(CStr(_plan_no)) Then
+        If SharedState.GlobalDefinitions.ShouZhiPlanInfo.IsExist_In_Db(CStr(_plan_no)) Then
             MsgBox("该计划编号已经存在，请重新填写。", MsgBoxStyle.Exclamation, "警告")
             txtPlanName.Text = ""
             txtPlanName.Focus()
@@ -272,27 +272,27 @@ Partial Public Class Frm_ShouZhiPlan_Add
 
         '保存记录
         Try
-            planInfo = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.F4rx32bJ0sL
+            planInfo = SharedState.GlobalDefinitions.ShouZhiPlanInfo
             new_id = planInfo.Get_New_Id()
 
             ' The fields are joined with "|" in the same order as the column list passed to
             ' Save_Data. Adding, removing or moving a field means changing both.
             lSQL = new_id & "|"
-            lSQL &= ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.pwnxHggTBmL(CStr(_from_date), "yyyy-MM-dd") & "|"
-            lSQL &= ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.pwnxHggTBmL(CStr(_to_date), "yyyy-MM-dd") & "|"
+            lSQL &= AppModules.AppFunctions.FormatDateByPattern(CStr(_from_date), "yyyy-MM-dd") & "|"
+            lSQL &= AppModules.AppFunctions.FormatDateByPattern(CStr(_to_date), "yyyy-MM-dd") & "|"
             lSQL &= _plan_no & "|"
             lSQL &= _term & "|"
 
             ' These values are read again from the controls, so the record holds what the controls
             ' show at save time. The plan number, dates and term keep the values that were checked
             ' above.
-            _sType = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtProject)
+            _sType = AppModules.AppFunctions.CleanControlText(txtProject)
             _item = txtSubjectId.Text
-            _amount = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtAmt)
-            _price = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtAmount)
-            _category = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtUnit)
-            _source = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtOccurSource)
-            _member = ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.oXRxgZ47mmi(txtFamilyMember)
+            _amount = AppModules.AppFunctions.CleanControlText(txtAmt)
+            _price = AppModules.AppFunctions.CleanControlText(txtAmount)
+            _category = AppModules.AppFunctions.CleanControlText(txtUnit)
+            _source = AppModules.AppFunctions.CleanControlText(txtOccurSource)
+            _member = AppModules.AppFunctions.CleanControlText(txtFamilyMember)
 
             lSQL &= _sType & "|"
             lSQL &= _item & "|"
@@ -300,26 +300,26 @@ Partial Public Class Frm_ShouZhiPlan_Add
             lSQL &= _price & "|"
             lSQL &= _category & "|"
             lSQL &= _source & "|"
-            lSQL &= cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.rnox3IosEMD.Get_Member_Id(_member) & "|"
+            lSQL &= SharedState.GlobalDefinitions.FamilyMember.Get_Member_Id(_member) & "|"
 
-            If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(_account) Then
+            If Not AppModules.AppFunctions.IsEmptyOrDbNull(_account) Then
                 ' The account text is split on "|" and its third part is looked up. If it has
                 ' fewer than three parts, the resulting exception is caught and shown below. An
                 ' empty account is written as an empty field.
                 arr = Split(CStr(_account), "|")
                 _account = arr(2)
-                _account = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Aa7x391wJIF.Get_Account_Id(_account)
+                _account = SharedState.GlobalDefinitions.BankSaveInfo.Get_Account_Id(_account)
             End If
             lSQL &= _account & "|"
 
             '录入人
-            lSQL &= cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.gUIxIwNelRQ & "|"
+            lSQL &= SharedState.GlobalDefinitions.LoginName & "|"
             ' The entry and modification fields get the same user and the current time, because
             ' this is a new record.
-            lSQL &= ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.MhHxHHBn392(Now) & "|"
+            lSQL &= AppModules.AppFunctions.FormatDateTimeValue(Now) & "|"
             '修改人
-            lSQL &= cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.gUIxIwNelRQ & "|"
-            lSQL &= ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.MhHxHHBn392(Now)
+            lSQL &= SharedState.GlobalDefinitions.LoginName & "|"
+            lSQL &= AppModules.AppFunctions.FormatDateTimeValue(Now)
 
             planInfo.Save_Data("计划申请", "申请添加", "PlanId|StartDate|EndDate|PlanNo|Term|ZhiChuType|ItemName|Amount|Price|Category|Source|MemberId|AccountId|Inputer|InputDate|Modifier|ModifyDate", lSQL, CStr(new_id), "", "")
             planInfo = Nothing

@@ -519,7 +519,7 @@ Partial Public Class Frm_ShouZhiPlan_Add
 
     Private NotInheritable Class StrDecoder
         Public Shared Function Decode(ByVal id As Integer) As String
-            Return d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(id)
+            Return StringLookup.HiddenStringTable.GetHiddenText(id)
         End Function
     End Class
 
@@ -557,11 +557,11 @@ Partial Public Class Frm_ShouZhiPlan_Add
     End Sub
 
     Private Sub CmbAddstr(ByVal ctrl As Object, ByVal sqlName As Object, ByVal h As Boolean, ByVal m As Boolean, ByVal n As String, ByVal o As Boolean)
-        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.is3rVTjcfc2(ctrl, sqlName, h, m, n, o)
+        SystemRoutines.AppRoutines.FillComboFromSql(ctrl, sqlName, h, m, n, o)
     End Sub
 
     Private Sub CmbSetItems(ByVal ctrl As Object, ByVal sqlName As Object, ByVal n As String)
-        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.is3rVTjcfc2(ctrl, sqlName, False, False, n)
+        SystemRoutines.AppRoutines.FillComboFromSql(ctrl, sqlName, False, False, n)
     End Sub
 
     ' The texts of the entry checks are empty when blank.
@@ -579,7 +579,7 @@ Partial Public Class Frm_ShouZhiPlan_Add
 
     ' The subject picker, filling the code box and the name box.
     Private Sub Show_SelectList(ByVal frm As Object, ByVal idBox As Object, ByVal nameBox As Object, ByVal filter As String)
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.ShowSubjectTree(frm, idBox, nameBox, filter)
+        AppModules.AppFunctions.ShowSubjectTree(frm, idBox, nameBox, filter)
     End Sub
 
     Private Sub Set_Cursor(ByVal frm As Object, ByVal txt As System.Windows.Forms.TextBox, ByVal start As Integer, ByVal length As Integer)
@@ -588,7 +588,7 @@ Partial Public Class Frm_ShouZhiPlan_Add
 
     ' The amount in capital Chinese numerals.
     Private Sub Show_Money_Upper(ByVal txt As System.Windows.Forms.Control, ByVal lbl As System.Windows.Forms.Label)
-        lbl.Text = afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.eEZrVplCEat(txt.Text)
+        lbl.Text = SystemRoutines.AppRoutines.AmountToChineseCapitals(txt.Text)
     End Sub
 
     Private Sub Remove_Form(ByVal frm As System.Windows.Forms.Form)

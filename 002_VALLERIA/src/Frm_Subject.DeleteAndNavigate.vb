@@ -558,7 +558,7 @@ Partial Public Class Frm_Subject
     End Sub
 
     Private Sub Open_Sub_Form(ByVal frm As Form)
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.J5lxIZSRNlv(frm)
+        FormManagement.FormRoutines.ShowFormModalOrModeless(frm)
     End Sub
 
     Private Sub Init_Query()

@@ -25,7 +25,7 @@ Public Class Frm_Subject_Tree
         Dim parentId As String
         Dim parentNode As TreeNode
         TreeViewSubject.Nodes.Clear()
-        rs = cV0f4diHATHKN6iuuF.GlobalDefinitions.DatabaseLink.QueryExt("select Item_Id, Item_Name, Parent_Item_Id, Item_Type_Id from M_Sys_Item order by length(Item_Id), Sort_Height, Item_Id")
+        rs = SharedState.GlobalDefinitions.DatabaseLink.QueryExt("select Item_Id, Item_Name, Parent_Item_Id, Item_Type_Id from M_Sys_Item order by length(Item_Id), Sort_Height, Item_Id")
         If strFilterItemType <> "" Then
             rs.Filter = "Item_Type_Id = '" & Replace(strFilterItemType, "'", "''") & "'"
         End If
@@ -41,7 +41,7 @@ Public Class Frm_Subject_Tree
             rs.MoveNext()
         Loop
         rs.Close()
-        cV0f4diHATHKN6iuuF.GlobalDefinitions.DatabaseLink.DbDisconnect()
+        SharedState.GlobalDefinitions.DatabaseLink.DbDisconnect()
         TreeViewSubject.ExpandAll()
     End Sub
 

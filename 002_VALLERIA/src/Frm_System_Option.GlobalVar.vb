@@ -8,111 +8,111 @@ Public Class GlobalVar
 
     Public Shared ReadOnly Property AppPath As String
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.AppPath
+            Return SharedState.GlobalDefinitions.AppPath
         End Get
     End Property
 
     Public Shared ReadOnly Property SystemSetting As clsSystemSetting
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.SystemSetting
+            Return SharedState.GlobalDefinitions.SystemSetting
         End Get
     End Property
 
     Public Shared ReadOnly Property OperationLog As clsSystemLogRecord
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.SystemLogRecord
+            Return SharedState.GlobalDefinitions.SystemLogRecord
         End Get
     End Property
 
     Public Shared ReadOnly Property CurrentUser As String
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.LoginName
+            Return SharedState.GlobalDefinitions.LoginName
         End Get
     End Property
 
     Public Shared ReadOnly Property AutoRunHelper As clsSystemAutoRunSetted
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.SystemAutoRunSetted
+            Return SharedState.GlobalDefinitions.SystemAutoRunSetted
         End Get
     End Property
 
     Public Shared ReadOnly Property SystemInfo As clsSystemInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.SystemInfo
+            Return SharedState.GlobalDefinitions.SystemInfo
         End Get
     End Property
 
     Public Shared ReadOnly Property objHoliday As clsHoliday
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.Holiday
+            Return SharedState.GlobalDefinitions.Holiday
         End Get
     End Property
 
     Public Shared ReadOnly Property objCalendar As clsHuangLi
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.HuangLi
+            Return SharedState.GlobalDefinitions.HuangLi
         End Get
     End Property
 
     Public Shared ReadOnly Property FormApi As clsAPIFunction
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.APIFunction
+            Return SharedState.GlobalDefinitions.APIFunction
         End Get
     End Property
 
     ' 活期存款利率
     Public Shared Property OptionValue1 As Object
         Get
-            Return afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.currentBankSavingRate
+            Return SystemRoutines.AppRoutines.currentBankSavingRate
         End Get
         Set(ByVal value As Object)
-            afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.currentBankSavingRate = CDbl(value)
+            SystemRoutines.AppRoutines.currentBankSavingRate = CDbl(value)
         End Set
     End Property
 
     ' 利息税率
     Public Shared Property OptionValue2 As Object
         Get
-            Return afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.currentBankTaxRate
+            Return SystemRoutines.AppRoutines.currentBankTaxRate
         End Get
         Set(ByVal value As Object)
-            afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.currentBankTaxRate = CDbl(value)
+            SystemRoutines.AppRoutines.currentBankTaxRate = CDbl(value)
         End Set
     End Property
 
     ' 允许电脑空闲的时间
     Public Shared Property IntervalValue As Integer
         Get
-            Return afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.nudAllowedComputerLeisureTimes
+            Return SystemRoutines.AppRoutines.nudAllowedComputerLeisureTimes
         End Get
         Set(ByVal value As Integer)
-            afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.nudAllowedComputerLeisureTimes = value
+            SystemRoutines.AppRoutines.nudAllowedComputerLeisureTimes = value
         End Set
     End Property
 
     ' 干支计算方式
     Public Shared Property SettingText As String
         Get
-            Return cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.RV4xIzpKZ1e
+            Return SharedState.RuntimeState.GanZhiCalcMethod
         End Get
         Set(ByVal value As String)
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.RV4xIzpKZ1e = value
+            SharedState.RuntimeState.GanZhiCalcMethod = value
         End Set
     End Property
 
     Public Shared ReadOnly Property CalendarOption As String
         Get
-            Return cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.RV4xIzpKZ1e
+            Return SharedState.RuntimeState.GanZhiCalcMethod
         End Get
     End Property
 
     ' 节日信息
     Public Shared Property arrHolidayData As Object(,)
         Get
-            Return afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.m_HolidayInfoArr
+            Return SystemRoutines.AppRoutines.m_HolidayInfoArr
         End Get
         Set(ByVal value As Object(,))
-            afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.m_HolidayInfoArr = value
+            SystemRoutines.AppRoutines.m_HolidayInfoArr = value
         End Set
     End Property
 End Class

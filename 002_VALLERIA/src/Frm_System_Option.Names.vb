@@ -307,9 +307,9 @@ Partial Public Class Frm_System_Option
             cbRememberUserOnLastLogin.Checked = (Option_Info(13) = "True")
         End If
         ModPublic.LoadSystemSetting()
-        txtCurrentLiveRate.Text = CStr(afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.currentBankSavingRate)
-        txtInterestTaxRate.Text = CStr(afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.currentBankTaxRate)
-        nudComputerLeisureTimeAllowed.Value = afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.nudAllowedComputerLeisureTimes
+        txtCurrentLiveRate.Text = CStr(SystemRoutines.AppRoutines.currentBankSavingRate)
+        txtInterestTaxRate.Text = CStr(SystemRoutines.AppRoutines.currentBankTaxRate)
+        nudComputerLeisureTimeAllowed.Value = SystemRoutines.AppRoutines.nudAllowedComputerLeisureTimes
         txtGanZiCalc.Text = GlobalVar.SettingText
         For i = 0 To Rate_Boxes.Length - 1
             Rate_Boxes(i).Text = Replace(DatabaseLink.GetInfo("tbSysSet", "SetName", "SetValue", "BankRate" & Format(i + 1, "00")), "|", "")

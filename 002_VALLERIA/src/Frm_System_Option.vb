@@ -1,4 +1,4 @@
-Imports VALLERIA.d5N5F4RpdWOUL186dq
+Imports VALLERIA.StringLookup
 Partial Public Class Frm_System_Option
     Inherits System.Windows.Forms.Form
 
@@ -19,7 +19,7 @@ Partial Public Class Frm_System_Option
         Dim cboBackupDataFile As ComboBox
 
 
-        imageList = tP2EFTTpDdevTJcmwC.zbPxagZoIwl(744816)
+        imageList = HiddenStringTable.GetHiddenText(744816)
 
 
         cboBackupImage = Me.cbDefaultBackupImage
@@ -27,7 +27,7 @@ Partial Public Class Frm_System_Option
         ' change.
         cboBackupImage.BeginUpdate()
 
-        items = Split(imageList, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(744848))
+        items = Split(imageList, HiddenStringTable.GetHiddenText(744848))
 
         ' Each dropdown keeps the array it was bound to, so reassigning items for the next
         ' dropdown leaves this list unchanged.
@@ -41,7 +41,7 @@ Partial Public Class Frm_System_Option
         cboOpenWindow = txtDefaultOpenWindow
         cboOpenWindow.BeginUpdate()
 
-        items = Split(tP2EFTTpDdevTJcmwC.zbPxagZoIwl(744854), tP2EFTTpDdevTJcmwC.zbPxagZoIwl(744904))
+        items = Split(HiddenStringTable.GetHiddenText(744854), HiddenStringTable.GetHiddenText(744904))
 
         cboOpenWindow.DataSource = items
 
@@ -52,7 +52,7 @@ Partial Public Class Frm_System_Option
         cboBackupDataFile = Me.cbDefaultBackupDataFile
         cboBackupDataFile.BeginUpdate()
 
-        items = Split(tP2EFTTpDdevTJcmwC.zbPxagZoIwl(744910), tP2EFTTpDdevTJcmwC.zbPxagZoIwl(744924))
+        items = Split(HiddenStringTable.GetHiddenText(744910), HiddenStringTable.GetHiddenText(744924))
 
         cboBackupDataFile.DataSource = items
 

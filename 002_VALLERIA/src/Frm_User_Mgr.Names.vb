@@ -318,7 +318,7 @@ Partial Public Class Frm_User_Mgr
     ' gstr: the program's hidden strings by number.
     Private Class gstr
         Public Shared Function CStrX(ByVal id As Integer) As String
-            Return d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(id)
+            Return StringLookup.HiddenStringTable.GetHiddenText(id)
         End Function
     End Class
 

@@ -9,7 +9,7 @@ Partial Public Class Frm_User_Right_Setting
 
         Public Shared ReadOnly Property UserInfo As clsUserInfo
             Get
-                Return cV0f4diHATHKN6iuuF.GlobalDefinitions.UserInfo
+                Return SharedState.GlobalDefinitions.UserInfo
             End Get
         End Property
 
@@ -33,10 +33,10 @@ Partial Public Class Frm_User_Right_Setting
 
         Public Shared Property rs As Object
             Get
-                Return cV0f4diHATHKN6iuuF.GlobalDefinitions.Rs
+                Return SharedState.GlobalDefinitions.Rs
             End Get
             Set(ByVal value As Object)
-                cV0f4diHATHKN6iuuF.GlobalDefinitions.Rs = value
+                SharedState.GlobalDefinitions.Rs = value
             End Set
         End Property
 

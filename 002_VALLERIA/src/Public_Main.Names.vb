@@ -6,88 +6,88 @@ Partial Module Public_Main
 
 #Region "共享对象的其他名字"
     ' 数据库
-    Public DB As clsDatabaseLink = cV0f4diHATHKN6iuuF.GlobalDefinitions.DatabaseLink
-    Public DbConn As clsDatabaseLink = cV0f4diHATHKN6iuuF.GlobalDefinitions.DatabaseLink
-    Public g_Db As clsDatabaseLink = cV0f4diHATHKN6iuuF.GlobalDefinitions.DatabaseLink
-    Public PubDb As clsDatabaseLink = cV0f4diHATHKN6iuuF.GlobalDefinitions.DatabaseLink
-    Public DbAccess As clsDatabaseLink = cV0f4diHATHKN6iuuF.GlobalDefinitions.DatabaseLink
-    Public gDataBase As clsDatabaseLink = cV0f4diHATHKN6iuuF.GlobalDefinitions.DatabaseLink
-    Public DbHelper As clsDatabaseLink = cV0f4diHATHKN6iuuF.GlobalDefinitions.DatabaseLink
-    Public JPerConn As clsDatabaseLink = cV0f4diHATHKN6iuuF.GlobalDefinitions.DatabaseLink
-    Public gDbHelper As clsDatabaseLink = cV0f4diHATHKN6iuuF.GlobalDefinitions.DatabaseLink
-    Public gDbConn As clsDatabaseLink = cV0f4diHATHKN6iuuF.GlobalDefinitions.DatabaseLink
-    Public valmenex_830Task As clsDatabaseLink = cV0f4diHATHKN6iuuF.GlobalDefinitions.DatabaseLink
-    Public INIFile As clsDatabaseLink = cV0f4diHATHKN6iuuF.GlobalDefinitions.DatabaseLink
+    Public DB As clsDatabaseLink = SharedState.GlobalDefinitions.DatabaseLink
+    Public DbConn As clsDatabaseLink = SharedState.GlobalDefinitions.DatabaseLink
+    Public g_Db As clsDatabaseLink = SharedState.GlobalDefinitions.DatabaseLink
+    Public PubDb As clsDatabaseLink = SharedState.GlobalDefinitions.DatabaseLink
+    Public DbAccess As clsDatabaseLink = SharedState.GlobalDefinitions.DatabaseLink
+    Public gDataBase As clsDatabaseLink = SharedState.GlobalDefinitions.DatabaseLink
+    Public DbHelper As clsDatabaseLink = SharedState.GlobalDefinitions.DatabaseLink
+    Public JPerConn As clsDatabaseLink = SharedState.GlobalDefinitions.DatabaseLink
+    Public gDbHelper As clsDatabaseLink = SharedState.GlobalDefinitions.DatabaseLink
+    Public gDbConn As clsDatabaseLink = SharedState.GlobalDefinitions.DatabaseLink
+    Public valmenex_830Task As clsDatabaseLink = SharedState.GlobalDefinitions.DatabaseLink
+    Public INIFile As clsDatabaseLink = SharedState.GlobalDefinitions.DatabaseLink
     ' 操作日志
-    Public OperationLog As clsSystemLogRecord = cV0f4diHATHKN6iuuF.GlobalDefinitions.SystemLogRecord
-    Public SysLog As clsSystemLogRecord = cV0f4diHATHKN6iuuF.GlobalDefinitions.SystemLogRecord
-    Public Operate_Log As clsSystemLogRecord = cV0f4diHATHKN6iuuF.GlobalDefinitions.SystemLogRecord
-    Public g_Log As clsSystemLogRecord = cV0f4diHATHKN6iuuF.GlobalDefinitions.SystemLogRecord
-    Public RunLog As clsSystemLogRecord = cV0f4diHATHKN6iuuF.GlobalDefinitions.SystemLogRecord
-    Public Module_Log As clsSystemLogRecord = cV0f4diHATHKN6iuuF.GlobalDefinitions.SystemLogRecord
-    Public OperateLog As clsSystemLogRecord = cV0f4diHATHKN6iuuF.GlobalDefinitions.SystemLogRecord
+    Public OperationLog As clsSystemLogRecord = SharedState.GlobalDefinitions.SystemLogRecord
+    Public SysLog As clsSystemLogRecord = SharedState.GlobalDefinitions.SystemLogRecord
+    Public Operate_Log As clsSystemLogRecord = SharedState.GlobalDefinitions.SystemLogRecord
+    Public g_Log As clsSystemLogRecord = SharedState.GlobalDefinitions.SystemLogRecord
+    Public RunLog As clsSystemLogRecord = SharedState.GlobalDefinitions.SystemLogRecord
+    Public Module_Log As clsSystemLogRecord = SharedState.GlobalDefinitions.SystemLogRecord
+    Public OperateLog As clsSystemLogRecord = SharedState.GlobalDefinitions.SystemLogRecord
     ' 用户、注册、加密
-    Public UserRight As clsUserInfo = cV0f4diHATHKN6iuuF.GlobalDefinitions.UserInfo
-    Public Login_User As clsUserInfo = cV0f4diHATHKN6iuuF.GlobalDefinitions.UserInfo
-    Public CLS_UserPermission As clsUserInfo = cV0f4diHATHKN6iuuF.GlobalDefinitions.UserInfo
-    Public gErrLog As clsProductRegInfo = cV0f4diHATHKN6iuuF.GlobalDefinitions.ProductRegInfo
-    Public gobjRegInfo As clsProductRegInfo = cV0f4diHATHKN6iuuF.GlobalDefinitions.ProductRegInfo
-    Public ProductReg As clsProductRegInfo = cV0f4diHATHKN6iuuF.GlobalDefinitions.ProductRegInfo
-    Public Crypto As clsEncryptCodeFunc = cV0f4diHATHKN6iuuF.GlobalDefinitions.EncryptCodeFunc
-    Public CryptoHelper As clsEncryptCodeFunc = cV0f4diHATHKN6iuuF.GlobalDefinitions.EncryptCodeFunc
-    Public gobjProductClass As clsEncryptCodeFunc = cV0f4diHATHKN6iuuF.GlobalDefinitions.EncryptCodeFunc
+    Public UserRight As clsUserInfo = SharedState.GlobalDefinitions.UserInfo
+    Public Login_User As clsUserInfo = SharedState.GlobalDefinitions.UserInfo
+    Public CLS_UserPermission As clsUserInfo = SharedState.GlobalDefinitions.UserInfo
+    Public gErrLog As clsProductRegInfo = SharedState.GlobalDefinitions.ProductRegInfo
+    Public gobjRegInfo As clsProductRegInfo = SharedState.GlobalDefinitions.ProductRegInfo
+    Public ProductReg As clsProductRegInfo = SharedState.GlobalDefinitions.ProductRegInfo
+    Public Crypto As clsEncryptCodeFunc = SharedState.GlobalDefinitions.EncryptCodeFunc
+    Public CryptoHelper As clsEncryptCodeFunc = SharedState.GlobalDefinitions.EncryptCodeFunc
+    Public gobjProductClass As clsEncryptCodeFunc = SharedState.GlobalDefinitions.EncryptCodeFunc
     ' 系统信息 (M_Sys_Info)、系统选项 (M_Sys_Option)
-    Public G_HJAccountingSys_sSysInfo As clsSystemInfo = cV0f4diHATHKN6iuuF.GlobalDefinitions.SystemInfo
-    Public clsPublicCommandMethods As clsSystemInfo = cV0f4diHATHKN6iuuF.GlobalDefinitions.SystemInfo
-    Public SysInfo As clsSystemInfo = cV0f4diHATHKN6iuuF.GlobalDefinitions.SystemInfo
-    Public Ini As clsSystemInfo = cV0f4diHATHKN6iuuF.GlobalDefinitions.SystemInfo
-    Public RegStore As clsSystemInfo = cV0f4diHATHKN6iuuF.GlobalDefinitions.SystemInfo
-    Public G_HJAccountingSys_sOptionInfo As clsSystemSetting = cV0f4diHATHKN6iuuF.GlobalDefinitions.SystemSetting
-    Public g_optionInfo As clsSystemSetting = cV0f4diHATHKN6iuuF.GlobalDefinitions.SystemSetting
+    Public G_HJAccountingSys_sSysInfo As clsSystemInfo = SharedState.GlobalDefinitions.SystemInfo
+    Public clsPublicCommandMethods As clsSystemInfo = SharedState.GlobalDefinitions.SystemInfo
+    Public SysInfo As clsSystemInfo = SharedState.GlobalDefinitions.SystemInfo
+    Public Ini As clsSystemInfo = SharedState.GlobalDefinitions.SystemInfo
+    Public RegStore As clsSystemInfo = SharedState.GlobalDefinitions.SystemInfo
+    Public G_HJAccountingSys_sOptionInfo As clsSystemSetting = SharedState.GlobalDefinitions.SystemSetting
+    Public g_optionInfo As clsSystemSetting = SharedState.GlobalDefinitions.SystemSetting
     ' 业务对象
-    Public gMember As clsFamilyMember = cV0f4diHATHKN6iuuF.GlobalDefinitions.FamilyMember
-    Public DbModule As clsFamilyMember = cV0f4diHATHKN6iuuF.GlobalDefinitions.FamilyMember
-    Public gSubject As clsTree = cV0f4diHATHKN6iuuF.GlobalDefinitions.TreeHelper
-    Public g_gainInfo As clsmyClsItemTable = cV0f4diHATHKN6iuuF.GlobalDefinitions.ItemTable
-    Public G_CardTableHandler As clsBankCard = cV0f4diHATHKN6iuuF.GlobalDefinitions.BankCard
-    Public G_CashAccountHandler As clsBankSaveInfo = cV0f4diHATHKN6iuuF.GlobalDefinitions.BankSaveInfo
-    Public Bank_Save_Info As clsBankSaveInfo = cV0f4diHATHKN6iuuF.GlobalDefinitions.BankSaveInfo
-    Public gDataGridViewSetting As clsDataGridViewSetting = cV0f4diHATHKN6iuuF.GlobalDefinitions.DataGridViewSetting
+    Public gMember As clsFamilyMember = SharedState.GlobalDefinitions.FamilyMember
+    Public DbModule As clsFamilyMember = SharedState.GlobalDefinitions.FamilyMember
+    Public gSubject As clsTree = SharedState.GlobalDefinitions.TreeHelper
+    Public g_gainInfo As clsmyClsItemTable = SharedState.GlobalDefinitions.ItemTable
+    Public G_CardTableHandler As clsBankCard = SharedState.GlobalDefinitions.BankCard
+    Public G_CashAccountHandler As clsBankSaveInfo = SharedState.GlobalDefinitions.BankSaveInfo
+    Public Bank_Save_Info As clsBankSaveInfo = SharedState.GlobalDefinitions.BankSaveInfo
+    Public gDataGridViewSetting As clsDataGridViewSetting = SharedState.GlobalDefinitions.DataGridViewSetting
 
     ' 共用的记录集
     Public Property gRs As Object
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.Rs
+            Return SharedState.GlobalDefinitions.Rs
         End Get
         Set(ByVal value As Object)
-            cV0f4diHATHKN6iuuF.GlobalDefinitions.Rs = value
+            SharedState.GlobalDefinitions.Rs = value
         End Set
     End Property
 
     Public Property PubRs As Object
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.Rs
+            Return SharedState.GlobalDefinitions.Rs
         End Get
         Set(ByVal value As Object)
-            cV0f4diHATHKN6iuuF.GlobalDefinitions.Rs = value
+            SharedState.GlobalDefinitions.Rs = value
         End Set
     End Property
 
     Public Property g_Rs As Object
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.Rs
+            Return SharedState.GlobalDefinitions.Rs
         End Get
         Set(ByVal value As Object)
-            cV0f4diHATHKN6iuuF.GlobalDefinitions.Rs = value
+            SharedState.GlobalDefinitions.Rs = value
         End Set
     End Property
 
     Public Property gRecordSet As Object
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.Rs
+            Return SharedState.GlobalDefinitions.Rs
         End Get
         Set(ByVal value As Object)
-            cV0f4diHATHKN6iuuF.GlobalDefinitions.Rs = value
+            SharedState.GlobalDefinitions.Rs = value
         End Set
     End Property
 
@@ -95,7 +95,7 @@ Partial Module Public_Main
 
 #Region "是否为空 (gfIsBlank: Nothing、DBNull、空字符串为空；空格不算空)"
     Public Function IsEmptyValue(ByVal Value As Object) As Boolean
-        Return afPP5F3PPY0qOlwCnf.modPublic_System.gfIsBlank(Value)
+        Return SystemRoutines.modPublic_System.gfIsBlank(Value)
     End Function
 
     Public Function Is_Empty_Value(ByVal Value As Object) As Boolean
@@ -175,7 +175,7 @@ Partial Module Public_Main
 
     ' 金额文字："1,900.00" (2 位) 或 "1,900.0000"
     Public Function Format_Amount(ByVal Value As Object, Optional ByVal Digits As Integer = 4) As Object
-        Return afPP5F3PPY0qOlwCnf.modPublic_System.gfStr2Deci(Value, Digits)
+        Return SystemRoutines.modPublic_System.gfStr2Deci(Value, Digits)
     End Function
 
     Public Function Format_Num(ByVal Value As Object, Optional ByVal Digits As Integer = 4) As Object
@@ -199,7 +199,7 @@ Partial Module Public_Main
 
     ' 检查文本框中的数字是否在范围内 (空值通过)
     Public Function CheckNumberRange(ByVal ctrl As Object, Optional ByVal MinValue As Double = -1, Optional ByVal MaxValue As Double = -1) As Boolean
-        Return afPP5F3PPY0qOlwCnf.modPublic_System.gfValidateDouble(ctrl, MinValue, MaxValue)
+        Return SystemRoutines.modPublic_System.gfValidateDouble(ctrl, MinValue, MaxValue)
     End Function
 
     Public Function Check_Number_Range(ByVal ctrl As Object, Optional ByVal MinValue As Double = -1, Optional ByVal MaxValue As Double = -1) As Boolean
@@ -215,7 +215,7 @@ Partial Module Public_Main
     Public Function FormatDate(ByVal Value As Object, Optional ByVal FormatText As String = "yyyy-MM-dd") As String
         If IsEmptyValue(Value) Then Return ""
         If IsEmptyValue(FormatText) Then FormatText = "yyyy-MM-dd"
-        Return afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.ifDate(CStr(Value), FormatText)
+        Return SystemRoutines.AppRoutines.ifDate(CStr(Value), FormatText)
     End Function
 
     Public Function FormatDateString(ByVal Value As Object, Optional ByVal FormatText As String = "yyyy-MM-dd") As String
@@ -252,7 +252,7 @@ Partial Module Public_Main
 
     ' 日期和时间："yyyy-MM-dd HH:mm:ss"
     Public Function Format_Date_Time(ByVal Value As Object) As String
-        Return afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.IfH(Value)
+        Return SystemRoutines.AppRoutines.IfH(Value)
     End Function
 
     Public Function FormatTime(ByVal Value As Object) As String
@@ -262,7 +262,7 @@ Partial Module Public_Main
 
 #Region "控件的值 (去掉前后空格和不安全的字符)"
     Public Function Get_Control_Value(ByVal ctrl As Object) As String
-        Return afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.GetSafeText(ctrl)
+        Return SystemRoutines.AppRoutines.GetSafeText(ctrl)
     End Function
 
     Public Function GetControlValue(ByVal ctrl As Object) As String
@@ -285,7 +285,7 @@ Partial Module Public_Main
 #Region "窗体"
     ' 以 MDI 子窗体打开 (最大化)
     Public Sub OpenForm(ByVal frm As Object)
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.kFRxIdMikOt(frm)
+        FormManagement.FormRoutines.ShowFormAsMdiChild(frm)
     End Sub
 
     Public Sub ShowMdiChild(ByVal frm As Object)
@@ -294,7 +294,7 @@ Partial Module Public_Main
 
     ' 打开窗体：模式对话框，或 modeless 为 True 时非模式
     Public Sub ShowChildForm(ByVal frm As Object, Optional ByVal modeless As Boolean = False)
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.J5lxIZSRNlv(frm, modeless)
+        FormManagement.FormRoutines.ShowFormModalOrModeless(frm, modeless)
     End Sub
 
     Public Sub Show_Child_Form(ByVal frm As Object, Optional ByVal modeless As Boolean = False)
@@ -303,7 +303,7 @@ Partial Module Public_Main
 
     ' 以对话框打开
     Public Sub ShowForm(ByVal frm As Object)
-        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.a6pxIhqxyWe(frm)
+        FormManagement.FormRoutines.ShowFormAsDialog(frm)
     End Sub
 
     Public Sub Show_Form(ByVal frm As Object)
@@ -315,12 +315,12 @@ Partial Module Public_Main
     End Sub
 
     Public Sub Set_Form_Style(ByVal frm As Object)
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.SetFormStyle(frm)
+        AppModules.AppFunctions.SetFormStyle(frm)
     End Sub
 
     ' 数字键盘 (计算器)
     Public Sub Show_Calculator(ByVal frm As Object, ByVal txt As Object, Optional ByVal yOffset As Integer = 0, Optional ByVal xOffset As Integer = 0)
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.ShowNumberKeyboard(frm, txt, yOffset, xOffset)
+        AppModules.AppFunctions.ShowNumberKeyboard(frm, txt, yOffset, xOffset)
     End Sub
 
     Public Sub Open_Link(ByVal Link As String)
@@ -335,19 +335,19 @@ Partial Module Public_Main
 
 #Region "用户、注册、数据库"
     Public Function User_Operation_Allowed(ByVal FormName As Object) As Boolean
-        Return cV0f4diHATHKN6iuuF.GlobalDefinitions.UserInfo.User_Operation_Allowed(FormName)
+        Return SharedState.GlobalDefinitions.UserInfo.User_Operation_Allowed(FormName)
     End Function
 
     Public Function User_Cmd_Operation_Allowed(ByVal CmdName As Object, ByVal FormName As Object) As Boolean
-        Return cV0f4diHATHKN6iuuF.GlobalDefinitions.UserInfo.User_Cmd_Operation_Allowed(CmdName, FormName)
+        Return SharedState.GlobalDefinitions.UserInfo.User_Cmd_Operation_Allowed(CmdName, FormName)
     End Function
 
     Public Function IsUserLoggedIn() As Boolean
-        Return afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.IsUserAuthorized()
+        Return SystemRoutines.AppRoutines.IsUserAuthorized()
     End Function
 
     Public Function Is_Registered() As Boolean
-        Return cV0f4diHATHKN6iuuF.GlobalDefinitions.ProductRegInfo.Product_Is_Registration()
+        Return SharedState.GlobalDefinitions.ProductRegInfo.Product_Is_Registration()
     End Function
 
     ' 数据库文件是否存在
@@ -388,16 +388,16 @@ Partial Module Public_Main
 
     ' 把凭证文件复制到程序的凭证目录，返回其相对路径
     Public Function Copy_Voucher_File(ByVal SourceFile As Object, ByVal Id As Object, ByVal FileDate As Date) As String
-        Return afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.FpRrRMpDsfH(SourceFile, Id, FileDate)
+        Return SystemRoutines.AppRoutines.CopyVoucherImageFile(SourceFile, Id, FileDate)
     End Function
 
     Public Function gWeek(ByVal y As Object, ByVal m As Object, ByVal d As Object) As Object
-        Return cV0f4diHATHKN6iuuF.GlobalDefinitions.HuangLi.gWeek(y, m, d)
+        Return SharedState.GlobalDefinitions.HuangLi.gWeek(y, m, d)
     End Function
 
     ' 是否闰年 (公历或儒略历)
     Public Function isRunNian(ByVal y As Object, ByVal m As Object, ByVal d As Object) As Object
-        Return cV0f4diHATHKN6iuuF.GlobalDefinitions.HuangLi.isRunNian(y, m, d)
+        Return SharedState.GlobalDefinitions.HuangLi.isRunNian(y, m, d)
     End Function
 #End Region
 

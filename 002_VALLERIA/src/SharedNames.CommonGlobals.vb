@@ -14,20 +14,20 @@ Namespace Common
 
         ' 窗体淡入淡出
         Public Sub AnimateForm(ByVal frm As Object, Optional ByVal LoadKey As Object = "")
-            ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.SetFormStyle(frm, LoadKey)
+            AppModules.AppFunctions.SetFormStyle(frm, LoadKey)
         End Sub
 
         Public Sub SetLoc(ByVal frm As Object, ByVal X As Integer, ByVal Y As Integer)
-            ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.SetFormLocation(frm, X, Y)
+            AppModules.AppFunctions.SetFormLocation(frm, X, Y)
         End Sub
 
         ' 拖动窗体：按下鼠标时记下位置，移动时让窗体跟随 (并停靠在屏幕边缘)
         Public Sub DragForm(ByVal X As Integer, ByVal Y As Integer)
-            afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.SetModuleParams(X, Y)
+            SystemRoutines.AppRoutines.SetModuleParams(X, Y)
         End Sub
 
         Public Sub MoveThisForm(ByVal frm As Object, ByVal button As MouseButtons, ByVal X As Integer, ByVal Y As Integer, Optional ByVal isCanExchange As Boolean = True, Optional ByVal IsSuper As Boolean = False)
-            afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.MoveDockedForm(frm, button, X, Y, isCanExchange, IsSuper)
+            SystemRoutines.AppRoutines.MoveDockedForm(frm, button, X, Y, isCanExchange, IsSuper)
         End Sub
 
         ' 打印控件 (图表) 的图像
@@ -66,7 +66,7 @@ Namespace Common
     Class PubFunc
         ' 文本框中的数字显示为 "1,900.0000"
         Public Shared Sub set_text_format(ByVal txt As Object)
-            afPP5F3PPY0qOlwCnf.modPublic_System.txtSetCurrency(txt)
+            SystemRoutines.modPublic_System.txtSetCurrency(txt)
         End Sub
 
         Public Shared Function round_value(ByVal Value As Object, Optional ByVal Digits As Integer = 2) As Double
@@ -138,7 +138,7 @@ Namespace Common
         End Function
 
         Public Shared Sub FormatAmount(ByVal txt As Object)
-            afPP5F3PPY0qOlwCnf.modPublic_System.txtSetCurrency(txt)
+            SystemRoutines.modPublic_System.txtSetCurrency(txt)
         End Sub
 
         Public Shared Sub ActivateControl(ByVal frm As Object, ByVal ctrl As Object, Optional ByVal yOffset As Integer = 0, Optional ByVal xOffset As Integer = 0)
@@ -224,7 +224,7 @@ Namespace Common
 
         Public Shared Sub ShowUploadBaseFrm(ByVal relativePath As Object, ByVal filter As Object, ByVal title As Object, ByVal initialDir As Object, ByVal caption As Object, _
                                             ByVal dialog As Object, ByVal txt As Object, ByVal pic As Object, ByVal frm As Object)
-            ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.jmixHarDxOM(relativePath, filter, title, initialDir, caption, dialog, txt, pic, frm)
+            AppModules.AppFunctions.SelectVoucherImage(relativePath, filter, title, initialDir, caption, dialog, txt, pic, frm)
         End Sub
     End Class
 
@@ -267,6 +267,6 @@ End Namespace
 Class Functions
     ' 窗体靠屏幕左 (或右) 边显示
     Public Shared Sub FormPosition(ByVal frm As Object, ByVal X As Integer)
-        ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.SetChildFormLocation(frm, X)
+        AppModules.AppFunctions.SetChildFormLocation(frm, X)
     End Sub
 End Class

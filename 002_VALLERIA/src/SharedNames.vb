@@ -69,7 +69,7 @@ Namespace AppCommon
         End Function
 
         Public Shared Sub ShowLoginForm()
-            ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.ShowLoginForm()
+            AppModules.AppFunctions.ShowLoginForm()
         End Sub
 
         Public Shared Sub OpenLinkFile(ByVal Link As String)
@@ -166,8 +166,8 @@ Class PublicVar
     Public Shared gHuangLi As clsHuangLi = HuangLi
     Public Shared DgvSetting As clsDataGridViewSetting = DataGridViewSetting
     Public Shared OilTable As clsMeterInfo = MeterInfo
-    Public Const gDbBusy As Integer = IvMVFjmINM6r8NkuBh.W3KxIjljZHT
-    Public Const gDbIdle As Integer = IvMVFjmINM6r8NkuBh.QvpxIm4wTG7
+    Public Const gDbBusy As Integer = RuntimeState.DatabaseStateBusy
+    Public Const gDbIdle As Integer = RuntimeState.DatabaseStateIdle
     Public Shared Property gRs As Object
         Get
             Return GlobalDefinitions.Rs
@@ -186,10 +186,10 @@ Class PublicVar
     End Property
     Public Shared Property gDbState As Integer
         Get
-            Return IvMVFjmINM6r8NkuBh.itNxIP9sBoT
+            Return RuntimeState.DatabaseState
         End Get
         Set(ByVal value As Integer)
-            IvMVFjmINM6r8NkuBh.itNxIP9sBoT = value
+            RuntimeState.DatabaseState = value
         End Set
     End Property
 End Class
@@ -251,12 +251,12 @@ Class ModFunction
 
     ' 清理窗体上各输入框的文字
     Public Shared Sub Form_Text_Trim(ByVal frm As Object)
-        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.CleanFormControls(frm)
+        SystemRoutines.AppRoutines.CleanFormControls(frm)
     End Sub
 
     ' 有超长的输入时为 True
     Public Shared Function Check_Form_Input(ByVal frm As Object) As Boolean
-        Return afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.CheckTextLength(frm)
+        Return SystemRoutines.AppRoutines.CheckTextLength(frm)
     End Function
 
     Public Shared Sub CloseConnection()
@@ -304,10 +304,10 @@ Class ModGlobal
 
     Public Shared Property g_Fee_Rate As Object
         Get
-            Return IvMVFjmINM6r8NkuBh.wYJxIp79XRg
+            Return RuntimeState.FeeRate
         End Get
         Set(ByVal value As Object)
-            IvMVFjmINM6r8NkuBh.wYJxIp79XRg = value
+            RuntimeState.FeeRate = value
         End Set
     End Property
 
@@ -353,10 +353,10 @@ Class GlobalModule
 
     Public Shared Property LunarSetting As String
         Get
-            Return IvMVFjmINM6r8NkuBh.RV4xIzpKZ1e
+            Return RuntimeState.GanZhiCalcMethod
         End Get
         Set(ByVal value As String)
-            IvMVFjmINM6r8NkuBh.RV4xIzpKZ1e = value
+            RuntimeState.GanZhiCalcMethod = value
         End Set
     End Property
 End Class
@@ -460,7 +460,7 @@ Class PublicModule
 
         Public Shared ReadOnly Property StartupProgressValue As Integer
             Get
-                Return IvMVFjmINM6r8NkuBh.vvNx3eAped5
+                Return RuntimeState.StartupPercent
             End Get
         End Property
     End Class
@@ -515,7 +515,7 @@ Namespace Utilities
         End Function
 
         Public Shared Function CheckNumberInput(ByVal ctrl As Object, Optional ByVal MinValue As Double = -1, Optional ByVal MaxValue As Double = -1, Optional ByVal Text As String = "", Optional ByVal n As Boolean = False, Optional ByVal o As Boolean = False) As Boolean
-            Return ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.hhpxgxoe5VM(ctrl, MinValue, MaxValue, Text, n, o)
+            Return AppModules.AppFunctions.ValidateNumberRange(ctrl, MinValue, MaxValue, Text, n, o)
         End Function
     End Class
 

@@ -78,13 +78,13 @@ Partial Public Class clsBankSaveInfo
     Private Class modMain
         Public Shared ReadOnly Property gstrPresentMember As String
             Get
-                Return cV0f4diHATHKN6iuuF.GlobalDefinitions.LoginName
+                Return SharedState.GlobalDefinitions.LoginName
             End Get
         End Property
 
         Public Shared ReadOnly Property gdbLogLink As clsDatabaseLink
             Get
-                Return cV0f4diHATHKN6iuuF.GlobalDefinitions.DatabaseLink
+                Return SharedState.GlobalDefinitions.DatabaseLink
             End Get
         End Property
     End Class
@@ -94,37 +94,37 @@ Partial Public Class clsBankSaveInfo
     ''' </summary>
     Private ReadOnly Property gdbconn As clsFinanceStateAnalysis
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.FinanceStateAnalysis
+            Return SharedState.GlobalDefinitions.FinanceStateAnalysis
         End Get
     End Property
 
     Private ReadOnly Property objSqlClass As clsHuangLi
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.HuangLi
+            Return SharedState.GlobalDefinitions.HuangLi
         End Get
     End Property
 
     Private ReadOnly Property objSystemInfo As clsSystemInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.SystemInfo
+            Return SharedState.GlobalDefinitions.SystemInfo
         End Get
     End Property
 
     Private ReadOnly Property gclsBankCardInfo As clsBankCard
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.BankCard
+            Return SharedState.GlobalDefinitions.BankCard
         End Get
     End Property
 
     Private ReadOnly Property gclsIncomeInfo As clsIncomeInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.IncomeInfo
+            Return SharedState.GlobalDefinitions.IncomeInfo
         End Get
     End Property
 
     Private ReadOnly Property gUserName As String
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.LoginName
+            Return SharedState.GlobalDefinitions.LoginName
         End Get
     End Property
 
@@ -133,7 +133,7 @@ Partial Public Class clsBankSaveInfo
     ''' </summary>
     Private ReadOnly Property gCurrentRate As Double
         Get
-            Return afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.currentBankSavingRate
+            Return SystemRoutines.AppRoutines.currentBankSavingRate
         End Get
     End Property
 
@@ -145,7 +145,7 @@ Partial Public Class clsBankSaveInfo
 
     Private ReadOnly Property gInterestTaxRate As Double
         Get
-            Return afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.currentBankTaxRate
+            Return SystemRoutines.AppRoutines.currentBankTaxRate
         End Get
     End Property
 

@@ -9,7 +9,7 @@ Partial Public Class clsBankWithdrawInfo
     ''' The program's hidden strings, by number.
     ''' </summary>
     Private Function msgnew(ByVal id As Integer) As String
-        Return d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(id)
+        Return StringLookup.HiddenStringTable.GetHiddenText(id)
     End Function
 
     ''' <summary>

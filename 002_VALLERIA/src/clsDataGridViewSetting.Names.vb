@@ -47,7 +47,7 @@ Partial Public Class clsDataGridViewSetting
     Private Class cv_Business
         Public Shared ReadOnly Property IV_Holidy As clsHoliday
             Get
-                Return cV0f4diHATHKN6iuuF.GlobalDefinitions.Holiday
+                Return SharedState.GlobalDefinitions.Holiday
             End Get
         End Property
     End Class

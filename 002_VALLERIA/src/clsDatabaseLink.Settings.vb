@@ -8,7 +8,7 @@ Partial Public Class clsDatabaseLink
     ''' The program's database file: AppPath &amp; DbFolder &amp; DbName &amp; DbExtension, that is
     ''' &lt;program folder&gt;\DB\HKSDB.jaltazo.
     ''' </summary>
-    Public Shared MainDbPath As String = cV0f4diHATHKN6iuuF.GlobalDefinitions.AppPath & cV0f4diHATHKN6iuuF.GlobalDefinitions.DbFolder & cV0f4diHATHKN6iuuF.GlobalDefinitions.DbName & cV0f4diHATHKN6iuuF.GlobalDefinitions.DbExtension
+    Public Shared MainDbPath As String = SharedState.GlobalDefinitions.AppPath & SharedState.GlobalDefinitions.DbFolder & SharedState.GlobalDefinitions.DbName & SharedState.GlobalDefinitions.DbExtension
     ''' <summary>
     ''' The file the next connection opens. It is the main database unless a caller switches it.
     ''' </summary>
@@ -66,7 +66,7 @@ Partial Public Class clsDatabaseLink
     ''' </summary>
     Private ReadOnly Property RegCoder As clsEncryptCodeFunc
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.EncryptCodeFunc
+            Return SharedState.GlobalDefinitions.EncryptCodeFunc
         End Get
     End Property
 
@@ -75,7 +75,7 @@ Partial Public Class clsDatabaseLink
     ''' </summary>
     Protected ReadOnly Property OpRecord As clsSystemLogRecord
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.SystemLogRecord
+            Return SharedState.GlobalDefinitions.SystemLogRecord
         End Get
     End Property
 

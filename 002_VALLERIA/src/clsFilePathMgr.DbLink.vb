@@ -7,7 +7,7 @@ Partial Public Class clsFilePathMgr
         Public Shared ReadOnly gobjDBLink As New DBLinkObjects
 
         Public Class DBLinkObjects
-            Public objDbApi As clsDatabaseLink = cV0f4diHATHKN6iuuF.GlobalDefinitions.DatabaseLink
+            Public objDbApi As clsDatabaseLink = SharedState.GlobalDefinitions.DatabaseLink
             Public objRecordset As Object
         End Class
     End Class

@@ -8,31 +8,31 @@ Partial Public Class clsFinanceStateAnalysis
 
     Private ReadOnly Property ADO_DB As clsDatabaseLink
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.DatabaseLink
+            Return SharedState.GlobalDefinitions.DatabaseLink
         End Get
     End Property
 
     Private ReadOnly Property Bank_Saving As clsBankSaveInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.BankSaveInfo
+            Return SharedState.GlobalDefinitions.BankSaveInfo
         End Get
     End Property
 
     Private ReadOnly Property Deposit_Calc As clsFixedAssetsInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.FixedAssetsInfo
+            Return SharedState.GlobalDefinitions.FixedAssetsInfo
         End Get
     End Property
 
     Private ReadOnly Property Item_Info As clsmyClsItemTable
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.ItemTable
+            Return SharedState.GlobalDefinitions.ItemTable
         End Get
     End Property
 
     Private ReadOnly Property DGV_Setting As clsDataGridViewSetting
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.DataGridViewSetting
+            Return SharedState.GlobalDefinitions.DataGridViewSetting
         End Get
     End Property
 

@@ -5,7 +5,7 @@ Partial Public Class clsFixedAssetsInfo
 
     Private ReadOnly Property DateTools As clsHuangLi
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.HuangLi
+            Return SharedState.GlobalDefinitions.HuangLi
         End Get
     End Property
 

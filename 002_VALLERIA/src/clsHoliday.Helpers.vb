@@ -74,7 +74,7 @@ Partial Public Class clsHoliday
 
         Public Shared ReadOnly Property LunarCalendar As clsHuangLi
             Get
-                Return cV0f4diHATHKN6iuuF.GlobalDefinitions.HuangLi
+                Return SharedState.GlobalDefinitions.HuangLi
             End Get
         End Property
     End Class
@@ -86,10 +86,10 @@ Partial Public Class clsHoliday
         Public Shared bNoProgress As Boolean
         Public Shared Property aryAllHoliday As Object
             Get
-                Return afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.m_HolidayInfoArr
+                Return SystemRoutines.AppRoutines.m_HolidayInfoArr
             End Get
             Set(ByVal value As Object)
-                afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.m_HolidayInfoArr = value
+                SystemRoutines.AppRoutines.m_HolidayInfoArr = value
             End Set
         End Property
         Public Shared aryStdHoliday As Object
@@ -97,19 +97,19 @@ Partial Public Class clsHoliday
 
         Public Shared ReadOnly Property objDatabase As clsDatabaseLink
             Get
-                Return cV0f4diHATHKN6iuuF.GlobalDefinitions.DatabaseLink
+                Return SharedState.GlobalDefinitions.DatabaseLink
             End Get
         End Property
 
         Public Shared ReadOnly Property objHoliday As clsHoliday
             Get
-                Return cV0f4diHATHKN6iuuF.GlobalDefinitions.Holiday
+                Return SharedState.GlobalDefinitions.Holiday
             End Get
         End Property
 
         Public Shared ReadOnly Property objSysHoliday As clsHuangLi
             Get
-                Return cV0f4diHATHKN6iuuF.GlobalDefinitions.HuangLi
+                Return SharedState.GlobalDefinitions.HuangLi
             End Get
         End Property
     End Class

@@ -15,7 +15,7 @@ End Class
 Friend NotInheritable Class gc_lang
 
     Public Shared Function GetString(ByVal id As Integer) As String
-        Return d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(id)
+        Return StringLookup.HiddenStringTable.GetHiddenText(id)
     End Function
 
 End Class

@@ -12,29 +12,29 @@ Partial Public Class clsHuangLi
         Dim c As Char
 
         If Not IsNumeric(d) Then
-            LunarMonthName = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(112016)
+            LunarMonthName = StringLookup.HiddenStringTable.GetHiddenText(112016)
             Exit Function
         End If
         n = Math.Abs(d)
-        h = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(112032)
+        h = StringLookup.HiddenStringTable.GetHiddenText(112032)
         ' Index (n-1) Mod 10 serves both 1-10 and the units of 13+, e.g. 3 and 13 both read index
         ' 2.
         c = h((n - 1) Mod 10)
         m = c    '第一位直接读出1,2...9
         If n > 10 Then
             If n = 11 Then
-                m = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(112056)
+                m = StringLookup.HiddenStringTable.GetHiddenText(112056)
             ElseIf n = 12 Then
-                m = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(112062)
+                m = StringLookup.HiddenStringTable.GetHiddenText(112062)
             Else
-                m = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(112068) & c
+                m = StringLookup.HiddenStringTable.GetHiddenText(112068) & c
             End If
         End If
         If n = 1 Then
-            m = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(112074)
+            m = StringLookup.HiddenStringTable.GetHiddenText(112074)
         End If
         If d < 0 Then
-            m = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(112080) & m
+            m = StringLookup.HiddenStringTable.GetHiddenText(112080) & m
         End If
         LunarMonthName = m
     End Function
@@ -42,28 +42,28 @@ Partial Public Class clsHuangLi
 
         Dim h, m As String
 
-        h = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(112086)
+        h = StringLookup.HiddenStringTable.GetHiddenText(112086)
         ' Index 10 onward holds the tens prefix, 0-9 the units; 23 reads h(12) & h(3).
         m = h(Math.Floor(d / 10) + 10) & h((d Mod 10))
         If d = 10 Then
-            m = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(112132)
+            m = StringLookup.HiddenStringTable.GetHiddenText(112132)
         End If
         LunarDayName = m
     End Function
     Private Function PairText(ByVal d)
         ' d is 1-based with two characters per entry: d=3 takes characters 4-5.
-        PairText = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(112140).Substring((2 * d) - 2, 2)
+        PairText = StringLookup.HiddenStringTable.GetHiddenText(112140).Substring((2 * d) - 2, 2)
     End Function
     Private Function SignText(ByVal d)
         ' Only -1 raises a message box before returning; any value but 1, zero included, gets the
         ' third label.
         If d = -1 Then
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(112240))
-            SignText = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(112320)
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(112240))
+            SignText = StringLookup.HiddenStringTable.GetHiddenText(112320)
         ElseIf d = 1 Then
-            SignText = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(112330)
+            SignText = StringLookup.HiddenStringTable.GetHiddenText(112330)
         Else
-            SignText = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(112340)
+            SignText = StringLookup.HiddenStringTable.GetHiddenText(112340)
         End If
     End Function
 
@@ -73,9 +73,9 @@ Partial Public Class clsHuangLi
         ' Multiplying by 1 forces a numeric compare; input matching neither branch returns an
         ' empty string.
         If d * 1 = 1 Then
-            yuanren = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(112350) & DayFractionToTime(e) & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(112360)
+            yuanren = StringLookup.HiddenStringTable.GetHiddenText(112350) & DayFractionToTime(e) & StringLookup.HiddenStringTable.GetHiddenText(112360)
         ElseIf (d = 15 Or d = 16) And e * 1 > 0 Then
-            yuanren = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(112366) & DayFractionToTime(e) & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(112376)
+            yuanren = StringLookup.HiddenStringTable.GetHiddenText(112366) & DayFractionToTime(e) & StringLookup.HiddenStringTable.GetHiddenText(112376)
         End If
         YuanRenText = yuanren
     End Function
@@ -83,13 +83,13 @@ Partial Public Class clsHuangLi
         Dim h As String
         h = ""
         If d = 1 Then
-            h = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(112382)
+            h = StringLookup.HiddenStringTable.GetHiddenText(112382)
         End If
         If d = 2 Then
-            h = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(112390)
+            h = StringLookup.HiddenStringTable.GetHiddenText(112390)
         End If
         If d = 3 Then
-            h = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(112400)
+            h = StringLookup.HiddenStringTable.GetHiddenText(112400)
         End If
         KindText = h
     End Function

@@ -43,10 +43,10 @@ Partial Public Class clsHuangLi
         ' If this year's new-year date comes back empty, the previous lunar year's date is
         ' used instead. If both are empty, the new-year year, month and day stay 0.
         newYearDate = getSolarDateNewNongLiYear(lunarYear)
-        If ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(newYearDate) Then
+        If AppModules.AppFunctions.IsEmptyOrDbNull(newYearDate) Then
             newYearDate = getSolarDateNewNongLiYear(lunarYear - 1)
         End If
-        If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(newYearDate) Then
+        If Not AppModules.AppFunctions.IsEmptyOrDbNull(newYearDate) Then
             newYearFields = Split(newYearDate, " ")
             signChar = Mid(newYearDate, 1, 1)
             newYearMonth = newYearFields(1)
@@ -85,7 +85,7 @@ Partial Public Class clsHuangLi
             prevLiChunParts(0) = prevLiChunParts(0) * -1
         End If
 
-        If Not ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(newYearDate) Then
+        If Not AppModules.AppFunctions.IsEmptyOrDbNull(newYearDate) Then
             If Mid(newYearDate, 1, 1) = "" Then
                 dateText = Mid(newYearDate, 2, Len(newYearDate) - 1)
             Else

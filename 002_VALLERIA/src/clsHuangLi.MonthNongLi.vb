@@ -24,15 +24,15 @@ Partial Public Class clsHuangLi
 
         ' A leading sign marks a negative year; the input must hold year, month, day and hour
         ' fields.
-        If sSign = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(215532) Then
+        If sSign = StringLookup.HiddenStringTable.GetHiddenText(215532) Then
             sYear = Right(lDate, Len(lDate) - 1) '//负历年
-            negParts = Split(sYear, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(215538))
+            negParts = Split(sYear, StringLookup.HiddenStringTable.GetHiddenText(215538))
             sYear = CStr(CDbl(negParts(0)) * -1)
             sMonth = negParts(1) '//月
             sDay = negParts(2) '//日
             sHour = negParts(3) '//时辰
         Else
-            dateParts = Split(CType(lDate, String), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(215544))
+            dateParts = Split(CType(lDate, String), StringLookup.HiddenStringTable.GetHiddenText(215544))
             sYear = dateParts(0) '//公历年
             sMonth = dateParts(1) '//月
             sDay = dateParts(2) '//日
@@ -64,7 +64,7 @@ Partial Public Class clsHuangLi
 
         sResult = ""
         For idx = 0 To UBound(lunDays)
-            sResult &= getLunMonName(lunMonths(idx)) & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(215550) & getLunDayName(lunDays(idx)) & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(215556)
+            sResult &= getLunMonName(lunMonths(idx)) & StringLookup.HiddenStringTable.GetHiddenText(215550) & getLunDayName(lunDays(idx)) & StringLookup.HiddenStringTable.GetHiddenText(215556)
         Next
         If Not modPublic.IsEmptyText(sResult) Then
             ' Drops the separator added after the last day.
@@ -91,15 +91,15 @@ Partial Public Class clsHuangLi
         sHour = ""
 
         sSign = Left(tDate, 1)        '//公历年或负历年
-        If sSign = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(215562) Then
+        If sSign = StringLookup.HiddenStringTable.GetHiddenText(215562) Then
             sYear = Right(tDate, Len(tDate) - 1) '//负历年
-            negParts = Split(sYear, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(215568))
+            negParts = Split(sYear, StringLookup.HiddenStringTable.GetHiddenText(215568))
             sYear = CStr(CDbl(negParts(0)) * -1)
             sMonth = negParts(1) '//月
             sDay = negParts(2) '//日
             sHour = negParts(3) '//时辰
         Else
-            dateParts = Split(CType(tDate, String), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(215574))
+            dateParts = Split(CType(tDate, String), StringLookup.HiddenStringTable.GetHiddenText(215574))
             sYear = dateParts(0) '//公历年
             sMonth = dateParts(1) '//月
             sDay = dateParts(2) '//日
@@ -169,7 +169,7 @@ Partial Public Class clsHuangLi
             day2 = day2 - nDays
         End If
 
-        sTerm1 = getJieQiName(dTerm1) & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(215692) & formatTime(getTimeOfDay(jd1)) & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(215698)
+        sTerm1 = getJieQiName(dTerm1) & StringLookup.HiddenStringTable.GetHiddenText(215692) & formatTime(getTimeOfDay(jd1)) & StringLookup.HiddenStringTable.GetHiddenText(215698)
 
         ' October 1582 is the month of the calendar change; the first term is dropped and the
         ' second is placed on day 22.
@@ -178,7 +178,7 @@ Partial Public Class clsHuangLi
             day2 = 22
         End If
 
-        sTerm2 = getJieQiName(dTerm2) & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(215704) & formatTime(getTimeOfDay(jd2)) & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(215710)
+        sTerm2 = getJieQiName(dTerm2) & StringLookup.HiddenStringTable.GetHiddenText(215704) & formatTime(getTimeOfDay(jd2)) & StringLookup.HiddenStringTable.GetHiddenText(215710)
 
         sResult = ""
         ' The first term wins when both match; a date with no term gives an empty string.

@@ -1,5 +1,5 @@
 Imports Microsoft.VisualBasic.CompilerServices
-Imports d5N5F4RpdWOUL186dq
+Imports StringLookup
 Partial Public Class clsHuangLi
     Private Function ShuJiuText(ByVal d, ByVal e, ByVal h)
 
@@ -43,9 +43,9 @@ Partial Public Class clsHuangLi
         arrHL(3) = ""
         arrHL(4) = ""
         arrHL(5) = ""
-        arrHL(6) = tP2EFTTpDdevTJcmwC.zbPxagZoIwl(108844)
+        arrHL(6) = HiddenStringTable.GetHiddenText(108844)
         arrHL(7) = ""
-        arrHL(8) = tP2EFTTpDdevTJcmwC.zbPxagZoIwl(108850)
+        arrHL(8) = HiddenStringTable.GetHiddenText(108850)
         arrHL(9) = ""
         arrHL(10) = ""
         arrHL(11) = ""
@@ -65,24 +65,24 @@ Partial Public Class clsHuangLi
 
         strFulltime = ""
         iToday = D0(d, e, h)
-        iGan = Mod10(GetDayCycleIndex(d, e, h, 0, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(108860), False))
-        iZhi = Mod12(GetDayCycleIndex(d, e, h, 0, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(108882), False))
+        iGan = Mod10(GetDayCycleIndex(d, e, h, 0, HiddenStringTable.GetHiddenText(108860), False))
+        iZhi = Mod12(GetDayCycleIndex(d, e, h, 0, HiddenStringTable.GetHiddenText(108882), False))
 
         ' The Math member is resolved by name at run time, so an unmatched name throws then, not
         ' at compile time.
-        iJieQi11 = NewLateBinding.LateGet(Nothing, GetType(Math), tP2EFTTpDdevTJcmwC.zbPxagZoIwl(108904), New Object() {SolarTermDayOfYear(d, 11, 1)}, Nothing, Nothing, Nothing)
+        iJieQi11 = NewLateBinding.LateGet(Nothing, GetType(Math), HiddenStringTable.GetHiddenText(108904), New Object() {SolarTermDayOfYear(d, 11, 1)}, Nothing, Nothing, Nothing)
         ' The term-13 check below is reached only when this term-11 window and the stem test both
         ' hold.
         If iToday >= iJieQi11 And iToday < iJieQi11 + 10 And iGan = 3 Then
-            strFulltime &= tP2EFTTpDdevTJcmwC.zbPxagZoIwl(108918)
-            iJieQi13 = NewLateBinding.LateGet(Nothing, GetType(Math), tP2EFTTpDdevTJcmwC.zbPxagZoIwl(108926), New Object() {SolarTermDayOfYear(d, 13, 1)}, Nothing, Nothing, Nothing)
+            strFulltime &= HiddenStringTable.GetHiddenText(108918)
+            iJieQi13 = NewLateBinding.LateGet(Nothing, GetType(Math), HiddenStringTable.GetHiddenText(108926), New Object() {SolarTermDayOfYear(d, 13, 1)}, Nothing, Nothing, Nothing)
             If iToday >= iJieQi13 And iToday < iJieQi13 + 12 And iZhi = 8 Then
-                strFulltime &= tP2EFTTpDdevTJcmwC.zbPxagZoIwl(108940)
+                strFulltime &= HiddenStringTable.GetHiddenText(108940)
             End If
         End If
 
-        iJieQi12 = NewLateBinding.LateGet(Nothing, GetType(Math), tP2EFTTpDdevTJcmwC.zbPxagZoIwl(108948), New Object() {SolarTermDayOfYear(d, 12, 1)}, Nothing, Nothing, Nothing)
-        iJieQi15 = NewLateBinding.LateGet(Nothing, GetType(Math), tP2EFTTpDdevTJcmwC.zbPxagZoIwl(108962), New Object() {SolarTermDayOfYear(d, 15, 1)}, Nothing, Nothing, Nothing)
+        iJieQi12 = NewLateBinding.LateGet(Nothing, GetType(Math), HiddenStringTable.GetHiddenText(108948), New Object() {SolarTermDayOfYear(d, 12, 1)}, Nothing, Nothing, Nothing)
+        iJieQi15 = NewLateBinding.LateGet(Nothing, GetType(Math), HiddenStringTable.GetHiddenText(108962), New Object() {SolarTermDayOfYear(d, 15, 1)}, Nothing, Nothing, Nothing)
         ' Brings the day stem into 1..10 (VB Mod keeps the sign of the dividend), e.g. iGan 3
         ' gives -3, then 7. iGengDay is then iFirst - 1 days before today, so iGan 7 gives today
         ' itself.
@@ -92,23 +92,23 @@ Partial Public Class clsHuangLi
         End If
         iGengDay = iToday - iFirst + 1
         If iGengDay >= iJieQi12 + 20 And iGengDay < iJieQi12 + 30 Then
-            strFulltime &= tP2EFTTpDdevTJcmwC.zbPxagZoIwl(108976) & iFirst & tP2EFTTpDdevTJcmwC.zbPxagZoIwl(108986)
+            strFulltime &= HiddenStringTable.GetHiddenText(108976) & iFirst & HiddenStringTable.GetHiddenText(108986)
         End If
         ' The term-15 window takes precedence: the term-12 +30 and +40 windows are tried only
         ' outside it.
         If iGengDay >= iJieQi15 And iGengDay < iJieQi15 + 10 Then
-            strFulltime &= tP2EFTTpDdevTJcmwC.zbPxagZoIwl(108992) & iFirst & tP2EFTTpDdevTJcmwC.zbPxagZoIwl(109002)
+            strFulltime &= HiddenStringTable.GetHiddenText(108992) & iFirst & HiddenStringTable.GetHiddenText(109002)
         Else
             If iGengDay >= iJieQi12 + 30 And iGengDay < iJieQi12 + 40 Then
-                strFulltime &= tP2EFTTpDdevTJcmwC.zbPxagZoIwl(109008) & iFirst & tP2EFTTpDdevTJcmwC.zbPxagZoIwl(109018)
+                strFulltime &= HiddenStringTable.GetHiddenText(109008) & iFirst & HiddenStringTable.GetHiddenText(109018)
             End If
             If iGengDay >= iJieQi12 + 40 And iGengDay < iJieQi12 + 50 Then
-                strFulltime &= tP2EFTTpDdevTJcmwC.zbPxagZoIwl(109024) & (iFirst + 10) & tP2EFTTpDdevTJcmwC.zbPxagZoIwl(109034)
+                strFulltime &= HiddenStringTable.GetHiddenText(109024) & (iFirst + 10) & HiddenStringTable.GetHiddenText(109034)
             End If
         End If
 
-        iJieQi24 = NewLateBinding.LateGet(Nothing, GetType(Math), tP2EFTTpDdevTJcmwC.zbPxagZoIwl(109040), New Object() {SolarTermDayOfYear(d, 24, 1)}, Nothing, Nothing, Nothing)
-        iLastJieQi24 = NewLateBinding.LateGet(Nothing, GetType(Math), tP2EFTTpDdevTJcmwC.zbPxagZoIwl(109054), New Object() {SolarTermDayOfYear(d - 1, 24, 1)}, Nothing, Nothing, Nothing)
+        iJieQi24 = NewLateBinding.LateGet(Nothing, GetType(Math), HiddenStringTable.GetHiddenText(109040), New Object() {SolarTermDayOfYear(d, 24, 1)}, Nothing, Nothing, Nothing)
+        iLastJieQi24 = NewLateBinding.LateGet(Nothing, GetType(Math), HiddenStringTable.GetHiddenText(109054), New Object() {SolarTermDayOfYear(d - 1, 24, 1)}, Nothing, Nothing, Nothing)
         iDaysFromDongZhi = iToday - iJieQi24
         ' Adds the previous year's D0 span so that last year's term-24 date and iToday are on one
         ' day scale.
@@ -129,12 +129,12 @@ Partial Public Class clsHuangLi
             Else
                 ' Outside December the count runs from last year's term 24. Both results are
                 ' 1-based.
-                iNine = NewLateBinding.LateGet(Nothing, GetType(Math), tP2EFTTpDdevTJcmwC.zbPxagZoIwl(109068), New Object() {iDaysFromLastDongZhi / 9}, Nothing, Nothing, Nothing) + 1
-                iDay = NewLateBinding.LateGet(Nothing, GetType(Math), tP2EFTTpDdevTJcmwC.zbPxagZoIwl(109082), New Object() {RealMod(iDaysFromLastDongZhi, 9)}, Nothing, Nothing, Nothing) + 1
+                iNine = NewLateBinding.LateGet(Nothing, GetType(Math), HiddenStringTable.GetHiddenText(109068), New Object() {iDaysFromLastDongZhi / 9}, Nothing, Nothing, Nothing) + 1
+                iDay = NewLateBinding.LateGet(Nothing, GetType(Math), HiddenStringTable.GetHiddenText(109082), New Object() {RealMod(iDaysFromLastDongZhi, 9)}, Nothing, Nothing, Nothing) + 1
             End If
             ' Bounds iNine before it indexes LunarDayName.
             If iNine * 1 >= 0 And iNine * 1 <= 30 Then
-                strFulltime &= NewLateBinding.LateGet(LunarDayName(iNine), Nothing, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(109096), New Object() {1}, Nothing, Nothing, Nothing) & tP2EFTTpDdevTJcmwC.zbPxagZoIwl(109110) & tP2EFTTpDdevTJcmwC.zbPxagZoIwl(109116) & iDay & tP2EFTTpDdevTJcmwC.zbPxagZoIwl(109122)
+                strFulltime &= NewLateBinding.LateGet(LunarDayName(iNine), Nothing, HiddenStringTable.GetHiddenText(109096), New Object() {1}, Nothing, Nothing, Nothing) & HiddenStringTable.GetHiddenText(109110) & HiddenStringTable.GetHiddenText(109116) & iDay & HiddenStringTable.GetHiddenText(109122)
             End If
         End If
 

@@ -10,7 +10,7 @@ Partial Public Class clsIncomeInfo
     ''' </summary>
     Private ReadOnly Property gUser_Name As String
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.LoginName
+            Return SharedState.GlobalDefinitions.LoginName
         End Get
     End Property
 
@@ -40,7 +40,7 @@ Partial Public Class clsIncomeInfo
         End Function
 
         Public Shared Function Link_DB(ByVal Table_Name As String, ByVal Field_Name As String, ByVal FieldId_Name As String, ByVal Id As Object) As Boolean
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.IncomeInfo.GetFieldBoolean(Table_Name, Field_Name, FieldId_Name, Id)
+            Return SharedState.GlobalDefinitions.IncomeInfo.GetFieldBoolean(Table_Name, Field_Name, FieldId_Name, Id)
         End Function
     End Class
 

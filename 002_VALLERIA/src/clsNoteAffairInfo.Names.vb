@@ -8,7 +8,7 @@ Partial Public Class clsNoteAffairInfo
     ''' </summary>
     Private ReadOnly Property DtFactory As clsSystemLogRecord
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.SystemLogRecord
+            Return SharedState.GlobalDefinitions.SystemLogRecord
         End Get
     End Property
 

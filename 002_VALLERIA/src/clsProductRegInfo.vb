@@ -31,7 +31,7 @@ Public Class clsProductRegInfo
 
     '生成产品序列号
     Public Sub Product_No_Generated()
-        Product_No = cV0f4diHATHKN6iuuF.SystemHardwareInfo.GetComputerMachineNo()
+        Product_No = SharedState.SystemHardwareInfo.GetComputerMachineNo()
     End Sub
 
     '首次登录时设定试用期：没有试用期可设，返回False
@@ -59,7 +59,7 @@ Public Class clsProductRegInfo
     End Sub
 
     Public Function Product_Use_Allowed(ByVal Product_No_Value As Object) As Boolean
-        GetInfo(cV0f4diHATHKN6iuuF.EncryptCodeFunc.Product_Reg_Encode(Product_No_Value & ""))
+        GetInfo(SharedState.EncryptCodeFunc.Product_Reg_Encode(Product_No_Value & ""))
         Return Reg_Product_Use_Allowed(User_Name, Product_No_Value, auth_id)
     End Function
 
@@ -81,7 +81,7 @@ Public Class clsProductRegInfo
 
     Public Sub Input_Authorization_Info_Db(ByVal Reg_User_Name As Object, ByVal Product_No_Value As Object, ByVal Reg_Auth_Id As Object)
         Dim strKey As String
-        strKey = cV0f4diHATHKN6iuuF.EncryptCodeFunc.Product_Reg_Encode(Product_No_Value & "")
+        strKey = SharedState.EncryptCodeFunc.Product_Reg_Encode(Product_No_Value & "")
         Save_Data("M_Sys_Info", "Field_Name", "Field_Name|Filed_Value|Remark", strKey & "|" & Reg_User_Name & "|" & Reg_Auth_Id, strKey, "", "", False)
     End Sub
 End Class

@@ -17,7 +17,7 @@ Partial Public Class clsShouZhiPlanInfo
     ''' </summary>
     Private ReadOnly Property StdDb As clsSystemLogRecord
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.SystemLogRecord
+            Return SharedState.GlobalDefinitions.SystemLogRecord
         End Get
     End Property
 
@@ -31,31 +31,31 @@ Partial Public Class clsShouZhiPlanInfo
 
     Private ReadOnly Property gCurrentUserName As String
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.LoginName
+            Return SharedState.GlobalDefinitions.LoginName
         End Get
     End Property
 
     Private ReadOnly Property gZhiChuInfo As clsPayoutInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.PayoutInfo
+            Return SharedState.GlobalDefinitions.PayoutInfo
         End Get
     End Property
 
     Private ReadOnly Property gShouRuInfo As clsIncomeInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.IncomeInfo
+            Return SharedState.GlobalDefinitions.IncomeInfo
         End Get
     End Property
 
     Private ReadOnly Property gBankWithdrawInfo As clsBankWithdrawInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.BankWithdrawInfo
+            Return SharedState.GlobalDefinitions.BankWithdrawInfo
         End Get
     End Property
 
     Private ReadOnly Property gBankSaveInfo As clsBankSaveInfo
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.BankSaveInfo
+            Return SharedState.GlobalDefinitions.BankSaveInfo
         End Get
     End Property
 

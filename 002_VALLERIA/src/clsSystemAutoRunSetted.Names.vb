@@ -13,7 +13,7 @@ Partial Public Class clsSystemAutoRunSetted
 
         Public Shared ReadOnly Property SystemAutoRunSetted As clsSystemAutoRunSetted
             Get
-                Return cV0f4diHATHKN6iuuF.GlobalDefinitions.SystemAutoRunSetted
+                Return SharedState.GlobalDefinitions.SystemAutoRunSetted
             End Get
         End Property
     End Class

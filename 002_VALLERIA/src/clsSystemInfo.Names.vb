@@ -22,7 +22,7 @@ Partial Public Class clsSystemInfo
         Public Class PublicVariable
             Public Shared ReadOnly Property DatabaseLink As clsDatabaseLink
                 Get
-                    Return cV0f4diHATHKN6iuuF.GlobalDefinitions.DatabaseLink
+                    Return SharedState.GlobalDefinitions.DatabaseLink
                 End Get
             End Property
         End Class

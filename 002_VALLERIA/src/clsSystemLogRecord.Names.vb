@@ -29,7 +29,7 @@ Partial Public Class clsSystemLogRecord
     ''' </summary>
     Private ReadOnly Property LoginUserName As String
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.LoginName
+            Return SharedState.GlobalDefinitions.LoginName
         End Get
     End Property
 

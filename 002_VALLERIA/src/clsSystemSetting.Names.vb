@@ -18,7 +18,7 @@ Partial Public Class clsSystemSetting
 
     Private ReadOnly Property gVersionText As String
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.VersionInfo
+            Return SharedState.GlobalDefinitions.VersionInfo
         End Get
     End Property
 
@@ -27,7 +27,7 @@ Partial Public Class clsSystemSetting
     ''' </summary>
     Private ReadOnly Property gSystem As clsSystemAutoRunSetted
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.SystemAutoRunSetted
+            Return SharedState.GlobalDefinitions.SystemAutoRunSetted
         End Get
     End Property
 

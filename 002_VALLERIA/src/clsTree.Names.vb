@@ -5,13 +5,13 @@ Partial Public Class clsTree
 
     Private ReadOnly Property gDb As clsDatabaseLink
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.DatabaseLink
+            Return SharedState.GlobalDefinitions.DatabaseLink
         End Get
     End Property
 
     Private ReadOnly Property gUserID As String
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.LoginName
+            Return SharedState.GlobalDefinitions.LoginName
         End Get
     End Property
 
@@ -24,7 +24,7 @@ Partial Public Class clsTree
     ''' </summary>
     Private Class M
         Public Shared Function DecodeString(ByVal id As Integer) As String
-            Return d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(id)
+            Return StringLookup.HiddenStringTable.GetHiddenText(id)
         End Function
     End Class
 

@@ -27,12 +27,12 @@ Public Class clsUserInfo
 
     '检查账号的密码是否正确
     Public Function Check_Pwd_Flag(ByVal User_Account As Object, ByVal Pwd As Object) As Boolean
-        Return CheckUserAccountDirected(User_Account, cV0f4diHATHKN6iuuF.EncryptCodeFunc.md5(Pwd & "", 32))
+        Return CheckUserAccountDirected(User_Account, SharedState.EncryptCodeFunc.md5(Pwd & "", 32))
     End Function
 
     '修改密码
     Public Sub Password_Modify(ByVal User_Account As Object, ByVal Pwd As Object)
-        SqlExt("update M_Sys_User set User_Password='" & SqlValue(cV0f4diHATHKN6iuuF.EncryptCodeFunc.md5(Pwd & "", 32)) & "' where User_Account='" & SqlValue(User_Account) & "'")
+        SqlExt("update M_Sys_User set User_Password='" & SqlValue(SharedState.EncryptCodeFunc.md5(Pwd & "", 32)) & "' where User_Account='" & SqlValue(User_Account) & "'")
     End Sub
 
     '清空密码(之后以空密码登录)
@@ -42,18 +42,18 @@ Public Class clsUserInfo
 
     '当前登录用户是否可以打开指定窗体
     Public Function User_Operation_Allowed(ByVal Form_Name As String) As Boolean
-        Return User_Right_Exists(cV0f4diHATHKN6iuuF.LoginName, Form_Name)
+        Return User_Right_Exists(SharedState.LoginName, Form_Name)
     End Function
 
     '当前登录用户是否可以执行指定窗体中的命令
     Public Function User_Cmd_Operation_Allowed(ByVal Cmd_Name As String, ByVal Form_Name As String) As Boolean
-        Return User_Right_Exists(cV0f4diHATHKN6iuuF.LoginName, Form_Name & "." & Cmd_Name)
+        Return User_Right_Exists(SharedState.LoginName, Form_Name & "." & Cmd_Name)
     End Function
 
     '密码正确，且是锁定系统的用户本人或有解锁权限的用户，才可解锁
     Public Function User_Unlock_System_Allowed(ByVal Form_Name As String, ByVal User_Account As Object, ByVal Pwd As Object) As Boolean
         If Not Check_Pwd_Flag(User_Account, Pwd) Then Return False
-        Return (User_Account & "" = cV0f4diHATHKN6iuuF.LoginName) OrElse User_Right_Exists(User_Account, Form_Name)
+        Return (User_Account & "" = SharedState.LoginName) OrElse User_Right_Exists(User_Account, Form_Name)
     End Function
 
     Public Function User_Acc_In_Db(ByVal User_Account As Object) As Boolean
@@ -79,7 +79,7 @@ Public Class clsUserInfo
 
     '通过用户账号取得对应家庭成员的姓名
     Public Function Get_User_Name_From_Account(ByVal User_Account As Object) As Object
-        Return cV0f4diHATHKN6iuuF.FamilyMember.Get_Member_Name(Get_User_Value("Member_Id", "User_Account", User_Account) & "")
+        Return SharedState.FamilyMember.Get_Member_Name(Get_User_Value("Member_Id", "User_Account", User_Account) & "")
     End Function
 
     Public Function Get_New_Id() As String
@@ -117,7 +117,7 @@ Public Class clsUserInfo
         Dim rsRight As ADODB.Recordset
         Dim SqlStr As String
 
-        If User_Account & "" = cV0f4diHATHKN6iuuF.AdminAccount Then Return True
+        If User_Account & "" = SharedState.AdminAccount Then Return True
 
         SqlStr = "select Item_Id from M_Sys_User_Right where Item_Id='" & SqlValue(Item_Id) & "'"
         SqlStr &= " and (User_Value='" & SqlValue(User_Account) & "'"

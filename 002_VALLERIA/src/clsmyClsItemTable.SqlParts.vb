@@ -55,7 +55,7 @@ Partial Public Class clsmyClsItemTable
     Private Const RelateSqlPart2 As String = "'"
     Private Const MeetingSqlPart1 As String = "select Item_Id from M_Income where Item_Id = '"
     Private Const MeetingSqlPart2 As String = "'"
-    Private Const RelatedTableList As String = cV0f4diHATHKN6iuuF.GlobalDefinitions.FixedItemIds
+    Private Const RelatedTableList As String = SharedState.GlobalDefinitions.FixedItemIds
     Private Const RelatedTableSeparator As String = "|"
 
     Private Const msgDictInRelatedTable As String = ""
@@ -68,7 +68,7 @@ Partial Public Class clsmyClsItemTable
 
     Private ReadOnly Property SysPrivateLog As clsSystemLogRecord
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.SystemLogRecord
+            Return SharedState.GlobalDefinitions.SystemLogRecord
         End Get
     End Property
 

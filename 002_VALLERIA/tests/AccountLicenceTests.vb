@@ -8,14 +8,14 @@ Public Class UserInfoTests
     Inherits FreshDatabase
 
     Private Shared Function Md5(ByVal text As String) As String
-        Return cV0f4diHATHKN6iuuF.GlobalDefinitions.EncryptCodeFunc.md5(text, 32)
+        Return SharedState.GlobalDefinitions.EncryptCodeFunc.md5(text, 32)
     End Function
 
     ' A second account saved the way Frm_User_Edit saves one, in group 家人.
     Private Shared Sub AddUser(ByVal account As String, ByVal pwd As String, ByVal enabled As Boolean)
-        Dim users As clsUserInfo = cV0f4diHATHKN6iuuF.GlobalDefinitions.UserInfo
+        Dim users As clsUserInfo = SharedState.GlobalDefinitions.UserInfo
         Dim id As String = users.Get_New_Id()
-        users.Save_Data("M_Sys_User", "User_Id", cV0f4diHATHKN6iuuF.GlobalDefinitions.FieldsUser, id & "|" & account & "|" & Md5(pwd) & "|||家人||" & enabled & "|admin|2024-01-01|admin|2024-01-01", id, "", "", False)
+        users.Save_Data("M_Sys_User", "User_Id", SharedState.GlobalDefinitions.FieldsUser, id & "|" & account & "|" & Md5(pwd) & "|||家人||" & enabled & "|admin|2024-01-01|admin|2024-01-01", id, "", "", False)
     End Sub
 
     <Fact>
@@ -50,7 +50,7 @@ Public Class UserInfoTests
         Dim users As New clsUserInfo
         Answering(Sub()
                       AddUser("guest", "guest1", True)
-                      cV0f4diHATHKN6iuuF.GlobalDefinitions.LoginName = "guest"
+                      SharedState.GlobalDefinitions.LoginName = "guest"
                       Assert.False(users.User_Operation_Allowed("Frm_Payout_Mgr"))
                       Execute("insert into M_Sys_User_Right (User_Value, Item_Id) values ('家人', 'Frm_Payout_Mgr')")
                       Execute("insert into M_Sys_User_Right (User_Value, Item_Id) values ('guest', 'Frm_Payout_Mgr.btn_Add')")
@@ -58,7 +58,7 @@ Public Class UserInfoTests
                       Assert.True(users.User_Cmd_Operation_Allowed("btn_Add", "Frm_Payout_Mgr"))
                       Assert.False(users.User_Cmd_Operation_Allowed("btn_Delete", "Frm_Payout_Mgr"))
                       Assert.False(users.User_Operation_Allowed("Frm_Income_Mgr"))
-                      cV0f4diHATHKN6iuuF.GlobalDefinitions.LoginName = "admin"
+                      SharedState.GlobalDefinitions.LoginName = "admin"
                       Assert.True(users.User_Cmd_Operation_Allowed("btn_Delete", "Frm_Income_Mgr"))
                   End Sub)
         Assert.Empty(Messages)

@@ -20,8 +20,8 @@ Public MustInherit Class BankSavePartData
     ' every right.
     Protected Sub New()
         MyBase.New()
-        cV0f4diHATHKN6iuuF.GlobalDefinitions.AppPath = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c, "\"c)
-        cV0f4diHATHKN6iuuF.GlobalDefinitions.LoginName = "admin"
+        SharedState.GlobalDefinitions.AppPath = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c, "\"c)
+        SharedState.GlobalDefinitions.LoginName = "admin"
     End Sub
 
     ' Enters one card through the editor, set up as Open_Add_Form sets it up (just behind its login
@@ -129,7 +129,7 @@ Public Class BankDepositTests
                                               ed.CmdSaveClose.PerformClick()
                                               If ed.Visible Then ed.Close()
                                           End Sub
-        Answering(Sub() psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.J5lxIZSRNlv(ed))
+        Answering(Sub() FormManagement.FormRoutines.ShowFormModalOrModeless(ed))
         Assert.Equal(rate, shownRate)
     End Sub
 

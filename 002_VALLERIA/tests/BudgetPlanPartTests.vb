@@ -15,7 +15,7 @@ Public MustInherit Class BudgetPlanPartData
     Protected Sub New()
         ' The program's data objects each keep a connection of their own; they are closed so that
         ' they open the fresh file.
-        Dim globals As Type = GetType(clsDatabaseLink).Assembly.GetType("cV0f4diHATHKN6iuuF.GlobalDefinitions")
+        Dim globals As Type = GetType(clsDatabaseLink).Assembly.GetType("SharedState.GlobalDefinitions")
         For Each f As FieldInfo In globals.GetFields(BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic)
             Dim link As clsDatabaseLink = TryCast(f.GetValue(Nothing), clsDatabaseLink)
             If link IsNot Nothing Then link.DbApiDisconnect()
@@ -23,7 +23,7 @@ Public MustInherit Class BudgetPlanPartData
         Execute("insert into M_Sys_Family (Member_Id, Member_Name, Enable_Flag) values ('1', '张三', 1)")
         Execute("insert into M_Sys_Item (Item_Id, Item_Name, Parent_Item_Id, Item_Type_Id, Max_Value, Enable_Flag) values ('ZC01', '伙食', 'ZC', 'ZC', 0, 1)")
         Execute("insert into M_Sys_Item (Item_Id, Item_Name, Parent_Item_Id, Item_Type_Id, Max_Value, Enable_Flag) values ('SR01', '工资', 'SR', 'SR', 0, 1)")
-        cV0f4diHATHKN6iuuF.GlobalDefinitions.LoginName = "admin"
+        SharedState.GlobalDefinitions.LoginName = "admin"
     End Sub
 
     ' Fills the budget editor and saves: subject code and name, start date, amount and member.
@@ -214,8 +214,8 @@ Public Class ShouZhiPlanTests
         AddPlan("SZ1", "家教", Format(DateAdd(DateInterval.Day, -14, Today), "yyyy-MM-dd"), "7天", 200)
         Execute("update 计划申请 set ZhiChuType = '收入', ItemName = 'SR01'")
         Answering(Sub()
-                      cV0f4diHATHKN6iuuF.GlobalDefinitions.ShouZhiPlanInfo.executePlan()
-                      cV0f4diHATHKN6iuuF.GlobalDefinitions.ShouZhiPlanInfo.executePlan()
+                      SharedState.GlobalDefinitions.ShouZhiPlanInfo.executePlan()
+                      SharedState.GlobalDefinitions.ShouZhiPlanInfo.executePlan()
                   End Sub)
         Assert.Equal(3, CInt(Scalar("select count(*) from ShouRu where Subject = 'SR01' and Amount = 200")))
     End Sub

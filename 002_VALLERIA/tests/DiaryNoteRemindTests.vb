@@ -172,7 +172,7 @@ Public Class NoteBookTests
 
     <Fact>
     Public Sub SavesAndDeletesTheNotesOfTwoDaysAndRefusesAnEmptyNote()
-        cV0f4diHATHKN6iuuF.GlobalDefinitions.LoginName = "admin"
+        SharedState.GlobalDefinitions.LoginName = "admin"
         Dim frm As New Frm_NoteAffairInfo()
         Answering(Sub() frm.Show())
         SaveNote(frm, #3/5/2024#, "买菜")

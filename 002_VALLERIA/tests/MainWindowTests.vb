@@ -62,7 +62,7 @@ Public Class MainWindowTests
 
                      ' 错误的密码被拒绝，第二次用正确的密码登录
                      Assert.Equal(2, loginTries)
-                     Assert.Equal(AdminAccount, cV0f4diHATHKN6iuuF.GlobalDefinitions.LoginName)
+                     Assert.Equal(AdminAccount, SharedState.GlobalDefinitions.LoginName)
                      Assert.True(main.Visible)
                      Assert.Same(main, OpenForm("Frm_Main_Home_Page").MdiParent)
                      Dim menus As ToolStripItemCollection = CType(Ctl(main, "JALTAZO_Menu"), MenuStrip).Items

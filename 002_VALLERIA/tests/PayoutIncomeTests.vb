@@ -61,7 +61,7 @@ Public Class IncomeManagerTests
         Dim grid As DataGridView = Nothing
         Try
             ' A user without the delete right (Frm_Income_Mgr.ToolStripButton1) is refused.
-            cV0f4diHATHKN6iuuF.LoginName = "guest"
+            SharedState.LoginName = "guest"
             Answering(Sub()
                           frm.Show()
                           grid = CType(Ctl(frm, "dgData"), DataGridView)
@@ -72,7 +72,7 @@ Public Class IncomeManagerTests
                       End Sub)
             Assert.Contains("没有权限操作", Messages)
             Assert.Equal(2, CInt(Scalar("select count(*) from M_Income")))
-            cV0f4diHATHKN6iuuF.LoginName = cV0f4diHATHKN6iuuF.AdminAccount
+            SharedState.LoginName = SharedState.AdminAccount
             Answering(Sub()
                           Dim id As String = CStr(grid.Rows(1).Cells(0).Value)
                           grid.ClearSelection()
@@ -83,7 +83,7 @@ Public Class IncomeManagerTests
                       End Sub)
             Assert.Equal(1, CInt(Scalar("select count(*) from M_Income")))
         Finally
-            cV0f4diHATHKN6iuuF.LoginName = ""
+            SharedState.LoginName = ""
             frm.Close()
         End Try
     End Sub
@@ -151,7 +151,7 @@ Public Class SubjectManagerTests
         Execute("insert into M_Sys_Item (Item_Id, Item_Name, Parent_Item_Id, Item_Remark, Item_Type_Id, Max_Value, Sort_Height, Warned_Flag, Enable_Flag) values ('ZC_01', '伙食费', 'ZC', '', 'ZC', 500, 1, 0, 1)")
         Dim frm As New Frm_Subject()
         Try
-            cV0f4diHATHKN6iuuF.LoginName = cV0f4diHATHKN6iuuF.AdminAccount
+            SharedState.LoginName = SharedState.AdminAccount
             Answering(Sub()
                           frm.Show()
                           Dim grid As DataGridView = CType(Ctl(frm, "ResultGrid"), DataGridView)
@@ -175,7 +175,7 @@ Public Class SubjectManagerTests
             Assert.Equal(0, CInt(Scalar("select count(*) from M_Sys_Item where Item_Id='ZC_01'")))
             Assert.Equal(1, CInt(Scalar("select count(*) from M_Sys_Item where Item_Id='SR_01'")))
         Finally
-            cV0f4diHATHKN6iuuF.LoginName = ""
+            SharedState.LoginName = ""
             frm.Close()
         End Try
     End Sub

@@ -28,26 +28,26 @@ Public Class SharedModuleTests
 
     <Fact>
     Public Sub AmountsAreWrittenInCapitalFigures()
-        Assert.Equal("壹仟贰佰叁拾肆圆伍角陆分", afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.eEZrVplCEat(1234.56))
-        Assert.Equal("负伍圆伍角", afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.eEZrVplCEat(-5.5))
-        Assert.Equal("", afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.eEZrVplCEat("abc"))
+        Assert.Equal("壹仟贰佰叁拾肆圆伍角陆分", SystemRoutines.AppRoutines.AmountToChineseCapitals(1234.56))
+        Assert.Equal("负伍圆伍角", SystemRoutines.AppRoutines.AmountToChineseCapitals(-5.5))
+        Assert.Equal("", SystemRoutines.AppRoutines.AmountToChineseCapitals("abc"))
     End Sub
 
     <Fact>
     Public Sub IdentityCardCheckCharacterFollowsTheWeightedSum()
-        Assert.Equal("X", afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.GetIdCardCheckCode("11010519491231002X"))
-        Assert.Equal("X", afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.GetIdCardCheckCode("110105491231002"))
-        Assert.Equal("", afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.GetIdCardCheckCode(""))
+        Assert.Equal("X", SystemRoutines.AppRoutines.GetIdCardCheckCode("11010519491231002X"))
+        Assert.Equal("X", SystemRoutines.AppRoutines.GetIdCardCheckCode("110105491231002"))
+        Assert.Equal("", SystemRoutines.AppRoutines.GetIdCardCheckCode(""))
         ' Weighted sums that leave 0 and 1 (mod 11) give the check characters 1 and 0.
-        Assert.Equal("1", CStr(ETSTJN66JF2kELy8Kc.winApp.Get_One_SfzYhmCode("11010519491231001")))
-        Assert.Equal("0", CStr(ETSTJN66JF2kELy8Kc.winApp.Get_One_SfzYhmCode("11010519491231007")))
+        Assert.Equal("1", CStr(AppModules.winApp.Get_One_SfzYhmCode("11010519491231001")))
+        Assert.Equal("0", CStr(AppModules.winApp.Get_One_SfzYhmCode("11010519491231007")))
     End Sub
 
     ' The week of the year on the home page's date line is a whole number.
     <Fact>
     Public Sub WeekOfTheYearIsAWholeNumber()
-        Assert.Equal("年1周", CStr(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.BCMxgSO6VFQ("2024-1-1")))
-        Assert.Equal("年10周", CStr(ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.BCMxgSO6VFQ("2024-3-5")))
+        Assert.Equal("年1周", CStr(AppModules.AppFunctions.GetWeekOfYearText("2024-1-1")))
+        Assert.Equal("年10周", CStr(AppModules.AppFunctions.GetWeekOfYearText("2024-3-5")))
     End Sub
 End Class
 
@@ -65,7 +65,7 @@ Public Class SharedDataRoutineTests
             grid.Rows.Add("ZC1", "2024-01-05")
             grid.Rows.Add("ZC2", Today.ToString("yyyy-MM-dd"))
             grid.Rows.Add("ZC3", "2024-01-07")
-            Answering(Sub() ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.XZQxHtoQ082(grid, "select 'ZC3'"))
+            Answering(Sub() AppModules.AppFunctions.ColorGridRows(grid, "select 'ZC3'"))
             Assert.Empty(Messages)
             Assert.Equal(Drawing.ColorTranslator.FromWin32(16777215).ToArgb(), grid.Rows(0).Cells(0).Style.BackColor.ToArgb())
             Assert.Equal(Drawing.ColorTranslator.FromWin32(9639167).ToArgb(), grid.Rows(1).Cells(0).Style.BackColor.ToArgb())
@@ -85,7 +85,7 @@ Public Class SharedDataRoutineTests
             grid.Rows.Add("1", "张三")
             grid.Rows.Add("2", "李四")
             Dim result As Integer
-            Answering(Sub() result = afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.trGrV4TpAL6(file, grid, bar, info, view))
+            Answering(Sub() result = SystemRoutines.AppRoutines.ExportGridToExcel(file, grid, bar, info, view))
             Assert.Equal(-1, result)
             Assert.Equal({"数据导出完成！"}, Messages)
         End Using

@@ -1,5 +1,5 @@
 Imports System.Reflection
-Imports cV0f4diHATHKN6iuuF.GlobalDefinitions
+Imports SharedState.GlobalDefinitions
 Imports VALLERIA
 
 ' Part "users and rights, password, lock, backup, options, log, family members, welcome, register,

@@ -95,7 +95,7 @@ Public MustInherit Class FreshDatabase
     Protected ReadOnly WhenShown As New Dictionary(Of String, Action(Of Form))
 
     Protected Sub New()
-        For Each f As FieldInfo In GetType(cV0f4diHATHKN6iuuF.GlobalDefinitions).GetFields(BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic)
+        For Each f As FieldInfo In GetType(SharedState.GlobalDefinitions).GetFields(BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic)
             Dim link As clsDatabaseLink = TryCast(f.GetValue(Nothing), clsDatabaseLink)
             If link IsNot Nothing Then link.DbApiDisconnect()
         Next
@@ -163,7 +163,7 @@ Public MustInherit Class FreshDatabase
     ' One value of the first row a query returns, read through the program's database object; a
     ' query the program refuses (its message box) fails the test.
     Protected Shared Function Scalar(ByVal sql As String) As Object
-        Dim link As clsDatabaseLink = cV0f4diHATHKN6iuuF.GlobalDefinitions.DatabaseLink
+        Dim link As clsDatabaseLink = SharedState.GlobalDefinitions.DatabaseLink
         Dim value As Object = Nothing
         Unattended(sql, Sub()
                             Dim rs As ADODB.Recordset = link.QueryExt(sql)
@@ -175,7 +175,7 @@ Public MustInherit Class FreshDatabase
     End Function
 
     Protected Shared Sub Execute(ByVal sql As String)
-        Unattended(sql, Sub() cV0f4diHATHKN6iuuF.GlobalDefinitions.DatabaseLink.SqlExt(sql))
+        Unattended(sql, Sub() SharedState.GlobalDefinitions.DatabaseLink.SqlExt(sql))
     End Sub
 
     Private Shared Sub Unattended(ByVal sql As String, ByVal action As Action)

@@ -63,7 +63,7 @@ Public Class PersonnelTaxTests
     <Fact>
     Public Sub CalculatesWageTaxAndRefusesAnIncomeBelowTheThreshold()
         ' The menu opens this window only for a registered product; the test starts behind that check.
-        Assert.False(cV0f4diHATHKN6iuuF.GlobalDefinitions.ProductRegInfo.Product_Is_Registration())
+        Assert.False(SharedState.GlobalDefinitions.ProductRegInfo.Product_Is_Registration())
         Dim frm As New Frm_Personnel_Tax_Caculate()
         Answering(Sub()
                       frm.Show()
@@ -147,8 +147,8 @@ Public Class SpeechClockTests
         ' clock looks there, as the program does at AppPath & "\Sound\" (under the test host
         ' AppPath is the host's folder).
         Dim folder As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Sound") & IO.Path.DirectorySeparatorChar
-        Dim oldFolder As String = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.NPYx36mBp3W
-        cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.NPYx36mBp3W = folder
+        Dim oldFolder As String = SharedState.RuntimeState.SoundFolderPath
+        SharedState.RuntimeState.SoundFolderPath = folder
         Try
             ' The clock's default instance, as the menu, the tray and the hotkey open it.
             Dim frm As Frm_Speech_Clock_OnTime = DefaultForm(Of Frm_Speech_Clock_OnTime)()
@@ -171,7 +171,7 @@ Public Class SpeechClockTests
             Assert.Equal({"现在是.wav", "notify.wav", "上午.wav", "Number\10.wav", "点.wav", "零.wav", "Number\5.wav", "分.wav"}, played.Select(Function(u) u.Substring(folder.Length)).ToArray())
             Assert.All(played, Sub(u) Assert.True(IO.File.Exists(u), u))
         Finally
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.NPYx36mBp3W = oldFolder
+            SharedState.RuntimeState.SoundFolderPath = oldFolder
         End Try
     End Sub
 End Class

@@ -828,7 +828,7 @@ CREATE TABLE RecordAlbumDB (
     VarName TEXT(255)
 );
 
--- The window setting UNpdn3jjtgQwQ1GIbO.dG2xgBYpK97 reads when the fixed asset and category managers
+-- The window setting AppFunctions.ApplyFormEnableSetting reads when the fixed asset and category managers
 -- open: row 1, eight "GLARY"-separated fields, the eighth 1 (enable) or 0 (disable); the row below
 -- keeps them all empty, which leaves the window as it is.
 CREATE TABLE ChineseNameP (
@@ -1023,7 +1023,7 @@ INSERT INTO M_Sys_Info (Field_Name, Filed_Value, Remark) VALUES ('nudComputerLei
 INSERT INTO M_Sys_Info (Field_Name, Filed_Value, Remark) VALUES ('isAddedCashAccountInCardTable', 'yes', '');
 INSERT INTO M_Sys_Info (Field_Name, Filed_Value, Remark) VALUES ('isAddedLiveSaveInCashAccount', 'yes', '');
 
--- The "I know" ticks of the warnings (kpIQrfgo5pplo2IeCt.5/.7 return without a warning when the row
+-- The "I know" ticks of the warnings (AppRoutines.5/.7 return without a warning when the row
 -- is missing): False, not yet ticked; the warning forms save a date or False here.
 INSERT INTO M_Sys_Info (Field_Name, Filed_Value, Remark) VALUES ('cbIKnow', 'False', '');
 INSERT INTO M_Sys_Info (Field_Name, Filed_Value, Remark) VALUES ('cbIKnowHoliday', 'False', '');

@@ -1,7 +1,7 @@
 Imports VALLERIA
-Imports cV0f4diHATHKN6iuuF
+Imports SharedState
 
-Namespace Global.ETSTJN66JF2kELy8Kc
+Namespace Global.AppModules
 Partial Friend Module CITSModule
 
     Public Sub AutoBackupDb()

@@ -1,5 +1,5 @@
 Imports VALLERIA
-Namespace Global.ETSTJN66JF2kELy8Kc
+Namespace Global.AppModules
 Partial Module DbFunctions
     Public Function GetSingleValue(ByVal tableName) As String
         GetSingleValue = ""

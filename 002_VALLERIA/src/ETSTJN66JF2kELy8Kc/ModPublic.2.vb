@@ -1,5 +1,5 @@
 Imports VALLERIA
-Namespace Global.ETSTJN66JF2kELy8Kc
+Namespace Global.AppModules
 Partial Module ModPublic
     ' The values and routines the forms reach as ModPublic.X; each hands on to the shared object
     ' or routine that does the job.
@@ -39,7 +39,7 @@ Partial Module ModPublic
     End Function
 
     Public Function Check_Range(ByVal ctrl As Object, Optional ByVal MinValue As Double = -1, Optional ByVal MaxValue As Double = -1, Optional ByVal Text As String = "", Optional ByVal n As Boolean = False, Optional ByVal o As Boolean = False) As Boolean
-        Return UNpdn3jjtgQwQ1GIbO.hhpxgxoe5VM(ctrl, MinValue, MaxValue, Text, n, o)
+        Return AppFunctions.ValidateNumberRange(ctrl, MinValue, MaxValue, Text, n, o)
     End Function
 
     Public Function Db_Connected() As Boolean
@@ -52,7 +52,7 @@ Partial Module ModPublic
 
     ' 恢复默认设置后重新读取系统设置
     Public Sub LoadSystemSetting()
-        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.LoadBankRateSettings()
+        SystemRoutines.AppRoutines.LoadBankRateSettings()
     End Sub
 
     ' 用 SQL 的第一列填充下拉框
@@ -70,7 +70,7 @@ Partial Module ModPublic
             If o Then items.Insert(0, "")
             CType(ctrl, ComboBox).DataSource = items
         Catch ex As Exception
-            ' 同 kpIQrfgo5pplo2IeCt.is3rVTjcfc2 (按名称填充下拉框)
+            ' 同 AppRoutines.FillComboFromSql (按名称填充下拉框)
             MsgBox("系统无法完成该操作，原因是：" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "持家系统提示")
         End Try
     End Sub

@@ -1,7 +1,6 @@
 Imports VALLERIA
-Imports ETSTJN66JF2kELy8Kc.cV0f4diHATHKN6iuuF
 
-Namespace Global.ETSTJN66JF2kELy8Kc
+Namespace Global.AppModules
 Partial Module ModPublic
 
     Public Sub ShowStartForm()
@@ -47,8 +46,8 @@ Partial Module ModPublic
         End Try
     End Sub
 
-    Public Sub DropDownCombo(d As Object)
-        CType(d, ComboBox).DroppedDown = True
+    Public Sub DropDownCombo(combo As Object)
+        CType(combo, ComboBox).DroppedDown = True
     End Sub
 
     Public Function AskConfirm() As Boolean

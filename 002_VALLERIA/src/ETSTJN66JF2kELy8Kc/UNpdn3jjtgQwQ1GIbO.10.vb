@@ -2,8 +2,8 @@ Imports VALLERIA
 Imports System.Management
 Imports System.Security.Cryptography
 
-Namespace Global.ETSTJN66JF2kELy8Kc
-Partial Module UNpdn3jjtgQwQ1GIbO
+Namespace Global.AppModules
+Partial Module AppFunctions
 
 
 
@@ -18,17 +18,17 @@ Partial Module UNpdn3jjtgQwQ1GIbO
             Dim bIsDateValid As Boolean
             Dim rsRs As ADODB.Recordset
 
-            ssS = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(785862)
-            sSqlStr = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(785906) & ssS & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(786006)
+            ssS = StringLookup.HiddenStringTable.GetHiddenText(785862)
+            sSqlStr = StringLookup.HiddenStringTable.GetHiddenText(785906) & ssS & StringLookup.HiddenStringTable.GetHiddenText(786006)
 
             '打开数据库获取记录
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(sSqlStr)
+            SharedState.GlobalDefinitions.Rs = SharedState.GlobalDefinitions.DatabaseLink.QueryExt(sSqlStr)
             ' An empty result skips the loop, and the recordset is still closed and the database
             ' disconnected.
-            Do Until cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.EOF
+            Do Until SharedState.GlobalDefinitions.Rs.EOF
 
                 '循环扫描 记录 获取日期
-                nFieldValue = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields(1).Value
+                nFieldValue = SharedState.GlobalDefinitions.Rs.Fields(1).Value
 
                 ' Only the last 8 characters survive these two steps, so the field must end in
                 ' yyyymmdd. The first 4 are the year, the next 2 the month and the last 2 the day.
@@ -47,29 +47,29 @@ Partial Module UNpdn3jjtgQwQ1GIbO
                 ' Only records dated strictly before today are deleted. Today's and future-dated
                 ' records stay.
                 If bIsDateValid Then
-                    rsRs = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2
+                    rsRs = SharedState.GlobalDefinitions.Rs
                     ' adAffectCurrent removes just the current row, and the MoveNext below then
                     ' goes on to the next record.
                     rsRs.Delete(ADODB.AffectEnum.adAffectCurrent)
                     rsRs = Nothing
                 End If
 
-                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.MoveNext()
+                SharedState.GlobalDefinitions.Rs.MoveNext()
             Loop
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = Nothing
+            SharedState.GlobalDefinitions.Rs.Close()
+            SharedState.GlobalDefinitions.Rs = Nothing
 
             ' This disconnect is reached only when no exception was thrown. The Catch below closes
             ' the recordset and disconnects otherwise.
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
+            SharedState.GlobalDefinitions.DatabaseLink.DbDisconnect()
 
         Catch ex As Exception
-            If cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 IsNot Nothing Then
-                If cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.State = ADODB.ObjectStateEnum.adStateOpen Then cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
-                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = Nothing
+            If SharedState.GlobalDefinitions.Rs IsNot Nothing Then
+                If SharedState.GlobalDefinitions.Rs.State = ADODB.ObjectStateEnum.adStateOpen Then SharedState.GlobalDefinitions.Rs.Close()
+                SharedState.GlobalDefinitions.Rs = Nothing
             End If
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(786014) + ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(786050))
+            SharedState.GlobalDefinitions.DatabaseLink.DbDisconnect()
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(786014) + ex.Message, MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(786050))
         End Try
     End Sub
 
@@ -79,14 +79,14 @@ Partial Module UNpdn3jjtgQwQ1GIbO
         Dim Enable_Payout_Input_Is_Done As String
         Dim Enable_Payout_Value As Object
 
-        Enable_Payout_Input_Is_Done = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(786066)
+        Enable_Payout_Input_Is_Done = StringLookup.HiddenStringTable.GetHiddenText(786066)
 
         '查找INI 确定是否启用
-        Enable_Payout_Input = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.PWix3B9tteY.GetInfo(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(786122), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(786146), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(786170), Enable_Payout_Input_Is_Done)
+        Enable_Payout_Input = SharedState.GlobalDefinitions.SystemInfo.GetInfo(StringLookup.HiddenStringTable.GetHiddenText(786122), StringLookup.HiddenStringTable.GetHiddenText(786146), StringLookup.HiddenStringTable.GetHiddenText(786170), Enable_Payout_Input_Is_Done)
 
-        If Not KntxQzGMOsb(Enable_Payout_Input) Then
+        If Not IsEmptyOrDbNull(Enable_Payout_Input) Then
             '分割 设置值
-            SplitSS = Split(Enable_Payout_Input, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(786232), -1, CompareMethod.Binary)
+            SplitSS = Split(Enable_Payout_Input, StringLookup.HiddenStringTable.GetHiddenText(786232), -1, CompareMethod.Binary)
             ' There is no Try in this method, so a value without the separator throws to the
             ' caller.
             Enable_Payout_Value = SplitSS(1)
@@ -97,7 +97,7 @@ Partial Module UNpdn3jjtgQwQ1GIbO
 
         '如果可以直接录入，则开启面板
         If Enable_Payout_Value = True Then
-            Call psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.kFRxIdMikOt(My.Forms.Frm_Main_Home_Page)
+            Call FormManagement.FormRoutines.ShowFormAsMdiChild(My.Forms.Frm_Main_Home_Page)
         End If
 
     End Sub
@@ -119,7 +119,7 @@ Partial Module UNpdn3jjtgQwQ1GIbO
 
 
             '获取出勤录入表 所有内容 数据类型为 Payoutinfo 类
-            MeObj = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.my6x3tdTfqv
+            MeObj = SharedState.GlobalDefinitions.PayoutInfo
 
             '检测出勤录入表是否已经录入 true = 今日已经录入，取消下面操作
             Is_Payout_INI_Active = MeObj.Is_Payout_Input_Today()
@@ -130,14 +130,14 @@ Partial Module UNpdn3jjtgQwQ1GIbO
                 MeObj = Nothing
 
                 'ini打开，查找激活出勤的信息
-                Payout_INI = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.PWix3B9tteY
-                Date_String = Payout_INI.GetInfo(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(786238), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(786262), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(786286), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(786348))
+                Payout_INI = SharedState.GlobalDefinitions.SystemInfo
+                Date_String = Payout_INI.GetInfo(StringLookup.HiddenStringTable.GetHiddenText(786238), StringLookup.HiddenStringTable.GetHiddenText(786262), StringLookup.HiddenStringTable.GetHiddenText(786286), StringLookup.HiddenStringTable.GetHiddenText(786348))
 
                 ' An empty setting leaves here, so the monthly call below is skipped too.
-                If KntxQzGMOsb(Date_String) Then Exit Sub
+                If IsEmptyOrDbNull(Date_String) Then Exit Sub
 
                 '分割ini日期
-                SplitSS = Split(Date_String, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(786366), -1, CompareMethod.Binary)
+                SplitSS = Split(Date_String, StringLookup.HiddenStringTable.GetHiddenText(786366), -1, CompareMethod.Binary)
 
                 ' Index 1 is the text after the first separator. A value without the separator
                 ' throws and goes to the Catch.
@@ -154,16 +154,16 @@ Partial Module UNpdn3jjtgQwQ1GIbO
                 ' The tip opens when the stored value is not a date or is a date other than today.
                 If Not bIsGoodDate Then
                     '打开出勤录入提示界面
-                    psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.J5lxIZSRNlv(My.Forms.Frm_Payout_Input_Tip, False)
+                    FormManagement.FormRoutines.ShowFormModalOrModeless(My.Forms.Frm_Payout_Input_Tip, False)
                     Payout_INI = Nothing
                 End If
             End If
 
             '调用月出勤函数
-            BXNxgbFGDsG()
+            CalcMonthAttendance()
 
         Catch ex As Exception
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(786372) + ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(786408))
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(786372) + ex.Message, MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(786408))
 
         End Try
 
@@ -185,18 +185,18 @@ Partial Module UNpdn3jjtgQwQ1GIbO
 
             Dim StringEntered As String
             '定位菜单
-            MenuItemObj = My.Forms.Frm_Main.YPvM0lC8XB1
-            MenuItemEntered = My.Forms.Frm_Main.ig3M0Rf8UEr
+            MenuItemObj = My.Forms.Frm_Main.MenuAlarm
+            MenuItemEntered = My.Forms.Frm_Main.MenuAlarm
 
             StringEntered = ""
-            strDefault = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(786424)
+            strDefault = StringLookup.HiddenStringTable.GetHiddenText(786424)
 
             '查找 活跃状态
-            strSS = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.PWix3B9tteY.GetInfo(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(786472), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(786496), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(786520), strDefault)
+            strSS = SharedState.GlobalDefinitions.SystemInfo.GetInfo(StringLookup.HiddenStringTable.GetHiddenText(786472), StringLookup.HiddenStringTable.GetHiddenText(786496), StringLookup.HiddenStringTable.GetHiddenText(786520), strDefault)
 
-            bIsPayoutInputIniON = Not KntxQzGMOsb(strSS)
+            bIsPayoutInputIniON = Not IsEmptyOrDbNull(strSS)
             If bIsPayoutInputIniON Then
-                SplitSS = Split(strSS, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(786582), -1, CompareMethod.Binary)
+                SplitSS = Split(strSS, StringLookup.HiddenStringTable.GetHiddenText(786582), -1, CompareMethod.Binary)
                 StringEntered = SplitSS(1)
             End If
 
@@ -206,7 +206,7 @@ Partial Module UNpdn3jjtgQwQ1GIbO
 
             ' StringEntered starts empty, so a missing setting leaves both items unchecked. A
             ' value CBool cannot read throws after both items were already unchecked.
-            bIsPayoutInputIniON = Not KntxQzGMOsb(StringEntered)
+            bIsPayoutInputIniON = Not IsEmptyOrDbNull(StringEntered)
             If bIsPayoutInputIniON Then
                 bIsClicked = CBool(StringEntered)
                 If bIsClicked Then
@@ -215,12 +215,12 @@ Partial Module UNpdn3jjtgQwQ1GIbO
                     MenuItemEntered.CheckState = CheckState.Checked
 
                     ' This is called only when the setting reads true.
-                    psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.omZxHsDD08Q()
+                    AppModules.AppFunctions.Open_Payout_Home_Directily_for_input()
                 End If
             End If
 
         Catch ex As Exception
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(786588) + ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(786624))
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(786588) + ex.Message, MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(786624))
         End Try
 
     End Sub
@@ -249,17 +249,17 @@ Partial Module UNpdn3jjtgQwQ1GIbO
             Holiday_Form = Nothing
 
             '检测三天内是否有假期
-            bIsTime = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.yCmx3XSlSI6.Have_Holiday_In_Three_Day()
+            bIsTime = SharedState.GlobalDefinitions.Holiday.Have_Holiday_In_Three_Day()
             If bIsTime Then
 
-                Sinfo = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.PWix3B9tteY
-                strINI = Sinfo.GetInfo(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(786640), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(786664), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(786688), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(786750))
+                Sinfo = SharedState.GlobalDefinitions.SystemInfo
+                strINI = Sinfo.GetInfo(StringLookup.HiddenStringTable.GetHiddenText(786640), StringLookup.HiddenStringTable.GetHiddenText(786664), StringLookup.HiddenStringTable.GetHiddenText(786688), StringLookup.HiddenStringTable.GetHiddenText(786750))
 
-                bIsTime = KntxQzGMOsb(strINI)
+                bIsTime = IsEmptyOrDbNull(strINI)
                 ' An empty setting means no notice is shown.
                 If bIsTime Then Exit Sub
 
-                SplitSS = Split(strINI, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(786782), -1, CompareMethod.Binary)
+                SplitSS = Split(strINI, StringLookup.HiddenStringTable.GetHiddenText(786782), -1, CompareMethod.Binary)
                 Date_Value = SplitSS(1)
 
                 bIsTime = IsDate(Date_Value)
@@ -270,9 +270,9 @@ Partial Module UNpdn3jjtgQwQ1GIbO
                     ' to a fixed stored text.
                     bIsTime = Date_Value = True
                     If bIsTime Then
-                        nDays = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(786788)
+                        nDays = StringLookup.HiddenStringTable.GetHiddenText(786788)
                     Else
-                        nDays = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(786794)
+                        nDays = StringLookup.HiddenStringTable.GetHiddenText(786794)
                     End If
                 End If
 
@@ -285,19 +285,19 @@ Partial Module UNpdn3jjtgQwQ1GIbO
                 Else
                     ' A text value that matches this stored text also stops before the notice
                     ' opens.
-                    bIsDone = nDays = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(786800)
+                    bIsDone = nDays = StringLookup.HiddenStringTable.GetHiddenText(786800)
                     If bIsDone Then Exit Sub
                 End If
 
                 Sinfo = Nothing
 
                 '打开假期提示界面
-                psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.J5lxIZSRNlv(My.Forms.Frm_Holiday_Warning, True)
+                FormManagement.FormRoutines.ShowFormModalOrModeless(My.Forms.Frm_Holiday_Warning, True)
 
             End If
 
         Catch ex As Exception
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(786806) + ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(786842))
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(786806) + ex.Message, MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(786842))
         End Try
 
     End Sub

@@ -1,11 +1,11 @@
 Imports VALLERIA
 Imports System.IO
 
-Namespace Global.ETSTJN66JF2kELy8Kc
-    Partial Module UNpdn3jjtgQwQ1GIbO
+Namespace Global.AppModules
+    Partial Module AppFunctions
 
         '生成档案备份
-        Public Sub JSWxgVGsP2s(ByVal ags_Dialog As Object, ByVal ags_Value1 As Object, ByVal ags_Value2 As Object, ByVal ags_Value3 As Object, ByVal ags_Value4 As Object)
+        Public Sub BackupToSelectedFolder(ByVal ags_Dialog As Object, ByVal ags_Value1 As Object, ByVal ags_Value2 As Object, ByVal ags_Value3 As Object, ByVal ags_Value4 As Object)
             Try
                 Dim ags_Date_Year = Year(Now) '-----获取系统年
                 Dim ags_Date_Month '-----获取系统月
@@ -67,16 +67,16 @@ Namespace Global.ETSTJN66JF2kELy8Kc
                 End If
 
                 '档案复制--
-                a9MxgpbVmji(ags_FilePathName, ags_Value1, ags_Value2, ags_Value3, ags_Value4)
+                SystemRoutines.AppRoutines.ExportGridToExcel(ags_FilePathName, ags_Value1, ags_Value2, ags_Value3, ags_Value4)
             Catch ex As Exception
                 MsgBox("发生例外错误：" & ex.Message, MsgBoxStyle.Exclamation, "处理讯息")
             End Try
         End Sub
 
         '自动备份资料库档案
-        Public Sub aifxgWBU0GW()
+        Public Sub AutoBackupDataFile()
             Try
-                Dim ags_Setting As String = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Mq3x3g2Ph6P.GetInfo("COLLECT_1", "Auto_ZIP", "ZIP_SIZE", 1) '自动备份设定
+                Dim ags_Setting As String = SharedState.GlobalDefinitions.SystemSetting.GetInfo("COLLECT_1", "Auto_ZIP", "ZIP_SIZE", 1) '自动备份设定
 
                 Dim ags_Arr_Path() '设定值
                 Dim ags_Folder_Name '备份档案夹名称
@@ -96,7 +96,7 @@ Namespace Global.ETSTJN66JF2kELy8Kc
                 Dim ags_LastChar As String '路径最后一个字元
 
                 '------设定不存在就中止过程
-                If KntxQzGMOsb(ags_Setting) Then
+                If IsEmptyOrDbNull(ags_Setting) Then
                     Exit Sub
                 End If
 
@@ -108,7 +108,7 @@ Namespace Global.ETSTJN66JF2kELy8Kc
                 ags_Last_Date = ags_Arr_Path(14)
                 ags_Folder_Name = ags_Arr_Path(11)
 
-                If KntxQzGMOsb(ags_Folder_Name) Then
+                If IsEmptyOrDbNull(ags_Folder_Name) Then
                     Exit Sub
                 End If
 
@@ -137,21 +137,21 @@ Namespace Global.ETSTJN66JF2kELy8Kc
                 '-----生成档案日期
                 ags_Now = Now
                 ' Unlike the manual backup, these parts are not zero-padded.
-                ags_Date_Str_temp = Year(ags_Now) & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(789220)
-                ags_Date_Str_temp &= Month(ags_Now) & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(789226)
+                ags_Date_Str_temp = Year(ags_Now) & StringLookup.HiddenStringTable.GetHiddenText(789220)
+                ags_Date_Str_temp &= Month(ags_Now) & StringLookup.HiddenStringTable.GetHiddenText(789226)
                 ags_Date_Str_temp &= DateAndTime.Day(ags_Now)
 
                 '-----生成来源与备份档案名称
-                ags_FileName = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(789232)
-                ags_Ext = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(789246)
+                ags_FileName = StringLookup.HiddenStringTable.GetHiddenText(789232)
+                ags_Ext = StringLookup.HiddenStringTable.GetHiddenText(789246)
                 ags_Source_Name = ags_FileName & ags_Ext
-                ags_Source_Path = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.cNsxI5eVD04 & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(789258)
+                ags_Source_Path = SharedState.GlobalDefinitions.AppPath & StringLookup.HiddenStringTable.GetHiddenText(789258)
                 ags_Source_File = ags_Source_Path & ags_Source_Name
-                ags_New_FileName = ags_FileName & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(789270) & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(789286) & ags_Date_Str_temp & ags_Ext
+                ags_New_FileName = ags_FileName & StringLookup.HiddenStringTable.GetHiddenText(789270) & StringLookup.HiddenStringTable.GetHiddenText(789286) & ags_Date_Str_temp & ags_Ext
 
                 '-----相对路径加上程序目录
-                If Mid(ags_Folder_Name, 1, 1) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(789292) Then
-                    ags_Folder_Name = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.cNsxI5eVD04 & ags_Folder_Name
+                If Mid(ags_Folder_Name, 1, 1) = StringLookup.HiddenStringTable.GetHiddenText(789292) Then
+                    ags_Folder_Name = SharedState.GlobalDefinitions.AppPath & ags_Folder_Name
                 End If
 
                 If Not Directory.Exists(ags_Folder_Name) Then
@@ -181,7 +181,7 @@ Namespace Global.ETSTJN66JF2kELy8Kc
                 End If
 
                 '-----中断资料库连线后复制档案
-                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbApiDisconnect()
+                SharedState.GlobalDefinitions.DatabaseLink.DbApiDisconnect()
                 File.Copy(ags_Source_File, ags_Target_File, True)
             Catch ex As Exception
                 MsgBox("发生例外错误：" & ex.Message, MsgBoxStyle.Exclamation, "处理讯息")

@@ -1,8 +1,8 @@
 Imports VALLERIA
 Imports System.IO
 
-Namespace Global.ETSTJN66JF2kELy8Kc
-    Partial Module UNpdn3jjtgQwQ1GIbO
+Namespace Global.AppModules
+    Partial Module AppFunctions
 
         Public Sub LPkxgzxs6HF()
             Dim MilliSecT1 As Integer
@@ -17,11 +17,11 @@ Namespace Global.ETSTJN66JF2kELy8Kc
             Dim bResult As Boolean
             Dim surBackupFilePath As String
             Try
-                surBackupFilePath = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(791828)
-                datFileNameDeextend = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(791842)
-                sBackupTempFilePath = surBackupFilePath & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(791854) & datFileNameDeextend
+                surBackupFilePath = StringLookup.HiddenStringTable.GetHiddenText(791828)
+                datFileNameDeextend = StringLookup.HiddenStringTable.GetHiddenText(791842)
+                sBackupTempFilePath = surBackupFilePath & StringLookup.HiddenStringTable.GetHiddenText(791854) & datFileNameDeextend
                 sBackupFilePath = surBackupFilePath & datFileNameDeextend
-                strBaseDirectory = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.cNsxI5eVD04 & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(791878)
+                strBaseDirectory = SharedState.GlobalDefinitions.AppPath & StringLookup.HiddenStringTable.GetHiddenText(791878)
                 datTempFilePath = strBaseDirectory & sBackupTempFilePath
                 datFilePath = strBaseDirectory & sBackupFilePath
                 ' A pending copy of the data file replaces the current one. This must run before
@@ -43,71 +43,71 @@ Namespace Global.ETSTJN66JF2kELy8Kc
                 ' The upgrade run is timed with TickCount in milliseconds. If it takes more than
                 ' 10000 ms (10 seconds), the program closes and skips every later step.
                 MilliSecT1 = Environment.TickCount
-                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.itNxIP9sBoT = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.QvpxIm4wTG7
-                IlFxHhZtVFl()
+                SharedState.RuntimeState.DatabaseState = SharedState.RuntimeState.DatabaseStateIdle
+                UpgradeDbTables()
                 MiliSecT2 = Environment.TickCount
                 MilliSecSpan = MiliSecT2 - MilliSecT1
                 bResult = MilliSecSpan > 10000
                 If bResult Then
-                    gkDxHZ0jk3C()
+                    QuitApplicationNoQuestion()
                     Return
                 End If
 
                 ' This value is raised in steps of 10, 30, 50, 65, 95 and 100. It reaches 100 only
                 ' when every step finishes. An exception leaves the last value that was reached.
-                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.vvNx3eAped5 = 10
-                objProductRegInfo = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.jr4x3jYmRgu
+                SharedState.RuntimeState.StartupPercent = 10
+                objProductRegInfo = SharedState.RuntimeState.jr4x3jYmRgu
                 objProductRegInfo.Product_No_Generated()
                 ' The default data and the saved entry are written only when this call returns
                 ' True.
                 bResult = objProductRegInfo.Set_Trial_Period_On_First_Login()
                 If bResult Then
-                    cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Mq3x3g2Ph6P.RecoveryDefaultData()
-                    objSystemInfo = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.PWix3B9tteY
-                    strInfoKey = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(791890)
-                    strInfoValue = strInfoKey & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(791924)
+                    SharedState.GlobalDefinitions.SystemSetting.RecoveryDefaultData()
+                    objSystemInfo = SharedState.GlobalDefinitions.SystemInfo
+                    strInfoKey = StringLookup.HiddenStringTable.GetHiddenText(791890)
+                    strInfoValue = strInfoKey & StringLookup.HiddenStringTable.GetHiddenText(791924)
                     ' The stored value is the key, a separator, "True" and a suffix.
-                    strInfoValue = strInfoValue & CStr(True) & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(791930)
+                    strInfoValue = strInfoValue & CStr(True) & StringLookup.HiddenStringTable.GetHiddenText(791930)
                     '保存数据
-                    objSystemInfo.Save_Data(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(791938), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(791962), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(791986), strInfoValue, strInfoKey, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(792048), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(792064))
+                    objSystemInfo.Save_Data(StringLookup.HiddenStringTable.GetHiddenText(791938), StringLookup.HiddenStringTable.GetHiddenText(791962), StringLookup.HiddenStringTable.GetHiddenText(791986), strInfoValue, strInfoKey, StringLookup.HiddenStringTable.GetHiddenText(792048), StringLookup.HiddenStringTable.GetHiddenText(792064))
                     objSystemInfo = Nothing
                 End If
                 objProductRegInfo = Nothing
 
-                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.vvNx3eAped5 = 30
+                SharedState.RuntimeState.StartupPercent = 30
                 viRxHStIaKr()
-                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.vvNx3eAped5 = 50
-                strInfoKey = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(792080)
+                SharedState.RuntimeState.StartupPercent = 50
+                strInfoKey = StringLookup.HiddenStringTable.GetHiddenText(792080)
                 '获得注册信息
-                RegistrationCode = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.PWix3B9tteY.GetInfo(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(792136), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(792160), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(792184), strInfoKey)
+                RegistrationCode = SharedState.GlobalDefinitions.SystemInfo.GetInfo(StringLookup.HiddenStringTable.GetHiddenText(792136), StringLookup.HiddenStringTable.GetHiddenText(792160), StringLookup.HiddenStringTable.GetHiddenText(792184), strInfoKey)
                 ' A non-empty registration code must contain the separator. Otherwise index 1 is
                 ' out of range, and the exception skips every remaining step. An empty code uses
                 ' the fixed default key instead.
-                bResult = Not KntxQzGMOsb(RegistrationCode)
+                bResult = Not IsEmptyOrDbNull(RegistrationCode)
                 If bResult Then
-                    strEncryptKeys = Split(RegistrationCode, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(792246), -1, CompareMethod.Binary)
+                    strEncryptKeys = Split(RegistrationCode, StringLookup.HiddenStringTable.GetHiddenText(792246), -1, CompareMethod.Binary)
                     strKEY = strEncryptKeys(1)
                 Else
-                    strKEY = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(792252)
+                    strKEY = StringLookup.HiddenStringTable.GetHiddenText(792252)
                 End If
-                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.RV4xIzpKZ1e = strKEY
+                SharedState.RuntimeState.GanZhiCalcMethod = strKEY
 
-                ze6xHyJqWfg()
-                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.vvNx3eAped5 = 65
+                InitTodayCalendarInfo()
+                SharedState.RuntimeState.StartupPercent = 65
                 ' This flag is True only while this year's holidays are loading.
-                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.L1Dx3fWWUKO = True
-                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.yCmx3XSlSI6.getThisYearHoliday()
-                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.L1Dx3fWWUKO = False
-                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.vvNx3eAped5 = 95
-                psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.SpgxIfgcJ1W()
+                SharedState.RuntimeState.IsLoadingHolidays = True
+                SharedState.GlobalDefinitions.Holiday.getThisYearHoliday()
+                SharedState.RuntimeState.IsLoadingHolidays = False
+                SharedState.RuntimeState.StartupPercent = 95
+                FormManagement.FormRoutines.BuildCalendarTip()
                 ' This must run after the registration key is set, because the progress value
                 ' reaches 100 only after it.
                 CheckScriptImportFlag()
-                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.vvNx3eAped5 = 100
+                SharedState.RuntimeState.StartupPercent = 100
             Catch ex As Exception
                 ' Errors are shown with their message and are not rethrown. The caller always
                 ' continues.
-                MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(792274) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(792310))
+                MsgBox(StringLookup.HiddenStringTable.GetHiddenText(792274) & ex.Message, MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(792310))
             End Try
         End Sub
 
@@ -117,16 +117,16 @@ Namespace Global.ETSTJN66JF2kELy8Kc
         ''' do not run, and the error is only shown. Its running time counts toward the 10-second
         ''' limit in LPkxgzxs6HF.
         ''' </summary>
-        Public Sub IlFxHhZtVFl()
+        Public Sub UpgradeDbTables()
             Try
-                Call cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Mq3x3g2Ph6P.saveBankRateOnSysNo()
-                Call cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.xTHx3GQvVGT.BuiltNoteAffairTable()
-                Call cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.ki0x3TKAU7t.BuiltFilePathMgrTable()
-                Call cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.F4rx32bJ0sL.BuiltShouZhiPlanTable()
+                Call SharedState.GlobalDefinitions.SystemSetting.saveBankRateOnSysNo()
+                Call SharedState.GlobalDefinitions.NoteAffairInfo.BuiltNoteAffairTable()
+                Call SharedState.GlobalDefinitions.FilePathMgr.BuiltFilePathMgrTable()
+                Call SharedState.GlobalDefinitions.ShouZhiPlanInfo.BuiltShouZhiPlanTable()
                 '增加列数及类型
-                Call cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.Add_Column_In_Table()
+                Call SharedState.GlobalDefinitions.DatabaseLink.Add_Column_In_Table()
             Catch ex As Exception
-                MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(792326) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(792362))
+                MsgBox(StringLookup.HiddenStringTable.GetHiddenText(792326) & ex.Message, MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(792362))
             End Try
         End Sub
 
@@ -134,7 +134,7 @@ Namespace Global.ETSTJN66JF2kELy8Kc
         ''' This checks two stored settings. For each one, the account is added when the setting is
         ''' missing, or when the part after the separator differs from the marker value.
         ''' </summary>
-        Public Sub HqcxHdIg7Bg()
+        Public Sub AddDefaultAccounts()
             Dim strEncryptKeys() As Object
             Dim hasBankSave As Boolean
             Dim strBankSaveATableName As String
@@ -145,13 +145,13 @@ Namespace Global.ETSTJN66JF2kELy8Kc
             Try
                 strBankSave = ""
                 blIsCashNeeded = False
-                strBankSaveATableName = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(792378)
-                BankStr = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.PWix3B9tteY.GetInfo(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(792440), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(792464), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(792488), strBankSaveATableName)
-                bResult = Not KntxQzGMOsb(BankStr)
+                strBankSaveATableName = StringLookup.HiddenStringTable.GetHiddenText(792378)
+                BankStr = SharedState.GlobalDefinitions.SystemInfo.GetInfo(StringLookup.HiddenStringTable.GetHiddenText(792440), StringLookup.HiddenStringTable.GetHiddenText(792464), StringLookup.HiddenStringTable.GetHiddenText(792488), strBankSaveATableName)
+                bResult = Not IsEmptyOrDbNull(BankStr)
                 If bResult Then
-                    strEncryptKeys = Split(BankStr, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(792550), -1, CompareMethod.Binary)
+                    strEncryptKeys = Split(BankStr, StringLookup.HiddenStringTable.GetHiddenText(792550), -1, CompareMethod.Binary)
                     strBankSave = CStr(strEncryptKeys(1))
-                    bResult = strBankSave <> d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(792556)
+                    bResult = strBankSave <> StringLookup.HiddenStringTable.GetHiddenText(792556)
                     If bResult Then
                         blIsCashNeeded = True
                     End If
@@ -161,17 +161,17 @@ Namespace Global.ETSTJN66JF2kELy8Kc
                 End If
                 bResult = blIsCashNeeded
                 If bResult Then
-                    cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Xh7x33ytf63.addCashAccountInCardTable()
+                    SharedState.GlobalDefinitions.BankCard.addCashAccountInCardTable()
                 End If
 
                 hasBankSave = False
-                strBankSaveATableName = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(792566)
-                BankStr = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.PWix3B9tteY.GetInfo(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(792626), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(792650), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(792674), strBankSaveATableName)
-                bResult = Not KntxQzGMOsb(BankStr)
+                strBankSaveATableName = StringLookup.HiddenStringTable.GetHiddenText(792566)
+                BankStr = SharedState.GlobalDefinitions.SystemInfo.GetInfo(StringLookup.HiddenStringTable.GetHiddenText(792626), StringLookup.HiddenStringTable.GetHiddenText(792650), StringLookup.HiddenStringTable.GetHiddenText(792674), strBankSaveATableName)
+                bResult = Not IsEmptyOrDbNull(BankStr)
                 If bResult Then
-                    strEncryptKeys = Split(BankStr, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(792736), -1, CompareMethod.Binary)
+                    strEncryptKeys = Split(BankStr, StringLookup.HiddenStringTable.GetHiddenText(792736), -1, CompareMethod.Binary)
                     strBankSave = CStr(strEncryptKeys(1))
-                    bResult = strBankSave <> d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(792742)
+                    bResult = strBankSave <> StringLookup.HiddenStringTable.GetHiddenText(792742)
                     If bResult Then
                         hasBankSave = True
                     End If
@@ -181,10 +181,10 @@ Namespace Global.ETSTJN66JF2kELy8Kc
                 End If
                 bResult = hasBankSave
                 If bResult Then
-                    cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Aa7x391wJIF.addBankSaveInCashAccount()
+                    SharedState.GlobalDefinitions.BankSaveInfo.addBankSaveInCashAccount()
                 End If
             Catch ex As Exception
-                MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(792752) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(792788))
+                MsgBox(StringLookup.HiddenStringTable.GetHiddenText(792752) & ex.Message, MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(792788))
             End Try
         End Sub
 
@@ -201,21 +201,21 @@ Namespace Global.ETSTJN66JF2kELy8Kc
             Dim strScriptImportBackup As Object
             Try
                 strScriptLength = ""
-                strScriptImportBackup = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(792804)
-                objStringScriptExecute = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.PWix3B9tteY.GetInfo(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(792870), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(792894), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(792918), CStr(strScriptImportBackup))
-                bIsDoSaveBackupCode = Not KntxQzGMOsb(objStringScriptExecute)
+                strScriptImportBackup = StringLookup.HiddenStringTable.GetHiddenText(792804)
+                objStringScriptExecute = SharedState.GlobalDefinitions.SystemInfo.GetInfo(StringLookup.HiddenStringTable.GetHiddenText(792870), StringLookup.HiddenStringTable.GetHiddenText(792894), StringLookup.HiddenStringTable.GetHiddenText(792918), CStr(strScriptImportBackup))
+                bIsDoSaveBackupCode = Not IsEmptyOrDbNull(objStringScriptExecute)
                 If bIsDoSaveBackupCode Then
-                    strEncryptKeys = Split(CStr(objStringScriptExecute), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(792980), -1, CompareMethod.Binary)
+                    strEncryptKeys = Split(CStr(objStringScriptExecute), StringLookup.HiddenStringTable.GetHiddenText(792980), -1, CompareMethod.Binary)
                     strScriptLength = strEncryptKeys(1)
                 End If
-                bIsDoSaveBackupCode = Not KntxQzGMOsb(strScriptLength)
+                bIsDoSaveBackupCode = Not IsEmptyOrDbNull(strScriptLength)
                 If bIsDoSaveBackupCode Then
-                    cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.gkJx3R0uSaM = CBool(strScriptLength)
+                    SharedState.RuntimeState.ScriptImportFlag = CBool(strScriptLength)
                 Else
-                    cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.gkJx3R0uSaM = True
+                    SharedState.RuntimeState.ScriptImportFlag = True
                 End If
             Catch ex As Exception
-                MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(792986) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(793022))
+                MsgBox(StringLookup.HiddenStringTable.GetHiddenText(792986) & ex.Message, MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(793022))
             End Try
         End Sub
 
@@ -223,7 +223,7 @@ Namespace Global.ETSTJN66JF2kELy8Kc
         ''' This closes the program without asking the user. The login form is hidden first, and the
         ''' quit flag is set before Close so the main form skips its question.
         ''' </summary>
-        Public Sub gkDxHZ0jk3C()
+        Public Sub QuitApplicationNoQuestion()
             Dim new_Frm_Main As VALLERIA.Frm_Main
             Dim Frm_Login_Visible As Boolean
             Try
@@ -239,19 +239,19 @@ Namespace Global.ETSTJN66JF2kELy8Kc
                 new_Frm_Main.Close()
                 new_Frm_Main = Nothing
             Catch ex As Exception
-                MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(793038) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(793074))
+                MsgBox(StringLookup.HiddenStringTable.GetHiddenText(793038) & ex.Message, MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(793074))
             End Try
         End Sub
 
         ''' <summary>
         ''' This resets five global strings to empty.
         ''' </summary>
-        Public Sub sh5xHO8PSnI()
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.gUIxIwNelRQ = ""
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.MiMxIsa7KpE = ""
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.nugxIACXKgN = ""
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.JfhxIccxar0 = ""
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.IfLxI7s1vMU = ""
+        Public Sub ClearLoginInfo()
+            SharedState.GlobalDefinitions.LoginName = ""
+            SharedState.GlobalDefinitions.RecentUserPassword = ""
+            SharedState.GlobalDefinitions.LoginName = ""
+            SharedState.RuntimeState.JfhxIccxar0 = ""
+            SharedState.GlobalDefinitions.LoginPassword = ""
         End Sub
 
     End Module

@@ -1,10 +1,10 @@
 Imports VALLERIA
-Imports cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh
-Imports d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC
-Imports psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH
+Imports SharedState.RuntimeState
+Imports StringLookup.HiddenStringTable
+Imports FormManagement.FormRoutines
 
-Namespace Global.ETSTJN66JF2kELy8Kc
-Partial Module UNpdn3jjtgQwQ1GIbO
+Namespace Global.AppModules
+Partial Module AppFunctions
     Sub SaveRoomInfo()
         If CurrentUser = AdminUser Then Exit Sub
 

@@ -4,31 +4,31 @@ Option Explicit On
 Imports VALLERIA
 Imports Microsoft.VisualBasic.CompilerServices
 
-Namespace Global.ETSTJN66JF2kELy8Kc
-Partial Module UNpdn3jjtgQwQ1GIbO
+Namespace Global.AppModules
+Partial Module AppFunctions
 	
-	Public Function srOxHqXfoyx(ByVal d As Object) As Boolean
+	Public Function IsAllEnglish(ByVal text As Object) As Boolean
 		Dim iA As Integer
 		Dim C As Object
 		Dim i As Object
 		
-		If KntxQzGMOsb(d) Then
-			srOxHqXfoyx = False
+		If IsEmptyOrDbNull(text) Then
+			IsAllEnglish = False
 		Else
-			For iA = 1 To Len(d)
-				C = Mid(d, iA, 1)
-				C = NewLateBinding.LateGet(Nothing, GetType(Strings), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(794500), New Object() {C}, Nothing, Nothing, Nothing)
-				i = NewLateBinding.LateGet(Nothing, GetType(Strings), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(794514), New Object() {C}, Nothing, Nothing, Nothing)
+			For iA = 1 To Len(text)
+				C = Mid(text, iA, 1)
+				C = NewLateBinding.LateGet(Nothing, GetType(Strings), StringLookup.HiddenStringTable.GetHiddenText(794500), New Object() {C}, Nothing, Nothing, Nothing)
+				i = NewLateBinding.LateGet(Nothing, GetType(Strings), StringLookup.HiddenStringTable.GetHiddenText(794514), New Object() {C}, Nothing, Nothing, Nothing)
 				If Not IsNumeric(C) Then
 					If i < 65 Or i > 90 Then GoTo NoAllEnglish
 				End If
 			Next
-			srOxHqXfoyx = True
+			IsAllEnglish = True
 		End If
 		Exit Function
 		
 NoAllEnglish:
-		srOxHqXfoyx = False
+		IsAllEnglish = False
 	End Function
 	
 	Public Sub viRxHStIaKr()
@@ -42,66 +42,66 @@ NoAllEnglish:
 		Try
 			t_checkResult = ""
 			
-			If cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.jr4x3jYmRgu.Product_Is_Registration() Then
-				IsTrial = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.jr4x3jYmRgu.Is_Product_Trial_Flag
+			If SharedState.RuntimeState.jr4x3jYmRgu.Product_Is_Registration() Then
+				IsTrial = SharedState.RuntimeState.jr4x3jYmRgu.Is_Product_Trial_Flag
 				If IsTrial Then
-					t_message = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(794524) & cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.jr4x3jYmRgu.Product_Trial_Surplus_Day
+					t_message = StringLookup.HiddenStringTable.GetHiddenText(794524) & SharedState.RuntimeState.jr4x3jYmRgu.Product_Trial_Surplus_Day
 				Else
-					t_message = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(794534)
-					clsProdReg = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.jr4x3jYmRgu
-					regSource = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.VykxI2m3ijp
-					clsProdReg.GetInfo(cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.hc8x3vcglgo.Product_Reg_Encode(regSource))
+					t_message = StringLookup.HiddenStringTable.GetHiddenText(794534)
+					clsProdReg = SharedState.RuntimeState.jr4x3jYmRgu
+					regSource = SharedState.RuntimeState.VykxI2m3ijp
+					clsProdReg.GetInfo(SharedState.RuntimeState.hc8x3vcglgo.Product_Reg_Encode(regSource))
 					t_checkResult = clsProdReg.User_Name
-					If Not KntxQzGMOsb(t_checkResult) Then
-						t_message = t_message & (d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(794544) & t_checkResult & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(794550))
+					If Not IsEmptyOrDbNull(t_checkResult) Then
+						t_message = t_message & (StringLookup.HiddenStringTable.GetHiddenText(794544) & t_checkResult & StringLookup.HiddenStringTable.GetHiddenText(794550))
 					End If
 					clsProdReg = Nothing
 				End If
 			Else
-				t_message = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(794556)
+				t_message = StringLookup.HiddenStringTable.GetHiddenText(794556)
 			End If
 			
-			cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.IHPxIT2Qjp1 = t_message
+			SharedState.RuntimeState.IHPxIT2Qjp1 = t_message
 		Catch ex As Exception
-			MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(794566) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(794602))
+			MsgBox(StringLookup.HiddenStringTable.GetHiddenText(794566) & ex.Message, MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(794602))
 			Exit Sub
 		End Try
 	End Sub
 	
-	Public Function VJYxHKkUQio() As Boolean
+	Public Function VerifyCurrentLogin() As Boolean
 		Dim itmpDyByPass As Object
 		Dim UserInfo As VALLERIA.clsUserInfo
 		Dim hasNameAndPassword As Boolean
 		Dim t_check As Boolean
 		
-		VJYxHKkUQio = False
+		VerifyCurrentLogin = False
 		
-		hasNameAndPassword = Not KntxQzGMOsb(cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.nugxIACXKgN) And Not KntxQzGMOsb(cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.IfLxI7s1vMU)
+		hasNameAndPassword = Not IsEmptyOrDbNull(SharedState.GlobalDefinitions.LoginName) And Not IsEmptyOrDbNull(SharedState.GlobalDefinitions.LoginPassword)
 		If hasNameAndPassword Then
-			t_check = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.nugxIACXKgN = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.JfhxIccxar0 And cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.hc8x3vcglgo.md5(cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.IfLxI7s1vMU, 32) = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(794618)
+			t_check = SharedState.GlobalDefinitions.LoginName = SharedState.RuntimeState.JfhxIccxar0 And SharedState.RuntimeState.hc8x3vcglgo.md5(SharedState.GlobalDefinitions.LoginPassword, 32) = StringLookup.HiddenStringTable.GetHiddenText(794618)
 			If t_check Then
-				VJYxHKkUQio = True
+				VerifyCurrentLogin = True
 				Exit Function
 			End If
 		End If
 		
-		t_check = KntxQzGMOsb(cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.nugxIACXKgN) Or KntxQzGMOsb(cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.MiMxIsa7KpE)
+		t_check = IsEmptyOrDbNull(SharedState.GlobalDefinitions.LoginName) Or IsEmptyOrDbNull(SharedState.GlobalDefinitions.RecentUserPassword)
 		If t_check Then Exit Function
 		
-		itmpDyByPass = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.hc8x3vcglgo.md5(cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.hc8x3vcglgo.My_Decode(cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.MiMxIsa7KpE), 32)
+		itmpDyByPass = SharedState.RuntimeState.hc8x3vcglgo.md5(SharedState.RuntimeState.hc8x3vcglgo.My_Decode(SharedState.GlobalDefinitions.RecentUserPassword), 32)
 		
-		UserInfo = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.qjdx3MOZVbl
-		t_check = Not UserInfo.CheckUserAccountDirected(cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.nugxIACXKgN, itmpDyByPass)
+		UserInfo = SharedState.GlobalDefinitions.UserInfo
+		t_check = Not UserInfo.CheckUserAccountDirected(SharedState.GlobalDefinitions.LoginName, itmpDyByPass)
 		If t_check Then Exit Function
 		
 		UserInfo = Nothing
-		t_check = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.OC3xIUt99D6
+		t_check = SharedState.RuntimeState.OC3xIUt99D6
 		If Not t_check Then
-			VJYxHKkUQio = True
+			VerifyCurrentLogin = True
 		End If
 	End Function
 	
-	Public Function X5NxHrQYhiO(ByVal d As Object) As Object
+	Public Function GetGanZhiText(ByVal dateValue As Object) As Object
 		
 		Dim I_year As Integer
 		Dim I_month As Integer
@@ -110,20 +110,20 @@ NoAllEnglish:
 		Dim d1 As Object
 		Dim Str As Object
 		
-		X5NxHrQYhiO = ""
+		GetGanZhiText = ""
 		Try
-			I_year = Year(d)
-			I_month = Month(d)
-			I_day = DateAndTime.Day(d)
-			I_hour = Hour(d)
+			I_year = Year(dateValue)
+			I_month = Month(dateValue)
+			I_day = DateAndTime.Day(dateValue)
+			I_hour = Hour(dateValue)
 			
-			d1 = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.hTSx3wmMRIk.hGz(I_year, I_month, I_day, I_hour, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(794686), False)
+			d1 = SharedState.GlobalDefinitions.HuangLi.hGz(I_year, I_month, I_day, I_hour, StringLookup.HiddenStringTable.GetHiddenText(794686), False)
 			
-			Str = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(794708) & cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.hTSx3wmMRIk.gzStr(d1) & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(794714)
+			Str = StringLookup.HiddenStringTable.GetHiddenText(794708) & SharedState.GlobalDefinitions.HuangLi.gzStr(d1) & StringLookup.HiddenStringTable.GetHiddenText(794714)
 			
-			X5NxHrQYhiO = Str
+			GetGanZhiText = Str
 		Catch ex As Exception
-			MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(794720) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(794756))
+			MsgBox(StringLookup.HiddenStringTable.GetHiddenText(794720) & ex.Message, MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(794756))
 		End Try
 	End Function
 End Module

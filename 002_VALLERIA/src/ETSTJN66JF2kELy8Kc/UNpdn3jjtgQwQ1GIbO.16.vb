@@ -1,13 +1,13 @@
 Imports VALLERIA
-Imports cV0f4diHATHKN6iuuF
+Imports SharedState
 
-Namespace Global.ETSTJN66JF2kELy8Kc
-Partial Module UNpdn3jjtgQwQ1GIbO
+Namespace Global.AppModules
+Partial Module AppFunctions
 
-    Public yDjxHjScWAi As Integer
-    Public pKJxHbck0UH As Integer
+    Public MouseDownX As Integer
+    Public MouseDownY As Integer
 
-    Public Sub ze6xHyJqWfg()
+    Public Sub InitTodayCalendarInfo()
         Try
             Dim tmpSolar As Object = ""
             Dim tmpSolar1 As Object = ""
@@ -45,9 +45,9 @@ Partial Module UNpdn3jjtgQwQ1GIbO
             tmpThisHour = Hour(tmpThisDate)
             tmpThisMinute = Minute(tmpThisDate)
 
-            YueLiData = IvMVFjmINM6r8NkuBh.hTSx3wmMRIk.NongCalendarInfo(tmpThisYear, tmpThisMonth, tmpThisDay, tmpThisHour, tmpThisMinute, IvMVFjmINM6r8NkuBh.RV4xIzpKZ1e, False)
+            YueLiData = GlobalDefinitions.HuangLi.NongCalendarInfo(tmpThisYear, tmpThisMonth, tmpThisDay, tmpThisHour, tmpThisMinute, RuntimeState.GanZhiCalcMethod, False)
 
-            tmpIsNextSolar = Not KntxQzGMOsb(YueLiData)
+            tmpIsNextSolar = Not IsEmptyOrDbNull(YueLiData)
 
             If tmpIsNextSolar Then
 
@@ -62,9 +62,9 @@ Partial Module UNpdn3jjtgQwQ1GIbO
                 tmpDateTime = tmpThisYear & "" & tmpThisMonth & "" & tmpThisDay & "" & tmpThisHour
 
                 ' The key is built without zero padding: 2024, 3, 5, 9 gives "2024359".
-                tmpSolarNum = IvMVFjmINM6r8NkuBh.hTSx3wmMRIk.lSolarTerm(tmpDateTime)
+                tmpSolarNum = GlobalDefinitions.HuangLi.lSolarTerm(tmpDateTime)
 
-                tmpIsNextSolar = Not KntxQzGMOsb(tmpSolarNum)
+                tmpIsNextSolar = Not IsEmptyOrDbNull(tmpSolarNum)
 
                 If tmpIsNextSolar Then
                     tmpSolarInfo &= "(" & tmpSolarNum & ")"
@@ -98,27 +98,27 @@ Partial Module UNpdn3jjtgQwQ1GIbO
 
             tmpToday &= Format(tmpThisDate, "")
 
-            IvMVFjmINM6r8NkuBh.pxkxIo05aUt = tmpSolar
-            IvMVFjmINM6r8NkuBh.wcMxIlbkSEZ = pr
-            IvMVFjmINM6r8NkuBh.yIPxI6LrBoO = tmpSolar1
-            IvMVFjmINM6r8NkuBh.PClxILN2ljO = tmpDate
+            RuntimeState.pxkxIo05aUt = tmpSolar
+            RuntimeState.wcMxIlbkSEZ = pr
+            RuntimeState.yIPxI6LrBoO = tmpSolar1
+            RuntimeState.PClxILN2ljO = tmpDate
 
             ' This tests the field set just above, so it must come after that assignment.
-            tmpIsNextSolar = Not KntxQzGMOsb(IvMVFjmINM6r8NkuBh.PClxILN2ljO)
+            tmpIsNextSolar = Not IsEmptyOrDbNull(RuntimeState.PClxILN2ljO)
 
             If tmpIsNextSolar Then
                 ' Unpadded as well: 2024, 3, 5 gives "202435".
                 tmpJieQiDate = tmpThisYear & "" & tmpThisMonth & "" & tmpThisDay
-                IvMVFjmINM6r8NkuBh.Ohdx3ny9y0n = IvMVFjmINM6r8NkuBh.hTSx3wmMRIk.getCurrJieQiTime(tmpJieQiDate)
+                RuntimeState.CurrentJieQiTime = GlobalDefinitions.HuangLi.getCurrJieQiTime(tmpJieQiDate)
             End If
 
-            IvMVFjmINM6r8NkuBh.oVLxIJ8t764 = tmpTmpSolar
-            IvMVFjmINM6r8NkuBh.aLoxIEsgqoA = tmpToday
+            RuntimeState.oVLxIJ8t764 = tmpTmpSolar
+            RuntimeState.CalendarTodayText = tmpToday
             ' Drops the last four characters. A value shorter than four gives an empty string.
-            IvMVFjmINM6r8NkuBh.kKVxI88CZGP = Mid(tmpSolarDate, 1, Math.Max(0, Len(tmpSolarDate) - 4))
-            IvMVFjmINM6r8NkuBh.hT1x3ZAJavZ = tmpSolarName
+            RuntimeState.kKVxI88CZGP = Mid(tmpSolarDate, 1, Math.Max(0, Len(tmpSolarDate) - 4))
+            RuntimeState.hT1x3ZAJavZ = tmpSolarName
 
-            IvMVFjmINM6r8NkuBh.JNmxI03VYuh = BCMxgSO6VFQ(pwnxHggTBmL(Today, ". 00:00 AM"))
+            RuntimeState.JNmxI03VYuh = GetWeekOfYearText(FormatDateByPattern(Today, ". 00:00 AM"))
 
         Catch ex As Exception
             ' Fields assigned before the failing step keep their new values.
@@ -130,9 +130,9 @@ Partial Module UNpdn3jjtgQwQ1GIbO
     ''' <summary>
     ''' Stores both values as given, without any range check.
     ''' </summary>
-    Public Sub adlxH14q4Mb(yearValue As Integer, monthValue As Integer)
-        yDjxHjScWAi = yearValue
-        pKJxHbck0UH = monthValue
+    Public Sub SetMouseDownPoint(xValue As Integer, yValue As Integer)
+        MouseDownX = xValue
+        MouseDownY = yValue
     End Sub
 
 End Module

@@ -10,13 +10,13 @@ Imports ADODB.CursorTypeEnum
 Imports ADODB.LockTypeEnum
 Imports System.Management
 
-Namespace Global.ETSTJN66JF2kELy8Kc
-Partial Module UNpdn3jjtgQwQ1GIbO
+Namespace Global.AppModules
+Partial Module AppFunctions
 	''' <summary>
-	''' With n False the form moves without snapping. With o True only the top and bottom snap, and
+	''' With snapToEdges False the form moves without snapping. With snapVerticalOnly True only the top and bottom snap, and
 	''' X moves freely.
 	''' </summary>
-	Public Sub h0rxHNrngam(ByVal d As Object, ByVal e As System.Windows.Forms.MouseButtons, ByVal h As Integer, ByVal m As Integer, Optional ByVal n As Boolean = True, Optional ByVal o As Boolean = False)
+	Public Sub MoveFormWithSnap(ByVal formObj As Object, ByVal button As System.Windows.Forms.MouseButtons, ByVal x As Integer, ByVal y As Integer, Optional ByVal snapToEdges As Boolean = True, Optional ByVal snapVerticalOnly As Boolean = False)
         Dim snappedX As Boolean = False
         Dim snappedY As Boolean = False
         Dim screenHeight As Integer
@@ -28,32 +28,32 @@ Partial Module UNpdn3jjtgQwQ1GIbO
         Dim flag As Boolean
         Try
             ' There is no movement since the reference point, so there is nothing to do.
-            flag = yDjxHjScWAi = h And pKJxHbck0UH = m
+            flag = MouseDownX = x And MouseDownY = y
             If flag Then
                 Return
             End If
 
-            flag = e = System.Windows.Forms.MouseButtons.Left
+            flag = button = System.Windows.Forms.MouseButtons.Left
             If Not flag Then
                 Return
             End If
 
-            frm = CType(d, Form)
+            frm = CType(formObj, Form)
             ' The working area excludes the taskbar, so snapping stops at its edge.
             area = My.Computer.Screen.WorkingArea
             screenWidth = area.Width
             area = My.Computer.Screen.WorkingArea
             screenHeight = area.Height
 
-            flag = Not n
+            flag = Not snapToEdges
             If flag Then
-                frm.Location = New Point(frm.Location.X + h - yDjxHjScWAi, frm.Location.Y + m - pKJxHbck0UH)
+                frm.Location = New Point(frm.Location.X + x - MouseDownX, frm.Location.Y + y - MouseDownY)
                 Return
             End If
 
-            flag = o
+            flag = snapVerticalOnly
             If flag Then
-                vForm = CType(d, Form)
+                vForm = CType(formObj, Form)
                 hit = vForm.Location.Y <= 0
                 If hit Then
                     vForm.Location = New Point(vForm.Location.X, 0)
@@ -61,9 +61,9 @@ Partial Module UNpdn3jjtgQwQ1GIbO
                 End If
                 ' Checked right after the clamp, so a form held at the top edge is released only
                 ' once the pointer moves down. The bottom check releases on upward movement.
-                hit = vForm.Location.Y = 0 And m - pKJxHbck0UH > 0
+                hit = vForm.Location.Y = 0 And y - MouseDownY > 0
                 If hit Then
-                    vForm.Location = New Point(vForm.Location.X, vForm.Location.Y + m - pKJxHbck0UH)
+                    vForm.Location = New Point(vForm.Location.X, vForm.Location.Y + y - MouseDownY)
                     snappedY = True
                 End If
                 hit = vForm.Location.Y + vForm.Height >= screenHeight
@@ -73,17 +73,17 @@ Partial Module UNpdn3jjtgQwQ1GIbO
                     vForm.Location = New Point(vForm.Location.X, screenHeight - vForm.Height)
                     snappedY = True
                 End If
-                hit = vForm.Location.Y + vForm.Height = screenHeight And m - pKJxHbck0UH < 0
+                hit = vForm.Location.Y + vForm.Height = screenHeight And y - MouseDownY < 0
                 If hit Then
-                    vForm.Location = New Point(vForm.Location.X, vForm.Location.Y + m - pKJxHbck0UH)
+                    vForm.Location = New Point(vForm.Location.X, vForm.Location.Y + y - MouseDownY)
                     snappedY = True
                 End If
-                vForm.Location = New Point(vForm.Location.X + h - yDjxHjScWAi, vForm.Location.Y)
+                vForm.Location = New Point(vForm.Location.X + x - MouseDownX, vForm.Location.Y)
                 ' Y has already changed when an edge check fired, so the delta is added only here,
                 ' to avoid applying it twice.
                 hit = Not snappedY
                 If hit Then
-                    vForm.Location = New Point(vForm.Location.X, vForm.Location.Y + m - pKJxHbck0UH)
+                    vForm.Location = New Point(vForm.Location.X, vForm.Location.Y + y - MouseDownY)
                 End If
                 Return
             End If
@@ -93,9 +93,9 @@ Partial Module UNpdn3jjtgQwQ1GIbO
                 frm.Location = New Point(0, frm.Location.Y)
                 snappedX = True
             End If
-            hit = frm.Location.X = 0 And h - yDjxHjScWAi > 0
+            hit = frm.Location.X = 0 And x - MouseDownX > 0
             If hit Then
-                frm.Location = New Point(frm.Location.X + h - yDjxHjScWAi, frm.Location.Y)
+                frm.Location = New Point(frm.Location.X + x - MouseDownX, frm.Location.Y)
                 snappedX = True
             End If
             hit = frm.Location.X + frm.Width >= screenWidth
@@ -103,9 +103,9 @@ Partial Module UNpdn3jjtgQwQ1GIbO
                 frm.Location = New Point(screenWidth - frm.Width, frm.Location.Y)
                 snappedX = True
             End If
-            hit = frm.Location.X + frm.Width = screenWidth And h - yDjxHjScWAi < 0
+            hit = frm.Location.X + frm.Width = screenWidth And x - MouseDownX < 0
             If hit Then
-                frm.Location = New Point(frm.Location.X + h - yDjxHjScWAi, frm.Location.Y)
+                frm.Location = New Point(frm.Location.X + x - MouseDownX, frm.Location.Y)
                 snappedX = True
             End If
 
@@ -114,9 +114,9 @@ Partial Module UNpdn3jjtgQwQ1GIbO
                 frm.Location = New Point(frm.Location.X, 0)
                 snappedY = True
             End If
-            hit = frm.Location.Y = 0 And m - pKJxHbck0UH > 0
+            hit = frm.Location.Y = 0 And y - MouseDownY > 0
             If hit Then
-                frm.Location = New Point(frm.Location.X, frm.Location.Y + m - pKJxHbck0UH)
+                frm.Location = New Point(frm.Location.X, frm.Location.Y + y - MouseDownY)
                 snappedY = True
             End If
             hit = frm.Location.Y + frm.Height >= screenHeight
@@ -124,9 +124,9 @@ Partial Module UNpdn3jjtgQwQ1GIbO
                 frm.Location = New Point(frm.Location.X, screenHeight - frm.Height)
                 snappedY = True
             End If
-            hit = frm.Location.Y + frm.Height = screenHeight And m - pKJxHbck0UH < 0
+            hit = frm.Location.Y + frm.Height = screenHeight And y - MouseDownY < 0
             If hit Then
-                frm.Location = New Point(frm.Location.X, frm.Location.Y + m - pKJxHbck0UH)
+                frm.Location = New Point(frm.Location.X, frm.Location.Y + y - MouseDownY)
                 snappedY = True
             End If
 
@@ -134,23 +134,23 @@ Partial Module UNpdn3jjtgQwQ1GIbO
             ' already got its position above.
             hit = frm.Location.X > 0 And frm.Location.X + frm.Width < screenWidth And Not snappedX
             If hit Then
-                frm.Location = New Point(frm.Location.X + h - yDjxHjScWAi, frm.Location.Y)
+                frm.Location = New Point(frm.Location.X + x - MouseDownX, frm.Location.Y)
             End If
             hit = frm.Location.Y > 0 And frm.Location.Y + frm.Height < screenHeight And Not snappedY
             If hit Then
-                frm.Location = New Point(frm.Location.X, frm.Location.Y + m - pKJxHbck0UH)
+                frm.Location = New Point(frm.Location.X, frm.Location.Y + y - MouseDownY)
             End If
 
             frm = Nothing
 
         Catch ex As Exception
 
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(794946) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(794982))
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(794946) & ex.Message, MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(794982))
 
         End Try
 	End Sub
 
-	Public Sub K32xHQgmLTd(ByVal d As Object, ByVal e As Object, ByVal h As Object, ByVal m As Integer)
+	Public Sub HandleFileDrop(ByVal dragArgs As Object, ByVal txt As Object, ByVal tabCtrl As Object, ByVal tabIndex As Integer)
         Dim files() As String
         Dim fileName As String
         Dim ext As String
@@ -160,14 +160,14 @@ Partial Module UNpdn3jjtgQwQ1GIbO
         Dim needSelect As Boolean
         Dim allowedExt As String
         Try
-            allowedExt = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(794998)
+            allowedExt = StringLookup.HiddenStringTable.GetHiddenText(794998)
 
-            ok = CType(d, DragEventArgs).Data.GetDataPresent(System.Windows.Forms.DataFormats.FileDrop, False)
+            ok = CType(dragArgs, DragEventArgs).Data.GetDataPresent(System.Windows.Forms.DataFormats.FileDrop, False)
             If Not ok Then
                 Return
             End If
 
-            files = CType(CType(d, DragEventArgs).Data.GetData(System.Windows.Forms.DataFormats.FileDrop), String())
+            files = CType(CType(dragArgs, DragEventArgs).Data.GetData(System.Windows.Forms.DataFormats.FileDrop), String())
 
             ' Anything other than exactly one dropped file is ignored, so the index below always
             ' takes that single entry.
@@ -178,8 +178,8 @@ Partial Module UNpdn3jjtgQwQ1GIbO
 
             fileName = files(files.Length - 1)
 
-            ' A True result from KntxQzGMOsb rejects the file.
-            ok = KntxQzGMOsb(fileName)
+            ' A True result from IsEmptyOrDbNull rejects the file.
+            ok = IsEmptyOrDbNull(fileName)
             If ok Then
                 Return
             End If
@@ -197,45 +197,45 @@ Partial Module UNpdn3jjtgQwQ1GIbO
 
             ' The tab switches before the text is set. If SelectTab rejects the index, it throws
             ' into the Catch and the text box is left unchanged.
-            ok = Not (h Is Nothing)
+            ok = Not (tabCtrl Is Nothing)
             If ok Then
-                tabs = CType(h, TabControl)
-                needSelect = Not (tabs.SelectedIndex = m)
+                tabs = CType(tabCtrl, TabControl)
+                needSelect = Not (tabs.SelectedIndex = tabIndex)
                 If needSelect Then
-                    tabs.SelectTab(m)
+                    tabs.SelectTab(tabIndex)
                 End If
                 tabs = Nothing
             End If
-            CType(e, TextBox).Text = fileName
+            CType(txt, TextBox).Text = fileName
         Catch ex As Exception
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(795094) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(795130))
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(795094) & ex.Message, MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(795130))
         End Try
 	End Sub
-	Public Function pwnxHggTBmL(ByVal d As Object, Optional ByVal e As String = "yyyy-MM-dd") As String
-        ' This cast is outside the Try, so a d that is not a String throws to the caller. Nothing
+	Public Function FormatDateByPattern(ByVal value As Object, Optional ByVal formatText As String = "yyyy-MM-dd") As String
+        ' This cast is outside the Try, so a value that is not a String throws to the caller. Nothing
         ' comes back as Nothing.
-        pwnxHggTBmL = DirectCast(d, String)
+        FormatDateByPattern = DirectCast(value, String)
         Try
             ' IsDate and CDate follow the current culture, so the same text may parse differently
             ' on another locale. Non-date text is returned as given.
-            If IsDate(d) Then
-                pwnxHggTBmL = Strings.Format(CDate(DirectCast(d, String)), e)
+            If IsDate(value) Then
+                FormatDateByPattern = Strings.Format(CDate(DirectCast(value, String)), formatText)
             End If
         Catch ex As Exception
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(795146) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(795182))
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(795146) & ex.Message, MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(795182))
         End Try
 	End Function
 
-	Public Function MhHxHHBn392(ByVal d As Object) As String
-        ' This implicit conversion is outside the Try. Unlike the function above, d may be a Date
+	Public Function FormatDateTimeValue(ByVal value As Object) As String
+        ' This implicit conversion is outside the Try. Unlike the function above, value may be a Date
         ' value as well as text.
-        MhHxHHBn392 = d
+        FormatDateTimeValue = value
         Try
-            If IsDate(d) Then
-                MhHxHHBn392 = Strings.Format(CDate(d), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(795198))
+            If IsDate(value) Then
+                FormatDateTimeValue = Strings.Format(CDate(value), StringLookup.HiddenStringTable.GetHiddenText(795198))
             End If
         Catch ex As Exception
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(795240) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(795276))
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(795240) & ex.Message, MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(795276))
         End Try
     End Function
 End Module

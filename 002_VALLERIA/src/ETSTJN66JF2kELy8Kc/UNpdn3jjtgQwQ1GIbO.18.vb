@@ -1,8 +1,8 @@
 Imports VALLERIA
-Imports cV0f4diHATHKN6iuuF
+Imports SharedState
 
-Namespace Global.ETSTJN66JF2kELy8Kc
-Partial Module UNpdn3jjtgQwQ1GIbO
+Namespace Global.AppModules
+Partial Module AppFunctions
     Public Function SavePidFile(ByVal sourceFile As Object, _
                   ByVal pid As Object, _
                   ByVal UtcOutDateTime As DateTime) _

@@ -1,9 +1,9 @@
 Imports VALLERIA
-Imports cV0f4diHATHKN6iuuF
+Imports SharedState
 
-Namespace Global.ETSTJN66JF2kELy8Kc
-Partial Module UNpdn3jjtgQwQ1GIbO
-    Public Sub XZQxHtoQ082(d As Object, e As Object, Optional h As Boolean = False)
+Namespace Global.AppModules
+Partial Module AppFunctions
+    Public Sub ColorGridRows(grid As Object, sql As Object, Optional colorByPrefix As Boolean = False)
         Dim arrDate As String()
         Dim aryDate As Object()
         Dim bEof As Boolean
@@ -19,31 +19,31 @@ Partial Module UNpdn3jjtgQwQ1GIbO
         Dim n As Integer
         Dim v As String
         Try
-            v = DirectCast(e, String)
-            IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(v)
-            bEof = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.EOF
-            t = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.RecordCount
-            n = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields.Count
+            v = DirectCast(sql, String)
+            GlobalDefinitions.Rs = GlobalDefinitions.DatabaseLink.QueryExt(v)
+            bEof = GlobalDefinitions.Rs.EOF
+            t = GlobalDefinitions.Rs.RecordCount
+            n = GlobalDefinitions.Rs.Fields.Count
             ' When RecordCount is 0 the array is empty and the loop below reads nothing.
             ReDim aryDate(t - 1)
             For i = 1 To aryDate.Length
-                With IvMVFjmINM6r8NkuBh.s8uxIuTcCe2
+                With GlobalDefinitions.Rs
                     aryDate(i - 1) = .Fields(0).Value
                     .MoveNext()
                 End With
             Next
             ' The first column of each record is now held in aryDate, so the recordset and
             ' connection are released before the grid is touched.
-            IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
-            IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = Nothing
-            IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
+            GlobalDefinitions.Rs.Close()
+            GlobalDefinitions.Rs = Nothing
+            GlobalDefinitions.DatabaseLink.DbDisconnect()
 
-            sDate = IvMVFjmINM6r8NkuBh.Mq3x3g2Ph6P.GetInfo(GlobalDefinitions.TableOption, GlobalDefinitions.KeyOption, GlobalDefinitions.FieldsOption, CStr(GlobalDefinitions.OptionRowId))
+            sDate = GlobalDefinitions.SystemSetting.GetInfo(GlobalDefinitions.TableOption, GlobalDefinitions.KeyOption, GlobalDefinitions.FieldsOption, CStr(GlobalDefinitions.OptionRowId))
             arrDate = Split(sDate, "|")
             sColor = ColorTranslator.FromWin32(CInt(arrDate(10)))
             Color1 = ColorTranslator.FromWin32(CInt(arrDate(8)))
 
-            With DirectCast(d, DataGridView)
+            With DirectCast(grid, DataGridView)
                 For RowIndex = 0 To .RowCount - 1
                     sText = CStr(.Rows(RowIndex).Cells(0).Value)
                     idx = -1
@@ -55,7 +55,7 @@ Partial Module UNpdn3jjtgQwQ1GIbO
                     sColor = ColorTranslator.FromWin32(CInt(arrDate(10)))
                     tmpDate = CStr(.Rows(RowIndex).Cells(1).Value)
                     If IsDate(tmpDate) Then
-                        If h Then
+                        If colorByPrefix Then
                             sCell = CStr(.Rows(RowIndex).Cells(0).Value)
                             If Len(sCell) = 5 Then
                                 sText = Left(sCell, 2)
@@ -67,7 +67,7 @@ Partial Module UNpdn3jjtgQwQ1GIbO
                                 End Select
                             End If
                         End If
-                        tmpDate = pwnxHggTBmL(tmpDate, "")
+                        tmpDate = FormatDateByPattern(tmpDate, "")
                         tmpDateDiff = DateDiff(DateInterval.Day, CDate(tmpDate), Today)
                         ' Checked after the prefix test, so a row dated today takes arrDate(9)
                         ' even when its prefix matched.

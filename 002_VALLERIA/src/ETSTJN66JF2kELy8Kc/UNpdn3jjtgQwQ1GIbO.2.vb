@@ -1,8 +1,8 @@
 Imports VALLERIA
-Namespace Global.ETSTJN66JF2kELy8Kc
-    Partial Module UNpdn3jjtgQwQ1GIbO
-        Private g0KxH5kWXvx As String
-        Private DP4xHkOQdcs As String
+Namespace Global.AppModules
+    Partial Module AppFunctions
+        Private TempDirPath As String
+        Private DecodedConfigValue As String
 
         Friend Function GetFileVersion(ByVal filePath As Object) As String
             Try
@@ -19,53 +19,53 @@ Namespace Global.ETSTJN66JF2kELy8Kc
 
         Private Sub LoadConfig()
             Try
-                Dim configPath As String = Application.StartupPath & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777974)
+                Dim configPath As String = Application.StartupPath & StringLookup.HiddenStringTable.GetHiddenText(777974)
                 Dim k As VALLERIA.XmlFiles
                 Dim kk As New Xml.XmlDocument
                 k = New VALLERIA.XmlFiles(configPath)
-                DP4xHkOQdcs = k.GetNodeValue(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(778006))
-                ' If De_Mi throws, DP4xHkOQdcs keeps the raw node value that was read on the line
+                DecodedConfigValue = k.GetNodeValue(StringLookup.HiddenStringTable.GetHiddenText(778006))
+                ' If De_Mi throws, DecodedConfigValue keeps the raw node value that was read on the line
                 ' above.
-                DP4xHkOQdcs = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.hc8x3vcglgo.De_Mi(DP4xHkOQdcs)
+                DecodedConfigValue = SharedState.RuntimeState.hc8x3vcglgo.De_Mi(DecodedConfigValue)
             Catch ex As Exception
-                MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(778032) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(778068))
+                MsgBox(StringLookup.HiddenStringTable.GetHiddenText(778032) & ex.Message, MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(778068))
             End Try
         End Sub
 
         Private Sub DeleteTempDirectory()
             Try
-                If IO.Directory.Exists(g0KxH5kWXvx) Then
+                If IO.Directory.Exists(TempDirPath) Then
                     ' DeleteFiles reports its own errors and returns, so the folder delete is
                     ' still attempted afterwards.
-                    DeleteFiles(IO.Directory.GetFiles(g0KxH5kWXvx))
+                    DeleteFiles(IO.Directory.GetFiles(TempDirPath))
                     ' Only top-level files are removed first, so the delete without recursion
                     ' fails if a subfolder or locked file remains.
-                    IO.Directory.Delete(g0KxH5kWXvx)
+                    IO.Directory.Delete(TempDirPath)
                 End If
             Catch ex As Exception
-                MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(778084) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(778120))
+                MsgBox(StringLookup.HiddenStringTable.GetHiddenText(778084) & ex.Message, MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(778120))
             End Try
         End Sub
 
-        Friend Sub DeleteFiles(ByVal d)
+        Friend Sub DeleteFiles(ByVal files)
             ' The first failed delete stops the loop and leaves the rest of the files in place.
             Try
                 Dim rToExist As Boolean
                 '遍历目录表文件
-                For i As Int16 = 0 To UBound(d)
+                For i As Int16 = 0 To UBound(files)
                     '检查文件是否存在
-                    rToExist = IO.File.Exists(d(i))
+                    rToExist = IO.File.Exists(files(i))
                     If rToExist Then
                         '存在，删除文件
-                        IO.File.Delete(d(i))
+                        IO.File.Delete(files(i))
                     End If
                 Next
             Catch ex As Exception
-                MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(778136) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(778172))
+                MsgBox(StringLookup.HiddenStringTable.GetHiddenText(778136) & ex.Message, MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(778172))
             End Try
         End Sub
 
-        Public Sub dYTxQ8Pfn58(ByVal ctrl As Object)
+        Public Sub FormatControlCurrency(ByVal ctrl As Object)
             Dim value As Object
             Dim isNum As Boolean
             value = CType(ctrl, Control).Text
@@ -76,24 +76,24 @@ Namespace Global.ETSTJN66JF2kELy8Kc
         End Sub
 
 
-        Public Sub SWNxQlc8xPC(ByVal ctrl As Object)
+        Public Sub FormatControlNumber(ByVal ctrl As Object)
             Dim value As Object
             Dim isNum As Boolean
             value = CType(ctrl, Control).Text
             isNum = IsNumeric(value)
             If Not isNum Then Exit Sub
-            CType(ctrl, Control).Text = Format(CDbl(value), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(778188))
+            CType(ctrl, Control).Text = Format(CDbl(value), StringLookup.HiddenStringTable.GetHiddenText(778188))
         End Sub
 
         '格式化数值
-        Public Function pXQxQUmJU44(ByVal value, Optional ByVal digits = 4)
+        Public Function RoundAndFormatNum(ByVal value, Optional ByVal digits = 4)
             Dim number As Double
             Dim formatText As String
             Dim result As Object
             Dim isNum As Boolean
-            formatText = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(778212)
+            formatText = StringLookup.HiddenStringTable.GetHiddenText(778212)
             If digits = 2 Then
-                formatText = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(778236)
+                formatText = StringLookup.HiddenStringTable.GetHiddenText(778236)
             End If
             ' Non-numeric values are returned unchanged.
             result = value
@@ -111,32 +111,32 @@ Namespace Global.ETSTJN66JF2kELy8Kc
         End Function
 
         '检查空值
-        Public Function KntxQzGMOsb(ByVal value) As Boolean
+        Public Function IsEmptyOrDbNull(ByVal value) As Boolean
             ' DBNull, Nothing and zero-length text count as empty; text of only spaces does not.
-            KntxQzGMOsb = True
+            IsEmptyOrDbNull = True
             If IsDBNull(value) Then Exit Function
             If Len(value) = 0 Then Exit Function
-            KntxQzGMOsb = False
+            IsEmptyOrDbNull = False
         End Function
 
         '检查输入类型的有效性
-        Public Function fpXxghNQCRs(ByVal ctrl As Object, Optional ByVal minValue As Double = -1, Optional ByVal maxValue As Double = -1 _
+        Public Function ValidateNumericInput(ByVal ctrl As Object, Optional ByVal minValue As Double = -1, Optional ByVal maxValue As Double = -1 _
      ) As Boolean
             Dim InputValue As String = ""
             Dim minText As String = ""
             Dim maxText As String = ""
             InputValue = CType(ctrl, Control).Text
-            fpXxghNQCRs = True
+            ValidateNumericInput = True
             '空值，正确
-            If KntxQzGMOsb(InputValue) Then Exit Function
+            If IsEmptyOrDbNull(InputValue) Then Exit Function
 
             '验证数字格式
             If Not IsNumeric(InputValue) Or Len(InputValue) > 27 Then
-                MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(778256), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(778294))
+                MsgBox(StringLookup.HiddenStringTable.GetHiddenText(778256), MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(778294))
                 ' Clearing the text and returning focus makes the user enter the value again.
                 CType(ctrl, Control).Text = ""
                 CType(ctrl, Control).Focus()
-                fpXxghNQCRs = False
+                ValidateNumericInput = False
                 Exit Function
             End If
 
@@ -145,29 +145,29 @@ Namespace Global.ETSTJN66JF2kELy8Kc
 
             '检查范围
             If CDbl(InputValue) < minValue Or CDbl(InputValue) > maxValue Then
-                minText = Format(minValue, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(778310))
-                maxText = Format(maxValue, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(778334))
+                minText = Format(minValue, StringLookup.HiddenStringTable.GetHiddenText(778310))
+                maxText = Format(maxValue, StringLookup.HiddenStringTable.GetHiddenText(778334))
                 '提示内容
-                MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(778358) & minText & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(778370) & maxText & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(778376), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(778390))
+                MsgBox(StringLookup.HiddenStringTable.GetHiddenText(778358) & minText & StringLookup.HiddenStringTable.GetHiddenText(778370) & maxText & StringLookup.HiddenStringTable.GetHiddenText(778376), MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(778390))
                 CType(ctrl, Control).Text = ""
                 CType(ctrl, Control).Focus()
-                fpXxghNQCRs = False
+                ValidateNumericInput = False
             End If
         End Function
 
         ''' <summary>
-        ''' Unlike fpXxghNQCRs, empty text returns False without a message, and any shuxue other
+        ''' Unlike ValidateNumericInput, empty text returns False without a message, and any shuxue other
         ''' than 1, -1 or 0 always returns False.
         ''' </summary>
-        Public Function T1vxgds9eKY(ByVal ctrl As Object, Optional ByVal shuxue As Integer = 0) As Boolean
+        Public Function ValidateIntegerInput(ByVal ctrl As Object, Optional ByVal shuxue As Integer = 0) As Boolean
             Dim yutext As String = ""
             yutext = CType(ctrl, Control).Text
-            T1vxgds9eKY = False
-            If KntxQzGMOsb(yutext) Then Exit Function
+            ValidateIntegerInput = False
+            If IsEmptyOrDbNull(yutext) Then Exit Function
 
             '验证数字格式
             If Not IsNumeric(yutext) Or Len(yutext) > 15 Then
-                MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(778406), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(778444))
+                MsgBox(StringLookup.HiddenStringTable.GetHiddenText(778406), MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(778444))
                 Exit Function
             End If
 
@@ -176,10 +176,10 @@ Namespace Global.ETSTJN66JF2kELy8Kc
                 ' yutext is a String compared with a Double, so late binding compares it as a
                 ' number: "3.0" passes as whole and "3.5" does not.
                 If CDbl(yutext) > 0 And yutext = Int(yutext) Then
-                    T1vxgds9eKY = True
+                    ValidateIntegerInput = True
                     Exit Function
                 Else
-                    MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(778460), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(778478))
+                    MsgBox(StringLookup.HiddenStringTable.GetHiddenText(778460), MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(778478))
                     CType(ctrl, Control).Text = ""
                 End If
             End If
@@ -187,10 +187,10 @@ Namespace Global.ETSTJN66JF2kELy8Kc
             '负整数
             If shuxue = -1 Then
                 If CDbl(yutext) < 0 And yutext = Int(yutext) Then
-                    T1vxgds9eKY = True
+                    ValidateIntegerInput = True
                     Exit Function
                 Else
-                    MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(778494), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(778512))
+                    MsgBox(StringLookup.HiddenStringTable.GetHiddenText(778494), MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(778512))
                     CType(ctrl, Control).Text = ""
                 End If
             End If
@@ -199,9 +199,9 @@ Namespace Global.ETSTJN66JF2kELy8Kc
             If shuxue = 0 Then
                 ' Zero and negative whole numbers are accepted here.
                 If yutext = Int(yutext) Then
-                    T1vxgds9eKY = True
+                    ValidateIntegerInput = True
                 Else
-                    MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(778528), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(778544))
+                    MsgBox(StringLookup.HiddenStringTable.GetHiddenText(778528), MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(778544))
                     CType(ctrl, Control).Text = ""
                 End If
             End If

@@ -1,8 +1,8 @@
 Imports VALLERIA
-Imports cV0f4diHATHKN6iuuF
+Imports SharedState
 
-Namespace Global.ETSTJN66JF2kELy8Kc
-Partial Module UNpdn3jjtgQwQ1GIbO
+Namespace Global.AppModules
+Partial Module AppFunctions
 
 
     ''' <summary>
@@ -10,29 +10,29 @@ Partial Module UNpdn3jjtgQwQ1GIbO
     ''' entry stays paired with its value. Dates are compared by their difference in seconds, other
     ''' values by subtraction.
     ''' </summary>
-    Public Sub NFSxgq06uVS(ByVal arr As Object, ByVal loIdx As Object, ByVal hiIdx As Object, ByVal index As Object)
+    Public Sub QuickSortWithIndex(ByVal arr As Object, ByVal loIdx As Object, ByVal hiIdx As Object, ByVal index As Object)
 
         Dim i
         Dim j
         Dim temp
         Dim diff As Double
-        Dim thisweek As Object
+        Dim pivot As Object
         Dim swp As Boolean
 
         i = loIdx
         j = hiIdx
         ' The pivot is the value at loIdx. It moves with each swap while i and j close in on it.
-        thisweek = CType(arr, Object())(i)
+        pivot = CType(arr, Object())(i)
 
         Do While i < j
             diff = 0
             ' swp starts False, so scanning begins from the right, looking for a value below the
             ' pivot. After each swap the scan switches sides.
             If Not swp Then
-                If IsDate(CType(arr, Object())(j)) And IsDate(thisweek) Then
-                    diff = DateDiff(DateInterval.Second, CDate(thisweek), CDate(CType(arr, Object())(j)))
+                If IsDate(CType(arr, Object())(j)) And IsDate(pivot) Then
+                    diff = DateDiff(DateInterval.Second, CDate(pivot), CDate(CType(arr, Object())(j)))
                 Else
-                    diff = CType(arr, Object())(j) - thisweek
+                    diff = CType(arr, Object())(j) - pivot
                 End If
 
                 If diff * 1 < 0 Then
@@ -47,10 +47,10 @@ Partial Module UNpdn3jjtgQwQ1GIbO
                     j = j - 1
                 End If
             Else
-                If IsDate(CType(arr, Object())(i)) And IsDate(thisweek) Then
-                    diff = DateDiff(DateInterval.Second, CDate(thisweek), CDate(CType(arr, Object())(i)))
+                If IsDate(CType(arr, Object())(i)) And IsDate(pivot) Then
+                    diff = DateDiff(DateInterval.Second, CDate(pivot), CDate(CType(arr, Object())(i)))
                 Else
-                    diff = CType(arr, Object())(i) - thisweek
+                    diff = CType(arr, Object())(i) - pivot
                 End If
 
                 If diff * 1 > 0 Then
@@ -69,14 +69,14 @@ Partial Module UNpdn3jjtgQwQ1GIbO
 
         ' When i = j the pivot has reached its final place. Each side is then sorted separately.
         If i < hiIdx Then
-            NFSxgq06uVS(arr, j + 1, hiIdx, index)
+            QuickSortWithIndex(arr, j + 1, hiIdx, index)
         End If
         If loIdx < j Then
-            NFSxgq06uVS(arr, loIdx, i, index)
+            QuickSortWithIndex(arr, loIdx, i, index)
         End If
 
     End Sub
-    Public Function BCMxgSO6VFQ(ByVal strDate As Object)
+    Public Function GetWeekOfYearText(ByVal strDate As Object)
 
         Dim iMaxWeek
         Dim iMinWeek
@@ -105,8 +105,8 @@ Partial Module UNpdn3jjtgQwQ1GIbO
             nYear = arrStr(2)
         End If
 
-        iMinWeek = IvMVFjmINM6r8NkuBh.hTSx3wmMRIk.D0(strTmp, ArrStr1, nYear)
-        iMaxWeek = IvMVFjmINM6r8NkuBh.hTSx3wmMRIk.gWeek(strTmp, 1, 1)
+        iMinWeek = GlobalDefinitions.HuangLi.D0(strTmp, ArrStr1, nYear)
+        iMaxWeek = GlobalDefinitions.HuangLi.gWeek(strTmp, 1, 1)
 
         If iMaxWeek = 0 Then
             iMaxWeek = Math.Ceiling((iMinWeek + iMaxWeek + 6) / 7)
@@ -122,17 +122,17 @@ Partial Module UNpdn3jjtgQwQ1GIbO
 
 
 
-    Public Function CyMxgKastNd(ByVal D)
+    Public Function GetHourPeriodName(ByVal hourValue)
         Dim strReturn
 
         ' Values that are not numeric return an empty label.
-        If Not IsNumeric(D) Then
+        If Not IsNumeric(hourValue) Then
             Return ""
         End If
 
         ' Each band is two hours wide, with an exclusive upper limit. For example, 8 falls in "<
         ' 9", and 23 or more falls in Case Else.
-        Select Case D
+        Select Case hourValue
             Case Is < 1
                 strReturn = "JSHK"
             Case Is < 3
@@ -164,36 +164,36 @@ Partial Module UNpdn3jjtgQwQ1GIbO
         Return strReturn
     End Function
 
-    Public Function pNwxgrestvo(ByVal StrSql1)
+    Public Function GetOriginalTabKmhj(ByVal StrSql1)
         Dim sql As String
 
         ' Set first so that an early exit or a caught error returns "".
-        pNwxgrestvo = ""
+        GetOriginalTabKmhj = ""
         Try
-            If KntxQzGMOsb(StrSql1) Then
+            If IsEmptyOrDbNull(StrSql1) Then
                 Exit Function
             End If
-            IvMVFjmINM6r8NkuBh.itNxIP9sBoT = IvMVFjmINM6r8NkuBh.W3KxIjljZHT
+            RuntimeState.DatabaseState = RuntimeState.DatabaseStateBusy
             ' Single quotes are doubled so the key stays inside the SQL literal. Appending ""
             ' turns Nothing into an empty string.
             sql = "SELECT * FROM originaltab WHERE D001='" & Replace(StrSql1 & "", "'", "''") & "'"
-            IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(sql)
-            IvMVFjmINM6r8NkuBh.itNxIP9sBoT = IvMVFjmINM6r8NkuBh.QvpxIm4wTG7
+            GlobalDefinitions.Rs = GlobalDefinitions.DatabaseLink.QueryExt(sql)
+            RuntimeState.DatabaseState = RuntimeState.DatabaseStateIdle
             ' Only the first matching row's D018 is read.
-            If Not IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.EOF Then
-                pNwxgrestvo = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields("D018").Value
+            If Not GlobalDefinitions.Rs.EOF Then
+                GetOriginalTabKmhj = GlobalDefinitions.Rs.Fields("D018").Value
             End If
-            IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
-            IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = Nothing
-            IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
+            GlobalDefinitions.Rs.Close()
+            GlobalDefinitions.Rs = Nothing
+            GlobalDefinitions.DatabaseLink.DbDisconnect()
         Catch ex As Exception
             Try
-                If IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 IsNot Nothing Then IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
+                If GlobalDefinitions.Rs IsNot Nothing Then GlobalDefinitions.Rs.Close()
             Catch
             End Try
-            IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = Nothing
+            GlobalDefinitions.Rs = Nothing
             Try
-                IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
+                GlobalDefinitions.DatabaseLink.DbDisconnect()
             Catch
             End Try
             MsgBox("从originaltab获取kmhj错误！" & ex.Message, vbExclamation, "Warning")

@@ -1,6 +1,6 @@
 Imports VALLERIA
-Namespace Global.ETSTJN66JF2kELy8Kc
-Partial Module UNpdn3jjtgQwQ1GIbO
+Namespace Global.AppModules
+Partial Module AppFunctions
     ''' <summary>
     ''' If the check on d holds, 0 is passed on instead of d. The marker "+-;|+-" is stripped only
     ''' when d contains "&amp;"; otherwise d goes through unchanged.
@@ -8,7 +8,7 @@ Partial Module UNpdn3jjtgQwQ1GIbO
     Public Function wbWxg4mRcLw(ByVal d As Object) As Object
         Dim res As Object
         Dim str_src As Object
-        Dim blnResult As Boolean = KntxQzGMOsb(d)
+        Dim blnResult As Boolean = IsEmptyOrDbNull(d)
         If blnResult Then
             str_src = 0
         Else
@@ -19,7 +19,7 @@ Partial Module UNpdn3jjtgQwQ1GIbO
                 str_src = Replace(d, "+-;|+-", "")
             End If
         End If
-        res = pXQxQUmJU44(str_src, 4)
+        res = RoundAndFormatNum(str_src, 4)
         Return res
     End Function
 
@@ -85,7 +85,7 @@ Partial Module UNpdn3jjtgQwQ1GIbO
     ''' position 7, and "20" is put in front of the year. Any other length, or a string that is not
     ''' a date, returns "" instead of a Date.
     ''' </summary>
-    Public Function jA5xgXGahsH(ByVal d As Object) As Object
+    Public Function GetBirthdayFromIdNo(ByVal idNo As Object) As Object
         Dim str_date As Object
         Dim str_month As String, str_day As String
         Dim str_years As String
@@ -97,19 +97,19 @@ Partial Module UNpdn3jjtgQwQ1GIbO
         str_month = ""
         str_day = ""
         strResult = ""
-        h = KntxQzGMOsb(d)
+        h = IsEmptyOrDbNull(idNo)
         If Not h Then
-            h = Len(d) = 18
+            h = Len(idNo) = 18
             If h Then
-                str_years = Mid(d, 7, 4)
-                str_month = Mid(d, 11, 2)
-                str_day = Mid(d, 13, 2)
+                str_years = Mid(idNo, 7, 4)
+                str_month = Mid(idNo, 11, 2)
+                str_day = Mid(idNo, 13, 2)
             End If
-            h = Len(d) = 15
+            h = Len(idNo) = 15
             If h Then
-                str_years = "20" & Mid(d, 7, 2)
-                str_month = Mid(d, 9, 2)
-                str_day = Mid(d, 11, 2)
+                str_years = "20" & Mid(idNo, 7, 2)
+                str_month = Mid(idNo, 9, 2)
+                str_day = Mid(idNo, 11, 2)
             End If
             ' Val drops leading zeros, so month "03" becomes 3 in the joined string.
             str_years = Val(str_years)
@@ -135,27 +135,27 @@ Partial Module UNpdn3jjtgQwQ1GIbO
     ''' result. For example, 3 is odd and gives "男:". A non-numeric character, or any other length,
     ''' returns "".
     ''' </summary>
-    Public Function a5wxgteokyA(ByVal d As Object) As Object
+    Public Function GetSexFromIdNo(ByVal idNo As Object) As Object
         Dim str_date As String
         Dim res As Object
         Dim h As Boolean
 
         str_date = ""
         res = ""
-        h = KntxQzGMOsb(d)
+        h = IsEmptyOrDbNull(idNo)
         If Not h Then
-            h = Len(d) = 18
+            h = Len(idNo) = 18
             If h Then
-                str_date = Mid(d, 17, 1)
+                str_date = Mid(idNo, 17, 1)
             End If
-            h = Len(d) = 15
+            h = Len(idNo) = 15
             If h Then
-                str_date = Mid(d, 15, 1)
+                str_date = Mid(idNo, 15, 1)
             End If
             h = Not IsNumeric(str_date)
             If Not h Then
                 str_date = Val(str_date)
-                h = KntxQzGMOsb(str_date)
+                h = IsEmptyOrDbNull(str_date)
                 If Not h Then
                     h = CDbl(str_date) Mod 2 = 0
                     If h Then
@@ -169,16 +169,16 @@ Partial Module UNpdn3jjtgQwQ1GIbO
         Return res
     End Function
 
-    Public Sub dG2xgBYpK97(ByVal d As Object)
+    Public Sub ApplyFormEnableSetting(ByVal formObj As Object)
         Dim arr() As Object
         Dim obj As Object, item As Object
         Dim blnResult As Boolean
         Try
-            Dim res As String = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Mq3x3g2Ph6P.GetInfo("ChineseNameP", _
+            Dim res As String = SharedState.GlobalDefinitions.SystemSetting.GetInfo("ChineseNameP", _
                                                                                      "ChineseName", _
                                                                                      "GLARY", CType(1, String))
             arr = Split(res, "GLARY")
-            obj = d
+            obj = formObj
             ' Only the eighth "GLARY"-separated field is read. If there are fewer fields, the
             ' error goes to the Catch and the control stays unchanged.
             item = arr(7)
@@ -199,14 +199,14 @@ Partial Module UNpdn3jjtgQwQ1GIbO
         End Try
     End Sub
 
-    Public Sub yMqxgFBfJ0p()
+    Public Sub PlayAssistantSound()
         Dim strWavFile As String, intWavLength As Integer
         Try
             Dim objMain As VALLERIA.Frm_Main
 
             objMain = My.Forms.Frm_Main
             objMain.StopBackgroundSound()
-            strWavFile = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.NPYx36mBp3W & "Assistant.mp3"
+            strWavFile = SharedState.RuntimeState.SoundFolderPath & "Assistant.mp3"
             objMain.PlayBackgroundSound(strWavFile, False, False)
             intWavLength = Environment.TickCount
             ' This waits about one second while still handling window messages, so the form keeps

@@ -1,11 +1,9 @@
 Imports VALLERIA
-Imports ETSTJN66JF2kELy8Kc.d5N5F4RpdWOUL186dq
-Imports ETSTJN66JF2kELy8Kc.cV0f4diHATHKN6iuuF
 Imports System.Windows.Forms.Application
 
 
-Namespace Global.ETSTJN66JF2kELy8Kc
-Partial Module UNpdn3jjtgQwQ1GIbO
+Namespace Global.AppModules
+Partial Module AppFunctions
 
 #Region "播放声音"
     Public Sub PlayPromptSound()
@@ -15,7 +13,7 @@ Partial Module UNpdn3jjtgQwQ1GIbO
         Try
             With Frm_Main
                 .StopBackgroundSound()
-                soundPath = IvMVFjmINM6r8NkuBh.NPYx36mBp3W & tP2EFTTpDdevTJcmwC.zbPxagZoIwl(782654)
+                soundPath = RuntimeState.SoundFolderPath & HiddenStringTable.GetHiddenText(782654)
                 .PlayBackgroundSound(soundPath, False, False)
 
                 k = Environment.TickCount
@@ -31,7 +29,7 @@ Partial Module UNpdn3jjtgQwQ1GIbO
         Catch ex As Exception
             ' Errors here and in the other helpers are only shown in a message box and are not
             ' passed back to the caller.
-            MsgBox(tP2EFTTpDdevTJcmwC.zbPxagZoIwl(782686) & ex.Message, MsgBoxStyle.Exclamation, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(782722))
+            MsgBox(HiddenStringTable.GetHiddenText(782686) & ex.Message, MsgBoxStyle.Exclamation, HiddenStringTable.GetHiddenText(782722))
         End Try
     End Sub
 #End Region
@@ -43,7 +41,7 @@ Partial Module UNpdn3jjtgQwQ1GIbO
         Try
             ' Any other key leaves opacity unchanged.
             Select Case CStr(strLoadKey)
-                Case tP2EFTTpDdevTJcmwC.zbPxagZoIwl(782738)
+                Case HiddenStringTable.GetHiddenText(782738)
                     ' The fade-in takes about 9 × 50 ms on the UI thread and ends at opacity 1,
                     ' because the loop stops at 0.9.
                     For tmpOpacity = 10 To 90 Step 10
@@ -52,7 +50,7 @@ Partial Module UNpdn3jjtgQwQ1GIbO
                         System.Threading.Thread.Sleep(50)
                     Next
                     vntForm.Opacity = 1
-                Case tP2EFTTpDdevTJcmwC.zbPxagZoIwl(782746)
+                Case HiddenStringTable.GetHiddenText(782746)
                     ' The fade-out stops at opacity 0.1, so the form stays faintly visible until
                     ' the caller hides or closes it.
                     For i = 90 To 10 Step -10
@@ -62,7 +60,7 @@ Partial Module UNpdn3jjtgQwQ1GIbO
                     Next
             End Select
         Catch ex As Exception
-            MsgBox(tP2EFTTpDdevTJcmwC.zbPxagZoIwl(782756) & ex.Message, MsgBoxStyle.Exclamation, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(782792))
+            MsgBox(HiddenStringTable.GetHiddenText(782756) & ex.Message, MsgBoxStyle.Exclamation, HiddenStringTable.GetHiddenText(782792))
         End Try
 
     End Sub
@@ -74,7 +72,7 @@ Partial Module UNpdn3jjtgQwQ1GIbO
             vntForm.Location = New Point(X, Y)
             Exit Sub
         Catch ex As Exception
-            MsgBox(tP2EFTTpDdevTJcmwC.zbPxagZoIwl(782808) & ex.Message, MsgBoxStyle.Exclamation, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(782844))
+            MsgBox(HiddenStringTable.GetHiddenText(782808) & ex.Message, MsgBoxStyle.Exclamation, HiddenStringTable.GetHiddenText(782844))
         End Try
 
     End Sub
@@ -95,7 +93,7 @@ Partial Module UNpdn3jjtgQwQ1GIbO
 
             Exit Sub
         Catch ex As Exception
-            MsgBox(tP2EFTTpDdevTJcmwC.zbPxagZoIwl(782860) & ex.Message, MsgBoxStyle.Exclamation, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(782896))
+            MsgBox(HiddenStringTable.GetHiddenText(782860) & ex.Message, MsgBoxStyle.Exclamation, HiddenStringTable.GetHiddenText(782896))
         End Try
     End Sub
 #End Region
@@ -111,7 +109,7 @@ Partial Module UNpdn3jjtgQwQ1GIbO
         Dim oldValue As Object
 
         Try
-            CallByName(myObject, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(782912), CallType.Let, True)
+            CallByName(myObject, HiddenStringTable.GetHiddenText(782912), CallType.Let, True)
             screenRect = Screen.PrimaryScreen.WorkingArea
             workAreaHeight = screenRect.Height
             screenRect = Screen.PrimaryScreen.Bounds
@@ -119,32 +117,32 @@ Partial Module UNpdn3jjtgQwQ1GIbO
             ' 40, giving hiddenTop = 1040 + 40 + 1 = 1081, one pixel below the screen.
             taskBarHeight = screenRect.Height - workAreaHeight
             hiddenTop = workAreaHeight + taskBarHeight + 1
-            oldValue = CallByName(myObject, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(782930), CallType.Get)
-            objValue = CallByName(myObject, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(782940), CallType.Get)
+            oldValue = CallByName(myObject, HiddenStringTable.GetHiddenText(782930), CallType.Get)
+            objValue = CallByName(myObject, HiddenStringTable.GetHiddenText(782940), CallType.Get)
             visibleOffset = objValue - vntOffset
-            CallByName(myObject, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(782956), CallType.Let, vntValue)
+            CallByName(myObject, HiddenStringTable.GetHiddenText(782956), CallType.Let, vntValue)
             ' For any other action value, only the property sets above this point take effect.
             Select Case action
-                Case tP2EFTTpDdevTJcmwC.zbPxagZoIwl(782968)
-                    CallByName(myObject, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(782976), CallType.Let, hiddenTop)
+                Case HiddenStringTable.GetHiddenText(782968)
+                    CallByName(myObject, HiddenStringTable.GetHiddenText(782976), CallType.Let, hiddenTop)
                     ' Each pass moves 10 pixels and can pass the loop limit by up to 9, so the
                     ' final position is set outright after the loop.
-                    Do While CallByName(myObject, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(783024), CallType.Get) > workAreaHeight - visibleOffset
-                        CallByName(myObject, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(782986), CallType.Let, CallByName(myObject, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(782996), CallType.Get) - 10)
-                        CallByName(myObject, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(783006), CallType.Method)
+                    Do While CallByName(myObject, HiddenStringTable.GetHiddenText(783024), CallType.Get) > workAreaHeight - visibleOffset
+                        CallByName(myObject, HiddenStringTable.GetHiddenText(782986), CallType.Let, CallByName(myObject, HiddenStringTable.GetHiddenText(782996), CallType.Get) - 10)
+                        CallByName(myObject, HiddenStringTable.GetHiddenText(783006), CallType.Method)
                     Loop
-                    CallByName(myObject, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(783034), CallType.Let, workAreaHeight - visibleOffset)
-                Case tP2EFTTpDdevTJcmwC.zbPxagZoIwl(783044)
+                    CallByName(myObject, HiddenStringTable.GetHiddenText(783034), CallType.Let, workAreaHeight - visibleOffset)
+                Case HiddenStringTable.GetHiddenText(783044)
                     ' The loop stops at or past hiddenTop, and the value is then set back to
                     ' exactly hiddenTop.
-                    Do While CallByName(myObject, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(783092), CallType.Get) < hiddenTop
-                        CallByName(myObject, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(783054), CallType.Let, CallByName(myObject, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(783064), CallType.Get) + 10)
-                        CallByName(myObject, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(783074), CallType.Method)
+                    Do While CallByName(myObject, HiddenStringTable.GetHiddenText(783092), CallType.Get) < hiddenTop
+                        CallByName(myObject, HiddenStringTable.GetHiddenText(783054), CallType.Let, CallByName(myObject, HiddenStringTable.GetHiddenText(783064), CallType.Get) + 10)
+                        CallByName(myObject, HiddenStringTable.GetHiddenText(783074), CallType.Method)
                     Loop
-                    CallByName(myObject, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(783102), CallType.Let, hiddenTop)
+                    CallByName(myObject, HiddenStringTable.GetHiddenText(783102), CallType.Let, hiddenTop)
             End Select
         Catch ex As Exception
-            MsgBox(tP2EFTTpDdevTJcmwC.zbPxagZoIwl(783112) & ex.Message, MsgBoxStyle.Exclamation, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(783148))
+            MsgBox(HiddenStringTable.GetHiddenText(783112) & ex.Message, MsgBoxStyle.Exclamation, HiddenStringTable.GetHiddenText(783148))
         End Try
     End Sub
 #End Region
@@ -179,7 +177,7 @@ Partial Module UNpdn3jjtgQwQ1GIbO
             End With
             Exit Sub
         Catch ex As Exception
-            MsgBox(tP2EFTTpDdevTJcmwC.zbPxagZoIwl(783164) & ex.Message, MsgBoxStyle.Exclamation, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(783200))
+            MsgBox(HiddenStringTable.GetHiddenText(783164) & ex.Message, MsgBoxStyle.Exclamation, HiddenStringTable.GetHiddenText(783200))
         End Try
 
     End Sub
@@ -201,7 +199,7 @@ Partial Module UNpdn3jjtgQwQ1GIbO
             End With
             Exit Sub
         Catch ex As Exception
-            MsgBox(tP2EFTTpDdevTJcmwC.zbPxagZoIwl(783216) & ex.Message, MsgBoxStyle.Exclamation, tP2EFTTpDdevTJcmwC.zbPxagZoIwl(783252))
+            MsgBox(HiddenStringTable.GetHiddenText(783216) & ex.Message, MsgBoxStyle.Exclamation, HiddenStringTable.GetHiddenText(783252))
         End Try
     End Sub
 #End Region

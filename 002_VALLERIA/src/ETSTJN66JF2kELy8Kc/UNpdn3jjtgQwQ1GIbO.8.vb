@@ -1,10 +1,10 @@
 Imports VALLERIA
-Imports cV0f4diHATHKN6iuuF
-Imports psywy1tnGLnxifcMxZ
+Imports SharedState
+Imports FormManagement
 
 
-Namespace Global.ETSTJN66JF2kELy8Kc
-Partial Module UNpdn3jjtgQwQ1GIbO
+Namespace Global.AppModules
+Partial Module AppFunctions
 
     ''' <summary>
     ''' Walks the whole control tree. Only the named property kinds are handled, and any other name
@@ -63,8 +63,8 @@ Partial Module UNpdn3jjtgQwQ1GIbO
             Dim objValue As Object
             Dim holiday_var As Object = "020"
 
-            VALUES = PWix3B9tteY.GetInfo("SECTION_CARD_SETTING", "CARD_VIEW_MEMBER_COUNT", "CARD_VIEW_MEMBER_TIME", holiday_var)
-            If Not KntxQzGMOsb(VALUES) Then
+            VALUES = SystemInfo.GetInfo("SECTION_CARD_SETTING", "CARD_VIEW_MEMBER_COUNT", "CARD_VIEW_MEMBER_TIME", holiday_var)
+            If Not IsEmptyOrDbNull(VALUES) Then
                 ' The stored value must hold at least one ';', and only the field after the first
                 ' one is used, so "a;0.5" gives 0.5. Without a ';', RecArr(1) throws and the Catch
                 ' skips every later setting.
@@ -80,8 +80,8 @@ Partial Module UNpdn3jjtgQwQ1GIbO
             pf5xIYPBatH = objValue
 
             holiday_var = "0"
-            VALUES = PWix3B9tteY.GetInfo("SECTION_CARD_SETTING", "CARD_VIEW_MONEY_TIME", "CARD_VIEW_MONEY_MONEY", holiday_var)
-            If Not KntxQzGMOsb(VALUES) Then
+            VALUES = SystemInfo.GetInfo("SECTION_CARD_SETTING", "CARD_VIEW_MONEY_TIME", "CARD_VIEW_MONEY_MONEY", holiday_var)
+            If Not IsEmptyOrDbNull(VALUES) Then
                 RecArr = Split(VALUES, ";")
                 objValue = RecArr(1)
             Else
@@ -90,11 +90,11 @@ Partial Module UNpdn3jjtgQwQ1GIbO
             If Not IsNumeric(objValue) Then
                 objValue = 0.0
             End If
-            wYJxIp79XRg = objValue
+            FeeRate = objValue
 
             holiday_var = "0"
-            VALUES = PWix3B9tteY.GetInfo("SECTION_CARD_SETTING", "CARD_MEMBER_REMAIN_COUNT", "CARD_MEMBER_REMAIN_MONEY", holiday_var)
-            If Not KntxQzGMOsb(VALUES) Then
+            VALUES = SystemInfo.GetInfo("SECTION_CARD_SETTING", "CARD_MEMBER_REMAIN_COUNT", "CARD_MEMBER_REMAIN_MONEY", holiday_var)
+            If Not IsEmptyOrDbNull(VALUES) Then
                 RecArr = Split(VALUES, ";")
                 objValue = RecArr(1)
             Else
@@ -118,7 +118,7 @@ Partial Module UNpdn3jjtgQwQ1GIbO
         Dim intWarnDays As Integer
         Dim objDate As Object
 
-        holiday_days = hqix3hfAv3m
+        holiday_days = HolidayRecords
 
         FL_MATCH = False
         ' Column 2 holds the holiday date and column 11 the number of warning days. The first
@@ -154,9 +154,9 @@ Partial Module UNpdn3jjtgQwQ1GIbO
                 Exit Sub
             End If
 
-            With PWix3B9tteY
+            With SystemInfo
                 VALUES = .GetInfo("SECTION_CARD_SETTING", "HOLIDAY", "WEEKDAY", "")
-                If KntxQzGMOsb(VALUES) Then
+                If IsEmptyOrDbNull(VALUES) Then
                     Exit Sub
                 End If
                 RecArr = Split(VALUES, ";")
@@ -177,7 +177,7 @@ Partial Module UNpdn3jjtgQwQ1GIbO
                 ElseIf intIn_Day = "FALSE" Then
                     Exit Sub
                 End If
-                J5lxIZSRNlv(Frm_Today_Holiday_Warning, True)
+                ShowFormModalOrModeless(Frm_Today_Holiday_Warning, True)
             End With
         Catch ex As Exception
             MsgBox("휴일 안내를 확인하지 못했습니다." & ex.Message, MsgBoxStyle.Exclamation, "오류")

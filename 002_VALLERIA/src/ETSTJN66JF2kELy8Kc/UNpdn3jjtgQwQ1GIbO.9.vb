@@ -1,13 +1,13 @@
 Imports VALLERIA
 Imports Microsoft.VisualBasic.CompilerServices
 
-Namespace Global.ETSTJN66JF2kELy8Kc
-    Partial Module UNpdn3jjtgQwQ1GIbO
+Namespace Global.AppModules
+    Partial Module AppFunctions
         ''' <summary>
         ''' Closes any open warning window, then opens it again only if at least one record is
         ''' inside its advance-warning period. It stops at the first such record.
         ''' </summary>
-        Public Sub DmVxg2GouJr()
+        Public Sub CheckAffairsRemindWarning()
             Dim daysLeft As Object
             Dim records(,) As Object
             Dim infoParts() As Object
@@ -27,44 +27,44 @@ Namespace Global.ETSTJN66JF2kELy8Kc
                     frm.Close()
                 End If
                 frm = Nothing
-                BqPxgvOooSs()
+                SystemRoutines.AppRoutines.DeleteOldAffairsRemindFlags()
 
-                sysInfo = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.PWix3B9tteY
-                info = sysInfo.GetInfo(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(785412), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(785436), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(785460), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(785522))
-                If Not KntxQzGMOsb(info) Then
-                    infoParts = Split(info, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(785574))
+                sysInfo = SharedState.GlobalDefinitions.SystemInfo
+                info = sysInfo.GetInfo(StringLookup.HiddenStringTable.GetHiddenText(785412), StringLookup.HiddenStringTable.GetHiddenText(785436), StringLookup.HiddenStringTable.GetHiddenText(785460), StringLookup.HiddenStringTable.GetHiddenText(785522))
+                If Not IsEmptyOrDbNull(info) Then
+                    infoParts = Split(info, StringLookup.HiddenStringTable.GetHiddenText(785574))
                     ' Needs at least two parts after the split. Otherwise the index fails and the
                     ' Catch shows the error.
                     infoValue = infoParts(1)
                     If IsDate(infoValue) Then
                         diff = DateDiff(DateInterval.Day, CDate(infoValue), Today)
                     ElseIf infoValue = True Then
-                        diff = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(785580)
+                        diff = StringLookup.HiddenStringTable.GetHiddenText(785580)
                     Else
-                        diff = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(785586)
+                        diff = StringLookup.HiddenStringTable.GetHiddenText(785586)
                     End If
                     If IsNumeric(diff) Then
                         ' A stored date equal to today gives 0 days, so no records are checked.
                         If diff = 0 Then Return
-                    ElseIf diff = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(785592) Then
+                    ElseIf diff = StringLookup.HiddenStringTable.GetHiddenText(785592) Then
                         Return
                     End If
                 End If
 
-                sqlPart = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(785598)
-                sql = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(785642) & sqlPart & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(785742)
-                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(sql)
+                sqlPart = StringLookup.HiddenStringTable.GetHiddenText(785598)
+                sql = StringLookup.HiddenStringTable.GetHiddenText(785642) & sqlPart & StringLookup.HiddenStringTable.GetHiddenText(785742)
+                SharedState.GlobalDefinitions.Rs = SharedState.GlobalDefinitions.DatabaseLink.QueryExt(sql)
                 rsOpen = True
-                lastIndex = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.RecordCount - 1
+                lastIndex = SharedState.GlobalDefinitions.Rs.RecordCount - 1
                 ' With no rows, lastIndex is -1, and the loop below never runs.
                 ReDim records(lastIndex, 6)
                 i = 0
-                Do While Not cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.EOF
-                    fieldValue = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields(1).Value
-                    records(i, 0) = Right(fieldValue, Len(fieldValue) - InStr(fieldValue, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(785750)))
+                Do While Not SharedState.GlobalDefinitions.Rs.EOF
+                    fieldValue = SharedState.GlobalDefinitions.Rs.Fields(1).Value
+                    records(i, 0) = Right(fieldValue, Len(fieldValue) - InStr(fieldValue, StringLookup.HiddenStringTable.GetHiddenText(785750)))
                     ' Keeps the text between the first separator and the next one. If the second
                     ' separator is missing, Left gets a negative length and throws.
-                    records(i, 0) = Left(records(i, 0), InStr(records(i, 0), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(785756)) - 1)
+                    records(i, 0) = Left(records(i, 0), InStr(records(i, 0), StringLookup.HiddenStringTable.GetHiddenText(785756)) - 1)
                     ' The last 17 characters hold two yyyyMMdd dates with one character between
                     ' them: characters 1-8 are the start and 10-17 are the end.
                     records(i, 1) = Right(fieldValue, 17)
@@ -73,31 +73,31 @@ Namespace Global.ETSTJN66JF2kELy8Kc
                     records(i, 2) = Right(fieldValue, 17)
                     records(i, 2) = Right(records(i, 2), 8)
                     records(i, 2) = DateSerial(Left(records(i, 2), 4), Mid(records(i, 2), 5, 2), Right(records(i, 2), 2))
-                    fieldValue = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields(2).Value
+                    fieldValue = SharedState.GlobalDefinitions.Rs.Fields(2).Value
                     ' Needs at least four parts. Index 1 is the cycle with a unit suffix, and
                     ' index 2 is the warning period in days.
-                    fields = Split(fieldValue, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(785762))
+                    fields = Split(fieldValue, StringLookup.HiddenStringTable.GetHiddenText(785762))
                     records(i, 3) = fields(0)
                     records(i, 4) = fields(1)
                     records(i, 5) = fields(2)
                     records(i, 6) = fields(3)
                     i = i + 1
-                    cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.MoveNext()
+                    SharedState.GlobalDefinitions.Rs.MoveNext()
                 Loop
-                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
-                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = Nothing
+                SharedState.GlobalDefinitions.Rs.Close()
+                SharedState.GlobalDefinitions.Rs = Nothing
                 ' The rows are already copied into records, so the connection can close before the
                 ' calculation.
-                cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
+                SharedState.GlobalDefinitions.DatabaseLink.DbDisconnect()
                 rsOpen = False
 
                 For i = 0 To lastIndex
                     ' The cycle number without its final one-character unit.
                     cycle = Mid(records(i, 4), 1, Len(records(i, 4)) - 1)
-                    If InStr(records(i, 4), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(785768)) > 0 Then
+                    If InStr(records(i, 4), StringLookup.HiddenStringTable.GetHiddenText(785768)) > 0 Then
                         diff = DateDiff(DateInterval.Month, CDate(records(i, 1)), Today)
                         remainder = diff Mod cycle
-                        periods = NewLateBinding.LateGet(Nothing, GetType(Math), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(785774), New Object() {diff / cycle}, Nothing, Nothing, Nothing) * cycle
+                        periods = NewLateBinding.LateGet(Nothing, GetType(Math), StringLookup.HiddenStringTable.GetHiddenText(785774), New Object() {diff / cycle}, Nothing, Nothing, Nothing) * cycle
                         dueDate = DateAdd(DateInterval.Month, periods, CDate(records(i, 1)))
                         ' Mod keeps the dividend's sign, so a start date still ahead gives a
                         ' remainder of 0 or less. Flipping it lets that record pass the >= 0 test,
@@ -116,7 +116,7 @@ Namespace Global.ETSTJN66JF2kELy8Kc
                     Else
                         diff = DateDiff(DateInterval.Day, CDate(records(i, 1)), Today)
                         remainder = diff Mod cycle
-                        periods = NewLateBinding.LateGet(Nothing, GetType(Math), d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(785792), New Object() {diff / cycle}, Nothing, Nothing, Nothing) * cycle
+                        periods = NewLateBinding.LateGet(Nothing, GetType(Math), StringLookup.HiddenStringTable.GetHiddenText(785792), New Object() {diff / cycle}, Nothing, Nothing, Nothing) * cycle
                         dueDate = DateAdd(DateInterval.Day, periods, CDate(records(i, 1)))
                         If diff * 1 < 0 Then
                             remainder = remainder * -1
@@ -132,7 +132,7 @@ Namespace Global.ETSTJN66JF2kELy8Kc
                     ' With a warning period of 7, a due date 5 days away matches, and one 8 days
                     ' away does not.
                     If (remainder * 1 >= 0) And (daysLeft * 1 >= 0) And (daysLeft * 1 <= records(i, 5) * 1) Then
-                        psywy1tnGLnxifcMxZ.Y2bbfd11ILFS4BuoVH.J5lxIZSRNlv(My.Forms.Frm_Affairs_Remind_Warning, True)
+                        FormManagement.FormRoutines.ShowFormModalOrModeless(My.Forms.Frm_Affairs_Remind_Warning, True)
                         Return
                     End If
                 Next
@@ -140,13 +140,13 @@ Namespace Global.ETSTJN66JF2kELy8Kc
             Catch ex As Exception
                 If rsOpen Then
                     rsOpen = False
-                    If cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 IsNot Nothing Then
-                        cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
-                        cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = Nothing
+                    If SharedState.GlobalDefinitions.Rs IsNot Nothing Then
+                        SharedState.GlobalDefinitions.Rs.Close()
+                        SharedState.GlobalDefinitions.Rs = Nothing
                     End If
-                    cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
+                    SharedState.GlobalDefinitions.DatabaseLink.DbDisconnect()
                 End If
-                MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(785810) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(785846))
+                MsgBox(StringLookup.HiddenStringTable.GetHiddenText(785810) & ex.Message, MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(785846))
                 Return
             End Try
         End Sub

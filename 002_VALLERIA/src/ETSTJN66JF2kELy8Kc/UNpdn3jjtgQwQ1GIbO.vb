@@ -2,11 +2,11 @@ Imports VALLERIA
 Imports System.IO
 Imports System.Net
 
-Namespace Global.ETSTJN66JF2kELy8Kc
-Partial Module UNpdn3jjtgQwQ1GIbO
+Namespace Global.AppModules
+Partial Module AppFunctions
     Dim UpdateConfigDs As New DataSet()
     Dim UpdateDownloader As New WebClient()
-    Dim UpdateDestPath As String = Application.StartupPath & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(776686) '下载目录
+    Dim UpdateDestPath As String = Application.StartupPath & StringLookup.HiddenStringTable.GetHiddenText(776686) '下载目录
     Dim UpdateServerUrl As String = "http://update.example/update/cjsxsm_version.xml"
     Dim UpdateTag As Object
     Dim UpdateState As Object
@@ -15,26 +15,26 @@ Partial Module UNpdn3jjtgQwQ1GIbO
 #Region "打开更新文件所在目录"
     Public Sub OpenUpdateDir(ByVal dirPath As Object)
         Try
-            Dim IsEmptyPath As Boolean = KntxQzGMOsb(dirPath)
+            Dim IsEmptyPath As Boolean = IsEmptyOrDbNull(dirPath)
             If IsEmptyPath Then
                 Exit Sub
             End If
             Process.Start(CStr(dirPath))
         Catch ex As Exception
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(776700) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(776736))
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(776700) & ex.Message, MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(776736))
         End Try
     End Sub
 
     Public Sub PlayOpenVideo()
-        Dim hansdfh As String = cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.cNsxI5eVD04 & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(776752)
+        Dim videoPath As String = SharedState.GlobalDefinitions.AppPath & StringLookup.HiddenStringTable.GetHiddenText(776752)
         Try
-            If Not File.Exists(hansdfh) Then
-                MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(776792), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(776848))
+            If Not File.Exists(videoPath) Then
+                MsgBox(StringLookup.HiddenStringTable.GetHiddenText(776792), MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(776848))
                 Exit Sub
             End If
-            Process.Start(hansdfh)
+            Process.Start(videoPath)
         Catch ex As Exception
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(776864) & ex.Message & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(776900), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(776940))
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(776864) & ex.Message & StringLookup.HiddenStringTable.GetHiddenText(776900), MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(776940))
         End Try
     End Sub
 #End Region
@@ -49,7 +49,7 @@ Partial Module UNpdn3jjtgQwQ1GIbO
             End If
             UpdateMsgBox = Nothing
         Catch ex As Exception
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(776956) & ex.Message & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(776992), MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777032))
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(776956) & ex.Message & StringLookup.HiddenStringTable.GetHiddenText(776992), MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(777032))
         End Try
     End Sub
 
@@ -64,59 +64,59 @@ Partial Module UNpdn3jjtgQwQ1GIbO
         Dim error_stop As Boolean
         Try
             CheckAppUpdate = False
-            Dim text As String = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777048)
-            strUpdateAppText = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777070) & Environment.NewLine
-            strUpdateAppText &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777122)
+            Dim text As String = StringLookup.HiddenStringTable.GetHiddenText(777048)
+            strUpdateAppText = StringLookup.HiddenStringTable.GetHiddenText(777070) & Environment.NewLine
+            strUpdateAppText &= StringLookup.HiddenStringTable.GetHiddenText(777122)
             '检测是否断开连接
             error_stop = Not My.Computer.Network.IsAvailable
             If error_stop Then
-                strUpdateAppText = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777136)
+                strUpdateAppText = StringLookup.HiddenStringTable.GetHiddenText(777136)
             Else
-                BcwxQVPIisf()
+                LoadConfig()
                 CheckAppUpdateBegin()
                 ReadPathUpdateConfig()
                 CheckUpdateFiles()
                 error_stop = UpdateConfigDs.Tables.Count = 0
                 If error_stop Then
-                    strUpdateAppText = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777182)
+                    strUpdateAppText = StringLookup.HiddenStringTable.GetHiddenText(777182)
                 Else
-                    error_stop = UpdateConfigDs.Tables(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777228)).Rows.Count = 0
+                    error_stop = UpdateConfigDs.Tables(StringLookup.HiddenStringTable.GetHiddenText(777228)).Rows.Count = 0
                     If error_stop Then
-                        strUpdateAppText = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777240)
+                        strUpdateAppText = StringLookup.HiddenStringTable.GetHiddenText(777240)
                     Else
                         '软件有新版
                         CheckAppUpdate = True
-                        text = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777286)
-                        count = UpdateConfigDs.Tables(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777320)).Rows.Count - 1
+                        text = StringLookup.HiddenStringTable.GetHiddenText(777286)
+                        count = UpdateConfigDs.Tables(StringLookup.HiddenStringTable.GetHiddenText(777320)).Rows.Count - 1
                         For index = 0 To count
-                            FileName = UpdateConfigDs.Tables(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777332)).Rows(index).Item(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777344))
+                            FileName = UpdateConfigDs.Tables(StringLookup.HiddenStringTable.GetHiddenText(777332)).Rows(index).Item(StringLookup.HiddenStringTable.GetHiddenText(777344))
                             ExeName = My.Computer.FileSystem.GetName(Application.ExecutablePath)
                             If FileName = ExeName Then
                                 '''描述
-                                strUpdateAppText = d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777360) & UpdateConfigDs.Tables(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777384)).Rows(index).Item(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777396))
-                                strUpdateAppText = strUpdateAppText & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777414) & Environment.NewLine
-                                strUpdateAppText &= d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777442)
+                                strUpdateAppText = StringLookup.HiddenStringTable.GetHiddenText(777360) & UpdateConfigDs.Tables(StringLookup.HiddenStringTable.GetHiddenText(777384)).Rows(index).Item(StringLookup.HiddenStringTable.GetHiddenText(777396))
+                                strUpdateAppText = strUpdateAppText & StringLookup.HiddenStringTable.GetHiddenText(777414) & Environment.NewLine
+                                strUpdateAppText &= StringLookup.HiddenStringTable.GetHiddenText(777442)
                             End If
                         Next
                     End If
                 End If
             End If
-            aKWxQWEkr1i()
+            DeleteTempDirectory()
             UpdateConfigDs.Clear()
             MainForm = My.Forms.Frm_Main
-            MainForm.E43MqViEit4().Text = text
-            MainForm.NQZMotSNwml().Text = text
+            MainForm.txtStatus.Text = text
+            MainForm.txtStatus.Text = text
             If CheckAppUpdate Then
-                MainForm.E43MqViEit4().ForeColor = Color.Blue
-                MainForm.NQZMotSNwml().ForeColor = Color.Blue
+                MainForm.txtStatus.ForeColor = Color.Blue
+                MainForm.txtStatus.ForeColor = Color.Blue
             Else
-                MainForm.E43MqViEit4().ForeColor = Color.Black
-                MainForm.NQZMotSNwml().ForeColor = Color.Black
+                MainForm.txtStatus.ForeColor = Color.Black
+                MainForm.txtStatus.ForeColor = Color.Black
             End If
             MainForm = Nothing
             My.Forms.Frm_UpdateMsgBox.strUpdateAppText = strUpdateAppText
         Catch ex As Exception
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777460) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777496))
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(777460) & ex.Message, MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(777496))
             CheckAppUpdate = False
         End Try
     End Function
@@ -130,8 +130,8 @@ Partial Module UNpdn3jjtgQwQ1GIbO
                 Directory.CreateDirectory(UpdateDestPath)
             End If
             '下载服务器上的更新信息文件
-            SourceUrl = UpdateServerUrl & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777512)
-            DestFile = UpdateDestPath & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777544)
+            SourceUrl = UpdateServerUrl & StringLookup.HiddenStringTable.GetHiddenText(777512)
+            DestFile = UpdateDestPath & StringLookup.HiddenStringTable.GetHiddenText(777544)
             UpdateDownloader.DownloadFile(SourceUrl, DestFile)
         Catch ex As Exception
         End Try
@@ -140,12 +140,12 @@ Partial Module UNpdn3jjtgQwQ1GIbO
     Private Sub ReadPathUpdateConfig()
         Try
             '文件是否存在
-            Dim IsReadLocalFail As Boolean = Not File.Exists(UpdateDestPath & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777578))
+            Dim IsReadLocalFail As Boolean = Not File.Exists(UpdateDestPath & StringLookup.HiddenStringTable.GetHiddenText(777578))
             If IsReadLocalFail Then
                 Exit Sub
             End If
             '存在则读取文件
-            UpdateConfigDs.ReadXml(UpdateDestPath & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777612))
+            UpdateConfigDs.ReadXml(UpdateDestPath & StringLookup.HiddenStringTable.GetHiddenText(777612))
             IsReadLocalFail = UpdateConfigDs.Tables.Count = 0
             '本地文件中没有取到需要的节点
             If IsReadLocalFail Then
@@ -157,7 +157,7 @@ Partial Module UNpdn3jjtgQwQ1GIbO
                 Exit Sub
             End If
         Catch ex As Exception
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777646) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777682))
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(777646) & ex.Message, MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(777682))
         End Try
     End Sub
 
@@ -174,25 +174,25 @@ Partial Module UNpdn3jjtgQwQ1GIbO
         Try
             Dim count As Integer = UpdateConfigDs.Tables(0).Rows.Count - 1
             For index As Integer = 0 To count
-                If UpdateConfigDs.Tables(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777698)).Rows.Count > 0 Then
+                If UpdateConfigDs.Tables(StringLookup.HiddenStringTable.GetHiddenText(777698)).Rows.Count > 0 Then
                     '文件是否存在
-                    If File.Exists(Application.StartupPath & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777710) & UpdateConfigDs.Tables(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777716)).Rows(index).Item(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777728))) Then
-                        RemoteVersion = UpdateConfigDs.Tables(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777744)).Rows(index).Item(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777756))
-                        If Not KntxQzGMOsb(RemoteVersion) Then
-                            LocalVersion = fOcxQ0GlEOg(Application.StartupPath & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777774) & UpdateConfigDs.Tables(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777780)).Rows(index).Item(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777792)))
-                            If CompareVersionParts(Split(LocalVersion, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777814)), Split(RemoteVersion, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777808))) >= 0 Then
-                                UpdateConfigDs.Tables(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777820)).Rows(index).Delete()
+                    If File.Exists(Application.StartupPath & StringLookup.HiddenStringTable.GetHiddenText(777710) & UpdateConfigDs.Tables(StringLookup.HiddenStringTable.GetHiddenText(777716)).Rows(index).Item(StringLookup.HiddenStringTable.GetHiddenText(777728))) Then
+                        RemoteVersion = UpdateConfigDs.Tables(StringLookup.HiddenStringTable.GetHiddenText(777744)).Rows(index).Item(StringLookup.HiddenStringTable.GetHiddenText(777756))
+                        If Not IsEmptyOrDbNull(RemoteVersion) Then
+                            LocalVersion = GetFileVersion(Application.StartupPath & StringLookup.HiddenStringTable.GetHiddenText(777774) & UpdateConfigDs.Tables(StringLookup.HiddenStringTable.GetHiddenText(777780)).Rows(index).Item(StringLookup.HiddenStringTable.GetHiddenText(777792)))
+                            If CompareVersionParts(Split(LocalVersion, StringLookup.HiddenStringTable.GetHiddenText(777814)), Split(RemoteVersion, StringLookup.HiddenStringTable.GetHiddenText(777808))) >= 0 Then
+                                UpdateConfigDs.Tables(StringLookup.HiddenStringTable.GetHiddenText(777820)).Rows(index).Delete()
                                 CheckUpdateFiles()
                                 Exit Sub
                             End If
                         Else
-                            FilePath = Application.StartupPath & d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777832) & UpdateConfigDs.Tables(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777838)).Rows(index).Item(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777850))
+                            FilePath = Application.StartupPath & StringLookup.HiddenStringTable.GetHiddenText(777832) & UpdateConfigDs.Tables(StringLookup.HiddenStringTable.GetHiddenText(777838)).Rows(index).Item(StringLookup.HiddenStringTable.GetHiddenText(777850))
                             FileLastModifiedTime = File.GetLastWriteTime(FilePath)
-                            LasttModifiedTime = UpdateConfigDs.Tables(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777866)).Rows(index).Item(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777878))
+                            LasttModifiedTime = UpdateConfigDs.Tables(StringLookup.HiddenStringTable.GetHiddenText(777866)).Rows(index).Item(StringLookup.HiddenStringTable.GetHiddenText(777878))
                             '比较结果,文件是否已是最新
                             IsUpToDate = FileLastModifiedTime >= LasttModifiedTime
                             If IsUpToDate Then
-                                UpdateConfigDs.Tables(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777910)).Rows(index).Delete()
+                                UpdateConfigDs.Tables(StringLookup.HiddenStringTable.GetHiddenText(777910)).Rows(index).Delete()
                                 CheckUpdateFiles()
                                 Exit Sub
                             End If
@@ -201,7 +201,7 @@ Partial Module UNpdn3jjtgQwQ1GIbO
                 End If
             Next
         Catch ex As Exception
-            MsgBox(d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777922) & ex.Message, MsgBoxStyle.Exclamation, d5N5F4RpdWOUL186dq.tP2EFTTpDdevTJcmwC.zbPxagZoIwl(777958))
+            MsgBox(StringLookup.HiddenStringTable.GetHiddenText(777922) & ex.Message, MsgBoxStyle.Exclamation, StringLookup.HiddenStringTable.GetHiddenText(777958))
         End Try
     End Sub
 

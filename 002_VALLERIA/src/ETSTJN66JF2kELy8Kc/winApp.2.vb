@@ -1,5 +1,5 @@
 Imports VALLERIA
-Namespace Global.ETSTJN66JF2kELy8Kc
+Namespace Global.AppModules
 Partial Module winApp
     Private Function JYZDB_sfzhm(ByVal obj) As Boolean
         Return IsEmptyValue(obj)
@@ -7,7 +7,7 @@ Partial Module winApp
 
     ' 身份证中的出生日期 (无效时为空)
     Private Function Get_One_SfzCsrq(ByVal obj) As Object
-        Return afPP5F3PPY0qOlwCnf.GeneralModel.GetBirthday(obj)
+        Return SystemRoutines.GeneralModel.GetBirthday(obj)
     End Function
 
     ' 身份证中的地区代码：前 6 位数字 (无效时为空)

@@ -1,5 +1,5 @@
 Imports VALLERIA
-Namespace Global.ETSTJN66JF2kELy8Kc
+Namespace Global.AppModules
 Partial Module winApp
     '检查身份证 
     Public Function JYZDB_jcsfzhm(ByVal obj) As Boolean

@@ -51,16 +51,16 @@ Partial Module CommonFunctions
     End Function
 
     Public Function ValidateNumberInput(ByVal ctrl As Object, Optional ByVal MinValue As Double = -1, Optional ByVal MaxValue As Double = -1, Optional ByVal Text As String = "", Optional ByVal n As Boolean = False, Optional ByVal o As Boolean = False) As Boolean
-        Return ETSTJN66JF2kELy8Kc.UNpdn3jjtgQwQ1GIbO.hhpxgxoe5VM(ctrl, MinValue, MaxValue, Text, n, o)
+        Return AppModules.AppFunctions.ValidateNumberRange(ctrl, MinValue, MaxValue, Text, n, o)
     End Function
 
     ' 用 M_Sql_Table 中该名字的 SQL 填充下拉框
     Public Sub BindComboItems(ByVal ctrl As Object, ByVal SqlName As Object, Optional ByVal h As Boolean = False, Optional ByVal m As Boolean = False, Optional ByVal n As String = "", Optional ByVal o As Boolean = True)
-        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.is3rVTjcfc2(ctrl, SqlName, h, m, n, o)
+        SystemRoutines.AppRoutines.FillComboFromSql(ctrl, SqlName, h, m, n, o)
     End Sub
 
     Public Sub BindDepartmentCombo(ByVal ctrl As Object, ByVal SqlName As Object, ByVal SelectedText As Object)
-        afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.is3rVTjcfc2(ctrl, SqlName)
+        SystemRoutines.AppRoutines.FillComboFromSql(ctrl, SqlName)
         CType(ctrl, ComboBox).Text = CStr(SelectedText & "")
     End Sub
 
@@ -70,7 +70,7 @@ Partial Module CommonFunctions
     End Function
 
     Public Function GetVoucherFullPath(ByVal RelativePath As Object) As Object
-        Return afPP5F3PPY0qOlwCnf.kpIQrfgo5pplo2IeCt.vaGrRa4Gu1Y(RelativePath)
+        Return SystemRoutines.AppRoutines.GetVoucherAbsolutePath(RelativePath)
     End Function
 
     Public Class Tools

@@ -288,7 +288,7 @@ Namespace My.Resources
     ''' <summary>
     ''' Hidden texts of the note printing job, looked up by name; they stay empty.
     ''' </summary>
-    Friend Class tP2EFTTpDdevTJcmwC
+    Friend Class NotePrintTexts
         Friend Const CoEXfEJuwGT7V3xl9L As String = ""
         Friend Const FlbOeonaQpZV7b1caz As String = ""
         Friend Const LkyXNw76wQ86bFcM As String = ""

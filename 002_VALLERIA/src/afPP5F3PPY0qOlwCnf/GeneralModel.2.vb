@@ -1,5 +1,5 @@
 Imports VALLERIA
-Namespace Global.afPP5F3PPY0qOlwCnf
+Namespace Global.SystemRoutines
 Partial Module GeneralModel
     ' 数值保留 digits 位小数 (2 位或 4 位)
     Private Function ChangePrecision(ByVal Value As Object, Optional ByVal Digits As Object = 4) As Object

@@ -1,8 +1,8 @@
 Imports VALLERIA
 Imports System.Text
-Imports Brf5n7tIvJ7pLFRHXQ
+Imports SharedValues
 
-Namespace Global.afPP5F3PPY0qOlwCnf
+Namespace Global.SystemRoutines
 Partial Module GeneralModel
 
 

@@ -1,5 +1,5 @@
 Imports VALLERIA
-Namespace Global.afPP5F3PPY0qOlwCnf
+Namespace Global.SystemRoutines
 Partial Module clsSystemProcess
     Private G_IsQuitDirectly As Boolean = True               ' 关闭主窗体时直接退出
     Private G_CurrWorkingPath As String = ""

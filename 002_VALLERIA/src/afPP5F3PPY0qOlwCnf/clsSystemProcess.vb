@@ -3,9 +3,9 @@ Imports VALLERIA
 Imports System.Security.Cryptography
 Imports AxWMPLib
 Imports System.Windows.Forms.DataVisualization.Charting
-Imports Brf5n7tIvJ7pLFRHXQ
-Imports rNdcali4ni1hQeiPvS
-Namespace Global.afPP5F3PPY0qOlwCnf
+Imports SharedValues
+Imports FolderTools
+Namespace Global.SystemRoutines
 Partial Module clsSystemProcess
 
     ''' <summary>

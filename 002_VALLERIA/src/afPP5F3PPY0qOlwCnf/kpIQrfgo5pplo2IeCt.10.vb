@@ -3,9 +3,9 @@ Imports System.Runtime.InteropServices
 Imports System.Management
 Imports System.Data.SqlClient
 Imports System.IO
-Namespace Global.afPP5F3PPY0qOlwCnf
-Partial Module kpIQrfgo5pplo2IeCt
-    Public Sub KSBackup(ByVal d As Object, ByVal e As Object, ByVal h As Object, ByVal m As Object, ByVal n As Object)
+Namespace Global.SystemRoutines
+Partial Module AppRoutines
+    Public Sub KSBackup(ByVal folderDialog As Object, ByVal grid As Object, ByVal progressBar As Object, ByVal lblInfo As Object, ByVal ctlView As Object)
         Try
             Dim y As Object, pkbak As Object, yt As Object, ti As Object, f_time As Object, kskey As Object, tk As Object
             Dim sk As String, sk_end As String
@@ -20,7 +20,7 @@ Partial Module kpIQrfgo5pplo2IeCt
             ' Gives yyyyMMddHH with zero-padded parts, so month 3 and hour 9 become "03" and "09".
             f_time = y & pkbak & yt & ti
             Frm_Main.Select()
-            kskey = d
+            kskey = folderDialog
             kskey.RootFolder = Environment.SpecialFolder.Desktop
             fol_ex = kskey.ShowDialog() <> DialogResult.OK
             If fol_ex Then
@@ -47,14 +47,14 @@ Partial Module kpIQrfgo5pplo2IeCt
                 End If
                 File.Delete(sk)
             End If
-            trGrV4TpAL6(sk, e, h, m, n)
+            ExportGridToExcel(sk, grid, progressBar, lblInfo, ctlView)
         Catch ex As Exception
             MsgBox("系统无法完成该操作，原因是：" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "持家系统提示")
         End Try
     End Sub
     Public Sub KSAutoBackup()
         Try
-            Dim mstr As String = Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.BCNrSTxLxUI.GetInfo("M_Sys_Option", "Id", "Id|Auto_Run|PlayBackgroundSoundOnStartup|Default_Win|Payout_Display_Period|Income_Display_Period|Bank_Display_Period|Data_Default_Display|Sel_Color|Curr_Input_Color|Table_Back_Color|Default_Save_Path|Backup_Period|LastUserMemerized|Save_Set_Date|Creator|Create_Date|Modifier|Modify_Date", 1)
+            Dim mstr As String = GlobalDefinitions.SystemSetting.GetInfo("M_Sys_Option", "Id", "Id|Auto_Run|PlayBackgroundSoundOnStartup|Default_Win|Payout_Display_Period|Income_Display_Period|Bank_Display_Period|Data_Default_Display|Sel_Color|Curr_Input_Color|Table_Back_Color|Default_Save_Path|Backup_Period|LastUserMemerized|Save_Set_Date|Creator|Create_Date|Modifier|Modify_Date", 1)
             Dim mlist() As Object
             Dim BackupAddress As Object
             Dim LastDate As Object
@@ -72,7 +72,7 @@ Partial Module kpIQrfgo5pplo2IeCt
             Dim backupfile As Object
             Dim endchar As String
             Dim Allow As Boolean
-            Allow = JjKr5KumVQ8(mstr)
+            Allow = IsEmptyValue(mstr)
             If Allow Then
                 Exit Sub
             End If
@@ -82,7 +82,7 @@ Partial Module kpIQrfgo5pplo2IeCt
             backup_period = mlist(12)
             LastDate = mlist(14)
             backupadd = mlist(11)
-            Allow = JjKr5KumVQ8(backupadd)
+            Allow = IsEmptyValue(backupadd)
             If Allow Then
                 Exit Sub
             End If
@@ -112,13 +112,13 @@ Partial Module kpIQrfgo5pplo2IeCt
             namestr = "HKSDB"
             extname = ".jaltazo"
             hksname = namestr & extname
-            BackupAddress = Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.LAirvVw0CGv & "\DB\"
+            BackupAddress = GlobalDefinitions.AppPath & "\DB\"
             hksadd = BackupAddress & hksname
             NewName = namestr & "_自动备份M" & "_" & addr & extname
-            ' A leading backslash marks a path relative to LAirvVw0CGv.
+            ' A leading backslash marks a path relative to AppPath.
             Allow = Mid(backupadd, 1, 1) = "\"
             If Allow Then
-                backupadd = Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.LAirvVw0CGv & backupadd
+                backupadd = GlobalDefinitions.AppPath & backupadd
             End If
             Allow = Not Directory.Exists(backupadd)
             If Allow Then
@@ -143,7 +143,7 @@ Partial Module kpIQrfgo5pplo2IeCt
             If Allow Then
                 Directory.CreateDirectory(backupadd)
             End If
-            Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.JPerS73ZA0G.DbApiDisconnect()
+            GlobalDefinitions.DatabaseLink.DbApiDisconnect()
             File.Copy(hksadd, backupfile, True)
         Catch ex As Exception
             MsgBox("系统无法完成该操作，原因是：" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "持家系统提示")

@@ -1,10 +1,10 @@
 Imports VALLERIA
 Imports System.IO
-Namespace Global.afPP5F3PPY0qOlwCnf
-Partial Module kpIQrfgo5pplo2IeCt
+Namespace Global.SystemRoutines
+Partial Module AppRoutines
 
     '系统数据自动备份函数
-    Public Sub nlZrVygnSZF()
+    Public Sub AutoBackupOnExit()
         Dim myStr As String
         Dim oldMain As String
         Dim newMain As String
@@ -13,11 +13,11 @@ Partial Module kpIQrfgo5pplo2IeCt
         ' Runs on exit. Any early Exit Sub before the title change leaves the main window title
         ' untouched.
         newMain = "—请稍后，系统退出自动备份中......"
-        oldMain = TGRcbZquyJfdy8RCT1.L7O9dr6GnrdQWSDehg.dn7OPxnGc.Frm_Main.Text
+        oldMain = My.Forms.Frm_Main.Text
         myStr = ""
         stkey = "cbAutoBackupOnExitSystem"
         Try
-            Dim mystr2 As String = Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.HhQrSq726Yv.GetInfo("M_Sys_Info", "Field_Name", "Field_Name|Filed_Value|Remark", stkey)
+            Dim mystr2 As String = GlobalDefinitions.SystemInfo.GetInfo("M_Sys_Info", "Field_Name", "Field_Name|Filed_Value|Remark", stkey)
             Dim users() As Object
             Dim groupList(,) As Object
             Dim infoList As Object
@@ -39,31 +39,31 @@ Partial Module kpIQrfgo5pplo2IeCt
             Dim RightChar As String
 
             '读取“退出时自动备份”选项
-            If Not JjKr5KumVQ8(mystr2) Then
+            If Not IsEmptyValue(mystr2) Then
                 ' Field 1 is Filed_Value, the second name in the field list. A missing record or
                 ' empty value leaves myStr empty, so the backup still runs.
                 users = Split(mystr2, "|", -1)
                 myStr = users(1)
             End If
-            If Not JjKr5KumVQ8(myStr) Then
+            If Not IsEmptyValue(myStr) Then
                 ' A value CBool cannot parse throws and ends in the Catch below, with no backup.
                 If Not CBool(myStr) Then
                     Exit Sub
                 End If
             End If
 
-            mystr2 = Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.BCNrSTxLxUI.GetInfo("M_Sys_Option", "Id", "Id|Auto_Run|PlayBackgroundSoundOnStartup|Default_Win|Payout_Display_Period|Income_Display_Period|Bank_Display_Period|Data_Default_Display|Sel_Color|Curr_Input_Color|Table_Back_Color|Default_Save_Path|Backup_Period|LastUserMemerized|Save_Set_Date|Creator|Create_Date|Modifier|Modify_Date", 1)
-            If JjKr5KumVQ8(mystr2) Then
+            mystr2 = GlobalDefinitions.SystemSetting.GetInfo("M_Sys_Option", "Id", "Id|Auto_Run|PlayBackgroundSoundOnStartup|Default_Win|Payout_Display_Period|Income_Display_Period|Bank_Display_Period|Data_Default_Display|Sel_Color|Curr_Input_Color|Table_Back_Color|Default_Save_Path|Backup_Period|LastUserMemerized|Save_Set_Date|Creator|Create_Date|Modifier|Modify_Date", 1)
+            If IsEmptyValue(mystr2) Then
                 Exit Sub
             End If
             users = Split(mystr2, "|", -1)
             ' Index 11 is Default_Save_Path in the field list above.
             BackupPath = users(11)
-            If JjKr5KumVQ8(BackupPath) Then
+            If IsEmptyValue(BackupPath) Then
                 Exit Sub
             End If
 
-            TGRcbZquyJfdy8RCT1.L7O9dr6GnrdQWSDehg.dn7OPxnGc.Frm_Main.Text = oldMain & newMain
+            My.Forms.Frm_Main.Text = oldMain & newMain
 
             mydate = Now
             ' Parts are not zero-padded, so minute 7 gives "-7". Two exits in the same minute
@@ -77,13 +77,13 @@ Partial Module kpIQrfgo5pplo2IeCt
             DbBackName = "HKSDB"
             DbExtName = ".jaltazo"
             DbFileName = DbBackName & DbExtName
-            DbPath = Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.LAirvVw0CGv & "\DB\"
+            DbPath = GlobalDefinitions.AppPath & "\DB\"
             DbSourcePath = DbPath & DbFileName
             DbBackLastName = DbBackName & "_自动备份E" & "_" & ldatestr & DbExtName
 
             '以\开头的路径为相对路径，加上系统路径
             If Mid(BackupPath, 1, 1) = "\" Then
-                BackupPath = Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.LAirvVw0CGv & BackupPath
+                BackupPath = GlobalDefinitions.AppPath & BackupPath
             End If
 
             '判断要保存的路径是否存在
@@ -99,7 +99,7 @@ Partial Module kpIQrfgo5pplo2IeCt
             DbBackPath = BackupPath & DbBackLastName
 
             '得到所有在该备份路径下的历史备份文件
-            infoList = Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.NPgrSWVkgoP.getStrFileList(BackupPath)
+            infoList = GlobalDefinitions.FilePathMgr.getStrFileList(BackupPath)
             If IsArray(infoList) Then
                 ' Old backups are trimmed only when the listing holds more than 10 entries. Entry
                 ' 0 is never read.
@@ -114,7 +114,7 @@ Partial Module kpIQrfgo5pplo2IeCt
                             tmpstr &= infoList(i)(8) & "|"
                         End If
                     Next
-                    If Not JjKr5KumVQ8(tmpstr) Then
+                    If Not IsEmptyValue(tmpstr) Then
                         ' Drops the trailing "|" so Split gives no empty last element.
                         tmpstr = Mid(tmpstr, 1, Len(tmpstr) - 1)
                         tmpArray = Split(tmpstr, "|", -1)
@@ -129,7 +129,7 @@ Partial Module kpIQrfgo5pplo2IeCt
                                 End If
                                 groupList(ii, 2) = fileInfo(2)
                             Next
-                            T2cr5Q6NQeA(groupList, 1)
+                            AppModules.AppFunctions.SortArrayByCol(groupList, 1)
                             '自动备份超出的部分全部删掉
                             For k = 0 To UBound(groupList, 1) - 9
                                 If System.IO.File.Exists(groupList(k, 2)) Then
@@ -152,12 +152,12 @@ Partial Module kpIQrfgo5pplo2IeCt
                 System.IO.Directory.CreateDirectory(BackupPath)
             End If
             ' The database is disconnected before the copy, and it is not reconnected here.
-            Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.JPerS73ZA0G.DbApiDisconnect()
+            GlobalDefinitions.DatabaseLink.DbApiDisconnect()
             System.IO.File.Copy(DbSourcePath, DbBackPath, True)
 
 BackupFinished:
             newMain = "—系统自动备份完成！"
-            TGRcbZquyJfdy8RCT1.L7O9dr6GnrdQWSDehg.dn7OPxnGc.Frm_Main.Text = oldMain & newMain
+            My.Forms.Frm_Main.Text = oldMain & newMain
         Catch oError As Exception
             ' If an exception happens after the title was changed, the "in progress" text stays in
             ' the title.
@@ -166,13 +166,13 @@ BackupFinished:
     End Sub
 
     '检查系统备份默认路径
-    Public Sub yHVrV9oAl3k()
+    Public Sub CheckBackupDefaultPath()
         ' Only reports problems. It never creates the folder or changes the setting.
         Dim BackupPath As String
         Dim users() As Object
         Try
-            Dim mystr2 As String = Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.BCNrSTxLxUI.GetInfo("M_Sys_Option", "Id", "Id|Auto_Run|PlayBackgroundSoundOnStartup|Default_Win|Payout_Display_Period|Income_Display_Period|Bank_Display_Period|Data_Default_Display|Sel_Color|Curr_Input_Color|Table_Back_Color|Default_Save_Path|Backup_Period|LastUserMemerized|Save_Set_Date|Creator|Create_Date|Modifier|Modify_Date", 1)
-            If JjKr5KumVQ8(mystr2) Then
+            Dim mystr2 As String = GlobalDefinitions.SystemSetting.GetInfo("M_Sys_Option", "Id", "Id|Auto_Run|PlayBackgroundSoundOnStartup|Default_Win|Payout_Display_Period|Income_Display_Period|Bank_Display_Period|Data_Default_Display|Sel_Color|Curr_Input_Color|Table_Back_Color|Default_Save_Path|Backup_Period|LastUserMemerized|Save_Set_Date|Creator|Create_Date|Modifier|Modify_Date", 1)
+            If IsEmptyValue(mystr2) Then
                 Exit Sub
             End If
             users = Split(mystr2, "|", -1)
@@ -180,14 +180,14 @@ BackupFinished:
             ' Same record and index as the exit backup, so the relative-path rule matches.
             BackupPath = users(11)
 
-            If JjKr5KumVQ8(BackupPath) Then
+            If IsEmptyValue(BackupPath) Then
                 MsgBox("数据库系统备份默认路径为空，自动备份功能将无法完成，请在‘系统设置’-->‘系统选项’里重新设置备份默认路径即可！", MsgBoxStyle.Exclamation, "持家系统提示")
                 Exit Sub
             End If
 
             '判断后第一位的\是否为绝对路径，如果是，则加上系统路径
             If Mid(BackupPath, 1, 1) = "\" Then
-                BackupPath = Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.LAirvVw0CGv & BackupPath
+                BackupPath = GlobalDefinitions.AppPath & BackupPath
             End If
 
             '判断要保存的路径是否存在
@@ -200,9 +200,9 @@ BackupFinished:
         End Try
     End Sub
 
-    Public Sub oXqrVgDKbGw()
-        pYDrVlTn20b()
-        Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.JPerS73ZA0G.DbApiDisconnect()
+    Public Sub ClearUpAndDisconnect()
+        AppModules.AppFunctions.ClearUp()
+        GlobalDefinitions.DatabaseLink.DbApiDisconnect()
     End Sub
 
 End Module

@@ -1,9 +1,9 @@
 Imports VALLERIA
-Imports Brf5n7tIvJ7pLFRHXQ
-Imports rNdcali4ni1hQeiPvS
+Imports SharedValues
+Imports FolderTools
 
-Namespace Global.afPP5F3PPY0qOlwCnf
-    Partial Module kpIQrfgo5pplo2IeCt
+Namespace Global.SystemRoutines
+    Partial Module AppRoutines
         '不能删除该方法中的代码
         Public Sub ijarVEd9Xce()
             Dim File_Dir As String = "", File_Dir_Str As String = "", Sec_Dir As String = "", Parent_Dir As String = ""
@@ -14,12 +14,12 @@ Namespace Global.afPP5F3PPY0qOlwCnf
             Try
                 ' Each call prepends the special path again, so this method must run only once per
                 ' process.
-                Q1u4259LAcLdGDuoAF.c4ErvvtrKi1 = Q1u4259LAcLdGDuoAF.qEMrSh1fhhZ.GetSpecialPath() & Q1u4259LAcLdGDuoAF.c4ErvvtrKi1
+                SharedGlobals.c4ErvvtrKi1 = SharedGlobals.qEMrSh1fhhZ.GetSpecialPath() & SharedGlobals.c4ErvvtrKi1
 
-                File_Dir = Q1u4259LAcLdGDuoAF.LAirvVw0CGv
+                File_Dir = GlobalDefinitions.AppPath
                 File_Dir_Str = File_Dir & "\Sys"
-                Sec_Dir = Q1u4259LAcLdGDuoAF.aVErvR8uU8w
-                Parent_Dir = Q1u4259LAcLdGDuoAF.c4ErvvtrKi1
+                Sec_Dir = SharedGlobals.aVErvR8uU8w
+                Parent_Dir = SharedGlobals.c4ErvvtrKi1
                 File_From_Str = File_Dir & "\jaltazoSafe.dll"
                 CountName = File_Dir_Str & "\valleriaVInd.txt"
                 File_To_Str = Sec_Dir & "\ValleriaSec.hsc"
@@ -37,7 +37,7 @@ Namespace Global.afPP5F3PPY0qOlwCnf
                 If Not IO.Directory.Exists(Sec_Dir) Then
                     IO.Directory.CreateDirectory(Sec_Dir)
                 End If
-                eXV29mYx2qISw60aP9.QU1rvaFIgTL(Sec_Dir)
+                FolderRoutines.QU1rvaFIgTL(Sec_Dir)
 
                 If IO.Directory.Exists(Parent_Dir) Then
                     ' Sec_Dir was already created above, so Create() finds it present and leaves
@@ -51,7 +51,7 @@ Namespace Global.afPP5F3PPY0qOlwCnf
                 If Not IO.Directory.Exists(Parent_Dir) Then
                     IO.Directory.CreateDirectory(Parent_Dir)
                 End If
-                eXV29mYx2qISw60aP9.QU1rvaFIgTL(Parent_Dir)
+                FolderRoutines.QU1rvaFIgTL(Parent_Dir)
 
                 If IO.Directory.Exists(Parent_Dir) Then
                     Parent_DirInfo = New IO.DirectoryInfo(Parent_Dir)
@@ -83,7 +83,7 @@ Namespace Global.afPP5F3PPY0qOlwCnf
                 ' CountName is replaced with today's date as yyyy-MM-dd, encoded, and the markers
                 ' below are copied from it.
                 IO.File.Delete(CountName)
-                UnitCode = Q1u4259LAcLdGDuoAF.NnErSxusfTa.Product_Reg_Encode(prdrRTkI5qI(Today, "yyyy-MM-dd"))
+                UnitCode = SharedGlobals.NnErSxusfTa.Product_Reg_Encode(prdrRTkI5qI(Today, "yyyy-MM-dd"))
                 IO.File.WriteAllText(CountName, CStr(UnitCode))
 
                 ' Each marker is copied only if missing, so a surviving marker keeps its older
@@ -103,7 +103,7 @@ Namespace Global.afPP5F3PPY0qOlwCnf
             End Try
         End Sub
 
-        Public Sub kf9rVKXEs5f()
+        Public Sub DoStartupWork()
             Dim ROWValue, DBExt, DBName, Temp_DB_File, New_DB_File, Temp_DB_Name, New_DB_Name, DB_Dir, QueryKey, PlayValue As Object
             Dim StartTime As Integer, HKSDTH_DateDiff As Integer
             Dim File_From_Ver As String
@@ -125,8 +125,8 @@ Namespace Global.afPP5F3PPY0qOlwCnf
                 If IO.File.Exists(autoUpdate_File_From) Then
                     IO.File.SetAttributes(autoUpdate_File_From, IO.FileAttributes.Hidden)
                     If IO.File.Exists(autoUpdate_File_To) Then
-                        File_To_Ver_Str = WU7r5kbAKyE(autoUpdate_File_To)
-                        File_From_Ver = WU7r5kbAKyE(autoUpdate_File_From)
+                        File_To_Ver_Str = AppModules.AppFunctions.GetFileVersion(autoUpdate_File_To)
+                        File_From_Ver = AppModules.AppFunctions.GetFileVersion(autoUpdate_File_From)
                         File_To_Time = IO.File.GetLastWriteTime(autoUpdate_File_To)
                         File_From_Time = IO.File.GetLastWriteTime(autoUpdate_File_From)
                         ' A higher version (compared part by part; an empty version counts as 0) or a
@@ -144,7 +144,7 @@ Namespace Global.afPP5F3PPY0qOlwCnf
                 DBExt = ".jaltazo"
                 Temp_DB_Name = DBName & "_DaiTiHuan" & DBExt
                 New_DB_Name = DBName & DBExt
-                DB_Dir = Q1u4259LAcLdGDuoAF.LAirvVw0CGv & "\DB\"
+                DB_Dir = GlobalDefinitions.AppPath & "\DB\"
                 Temp_DB_File = DB_Dir & Temp_DB_Name
                 New_DB_File = DB_Dir & New_DB_Name
 
@@ -159,27 +159,27 @@ Namespace Global.afPP5F3PPY0qOlwCnf
                 End If
 
                 StartTime = Environment.TickCount
-                Q1u4259LAcLdGDuoAF.JjBrvInstNR = Q1u4259LAcLdGDuoAF.Sd9rvSwZsvj
-                fIPrVXfTM4b()
+                RuntimeState.DatabaseState = RuntimeState.DatabaseStateIdle
+                BuildSystemTables()
                 EndTime = Environment.TickCount
-                ' The time is measured even if the table build failed, because fIPrVXfTM4b shows
+                ' The time is measured even if the table build failed, because BuildSystemTables shows
                 ' its own errors without rethrowing.
                 HKSDTH_DateDiff = EndTime - StartTime
 
-                ' A build taking over 10000 ms (10 s) calls SeyrVHKnOdo and skips all later
+                ' A build taking over 10000 ms (10 s) calls QuitApplicationNoQuestion and skips all later
                 ' startup steps.
                 If HKSDTH_DateDiff > 10000 Then
-                    SeyrVHKnOdo()
+                    AppModules.AppFunctions.QuitApplicationNoQuestion()
                     Exit Sub
                 End If
 
-                Q1u4259LAcLdGDuoAF.e83rv2WAO70 = 10
-                RegInfo = Q1u4259LAcLdGDuoAF.aQarSeMxhTS
+                RuntimeState.StartupPercent = 10
+                RegInfo = SharedGlobals.aQarSeMxhTS
                 RegInfo.Product_No_Generated()
                 ' Default data and the startup setting are written only when this returns True.
                 If RegInfo.Set_Trial_Period_On_First_Login() Then
-                    Q1u4259LAcLdGDuoAF.BCNrSTxLxUI.RecoveryDefaultData()
-                    SysInfo = Q1u4259LAcLdGDuoAF.HhQrSq726Yv
+                    GlobalDefinitions.SystemSetting.RecoveryDefaultData()
+                    SysInfo = GlobalDefinitions.SystemInfo
                     QueryKey = "Play_BS_Startup"
                     PlayValue = True
                     ROWValue = QueryKey & "|"
@@ -191,13 +191,13 @@ Namespace Global.afPP5F3PPY0qOlwCnf
                 End If
                 RegInfo = Nothing
 
-                Q1u4259LAcLdGDuoAF.e83rv2WAO70 = 30
+                RuntimeState.StartupPercent = 30
                 FDUrVZ6wwI4()
-                Q1u4259LAcLdGDuoAF.e83rv2WAO70 = 50
+                RuntimeState.StartupPercent = 50
 
                 QueryKey = "txtGanZiCalcType_Selection"
-                strValue = Q1u4259LAcLdGDuoAF.HhQrSq726Yv.GetInfo("M_Sys_Info", "Field_Name", "Field_Name|Filed_Value|Remark", CStr(QueryKey))
-                If Not JjKr5KumVQ8(strValue) Then
+                strValue = GlobalDefinitions.SystemInfo.GetInfo("M_Sys_Info", "Field_Name", "Field_Name|Filed_Value|Remark", CStr(QueryKey))
+                If Not IsEmptyValue(strValue) Then
                     ' Field 1 of the stored row is the value. A non-empty row without "|" raises
                     ' here and ends startup through the Catch below.
                     strValueArr = Split(strValue, "|")
@@ -205,18 +205,18 @@ Namespace Global.afPP5F3PPY0qOlwCnf
                 Else
                     CalcTypeValue = "节气交接日(八字)"
                 End If
-                Q1u4259LAcLdGDuoAF.xJcrvKNsa0Q = CStr(CalcTypeValue)
+                RuntimeState.GanZhiCalcMethod = CStr(CalcTypeValue)
 
-                YburVzEScUU()
-                Q1u4259LAcLdGDuoAF.e83rv2WAO70 = 65
+                RefreshCurrentDateInfo()
+                RuntimeState.StartupPercent = 65
                 ' This flag is True only while this year's holidays load.
-                Q1u4259LAcLdGDuoAF.anbrvD31vsL = True
-                Q1u4259LAcLdGDuoAF.mRFrSO0BjxZ.getThisYearHoliday()
-                Q1u4259LAcLdGDuoAF.anbrvD31vsL = False
-                Q1u4259LAcLdGDuoAF.e83rv2WAO70 = 95
-                eXV29mYx2qISw60aP9.n6urRD6if0w()
-                N5trVfatdvV()
-                Q1u4259LAcLdGDuoAF.e83rv2WAO70 = 100
+                RuntimeState.IsLoadingHolidays = True
+                GlobalDefinitions.Holiday.getThisYearHoliday()
+                RuntimeState.IsLoadingHolidays = False
+                RuntimeState.StartupPercent = 95
+                FormManagement.FormRoutines.BuildCalendarTip()
+                AppModules.AppFunctions.CheckScriptImportFlag()
+                RuntimeState.StartupPercent = 100
             Catch ex As Exception
                 MsgBox("系统无法完成该操作，原因是：" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "持家系统提示")
                 ' After any error, the remaining steps are skipped and startup returns normally.
@@ -224,16 +224,16 @@ Namespace Global.afPP5F3PPY0qOlwCnf
             End Try
         End Sub
 
-        Public Sub fIPrVXfTM4b()
+        Public Sub BuildSystemTables()
             Try
                 ' Errors in any step stop the remaining steps here but are not passed to the
                 ' caller.
-                Q1u4259LAcLdGDuoAF.BCNrSTxLxUI.saveBankRateOnSysNo()
-                Q1u4259LAcLdGDuoAF.mo1rS1qLavn.BuiltNoteAffairTable()
-                Q1u4259LAcLdGDuoAF.NPgrSWVkgoP.BuiltFilePathMgrTable()
-                Q1u4259LAcLdGDuoAF.Y8OrSJ3P4tW.BuiltShouZhiPlanTable()
+                GlobalDefinitions.SystemSetting.saveBankRateOnSysNo()
+                GlobalDefinitions.NoteAffairInfo.BuiltNoteAffairTable()
+                GlobalDefinitions.FilePathMgr.BuiltFilePathMgrTable()
+                GlobalDefinitions.ShouZhiPlanInfo.BuiltShouZhiPlanTable()
                 ' The column update runs after the tables above are built.
-                Q1u4259LAcLdGDuoAF.JPerS73ZA0G.Add_Column_In_Table()
+                GlobalDefinitions.DatabaseLink.Add_Column_In_Table()
             Catch ex As Exception
                 MsgBox("系统无法完成该操作，原因是：" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "持家系统提示")
                 Return

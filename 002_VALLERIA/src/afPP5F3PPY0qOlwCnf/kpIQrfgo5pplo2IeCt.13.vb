@@ -6,11 +6,11 @@ Imports System.Math
 Imports System.IO
 Imports System.Management
 Imports Microsoft.VisualBasic
-Imports Brf5n7tIvJ7pLFRHXQ
-Imports rNdcali4ni1hQeiPvS
+Imports SharedValues
+Imports FolderTools
 
-Namespace Global.afPP5F3PPY0qOlwCnf
-Partial Friend Module kpIQrfgo5pplo2IeCt
+Namespace Global.SystemRoutines
+Partial Friend Module AppRoutines
 
     Public Sub TimerRegisterProcess()
         Dim TSend As Integer, TBegin As Date, URL As String, FlagNum As Integer, Flag As Boolean, TSpace As Integer, DaySpace As Integer

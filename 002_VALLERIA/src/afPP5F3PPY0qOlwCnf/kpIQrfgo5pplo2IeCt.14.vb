@@ -7,11 +7,11 @@ Imports System.Drawing.Imaging
 Imports System.text
 Imports ADODB
 Imports System.Security.Cryptography
-Namespace Global.afPP5F3PPY0qOlwCnf
-    Partial Module kpIQrfgo5pplo2IeCt
+Namespace Global.SystemRoutines
+    Partial Module AppRoutines
 
-        Public Hy2rRedIZkF As Integer
-        Public OigrR3j5hkC As Integer
+        Public MouseDownX As Integer
+        Public MouseDownY As Integer
 
         '功能：检查个人用户是否已授权
         Public Function IsUserAuthorized() As Boolean
@@ -21,23 +21,23 @@ Namespace Global.afPP5F3PPY0qOlwCnf
             Dim hasCredentials, flag As Boolean
 
             result = False
-            hasCredentials = Not JjKr5KumVQ8(Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.dM3rvjjIPPo) And Not JjKr5KumVQ8(Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.FeMrvGq879C)
+            hasCredentials = Not IsEmptyValue(GlobalDefinitions.LoginName) And Not IsEmptyValue(GlobalDefinitions.LoginPassword)
             If hasCredentials Then
-                flag = CBool(Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.dM3rvjjIPPo = Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.H5RrvhdZYyk And Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.NnErSxusfTa.md5(Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.FeMrvGq879C, 32) = "-2z2840b20g4g0az-ggaz262z2b4b8yy")
+                flag = CBool(GlobalDefinitions.LoginName = RuntimeState.JfhxIccxar0 And SharedValues.SharedGlobals.NnErSxusfTa.md5(GlobalDefinitions.LoginPassword, 32) = "-2z2840b20g4g0az-ggaz262z2b4b8yy")
                 If flag Then
                     result = True
                     Return result
                 End If
             End If
 
-            flag = JjKr5KumVQ8(Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.dM3rvjjIPPo) Or JjKr5KumVQ8(Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.pAyrvcV7fEj)
+            flag = IsEmptyValue(GlobalDefinitions.LoginName) Or IsEmptyValue(GlobalDefinitions.RecentUserPassword)
             If Not flag Then
-                keyHash = Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.NnErSxusfTa.md5(Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.NnErSxusfTa.My_Decode(Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.pAyrvcV7fEj), 32)
-                userInfo = Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.YnArSarc5ya
-                flag = Not userInfo.CheckUserAccountDirected(Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.dM3rvjjIPPo, keyHash)
+                keyHash = SharedValues.SharedGlobals.NnErSxusfTa.md5(SharedValues.SharedGlobals.NnErSxusfTa.My_Decode(GlobalDefinitions.RecentUserPassword), 32)
+                userInfo = GlobalDefinitions.UserInfo
+                flag = Not userInfo.CheckUserAccountDirected(GlobalDefinitions.LoginName, keyHash)
                 If Not flag Then
                     userInfo = Nothing
-                    flag = Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.UIGrvEbgBsi
+                    flag = RuntimeState.OC3xIUt99D6
                     If Not flag Then
                         result = True
                     End If
@@ -57,8 +57,8 @@ Namespace Global.afPP5F3PPY0qOlwCnf
                 monthValue = Month(dateValue)
                 dayValue = DateAndTime.Day(dateValue)
                 hourValue = Hour(dateValue)
-                ganZhi = Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.UF8rSugfm7C.hGz(yearValue, monthValue, dayValue, hourValue, "节气交接日(八字)", False)
-                hourText = " " & Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.UF8rSugfm7C.gzStr(ganZhi) & "时"
+                ganZhi = GlobalDefinitions.HuangLi.hGz(yearValue, monthValue, dayValue, hourValue, "节气交接日(八字)", False)
+                hourText = " " & GlobalDefinitions.HuangLi.gzStr(ganZhi) & "时"
                 result = hourText
             Catch ex As Exception
                 MsgBox("系统无法完成该操作，原因是：" + vbCrLf + ex.Message, MsgBoxStyle.Exclamation, "持家系统提示")
@@ -95,14 +95,14 @@ Namespace Global.afPP5F3PPY0qOlwCnf
                 dayValue = DateAndTime.Day(nowTime)
                 hourValue = Hour(nowTime)
                 minuteValue = Minute(nowTime)
-                calendarInfo = Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.UF8rSugfm7C.NongCalendarInfo(yearValue, monthValue, dayValue, hourValue, minuteValue, Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.xJcrvKNsa0Q, False)
-                flag = Not JjKr5KumVQ8(calendarInfo)
+                calendarInfo = GlobalDefinitions.HuangLi.NongCalendarInfo(yearValue, monthValue, dayValue, hourValue, minuteValue, RuntimeState.GanZhiCalcMethod, False)
+                flag = Not IsEmptyValue(calendarInfo)
                 If flag Then
                     infoParts = Split(CStr(calendarInfo), "|")
                     lunarText = infoParts(3)
                     timeKey = yearValue & "-" & monthValue & "-" & dayValue & "-" & hourValue
-                    solarTerm = Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.UF8rSugfm7C.lSolarTerm(timeKey)
-                    flag = Not JjKr5KumVQ8(solarTerm)
+                    solarTerm = GlobalDefinitions.HuangLi.lSolarTerm(timeKey)
+                    flag = Not IsEmptyValue(solarTerm)
                     If flag Then
                         lunarText = lunarText & ("（" & solarTerm & "）")
                     End If
@@ -126,20 +126,20 @@ Namespace Global.afPP5F3PPY0qOlwCnf
                     dateText = yearText & monthText & dayText
                 End If
                 dateText = dateText & Format(nowTime, "(dddd)")
-                Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.VvxrvoIfWja = CStr(lunarDateText)
-                Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.A76rvgali49 = CStr(item3Text)
-                Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.nCOrvLcNJyB = CStr(item2Text)
-                Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.KwarvFwOO5D = CStr(item11Text)
-                flag = Not JjKr5KumVQ8(Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.KwarvFwOO5D)
+                SharedValues.SharedGlobals.CalendarLunarText = CStr(lunarDateText)
+                SharedValues.SharedGlobals.A76rvgali49 = CStr(item3Text)
+                SharedValues.SharedGlobals.nCOrvLcNJyB = CStr(item2Text)
+                SharedValues.SharedGlobals.KwarvFwOO5D = CStr(item11Text)
+                flag = Not IsEmptyValue(SharedValues.SharedGlobals.KwarvFwOO5D)
                 If flag Then
                     dateKey = yearValue & "-" & monthValue & "-" & dayValue
-                    Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.pklrvNIyw96 = CStr(Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.UF8rSugfm7C.getCurrJieQiTime(dateKey))
+                    SharedValues.SharedGlobals.CalendarJieQiTime = CStr(GlobalDefinitions.HuangLi.getCurrJieQiTime(dateKey))
                 End If
-                Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.E7arv0kM0p4 = CStr(item6Text)
-                Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.CN1rvykfZgc = CStr(dateText)
-                Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.gsMrv9gShPY = Mid(CStr(item7Text), 1, Math.Max(Len(item7Text) - 4, 0))
-                Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.NkErvH1mokq = CStr(item10Text)
-                Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.ElcrvkgcBxE = CStr(dtJr5Z5XcWA(prdrRTkI5qI(CStr(Today), "yyyy-MM-dd")))
+                SharedValues.SharedGlobals.E7arv0kM0p4 = CStr(item6Text)
+                SharedValues.SharedGlobals.CalendarDateText = CStr(dateText)
+                SharedValues.SharedGlobals.gsMrv9gShPY = Mid(CStr(item7Text), 1, Math.Max(Len(item7Text) - 4, 0))
+                SharedValues.SharedGlobals.NkErvH1mokq = CStr(item10Text)
+                SharedValues.SharedGlobals.ElcrvkgcBxE = CStr(AppModules.AppFunctions.GetWeekOfYearText(FormatDate(CStr(Today), "yyyy-MM-dd")))
             Catch ex As Exception
                 MsgBox("系统无法完成该操作，原因是：" + vbCrLf + ex.Message, MsgBoxStyle.Exclamation, "持家系统提示")
                 Exit Sub
@@ -147,8 +147,8 @@ Namespace Global.afPP5F3PPY0qOlwCnf
         End Sub
 
         Public Sub SetModuleParams(ByVal firstValue As Integer, ByVal secondValue As Integer)
-            Hy2rRedIZkF = firstValue
-            OigrR3j5hkC = secondValue
+            MouseDownX = firstValue
+            MouseDownY = secondValue
         End Sub
 
     End Module

@@ -1,6 +1,6 @@
 Imports VALLERIA
-Namespace Global.afPP5F3PPY0qOlwCnf
-Partial Module kpIQrfgo5pplo2IeCt
+Namespace Global.SystemRoutines
+Partial Module AppRoutines
 
 
     ''' <summary>
@@ -18,7 +18,7 @@ Partial Module kpIQrfgo5pplo2IeCt
         Dim CanMove As Boolean
         Try
             ' Same point means a zero offset, so nothing moves.
-            If Hy2rRedIZkF = mouseX And OigrR3j5hkC = mouseY Then '在同一点不执行
+            If MouseDownX = mouseX And MouseDownY = mouseY Then '在同一点不执行
                 Exit Sub
             End If
 
@@ -32,7 +32,7 @@ Partial Module kpIQrfgo5pplo2IeCt
                 ScreenHeight = WorkArea.Height
 
                 If Not isCanExchange Then ' 不停靠，跟随鼠标移动
-                    moveForm.Location = New Point(moveForm.Location.X + mouseX - Hy2rRedIZkF, moveForm.Location.Y + mouseY - OigrR3j5hkC)
+                    moveForm.Location = New Point(moveForm.Location.X + mouseX - MouseDownX, moveForm.Location.Y + mouseY - MouseDownY)
                     Exit Sub
                 End If
 
@@ -49,9 +49,9 @@ Partial Module kpIQrfgo5pplo2IeCt
                         DockedY = True
                     End If
                     Position = superForm.Location
-                    CanMove = Position.Y = 0 And mouseY - OigrR3j5hkC > 0
+                    CanMove = Position.Y = 0 And mouseY - MouseDownY > 0
                     If CanMove Then ' 从顶端向下离开
-                        superForm.Location = New Point(superForm.Location.X, superForm.Location.Y + mouseY - OigrR3j5hkC)
+                        superForm.Location = New Point(superForm.Location.X, superForm.Location.Y + mouseY - MouseDownY)
                         DockedY = True
                     End If
                     purview = superForm.Location
@@ -64,18 +64,18 @@ Partial Module kpIQrfgo5pplo2IeCt
                     End If
                     purview = superForm.Location
                     ' Leaving the bottom is allowed only when the mouse moves up.
-                    CanMove = purview.Y + superForm.Height = ScreenHeight And mouseY - OigrR3j5hkC < 0
+                    CanMove = purview.Y + superForm.Height = ScreenHeight And mouseY - MouseDownY < 0
                     If CanMove Then ' 从底部向上离开
-                        superForm.Location = New Point(superForm.Location.X, superForm.Location.Y + mouseY - OigrR3j5hkC)
+                        superForm.Location = New Point(superForm.Location.X, superForm.Location.Y + mouseY - MouseDownY)
                         DockedY = True
                     End If
                     purview = superForm.Location
-                    superForm.Location = New Point(purview.X + mouseX - Hy2rRedIZkF, superForm.Location.Y)
+                    superForm.Location = New Point(purview.X + mouseX - MouseDownX, superForm.Location.Y)
                     ' The free vertical move runs only when no edge rule fired; otherwise the
                     ' mouse offset would be applied twice in one call.
                     CanMove = Not DockedY
                     If CanMove Then
-                        superForm.Location = New Point(superForm.Location.X, superForm.Location.Y + mouseY - OigrR3j5hkC)
+                        superForm.Location = New Point(superForm.Location.X, superForm.Location.Y + mouseY - MouseDownY)
                     End If
                     Exit Sub
                 End If
@@ -88,9 +88,9 @@ Partial Module kpIQrfgo5pplo2IeCt
                     DockedX = True
                 End If
                 purview = moveForm.Location
-                CanMove = purview.X = 0 And mouseX - Hy2rRedIZkF > 0
+                CanMove = purview.X = 0 And mouseX - MouseDownX > 0
                 If CanMove Then ' 鼠标从左到右
-                    moveForm.Location = New Point(moveForm.Location.X + mouseX - Hy2rRedIZkF, moveForm.Location.Y)
+                    moveForm.Location = New Point(moveForm.Location.X + mouseX - MouseDownX, moveForm.Location.Y)
                     DockedX = True
                 End If
                 purview = moveForm.Location
@@ -100,9 +100,9 @@ Partial Module kpIQrfgo5pplo2IeCt
                     DockedX = True
                 End If
                 purview = moveForm.Location
-                CanMove = purview.X + moveForm.Width = ScreenWidth And mouseX - Hy2rRedIZkF < 0
+                CanMove = purview.X + moveForm.Width = ScreenWidth And mouseX - MouseDownX < 0
                 If CanMove Then ' 鼠标从右到左
-                    moveForm.Location = New Point(moveForm.Location.X + mouseX - Hy2rRedIZkF, moveForm.Location.Y)
+                    moveForm.Location = New Point(moveForm.Location.X + mouseX - MouseDownX, moveForm.Location.Y)
                     DockedX = True
                 End If
 
@@ -114,9 +114,9 @@ Partial Module kpIQrfgo5pplo2IeCt
                     DockedY = True
                 End If
                 purview = moveForm.Location
-                CanMove = purview.Y = 0 And mouseY - OigrR3j5hkC > 0
+                CanMove = purview.Y = 0 And mouseY - MouseDownY > 0
                 If CanMove Then ' 从顶端向下离开
-                    moveForm.Location = New Point(moveForm.Location.X, moveForm.Location.Y + mouseY - OigrR3j5hkC)
+                    moveForm.Location = New Point(moveForm.Location.X, moveForm.Location.Y + mouseY - MouseDownY)
                     DockedY = True
                 End If
                 purview = moveForm.Location
@@ -126,9 +126,9 @@ Partial Module kpIQrfgo5pplo2IeCt
                     DockedY = True
                 End If
                 purview = moveForm.Location
-                CanMove = purview.Y + moveForm.Height = ScreenHeight And mouseY - OigrR3j5hkC < 0
+                CanMove = purview.Y + moveForm.Height = ScreenHeight And mouseY - MouseDownY < 0
                 If CanMove Then ' 从底部向上离开
-                    moveForm.Location = New Point(moveForm.Location.X, moveForm.Location.Y + mouseY - OigrR3j5hkC)
+                    moveForm.Location = New Point(moveForm.Location.X, moveForm.Location.Y + mouseY - MouseDownY)
                     DockedY = True
                 End If
 
@@ -138,12 +138,12 @@ Partial Module kpIQrfgo5pplo2IeCt
                 ' rules above, and DockedX stops a second horizontal step.
                 CanMove = purview.X > 0 And moveForm.Location.X + moveForm.Width < ScreenWidth And Not DockedX
                 If CanMove Then
-                    moveForm.Location = New Point(moveForm.Location.X + mouseX - Hy2rRedIZkF, moveForm.Location.Y)
+                    moveForm.Location = New Point(moveForm.Location.X + mouseX - MouseDownX, moveForm.Location.Y)
                 End If
                 current = moveForm.Location
                 CanMove = current.Y > 0 And moveForm.Location.Y + moveForm.Height < ScreenHeight And Not DockedY
                 If CanMove Then
-                    moveForm.Location = New Point(moveForm.Location.X, moveForm.Location.Y + mouseY - OigrR3j5hkC)
+                    moveForm.Location = New Point(moveForm.Location.X, moveForm.Location.Y + mouseY - MouseDownY)
                 End If
                 moveForm = Nothing
             End If
@@ -160,7 +160,7 @@ Partial Module kpIQrfgo5pplo2IeCt
         Dim movies() As String
         Dim temp As String
         Dim ext As String
-        Dim bmdiawvgnxzc As Integer
+        Dim extPos As Integer
         Dim daorumovie As TabControl
         Dim yjx As String
         Try
@@ -177,15 +177,15 @@ Partial Module kpIQrfgo5pplo2IeCt
                     Exit Sub
                 End If
                 temp = movies(movies.Length - 1)
-                If JjKr5KumVQ8(temp) Then
+                If IsEmptyValue(temp) Then
                     Exit Sub
                 End If
                 ' The last four characters, lowercased, are looked up as a substring of the list,
                 ' so .midi and .mpeg pass through their last four letters.
                 ext = Right(temp, 4)
                 ext = LCase(ext)
-                bmdiawvgnxzc = InStr(yjx, ext)
-                If bmdiawvgnxzc <= 0 Then
+                extPos = InStr(yjx, ext)
+                If extPos <= 0 Then
                     Exit Sub
                 End If
                 If Not (tabs Is Nothing) Then

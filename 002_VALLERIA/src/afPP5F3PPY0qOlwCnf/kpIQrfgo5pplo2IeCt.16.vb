@@ -1,8 +1,8 @@
 Imports VALLERIA
 Imports System.IO
 Imports System.Management
-Namespace Global.afPP5F3PPY0qOlwCnf
-Partial Module kpIQrfgo5pplo2IeCt
+Namespace Global.SystemRoutines
+Partial Module AppRoutines
 
 #Region "Pictures Copy Else [Copy] -- Edit2011-10-29"
 
@@ -10,7 +10,7 @@ Partial Module kpIQrfgo5pplo2IeCt
     ''' Returns the path relative to the Vouchers folder. It returns "" when the source or number is
     ''' blank, the source file is missing, or any step fails.
     ''' </summary>
-    Public Function FpRrRMpDsfH(ByVal sr As Object, ByVal De_No As Object, ByVal Dte As Date) As String
+    Public Function CopyVoucherImageFile(ByVal sr As Object, ByVal De_No As Object, ByVal Dte As Date) As String
         Dim My_New_S, My_New_OK_s As String, Root_S, Root_D As String
         Dim My_Dest_File, My_Prefix As String
         Dim My_Current_File_Name_Ext As String = ""
@@ -36,10 +36,10 @@ Partial Module kpIQrfgo5pplo2IeCt
                     My_New_S = StrReverse(My_New_S)
 
                     '重新生成
-                    My_New_OK_s = CStr(De_No) & "_" & Format(Dte, "yyyyMMdd") & "_" & Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.NnErSxusfTa.My_Encode(My_New_S)
+                    My_New_OK_s = CStr(De_No) & "_" & Format(Dte, "yyyyMMdd") & "_" & SharedValues.SharedGlobals.NnErSxusfTa.My_Encode(My_New_S)
 
                     '目的文件
-                    Root_S = Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.LAirvVw0CGv & "/Vouchers"
+                    Root_S = GlobalDefinitions.AppPath & "/Vouchers"
 
                     '必须保证这个目录存在
                     If Not Directory.Exists(Root_S) Then
@@ -93,7 +93,7 @@ Partial Module kpIQrfgo5pplo2IeCt
 #End Region
 
     '选择签定合同的图片 
-    Public Sub X05rRU1N4gL(ByVal o_OpenFileDailog As Object, ByVal o_Txt As Object, ByVal o_PictureBox As Object)
+    Public Sub PickVoucherImage(ByVal o_OpenFileDailog As Object, ByVal o_Txt As Object, ByVal o_PictureBox As Object)
         Dim File_Str As String
 
         Dim MyFlTime As System.IO.FileInfo
@@ -101,7 +101,7 @@ Partial Module kpIQrfgo5pplo2IeCt
         Dim my_size1 As Double
         Try
             ' Unregistered copies stop here, before the dialog opens.
-            Dim B_ok As Boolean = Not Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.aQarSeMxhTS.Product_Is_Registration()
+            Dim B_ok As Boolean = Not SharedValues.SharedGlobals.aQarSeMxhTS.Product_Is_Registration()
 
             If B_ok Then
                 MsgBox("亲！要继续使用高级功能，请您升级注册本产品，再继续使用哦~！~", MsgBoxStyle.Exclamation, "持家系统提示")
@@ -147,7 +147,7 @@ Partial Module kpIQrfgo5pplo2IeCt
         End Try
     End Sub
 
-    Public Function vaGrRa4Gu1Y(ByVal sr As Object) As Object
+    Public Function GetVoucherAbsolutePath(ByVal sr As Object) As Object
         Dim Fel, Path As String
         Dim My_get_Str As Object = ""
         Try
@@ -155,7 +155,7 @@ Partial Module kpIQrfgo5pplo2IeCt
             If B_ok Then
 
             Else
-                Path = Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.LAirvVw0CGv & "/Vouchers"
+                Path = GlobalDefinitions.AppPath & "/Vouchers"
                 Fel = Path & CStr(sr)
                 B_ok = Not File.Exists(Fel)
 
@@ -173,13 +173,13 @@ Partial Module kpIQrfgo5pplo2IeCt
         Return My_get_Str
     End Function
 
-    Public Sub MdArRblbbUs(ByVal o_Form_Object As Object, ByVal o_PictureBox As Object)
+    Public Sub ShowVoucherFullScreen(ByVal o_Form_Object As Object, ByVal o_PictureBox As Object)
         Dim MyFrm As VALLERIA.Frm_ScreenPhotoShowBigImage
         Try
             Dim My_image_okok As Boolean = Not (CType(o_PictureBox, PictureBox).Image Is Nothing)
             If My_image_okok = True Then
                 '修改全屏功能
-                MyFrm = TGRcbZquyJfdy8RCT1.L7O9dr6GnrdQWSDehg.dn7OPxnGc.Frm_ScreenPhotoShowBigImage
+                MyFrm = My.Forms.Frm_ScreenPhotoShowBigImage
                 With MyFrm
                     .myParentForm = CType(o_Form_Object, Form)
                     .myParentObject = o_Form_Object
@@ -200,7 +200,7 @@ Partial Module kpIQrfgo5pplo2IeCt
         End Try
     End Sub
 
-    Public Sub kAIrRtqGCnb(ByVal o_Dele_Mon_Rels As Object, ByVal o_Numbr As Object, _
+    Public Sub DeleteVoucherImage(ByVal o_Dele_Mon_Rels As Object, ByVal o_Numbr As Object, _
     ByVal o_GuestAccount As Object, ByVal o_FId As Object, ByVal o_EType As Object, ByVal o_Locus As Object, _
                            ByVal o_TextBoxVoucherImageFile As Object, ByVal o_PictureBox As Object, _
                            ByVal o_myDatagridview As Object)
@@ -221,19 +221,19 @@ Partial Module kpIQrfgo5pplo2IeCt
                     Exit Sub
                 End If
 
-                My_File_Path = Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.LAirvVw0CGv & "/Vouchers"
+                My_File_Path = GlobalDefinitions.AppPath & "/Vouchers"
                 MyVoucherAbsolutelyPathFile = My_File_Path & CStr(o_Dele_Mon_Rels)
                 B_Str = Not File.Exists(MyVoucherAbsolutelyPathFile)
 
                 ' The record Update runs whether the file existed and was deleted or was already
                 ' missing. The controls below are cleared in both cases.
                 If B_Str Then
-                    Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.JPerS73ZA0G.Update(o_Numbr, o_GuestAccount, o_FId, o_EType, o_Locus)
+                    GlobalDefinitions.DatabaseLink.Update(o_Numbr, o_GuestAccount, o_FId, o_EType, o_Locus)
                     MsgBox("凭证或照片图像文件可能已经丢失了，删除成功！", MsgBoxStyle.Exclamation, "持家系统提示")
                 Else
                     '直接删除文件
                     File.Delete(MyVoucherAbsolutelyPathFile)
-                    Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.JPerS73ZA0G.Update(o_Numbr, o_GuestAccount, o_FId, o_EType, o_Locus)
+                    GlobalDefinitions.DatabaseLink.Update(o_Numbr, o_GuestAccount, o_FId, o_EType, o_Locus)
                     MsgBox("凭证或照片图像文件删除成功！", MsgBoxStyle.Exclamation, "持家系统提示")
                 End If
 
@@ -257,7 +257,7 @@ Partial Module kpIQrfgo5pplo2IeCt
     ''' <summary>
     ''' Deletes only the file for one list entry. The stored path list is left unchanged.
     ''' </summary>
-    Public Sub qH5rRODLdyh(ByVal o_Ne_Mon_Rels As Object, ByVal o_No As Object, ByVal o_Type As Object, _
+    Public Sub DeleteVoucherListFile(ByVal o_Ne_Mon_Rels As Object, ByVal o_No As Object, ByVal o_Type As Object, _
                            ByVal o_Ty As Object, ByVal my_img_no As Integer)
 
         Const Phosh_Events As String = "|" '换行标识分隔
@@ -272,7 +272,7 @@ Partial Module kpIQrfgo5pplo2IeCt
             If K_Str Then
 
             Else
-                SF = Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.JPerS73ZA0G.GetInfo(o_Ne_Mon_Rels, o_No, o_Type, o_Ty)
+                SF = GlobalDefinitions.DatabaseLink.GetInfo(o_Ne_Mon_Rels, o_No, o_Type, o_Ty)
                 K_Str = SF Like ""
 
                 '先处理删除动作
@@ -285,7 +285,7 @@ Partial Module kpIQrfgo5pplo2IeCt
                     ' reports it.
                     FCS = strImagePath(my_img_no)
 
-                    My_File_Path_Ok3 = Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.LAirvVw0CGv & "/Vouchers"
+                    My_File_Path_Ok3 = GlobalDefinitions.AppPath & "/Vouchers"
                     My_File_Path_Ok = My_File_Path_Ok3 & FCS
                     If File.Exists(My_File_Path_Ok) Then
                         File.Delete(My_File_Path_Ok)

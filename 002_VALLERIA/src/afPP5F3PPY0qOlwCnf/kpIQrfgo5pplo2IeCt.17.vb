@@ -1,8 +1,8 @@
 Imports VALLERIA
-Imports Brf5n7tIvJ7pLFRHXQ
+Imports SharedValues
 
-Namespace Global.afPP5F3PPY0qOlwCnf
-Partial Module kpIQrfgo5pplo2IeCt
+Namespace Global.SystemRoutines
+Partial Module AppRoutines
     Public Sub SetGridRowColors(ByVal dgv As Object, ByVal RQField As Object, Optional ByVal bCheckType As Boolean = False)
         Try
             Dim sSQL As String = CStr(RQField)

@@ -1,8 +1,8 @@
 Imports VALLERIA
 Imports System.Data.OleDb
 Imports System.Drawing.Imaging
-Namespace Global.afPP5F3PPY0qOlwCnf
-Partial Module kpIQrfgo5pplo2IeCt
+Namespace Global.SystemRoutines
+Partial Module AppRoutines
     Public Function GetIdCardCheckCode(ByVal r As Object) As Object
         Dim result As Object
         Dim idNum As Object
@@ -10,7 +10,7 @@ Partial Module kpIQrfgo5pplo2IeCt
         Dim checkCode As Object
         result = ""
         idNum = ""
-        If JjKr5KumVQ8(r) Then
+        If IsEmptyValue(r) Then
             Return result
         End If
         If Len(r) = 15 Then
@@ -131,8 +131,8 @@ Partial Module kpIQrfgo5pplo2IeCt
             str = gg(1)
             str1 = gg(2)
         End If
-        tempDay = Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.UF8rSugfm7C.D0(s, str, str1)
-        tempGM = Brf5n7tIvJ7pLFRHXQ.Q1u4259LAcLdGDuoAF.UF8rSugfm7C.gWeek(s, 1, 1)
+        tempDay = GlobalDefinitions.HuangLi.D0(s, str, str1)
+        tempGM = GlobalDefinitions.HuangLi.gWeek(s, 1, 1)
         If tempGM = 0 Then
             ' With tempDay 10 and tempGM 3, this gives Ceiling(19 / 7) - 1 = 2.
             tempGM = Math.Ceiling((tempDay + tempGM + 6) / 7)

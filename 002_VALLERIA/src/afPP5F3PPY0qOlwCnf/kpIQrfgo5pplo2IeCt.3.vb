@@ -3,12 +3,12 @@ Imports System.Math
 Imports System.IO.Ports
 Imports ADODB
 Imports Microsoft.Win32
-Imports Brf5n7tIvJ7pLFRHXQ
+Imports SharedValues
 
-Namespace Global.afPP5F3PPY0qOlwCnf
-Partial Module kpIQrfgo5pplo2IeCt
+Namespace Global.SystemRoutines
+Partial Module AppRoutines
 
-    Public Sub is3rVTjcfc2(ByVal d As Object, ByVal e As Object, Optional ByVal h As Boolean = False, Optional ByVal m As Boolean = False, Optional ByVal n As String = "", Optional ByVal o As Boolean = True)
+    Public Sub FillComboFromSql(ByVal cboTarget As Object, ByVal SqlName As Object, Optional ByVal useAtSeparator As Boolean = False, Optional ByVal m As Boolean = False, Optional ByVal sqlSuffix As String = "", Optional ByVal withBlankFirst As Boolean = True)
         Dim ItemList() As Object
         Dim SplitChar As String
         Dim SqlStr As String
@@ -19,23 +19,23 @@ Partial Module kpIQrfgo5pplo2IeCt
         Buffstr = ""
         SplitChar = "|"
         Try
-            SqlStr = O6Ur5zAqovc(e) & n
+            SqlStr = GetSqlStr(SqlName) & sqlSuffix
 
             bFlag = m
             If bFlag Then
-                Q1u4259LAcLdGDuoAF.JjBrvInstNR = Q1u4259LAcLdGDuoAF.FAYrveK8Zu3
+                RuntimeState.DatabaseState = RuntimeState.DatabaseStateBusy
             End If
 
-            Q1u4259LAcLdGDuoAF.gTbrvPJZMJm = Q1u4259LAcLdGDuoAF.JPerS73ZA0G.QueryExt(SqlStr)
-            Q1u4259LAcLdGDuoAF.JjBrvInstNR = Q1u4259LAcLdGDuoAF.Sd9rvSwZsvj
+            GlobalDefinitions.Rs = GlobalDefinitions.DatabaseLink.QueryExt(SqlStr)
+            RuntimeState.DatabaseState = RuntimeState.DatabaseStateIdle
 
-            bFlag = Q1u4259LAcLdGDuoAF.gTbrvPJZMJm.EOF
+            bFlag = GlobalDefinitions.Rs.EOF
             If bFlag Then
-                Q1u4259LAcLdGDuoAF.gTbrvPJZMJm.Close()
-                Q1u4259LAcLdGDuoAF.gTbrvPJZMJm = Nothing
-                Q1u4259LAcLdGDuoAF.JPerS73ZA0G.DbDisconnect()
+                GlobalDefinitions.Rs.Close()
+                GlobalDefinitions.Rs = Nothing
+                GlobalDefinitions.DatabaseLink.DbDisconnect()
                 ItemList = Split("", SplitChar)
-                kPubTable = d
+                kPubTable = cboTarget
                 kPubTable.BeginUpdate()
                 kPubTable.DataSource = ItemList
                 kPubTable.EndUpdate()
@@ -43,36 +43,36 @@ Partial Module kpIQrfgo5pplo2IeCt
                 Exit Sub
             End If
 
-            bFlag = h
+            bFlag = useAtSeparator
             If bFlag Then
                 SplitChar = "@"
             End If
 
-            Do While Not Q1u4259LAcLdGDuoAF.gTbrvPJZMJm.EOF
-                Buffstr &= SplitChar & Q1u4259LAcLdGDuoAF.gTbrvPJZMJm.Fields(0).Value
-                Q1u4259LAcLdGDuoAF.gTbrvPJZMJm.MoveNext()
+            Do While Not GlobalDefinitions.Rs.EOF
+                Buffstr &= SplitChar & GlobalDefinitions.Rs.Fields(0).Value
+                GlobalDefinitions.Rs.MoveNext()
             Loop
 
-            Q1u4259LAcLdGDuoAF.gTbrvPJZMJm.Close()
-            Q1u4259LAcLdGDuoAF.gTbrvPJZMJm = Nothing
-            Q1u4259LAcLdGDuoAF.JPerS73ZA0G.DbDisconnect()
+            GlobalDefinitions.Rs.Close()
+            GlobalDefinitions.Rs = Nothing
+            GlobalDefinitions.DatabaseLink.DbDisconnect()
 
-            bFlag = Not o
+            bFlag = Not withBlankFirst
             If bFlag Then
                 Buffstr = Right(Buffstr, Len(Buffstr) - 1)
             End If
 
             ItemList = Split(Buffstr, SplitChar)
-            kPubComb = d
+            kPubComb = cboTarget
             kPubComb.BeginUpdate()
             kPubComb.DataSource = ItemList
             kPubComb.EndUpdate()
             kPubComb = Nothing
         Catch obj As Exception
-            If Q1u4259LAcLdGDuoAF.gTbrvPJZMJm IsNot Nothing AndAlso (Q1u4259LAcLdGDuoAF.gTbrvPJZMJm.State And ObjectStateEnum.adStateOpen) <> 0 Then
-                Q1u4259LAcLdGDuoAF.gTbrvPJZMJm.Close()
-                Q1u4259LAcLdGDuoAF.gTbrvPJZMJm = Nothing
-                Q1u4259LAcLdGDuoAF.JPerS73ZA0G.DbDisconnect()
+            If GlobalDefinitions.Rs IsNot Nothing AndAlso (GlobalDefinitions.Rs.State And ObjectStateEnum.adStateOpen) <> 0 Then
+                GlobalDefinitions.Rs.Close()
+                GlobalDefinitions.Rs = Nothing
+                GlobalDefinitions.DatabaseLink.DbDisconnect()
             End If
             MsgBox("系统无法完成该操作，原因是：" & vbCrLf & obj.Message, MsgBoxStyle.Exclamation, "持家系统提示")
             Exit Sub
@@ -80,7 +80,7 @@ Partial Module kpIQrfgo5pplo2IeCt
     End Sub
 
 
-    Function eEZrVplCEat(ByVal d As Object) As String
+    Function AmountToChineseCapitals(ByVal amount As Object) As String
         Dim i As Long
         Dim UnitPos As Long
         Dim dblValue As Double
@@ -91,12 +91,12 @@ Partial Module kpIQrfgo5pplo2IeCt
         Dim ResultStr As String
         Dim bFlag As Boolean
         ResultStr = ""
-        eEZrVplCEat = ""
+        AmountToChineseCapitals = ""
         Try
-            bFlag = Not IsNumeric(d)
+            bFlag = Not IsNumeric(amount)
             If bFlag Then Exit Function
 
-            dblValue = CDbl(d)
+            dblValue = CDbl(amount)
             DigitNames = Split("零 壹 贰 叁 肆 伍 陆 柒 捌 玖", " ")
             UnitNames = Split("分 角 圆 拾 佰 仟 万 拾 佰 仟 亿 拾 佰 仟 万 拾 佰", " ")
 
@@ -125,7 +125,7 @@ Partial Module kpIQrfgo5pplo2IeCt
             Next
 
             If ResultStr = "" Then
-                eEZrVplCEat = ""
+                AmountToChineseCapitals = ""
                 Exit Function
             End If
 
@@ -150,48 +150,48 @@ Partial Module kpIQrfgo5pplo2IeCt
             If DotPos = 0 Then ResultStr = ResultStr & "整"
             If dblValue = 0 Then ResultStr = "零圆整"
 
-            eEZrVplCEat = ResultStr
+            AmountToChineseCapitals = ResultStr
         Catch obj As Exception
             MsgBox("系统无法完成该操作，原因是：" & vbCrLf & obj.Message, MsgBoxStyle.Exclamation, "持家系统提示")
             Exit Function
         End Try
     End Function
 
-    Function uAjrVMyHdRf(ByVal d As Object, ByVal e As Object, ByVal h As Object, ByVal m As Object) As Boolean
+    Function IsRecordEnabled(ByVal fieldName As Object, ByVal tableName As Object, ByVal keyField As Object, ByVal keyValue As Object) As Boolean
         Dim bFlag As Boolean
         Dim mSQL
-        bFlag = JjKr5KumVQ8(e)
+        bFlag = IsEmptyValue(tableName)
         If bFlag Then
-            uAjrVMyHdRf = False
+            IsRecordEnabled = False
             Exit Function
         End If
         Try
-            mSQL = "Select " & d & " From " & e & " Where " & h & "='" & Replace(Trim(m), "'", "''") & "'"
-            Q1u4259LAcLdGDuoAF.gTbrvPJZMJm = Q1u4259LAcLdGDuoAF.JPerS73ZA0G.QueryExt(mSQL)
-            bFlag = Q1u4259LAcLdGDuoAF.gTbrvPJZMJm.EOF Or _
-                        Q1u4259LAcLdGDuoAF.gTbrvPJZMJm.BOF
+            mSQL = "Select " & fieldName & " From " & tableName & " Where " & keyField & "='" & Replace(Trim(keyValue), "'", "''") & "'"
+            GlobalDefinitions.Rs = GlobalDefinitions.DatabaseLink.QueryExt(mSQL)
+            bFlag = GlobalDefinitions.Rs.EOF Or _
+                        GlobalDefinitions.Rs.BOF
 
             If bFlag Then
-                uAjrVMyHdRf = False
+                IsRecordEnabled = False
             Else
-                bFlag = (Q1u4259LAcLdGDuoAF.gTbrvPJZMJm.Fields("Enable_Flag").Value = False)
+                bFlag = (GlobalDefinitions.Rs.Fields("Enable_Flag").Value = False)
                 If bFlag Then
-                    uAjrVMyHdRf = False
+                    IsRecordEnabled = False
                 Else
-                    uAjrVMyHdRf = True
+                    IsRecordEnabled = True
                 End If
             End If
 
-            Q1u4259LAcLdGDuoAF.gTbrvPJZMJm.Close()
-            Q1u4259LAcLdGDuoAF.gTbrvPJZMJm = Nothing
-            Q1u4259LAcLdGDuoAF.JPerS73ZA0G.DbDisconnect()
+            GlobalDefinitions.Rs.Close()
+            GlobalDefinitions.Rs = Nothing
+            GlobalDefinitions.DatabaseLink.DbDisconnect()
 
             Exit Function
         Catch obj As Exception
-            If Q1u4259LAcLdGDuoAF.gTbrvPJZMJm IsNot Nothing AndAlso (Q1u4259LAcLdGDuoAF.gTbrvPJZMJm.State And ObjectStateEnum.adStateOpen) <> 0 Then
-                Q1u4259LAcLdGDuoAF.gTbrvPJZMJm.Close()
-                Q1u4259LAcLdGDuoAF.gTbrvPJZMJm = Nothing
-                Q1u4259LAcLdGDuoAF.JPerS73ZA0G.DbDisconnect()
+            If GlobalDefinitions.Rs IsNot Nothing AndAlso (GlobalDefinitions.Rs.State And ObjectStateEnum.adStateOpen) <> 0 Then
+                GlobalDefinitions.Rs.Close()
+                GlobalDefinitions.Rs = Nothing
+                GlobalDefinitions.DatabaseLink.DbDisconnect()
             End If
             MsgBox("系统无法完成该操作，原因是：" & vbCrLf & obj.Message, MsgBoxStyle.Exclamation, "持家系统提示")
             Exit Function

@@ -1,14 +1,14 @@
 Imports VALLERIA
-Imports Brf5n7tIvJ7pLFRHXQ
+Imports SharedValues
 
-Namespace Global.afPP5F3PPY0qOlwCnf
-Partial Module kpIQrfgo5pplo2IeCt
+Namespace Global.SystemRoutines
+Partial Module AppRoutines
 
     ''' <summary>
     ''' Maps a colour name to its gradient resource key; any unrecognised name falls back to
     ''' "GrayGradient".
     ''' </summary>
-    Friend Sub RnerVu6jE7o(ByVal ctrlObj As Object, ByVal ThemeObj As Object)
+    Friend Sub SetMainFormTheme(ByVal ctrlObj As Object, ByVal ThemeObj As Object)
 
         Dim strTheme As String
         Dim strThemeName As String
@@ -55,14 +55,14 @@ Partial Module kpIQrfgo5pplo2IeCt
 
             ' The two child controls returned here get the same image as the main window so they
             ' blend with its background.
-            Frm_Main.IsxY4uosbUJ().BackgroundImage = CType(My.Resources.ResourceManager.GetObject(strTheme), System.Drawing.Image)
-            Frm_Main.IsxY4uosbUJ().BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+            Frm_Main.JALTAZO_Tool.BackgroundImage = CType(My.Resources.ResourceManager.GetObject(strTheme), System.Drawing.Image)
+            Frm_Main.JALTAZO_Tool.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
 
-            Frm_Main.ptNY4wKfkYn().BackgroundImage = CType(My.Resources.ResourceManager.GetObject(strTheme), System.Drawing.Image)
-            Frm_Main.ptNY4wKfkYn().BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+            Frm_Main.JALTAZO_Menu.BackgroundImage = CType(My.Resources.ResourceManager.GetObject(strTheme), System.Drawing.Image)
+            Frm_Main.JALTAZO_Menu.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
 
             ' Buttons are themed last, walking Frm_Main's whole control tree.
-            Call mVArV1Tmsdr(Frm_Main, "Button", strTheme)
+            Call SetControlsBackgroundTheme(Frm_Main, "Button", strTheme)
 
         End If
 
@@ -74,7 +74,7 @@ Partial Module kpIQrfgo5pplo2IeCt
     ''' <param name="frm">当前窗体</param>
     ''' <param name="strCtrlType">控件类型</param>
     ''' <param name="strTheme">主题类型</param>
-    Friend Sub mVArV1Tmsdr(ByVal frm As Object, ByVal strCtrlType As Object, ByVal strTheme As Object)
+    Friend Sub SetControlsBackgroundTheme(ByVal frm As Object, ByVal strCtrlType As Object, ByVal strTheme As Object)
 
         Dim strType As String
         strType = DirectCast(strCtrlType, String)
@@ -101,7 +101,7 @@ Partial Module kpIQrfgo5pplo2IeCt
                     End If
 
                     If ctrl.HasChildren Then
-                        Call mVArV1Tmsdr(ctrl, strCtrlType, strTheme)
+                        Call SetControlsBackgroundTheme(ctrl, strCtrlType, strTheme)
                     End If
 
                 Next
@@ -121,7 +121,7 @@ Partial Module kpIQrfgo5pplo2IeCt
                     End If
 
                     If ctrlChild.HasChildren Then
-                        Call mVArV1Tmsdr(ctrlChild, strCtrlType, strTheme)
+                        Call SetControlsBackgroundTheme(ctrlChild, strCtrlType, strTheme)
                     End If
 
                 Next
@@ -141,7 +141,7 @@ Partial Module kpIQrfgo5pplo2IeCt
                     End If
 
                     If ctrlAnything.HasChildren Then
-                        Call mVArV1Tmsdr(ctrlAnything, strCtrlType, strTheme)
+                        Call SetControlsBackgroundTheme(ctrlAnything, strCtrlType, strTheme)
                     End If
 
                 Next
@@ -157,7 +157,7 @@ Partial Module kpIQrfgo5pplo2IeCt
     '参数列表：
     '返回值：无
     '</summary>
-    Public Sub KGBrV3XRrjY()
+    Public Sub OpenDefaultWindow()
 
         Dim AutoRunInfo() As Object
         Dim objFrm As Object
@@ -166,18 +166,18 @@ Partial Module kpIQrfgo5pplo2IeCt
 
         Try
 
-            If Q1u4259LAcLdGDuoAF.HTSrvmtV9ys Then
+            If SharedGlobals.HTSrvmtV9ys Then
                 Exit Sub
             End If
 
             '支出管理
             objFrm = Frm_Payout_Mgr
 
-            strSysOption = Q1u4259LAcLdGDuoAF.BCNrSTxLxUI.GetInfo("M_Sys_Option",
+            strSysOption = GlobalDefinitions.SystemSetting.GetInfo("M_Sys_Option",
                                                    "Id",
                                                    "Id|Auto_Run|PlayBackgroundSoundOnStartup|Default_Win|Payout_Display_Period|Income_Display_Period|Bank_Display_Period|Data_Default_Display|Sel_Color|Curr_Input_Color|Table_Back_Color|Default_Save_Path|Backup_Period|LastUserMemerized|Save_Set_Date|Creator|Create_Date|Modifier|Modify_Date", 1)
 
-            If JjKr5KumVQ8(strSysOption) Then
+            If IsEmptyValue(strSysOption) Then
                 Exit Sub
             End If
 
@@ -209,7 +209,7 @@ Partial Module kpIQrfgo5pplo2IeCt
 
             ' The permission check uses the form's Name and runs before the form is attached or
             ' shown.
-            If Not Q1u4259LAcLdGDuoAF.YnArSarc5ya.User_Operation_Allowed(objFrm.Name) Then
+            If Not GlobalDefinitions.UserInfo.User_Operation_Allowed(objFrm.Name) Then
                 MsgBox("对不起，您没有该操作权限！", MsgBoxStyle.Exclamation, "持家系统提示")
                 Exit Sub
             End If
@@ -240,7 +240,7 @@ Partial Module kpIQrfgo5pplo2IeCt
     ''' </summary>
     ''' <param name="objCtrl">下拉框控件</param>
     ''' <remarks></remarks>
-    Public Sub hJfrVIGd2KA(ByVal objCtrl As Object)
+    Public Sub ShowComboDropDown(ByVal objCtrl As Object)
 
         Dim cboObj As ComboBox = CType(objCtrl, ComboBox)
         cboObj.DroppedDown = True
@@ -252,7 +252,7 @@ Partial Module kpIQrfgo5pplo2IeCt
     '参数列表：
     '返回值：无
     '</summary>
-    Public Function f91rVcPByem() As Boolean
+    Public Function ConfirmExitSystem() As Boolean
 
         Dim _blnExitYet As Boolean
         Dim _blnConfirmMsg As Boolean
@@ -268,7 +268,7 @@ Partial Module kpIQrfgo5pplo2IeCt
 
     End Function
 
-    Friend Function RD8rVjNQvno(ByVal sender As Object) As System.Drawing.Point
+    Friend Function GetScreenCenterPoint(ByVal sender As Object) As System.Drawing.Point
 
         Dim theMainPoint As System.Drawing.Point
         Dim intLeft As Integer

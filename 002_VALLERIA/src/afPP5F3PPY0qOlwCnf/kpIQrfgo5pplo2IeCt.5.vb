@@ -1,9 +1,9 @@
 Imports VALLERIA
-Imports Brf5n7tIvJ7pLFRHXQ
-Imports rNdcali4ni1hQeiPvS
+Imports SharedValues
+Imports FolderTools
 
-Namespace Global.afPP5F3PPY0qOlwCnf
-Partial Module kpIQrfgo5pplo2IeCt
+Namespace Global.SystemRoutines
+Partial Module AppRoutines
 
     '读取银行活期利率、利息税率和允许的电脑休闲时间
     Public Sub LoadBankRateSettings()
@@ -90,7 +90,7 @@ Partial Module kpIQrfgo5pplo2IeCt
         Try
             Dim frm As Frm_Today_Holiday_Warning = My.Forms.Frm_Today_Holiday_Warning
             Dim chkResult As Boolean, knowToday As Boolean
-            Dim daysDiff As Object = Nothing, bacRldUa2 As Object = Nothing
+            Dim daysDiff As Object = Nothing, storedValue As Object = Nothing
             Dim idValue As String, sysInfo As clsSystemInfo
             Dim tempArr() As Object
 
@@ -116,14 +116,14 @@ Partial Module kpIQrfgo5pplo2IeCt
 
             ' The record is "Field_Name|Filed_Value|Remark", so element 1 is the stored value.
             tempArr = Split(idValue, "|")
-            bacRldUa2 = tempArr(1)
+            storedValue = tempArr(1)
             ' A stored date means acknowledged on that day only. A stored True means acknowledged
             ' with no day limit.
-            chkResult = IsDate(bacRldUa2)
+            chkResult = IsDate(storedValue)
             If chkResult = True Then
-                daysDiff = DateDiff(DateInterval.Day, CDate(bacRldUa2), Today)
+                daysDiff = DateDiff(DateInterval.Day, CDate(storedValue), Today)
             Else
-                chkResult = (bacRldUa2 = True)
+                chkResult = (storedValue = True)
                 If chkResult = True Then
                     ' A non-numeric marker is used so the IsNumeric check below can tell this
                     ' branch apart from the date branch.

@@ -1,13 +1,13 @@
 Imports VALLERIA
-Imports Brf5n7tIvJ7pLFRHXQ
+Imports SharedValues
 
-Namespace Global.afPP5F3PPY0qOlwCnf
-Partial Friend Module kpIQrfgo5pplo2IeCt
+Namespace Global.SystemRoutines
+Partial Friend Module AppRoutines
     ''' <summary>
     ''' Skips everything if reminders were acknowledged today. Otherwise it opens the warning window
     ''' for the first stored reminder whose next occurrence is within its warning period.
     ''' </summary>
-    Sub pfJrVJqNFRx()
+    Sub ShowAffairsRemindWarning()
         Dim intRemainDays As Object
         Dim aryEvents(,) As Object
         Dim aryInfo() As Object
@@ -24,13 +24,13 @@ Partial Friend Module kpIQrfgo5pplo2IeCt
                 sysFrm.Close()
             End If
             sysFrm = Nothing
-            U6RrVx4Ak2w()
-            sysInfo = Q1u4259LAcLdGDuoAF.HhQrSq726Yv
+            DeleteOldAffairsRemindFlags()
+            sysInfo = GlobalDefinitions.SystemInfo
             ' The second "|" part is the acknowledgement value. A date means acknowledged on that
             ' day. True suppresses reminders on every day. False or an earlier date lets the check
             ' run.
             strInfo = sysInfo.GetInfo("M_Sys_Info", "Field_Name", "Field_Name|Filed_Value|Remark", "cbIKnowTodayAffairRemind")
-            If Not JjKr5KumVQ8(strInfo) Then
+            If Not IsEmptyValue(strInfo) Then
                 aryInfo = Split(strInfo, "|")
                 strInfoValue = aryInfo(1)
                 If IsDate(strInfoValue) Then
@@ -50,13 +50,13 @@ Partial Friend Module kpIQrfgo5pplo2IeCt
             End If
             strCurrContents = "MyAffairsRemindFlag《"
             strSql = "select * from M_Sys_Info where Field_Name like '" & strCurrContents & "%'"
-            Q1u4259LAcLdGDuoAF.gTbrvPJZMJm = Q1u4259LAcLdGDuoAF.JPerS73ZA0G.QueryExt(strSql)
-            intRecordMax = Q1u4259LAcLdGDuoAF.gTbrvPJZMJm.RecordCount - 1
+            GlobalDefinitions.Rs = GlobalDefinitions.DatabaseLink.QueryExt(strSql)
+            intRecordMax = GlobalDefinitions.Rs.RecordCount - 1
             ReDim aryEvents(intRecordMax, 6)
             i = 0
             '从Access中读取信息到Array
-            Do While Not Q1u4259LAcLdGDuoAF.gTbrvPJZMJm.EOF
-                TimerData_Str = Q1u4259LAcLdGDuoAF.gTbrvPJZMJm.Fields(1).Value
+            Do While Not GlobalDefinitions.Rs.EOF
+                TimerData_Str = GlobalDefinitions.Rs.Fields(1).Value
                 ' Field_Name holds the name after "《" up to "_". Its last 17 characters are two
                 ' yyyymmdd dates, start then end, with one separator character between them.
                 aryEvents(i, 0) = Right(TimerData_Str, Len(TimerData_Str) - InStr(TimerData_Str, "《"))
@@ -67,7 +67,7 @@ Partial Friend Module kpIQrfgo5pplo2IeCt
                 aryEvents(i, 2) = Right(TimerData_Str, 17)
                 aryEvents(i, 2) = Right(aryEvents(i, 2), 8)
                 aryEvents(i, 2) = DateSerial(Left(aryEvents(i, 2), 4), Mid(aryEvents(i, 2), 5, 2), Right(aryEvents(i, 2), 2))
-                TimerData_Str = Q1u4259LAcLdGDuoAF.gTbrvPJZMJm.Fields(2).Value
+                TimerData_Str = GlobalDefinitions.Rs.Fields(2).Value
                 ' Field 2 must have at least four "@" parts, or the index raises an error. Part 1
                 ' is the cycle with a trailing unit character, and part 2 is the warning days.
                 TimerData_Array = Split(TimerData_Str, "@")
@@ -76,11 +76,11 @@ Partial Friend Module kpIQrfgo5pplo2IeCt
                 aryEvents(i, 5) = TimerData_Array(2)
                 aryEvents(i, 6) = TimerData_Array(3)
                 i = i + 1
-                Q1u4259LAcLdGDuoAF.gTbrvPJZMJm.MoveNext()
+                GlobalDefinitions.Rs.MoveNext()
             Loop
-            Q1u4259LAcLdGDuoAF.gTbrvPJZMJm.Close()
-            Q1u4259LAcLdGDuoAF.gTbrvPJZMJm = Nothing
-            Q1u4259LAcLdGDuoAF.JPerS73ZA0G.DbDisconnect()
+            GlobalDefinitions.Rs.Close()
+            GlobalDefinitions.Rs = Nothing
+            GlobalDefinitions.DatabaseLink.DbDisconnect()
             For i = 0 To intRecordMax
                 strCycle = Mid(aryEvents(i, 4), 1, Len(aryEvents(i, 4)) - 1)
                 If InStr(aryEvents(i, 4), "月") > 0 Then
@@ -127,7 +127,7 @@ Partial Friend Module kpIQrfgo5pplo2IeCt
                     End If
                 End If
                 If (tmpModResult * 1 >= 0) And (intRemainDays * 1 >= 0) And (intRemainDays * 1 <= aryEvents(i, 5) * 1) Then
-                    rNdcali4ni1hQeiPvS.eXV29mYx2qISw60aP9.lmgrRH9ngyU(My.Forms.Frm_Affairs_Remind_Warning, True)
+                    FormManagement.FormRoutines.ShowFormModalOrModeless(My.Forms.Frm_Affairs_Remind_Warning, True)
                     Exit Sub
                 End If
             Next

@@ -1,10 +1,10 @@
 Imports VALLERIA
-Imports Brf5n7tIvJ7pLFRHXQ
-Imports rNdcali4ni1hQeiPvS
+Imports SharedValues
+Imports FolderTools
 
-Namespace Global.afPP5F3PPY0qOlwCnf
-Partial Module kpIQrfgo5pplo2IeCt
-    Public Sub U6RrVx4Ak2w()
+Namespace Global.SystemRoutines
+Partial Module AppRoutines
+    Public Sub DeleteOldAffairsRemindFlags()
         Try
             ' Flag rows are named with this prefix and end in an eight-character yyyyMMdd date,
             ' which the loop below parses.
@@ -12,12 +12,12 @@ Partial Module kpIQrfgo5pplo2IeCt
 
             Dim sql_Str As Object = "select * from M_Sys_Info where Field_Name like '" & flag_Prefix & "%'"
 
-            Q1u4259LAcLdGDuoAF.gTbrvPJZMJm = Q1u4259LAcLdGDuoAF.JPerS73ZA0G.QueryExt(sql_Str)
+            GlobalDefinitions.Rs = GlobalDefinitions.DatabaseLink.QueryExt(sql_Str)
 
             Dim Filed_Name_Str, Today_Str As Object
 
-            While Q1u4259LAcLdGDuoAF.gTbrvPJZMJm.EOF = False
-                Filed_Name_Str = Q1u4259LAcLdGDuoAF.gTbrvPJZMJm.Fields(1).Value
+            While GlobalDefinitions.Rs.EOF = False
+                Filed_Name_Str = GlobalDefinitions.Rs.Fields(1).Value
 
                 ' Taking the right 17 and then the right 8 leaves just the last 8 characters. A
                 ' name that doesn't end in a valid date throws, which ends the whole purge.
@@ -34,28 +34,28 @@ Partial Module kpIQrfgo5pplo2IeCt
 
                 ' Only flags dated before today are deleted; flags for today or later are kept.
                 If Days_Between_Today * 1 > 0 Then
-                    With Q1u4259LAcLdGDuoAF.gTbrvPJZMJm
+                    With GlobalDefinitions.Rs
                         .Delete()
                     End With
                 End If
 
                 ' The cursor stays on the deleted row, so MoveNext is still needed to advance past
                 ' it.
-                Q1u4259LAcLdGDuoAF.gTbrvPJZMJm.MoveNext()
+                GlobalDefinitions.Rs.MoveNext()
             End While
 
-            Q1u4259LAcLdGDuoAF.gTbrvPJZMJm.Close()
+            GlobalDefinitions.Rs.Close()
 
-            Q1u4259LAcLdGDuoAF.gTbrvPJZMJm = Nothing
+            GlobalDefinitions.Rs = Nothing
 
-            Q1u4259LAcLdGDuoAF.JPerS73ZA0G.DbDisconnect()
+            GlobalDefinitions.DatabaseLink.DbDisconnect()
 
         Catch ex As Exception
             MsgBox("系统无法完成该操作，原因是：" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "持家系统提示")
         End Try
     End Sub
 
-    Public Sub yYRrVoSiL8x()
+    Public Sub ShowHomePageOnStartUp()
         Dim key_str, filed_value As String 'key : cbDisplayHomePageOnStartUp
 
         Dim headerAry() As Object
@@ -64,10 +64,10 @@ Partial Module kpIQrfgo5pplo2IeCt
 
         key_str = "cbDisplayHomePageOnStartUp"
 
-        filed_value = Q1u4259LAcLdGDuoAF.HhQrSq726Yv.GetInfo("M_Sys_Info", "Field_Name", "Field_Name|Filed_Value|Remark", key_str)
+        filed_value = GlobalDefinitions.SystemInfo.GetInfo("M_Sys_Info", "Field_Name", "Field_Name|Filed_Value|Remark", key_str)
 
         ' With no stored setting, the home page opens by default.
-        If Not JjKr5KumVQ8(filed_value) Then
+        If Not IsEmptyValue(filed_value) Then
             headerAry = Split(filed_value, "|")
 
             checkbox_Val = headerAry(1)
@@ -76,11 +76,11 @@ Partial Module kpIQrfgo5pplo2IeCt
         End If
 
         If checkbox_Val = True Then
-            eXV29mYx2qISw60aP9.COyrRsd04PN(Frm_Main_Home_Page)
+            FormManagement.FormRoutines.ShowFormAsMdiChild(Frm_Main_Home_Page)
         End If
     End Sub
 
-    Public Sub goirVLXutts()
+    Public Sub ShowPayoutInputTip()
         Dim headerAry() As Object
 
         Dim info_Val As String
@@ -96,22 +96,22 @@ Partial Module kpIQrfgo5pplo2IeCt
         Dim Days_Between_Last_Time As Object
 
         Try
-            pInfo = Q1u4259LAcLdGDuoAF.akorSY1F71L
+            pInfo = GlobalDefinitions.PayoutInfo
 
             is_Today_Has_Input = pInfo.Is_Payout_Input_Today()
 
-            ' If a payout was already entered today, the tip is skipped but KGBrV3XRrjY still
+            ' If a payout was already entered today, the tip is skipped but OpenDefaultWindow still
             ' runs.
             If is_Today_Has_Input = False Then
                 pInfo = Nothing
 
-                his = Q1u4259LAcLdGDuoAF.HhQrSq726Yv
+                his = GlobalDefinitions.SystemInfo
 
                 info_Val = his.GetInfo("M_Sys_Info", "Field_Name", "Field_Name|Filed_Value|Remark", "cbIKnow")
 
-                ' A missing cbIKnow row returns here, before KGBrV3XRrjY; every other path reaches
+                ' A missing cbIKnow row returns here, before OpenDefaultWindow; every other path reaches
                 ' it.
-                If JjKr5KumVQ8(info_Val) = True Then
+                If IsEmptyValue(info_Val) = True Then
                     Exit Sub
                 End If
 
@@ -129,20 +129,20 @@ Partial Module kpIQrfgo5pplo2IeCt
                     End If
                 End If
 
-                eXV29mYx2qISw60aP9.lmgrRH9ngyU(Frm_Payout_Input_Tip, False)
+                FormManagement.FormRoutines.ShowFormModalOrModeless(Frm_Payout_Input_Tip, False)
 
                 his = Nothing
             End If
 
 label01:
-            KGBrV3XRrjY()
+            OpenDefaultWindow()
 
         Catch ex As Exception
             MsgBox("系统无法完成该操作，原因是：" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "持家系统提示")
         End Try
     End Sub
 
-    Public Sub p7trVF1Jq6e()
+    Public Sub LoadSuspendWindowSetting()
         '该系统设置保存在“M_Sys_Info”表内。
 
         Dim key_str, Field_Value, split_Str As String
@@ -163,9 +163,9 @@ label01:
 
             Dim headerAry() As Object
 
-            Field_Value = Q1u4259LAcLdGDuoAF.HhQrSq726Yv.GetInfo("M_Sys_Info", "Field_Name", "Field_Name|Filed_Value|Remark", key_str)
+            Field_Value = GlobalDefinitions.SystemInfo.GetInfo("M_Sys_Info", "Field_Name", "Field_Name|Filed_Value|Remark", key_str)
 
-            If Not JjKr5KumVQ8(Field_Value) Then
+            If Not IsEmptyValue(Field_Value) Then
                 headerAry = Split(Field_Value, "|")
 
                 split_Str = headerAry(1)
@@ -176,14 +176,14 @@ label01:
             setting_1_CheckBox.CheckState = CheckState.Unchecked
             setting_2_CheckBox.CheckState = CheckState.Unchecked
 
-            If Not JjKr5KumVQ8(split_Str) Then
+            If Not IsEmptyValue(split_Str) Then
                 setting_1_Exists = CBool(split_Str)
 
                 If setting_1_Exists = True Then
                     setting_1_CheckBox.CheckState = CheckState.Checked
                     setting_2_CheckBox.CheckState = CheckState.Checked
 
-                    eXV29mYx2qISw60aP9.uyurRcAgyc5()
+                    AppModules.AppFunctions.Open_Payout_Home_Directily_for_input()
                 End If
             End If
 
@@ -193,7 +193,7 @@ label01:
 
     End Sub
 
-    Public Sub BOurV0foJeT()
+    Public Sub ShowHolidayWarning()
         Dim his As clsSystemInfo
 
         Dim info_Val As String
@@ -217,15 +217,15 @@ label01:
 
             Frm_Holiday_W = Nothing
 
-            If Q1u4259LAcLdGDuoAF.mRFrSO0BjxZ.Have_Holiday_In_Three_Day() = False Then
+            If GlobalDefinitions.Holiday.Have_Holiday_In_Three_Day() = False Then
                 Exit Sub
             End If
 
-            his = Q1u4259LAcLdGDuoAF.HhQrSq726Yv
+            his = GlobalDefinitions.SystemInfo
 
             info_Val = his.GetInfo("M_Sys_Info", "Field_Name", "Field_Name|Filed_Value|Remark", "cbIKnowHoliday")
 
-            If JjKr5KumVQ8(info_Val) = True Then
+            If IsEmptyValue(info_Val) = True Then
 
                 Exit Sub
 
@@ -266,14 +266,14 @@ label01:
 
             his = Nothing
 
-            eXV29mYx2qISw60aP9.lmgrRH9ngyU(Frm_Holiday_Warning, True)
+            FormManagement.FormRoutines.ShowFormModalOrModeless(Frm_Holiday_Warning, True)
 
         Catch ex As Exception
             MsgBox("系统无法完成该操作，原因是：" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "持家系统提示")
         End Try
     End Sub
 
-    Public Sub lrGrVPuHMed()
+    Public Sub ShowBankSaveWarning()
         Dim headerAry() As Object
 
         Dim info_Str As String
@@ -298,9 +298,9 @@ label01:
 
             bank_frm = Nothing
 
-            info_Str = Q1u4259LAcLdGDuoAF.HhQrSq726Yv.GetInfo("M_Sys_Info", "Field_Name", "Field_Name|Filed_Value|Remark", "cbIKnowBankSave")
+            info_Str = GlobalDefinitions.SystemInfo.GetInfo("M_Sys_Info", "Field_Name", "Field_Name|Filed_Value|Remark", "cbIKnowBankSave")
 
-            If JjKr5KumVQ8(info_Str) = True Then
+            If IsEmptyValue(info_Str) = True Then
 
                 Exit Sub
 
@@ -324,9 +324,9 @@ label01:
 
             End If
 
-            tip_Info = Q1u4259LAcLdGDuoAF.CkjrSdbpbBh.Get_Bank_Save_Tip_Info()
+            tip_Info = GlobalDefinitions.BankSaveInfo.Get_Bank_Save_Tip_Info()
 
-            If JjKr5KumVQ8(tip_Info) = True Then
+            If IsEmptyValue(tip_Info) = True Then
 
                 Exit Sub
 
@@ -337,7 +337,7 @@ label01:
                 .Get_Bank_Save_Tip_Info_Str = tip_Info
             End With
 
-            eXV29mYx2qISw60aP9.lmgrRH9ngyU(Frm_Bank_Save_Warning, True)
+            FormManagement.FormRoutines.ShowFormModalOrModeless(Frm_Bank_Save_Warning, True)
 
         Catch ex As Exception
             MsgBox("系统无法完成该操作，原因是：" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "持家系统提示")

@@ -1,41 +1,41 @@
 Imports VALLERIA
 Imports System.Reflection
-Namespace Global.afPP5F3PPY0qOlwCnf
-Partial Module kpIQrfgo5pplo2IeCt
+Namespace Global.SystemRoutines
+Partial Module AppRoutines
 
-    Private cHIrRvbkEYC As Object
-    Private HJgrRSiWP9C As Object
+    Private ExcelApp As Object
+    Private ExcelWorkbook As Object
 
-    Sub jLdrV6WjWjn(ByVal c As Object, ByVal dsd As Integer, ByVal gtd As Integer)
-        c.Min = dsd
-        c.Max = gtd
-        c.Visible = True
-        c.Value = c.Min
-        ' The range is dsd To dsd, so the loop body runs exactly once.
-        For i = dsd To dsd
-            c.Value = i
+    Sub ResetProgressBar(ByVal bar As Object, ByVal minValue As Integer, ByVal maxValue As Integer)
+        bar.Min = minValue
+        bar.Max = maxValue
+        bar.Visible = True
+        bar.Value = bar.Min
+        ' The range is minValue To minValue, so the loop body runs exactly once.
+        For i = minValue To minValue
+            bar.Value = i
         Next i
-        c.Visible = False
+        bar.Visible = False
 
-        c.Value = c.Min
+        bar.Value = bar.Min
     End Sub
 
-    Function trGrV4TpAL6(ByVal ds As Object, ByVal dg As Object, ByVal xp As Object, ByVal TJ As Object, ByVal sjg As Object) As Integer
+    Function ExportGridToExcel(ByVal filePath As Object, ByVal grid As Object, ByVal progressBar As Object, ByVal lblInfo As Object, ByVal ctlView As Object) As Integer
         Dim exportResult As Integer
         Try
-            cHIrRvbkEYC = CreateObject("Excel.Application")
+            ExcelApp = CreateObject("Excel.Application")
             ' Suppresses Excel prompts so SaveAs does not stop to ask about overwriting.
-            cHIrRvbkEYC.DisplayAlerts = False
-            exportResult = q9lrVk019Tx(dg, xp, TJ, sjg)
-            If exportResult = -1 Then HJgrRSiWP9C.SaveAs(ds)
-            HJgrRSiWP9C.Close()
-            cHIrRvbkEYC.Quit() '//退出Excel
-            If System.Runtime.InteropServices.Marshal.IsComObject(cHIrRvbkEYC) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(cHIrRvbkEYC)  '//释放EXCEL对象
-            HJgrRSiWP9C = Nothing
-            cHIrRvbkEYC = Nothing
+            ExcelApp.DisplayAlerts = False
+            exportResult = WriteGridToWorkbook(grid, progressBar, lblInfo, ctlView)
+            If exportResult = -1 Then ExcelWorkbook.SaveAs(filePath)
+            ExcelWorkbook.Close()
+            ExcelApp.Quit() '//退出Excel
+            If System.Runtime.InteropServices.Marshal.IsComObject(ExcelApp) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(ExcelApp)  '//释放EXCEL对象
+            ExcelWorkbook = Nothing
+            ExcelApp = Nothing
             ' The completion message and the -1 result both need -1 from the export step.
             If exportResult = -1 Then
-                With xp
+                With progressBar
                     .Value = .Maximum
                 End With
                 MsgBox("数据导出完成！", MsgBoxStyle.Exclamation, "持家系统提示")
@@ -44,7 +44,7 @@ Partial Module kpIQrfgo5pplo2IeCt
         Catch ex As Exception
             MsgBox("系统无法完成该操作，原因是：" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "持家系统提示")
             ' Any error shows its message and returns 0.
-            trGrV4TpAL6 = 0
+            ExportGridToExcel = 0
         End Try
     End Function
 

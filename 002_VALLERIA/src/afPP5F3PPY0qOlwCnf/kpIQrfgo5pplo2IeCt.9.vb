@@ -1,8 +1,8 @@
 Imports VALLERIA
-Namespace Global.afPP5F3PPY0qOlwCnf
-Partial Module kpIQrfgo5pplo2IeCt
+Namespace Global.SystemRoutines
+Partial Module AppRoutines
 
-    Function q9lrVk019Tx(ByVal dgResart As Object, ByVal SysProsBar As Object, ByVal lblInfo As Object, ByVal ctlView As Object) As Object
+    Function WriteGridToWorkbook(ByVal dgResart As Object, ByVal SysProsBar As Object, ByVal lblInfo As Object, ByVal ctlView As Object) As Object
         Dim ResunStr As String = ""
         Dim WorksheetOb As Object
         Dim HeaderArr() As Object
@@ -17,10 +17,10 @@ Partial Module kpIQrfgo5pplo2IeCt
         Dim StepCount As Integer
         ' Returns 0 unless every row is written; -1 (the VB True value) marks success, and any
         ' exception shows a message and leaves 0.
-        q9lrVk019Tx = 0
+        WriteGridToWorkbook = 0
         Try
-            HJgrRSiWP9C = cHIrRvbkEYC.Workbooks.Add
-            WorksheetOb = HJgrRSiWP9C.Worksheets(1)
+            ExcelWorkbook = ExcelApp.Workbooks.Add
+            WorksheetOb = ExcelWorkbook.Worksheets(1)
             CType(ctlView, Control).Visible = True
             With dgResart
                 RowTotal = .RowCount
@@ -33,7 +33,7 @@ Partial Module kpIQrfgo5pplo2IeCt
                 ' sheet columns 1..4.
                 ReDim HeaderArr(ColCount)
                 CellValue = .TopLeftHeaderCell.Value
-                If Not JjKr5KumVQ8(CellValue) Then
+                If Not IsEmptyValue(CellValue) Then
                     If IsDate(CellValue) Then
                         HeaderArr(0) = CellValue
                     Else
@@ -46,7 +46,7 @@ Partial Module kpIQrfgo5pplo2IeCt
                 End If
                 For ColIdx = 1 To ColCount
                     CellValue = .Columns(CInt(ColIdx) - 1).HeaderCell.Value
-                    If Not JjKr5KumVQ8(CellValue) Then
+                    If Not IsEmptyValue(CellValue) Then
                         If IsDate(CellValue) Then
                             HeaderArr(ColIdx) = CellValue
                         Else
@@ -78,7 +78,7 @@ Partial Module kpIQrfgo5pplo2IeCt
                     ' to show progress.
                     CType(ctlView, Control).Refresh()
                     CellValue = .Rows(RowIdx).HeaderCell.Value
-                    If Not JjKr5KumVQ8(CellValue) Then
+                    If Not IsEmptyValue(CellValue) Then
                         If IsDate(CellValue) Then
                             RowArr(0) = CellValue
                         Else
@@ -89,7 +89,7 @@ Partial Module kpIQrfgo5pplo2IeCt
                     End If
                     For ColIdx = 1 To ColCount
                         CellValue = .Rows(RowIdx).Cells(CInt(ColIdx) - 1).Value
-                        If Not JjKr5KumVQ8(CellValue) Then
+                        If Not IsEmptyValue(CellValue) Then
                             If IsDate(CellValue) Then
                                 RowArr(ColIdx) = CellValue
                             Else
@@ -122,7 +122,7 @@ Partial Module kpIQrfgo5pplo2IeCt
                     WorksheetOb.Range(WorksheetOb.Cells(RowIdx + 2, 1), WorksheetOb.Cells(RowIdx + 2, ColCount + 1)) = RowArr
                 Next RowIdx
             End With
-            q9lrVk019Tx = -1
+            WriteGridToWorkbook = -1
         Catch ex As Exception
             MsgBox("系统无法完成该操作，原因是：" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "持家系统提示")
         End Try

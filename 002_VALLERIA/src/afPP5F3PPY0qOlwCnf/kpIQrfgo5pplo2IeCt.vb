@@ -1,6 +1,6 @@
 Imports VALLERIA
-Namespace Global.afPP5F3PPY0qOlwCnf
-Partial Module kpIQrfgo5pplo2IeCt
+Namespace Global.SystemRoutines
+Partial Module AppRoutines
 
 #Region "从FROM窗口中得到字索GETFROMCONTROLS"
     Function GetSafeText(ByVal d As Object) As String '从FROM窗口中得到字索
@@ -10,7 +10,7 @@ Partial Module kpIQrfgo5pplo2IeCt
             If IsDBNull(CType(d, Control).Text) Then
                 '进行判断Null
                 r = ""
-            ElseIf JjKr5KumVQ8(CType(d, Control).Text) Then
+            ElseIf IsEmptyValue(CType(d, Control).Text) Then
                 '判断是否为空
                 r = ""
             Else
@@ -61,7 +61,7 @@ Partial Module kpIQrfgo5pplo2IeCt
             ' Exact type match, so controls derived from TextBox or ComboBox are skipped.
             isInput = child.GetType().Equals(GetType(TextBox)) Or child.GetType().Equals(GetType(ComboBox))
             If isInput Then
-                SN = Not JjKr5KumVQ8(child.Text) And child.Name <> "rtbDataView"
+                SN = Not IsEmptyValue(child.Text) And child.Name <> "rtbDataView"
                 If SN Then
                     '判断为文本且不为空时 才处理
                     value = GetSafeText(child)
@@ -98,7 +98,7 @@ Partial Module kpIQrfgo5pplo2IeCt
         For Each r In f.Controls
             SN = r.GetType().Equals(GetType(TextBox)) Or r.GetType().Equals(GetType(ComboBox))
             If SN Then
-                hasText = Not JjKr5KumVQ8(r.Text)
+                hasText = Not IsEmptyValue(r.Text)
                 If hasText Then
                     '判断长度是否大于200
                     tooLong = r.Name <> "txtRemark" And r.Name <> "rtbDataView" And Len(r.Text) > 200
@@ -126,7 +126,7 @@ Partial Module kpIQrfgo5pplo2IeCt
         ' Empty input counts as valid.
         CheckIdCard = True
 
-        If JjKr5KumVQ8(d) Then
+        If IsEmptyValue(d) Then
             Exit Function
         End If
 
@@ -156,7 +156,7 @@ Partial Module kpIQrfgo5pplo2IeCt
             End If
         End If
 
-        bad = JjKr5KumVQ8(ckmrVOHcE3U(d)) Or JjKr5KumVQ8(RfwrVYYmdct(d))
+        bad = IsEmptyValue(GeneralModel.GetBirthday(d)) Or IsEmptyValue(AppModules.winApp.Get_One_SfzDqdm(d))
         If bad Then
             MsgBox("身份证号码有误，请检查！", vbExclamation + vbOKOnly, "持家系统提示")
             CheckIdCard = False
@@ -165,7 +165,7 @@ Partial Module kpIQrfgo5pplo2IeCt
 
         bad = Len(d) = 18
         If bad Then
-            SN = UCase(Mid(d, 18, 1)) <> CStr(CDcr5Di3ldG(d))
+            SN = UCase(Mid(d, 18, 1)) <> CStr(GetIdCardCheckCode(d))
             If SN Then
                 MsgBox("身份证号码校验错误，请检查！", vbExclamation + vbOKOnly, "持家系统提示")
                 CheckIdCard = False
@@ -173,7 +173,7 @@ Partial Module kpIQrfgo5pplo2IeCt
         Else
             ' 6 leading characters + "19" + last 9 + 1 check character gives 18. The result is
             ' only displayed, never returned.
-            newId = Left(d, 6) & "19" & Right(d, 9) & CStr(CDcr5Di3ldG(d))
+            newId = Left(d, 6) & "19" & Right(d, 9) & CStr(GetIdCardCheckCode(d))
             MsgBox("升位成18位的身份证号码是【" & newId & "】", vbExclamation + vbOKOnly, "持家系统提示")
         End If
     End Function

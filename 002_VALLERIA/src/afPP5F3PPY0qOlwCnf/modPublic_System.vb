@@ -5,7 +5,7 @@ Imports System.Runtime.InteropServices
 Imports System.Security.Cryptography
 Imports ADODB
 Imports JRO
-Namespace Global.afPP5F3PPY0qOlwCnf
+Namespace Global.SystemRoutines
 Partial Module modPublic_System
 
     Private Sub StrDelete(ByVal AryFileList As Object)

@@ -1,8 +1,8 @@
 Imports VALLERIA
 Imports System.IO
 Imports System.Xml
-Imports Brf5n7tIvJ7pLFRHXQ
-Namespace Global.afPP5F3PPY0qOlwCnf
+Imports SharedValues
+Namespace Global.SystemRoutines
 Partial Module UpdateModule
 
     Private dsUpdate As DataSet = New DataSet
@@ -286,7 +286,7 @@ Partial Module UpdateModule
     '********************************************************************
     Private ReadOnly Property pathAll() As String
         Get
-            Return cV0f4diHATHKN6iuuF.GlobalDefinitions.AppPath
+            Return SharedState.GlobalDefinitions.AppPath
         End Get
     End Property
     '********************************************************************

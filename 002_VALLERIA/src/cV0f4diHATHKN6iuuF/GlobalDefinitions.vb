@@ -1,5 +1,5 @@
 Imports VALLERIA
-Namespace Global.cV0f4diHATHKN6iuuF
+Namespace Global.SharedState
 
 ''' <summary>
 ''' Shared session state for every form. VB initializes these fields once, in declaration order, the

@@ -1,4 +1,4 @@
-Namespace Global.psywy1tnGLnxifcMxZ
+Namespace Global.FormManagement
     ''' <summary>
     ''' The texts and the height BuildTodayReminders builds for the date tip.
     ''' </summary>

@@ -1,9 +1,9 @@
 Imports VALLERIA
-Imports cV0f4diHATHKN6iuuF
-Imports d5N5F4RpdWOUL186dq
-Imports ETSTJN66JF2kELy8Kc
+Imports SharedState
+Imports StringLookup
+Imports AppModules
 
-Namespace Global.psywy1tnGLnxifcMxZ
+Namespace Global.FormManagement
     Partial Module ReminderModule
         ''' <summary>
         ''' Builds SolarTermText and ReminderText and grows TipHeight by LineHeight for each line

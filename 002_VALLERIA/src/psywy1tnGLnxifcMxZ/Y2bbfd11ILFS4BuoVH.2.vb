@@ -3,12 +3,12 @@ Imports System.Runtime.InteropServices
 Imports System.Security.Cryptography
 Imports ADODB
 
-Namespace Global.psywy1tnGLnxifcMxZ
-Partial Module Y2bbfd11ILFS4BuoVH
+Namespace Global.FormManagement
+Partial Module FormRoutines
 
-    Private gdrxIaIUJSY As Drawing2D.GraphicsPath
+    Private FormBorderPath As Drawing2D.GraphicsPath
 
-    Public Sub AwcxH8bQXcB(ByVal d As Object)
+    Public Sub EnlargeRichTextFont(ByVal d As Object)
 
 
         Try
@@ -54,7 +54,7 @@ Partial Module Y2bbfd11ILFS4BuoVH
 
     End Sub
 
-    Public Sub LNWxHldUnsF(ByVal d As Object)
+    Public Sub ReduceRichTextFont(ByVal d As Object)
 
         Try
 
@@ -91,7 +91,7 @@ Partial Module Y2bbfd11ILFS4BuoVH
 
     End Sub
 
-    Public Sub vHBxHU3bKdE(ByVal d As Object)
+    Public Sub RestoreRichTextFont(ByVal d As Object)
         Try
 
 
@@ -122,7 +122,7 @@ Partial Module Y2bbfd11ILFS4BuoVH
     ''' <summary>
     ''' Returns True only when the form is visible, and in that case also focuses it.
     ''' </summary>
-    Function KTLxHz6XMZW(ByVal d As Object) As Boolean
+    Function FocusFormIfOpen(ByVal d As Object) As Boolean
 
         Dim f_open As Boolean
         With CType(d, Form)
@@ -139,7 +139,7 @@ Partial Module Y2bbfd11ILFS4BuoVH
         Return f_open
     End Function
 
-    Public Sub a6pxIhqxyWe(ByVal d As Object)
+    Public Sub ShowFormAsDialog(ByVal d As Object)
 
 
         Try
@@ -161,12 +161,12 @@ Partial Module Y2bbfd11ILFS4BuoVH
 
     End Sub
 
-    Public Sub kFRxIdMikOt(ByVal d As Object)
+    Public Sub ShowFormAsMdiChild(ByVal d As Object)
 
         Try
 
             Dim f_open As Boolean
-            f_open = KTLxHz6XMZW(d)
+            f_open = FocusFormIfOpen(d)
             If (f_open = False) Then
                 ' The form opens as an MDI child of Frm_Main and is maximised after it is shown.
                 CType(d, Form).MdiParent = My.Forms.Frm_Main
@@ -184,13 +184,13 @@ Partial Module Y2bbfd11ILFS4BuoVH
     End Sub
 
 
-    Public Sub zNnxIxxrC3f(ByVal d As Object)
+    Public Sub ShowMdiChildAndRefresh(ByVal d As Object)
 
         Try
 
             Dim f_open As Boolean
 
-            f_open = KTLxHz6XMZW(CType(d, Form))
+            f_open = FocusFormIfOpen(CType(d, Form))
 
             If (f_open = False) Then
                 d.MdiParent = My.Forms.Frm_Main
@@ -208,17 +208,17 @@ Partial Module Y2bbfd11ILFS4BuoVH
 
     End Sub
 
-    Public Sub J5lxIZSRNlv(ByVal d As Object, Optional ByVal frmShow As Boolean = False)
+    Public Sub ShowFormModalOrModeless(ByVal d As Object, Optional ByVal frmShow As Boolean = False)
         Try
 
             ' While this flag is set, nothing is opened.
-            If cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.ayrxIWWYhkn Then
+            If SharedState.RuntimeState.SuppressFormOpen Then
                 Return
             End If
 
             Dim IsClosed As Boolean
             ' True here means the form is already visible and has just been focused.
-            IsClosed = KTLxHz6XMZW(d)
+            IsClosed = FocusFormIfOpen(d)
             If IsClosed = True Then
                 Return
             Else
@@ -244,12 +244,12 @@ op1:        CType(d, Control).Show()
         End Try
     End Sub
 
-    Public Sub eiWxIOJafo9(ByVal d As Object)
+    Public Sub CloseFormByName(ByVal d As Object)
         Dim Forms As String = "", Form As Form, Form_Name As String = ""
         Try
             ' The flag stays False for the whole close loop and is set back when it finishes or
             ' fails.
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.xEux3xmAhjp = False
+            SharedState.RuntimeState.FormsCloseFinished = False
 
 
             ' Names are copied out first and walked backwards, so closing forms never changes
@@ -270,9 +270,9 @@ op1:        CType(d, Control).Show()
             Next
 
 
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.xEux3xmAhjp = True
+            SharedState.RuntimeState.FormsCloseFinished = True
         Catch ex As Exception
-            cV0f4diHATHKN6iuuF.IvMVFjmINM6r8NkuBh.xEux3xmAhjp = True
+            SharedState.RuntimeState.FormsCloseFinished = True
             MsgBox("关闭窗体时产生错误：" & ex.Message, vbExclamation + vbOKOnly, "系统提示")
         End Try
     End Sub
@@ -283,7 +283,7 @@ op1:        CType(d, Control).Show()
     ''' (6,0) to (294,0) and the right edge from (300,6) to (300,194). The region follows the size
     ''' at call time, so the method must run again after a resize.
     ''' </summary>
-    Public Sub CUixID5QStE(ByVal d As Object)
+    Public Sub SetFormRoundCorners(ByVal d As Object)
         Dim gPath As Drawing2D.GraphicsPath
 
         Try
@@ -299,13 +299,13 @@ op1:        CType(d, Control).Show()
             gPath.CloseAllFigures()
 
             ' Same outline, but the right and bottom edges are pulled in by 1 px.
-            If gdrxIaIUJSY IsNot Nothing Then gdrxIaIUJSY.Dispose()
-            gdrxIaIUJSY = New Drawing2D.GraphicsPath
-            gdrxIaIUJSY.AddLine(borderWidth, 0, formSender.Width - borderWidth, 0)
-            gdrxIaIUJSY.AddLine(formSender.Width - 1, borderWidth, formSender.Width - 1, formSender.Height - borderWidth)
-            gdrxIaIUJSY.AddLine(formSender.Width - borderWidth, formSender.Height - 1, borderWidth, formSender.Height - 1)
-            gdrxIaIUJSY.AddLine(0, formSender.Height - borderWidth, 0, borderWidth)
-            gdrxIaIUJSY.CloseAllFigures()
+            If FormBorderPath IsNot Nothing Then FormBorderPath.Dispose()
+            FormBorderPath = New Drawing2D.GraphicsPath
+            FormBorderPath.AddLine(borderWidth, 0, formSender.Width - borderWidth, 0)
+            FormBorderPath.AddLine(formSender.Width - 1, borderWidth, formSender.Width - 1, formSender.Height - borderWidth)
+            FormBorderPath.AddLine(formSender.Width - borderWidth, formSender.Height - 1, borderWidth, formSender.Height - 1)
+            FormBorderPath.AddLine(0, formSender.Height - borderWidth, 0, borderWidth)
+            FormBorderPath.CloseAllFigures()
 
             formSender.Region = New Region(gPath)
             gPath.Dispose()

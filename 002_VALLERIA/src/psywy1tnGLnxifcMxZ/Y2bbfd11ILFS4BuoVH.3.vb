@@ -1,23 +1,23 @@
 Imports VALLERIA
 Imports ADODB
-Imports cV0f4diHATHKN6iuuF
-Imports d5N5F4RpdWOUL186dq
-Imports ETSTJN66JF2kELy8Kc
+Imports SharedState
+Imports StringLookup
+Imports AppModules
 
-Namespace Global.psywy1tnGLnxifcMxZ
-    Partial Module Y2bbfd11ILFS4BuoVH
+Namespace Global.FormManagement
+    Partial Module FormRoutines
 
-        Private GeoxIXTL5jR As Object
+        Private RiseCaptionText As Object
         Private a5IxIt7aoFS As Object
         Private tRYxIBLfGaN As Object
-        Private tH4xIFCOsRQ As Object
+        Private CalendarTipText As Object
         Private TvGxIiNkg1H As Long
 
         ''' <summary>
         ''' Reads yesterday's and today's rows and leaves a rise caption, or a fixed fallback
-        ''' caption, in GeoxIXTL5jR.
+        ''' caption, in RiseCaptionText.
         ''' </summary>
-        Private Sub rUFxInOMnNE()
+        Private Sub BuildRiseCaption()
             Dim varDate As Date
             Dim lngRecCount As Integer
             Dim strQuery, strTitle As String
@@ -25,35 +25,35 @@ Namespace Global.psywy1tnGLnxifcMxZ
             Dim arrStr() As String
             Dim blnNewTop As Boolean
 
-            GeoxIXTL5jR = ""
+            RiseCaptionText = ""
             strTitle = ""
 
             varDate = DateAdd(DateInterval.Day, -1, Today)
 
             ReDim arrStr(4)
-            arrStr(0) = tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801326)
+            arrStr(0) = HiddenStringTable.GetHiddenText(801326)
             ' CStr renders the date in the current culture's short date format, so the query text
             ' follows the machine's regional settings.
-            arrStr(1) = UNpdn3jjtgQwQ1GIbO.pwnxHggTBmL(CStr(varDate), tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801488))
-            arrStr(2) = tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801512)
-            arrStr(3) = UNpdn3jjtgQwQ1GIbO.pwnxHggTBmL(CStr(Today), tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801556))
-            arrStr(4) = tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801580)
+            arrStr(1) = AppFunctions.FormatDateByPattern(CStr(varDate), HiddenStringTable.GetHiddenText(801488))
+            arrStr(2) = HiddenStringTable.GetHiddenText(801512)
+            arrStr(3) = AppFunctions.FormatDateByPattern(CStr(Today), HiddenStringTable.GetHiddenText(801556))
+            arrStr(4) = HiddenStringTable.GetHiddenText(801580)
             strQuery = String.Concat(arrStr)
 
-            IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.QueryExt(strQuery)
+            GlobalDefinitions.Rs = GlobalDefinitions.DatabaseLink.QueryExt(strQuery)
             Try
 
-            lngRecCount = IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.RecordCount
+            lngRecCount = GlobalDefinitions.Rs.RecordCount
             blnNewTop = (lngRecCount = 2)
 
             If blnNewTop Then
-                IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Filter = tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801628) + UNpdn3jjtgQwQ1GIbO.pwnxHggTBmL(CStr(Today), tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801656))
+                GlobalDefinitions.Rs.Filter = HiddenStringTable.GetHiddenText(801628) + AppFunctions.FormatDateByPattern(CStr(Today), HiddenStringTable.GetHiddenText(801656))
                 ' Today's value is read before the filter is switched to yesterday's date, because
                 ' the second filter replaces the first.
-                dblNowRate = CDbl(IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields(1).Value)
+                dblNowRate = CDbl(GlobalDefinitions.Rs.Fields(1).Value)
 
-                IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Filter = tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801680) + UNpdn3jjtgQwQ1GIbO.pwnxHggTBmL(CStr(varDate), tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801708))
-                dblStand = CDbl(IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Fields(1).Value)
+                GlobalDefinitions.Rs.Filter = HiddenStringTable.GetHiddenText(801680) + AppFunctions.FormatDateByPattern(CStr(varDate), HiddenStringTable.GetHiddenText(801708))
+                dblStand = CDbl(GlobalDefinitions.Rs.Fields(1).Value)
 
                 ' Only a strict rise gives a caption. An equal or lower value leaves it empty.
                 blnNewTop = (dblNowRate * 1 > dblStand * 1)
@@ -64,9 +64,9 @@ Namespace Global.psywy1tnGLnxifcMxZ
                     dblNewTop = dblNowRate - dblStand
 
                     ReDim arrStr(4)
-                    arrStr(0) = tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801732)
+                    arrStr(0) = HiddenStringTable.GetHiddenText(801732)
                     arrStr(1) = Format(dblNowRate, "##0.00") '今日高度
-                    arrStr(2) = tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801770)
+                    arrStr(2) = HiddenStringTable.GetHiddenText(801770)
                     arrStr(3) = Format(dblNewTop, "##0.00") '高度增加
                     arrStr(4) = ")"
                     strTitle = String.Concat(arrStr)
@@ -81,34 +81,34 @@ Namespace Global.psywy1tnGLnxifcMxZ
                 End If
             End If
 
-            blnNewTop = UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(strTitle)
+            blnNewTop = AppFunctions.IsEmptyOrDbNull(strTitle)
             If blnNewTop Then
-                strTitle = tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801816)
+                strTitle = HiddenStringTable.GetHiddenText(801816)
             End If
 
-            GeoxIXTL5jR = strTitle
+            RiseCaptionText = strTitle
 
             Finally
-            IvMVFjmINM6r8NkuBh.s8uxIuTcCe2.Close()
-            IvMVFjmINM6r8NkuBh.s8uxIuTcCe2 = Nothing
-            IvMVFjmINM6r8NkuBh.Qfwx3NuOw8n.DbDisconnect()
+            GlobalDefinitions.Rs.Close()
+            GlobalDefinitions.Rs = Nothing
+            GlobalDefinitions.DatabaseLink.DbDisconnect()
             End Try
 
         End Sub
 
-        Public Sub SpgxIfgcJ1W()
+        Public Sub BuildCalendarTip()
             Dim varDateText, varToday As Object
             Dim intDay, intMonth, intYear As Integer
             Dim isTitleExist As Boolean
 
             Try
 
-                rUFxInOMnNE()
+                BuildRiseCaption()
 
-                GWyxIew3Plr()
+                AppFunctions.InitTodayCalendarInfo()
 
                 ' Cleared on every call because the lines below append with &=.
-                tH4xIFCOsRQ = ""
+                CalendarTipText = ""
 
                 ' Now is read once, so the year, month and day all come from the same instant even
                 ' across midnight.
@@ -118,50 +118,50 @@ Namespace Global.psywy1tnGLnxifcMxZ
                 intMonth = Month(CDate(varToday))
                 intDay = DateAndTime.Day(CDate(varToday))
 
-                varDateText = IvMVFjmINM6r8NkuBh.hTSx3wmMRIk.D0(intYear, intMonth, intDay)
-                varDateText = tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801832) & varDateText & tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801838)
+                varDateText = GlobalDefinitions.HuangLi.D0(intYear, intMonth, intDay)
+                varDateText = HiddenStringTable.GetHiddenText(801832) & varDateText & HiddenStringTable.GetHiddenText(801838)
 
-                isTitleExist = Not UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(IvMVFjmINM6r8NkuBh.JNmxI03VYuh)
-
-                If isTitleExist Then
-                    tH4xIFCOsRQ &= tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801844) & IvMVFjmINM6r8NkuBh.aLoxIEsgqoA & IvMVFjmINM6r8NkuBh.JNmxI03VYuh & tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801854) & varDateText & tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801860)
-                Else
-                    tH4xIFCOsRQ &= tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801866) & IvMVFjmINM6r8NkuBh.aLoxIEsgqoA & tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801876) & varDateText & tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801882)
-                End If
-
-                tH4xIFCOsRQ &= tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801888)
-
-                tH4xIFCOsRQ &= tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801900) & IvMVFjmINM6r8NkuBh.wcMxIlbkSEZ & tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801910)
-
-                tH4xIFCOsRQ &= tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801916) & IvMVFjmINM6r8NkuBh.yIPxI6LrBoO & tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801926)
-
-                isTitleExist = Not UNpdn3jjtgQwQ1GIbO.KntxQzGMOsb(IvMVFjmINM6r8NkuBh.PClxILN2ljO)
+                isTitleExist = Not AppFunctions.IsEmptyOrDbNull(RuntimeState.JNmxI03VYuh)
 
                 If isTitleExist Then
-                    tH4xIFCOsRQ &= tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801932) & IvMVFjmINM6r8NkuBh.PClxILN2ljO & tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801946)
+                    CalendarTipText &= HiddenStringTable.GetHiddenText(801844) & RuntimeState.CalendarTodayText & RuntimeState.JNmxI03VYuh & HiddenStringTable.GetHiddenText(801854) & varDateText & HiddenStringTable.GetHiddenText(801860)
                 Else
-                    tH4xIFCOsRQ &= tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801952)
+                    CalendarTipText &= HiddenStringTable.GetHiddenText(801866) & RuntimeState.CalendarTodayText & HiddenStringTable.GetHiddenText(801876) & varDateText & HiddenStringTable.GetHiddenText(801882)
                 End If
 
-                tH4xIFCOsRQ &= tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801958) & IvMVFjmINM6r8NkuBh.oVLxIJ8t764 & tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801968)
+                CalendarTipText &= HiddenStringTable.GetHiddenText(801888)
 
-                tH4xIFCOsRQ &= a5IxIt7aoFS & tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801974)
+                CalendarTipText &= HiddenStringTable.GetHiddenText(801900) & RuntimeState.wcMxIlbkSEZ & HiddenStringTable.GetHiddenText(801910)
 
-                tH4xIFCOsRQ &= tRYxIBLfGaN & tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801980)
+                CalendarTipText &= HiddenStringTable.GetHiddenText(801916) & RuntimeState.yIPxI6LrBoO & HiddenStringTable.GetHiddenText(801926)
 
-                tH4xIFCOsRQ &= tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801986) & IvMVFjmINM6r8NkuBh.kKVxI88CZGP & tP2EFTTpDdevTJcmwC.zbPxagZoIwl(801996)
+                isTitleExist = Not AppFunctions.IsEmptyOrDbNull(RuntimeState.PClxILN2ljO)
 
-                tH4xIFCOsRQ &= GeoxIXTL5jR & tP2EFTTpDdevTJcmwC.zbPxagZoIwl(802002)
+                If isTitleExist Then
+                    CalendarTipText &= HiddenStringTable.GetHiddenText(801932) & RuntimeState.PClxILN2ljO & HiddenStringTable.GetHiddenText(801946)
+                Else
+                    CalendarTipText &= HiddenStringTable.GetHiddenText(801952)
+                End If
+
+                CalendarTipText &= HiddenStringTable.GetHiddenText(801958) & RuntimeState.oVLxIJ8t764 & HiddenStringTable.GetHiddenText(801968)
+
+                CalendarTipText &= a5IxIt7aoFS & HiddenStringTable.GetHiddenText(801974)
+
+                CalendarTipText &= tRYxIBLfGaN & HiddenStringTable.GetHiddenText(801980)
+
+                CalendarTipText &= HiddenStringTable.GetHiddenText(801986) & RuntimeState.kKVxI88CZGP & HiddenStringTable.GetHiddenText(801996)
+
+                CalendarTipText &= RiseCaptionText & HiddenStringTable.GetHiddenText(802002)
 
                 ' Added last with no separator after it, so it becomes the final element of the
                 ' split.
-                tH4xIFCOsRQ &= TvGxIiNkg1H
+                CalendarTipText &= TvGxIiNkg1H
 
                 ' A count of -1 means no limit, and Binary compares the separator exactly.
-                IvMVFjmINM6r8NkuBh.kwix3DtCe8j = Split(CStr(tH4xIFCOsRQ), tP2EFTTpDdevTJcmwC.zbPxagZoIwl(802008), -1, CompareMethod.Binary)
+                RuntimeState.CalendarTipParts = Split(CStr(CalendarTipText), HiddenStringTable.GetHiddenText(802008), -1, CompareMethod.Binary)
 
             Catch ex As Exception
-                ' On any exception, kwix3DtCe8j keeps its earlier value.
+                ' On any exception, CalendarTipParts keeps its earlier value.
                 MsgBox("异常:" & ex.Message, MsgBoxStyle.Exclamation, "异常")
             End Try
 

@@ -1,6 +1,6 @@
 Imports VALLERIA
-Namespace Global.psywy1tnGLnxifcMxZ
-Partial Module Y2bbfd11ILFS4BuoVH
+Namespace Global.FormManagement
+Partial Module FormRoutines
     ''' <summary>
     ''' 关闭视图树窗体和大屏设置窗体
     ''' </summary>
