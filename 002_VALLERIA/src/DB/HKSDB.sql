@@ -1023,7 +1023,7 @@ INSERT INTO M_Sys_Info (Field_Name, Filed_Value, Remark) VALUES ('nudComputerLei
 INSERT INTO M_Sys_Info (Field_Name, Filed_Value, Remark) VALUES ('isAddedCashAccountInCardTable', 'yes', '');
 INSERT INTO M_Sys_Info (Field_Name, Filed_Value, Remark) VALUES ('isAddedLiveSaveInCashAccount', 'yes', '');
 
--- The "I know" ticks of the warnings (AppRoutines.5/.7 return without a warning when the row
+-- The "I know" ticks of the warnings (AppRoutines.BankRateHoliday.vb and .StartupWarnings.vb return without a warning when the row
 -- is missing): False, not yet ticked; the warning forms save a date or False here.
 INSERT INTO M_Sys_Info (Field_Name, Filed_Value, Remark) VALUES ('cbIKnow', 'False', '');
 INSERT INTO M_Sys_Info (Field_Name, Filed_Value, Remark) VALUES ('cbIKnowHoliday', 'False', '');
