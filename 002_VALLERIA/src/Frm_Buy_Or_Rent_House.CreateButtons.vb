@@ -190,78 +190,67 @@ Partial Public Class Frm_Buy_Or_Rent_House
     End Sub
 
     Private Sub txt_cqtdc_Validating(ByVal d As System.Object, ByVal e As System.EventArgs)
-        Dim flag As Boolean = isRefreshing
-        If Not flag Then
+        If Not isRefreshing Then
             InitCommCtr()
         End If
     End Sub
 
     Private Sub txt_ccss_Click(ByVal d As System.Object, ByVal e As System.EventArgs)
-        Dim flag As Boolean = isRefreshing
-        If Not flag Then
+        If Not isRefreshing Then
             InitCommCtr()
         End If
     End Sub
 
     Private Sub txt_ccss_GotFocus(ByVal d As System.Object, ByVal e As System.EventArgs)
-        Dim flag As Boolean = isRefreshing
-        If Not flag Then
+        If Not isRefreshing Then
             InitCommCtr()
         End If
     End Sub
 
     Private Sub txt_ccss_TextChanged(ByVal d As System.Object, ByVal e As System.EventArgs)
-        Dim flag As Boolean = isRefreshing
-        If Not flag Then
+        If Not isRefreshing Then
             InitCommCtr()
         End If
     End Sub
 
     Private Sub txt_dysm_Click(ByVal d As System.Object, ByVal e As System.EventArgs)
-        Dim flag As Boolean = isRefreshing
-        If Not flag Then
+        If Not isRefreshing Then
             InitCommCtr()
         End If
     End Sub
 
     Private Sub txt_dysm_Validating(ByVal d As System.Object, ByVal e As System.EventArgs)
-        Dim flag As Boolean = isRefreshing
-        If Not flag Then
+        If Not isRefreshing Then
             InitCommCtr()
         End If
     End Sub
 
     Private Sub txt_dysm_VisibleChanged(ByVal d As System.Object, ByVal e As System.EventArgs)
-        Dim flag As Boolean = isRefreshing
-        If Not flag Then
+        If Not isRefreshing Then
             InitCommCtr()
         End If
     End Sub
 
     Private Sub txt_cfjg_TextChanged(ByVal d As System.Object, ByVal e As System.EventArgs)
-        Dim flag As Boolean = isRefreshing
-        If Not flag Then
+        If Not isRefreshing Then
             CreateCFJudgement()
         End If
     End Sub
 
     Private Sub txt_cfjg_Validating(ByVal d As System.Object, ByVal e As System.EventArgs)
-        Dim flag As Boolean = isRefreshing
-        If Not flag Then
+        If Not isRefreshing Then
             CreateCFJudgement()
         End If
     End Sub
 
     Private Sub txt_cfsl_TextChanged(ByVal d As System.Object, ByVal e As System.EventArgs)
-        Dim flag As Boolean = isRefreshing
-        If Not flag Then
+        If Not isRefreshing Then
             CreateCFJudgement()
         End If
     End Sub
 
     Private Sub txt_cfsl_Validating(ByVal d As System.Object, ByVal e As System.EventArgs)
-        Dim flag As Boolean = isRefreshing
-        If Not flag Then
+        If Not isRefreshing Then
             CreateCFJudgement()
         End If
     End Sub
