@@ -105,12 +105,9 @@ Partial Module AppFunctions
             UpdateConfigDs.Clear()
             MainForm = My.Forms.Frm_Main
             MainForm.txtStatus.Text = text
-            MainForm.txtStatus.Text = text
             If CheckAppUpdate Then
                 MainForm.txtStatus.ForeColor = Color.Blue
-                MainForm.txtStatus.ForeColor = Color.Blue
             Else
-                MainForm.txtStatus.ForeColor = Color.Black
                 MainForm.txtStatus.ForeColor = Color.Black
             End If
             MainForm = Nothing
