@@ -7,7 +7,7 @@ Namespace Global.AppModules
         ''' Returns -1 only after every row is written, or 0 if any step throws. The error then goes
         ''' to a message box and is not rethrown.
         ''' </summary>
-        Public Function ExportGridToExcel(ByVal source As Object, ByVal progress As Object, ByVal statusLabel As Object, ByVal container As Object) As Object
+        Public Function WriteGridToWorkbook(ByVal source As Object, ByVal progress As Object, ByVal statusLabel As Object, ByVal container As Object) As Object
             Dim rowValues() As Object
             Dim col As Long
             Dim lastCol As Long
