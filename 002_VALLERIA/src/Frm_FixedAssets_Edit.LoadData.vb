@@ -83,7 +83,7 @@ Partial Public Class Frm_FixedAssets_Edit
             MyRs = Split(sInfo, "|")
             With Me
                 .dtp_Asset_Income_Date.Value = MyRs(7)
-                .txt_Asset_ID.Text = FormatDate(MyRs(8), 4)
+                .txt_Asset_ID.Text = MyRs(8)
                 ' Shown as "code-name", so the category code stays the leading part of the text.
                 .cmb_Assets_Category.Text = MyRs(0) & "-" & gCategory.Get_Category_Name(MyRs(0))
                 .txt_Asset_Amount.Text = MyRs(6)

@@ -126,6 +126,19 @@ Public Class FixedAssetsTests
         Assert.Equal(3, CType(Ctl(DefaultForm(Of Frm_FixedAssets_Mgr)(), "vsgResult"), DataGridView).RowCount)
         frm.Close()
     End Sub
+
+    <Fact>
+    Public Sub ShowsTheStoredAmountOfAnAssetOpenedForEditing()
+        Execute("insert into M_Sys_Fixed_Category (Category_Id, Category_Name, Salvage_Rate, Use_Period, Enable_Flag) values (1, '电器', 0.05, 60, 0)")
+        AddAsset("FA1", 1, "冰箱", Today.AddDays(-10), 3000.5)
+        Dim frm As New Frm_FixedAssets_Edit()
+        frm.FixedId = "FA1"
+        Answering(Sub() frm.Show())
+        ' The amount is shown as it is stored, not read as a date (3000.5 would be May 3000).
+        Assert.Equal("3000.5", TextOf(frm, "txtAmt"))
+        Assert.DoesNotContain(Messages, Function(m) m.StartsWith("系统无法完成该操作"))
+        frm.Close()
+    End Sub
 End Class
 
 <Collection("Database")>
