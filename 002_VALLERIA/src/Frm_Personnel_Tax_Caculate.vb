@@ -67,7 +67,7 @@ Partial Public Class Frm_Personnel_Tax_Caculate
             Db_State = Db_State_Busy
             ' Only available staff are listed. The department name is looked up from the same
             ' table by Dej, and ordering by Dej keeps each department's staff together.
-            sql = " Select  ID,Caption,IDCard,Dej,(select d2.name from doctor d2 where d2.id=doctor.Dej) as dep " & _
+            sql = " Select  ID,Caption,name,IDCard,Dej,(select d2.name from doctor d2 where d2.id=doctor.Dej) as dep " & _
                 " from doctor  where doctor.available=True order by Dej "
             Pub_Rs = SqlDb.QueryExt(sql) '建立连接记录集 
             Db_State = Db_State_Idle

@@ -84,7 +84,7 @@ Public Class PersonnelTaxTests
                       Assert.Equal("15,380.0000", TextOf(frm, "txtIncomeAfterTax"))
                       ' The user clicks into 五险一金 and changes it: the recalculation clears the net
                       ' box, which puts the focus back on the income box while its query is open.
-                      ' Only boxes from here on count (the window's load shows one of its own).
+                      ' Only boxes from here on count.
                       Dim shown As Integer = Messages.Count
                       CType(Ctl(frm, "txtInsuranceAmt"), Control).Focus()
                       SetText(frm, "txtInsuranceAmt", "1000")
@@ -97,6 +97,19 @@ Public Class PersonnelTaxTests
                   End Sub)
         Assert.Contains("超過應給付之資遣費總額,請重新輸入", Messages)
         Assert.Equal("", TextOf(frm, "txtIncomeAmt"))
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ListsTheStaffUnderTheirHeadings()
+        Execute("insert into doctor (ID, Caption, IDCard, Dej, name, available) values (1, '财务部', '', 0, '财务部', 1)")
+        Execute("insert into doctor (ID, Caption, IDCard, Dej, name, available) values (2, '张三', '110105194912310021', 1, 'zs', 1)")
+        Dim frm As New Frm_Personnel_Tax_Caculate()
+        Answering(Sub() frm.Show())
+        Assert.Empty(Messages)
+        Dim staff As DataGridView = Grid(frm, "DataView")
+        Assert.Equal("110105194912310021", CStr(staff.Rows(1).Cells(3).Value))
+        Assert.Equal("财务部", CStr(staff.Rows(1).Cells(5).Value))
         frm.Close()
     End Sub
 End Class
