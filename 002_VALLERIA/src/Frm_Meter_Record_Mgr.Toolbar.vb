@@ -12,7 +12,7 @@ CheckCondition:
             Exit Sub
         End If
 
-        bNotAllowed = Not user_operation.User_Cmd_Operation_Allowed(btn_del.Name, Me.Name)
+        bNotAllowed = Not user_operation.User_Cmd_Operation_Allowed(Add_BTN.Name, Me.Name)
         If bNotAllowed Then
             MsgBox("您没有权限进行此操作！", MsgBoxStyle.Exclamation, "增加记录")
             Exit Sub
@@ -20,7 +20,7 @@ CheckCondition:
 
 NextStep:
         DataViewTable()
-        DeleteRecord()
+        Open_Add_Form(Me)
     End Sub
 
     Private Sub btn_ref_Click(ByVal d As System.Object, ByVal e As System.EventArgs)

@@ -134,7 +134,7 @@ Public Class clsFamilyMember
         r5 = Query_Record_In_Table("Main_Id", "Customer_Order", "relative_no", id)
         r6 = Query_Record_In_Table("Member_Id", "Family_Main_Id", "Member_Id", id)
         r7 = Query_Record_In_Table("Main_Id", "Relative_Info", "family_member_id", id)
-        r7 = Query_Record_In_Table("Member_Id", "Order_Main_Id", "Member_Id", id)
+        r8 = Query_Record_In_Table("Member_Id", "Order_Main_Id", "Member_Id", id)
 
         ' Any related row shows the warning and returns True.
         RecordIn = r1 Or r2 Or r3 Or r4 Or r5 Or r6 Or r7 Or r8 '滙總

@@ -212,6 +212,15 @@ Public Class FamilyMemberTests
         Answering(Sub() related = member.Have_Data_In_Relate_Table("1"))
         Assert.True(related)
     End Sub
+
+    <Fact>
+    Public Sub RefusesAMemberNamedOnlyAsARelativesFamilyMember()
+        Dim member As New clsFamilyMember
+        Execute("insert into Relative_Info (Main_Id, family_member_id) values ('R1', '2')")
+        Dim related As Boolean
+        Answering(Sub() related = member.Have_Data_In_Relate_Table("2"))
+        Assert.True(related)
+    End Sub
 End Class
 
 <Collection("Database")>
