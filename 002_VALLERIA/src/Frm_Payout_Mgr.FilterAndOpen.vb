@@ -10,6 +10,7 @@ Partial Public Class Frm_Payout_Mgr
         Dim tmpExactMatchFlag As Boolean
         Dim tmpPayoutId As String
         Dim tmpPayoutAmt As String
+        Dim tmpPayoutAmtTo As String
         Dim tmpSupplierName As String
         Dim tmpAcctRef As String
         Dim tmpDescription As String
@@ -23,6 +24,7 @@ Partial Public Class Frm_Payout_Mgr
 
         tmpPayoutId = Clean_Text(Me.txtHidden)
         tmpPayoutAmt = Clean_Text(Me.txtTypeFrom)
+        tmpPayoutAmtTo = Clean_Text(Me.txtTypeTo)
         tmpSupplierName = Clean_Text(Me.txtShift)
         tmpAcctRef = Clean_Text(Me.txtItem)
         tmpDescription = Me.txtAmount.Text
@@ -54,7 +56,11 @@ Partial Public Class Frm_Payout_Mgr
 
         '----------
         If IsNumeric(tmpPayoutAmt) = True Then
-            tmpFilterStr = tmpFilterStr & "(inputAmount = " & tmpPayoutAmt & ") AND "
+            tmpFilterStr = tmpFilterStr & "(inputAmount >= " & tmpPayoutAmt & ") AND "
+        End If
+
+        If IsNumeric(tmpPayoutAmtTo) = True Then
+            tmpFilterStr = tmpFilterStr & "(inputAmount <= " & tmpPayoutAmtTo & ") AND "
         End If
 
         '----------

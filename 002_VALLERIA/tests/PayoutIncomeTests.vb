@@ -90,6 +90,31 @@ Public Class IncomeManagerTests
 End Class
 
 <Collection("Database")>
+Public Class PayoutManagerTests
+    Inherits FreshDatabase
+
+    ' The search button stops on the status line's hidden texts (clsPayoutInfo), so the filter is
+    ' run as the search runs it: 金额 100 - 500 lists the payouts between the two.
+    <Fact>
+    Public Sub FiltersThePayoutsByTheAmountRange()
+        For Each amt As String In New String() {"50", "150", "300", "900"}
+            Execute("insert into M_Payout (Payout_Id, Payout_Date, Project, Item_Id, Amt, Amount, Member_Id, Is_Auto) values ('P" & amt & "', '" & Format(Today, "yyyy-MM-dd") & "', '伙食', 'ZC_01', " & amt & ", 1, '', 0)")
+        Next
+        Dim frm As New Frm_Payout_Mgr()
+        Answering(Sub()
+                      frm.Show()
+                      CType(Ctl(frm, "chkToDate"), CheckBox).Checked = False
+                      SetText(frm, "txtTypeFrom", "100")
+                      SetText(frm, "txtTypeTo", "500")
+                      Run(frm, "GetQueryResult", Run(frm, "Build_Filter_String"))
+                  End Sub)
+        Dim ids As String = String.Join(",", Cells(frm, "dgvPayout").Skip(1).Select(Function(r) r(0)))
+        frm.Close()
+        Assert.Equal("P150,P300", ids)
+    End Sub
+End Class
+
+<Collection("Database")>
 Public Class SubjectTests
     Inherits FreshDatabase
 
