@@ -327,10 +327,10 @@ Partial Public Class Frm_Bank_Withdraw_Analysis
                 For i = 0 To .RowCount - 1
                     .Rows(i).Cells(0).Style.ForeColor = Color.Black
                     .Columns(0).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
+                    sumColumn1 += .Rows(i).Cells(1).Value
                     ' Type 7 grids have only two columns, so cells 2 and 3 are never read for
                     ' that type.
                     If reportType <> 7 Then
-                        sumColumn1 += .Rows(i).Cells(1).Value
                         sumColumn2 += .Rows(i).Cells(2).Value
                         sumColumn3 += .Rows(i).Cells(3).Value
                     End If

@@ -176,6 +176,15 @@ Public Class BankWithdrawAnalysisTests
         Assert.Equal(3, dv.RowCount)
         Assert.Equal("合计", dv.Rows(2).Cells(0).Value)
         Assert.Equal(400.0, CDbl(dv.Rows(2).Cells(1).Value))
+
+        ' By transfer account: 400 without one and 500 to 6217000011, and the 合计 of the amounts.
+        Answering(Sub()
+                      Check(frm, "rbTransferAccountNoAnalysis")
+                      Click(frm, "CmdAnalysis")
+                  End Sub)
+        Assert.Equal(3, dv.RowCount)
+        Assert.Equal("合计", dv.Rows(2).Cells(0).Value)
+        Assert.Equal(900.0, CDbl(dv.Rows(2).Cells(1).Value))
         frm.Close()
     End Sub
 End Class
