@@ -216,15 +216,15 @@ Partial Public Class Frm_Main_Home_Page
         ' Path_Begin runs before the dialog is shown.
         Path_Begin()
 
-        Form_Helper.Show_Dialog_Form(Frm_Bank_Save_Mgr)
-
-        ' This block runs once Show_Dialog_Form returns.
+        ' The dialog is filled before it is shown, as Show_Dialog_Form returns only when it closes.
         With Frm_Bank_Save_Mgr
             .ClearContentSelected()
             .Lbl_Save_Type.Text = UNAUTHORIZED_ADD_PAY_TYPE
             .Lbl_Account.Text = String_Resource.Get_String(591192)
             .GetDataFromDb()
         End With
+
+        Form_Helper.Show_Dialog_Form(Frm_Bank_Save_Mgr)
     End Sub
 
 End Class
