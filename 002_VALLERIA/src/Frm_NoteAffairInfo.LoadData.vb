@@ -239,7 +239,7 @@ Partial Public Class Frm_NoteAffairInfo
             dateValue = DateTimePicker1.Value
 
             strSql = StringLookup.HiddenStringTable.GetHiddenText(626828) & _
-                     AppModules.AppFunctions.FormatDateByPattern(dateValue, StringLookup.HiddenStringTable.GetHiddenText(626914)) & _
+                     AppModules.AppFunctions.FormatDateByPattern(CStr(dateValue), StringLookup.HiddenStringTable.GetHiddenText(626914)) & _
                      StringLookup.HiddenStringTable.GetHiddenText(626938)
 
             GlobalDefinitions.Rs = GlobalDefinitions.DatabaseLink.QueryExt(strSql)

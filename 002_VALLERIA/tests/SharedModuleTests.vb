@@ -52,7 +52,7 @@ Public Class SharedModuleTests
 End Class
 
 ' The shared routines that read the database: the list colouring of the payout, income and
-' withdrawal managers and the export to Excel.
+' withdrawal managers, the export to Excel, a combo's list and today's calendar details.
 <Collection("Database")>
 Public Class SharedDataRoutineTests
     Inherits FreshDatabase
@@ -71,6 +71,26 @@ Public Class SharedDataRoutineTests
             Assert.Equal(Drawing.ColorTranslator.FromWin32(9639167).ToArgb(), grid.Rows(1).Cells(0).Style.BackColor.ToArgb())
             Assert.Equal(Drawing.ColorTranslator.FromWin32(16711680).ToArgb(), grid.Rows(2).Cells(0).Style.BackColor.ToArgb())
         End Using
+    End Sub
+
+    ' A combo's list from the SQL stored under a name (DbFunctions.FillComboBox): one item per row.
+    <Fact>
+    Public Sub ComboListHasOneItemPerRow()
+        Execute("insert into M_Sys_Family (Member_Id, Member_Name, Member_Relation, Sex_Name, Birthday_Date, Enable_Flag) values ('1', '爸爸', '本人', '男', '1980-05-01', 1)")
+        Execute("insert into M_Sys_Family (Member_Id, Member_Name, Member_Relation, Sex_Name, Birthday_Date, Enable_Flag) values ('2', '妈妈', '配偶', '女', '1982-08-15', 1)")
+        Using combo As New ComboBox
+            Answering(Sub() AppModules.DbFunctions.FillComboBox(combo, "M_Sql_Table where Sql_Name='FamilyMember'"))
+            Assert.Empty(Messages)
+            Assert.Equal({"爸爸", "妈妈"}, CType(combo.DataSource, String()))
+        End Using
+    End Sub
+
+    ' Today's calendar details (AppFunctions.InitTodayCalendarInfo) take the week of the year.
+    <Fact>
+    Public Sub TodaysCalendarDetailsTakeTheWeekOfTheYear()
+        SharedState.RuntimeState.JNmxI03VYuh = Nothing
+        Answering(Sub() AppModules.AppFunctions.InitTodayCalendarInfo())
+        Assert.Equal(AppModules.AppFunctions.GetWeekOfYearText(Today.ToString("yyyy-MM-dd")), SharedState.RuntimeState.JNmxI03VYuh)
     End Sub
 
     ' The export of a list (the managers' 导出): the rows go to the file and the end is reported.

@@ -118,7 +118,7 @@ Partial Module AppFunctions
             RuntimeState.kKVxI88CZGP = Mid(tmpSolarDate, 1, Math.Max(0, Len(tmpSolarDate) - 4))
             RuntimeState.hT1x3ZAJavZ = tmpSolarName
 
-            RuntimeState.JNmxI03VYuh = GetWeekOfYearText(FormatDateByPattern(Today, ". 00:00 AM"))
+            RuntimeState.JNmxI03VYuh = GetWeekOfYearText(FormatDateByPattern(CStr(Today), "yyyy-MM-dd"))
 
         Catch ex As Exception
             ' Fields assigned before the failing step keep their new values.

@@ -72,9 +72,8 @@ Partial Module DbFunctions
                 Exit Sub
             End If
             Do While AppCommon.Globals.Rs.EOF = False
-                ' Values are joined with no separator, so the comma split depends on commas
-                ' already inside the stored values.
-                s = s & "" & AppCommon.Globals.Rs(0).Value
+                ' Each value gets a leading comma, which Right drops below: rows A and B give "A,B".
+                s = s & "," & AppCommon.Globals.Rs(0).Value
                 AppCommon.Globals.Rs.MoveNext()
             Loop
 
