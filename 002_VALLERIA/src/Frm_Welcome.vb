@@ -22,8 +22,8 @@ Public Class Frm_Welcome
 
     Private Sub DisplaySetInfo()
         Dim stemp(), sinfo, sread As String
-        ' Nothing stored leaves the checkbox checked.
-        Dim bsefinfo As Boolean = True
+        ' Nothing stored leaves the checkbox clear.
+        Dim bsefinfo As Boolean = False
         Try
             sinfo = "显示软件使用说明"
             '读取说明文件

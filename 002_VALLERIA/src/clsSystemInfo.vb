@@ -32,10 +32,10 @@ Public Class clsSystemInfo
         End If
 
         l_Now_Info = PublicData.PublicVariable.DatabaseLink.GetInfo("Set_Info", "Set_Name", "Set_Value", Always_Display)
-        ' Element 1 of the '|'-separated row is the value; CBool accepts "True"/"False" or a
+        ' Element 0 of the '|'-separated row is the value; CBool accepts "True"/"False" or a
         ' number and throws on other text, which is not caught here.
         Tmp_Str_Array = Split(l_Now_Info, "|")
-        Tmp_Now_Value = Tmp_Str_Array(1)
+        Tmp_Now_Value = Tmp_Str_Array(0)
         Tmp_Flag = CBool(Tmp_Now_Value)
         If Tmp_Flag = True Then
             Always_Display_Welcome_Flag = True

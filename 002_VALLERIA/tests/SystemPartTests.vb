@@ -287,12 +287,25 @@ Public Class OptionsLogWelcomePartTests
                     frm.Close()
                 End Sub)
         Assert.Equal("True", Scalar("select Set_Value from Set_Info where Set_Name='Always_Display'"))
+        ' The start reads the stored flag and shows the window.
+        Assert.True(New clsSystemInfo().Always_Display_Welcome_Flag("Always_Display"))
         Dim frm2 As New Frm_Welcome()
         Answering(Sub()
                     frm2.Show()
                     Assert.True(CType(Ctl(frm2, "cbAlwaysDisplay"), CheckBox).Checked)
                     CType(Ctl(frm2, "cbAlwaysDisplay"), CheckBox).Checked = False
                     frm2.Close()
+                End Sub)
+        Assert.Equal("False", Scalar("select Set_Value from Set_Info where Set_Name='Always_Display'"))
+    End Sub
+
+    ' With no flag stored, closing the welcome window untouched stores it off, as the start reads no flag.
+    <Fact>
+    Public Sub ClosingTheWelcomeWindowUntouchedStoresTheFlagOff()
+        Dim frm As New Frm_Welcome()
+        Answering(Sub()
+                    frm.Show()
+                    frm.Close()
                 End Sub)
         Assert.Equal("False", Scalar("select Set_Value from Set_Info where Set_Name='Always_Display'"))
     End Sub
