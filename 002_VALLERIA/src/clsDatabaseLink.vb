@@ -578,8 +578,11 @@ Public Class clsDatabaseLink
     Public Sub Alter_Table_AddColumn(ByVal Tmp_Table_Name, ByVal Tmp_Col_Name, ByVal Tmp_Col_Type)
         Dim TmpSqlStr As String
         ' Example: ("Save", "Status", "Nvarchar(50)") gives "alter table Save add Status
-        ' Nvarchar(50)". Adding a column that already exists fails inside SqlExt with a message,
-        ' and the log entry is still written.
+        ' Nvarchar(50)". An empty column name (an unused placeholder) is skipped. Adding a column
+        ' that already exists fails inside SqlExt with a message, and the log entry is still written.
+        If (Is_Empty_Str(Tmp_Col_Name) = True) Then
+            Exit Sub
+        End If
         TmpSqlStr = "alter table " & Tmp_Table_Name & " add " & Tmp_Col_Name & " " & Tmp_Col_Type
         SqlExt(TmpSqlStr)
         OpRecord.Insert(Get_Table_Desc(Tmp_Table_Name), " 添加字段")
@@ -1106,14 +1109,6 @@ StopCook:
         Loop
 
         '插入开始
-        Alter_Table_AddColumn(Tmp_Table_Name, Tmp_Col_Name, Tmp_Col_Type)
-        Alter_Table_AddColumn(Tmp_Table_Name, Tmp_Col_Name, Tmp_Col_Type)
-        Alter_Table_AddColumn(Tmp_Table_Name, Tmp_Col_Name, Tmp_Col_Type)
-        Alter_Table_AddColumn(Tmp_Table_Name, Tmp_Col_Name, Tmp_Col_Type)
-        Alter_Table_AddColumn(Tmp_Table_Name, Tmp_Col_Name, Tmp_Col_Type)
-        Alter_Table_AddColumn(Tmp_Table_Name, Tmp_Col_Name, Tmp_Col_Type)
-        Alter_Table_AddColumn(Tmp_Table_Name, Tmp_Col_Name, Tmp_Col_Type)
-        Alter_Table_AddColumn(Tmp_Table_Name, Tmp_Col_Name, Tmp_Col_Type)
         Alter_Table_AddColumn(Tmp_Table_Name, Tmp_Col_Name, Tmp_Col_Type)
 
 StopCook:

@@ -33,6 +33,23 @@ Public Class DatabaseLinkTests
         Assert.True(link.Check_Field_Value_Is_Unique("M_Sys_User", "User_Account", "", "账号已存在", "提示"))
         Assert.True(link.Check_Field_Value_Is_Unique("M_Sys_User", "User_Account", "guest", "账号已存在", "提示"))
     End Sub
+
+    <Fact>
+    Public Sub AddsEachMissingColumnOnceAndSkipsTheEmptyPlaceholders()
+        Execute("DROP TABLE Save")
+        Execute("CREATE TABLE Save (x TEXT(50))")
+        Execute("DROP TABLE Vouchers")
+        Execute("CREATE TABLE Vouchers (x TEXT(50))")
+        Answering(Sub()
+                      SharedState.GlobalDefinitions.DatabaseLink.Add_Column_In_Table_Save()
+                      SharedState.GlobalDefinitions.DatabaseLink.Add_Column_In_Table_Vouchers()
+                  End Sub)
+        Assert.Empty(Messages)
+        Assert.Equal(3, CInt(Scalar("select count(*) from SystemLog where SystemLog_Module='Save'")))
+        Assert.Equal(1, CInt(Scalar("select count(*) from SystemLog where SystemLog_Module='Vouchers'")))
+        Assert.Equal(0, CInt(Scalar("select count(*) from Save where Meal_Name='' or Meal_Standard='' or Status=''")))
+        Assert.Equal(0, CInt(Scalar("select count(*) from Vouchers where Status=''")))
+    End Sub
 End Class
 
 <Collection("Database")>
