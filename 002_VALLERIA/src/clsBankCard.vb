@@ -124,9 +124,9 @@ Public Class clsBankCard
 		strSql = AppCommon.PublicFunctions.BuildSql("Select id,bank_card_no From bank_card_info")
 		strSql = strSql & (" Where id = " & idValue & " order by id desc ")
 		AppData.GlobalVars.Rst = QueryExt(strSql)
-		' Only the first row is read, and Fields(0) is id, not bank_card_no.
+		' Only the first row is read; its bank_card_no is returned.
 		If Not AppData.GlobalVars.Rst.EOF Then
-			Get_Bank_Card_No_Info = AppData.GlobalVars.Rst.Fields(0).Value
+			Get_Bank_Card_No_Info = AppData.GlobalVars.Rst.Fields("bank_card_no").Value
 		End If
 		AppData.GlobalVars.Rst.Close()
 		AppData.GlobalVars.Rst = Nothing

@@ -430,7 +430,8 @@ Public Class clsBudgetInfo
 
             ' A negative difference means c_date falls before the period end, so spending is
             ' summed only up to c_date; for a period of days 1 to 30 and c_date on day 10, amounts
-            ' from day 1 to day 10 are counted.
+            ' from day 1 to day 10 are counted. A budget with no end date is summed up to c_date too.
+            If IsDBNull(item_last_end_d) Then item_last_end_d = c_date
             temp_d = DateDiff(DateInterval.Day, CDate(item_last_end_d), CDate(c_date))
 
             Cmd_rst = Nothing

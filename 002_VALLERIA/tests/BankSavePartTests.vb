@@ -106,6 +106,12 @@ Public Class BankCardTests
         Assert.Equal(1, mgr.DataView.RowCount)
         mgr.Close()
     End Sub
+
+    <Fact>
+    Public Sub GivesTheCardNumberOfACardId()
+        Execute("insert into M_Sys_Bank (Card_Id, Card_No, Card_Type, Bank_Name) values ('2', '6222020200112233', '借记卡', '工商银行')")
+        Assert.Equal("6222020200112233", CStr(New clsBankCard().Get_Bank_Card_No_Info("2")))
+    End Sub
 End Class
 
 <Collection("Database")>

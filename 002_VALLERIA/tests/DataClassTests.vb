@@ -165,6 +165,16 @@ Public Class BudgetInfoTests
         Assert.Equal({"重名的预算项目"}, Messages)
         Assert.False(budget.Check_Record_Is_Overlap(""))
     End Sub
+
+    <Fact>
+    Public Sub SumsAnOpenEndedBudgetUpToTheDate()
+        Dim budget As New clsBudgetInfo
+        Execute("insert into M_Budget_Info (Budget_Id, Budget_Name, Item_Id, Amt, Period, Start_Date, Warned_Flag) values ('BG2', '伙食', 'ZC_01', 1000, '月', '2024-01-01', 0)")
+        Execute("insert into M_Payout (Payout_Id, Payout_Date, Item_Id, Amt, Amount) values ('P1', '2024-01-05', 'ZC_01', 300, 1)")
+        Execute("insert into M_Payout (Payout_Id, Payout_Date, Item_Id, Amt, Amount) values ('P2', '2024-01-25', 'ZC_01', 400, 1)")
+        budget.Check_Input_Amt_bugdet("ZC_01", "M_Payout", "Payout_Date", "2024-01-20")
+        Assert.Equal(300.0, CDbl(budget.Curr_Sub_Accu_amt))
+    End Sub
 End Class
 
 <Collection("Database")>
