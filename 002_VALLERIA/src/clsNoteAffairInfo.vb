@@ -49,7 +49,7 @@ Public Class clsNoteAffairInfo
             Dim strFieldName() As Object
             Dim strFieldValue() As Object
 
-            Str_Sql = "Select * From  " & Tmp_Table_Name & " where ID=ID" & s_Date
+            Str_Sql = "Select * From  " & Tmp_Table_Name & " where ID=" & s_Date
 
             Rs = QueryExt(Str_Sql)
             Rs.AddNew()  '添加数据查询

@@ -231,7 +231,7 @@ Public Class clsShouZhiPlanInfo
     Public Function IsExist_In_Db(ByVal Tmp_Name As String) As Boolean
         Dim strSql As String
         Dim Eof_No_Record As Boolean
-        strSql = "SELECT * FROM ShouZhiPlan Where FinanceTitle = '" & Replace(Tmp_Name, "'", "''") & "'"
+        strSql = "SELECT * FROM ShouZhiPlan Where Remark = '" & Replace(Tmp_Name, "'", "''") & "'"
         DBRec = QueryExt(strSql)
         Eof_No_Record = DBRec.EOF
         If Eof_No_Record = True Then 'No record

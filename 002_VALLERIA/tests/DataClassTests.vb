@@ -376,6 +376,14 @@ Public Class NoteAffairInfoTests
         Assert.Equal(1, tree.Nodes.Count)
         Assert.Equal("会议", tree.Nodes(0).Nodes(0).Text)
     End Sub
+
+    <Fact>
+    Public Sub InsertsARowThroughNaInsert()
+        Dim notes As New clsNoteAffairInfo
+        Answering(Sub() notes.na_Insert("Notes", "ID,Title,type_id", "01,工作,00000"))
+        Assert.Empty(Messages)
+        Assert.Equal("工作", Scalar("select Title from Notes where ID = '01'"))
+    End Sub
 End Class
 
 <Collection("Database")>
@@ -412,6 +420,18 @@ Public Class ShouZhiPlanInfoTests
         ' A save that fails (a field the table lacks) reports no success.
         Answering(Sub() plan.Save_Data("计划申请", "申请添加", "PlanId|NoSuchField", "SZ2|x", "SZ2", "", ""))
         Assert.Single(Messages, "Data saved successfully.")
+    End Sub
+
+    ' ShouZhiPlan as BuiltShouZhiPlanTable creates it (where there is no view of that name).
+    <Fact>
+    Public Sub FindsAPlanNoInTheShouZhiPlanTableItBuilds()
+        Dim plan As New clsShouZhiPlanInfo
+        Execute("DROP VIEW ShouZhiPlan")
+        plan.BuiltShouZhiPlanTable()
+        Execute("insert into ShouZhiPlan (PlanId, Remark) values ('SZ1', '房租')")
+        Dim found As Boolean
+        Answering(Sub() found = plan.IsExist_In_Db("房租"))
+        Assert.True(found)
     End Sub
 End Class
 

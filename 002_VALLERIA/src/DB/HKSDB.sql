@@ -927,7 +927,7 @@ CREATE VIEW L01 AS SELECT Item_Id AS P01, Item_Type_Id || '-' || Item_Id || '-' 
 CREATE VIEW ShouZhiPlan AS
 SELECT PlanId, StartDate, EndDate, PlanNo AS Remark, replace(replace(Term, '月', 'M'), '天', 'D') AS Cycle,
        ItemName AS Subject, ZhiChuType AS Item, Amount, Price AS Quantity, Source AS Payer, MemberId AS Payee,
-       Category AS Purpose, AccountId AS BankAccountNo, PlanNo AS FinanceTitle
+       Category AS Purpose, AccountId AS BankAccountNo
 FROM 计划申请;
 
 -- The plan manager's list (15 columns read by position); budget_maker is the account id, put unquoted
