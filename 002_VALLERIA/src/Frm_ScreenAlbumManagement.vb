@@ -134,14 +134,14 @@ Partial Public Class Frm_ScreenAlbumManagement
                 tmpPhotoDir = iniValues(1)
             End If
             If Not MyClass1.CheckNull(tmpPhotoDir) Then
-                ' Answering Yes skips the folder dialog and goes straight to validating
-                ' tmpPhotoDir. Any other answer falls into the dialog below.
+                ' Answering No keeps the stored folder and goes straight to validating
+                ' tmpPhotoDir. Answering Yes (set one now) falls into the dialog below.
                 If MsgBox(
                   "没有发现临时目录,是否立即设置？" &
                   vbCrLf &
                   "注意,没有临时目录将不能导出备份文件！",
                    MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo,
-                   "设定临时照片目录") = MsgBoxResult.Yes Then
+                   "设定临时照片目录") = MsgBoxResult.No Then
                     GoTo CHECK_TMPPHOTO_DIR
                 End If
             End If

@@ -130,6 +130,35 @@ Public Class ScreenAlbumTests
         Assert.Contains("没有有效的照片可以导入;", Messages)
         Assert.True(frm.IsDisposed)
     End Sub
+
+    <Fact>
+    Public Sub AnsweringNoToSettingAFolderKeepsTheStoredOne()
+        Execute("INSERT INTO PersonExamount VALUES ('临时照片位置', '" & PhotoFolder16(3) & "')")
+        Dim frm As New Frm_ScreenAlbumManagement()
+        ' Mono's Yes/No boxes give their buttons no Yes/No result (the helpers close them: Cancel),
+        ' so the buttons are clicked here: No to the question, the first to any other box. A
+        ' folder dialog is counted and cancelled.
+        Dim dialogs As Integer = 0
+        Dim answer As New Timer With {.Interval = 100}
+        AddHandler answer.Tick, Sub()
+                                    For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
+                                        Dim buttons As List(Of Button) = f.Controls.OfType(Of Button)().ToList()
+                                        If f.GetType().Name <> "MessageBoxForm" Then
+                                            dialogs += 1
+                                            f.DialogResult = DialogResult.Cancel
+                                        ElseIf f.Text = "设定临时照片目录" Then
+                                            buttons.Last().PerformClick()
+                                        Else
+                                            buttons.First().PerformClick()
+                                        End If
+                                    Next
+                                End Sub
+        answer.Start()
+        ShowClosing16(frm)
+        answer.Stop()
+        Assert.Equal(0, dialogs)
+        Assert.True(frm.Controls.Find("img_photo_parent_3", True)(0).Visible)
+    End Sub
 End Class
 
 <Collection("Database")>
