@@ -44,8 +44,9 @@ Public MustInherit Class PhotoScreenTest
     Inherits FreshDatabase
 
     ' Runs the action, answering message boxes (Yes/OK, texts recorded) and the folder dialog: OK
-    ' while okCount lasts (the dialog returns its SelectedPath), Cancel after that.
-    Protected Sub AnsweringFolder(ByVal okCount As Integer, ByVal action As Action)
+    ' while okCount lasts (the dialog returns its SelectedPath), Cancel after that. The box titled
+    ' noToTitle gets its last button (No): Mono's Yes/No boxes give their buttons no Yes/No result.
+    Protected Sub AnsweringFolder(ByVal okCount As Integer, ByVal action As Action, Optional ByVal noToTitle As String = Nothing)
         Dim answer As New System.Windows.Forms.Timer With {.Interval = 100}
         AddHandler answer.Tick, Sub()
                                     For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
@@ -54,7 +55,13 @@ Public MustInherit Class PhotoScreenTest
                                             Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
                                             Messages.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
                                             Dim ok As Button = buttons.FirstOrDefault(Function(b) b.DialogResult = DialogResult.OK OrElse b.DialogResult = DialogResult.Yes)
-                                            If ok IsNot Nothing Then ok.PerformClick() Else f.Close()
+                                            If f.Text = noToTitle Then
+                                                buttons.Last().PerformClick()
+                                            ElseIf ok IsNot Nothing Then
+                                                ok.PerformClick()
+                                            Else
+                                                f.Close()
+                                            End If
                                         ElseIf f.Modal AndAlso AllControls(f).OfType(Of TreeView)().Any() Then
                                             Dim wanted As DialogResult = If(okCount > 0, DialogResult.OK, DialogResult.Cancel)
                                             okCount -= 1
@@ -135,28 +142,8 @@ Public Class ScreenAlbumTests
     Public Sub AnsweringNoToSettingAFolderKeepsTheStoredOne()
         Execute("INSERT INTO PersonExamount VALUES ('临时照片位置', '" & PhotoFolder16(3) & "')")
         Dim frm As New Frm_ScreenAlbumManagement()
-        ' Mono's Yes/No boxes give their buttons no Yes/No result (the helpers close them: Cancel),
-        ' so the buttons are clicked here: No to the question, the first to any other box. A
-        ' folder dialog is counted and cancelled.
-        Dim dialogs As Integer = 0
-        Dim answer As New Timer With {.Interval = 100}
-        AddHandler answer.Tick, Sub()
-                                    For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
-                                        Dim buttons As List(Of Button) = f.Controls.OfType(Of Button)().ToList()
-                                        If f.GetType().Name <> "MessageBoxForm" Then
-                                            dialogs += 1
-                                            f.DialogResult = DialogResult.Cancel
-                                        ElseIf f.Text = "设定临时照片目录" Then
-                                            buttons.Last().PerformClick()
-                                        Else
-                                            buttons.First().PerformClick()
-                                        End If
-                                    Next
-                                End Sub
-        answer.Start()
-        ShowClosing16(frm)
-        answer.Stop()
-        Assert.Equal(0, dialogs)
+        ' No keeps the stored folder; a folder dialog would be cancelled and close the album.
+        AnsweringFolder(0, Sub() ShowClosing16(frm), "设定临时照片目录")
         Assert.True(frm.Controls.Find("img_photo_parent_3", True)(0).Visible)
     End Sub
 End Class
